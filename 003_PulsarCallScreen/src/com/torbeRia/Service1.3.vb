@@ -1,0 +1,14 @@
+Option Strict Off
+Option Explicit On
+
+Imports System.Web.Services
+Imports System.Web.Services.Protocols
+Imports System.Xml.Serialization
+
+Namespace com.torbeRia
+    
+    Partial Public Class Service1
+        Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
+        
+    End Class
+End Namespace

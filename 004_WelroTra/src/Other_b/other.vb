@@ -1,0 +1,1761 @@
+Imports System.ComponentModel
+Imports System.Web.Services
+Imports System.Web.Services.Protocols
+Imports System.Xml.Serialization
+
+Namespace Other_b
+    
+    ''' <summary>
+    ''' Client for the SOAP service named in application settings. It has 49 operations, and each
+    ''' has the same parts. A field caches the completion callback, a public event reports the
+    ''' result, and a blocking function calls Invoke. Two Async overloads call InvokeAsync, and a
+    ''' private callback raises the event. A change to one operation has to be carried into every
+    ''' part.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9032.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Web.Services.WebServiceBindingAttribute(Name:="otherSoap", [Namespace]:="http://ws.service.example/actions/")>  _
+    Public Class other
+        Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
+        
+        ''' <summary>
+        ''' Each field caches the completion callback for one operation. It stays Nothing until that
+        ''' operation's Async method is first called.
+        ''' </summary>
+        Private Lanrilix_D_AddNewOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private SubArea_AddNewOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Dispatch_Center__LoadOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Dispatch_Center__Load_v3OperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Dispatch_Center__Update_DLocsOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Dispatch_Center__Update_FLocsOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Dispatch_Center__Update_SettingsOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Dispatch_Center__Update_Settings_v2OperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Lost_Username_PasswordOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__New_FileOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__WS__UpdateOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__WS__InsertOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__WS__Check_OutOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__WS__Load__SingleOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__WS__LoadOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Group__LoadOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Group__RemoveOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Group__InsertOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Group__UpdateOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Update_WebVisitOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__UpdateOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Reminders__LoadOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Reminders__InsertOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Reminders__UpdateOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__InsertOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Personnel__GetData_SecureOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Personnel__GetData_Secure__NewOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Personnel__Update_DepartmentOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Personnel__Update_FranchiseeOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Personnel__Update_Franchisee_InfoOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__BroadcastOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Broadcast_ByCoOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Broadcast_ByCo__NewOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Login__SecureOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Login__Secure_NewOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Projects__LoadOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Projects__Load__SingleOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Projects__Check_ProgressOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Franminder__Load__Personnel__GetHeaders_SecureOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Complaints__InsertOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private This_VersionOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private SOP__InsertOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private SOP__UpdateOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private SOP__LoadOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private Log_Actions__InsertOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private CSS__LoginOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private CSS__InsertOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private BCM__Raw_InsertOperationCompleted As System.Threading.SendOrPostCallback
+        
+        Private BCM__Total_CountOperationCompleted As System.Threading.SendOrPostCallback
+        
+        ''' <summary>
+        ''' True once the caller, or the constructor for a non-local endpoint, owns the choice of
+        ''' UseDefaultCredentials. After construction it only ever moves from False to True, so once
+        ''' set, the Url setter stops touching the credentials.
+        ''' </summary>
+        Private useDefaultCredentialsSetExplicitly As Boolean
+        
+        Public Sub New()
+            MyBase.New
+            ' Assigning through Me.Url runs the shadowing setter. The flag is still False at this
+            ' point, so the setter just stores the value unless the base already holds a localhost
+            ' URL. The endpoint is read from application settings, so it can be changed in
+            ' configuration.
+            Me.Url = My.MySettings.Default.TPop_Other_b_other
+            ' The choice of credentials is made once, from the endpoint held at construction. A
+            ' later change of Url never turns default credentials on; it can only turn them off,
+            ' through the setter's rule.
+            If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
+                ' Me.UseDefaultCredentials runs the shadowing setter below, and that setter marks
+                ' the flag as explicit. The next line clears the mark, so it must stay after this
+                ' one. Otherwise a later move of Url off localhost would leave the current user's
+                ' default credentials turned on.
+                Me.UseDefaultCredentials = true
+                ' Cleared after the assignment above, so the credentials count as chosen by this
+                ' constructor and not by the caller. Only while this holds may the Url setter
+                ' switch them off again.
+                Me.useDefaultCredentialsSetExplicitly = false
+            Else
+                ' For any endpoint that is not localhost on port 1024 or higher, the default
+                ' credentials stay as the base class has them and count as the caller's choice.
+                ' The Url setter then never changes them for this instance.
+                Me.useDefaultCredentialsSetExplicitly = true
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Shadows, not Overrides. Code that holds this object as a SoapHttpClientProtocol or
+        ''' WebClientProtocol reaches the base Url directly and skips the credential handling here.
+        ''' Assign Url through a variable of type other.
+        ''' </summary>
+        Public Shadows Property Url() As String
+            Get
+                Return MyBase.Url
+            End Get
+            Set
+                ' Credentials are dropped only when Url moves from a localhost endpoint to a
+                ' non-local one, and only while the constructor's own choice stands. Example:
+                ' built against localhost on port 8080, then pointed at a remote host,
+                ' UseDefaultCredentials becomes False. If the caller assigned
+                ' UseDefaultCredentials first, it keeps the caller's value.
+                If (((Me.IsLocalFileSystemWebService(MyBase.Url) = true)  _
+                            AndAlso (Me.useDefaultCredentialsSetExplicitly = false))  _
+                            AndAlso (Me.IsLocalFileSystemWebService(value) = false)) Then
+                    ' Writes the base property directly so useDefaultCredentialsSetExplicitly
+                    ' stays False. Going through Me.UseDefaultCredentials would mark the choice as
+                    ' explicit and disable this rule for later Url changes.
+                    MyBase.UseDefaultCredentials = false
+                End If
+                ' Stored after the check because the check compares the old value in MyBase.Url
+                ' with the new one. Storing first would compare the new URL with itself, and the
+                ' credentials would never be dropped.
+                MyBase.Url = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' Also Shadows. Only assignments made through a reference typed as other record the choice
+        ''' in useDefaultCredentialsSetExplicitly.
+        ''' </summary>
+        Public Shadows Property UseDefaultCredentials() As Boolean
+            Get
+                Return MyBase.UseDefaultCredentials
+            End Get
+            Set
+                MyBase.UseDefaultCredentials = value
+                ' Any assignment counts as explicit, even one that repeats the current value.
+                ' After it, the Url setter never changes the credentials again for this instance.
+                Me.useDefaultCredentialsSetExplicitly = true
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' Completed events are raised only for calls started through an Async method. The blocking
+        ''' functions return their result directly and never raise them.
+        ''' </summary>
+        Public Event Lanrilix_D_AddNewCompleted As Lanrilix_D_AddNewCompletedEventHandler
+        
+        Public Event SubArea_AddNewCompleted As SubArea_AddNewCompletedEventHandler
+        
+        Public Event Dispatch_Center__LoadCompleted As Dispatch_Center__LoadCompletedEventHandler
+        
+        Public Event Dispatch_Center__Load_v3Completed As Dispatch_Center__Load_v3CompletedEventHandler
+        
+        Public Event Dispatch_Center__Update_DLocsCompleted As Dispatch_Center__Update_DLocsCompletedEventHandler
+        
+        Public Event Dispatch_Center__Update_FLocsCompleted As Dispatch_Center__Update_FLocsCompletedEventHandler
+        
+        Public Event Dispatch_Center__Update_SettingsCompleted As Dispatch_Center__Update_SettingsCompletedEventHandler
+        
+        Public Event Dispatch_Center__Update_Settings_v2Completed As Dispatch_Center__Update_Settings_v2CompletedEventHandler
+        
+        Public Event Lost_Username_PasswordCompleted As Lost_Username_PasswordCompletedEventHandler
+        
+        Public Event Franminder__New_FileCompleted As Franminder__New_FileCompletedEventHandler
+        
+        Public Event Franminder__WS__UpdateCompleted As Franminder__WS__UpdateCompletedEventHandler
+        
+        Public Event Franminder__WS__InsertCompleted As Franminder__WS__InsertCompletedEventHandler
+        
+        Public Event Franminder__WS__Check_OutCompleted As Franminder__WS__Check_OutCompletedEventHandler
+        
+        Public Event Franminder__WS__Load__SingleCompleted As Franminder__WS__Load__SingleCompletedEventHandler
+        
+        Public Event Franminder__WS__LoadCompleted As Franminder__WS__LoadCompletedEventHandler
+        
+        Public Event Franminder__Group__LoadCompleted As Franminder__Group__LoadCompletedEventHandler
+        
+        Public Event Franminder__Group__RemoveCompleted As Franminder__Group__RemoveCompletedEventHandler
+        
+        Public Event Franminder__Group__InsertCompleted As Franminder__Group__InsertCompletedEventHandler
+        
+        Public Event Franminder__Group__UpdateCompleted As Franminder__Group__UpdateCompletedEventHandler
+        
+        Public Event Franminder__Update_WebVisitCompleted As Franminder__Update_WebVisitCompletedEventHandler
+        
+        Public Event Franminder__UpdateCompleted As Franminder__UpdateCompletedEventHandler
+        
+        Public Event Franminder__Reminders__LoadCompleted As Franminder__Reminders__LoadCompletedEventHandler
+        
+        Public Event Franminder__Reminders__InsertCompleted As Franminder__Reminders__InsertCompletedEventHandler
+        
+        Public Event Franminder__Reminders__UpdateCompleted As Franminder__Reminders__UpdateCompletedEventHandler
+        
+        Public Event Franminder__InsertCompleted As Franminder__InsertCompletedEventHandler
+        
+        Public Event Franminder__Personnel__GetData_SecureCompleted As Franminder__Personnel__GetData_SecureCompletedEventHandler
+        
+        Public Event Franminder__Personnel__GetData_Secure__NewCompleted As Franminder__Personnel__GetData_Secure__NewCompletedEventHandler
+        
+        Public Event Franminder__Personnel__Update_DepartmentCompleted As Franminder__Personnel__Update_DepartmentCompletedEventHandler
+        
+        Public Event Franminder__Personnel__Update_FranchiseeCompleted As Franminder__Personnel__Update_FranchiseeCompletedEventHandler
+        
+        Public Event Franminder__Personnel__Update_Franchisee_InfoCompleted As Franminder__Personnel__Update_Franchisee_InfoCompletedEventHandler
+        
+        Public Event Franminder__BroadcastCompleted As Franminder__BroadcastCompletedEventHandler
+        
+        Public Event Franminder__Broadcast_ByCoCompleted As Franminder__Broadcast_ByCoCompletedEventHandler
+        
+        Public Event Franminder__Broadcast_ByCo__NewCompleted As Franminder__Broadcast_ByCo__NewCompletedEventHandler
+        
+        Public Event Franminder__Login__SecureCompleted As Franminder__Login__SecureCompletedEventHandler
+        
+        Public Event Franminder__Login__Secure_NewCompleted As Franminder__Login__Secure_NewCompletedEventHandler
+        
+        Public Event Franminder__Projects__LoadCompleted As Franminder__Projects__LoadCompletedEventHandler
+        
+        Public Event Franminder__Projects__Load__SingleCompleted As Franminder__Projects__Load__SingleCompletedEventHandler
+        
+        Public Event Franminder__Projects__Check_ProgressCompleted As Franminder__Projects__Check_ProgressCompletedEventHandler
+        
+        Public Event Franminder__Load__Personnel__GetHeaders_SecureCompleted As Franminder__Load__Personnel__GetHeaders_SecureCompletedEventHandler
+        
+        Public Event Complaints__InsertCompleted As Complaints__InsertCompletedEventHandler
+        
+        Public Event This_VersionCompleted As This_VersionCompletedEventHandler
+        
+        Public Event SOP__InsertCompleted As SOP__InsertCompletedEventHandler
+        
+        Public Event SOP__UpdateCompleted As SOP__UpdateCompletedEventHandler
+        
+        Public Event SOP__LoadCompleted As SOP__LoadCompletedEventHandler
+        
+        Public Event Log_Actions__InsertCompleted As Log_Actions__InsertCompletedEventHandler
+        
+        Public Event CSS__LoginCompleted As CSS__LoginCompletedEventHandler
+        
+        Public Event CSS__InsertCompleted As CSS__InsertCompletedEventHandler
+        
+        Public Event BCM__Raw_InsertCompleted As BCM__Raw_InsertCompletedEventHandler
+        
+        Public Event BCM__Total_CountCompleted As BCM__Total_CountCompletedEventHandler
+        
+        ''' <summary>
+        ''' With literal, wrapped style, each parameter name becomes the XML element name in the
+        ''' request. Renaming sCode or sData here changes what the service receives, even though
+        ''' callers still compile.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Lanrilix_D_AddNew", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Lanrilix_D_AddNew(ByVal sCode As String, ByVal sData As String) As Boolean
+            ' The first argument must equal this function's own name. Invoke looks the method up
+            ' by that string to read its SOAP attribute and parameter list, so renaming one
+            ' without the other breaks the call. The array must list the values in parameter
+            ' order: sCode, then sData.
+            Dim results() As Object = Me.Invoke("Lanrilix_D_AddNew", New Object() {sCode, sData})
+            ' CType on a Nothing result gives False rather than throwing. A SOAP fault or network
+            ' failure is thrown out of Invoke and never reaches this line.
+            Return CType(results(0),Boolean)
+        End Function
+        
+        ''' <summary>
+        ''' Shorthand with no userState. Use the overload below when several calls of this operation
+        ''' may be pending and each result must be matched to its request.
+        ''' </summary>
+        Public Overloads Sub Lanrilix_D_AddNewAsync(ByVal sCode As String, ByVal sData As String)
+            Me.Lanrilix_D_AddNewAsync(sCode, sData, Nothing)
+        End Sub
+        
+        ''' <summary>
+        ''' userState comes back unchanged in the event arguments and is the key CancelAsync uses.
+        ''' Give each concurrent call its own object.
+        ''' </summary>
+        Public Overloads Sub Lanrilix_D_AddNewAsync(ByVal sCode As String, ByVal sData As String, ByVal userState As Object)
+            ' The delegate is created on first use and reused. Every later call of this operation
+            ' shares it, so one handler serves all pending calls, and only userState tells them
+            ' apart.
+            If (Me.Lanrilix_D_AddNewOperationCompleted Is Nothing) Then
+                Me.Lanrilix_D_AddNewOperationCompleted = AddressOf Me.OnLanrilix_D_AddNewOperationCompleted
+            End If
+            ' Returns at once while the request runs in the background. The callback is posted
+            ' through the synchronization context captured here, so a call started on a form's UI
+            ' thread completes on that thread.
+            Me.InvokeAsync("Lanrilix_D_AddNew", New Object() {sCode, sData}, Me.Lanrilix_D_AddNewOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnLanrilix_D_AddNewOperationCompleted(ByVal arg As Object)
+            ' Lanrilix_D_AddNewCompletedEvent is the hidden delegate field that VB declares for the
+            ' event. When nobody has subscribed, the result is dropped without a trace, and so is
+            ' any error. Attach handlers before calling Lanrilix_D_AddNewAsync.
+            If (Not (Me.Lanrilix_D_AddNewCompletedEvent) Is Nothing) Then
+                ' InvokeAsync hands this callback an InvokeCompletedEventArgs typed as Object, so
+                ' the cast restores the type before the fields are read.
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                ' Error and Cancelled are passed through as they came. A service fault reaches
+                ' subscribers here instead of being thrown, so they must check both before using
+                ' the result.
+                RaiseEvent Lanrilix_D_AddNewCompleted(Me, New Lanrilix_D_AddNewCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Sends sCode, sState and sCity in that order and returns the service's string unchanged.
+        ''' A missing value comes back as Nothing, so test for Nothing before calling String methods
+        ''' on it.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/SubArea_AddNew", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function SubArea_AddNew(ByVal sCode As String, ByVal sState As String, ByVal sCity As String) As String
+            Dim results() As Object = Me.Invoke("SubArea_AddNew", New Object() {sCode, sState, sCity})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub SubArea_AddNewAsync(ByVal sCode As String, ByVal sState As String, ByVal sCity As String)
+            Me.SubArea_AddNewAsync(sCode, sState, sCity, Nothing)
+        End Sub
+        
+        Public Overloads Sub SubArea_AddNewAsync(ByVal sCode As String, ByVal sState As String, ByVal sCity As String, ByVal userState As Object)
+            If (Me.SubArea_AddNewOperationCompleted Is Nothing) Then
+                Me.SubArea_AddNewOperationCompleted = AddressOf Me.OnSubArea_AddNewOperationCompleted
+            End If
+            ' The argument array is built again here rather than shared with the blocking
+            ' function. When a parameter changes, edit both arrays together and keep the same
+            ' order.
+            Me.InvokeAsync("SubArea_AddNew", New Object() {sCode, sState, sCity}, Me.SubArea_AddNewOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnSubArea_AddNewOperationCompleted(ByVal arg As Object)
+            If (Not (Me.SubArea_AddNewCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent SubArea_AddNewCompleted(Me, New SubArea_AddNewCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Same argument shape as Lanrilix_D_AddNew but returns a String. Dispatch_Center__Load_v3
+        ''' takes the same arguments under a separate SOAP action, so the two are distinct requests.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Dispatch_Center__Load", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Dispatch_Center__Load(ByVal sCode As String, ByVal sData As String) As String
+            ' The blocking functions hold the calling thread until the reply arrives or Timeout
+            ' elapses. On a form's UI thread, the window does not respond in the meantime.
+            Dim results() As Object = Me.Invoke("Dispatch_Center__Load", New Object() {sCode, sData})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub Dispatch_Center__LoadAsync(ByVal sCode As String, ByVal sData As String)
+            Me.Dispatch_Center__LoadAsync(sCode, sData, Nothing)
+        End Sub
+        
+        Public Overloads Sub Dispatch_Center__LoadAsync(ByVal sCode As String, ByVal sData As String, ByVal userState As Object)
+            If (Me.Dispatch_Center__LoadOperationCompleted Is Nothing) Then
+                Me.Dispatch_Center__LoadOperationCompleted = AddressOf Me.OnDispatch_Center__LoadOperationCompleted
+            End If
+            Me.InvokeAsync("Dispatch_Center__Load", New Object() {sCode, sData}, Me.Dispatch_Center__LoadOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnDispatch_Center__LoadOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Dispatch_Center__LoadCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Dispatch_Center__LoadCompleted(Me, New Dispatch_Center__LoadCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Its own action and method name. The _v3 suffix is part of the name Invoke looks up, so
+        ''' it must stay in the string and the function name alike.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Dispatch_Center__Load_v3", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Dispatch_Center__Load_v3(ByVal sCode As String, ByVal sData As String) As String
+            Dim results() As Object = Me.Invoke("Dispatch_Center__Load_v3", New Object() {sCode, sData})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub Dispatch_Center__Load_v3Async(ByVal sCode As String, ByVal sData As String)
+            Me.Dispatch_Center__Load_v3Async(sCode, sData, Nothing)
+        End Sub
+        
+        Public Overloads Sub Dispatch_Center__Load_v3Async(ByVal sCode As String, ByVal sData As String, ByVal userState As Object)
+            If (Me.Dispatch_Center__Load_v3OperationCompleted Is Nothing) Then
+                Me.Dispatch_Center__Load_v3OperationCompleted = AddressOf Me.OnDispatch_Center__Load_v3OperationCompleted
+            End If
+            Me.InvokeAsync("Dispatch_Center__Load_v3", New Object() {sCode, sData}, Me.Dispatch_Center__Load_v3OperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnDispatch_Center__Load_v3OperationCompleted(ByVal arg As Object)
+            If (Not (Me.Dispatch_Center__Load_v3CompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Dispatch_Center__Load_v3Completed(Me, New Dispatch_Center__Load_v3CompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Argument order is sCode, sLoc, DLocs. sLoc and DLocs are both strings, so swapping them
+        ''' still compiles and only the service would notice.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Dispatch_Center__Update_DLocs", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Dispatch_Center__Update_DLocs(ByVal sCode As String, ByVal sLoc As String, ByVal DLocs As String) As String
+            Dim results() As Object = Me.Invoke("Dispatch_Center__Update_DLocs", New Object() {sCode, sLoc, DLocs})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub Dispatch_Center__Update_DLocsAsync(ByVal sCode As String, ByVal sLoc As String, ByVal DLocs As String)
+            Me.Dispatch_Center__Update_DLocsAsync(sCode, sLoc, DLocs, Nothing)
+        End Sub
+        
+        Public Overloads Sub Dispatch_Center__Update_DLocsAsync(ByVal sCode As String, ByVal sLoc As String, ByVal DLocs As String, ByVal userState As Object)
+            If (Me.Dispatch_Center__Update_DLocsOperationCompleted Is Nothing) Then
+                Me.Dispatch_Center__Update_DLocsOperationCompleted = AddressOf Me.OnDispatch_Center__Update_DLocsOperationCompleted
+            End If
+            Me.InvokeAsync("Dispatch_Center__Update_DLocs", New Object() {sCode, sLoc, DLocs}, Me.Dispatch_Center__Update_DLocsOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnDispatch_Center__Update_DLocsOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Dispatch_Center__Update_DLocsCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Dispatch_Center__Update_DLocsCompleted(Me, New Dispatch_Center__Update_DLocsCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Four strings in the order sCode, sCenter, DLocs, sWho. Unlike
+        ''' Dispatch_Center__Update_DLocs, the result is a Boolean. The third element is named DLocs
+        ''' on the wire.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Dispatch_Center__Update_FLocs", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Dispatch_Center__Update_FLocs(ByVal sCode As String, ByVal sCenter As String, ByVal DLocs As String, ByVal sWho As String) As Boolean
+            Dim results() As Object = Me.Invoke("Dispatch_Center__Update_FLocs", New Object() {sCode, sCenter, DLocs, sWho})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub Dispatch_Center__Update_FLocsAsync(ByVal sCode As String, ByVal sCenter As String, ByVal DLocs As String, ByVal sWho As String)
+            Me.Dispatch_Center__Update_FLocsAsync(sCode, sCenter, DLocs, sWho, Nothing)
+        End Sub
+        
+        Public Overloads Sub Dispatch_Center__Update_FLocsAsync(ByVal sCode As String, ByVal sCenter As String, ByVal DLocs As String, ByVal sWho As String, ByVal userState As Object)
+            If (Me.Dispatch_Center__Update_FLocsOperationCompleted Is Nothing) Then
+                Me.Dispatch_Center__Update_FLocsOperationCompleted = AddressOf Me.OnDispatch_Center__Update_FLocsOperationCompleted
+            End If
+            Me.InvokeAsync("Dispatch_Center__Update_FLocs", New Object() {sCode, sCenter, DLocs, sWho}, Me.Dispatch_Center__Update_FLocsOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnDispatch_Center__Update_FLocsOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Dispatch_Center__Update_FLocsCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Dispatch_Center__Update_FLocsCompleted(Me, New Dispatch_Center__Update_FLocsCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Sends sCode, sLoc and sSettings in that order. The _v2 operation below takes sID in
+        ''' place of sLoc and adds two more values, so switching between them means remapping
+        ''' arguments.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Dispatch_Center__Update_Settings", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Dispatch_Center__Update_Settings(ByVal sCode As String, ByVal sLoc As String, ByVal sSettings As String) As String
+            Dim results() As Object = Me.Invoke("Dispatch_Center__Update_Settings", New Object() {sCode, sLoc, sSettings})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub Dispatch_Center__Update_SettingsAsync(ByVal sCode As String, ByVal sLoc As String, ByVal sSettings As String)
+            Me.Dispatch_Center__Update_SettingsAsync(sCode, sLoc, sSettings, Nothing)
+        End Sub
+        
+        Public Overloads Sub Dispatch_Center__Update_SettingsAsync(ByVal sCode As String, ByVal sLoc As String, ByVal sSettings As String, ByVal userState As Object)
+            If (Me.Dispatch_Center__Update_SettingsOperationCompleted Is Nothing) Then
+                Me.Dispatch_Center__Update_SettingsOperationCompleted = AddressOf Me.OnDispatch_Center__Update_SettingsOperationCompleted
+            End If
+            Me.InvokeAsync("Dispatch_Center__Update_Settings", New Object() {sCode, sLoc, sSettings}, Me.Dispatch_Center__Update_SettingsOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnDispatch_Center__Update_SettingsOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Dispatch_Center__Update_SettingsCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Dispatch_Center__Update_SettingsCompleted(Me, New Dispatch_Center__Update_SettingsCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' oFlagged_Active is boxed into the argument array and written as an XML boolean.
+        ''' sFlagged_Profiles follows it as the fifth of five values.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Dispatch_Center__Update_Settings_v2", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Dispatch_Center__Update_Settings_v2(ByVal sCode As String, ByVal sID As String, ByVal sSettings As String, ByVal oFlagged_Active As Boolean, ByVal sFlagged_Profiles As String) As String
+            Dim results() As Object = Me.Invoke("Dispatch_Center__Update_Settings_v2", New Object() {sCode, sID, sSettings, oFlagged_Active, sFlagged_Profiles})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub Dispatch_Center__Update_Settings_v2Async(ByVal sCode As String, ByVal sID As String, ByVal sSettings As String, ByVal oFlagged_Active As Boolean, ByVal sFlagged_Profiles As String)
+            Me.Dispatch_Center__Update_Settings_v2Async(sCode, sID, sSettings, oFlagged_Active, sFlagged_Profiles, Nothing)
+        End Sub
+        
+        Public Overloads Sub Dispatch_Center__Update_Settings_v2Async(ByVal sCode As String, ByVal sID As String, ByVal sSettings As String, ByVal oFlagged_Active As Boolean, ByVal sFlagged_Profiles As String, ByVal userState As Object)
+            If (Me.Dispatch_Center__Update_Settings_v2OperationCompleted Is Nothing) Then
+                Me.Dispatch_Center__Update_Settings_v2OperationCompleted = AddressOf Me.OnDispatch_Center__Update_Settings_v2OperationCompleted
+            End If
+            ' Five values plus userState. The order must match the blocking form exactly, with the
+            ' Boolean in fourth place.
+            Me.InvokeAsync("Dispatch_Center__Update_Settings_v2", New Object() {sCode, sID, sSettings, oFlagged_Active, sFlagged_Profiles}, Me.Dispatch_Center__Update_Settings_v2OperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnDispatch_Center__Update_Settings_v2OperationCompleted(ByVal arg As Object)
+            If (Not (Me.Dispatch_Center__Update_Settings_v2CompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Dispatch_Center__Update_Settings_v2Completed(Me, New Dispatch_Center__Update_Settings_v2CompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Sends sCode and sEmail and passes the returned string back unchanged.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Lost_Username_Password", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Lost_Username_Password(ByVal sCode As String, ByVal sEmail As String) As String
+            Dim results() As Object = Me.Invoke("Lost_Username_Password", New Object() {sCode, sEmail})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub Lost_Username_PasswordAsync(ByVal sCode As String, ByVal sEmail As String)
+            Me.Lost_Username_PasswordAsync(sCode, sEmail, Nothing)
+        End Sub
+        
+        Public Overloads Sub Lost_Username_PasswordAsync(ByVal sCode As String, ByVal sEmail As String, ByVal userState As Object)
+            If (Me.Lost_Username_PasswordOperationCompleted Is Nothing) Then
+                Me.Lost_Username_PasswordOperationCompleted = AddressOf Me.OnLost_Username_PasswordOperationCompleted
+            End If
+            Me.InvokeAsync("Lost_Username_Password", New Object() {sCode, sEmail}, Me.Lost_Username_PasswordOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnLost_Username_PasswordOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Lost_Username_PasswordCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Lost_Username_PasswordCompleted(Me, New Lost_Username_PasswordCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Returns a Long. CType on a Nothing result gives 0, so 0 here covers an empty reply as
+        ''' well.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__New_File", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__New_File(ByVal sCode As String, ByVal sFile As String) As Long
+            Dim results() As Object = Me.Invoke("Franminder__New_File", New Object() {sCode, sFile})
+            Return CType(results(0),Long)
+        End Function
+        
+        Public Overloads Sub Franminder__New_FileAsync(ByVal sCode As String, ByVal sFile As String)
+            Me.Franminder__New_FileAsync(sCode, sFile, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__New_FileAsync(ByVal sCode As String, ByVal sFile As String, ByVal userState As Object)
+            If (Me.Franminder__New_FileOperationCompleted Is Nothing) Then
+                Me.Franminder__New_FileOperationCompleted = AddressOf Me.OnFranminder__New_FileOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__New_File", New Object() {sCode, sFile}, Me.Franminder__New_FileOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__New_FileOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__New_FileCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__New_FileCompleted(Me, New Franminder__New_FileCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Sends sCode and sData and returns a Boolean, with False also covering an empty reply.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__WS__Update", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__WS__Update(ByVal sCode As String, ByVal sData As String) As Boolean
+            Dim results() As Object = Me.Invoke("Franminder__WS__Update", New Object() {sCode, sData})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub Franminder__WS__UpdateAsync(ByVal sCode As String, ByVal sData As String)
+            Me.Franminder__WS__UpdateAsync(sCode, sData, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__WS__UpdateAsync(ByVal sCode As String, ByVal sData As String, ByVal userState As Object)
+            If (Me.Franminder__WS__UpdateOperationCompleted Is Nothing) Then
+                Me.Franminder__WS__UpdateOperationCompleted = AddressOf Me.OnFranminder__WS__UpdateOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__WS__Update", New Object() {sCode, sData}, Me.Franminder__WS__UpdateOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__WS__UpdateOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__WS__UpdateCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__WS__UpdateCompleted(Me, New Franminder__WS__UpdateCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Returns a Long, like the other Insert operations that take sCode and sData.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__WS__Insert", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__WS__Insert(ByVal sCode As String, ByVal sData As String) As Long
+            Dim results() As Object = Me.Invoke("Franminder__WS__Insert", New Object() {sCode, sData})
+            Return CType(results(0),Long)
+        End Function
+        
+        Public Overloads Sub Franminder__WS__InsertAsync(ByVal sCode As String, ByVal sData As String)
+            Me.Franminder__WS__InsertAsync(sCode, sData, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__WS__InsertAsync(ByVal sCode As String, ByVal sData As String, ByVal userState As Object)
+            If (Me.Franminder__WS__InsertOperationCompleted Is Nothing) Then
+                Me.Franminder__WS__InsertOperationCompleted = AddressOf Me.OnFranminder__WS__InsertOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__WS__Insert", New Object() {sCode, sData}, Me.Franminder__WS__InsertOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__WS__InsertOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__WS__InsertCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__WS__InsertCompleted(Me, New Franminder__WS__InsertCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Takes the Long lAutoNum and returns an Integer, which is narrower than the Long values
+        ''' the Insert operations return.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__WS__Check_Out", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__WS__Check_Out(ByVal sCode As String, ByVal lAutoNum As Long) As Integer
+            Dim results() As Object = Me.Invoke("Franminder__WS__Check_Out", New Object() {sCode, lAutoNum})
+            Return CType(results(0),Integer)
+        End Function
+        
+        Public Overloads Sub Franminder__WS__Check_OutAsync(ByVal sCode As String, ByVal lAutoNum As Long)
+            Me.Franminder__WS__Check_OutAsync(sCode, lAutoNum, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__WS__Check_OutAsync(ByVal sCode As String, ByVal lAutoNum As Long, ByVal userState As Object)
+            If (Me.Franminder__WS__Check_OutOperationCompleted Is Nothing) Then
+                Me.Franminder__WS__Check_OutOperationCompleted = AddressOf Me.OnFranminder__WS__Check_OutOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__WS__Check_Out", New Object() {sCode, lAutoNum}, Me.Franminder__WS__Check_OutOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__WS__Check_OutOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__WS__Check_OutCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__WS__Check_OutCompleted(Me, New Franminder__WS__Check_OutCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Same lAutoNum argument as Franminder__WS__Check_Out, with a String result.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__WS__Load__Single", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__WS__Load__Single(ByVal sCode As String, ByVal lAutoNum As Long) As String
+            Dim results() As Object = Me.Invoke("Franminder__WS__Load__Single", New Object() {sCode, lAutoNum})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub Franminder__WS__Load__SingleAsync(ByVal sCode As String, ByVal lAutoNum As Long)
+            Me.Franminder__WS__Load__SingleAsync(sCode, lAutoNum, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__WS__Load__SingleAsync(ByVal sCode As String, ByVal lAutoNum As Long, ByVal userState As Object)
+            If (Me.Franminder__WS__Load__SingleOperationCompleted Is Nothing) Then
+                Me.Franminder__WS__Load__SingleOperationCompleted = AddressOf Me.OnFranminder__WS__Load__SingleOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__WS__Load__Single", New Object() {sCode, lAutoNum}, Me.Franminder__WS__Load__SingleOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__WS__Load__SingleOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__WS__Load__SingleCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__WS__Load__SingleCompleted(Me, New Franminder__WS__Load__SingleCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Sends sCode, sID and sDept in that order.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__WS__Load", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__WS__Load(ByVal sCode As String, ByVal sID As String, ByVal sDept As String) As String
+            Dim results() As Object = Me.Invoke("Franminder__WS__Load", New Object() {sCode, sID, sDept})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub Franminder__WS__LoadAsync(ByVal sCode As String, ByVal sID As String, ByVal sDept As String)
+            Me.Franminder__WS__LoadAsync(sCode, sID, sDept, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__WS__LoadAsync(ByVal sCode As String, ByVal sID As String, ByVal sDept As String, ByVal userState As Object)
+            If (Me.Franminder__WS__LoadOperationCompleted Is Nothing) Then
+                Me.Franminder__WS__LoadOperationCompleted = AddressOf Me.OnFranminder__WS__LoadOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__WS__Load", New Object() {sCode, sID, sDept}, Me.Franminder__WS__LoadOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__WS__LoadOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__WS__LoadCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__WS__LoadCompleted(Me, New Franminder__WS__LoadCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Same three parameters as Franminder__WS__Load. Only the action name separates the two
+        ''' requests.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Group__Load", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Group__Load(ByVal sCode As String, ByVal sID As String, ByVal sDept As String) As String
+            Dim results() As Object = Me.Invoke("Franminder__Group__Load", New Object() {sCode, sID, sDept})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub Franminder__Group__LoadAsync(ByVal sCode As String, ByVal sID As String, ByVal sDept As String)
+            Me.Franminder__Group__LoadAsync(sCode, sID, sDept, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Group__LoadAsync(ByVal sCode As String, ByVal sID As String, ByVal sDept As String, ByVal userState As Object)
+            If (Me.Franminder__Group__LoadOperationCompleted Is Nothing) Then
+                Me.Franminder__Group__LoadOperationCompleted = AddressOf Me.OnFranminder__Group__LoadOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Group__Load", New Object() {sCode, sID, sDept}, Me.Franminder__Group__LoadOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Group__LoadOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Group__LoadCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Group__LoadCompleted(Me, New Franminder__Group__LoadCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' lID is declared As String here, so it is sent as text and not as a number. Callers
+        ''' holding a Long must convert it.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Group__Remove", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Group__Remove(ByVal sCode As String, ByVal lID As String) As Boolean
+            Dim results() As Object = Me.Invoke("Franminder__Group__Remove", New Object() {sCode, lID})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub Franminder__Group__RemoveAsync(ByVal sCode As String, ByVal lID As String)
+            Me.Franminder__Group__RemoveAsync(sCode, lID, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Group__RemoveAsync(ByVal sCode As String, ByVal lID As String, ByVal userState As Object)
+            If (Me.Franminder__Group__RemoveOperationCompleted Is Nothing) Then
+                Me.Franminder__Group__RemoveOperationCompleted = AddressOf Me.OnFranminder__Group__RemoveOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Group__Remove", New Object() {sCode, lID}, Me.Franminder__Group__RemoveOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Group__RemoveOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Group__RemoveCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Group__RemoveCompleted(Me, New Franminder__Group__RemoveCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Returns a Long. CType turns an empty reply into 0.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Group__Insert", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Group__Insert(ByVal sCode As String, ByVal sData As String) As Long
+            Dim results() As Object = Me.Invoke("Franminder__Group__Insert", New Object() {sCode, sData})
+            Return CType(results(0),Long)
+        End Function
+        
+        Public Overloads Sub Franminder__Group__InsertAsync(ByVal sCode As String, ByVal sData As String)
+            Me.Franminder__Group__InsertAsync(sCode, sData, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Group__InsertAsync(ByVal sCode As String, ByVal sData As String, ByVal userState As Object)
+            If (Me.Franminder__Group__InsertOperationCompleted Is Nothing) Then
+                Me.Franminder__Group__InsertOperationCompleted = AddressOf Me.OnFranminder__Group__InsertOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Group__Insert", New Object() {sCode, sData}, Me.Franminder__Group__InsertOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Group__InsertOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Group__InsertCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Group__InsertCompleted(Me, New Franminder__Group__InsertCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Sends sCode and sData and returns a Boolean.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Group__Update", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Group__Update(ByVal sCode As String, ByVal sData As String) As Boolean
+            Dim results() As Object = Me.Invoke("Franminder__Group__Update", New Object() {sCode, sData})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub Franminder__Group__UpdateAsync(ByVal sCode As String, ByVal sData As String)
+            Me.Franminder__Group__UpdateAsync(sCode, sData, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Group__UpdateAsync(ByVal sCode As String, ByVal sData As String, ByVal userState As Object)
+            If (Me.Franminder__Group__UpdateOperationCompleted Is Nothing) Then
+                Me.Franminder__Group__UpdateOperationCompleted = AddressOf Me.OnFranminder__Group__UpdateOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Group__Update", New Object() {sCode, sData}, Me.Franminder__Group__UpdateOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Group__UpdateOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Group__UpdateCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Group__UpdateCompleted(Me, New Franminder__Group__UpdateCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' sID is a String and lID a Long, sent third. The names differ only by their first letter,
+        ''' so check the order when calling.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Update_WebVisit", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Update_WebVisit(ByVal sCode As String, ByVal sID As String, ByVal lID As Long) As Boolean
+            Dim results() As Object = Me.Invoke("Franminder__Update_WebVisit", New Object() {sCode, sID, lID})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub Franminder__Update_WebVisitAsync(ByVal sCode As String, ByVal sID As String, ByVal lID As Long)
+            Me.Franminder__Update_WebVisitAsync(sCode, sID, lID, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Update_WebVisitAsync(ByVal sCode As String, ByVal sID As String, ByVal lID As Long, ByVal userState As Object)
+            If (Me.Franminder__Update_WebVisitOperationCompleted Is Nothing) Then
+                Me.Franminder__Update_WebVisitOperationCompleted = AddressOf Me.OnFranminder__Update_WebVisitOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Update_WebVisit", New Object() {sCode, sID, lID}, Me.Franminder__Update_WebVisitOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Update_WebVisitOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Update_WebVisitCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Update_WebVisitCompleted(Me, New Franminder__Update_WebVisitCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Same shape as Franminder__WS__Update under its own action name.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Update", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Update(ByVal sCode As String, ByVal sData As String) As Boolean
+            Dim results() As Object = Me.Invoke("Franminder__Update", New Object() {sCode, sData})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub Franminder__UpdateAsync(ByVal sCode As String, ByVal sData As String)
+            Me.Franminder__UpdateAsync(sCode, sData, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__UpdateAsync(ByVal sCode As String, ByVal sData As String, ByVal userState As Object)
+            If (Me.Franminder__UpdateOperationCompleted Is Nothing) Then
+                Me.Franminder__UpdateOperationCompleted = AddressOf Me.OnFranminder__UpdateOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Update", New Object() {sCode, sData}, Me.Franminder__UpdateOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__UpdateOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__UpdateCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__UpdateCompleted(Me, New Franminder__UpdateCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Sends sCode and my_id. The element name my_id comes from the parameter name as written.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Reminders__Load", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Reminders__Load(ByVal sCode As String, ByVal my_id As String) As String
+            Dim results() As Object = Me.Invoke("Franminder__Reminders__Load", New Object() {sCode, my_id})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub Franminder__Reminders__LoadAsync(ByVal sCode As String, ByVal my_id As String)
+            Me.Franminder__Reminders__LoadAsync(sCode, my_id, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Reminders__LoadAsync(ByVal sCode As String, ByVal my_id As String, ByVal userState As Object)
+            If (Me.Franminder__Reminders__LoadOperationCompleted Is Nothing) Then
+                Me.Franminder__Reminders__LoadOperationCompleted = AddressOf Me.OnFranminder__Reminders__LoadOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Reminders__Load", New Object() {sCode, my_id}, Me.Franminder__Reminders__LoadOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Reminders__LoadOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Reminders__LoadCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Reminders__LoadCompleted(Me, New Franminder__Reminders__LoadCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Only sCode and my_id are sent; this call carries no reminder text.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Reminders__Insert", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Reminders__Insert(ByVal sCode As String, ByVal my_id As String) As Boolean
+            Dim results() As Object = Me.Invoke("Franminder__Reminders__Insert", New Object() {sCode, my_id})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub Franminder__Reminders__InsertAsync(ByVal sCode As String, ByVal my_id As String)
+            Me.Franminder__Reminders__InsertAsync(sCode, my_id, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Reminders__InsertAsync(ByVal sCode As String, ByVal my_id As String, ByVal userState As Object)
+            If (Me.Franminder__Reminders__InsertOperationCompleted Is Nothing) Then
+                Me.Franminder__Reminders__InsertOperationCompleted = AddressOf Me.OnFranminder__Reminders__InsertOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Reminders__Insert", New Object() {sCode, my_id}, Me.Franminder__Reminders__InsertOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Reminders__InsertOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Reminders__InsertCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Reminders__InsertCompleted(Me, New Franminder__Reminders__InsertCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Adds sReminder as the third value after sCode and my_id.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Reminders__Update", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Reminders__Update(ByVal sCode As String, ByVal my_id As String, ByVal sReminder As String) As Boolean
+            Dim results() As Object = Me.Invoke("Franminder__Reminders__Update", New Object() {sCode, my_id, sReminder})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub Franminder__Reminders__UpdateAsync(ByVal sCode As String, ByVal my_id As String, ByVal sReminder As String)
+            Me.Franminder__Reminders__UpdateAsync(sCode, my_id, sReminder, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Reminders__UpdateAsync(ByVal sCode As String, ByVal my_id As String, ByVal sReminder As String, ByVal userState As Object)
+            If (Me.Franminder__Reminders__UpdateOperationCompleted Is Nothing) Then
+                Me.Franminder__Reminders__UpdateOperationCompleted = AddressOf Me.OnFranminder__Reminders__UpdateOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Reminders__Update", New Object() {sCode, my_id, sReminder}, Me.Franminder__Reminders__UpdateOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Reminders__UpdateOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Reminders__UpdateCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Reminders__UpdateCompleted(Me, New Franminder__Reminders__UpdateCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Returns a Long, with 0 also standing for an empty reply.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Insert", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Insert(ByVal sCode As String, ByVal sData As String) As Long
+            Dim results() As Object = Me.Invoke("Franminder__Insert", New Object() {sCode, sData})
+            Return CType(results(0),Long)
+        End Function
+        
+        Public Overloads Sub Franminder__InsertAsync(ByVal sCode As String, ByVal sData As String)
+            Me.Franminder__InsertAsync(sCode, sData, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__InsertAsync(ByVal sCode As String, ByVal sData As String, ByVal userState As Object)
+            If (Me.Franminder__InsertOperationCompleted Is Nothing) Then
+                Me.Franminder__InsertOperationCompleted = AddressOf Me.OnFranminder__InsertOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Insert", New Object() {sCode, sData}, Me.Franminder__InsertOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__InsertOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__InsertCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__InsertCompleted(Me, New Franminder__InsertCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Sends sCode and sPer_Id.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Personnel__GetData_Secure", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Personnel__GetData_Secure(ByVal sCode As String, ByVal sPer_Id As String) As String
+            Dim results() As Object = Me.Invoke("Franminder__Personnel__GetData_Secure", New Object() {sCode, sPer_Id})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub Franminder__Personnel__GetData_SecureAsync(ByVal sCode As String, ByVal sPer_Id As String)
+            Me.Franminder__Personnel__GetData_SecureAsync(sCode, sPer_Id, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Personnel__GetData_SecureAsync(ByVal sCode As String, ByVal sPer_Id As String, ByVal userState As Object)
+            If (Me.Franminder__Personnel__GetData_SecureOperationCompleted Is Nothing) Then
+                Me.Franminder__Personnel__GetData_SecureOperationCompleted = AddressOf Me.OnFranminder__Personnel__GetData_SecureOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Personnel__GetData_Secure", New Object() {sCode, sPer_Id}, Me.Franminder__Personnel__GetData_SecureOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Personnel__GetData_SecureOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Personnel__GetData_SecureCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Personnel__GetData_SecureCompleted(Me, New Franminder__Personnel__GetData_SecureCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Same arguments as Franminder__Personnel__GetData_Secure under a separate action. The
+        ''' __New suffix must match in both the function name and the Invoke string.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Personnel__GetData_Secure__New", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Personnel__GetData_Secure__New(ByVal sCode As String, ByVal sPer_Id As String) As String
+            Dim results() As Object = Me.Invoke("Franminder__Personnel__GetData_Secure__New", New Object() {sCode, sPer_Id})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub Franminder__Personnel__GetData_Secure__NewAsync(ByVal sCode As String, ByVal sPer_Id As String)
+            Me.Franminder__Personnel__GetData_Secure__NewAsync(sCode, sPer_Id, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Personnel__GetData_Secure__NewAsync(ByVal sCode As String, ByVal sPer_Id As String, ByVal userState As Object)
+            If (Me.Franminder__Personnel__GetData_Secure__NewOperationCompleted Is Nothing) Then
+                Me.Franminder__Personnel__GetData_Secure__NewOperationCompleted = AddressOf Me.OnFranminder__Personnel__GetData_Secure__NewOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Personnel__GetData_Secure__New", New Object() {sCode, sPer_Id}, Me.Franminder__Personnel__GetData_Secure__NewOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Personnel__GetData_Secure__NewOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Personnel__GetData_Secure__NewCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Personnel__GetData_Secure__NewCompleted(Me, New Franminder__Personnel__GetData_Secure__NewCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Sends sCode, sPer_Id and sDept in that order.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Personnel__Update_Department", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Personnel__Update_Department(ByVal sCode As String, ByVal sPer_Id As String, ByVal sDept As String) As Boolean
+            Dim results() As Object = Me.Invoke("Franminder__Personnel__Update_Department", New Object() {sCode, sPer_Id, sDept})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub Franminder__Personnel__Update_DepartmentAsync(ByVal sCode As String, ByVal sPer_Id As String, ByVal sDept As String)
+            Me.Franminder__Personnel__Update_DepartmentAsync(sCode, sPer_Id, sDept, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Personnel__Update_DepartmentAsync(ByVal sCode As String, ByVal sPer_Id As String, ByVal sDept As String, ByVal userState As Object)
+            If (Me.Franminder__Personnel__Update_DepartmentOperationCompleted Is Nothing) Then
+                Me.Franminder__Personnel__Update_DepartmentOperationCompleted = AddressOf Me.OnFranminder__Personnel__Update_DepartmentOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Personnel__Update_Department", New Object() {sCode, sPer_Id, sDept}, Me.Franminder__Personnel__Update_DepartmentOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Personnel__Update_DepartmentOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Personnel__Update_DepartmentCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Personnel__Update_DepartmentCompleted(Me, New Franminder__Personnel__Update_DepartmentCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Is_Fran is written as an XML boolean, the third value after sCode and sPer_Id.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Personnel__Update_Franchisee", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Personnel__Update_Franchisee(ByVal sCode As String, ByVal sPer_Id As String, ByVal Is_Fran As Boolean) As Boolean
+            Dim results() As Object = Me.Invoke("Franminder__Personnel__Update_Franchisee", New Object() {sCode, sPer_Id, Is_Fran})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub Franminder__Personnel__Update_FranchiseeAsync(ByVal sCode As String, ByVal sPer_Id As String, ByVal Is_Fran As Boolean)
+            Me.Franminder__Personnel__Update_FranchiseeAsync(sCode, sPer_Id, Is_Fran, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Personnel__Update_FranchiseeAsync(ByVal sCode As String, ByVal sPer_Id As String, ByVal Is_Fran As Boolean, ByVal userState As Object)
+            If (Me.Franminder__Personnel__Update_FranchiseeOperationCompleted Is Nothing) Then
+                Me.Franminder__Personnel__Update_FranchiseeOperationCompleted = AddressOf Me.OnFranminder__Personnel__Update_FranchiseeOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Personnel__Update_Franchisee", New Object() {sCode, sPer_Id, Is_Fran}, Me.Franminder__Personnel__Update_FranchiseeOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Personnel__Update_FranchiseeOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Personnel__Update_FranchiseeCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Personnel__Update_FranchiseeCompleted(Me, New Franminder__Personnel__Update_FranchiseeCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' sInfo is the third value and is sent as a plain string.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Personnel__Update_Franchisee_Info", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Personnel__Update_Franchisee_Info(ByVal sCode As String, ByVal sPer_Id As String, ByVal sInfo As String) As Boolean
+            Dim results() As Object = Me.Invoke("Franminder__Personnel__Update_Franchisee_Info", New Object() {sCode, sPer_Id, sInfo})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub Franminder__Personnel__Update_Franchisee_InfoAsync(ByVal sCode As String, ByVal sPer_Id As String, ByVal sInfo As String)
+            Me.Franminder__Personnel__Update_Franchisee_InfoAsync(sCode, sPer_Id, sInfo, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Personnel__Update_Franchisee_InfoAsync(ByVal sCode As String, ByVal sPer_Id As String, ByVal sInfo As String, ByVal userState As Object)
+            If (Me.Franminder__Personnel__Update_Franchisee_InfoOperationCompleted Is Nothing) Then
+                Me.Franminder__Personnel__Update_Franchisee_InfoOperationCompleted = AddressOf Me.OnFranminder__Personnel__Update_Franchisee_InfoOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Personnel__Update_Franchisee_Info", New Object() {sCode, sPer_Id, sInfo}, Me.Franminder__Personnel__Update_Franchisee_InfoOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Personnel__Update_Franchisee_InfoOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Personnel__Update_Franchisee_InfoCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Personnel__Update_Franchisee_InfoCompleted(Me, New Franminder__Personnel__Update_Franchisee_InfoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' lID is a Long here, written as a number.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Broadcast", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Broadcast(ByVal sCode As String, ByVal lID As Long) As Boolean
+            Dim results() As Object = Me.Invoke("Franminder__Broadcast", New Object() {sCode, lID})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub Franminder__BroadcastAsync(ByVal sCode As String, ByVal lID As Long)
+            Me.Franminder__BroadcastAsync(sCode, lID, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__BroadcastAsync(ByVal sCode As String, ByVal lID As Long, ByVal userState As Object)
+            If (Me.Franminder__BroadcastOperationCompleted Is Nothing) Then
+                Me.Franminder__BroadcastOperationCompleted = AddressOf Me.OnFranminder__BroadcastOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Broadcast", New Object() {sCode, lID}, Me.Franminder__BroadcastOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__BroadcastOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__BroadcastCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__BroadcastCompleted(Me, New Franminder__BroadcastCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' oFrom has type Companys and is written by XmlSerializer from that type's own
+        ''' declaration. A change to Companys changes this request.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Broadcast_ByCo", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Broadcast_ByCo(ByVal sCode As String, ByVal lID As Long, ByVal oFrom As Companys) As Boolean
+            Dim results() As Object = Me.Invoke("Franminder__Broadcast_ByCo", New Object() {sCode, lID, oFrom})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub Franminder__Broadcast_ByCoAsync(ByVal sCode As String, ByVal lID As Long, ByVal oFrom As Companys)
+            Me.Franminder__Broadcast_ByCoAsync(sCode, lID, oFrom, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Broadcast_ByCoAsync(ByVal sCode As String, ByVal lID As Long, ByVal oFrom As Companys, ByVal userState As Object)
+            If (Me.Franminder__Broadcast_ByCoOperationCompleted Is Nothing) Then
+                Me.Franminder__Broadcast_ByCoOperationCompleted = AddressOf Me.OnFranminder__Broadcast_ByCoOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Broadcast_ByCo", New Object() {sCode, lID, oFrom}, Me.Franminder__Broadcast_ByCoOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Broadcast_ByCoOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Broadcast_ByCoCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Broadcast_ByCoCompleted(Me, New Franminder__Broadcast_ByCoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Adds sPer as the fourth value after the same three values as Franminder__Broadcast_ByCo.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Broadcast_ByCo__New", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Broadcast_ByCo__New(ByVal sCode As String, ByVal lID As Long, ByVal oFrom As Companys, ByVal sPer As String) As Boolean
+            Dim results() As Object = Me.Invoke("Franminder__Broadcast_ByCo__New", New Object() {sCode, lID, oFrom, sPer})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub Franminder__Broadcast_ByCo__NewAsync(ByVal sCode As String, ByVal lID As Long, ByVal oFrom As Companys, ByVal sPer As String)
+            Me.Franminder__Broadcast_ByCo__NewAsync(sCode, lID, oFrom, sPer, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Broadcast_ByCo__NewAsync(ByVal sCode As String, ByVal lID As Long, ByVal oFrom As Companys, ByVal sPer As String, ByVal userState As Object)
+            If (Me.Franminder__Broadcast_ByCo__NewOperationCompleted Is Nothing) Then
+                Me.Franminder__Broadcast_ByCo__NewOperationCompleted = AddressOf Me.OnFranminder__Broadcast_ByCo__NewOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Broadcast_ByCo__New", New Object() {sCode, lID, oFrom, sPer}, Me.Franminder__Broadcast_ByCo__NewOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Broadcast_ByCo__NewOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Broadcast_ByCo__NewCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Broadcast_ByCo__NewCompleted(Me, New Franminder__Broadcast_ByCo__NewCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Takes sUsername and sPassword in place of sCode. The two ByRef strings are both sent and
+        ''' returned.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Login__Secure", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Login__Secure(ByVal sUsername As String, ByVal sPassword As String, ByRef sCodes As String, ByRef sPerInfo As String) As String
+            ' sCodes and sPerInfo are ByRef, so their incoming values are sent as request elements
+            ' too, not just received.
+            Dim results() As Object = Me.Invoke("Franminder__Login__Secure", New Object() {sUsername, sPassword, sCodes, sPerInfo})
+            ' results(0) holds the return value, and the ByRef outputs follow in declared order:
+            ' index 1 is sCodes, index 2 is sPerInfo. Both are overwritten before the return value
+            ' is read, whatever that value holds. If Invoke throws, both keep their old values.
+            sCodes = CType(results(1),String)
+            sPerInfo = CType(results(2),String)
+            Return CType(results(0),String)
+        End Function
+        
+        ''' <summary>
+        ''' This Async form takes sCodes and sPerInfo ByVal. The new values are never written back
+        ''' to the caller's variables and arrive only in the completion event's results.
+        ''' </summary>
+        Public Overloads Sub Franminder__Login__SecureAsync(ByVal sUsername As String, ByVal sPassword As String, ByVal sCodes As String, ByVal sPerInfo As String)
+            Me.Franminder__Login__SecureAsync(sUsername, sPassword, sCodes, sPerInfo, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Login__SecureAsync(ByVal sUsername As String, ByVal sPassword As String, ByVal sCodes As String, ByVal sPerInfo As String, ByVal userState As Object)
+            If (Me.Franminder__Login__SecureOperationCompleted Is Nothing) Then
+                Me.Franminder__Login__SecureOperationCompleted = AddressOf Me.OnFranminder__Login__SecureOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Login__Secure", New Object() {sUsername, sPassword, sCodes, sPerInfo}, Me.Franminder__Login__SecureOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Login__SecureOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Login__SecureCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Login__SecureCompleted(Me, New Franminder__Login__SecureCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Separate action with the same four parameters as Franminder__Login__Secure.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Login__Secure_New", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Login__Secure_New(ByVal sUsername As String, ByVal sPassword As String, ByRef sCodes As String, ByRef sPerInfo As String) As String
+            Dim results() As Object = Me.Invoke("Franminder__Login__Secure_New", New Object() {sUsername, sPassword, sCodes, sPerInfo})
+            ' The layout matches Franminder__Login__Secure: index 1 fills sCodes and index 2 fills
+            ' sPerInfo, after the call has returned without error.
+            sCodes = CType(results(1),String)
+            sPerInfo = CType(results(2),String)
+            Return CType(results(0),String)
+        End Function
+        
+        ''' <summary>
+        ''' As with the older login, the outputs are not written back here. The completion event
+        ''' carries them.
+        ''' </summary>
+        Public Overloads Sub Franminder__Login__Secure_NewAsync(ByVal sUsername As String, ByVal sPassword As String, ByVal sCodes As String, ByVal sPerInfo As String)
+            Me.Franminder__Login__Secure_NewAsync(sUsername, sPassword, sCodes, sPerInfo, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Login__Secure_NewAsync(ByVal sUsername As String, ByVal sPassword As String, ByVal sCodes As String, ByVal sPerInfo As String, ByVal userState As Object)
+            If (Me.Franminder__Login__Secure_NewOperationCompleted Is Nothing) Then
+                Me.Franminder__Login__Secure_NewOperationCompleted = AddressOf Me.OnFranminder__Login__Secure_NewOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Login__Secure_New", New Object() {sUsername, sPassword, sCodes, sPerInfo}, Me.Franminder__Login__Secure_NewOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Login__Secure_NewOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Login__Secure_NewCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Login__Secure_NewCompleted(Me, New Franminder__Login__Secure_NewCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' oCompleted is the fourth value, written as an XML boolean.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Projects__Load", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Projects__Load(ByVal sCode As String, ByVal my_id As String, ByVal sDept As String, ByVal oCompleted As Boolean) As String
+            Dim results() As Object = Me.Invoke("Franminder__Projects__Load", New Object() {sCode, my_id, sDept, oCompleted})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub Franminder__Projects__LoadAsync(ByVal sCode As String, ByVal my_id As String, ByVal sDept As String, ByVal oCompleted As Boolean)
+            Me.Franminder__Projects__LoadAsync(sCode, my_id, sDept, oCompleted, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Projects__LoadAsync(ByVal sCode As String, ByVal my_id As String, ByVal sDept As String, ByVal oCompleted As Boolean, ByVal userState As Object)
+            If (Me.Franminder__Projects__LoadOperationCompleted Is Nothing) Then
+                Me.Franminder__Projects__LoadOperationCompleted = AddressOf Me.OnFranminder__Projects__LoadOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Projects__Load", New Object() {sCode, my_id, sDept, oCompleted}, Me.Franminder__Projects__LoadOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Projects__LoadOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Projects__LoadCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Projects__LoadCompleted(Me, New Franminder__Projects__LoadCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' project_ID is a Long, and the String reply is returned unchanged.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Projects__Load__Single", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Projects__Load__Single(ByVal sCode As String, ByVal project_ID As Long) As String
+            Dim results() As Object = Me.Invoke("Franminder__Projects__Load__Single", New Object() {sCode, project_ID})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub Franminder__Projects__Load__SingleAsync(ByVal sCode As String, ByVal project_ID As Long)
+            Me.Franminder__Projects__Load__SingleAsync(sCode, project_ID, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Projects__Load__SingleAsync(ByVal sCode As String, ByVal project_ID As Long, ByVal userState As Object)
+            If (Me.Franminder__Projects__Load__SingleOperationCompleted Is Nothing) Then
+                Me.Franminder__Projects__Load__SingleOperationCompleted = AddressOf Me.OnFranminder__Projects__Load__SingleOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Projects__Load__Single", New Object() {sCode, project_ID}, Me.Franminder__Projects__Load__SingleOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Projects__Load__SingleOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Projects__Load__SingleCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Projects__Load__SingleCompleted(Me, New Franminder__Projects__Load__SingleCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Same arguments as Franminder__Projects__Load__Single under a different action.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Projects__Check_Progress", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Projects__Check_Progress(ByVal sCode As String, ByVal project_ID As Long) As String
+            Dim results() As Object = Me.Invoke("Franminder__Projects__Check_Progress", New Object() {sCode, project_ID})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub Franminder__Projects__Check_ProgressAsync(ByVal sCode As String, ByVal project_ID As Long)
+            Me.Franminder__Projects__Check_ProgressAsync(sCode, project_ID, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Projects__Check_ProgressAsync(ByVal sCode As String, ByVal project_ID As Long, ByVal userState As Object)
+            If (Me.Franminder__Projects__Check_ProgressOperationCompleted Is Nothing) Then
+                Me.Franminder__Projects__Check_ProgressOperationCompleted = AddressOf Me.OnFranminder__Projects__Check_ProgressOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Projects__Check_Progress", New Object() {sCode, project_ID}, Me.Franminder__Projects__Check_ProgressOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Projects__Check_ProgressOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Projects__Check_ProgressCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Projects__Check_ProgressCompleted(Me, New Franminder__Projects__Check_ProgressCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Sends sCode and sLocs.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Franminder__Load__Personnel__GetHeaders_Secure", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Franminder__Load__Personnel__GetHeaders_Secure(ByVal sCode As String, ByVal sLocs As String) As String
+            Dim results() As Object = Me.Invoke("Franminder__Load__Personnel__GetHeaders_Secure", New Object() {sCode, sLocs})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub Franminder__Load__Personnel__GetHeaders_SecureAsync(ByVal sCode As String, ByVal sLocs As String)
+            Me.Franminder__Load__Personnel__GetHeaders_SecureAsync(sCode, sLocs, Nothing)
+        End Sub
+        
+        Public Overloads Sub Franminder__Load__Personnel__GetHeaders_SecureAsync(ByVal sCode As String, ByVal sLocs As String, ByVal userState As Object)
+            If (Me.Franminder__Load__Personnel__GetHeaders_SecureOperationCompleted Is Nothing) Then
+                Me.Franminder__Load__Personnel__GetHeaders_SecureOperationCompleted = AddressOf Me.OnFranminder__Load__Personnel__GetHeaders_SecureOperationCompleted
+            End If
+            Me.InvokeAsync("Franminder__Load__Personnel__GetHeaders_Secure", New Object() {sCode, sLocs}, Me.Franminder__Load__Personnel__GetHeaders_SecureOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFranminder__Load__Personnel__GetHeaders_SecureOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Franminder__Load__Personnel__GetHeaders_SecureCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Franminder__Load__Personnel__GetHeaders_SecureCompleted(Me, New Franminder__Load__Personnel__GetHeaders_SecureCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Returns a Long. CType turns an empty reply into 0.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Complaints__Insert", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Complaints__Insert(ByVal sCode As String, ByVal sData As String) As Long
+            Dim results() As Object = Me.Invoke("Complaints__Insert", New Object() {sCode, sData})
+            Return CType(results(0),Long)
+        End Function
+        
+        Public Overloads Sub Complaints__InsertAsync(ByVal sCode As String, ByVal sData As String)
+            Me.Complaints__InsertAsync(sCode, sData, Nothing)
+        End Sub
+        
+        Public Overloads Sub Complaints__InsertAsync(ByVal sCode As String, ByVal sData As String, ByVal userState As Object)
+            If (Me.Complaints__InsertOperationCompleted Is Nothing) Then
+                Me.Complaints__InsertOperationCompleted = AddressOf Me.OnComplaints__InsertOperationCompleted
+            End If
+            Me.InvokeAsync("Complaints__Insert", New Object() {sCode, sData}, Me.Complaints__InsertOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnComplaints__InsertOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Complaints__InsertCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Complaints__InsertCompleted(Me, New Complaints__InsertCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' The only operation without sCode. It can be called before any code is known.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/This_Version", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function This_Version() As String
+            ' New Object(-1) {} declares an upper bound of -1, which gives an array of length 0
+            ' and matches the empty parameter list.
+            Dim results() As Object = Me.Invoke("This_Version", New Object(-1) {})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub This_VersionAsync()
+            Me.This_VersionAsync(Nothing)
+        End Sub
+        
+        Public Overloads Sub This_VersionAsync(ByVal userState As Object)
+            If (Me.This_VersionOperationCompleted Is Nothing) Then
+                Me.This_VersionOperationCompleted = AddressOf Me.OnThis_VersionOperationCompleted
+            End If
+            ' Uses the same empty array as the blocking form. Adding a parameter to the service
+            ' means changing both places.
+            Me.InvokeAsync("This_Version", New Object(-1) {}, Me.This_VersionOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnThis_VersionOperationCompleted(ByVal arg As Object)
+            If (Not (Me.This_VersionCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent This_VersionCompleted(Me, New This_VersionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Sends sCode and sData and returns a Long.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/SOP__Insert", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function SOP__Insert(ByVal sCode As String, ByVal sData As String) As Long
+            Dim results() As Object = Me.Invoke("SOP__Insert", New Object() {sCode, sData})
+            Return CType(results(0),Long)
+        End Function
+        
+        Public Overloads Sub SOP__InsertAsync(ByVal sCode As String, ByVal sData As String)
+            Me.SOP__InsertAsync(sCode, sData, Nothing)
+        End Sub
+        
+        Public Overloads Sub SOP__InsertAsync(ByVal sCode As String, ByVal sData As String, ByVal userState As Object)
+            If (Me.SOP__InsertOperationCompleted Is Nothing) Then
+                Me.SOP__InsertOperationCompleted = AddressOf Me.OnSOP__InsertOperationCompleted
+            End If
+            Me.InvokeAsync("SOP__Insert", New Object() {sCode, sData}, Me.SOP__InsertOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnSOP__InsertOperationCompleted(ByVal arg As Object)
+            If (Not (Me.SOP__InsertCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent SOP__InsertCompleted(Me, New SOP__InsertCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Same arguments as SOP__Insert but returns a Boolean.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/SOP__Update", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function SOP__Update(ByVal sCode As String, ByVal sData As String) As Boolean
+            Dim results() As Object = Me.Invoke("SOP__Update", New Object() {sCode, sData})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub SOP__UpdateAsync(ByVal sCode As String, ByVal sData As String)
+            Me.SOP__UpdateAsync(sCode, sData, Nothing)
+        End Sub
+        
+        Public Overloads Sub SOP__UpdateAsync(ByVal sCode As String, ByVal sData As String, ByVal userState As Object)
+            If (Me.SOP__UpdateOperationCompleted Is Nothing) Then
+                Me.SOP__UpdateOperationCompleted = AddressOf Me.OnSOP__UpdateOperationCompleted
+            End If
+            Me.InvokeAsync("SOP__Update", New Object() {sCode, sData}, Me.SOP__UpdateOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnSOP__UpdateOperationCompleted(ByVal arg As Object)
+            If (Not (Me.SOP__UpdateCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent SOP__UpdateCompleted(Me, New SOP__UpdateCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' The only operation whose single argument is sCode.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/SOP__Load", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function SOP__Load(ByVal sCode As String) As String
+            Dim results() As Object = Me.Invoke("SOP__Load", New Object() {sCode})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub SOP__LoadAsync(ByVal sCode As String)
+            Me.SOP__LoadAsync(sCode, Nothing)
+        End Sub
+        
+        Public Overloads Sub SOP__LoadAsync(ByVal sCode As String, ByVal userState As Object)
+            If (Me.SOP__LoadOperationCompleted Is Nothing) Then
+                Me.SOP__LoadOperationCompleted = AddressOf Me.OnSOP__LoadOperationCompleted
+            End If
+            ' The argument array holds the single value sCode.
+            Me.InvokeAsync("SOP__Load", New Object() {sCode}, Me.SOP__LoadOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnSOP__LoadOperationCompleted(ByVal arg As Object)
+            If (Not (Me.SOP__LoadCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent SOP__LoadCompleted(Me, New SOP__LoadCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Six values in the order sCode, lHeader, Header_Title, sOwner, Data_Changed, sTarget.
+        ''' Only lHeader is a number; the other five are strings, so a swap among them still
+        ''' compiles.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/Log_Actions__Insert", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Log_Actions__Insert(ByVal sCode As String, ByVal lHeader As Long, ByVal Header_Title As String, ByVal sOwner As String, ByVal Data_Changed As String, ByVal sTarget As String) As Boolean
+            Dim results() As Object = Me.Invoke("Log_Actions__Insert", New Object() {sCode, lHeader, Header_Title, sOwner, Data_Changed, sTarget})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub Log_Actions__InsertAsync(ByVal sCode As String, ByVal lHeader As Long, ByVal Header_Title As String, ByVal sOwner As String, ByVal Data_Changed As String, ByVal sTarget As String)
+            Me.Log_Actions__InsertAsync(sCode, lHeader, Header_Title, sOwner, Data_Changed, sTarget, Nothing)
+        End Sub
+        
+        Public Overloads Sub Log_Actions__InsertAsync(ByVal sCode As String, ByVal lHeader As Long, ByVal Header_Title As String, ByVal sOwner As String, ByVal Data_Changed As String, ByVal sTarget As String, ByVal userState As Object)
+            If (Me.Log_Actions__InsertOperationCompleted Is Nothing) Then
+                Me.Log_Actions__InsertOperationCompleted = AddressOf Me.OnLog_Actions__InsertOperationCompleted
+            End If
+            ' The same six values in the same order as the blocking form. The arrays are kept
+            ' separately, so edit both together.
+            Me.InvokeAsync("Log_Actions__Insert", New Object() {sCode, lHeader, Header_Title, sOwner, Data_Changed, sTarget}, Me.Log_Actions__InsertOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnLog_Actions__InsertOperationCompleted(ByVal arg As Object)
+            If (Not (Me.Log_Actions__InsertCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent Log_Actions__InsertCompleted(Me, New Log_Actions__InsertCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Three plain values go in, and sData and iAcc are both sent and returned.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/CSS__Login", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function CSS__Login(ByVal sCode As String, ByVal sPW As String, ByRef sData As String, ByRef iAcc As Integer) As Boolean
+            Dim results() As Object = Me.Invoke("CSS__Login", New Object() {sCode, sPW, sData, iAcc})
+            ' Index 1 is sData and index 2 is iAcc, after the Boolean return value at index 0.
+            ' Both ByRef arguments are replaced once Invoke returns without error.
+            sData = CType(results(1),String)
+            ' CType on a Nothing value here gives 0, so iAcc is 0 when the reply has no value for
+            ' it.
+            iAcc = CType(results(2),Integer)
+            Return CType(results(0),Boolean)
+        End Function
+        
+        ''' <summary>
+        ''' sData and iAcc are ByVal in the Async forms, so the caller's variables stay as they
+        ''' were. The returned values arrive only in the completion event.
+        ''' </summary>
+        Public Overloads Sub CSS__LoginAsync(ByVal sCode As String, ByVal sPW As String, ByVal sData As String, ByVal iAcc As Integer)
+            Me.CSS__LoginAsync(sCode, sPW, sData, iAcc, Nothing)
+        End Sub
+        
+        Public Overloads Sub CSS__LoginAsync(ByVal sCode As String, ByVal sPW As String, ByVal sData As String, ByVal iAcc As Integer, ByVal userState As Object)
+            If (Me.CSS__LoginOperationCompleted Is Nothing) Then
+                Me.CSS__LoginOperationCompleted = AddressOf Me.OnCSS__LoginOperationCompleted
+            End If
+            Me.InvokeAsync("CSS__Login", New Object() {sCode, sPW, sData, iAcc}, Me.CSS__LoginOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnCSS__LoginOperationCompleted(ByVal arg As Object)
+            If (Not (Me.CSS__LoginCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent CSS__LoginCompleted(Me, New CSS__LoginCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' iAction is an Integer and lProject_ID a Long, sent third and fifth among five values.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/CSS__Insert", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function CSS__Insert(ByVal sCode As String, ByVal sName As String, ByVal iAction As Integer, ByVal sProject_Name As String, ByVal lProject_ID As Long) As Boolean
+            Dim results() As Object = Me.Invoke("CSS__Insert", New Object() {sCode, sName, iAction, sProject_Name, lProject_ID})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub CSS__InsertAsync(ByVal sCode As String, ByVal sName As String, ByVal iAction As Integer, ByVal sProject_Name As String, ByVal lProject_ID As Long)
+            Me.CSS__InsertAsync(sCode, sName, iAction, sProject_Name, lProject_ID, Nothing)
+        End Sub
+        
+        Public Overloads Sub CSS__InsertAsync(ByVal sCode As String, ByVal sName As String, ByVal iAction As Integer, ByVal sProject_Name As String, ByVal lProject_ID As Long, ByVal userState As Object)
+            If (Me.CSS__InsertOperationCompleted Is Nothing) Then
+                Me.CSS__InsertOperationCompleted = AddressOf Me.OnCSS__InsertOperationCompleted
+            End If
+            ' The Async form sends the same five values in the same order as the blocking call.
+            Me.InvokeAsync("CSS__Insert", New Object() {sCode, sName, iAction, sProject_Name, lProject_ID}, Me.CSS__InsertOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnCSS__InsertOperationCompleted(ByVal arg As Object)
+            If (Not (Me.CSS__InsertCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent CSS__InsertCompleted(Me, New CSS__InsertCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' The base64Binary type on data sets how the array is written. Removing it or changing it
+        ''' alters the request format the service receives.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/BCM__Raw_Insert", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function BCM__Raw_Insert(ByVal sCode As String, <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")> ByVal data() As Byte) As Boolean
+            ' data travels as base64 text, about four thirds of its size. Example: 3,000 bytes
+            ' become 4,000 characters in the request body.
+            Dim results() As Object = Me.Invoke("BCM__Raw_Insert", New Object() {sCode, data})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub BCM__Raw_InsertAsync(ByVal sCode As String, ByVal data() As Byte)
+            Me.BCM__Raw_InsertAsync(sCode, data, Nothing)
+        End Sub
+        
+        Public Overloads Sub BCM__Raw_InsertAsync(ByVal sCode As String, ByVal data() As Byte, ByVal userState As Object)
+            If (Me.BCM__Raw_InsertOperationCompleted Is Nothing) Then
+                Me.BCM__Raw_InsertOperationCompleted = AddressOf Me.OnBCM__Raw_InsertOperationCompleted
+            End If
+            ' data is placed in the array as is and written as base64 when the request is sent.
+            Me.InvokeAsync("BCM__Raw_Insert", New Object() {sCode, data}, Me.BCM__Raw_InsertOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnBCM__Raw_InsertOperationCompleted(ByVal arg As Object)
+            If (Not (Me.BCM__Raw_InsertCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent BCM__Raw_InsertCompleted(Me, New BCM__Raw_InsertCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Sends sCode, SkillSet, oStart and oEnd in that order. Date is a value type, so neither
+        ''' bound can be left out; an unset Date is sent as its minimum value.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://ws.service.example/actions/BCM__Total_Count", RequestNamespace:="http://ws.service.example/actions/", ResponseNamespace:="http://ws.service.example/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function BCM__Total_Count(ByVal sCode As String, ByVal SkillSet As String, ByVal oStart As Date, ByVal oEnd As Date) As String
+            ' oStart and oEnd are written as xs:dateTime values, and the Kind of each Date decides
+            ' whether a time-zone offset is written. Give both bounds the same Kind so the range
+            ' means what the caller intends.
+            Dim results() As Object = Me.Invoke("BCM__Total_Count", New Object() {sCode, SkillSet, oStart, oEnd})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub BCM__Total_CountAsync(ByVal sCode As String, ByVal SkillSet As String, ByVal oStart As Date, ByVal oEnd As Date)
+            Me.BCM__Total_CountAsync(sCode, SkillSet, oStart, oEnd, Nothing)
+        End Sub
+        
+        Public Overloads Sub BCM__Total_CountAsync(ByVal sCode As String, ByVal SkillSet As String, ByVal oStart As Date, ByVal oEnd As Date, ByVal userState As Object)
+            If (Me.BCM__Total_CountOperationCompleted Is Nothing) Then
+                Me.BCM__Total_CountOperationCompleted = AddressOf Me.OnBCM__Total_CountOperationCompleted
+            End If
+            ' Passes both Date bounds the same way as the blocking form, so the rule on their Kind
+            ' applies here too.
+            Me.InvokeAsync("BCM__Total_Count", New Object() {sCode, SkillSet, oStart, oEnd}, Me.BCM__Total_CountOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnBCM__Total_CountOperationCompleted(ByVal arg As Object)
+            If (Not (Me.BCM__Total_CountCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent BCM__Total_CountCompleted(Me, New BCM__Total_CountCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' Forwards to the base method unchanged. To cancel a call, pass the same userState object
+        ''' that was given to its Async method.
+        ''' </summary>
+        Public Shadows Sub CancelAsync(ByVal userState As Object)
+            MyBase.CancelAsync(userState)
+        End Sub
+        
+        Private Function IsLocalFileSystemWebService(ByVal url As String) As Boolean
+            If ((url Is Nothing)  _
+                        OrElse (url Is String.Empty)) Then
+                Return false
+            End If
+            ' New System.Uri throws UriFormatException for a relative or malformed string. A bad
+            ' URL in settings therefore makes the constructor throw here, not the first service
+            ' call.
+            Dim wsUri As System.Uri = New System.Uri(url)
+            ' Ports below 1024 are excluded, so a localhost service on port 80 or 443 is handled
+            ' as if it were remote. Example: port 1023 gives False, port 1024 gives True.
+            If ((wsUri.Port >= 1024)  _
+                        AndAlso (String.Compare(wsUri.Host, "localHost", System.StringComparison.OrdinalIgnoreCase) = 0)) Then
+                Return true
+            End If
+            Return false
+        End Function
+    End Class
+    
+End Namespace

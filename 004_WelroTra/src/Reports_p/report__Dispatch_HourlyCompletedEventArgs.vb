@@ -1,0 +1,42 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace Reports_p
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9032.0")>  _
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Partial Public Class report__Dispatch_HourlyCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As String
+            Get
+                ' Throws if the call failed or was cancelled, so the results array is read only
+                ' after a successful call.
+                Me.RaiseExceptionIfNecessary
+                ' Slot 0 holds the returned report text.
+                Return CType(Me.results(0),String)
+            End Get
+        End Property
+        
+        '''<remarks/>
+        Public ReadOnly Property Er() As String
+            Get
+                Me.RaiseExceptionIfNecessary
+                ' Slot 1 holds the service's own error message, which is separate from any
+                ' exception raised above.
+                Return CType(Me.results(1),String)
+            End Get
+        End Property
+    End Class
+    
+End Namespace

@@ -1,0 +1,62 @@
+Partial Class frm_Accounting_Manager
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents buttRemovePayment As System.Windows.Forms.Button
+    Friend WithEvents buttNewPayment As System.Windows.Forms.Button
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtNotes As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents lvDelReport As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents buttDelinquentyReport As System.Windows.Forms.Button
+    Friend WithEvents buttExportDel As System.Windows.Forms.Button
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader11 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents pNewPayment As System.Windows.Forms.Panel
+    Friend WithEvents txtNewRef As System.Windows.Forms.TextBox
+    Friend WithEvents txtAmtPaid As System.Windows.Forms.TextBox
+    Friend WithEvents dtpPaid As System.Windows.Forms.DateTimePicker
+    Friend WithEvents pbClose As System.Windows.Forms.PictureBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents buttNewPay_Accept As System.Windows.Forms.Button
+    Friend WithEvents buttNewPay_Cancel As System.Windows.Forms.Button
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblPaidFull As System.Windows.Forms.Label
+    Friend WithEvents lblNotFully As System.Windows.Forms.Label
+    Friend WithEvents lblDel As System.Windows.Forms.Label
+    Friend WithEvents lblOver As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents lblBadDebt As System.Windows.Forms.Label
+    Friend WithEvents pbProgress As System.Windows.Forms.ProgressBar
+    Friend WithEvents lblRef1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblRef4 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblRef3 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblRef2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents chTopRef As System.Windows.Forms.ColumnHeader
+    Friend WithEvents cbHideCancelled As System.Windows.Forms.CheckBox
+    Friend WithEvents ColumnHeader12 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader13 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents tpBadDebt As System.Windows.Forms.TabPage
+    Friend WithEvents lvBadDebt As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader14 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader15 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader22 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents buttRefreshBadDebt As System.Windows.Forms.Button
+    Friend WithEvents buttExportBadDebt As System.Windows.Forms.Button
+    Friend WithEvents ColumnHeader16 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader17 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader18 As System.Windows.Forms.ColumnHeader
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class frm_Accounting_payment_7
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents gxAA As Janus.Windows.GridEX.GridEX
+    Friend WithEvents txtCostofGoods As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents lblTaxStyle As System.Windows.Forms.Label
+    Friend WithEvents cmbTaxArea As System.Windows.Forms.ComboBox
+    Friend WithEvents txtHoliday As System.Windows.Forms.TextBox
+    Friend WithEvents txtBase As System.Windows.Forms.TextBox
+    Friend WithEvents txtTax As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtLabor As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtParts As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents buttAccept As System.Windows.Forms.Button
+    Friend WithEvents buttCancel As System.Windows.Forms.Button
+    Friend WithEvents txtAccount As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtCreditCard As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtCheck As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtCash As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents pPayment As System.Windows.Forms.Panel
+    Friend WithEvents pLS_Invoiced As System.Windows.Forms.Panel
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents txtInvoiced_Total As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtSurcharge_LS As System.Windows.Forms.TextBox
+    Friend WithEvents txtPayment_Total As System.Windows.Forms.TextBox
+    Friend WithEvents buttFigureTax As System.Windows.Forms.Button
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents txtLabor__Non_Tax As System.Windows.Forms.TextBox
+    Friend WithEvents txtParts__Non_Tax As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents pAuthA As System.Windows.Forms.Panel
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents buttRollLabor As System.Windows.Forms.Button
+    Friend WithEvents buttRollLabor_W_O_Fix As System.Windows.Forms.Button
+    Friend WithEvents buttRoll_Labor_Help As System.Windows.Forms.Button
+    Friend WithEvents pLS_Payroll As System.Windows.Forms.Panel
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtTotal_Parts As System.Windows.Forms.TextBox
+    Friend WithEvents txtParts_Pay As System.Windows.Forms.TextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,57 @@
+Partial Class frm_Accounting_v7
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents pbPull As System.Windows.Forms.ProgressBar
+    Friend WithEvents buttToDo As System.Windows.Forms.Button
+    Friend WithEvents pbComplete As System.Windows.Forms.ProgressBar
+    Friend WithEvents rbUnReported As System.Windows.Forms.RadioButton
+    Friend WithEvents tc2 As System.Windows.Forms.TabControl
+    Friend WithEvents tpPullRange As System.Windows.Forms.TabPage
+    Friend WithEvents cmbPP As System.Windows.Forms.ComboBox
+    Friend WithEvents dtpFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents buttPullRange As System.Windows.Forms.Button
+    Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tpFilters As System.Windows.Forms.TabPage
+    Friend WithEvents cmbFilter__Misc As System.Windows.Forms.ComboBox
+    Friend WithEvents buttReCalLS As System.Windows.Forms.Button
+    Friend WithEvents cmbStatusFilter As System.Windows.Forms.ComboBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents buttNewCall As System.Windows.Forms.Button
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents buttReCal As System.Windows.Forms.Button
+    Friend WithEvents cmbTaskFilter As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbFilter As System.Windows.Forms.ComboBox
+    Friend WithEvents buttPrint As System.Windows.Forms.Button
+    Friend WithEvents buttExport_Excel As System.Windows.Forms.Button
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents buttMissingInvoices As System.Windows.Forms.Button
+    Friend WithEvents lblIncoming As System.Windows.Forms.Label
+    Friend WithEvents rbUnconfirmed As System.Windows.Forms.RadioButton
+    Friend WithEvents rbPending As System.Windows.Forms.RadioButton
+    Friend WithEvents buttHelp As System.Windows.Forms.Button
+    Friend WithEvents buttPersonnel As System.Windows.Forms.Button
+    Friend WithEvents buttReports As System.Windows.Forms.Button
+    Friend WithEvents rbConfirmed As System.Windows.Forms.RadioButton
+    Friend WithEvents buttConfirmAllPending As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents lblWho As System.Windows.Forms.Label
+    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents lvCalls As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chInvoice As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+End Class

@@ -1,0 +1,54 @@
+Partial Class frm_Accounting_v7
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents lblDeadCount As Label
+    Friend WithEvents lblAccTotal As Label
+    Friend WithEvents lblGOATotal As Label
+    Friend WithEvents tpCall_Info As System.Windows.Forms.TabPage
+    Friend WithEvents txtExtraNotes As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents lblTaxUsed As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents txtProcessedBy As TextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents txtCancelReason As TextBox
+    Friend WithEvents buttaa_Insert As Button
+    Friend WithEvents buttaa_Update As Button
+    Friend WithEvents lblAuthAdj As System.Windows.Forms.Label
+    Friend WithEvents gxAuthAdjustments As Janus.Windows.GridEX.GridEX
+    Friend WithEvents buttAuthAdj As System.Windows.Forms.Button
+    Friend WithEvents buttSaveChanges2 As System.Windows.Forms.Button
+    Friend WithEvents buttaa_Delete As System.Windows.Forms.Button
+    Friend WithEvents tmrAnimation As System.Windows.Forms.Timer
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents TreatLockPicksAsALocksmithJobToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DoNotClearOOAoutOfAreaForAccountCallsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResetColumnOrderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UsePartsLaborTaxOnAllCallsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IncludeDigitalInvoicesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pAuthAdj As System.Windows.Forms.Panel
+    Friend WithEvents Label32 As Label
+    Friend WithEvents ToolStripDropDownButton2 As ToolStripDropDownButton
+    Friend WithEvents ToolStripButton1 As ToolStripButton
+    Friend WithEvents buttAuth_Hide As Button
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents buttTotals_Info As ToolStripButton
+    Friend WithEvents DepositsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TBAllToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TBConfirmedToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TSheetToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NASTFToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents rbReconcile As RadioButton
+    Friend WithEvents buttReconcilePending As Button
+    Friend WithEvents buttLocation_Selection As Button
+    Friend WithEvents buttTech_Select As Button
+    Friend WithEvents cmbLocation As ComboBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label43 As Label
+    Friend WithEvents cmbEndTime As ComboBox
+    Friend WithEvents Label42 As Label
+    Friend WithEvents cmbStartTime As ComboBox
+End Class

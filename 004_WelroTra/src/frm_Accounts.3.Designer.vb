@@ -1,0 +1,54 @@
+Partial Class frm_Accounts
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtContactNumber As System.Windows.Forms.TextBox
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents txtContactName As System.Windows.Forms.TextBox
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents txtSendOutTitle As System.Windows.Forms.TextBox
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents txtCategory As System.Windows.Forms.TextBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents cmbAccountType As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents cbCompleteRestrition As System.Windows.Forms.CheckBox
+    Friend WithEvents cbAlert As System.Windows.Forms.CheckBox
+    Friend WithEvents UiGroupBox8 As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents cbAuth_Labor2 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAuth_Amt2 As System.Windows.Forms.TextBox
+    Friend WithEvents cbAuth_Labor1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents txtAuth_Amt1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAuth_Title2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAuth_Title1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents cbAuth_Labor4 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAuth_Amt4 As System.Windows.Forms.TextBox
+    Friend WithEvents cbAuth_Labor3 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtAuth_Amt3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAuth_Title4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAuth_Title3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents tpAdmin As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents txtAccount_ID As System.Windows.Forms.TextBox
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents txtUID As System.Windows.Forms.TextBox
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents tpField_Notes As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents txtField_Notes As System.Windows.Forms.TextBox
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents txtField_Notes__Static As System.Windows.Forms.TextBox
+    Friend WithEvents tpSites As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents buttManage_Shared As Janus.Windows.EditControls.UIButton
+    Friend WithEvents gxShared_Locations As Janus.Windows.GridEX.GridEX
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents gxSites As Janus.Windows.GridEX.GridEX
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents rbGasCustomer As System.Windows.Forms.RadioButton
+End Class

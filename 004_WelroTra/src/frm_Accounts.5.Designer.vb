@@ -1,0 +1,56 @@
+Partial Class frm_Accounts
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents NewSiteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cbSite_Dispatch_Allowed As System.Windows.Forms.CheckBox
+    Friend WithEvents cbHasSites As System.Windows.Forms.CheckBox
+    Friend WithEvents buttForce_Has_Site_Update As System.Windows.Forms.Button
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents txtGroupUID As System.Windows.Forms.TextBox
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents UiTabPage3 As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents txtBilling_EmailAddress As System.Windows.Forms.TextBox
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents txtAccount_Linked As System.Windows.Forms.TextBox
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents cbAutoPopulateEmail As System.Windows.Forms.CheckBox
+    Friend WithEvents UiGroupBox9 As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents rbDigital_Vis__Both As System.Windows.Forms.RadioButton
+    Friend WithEvents rbDigital_Vis__Disaptch As System.Windows.Forms.RadioButton
+    Friend WithEvents rbDigital_Vis__Field As System.Windows.Forms.RadioButton
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents rbDigital_Vis__Field_DispCDU As System.Windows.Forms.RadioButton
+    Friend WithEvents UiTabPage4 As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents cmbBillable As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents UiGroupBox10 As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents cbEComm_PriceAdjustmentHidden As System.Windows.Forms.CheckBox
+    Friend WithEvents txtEcommDiscount As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents lblECommDesc As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents lblEcommDollar As System.Windows.Forms.Label
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents lblEcommPercent As System.Windows.Forms.Label
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents txtEcomm_Reason As System.Windows.Forms.TextBox
+    Friend WithEvents tpAccountLogin As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents buttNewLogin As Janus.Windows.EditControls.UIButton
+    Friend WithEvents gxLogins As Janus.Windows.GridEX.GridEX
+    Friend WithEvents pLogin As System.Windows.Forms.Panel
+    Friend WithEvents txtLogin_PW As System.Windows.Forms.TextBox
+    Friend WithEvents txtLogin_User As System.Windows.Forms.TextBox
+    Friend WithEvents cmbLogin_Sources As System.Windows.Forms.ComboBox
+    Friend WithEvents buttCancelLogin As System.Windows.Forms.Button
+    Friend WithEvents buttSaveLogin As System.Windows.Forms.Button
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents llLogin As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents buttLogin_AllLocations As System.Windows.Forms.Button
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents buttAdmin_Create_Accounts As System.Windows.Forms.Button
+    Friend WithEvents rbPay_Customer As RadioButton
+End Class

@@ -1,0 +1,490 @@
+Imports WelroTra.PRIRELOR
+
+Partial Public Class frm_CallScreen_New
+    Inherits System.Windows.Forms.Form
+
+    Dim Selected_Map As Mapping.Zone_Map__Detail
+
+    Private Const FILE_TAG$ = "frm CallScreen New"
+
+    Private overridev2__ETA$
+    Public overridev2__Price$
+    Private overridev2__Service$
+    Private overridev2__Popup$
+    Private zone__Popup$
+
+    ''' <summary>
+    ''' Applies one location override to the screen. ETA and price changes are made first, so they
+    ''' stay even when a shutdown later makes this return False. It returns False on a service or
+    ''' location shutdown and True otherwise. sMsg gathers the operator and customer messages that
+    ''' go into the shutdown popup.
+    ''' </summary>
+    Private Function Check_Override(ByRef o As PRIRELOR.Location.Override__Detail, ByRef sMsg$) As Boolean
+        If String.IsNullOrEmpty(o.Message_To_Op) = False Then sMsg &= o.Message_To_Op & vbNewLine & vbNewLine
+        If String.IsNullOrEmpty(o.Message_To_Customer) = False Then sMsg &= o.Message_To_Customer & vbNewLine & vbNewLine
+
+        'ETA 
+        If o.ETA_Option <> PRIRELOR.Location.Override__Detail.ETA_Options.No_Adjustments Then
+            If o.ETA_Change_Type_Option = PRIRELOR.Location.Override__Detail.ETA_Change_Type_Options.Specific_Zones Then
+                If Not IsNothing(Selected_Zone) Then
+                    ' The list is matched as comma-separated names. A leading comma is added here,
+                    ' and each entry needs a trailing comma. For example "North,East," becomes
+                    ' ",North,East," and matches ",East,".
+                    If ("," & o.ETA_Accounts_NOT_USED_IN_V3).Contains("," & Selected_Zone.Zone_Name & ",") Then
+                        If o.ETA_Option = PRIRELOR.Location.Override__Detail.ETA_Options.Bump_ETAs Then
+                            overridev2__ETA = "+" & o.ETA_Amount
+                            o.increase_ETA(txtETA.Text)
+                        ElseIf o.ETA_Option = PRIRELOR.Location.Override__Detail.ETA_Options.Replace_ETAs Then
+                            overridev2__ETA = o.ETA_Amount
+                            txtETA.Text = overridev2__ETA
+                        End If
+                    End If
+                End If
+            ElseIf o.ETA_Change_Type_Option = PRIRELOR.Location.Override__Detail.ETA_Change_Type_Options.Specific_Accounts Then
+                If Not IsNothing(Selected_Account) Then
+                    If ("," & o.ETA_Accounts_NOT_USED_IN_V3).Contains("," & Selected_Account.Account_Name & ",") Then
+                        If o.ETA_Option = PRIRELOR.Location.Override__Detail.ETA_Options.Bump_ETAs Then
+                            overridev2__ETA = "+" & o.ETA_Amount
+                            o.increase_ETA(txtETA.Text)
+                            Detailed_Quote &= "Override ETA Increase: " & overridev2__ETA & vbNewLine
+                        ElseIf o.ETA_Option = PRIRELOR.Location.Override__Detail.ETA_Options.Replace_ETAs Then
+                            overridev2__ETA = o.ETA_Amount
+                            txtETA.Text = overridev2__ETA
+                            Detailed_Quote &= "Override ETA Replace: " & overridev2__ETA & vbNewLine
+                        End If
+                    End If
+                End If
+            ElseIf o.ETA_Change_Type_Option = PRIRELOR.Location.Override__Detail.ETA_Change_Type_Options.All_ETAs Then
+                If o.ETA_Option = PRIRELOR.Location.Override__Detail.ETA_Options.Bump_ETAs Then
+                    overridev2__ETA = "+" & o.ETA_Amount
+                    o.increase_ETA(txtETA.Text)
+                    Detailed_Quote &= "Override ETA Increase: " & overridev2__ETA & vbNewLine
+                ElseIf o.ETA_Option = PRIRELOR.Location.Override__Detail.ETA_Options.Replace_ETAs Then
+                    overridev2__ETA = o.ETA_Amount
+                    txtETA.Text = overridev2__ETA
+                    Detailed_Quote &= "Override ETA Replace: " & overridev2__ETA & vbNewLine
+                End If
+            End If
+        End If
+
+        'Pricing
+        If Not (o.Pricing_Option = PRIRELOR.Location.Override__Detail.Pricing_Options.No_Adjustments Or Amt_to_Quote.Is_Zero) Then
+            If o.Pricing_Option = PRIRELOR.Location.Override__Detail.Pricing_Options.Add_on_to_Price Then
+                ' Only a walk-up call (no account) or an account that pays the going rate gets the
+                ' override price.
+                If IsNothing(Selected_Account) OrElse Selected_Account.Charge_Going_Rate Then
+                    Amt_to_Quote.Add(PRIRELOR.Currency.Cleand(o.Pricing_Amount))
+                    overridev2__Price = "+" & PRIRELOR.Currency.Cleand(o.Pricing_Amount)
+                    Detailed_Quote &= "Override Price Increase: " & overridev2__Price & vbNewLine
+                    Show_Price_Quote(Amt_to_Quote)
+                End If
+            ElseIf o.Pricing_Option = PRIRELOR.Location.Override__Detail.Pricing_Options.Replace_Price Then
+                If IsNothing(Selected_Account) OrElse Selected_Account.Charge_Going_Rate Then
+                    ' Clearing before the add turns this into a replacement rather than an
+                    ' increase.
+                    Amt_to_Quote.Clear()
+                    Amt_to_Quote.Add(PRIRELOR.Currency.Cleand(o.Pricing_Amount))
+                    overridev2__Price = PRIRELOR.Currency.Cleand(o.Pricing_Amount)
+                    Detailed_Quote &= "Override Price Replace: " & overridev2__Price & vbNewLine
+                    Show_Price_Quote(Amt_to_Quote)
+                End If
+            End If
+        End If
+
+        'Service Shutdown
+        If o.Service_Option <> PRIRELOR.Location.Override__Detail.Service_Options.No_Adjustments Then
+            If o.Service_Option = PRIRELOR.Location.Override__Detail.Service_Options.Diable_Specific_Services Then
+                ' The early return inside the loop means the first shut-down service found ends
+                ' the whole check. The location shutdown below is then not reached.
+                If o.Service_Accounts.Length > 0 Then
+                    Dim ss = get_Selected_Task_ID()
+                    Dim t$ = "," & o.Service_Accounts
+                    Do While String.IsNullOrEmpty(ss) = False
+                        ' Each piece split off ss at "*" is checked against the shutdown list.
+                        Dim s$ = Cut(ss, "*")
+                        'only 1 selected service (cdu for example), in list (shutdown cdu for example)
+                        If (String.IsNullOrEmpty(s) = False AndAlso t.Contains("," & s & ",")) Then
+                            overridev2__Service = s
+                            Refresh__AddEnable()
+                            ' The Substring drops the list's trailing comma, so "CDU,Gas," shows
+                            ' as "CDU,Gas". The length test above keeps Substring from getting a
+                            ' negative length.
+                            sMsg = "Override has the following service(s) shutdown: " & o.Service_Accounts.Substring(0, o.Service_Accounts.Length - 1) & vbNewLine & vbNewLine & sMsg
+                            ' The stored popup text is compared with the new message before
+                            ' showing it, to avoid repeating the same popup on every refresh.
+                            If (overridev2__Popup = sMsg) = False Then
+                                overridev2__Popup = sMsg.Trim
+                                Show__Popup(overridev2__Popup, True)
+                                buttIsShutdown.Visible = True
+                            End If
+                            Return False
+                        End If
+                    Loop
+                End If
+            End If
+        End If
+
+        'Location Shutdown
+        If o.Shutdown_Location Then
+            overridev2__LocShutdown = True
+            Refresh__AddEnable()
+            sMsg = "Override has this location shutdown" & vbNewLine & vbNewLine & sMsg
+            ' The same popup is not shown again on a later refresh with an identical message.
+            If (overridev2__Popup = sMsg) = False Then
+                overridev2__Popup = sMsg
+                Show__Popup(overridev2__Popup.Trim, True)
+                buttIsShutdown.Visible = True
+            End If
+            Return False
+        End If
+
+        Return True
+    End Function
+
+    Friend Function get_Account_Extra() As String
+        Return Screen_Detail.CallInfo.Account__Extra
+    End Function
+
+    ''' <summary>
+    ''' Runs the zone rules in order: coverage, locksmith-only, location switch, account rules,
+    ''' excluded services, then the dispatch message. It returns False on any denial or when the
+    ''' location switches. Selected_Zone and Selected_Location must be set before calling.
+    ''' </summary>
+    Private Function Refresh__Screen__Selected_Zone() As Boolean
+        ' ******************** ZONE CHECK ********************
+        'We have our user selected our address
+        If Selected_Zone.No_Coverage Then
+            mPrompt("This Zone is outside our coverage.", "", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
+            Detailed_Quote = "Zone Deny: No Coverage"
+            buttAddCall.Enabled = False
+            Return False
+        End If
+
+        If Selected_Zone.Locksmith_Only AndAlso is_Selected_Service__Roadside() Then
+            mPrompt("This Zone is flagged Locksmith Only.", "", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
+            Detailed_Quote = "Zone Deny: Locksmith Only"
+            buttAddCall.Enabled = False
+            Return False
+        End If
+
+        ' When the zone names another location, the screen moves to that location. The zone and
+        ' map are cleared, so callers must not use Selected_Zone after a False return. If the
+        ' location is not found, checking continues with the current one.
+        If Selected_Zone.Auto_Select_Location > 0 Then
+            If Selected_Zone.Auto_Select_Location <> Selected_Location.Loc_ID Then
+                Dim sLoc = PRIRELOR.Location.Locations.Get_Location(Selected_Zone.Auto_Select_Location)
+                If IsNothing(sLoc) = False Then
+                    Selected_Location = sLoc
+                    Selected_Zone = Nothing
+                    Selected_Map = Nothing
+                    If Lookup_Map.Visible Then
+                        Lookup_Map.Visible = False
+                        mPrompt("This zone belongs to a different Location.  Your screen is switching to that location now.", "", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
+                        Area_Selected(False)
+                        Web_Lookup(txtAddress.Text.Trim)
+                    Else
+                        mPrompt("This zone belongs to a different Location.  Your screen is switching to that location now.", "", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
+                        Area_Selected(False)
+                    End If
+                    Return False   'we need to start over
+                End If
+            End If
+        End If
+
+        ' Account rules apply only when an account is typed.
+        If Selected_Zone.Acc_Rule_List.Count > 0 AndAlso String.IsNullOrEmpty(cmbAccount.Text) = False Then
+            Dim sAcc As Accountsx.Account__Detail = PRIRELOR.Accounts.Get_Account(Selected_Location.Loc_ID, cmbAccount.Text)
+            If IsNothing(sAcc) = False Then
+                If Selected_Zone.Acc_Rule_List__IDs.Contains(sAcc.UID) Then
+                    Dim sRul As Mapping.Account_Rule__Detail = Selected_Zone.get_Rule(sAcc.UID)
+                    If IsNothing(sRul) = False Then
+                        If sRul.Block_All Then
+                            mPrompt("We do not provide Any services to this account in this Zone.", "", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
+                            Detailed_Quote = "Zone Deny: Account Block"
+                            buttAddCall.Enabled = False
+                            Return False
+                        End If
+                        ' Once Block_Locksmith or Block_Roadside is set, the per-service blocks
+                        ' below are never checked. For the others, the first flag whose service is
+                        ' also checked denies the call.
+                        If sRul.Block_Locksmith Then
+                            If is_Selected_Service__Locksmith() Then
+                                mPrompt("We do not provide Locksmith services to this account in this Zone.", "", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
+                                Detailed_Quote = "Zone Deny: Account Block"
+                                buttAddCall.Enabled = False
+                                Return False
+                            End If
+                        ElseIf sRul.Block_Roadside Then
+                            If is_Selected_Service__Roadside() Then
+                                mPrompt("We do not provide Roadside services to this account in this Zone.", "", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
+                                Detailed_Quote = "Zone Deny: Account Block"
+                                buttAddCall.Enabled = False
+                                Return False
+                            End If
+                        ElseIf sRul.Block_CDU AndAlso Services_Checked(Services.CDU) Then
+                            mPrompt("We do not provide Car Door Unlocking services to this account in this Zone.", "", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
+                            Detailed_Quote = "Zone Deny: Account Block CDU"
+                            buttAddCall.Enabled = False
+                            Return False
+                        ElseIf sRul.Block_Gas AndAlso Services_Checked(Services.Gas) Then
+                            mPrompt("We do not provide Gas services to this account in this Zone.", "", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
+                            Detailed_Quote = "Zone Deny: Account Block Gas"
+                            buttAddCall.Enabled = False
+                            Return False
+                        ElseIf sRul.Block_Tire_Air AndAlso (Services_Checked(Services.TireChange) Or Services_Checked(Services.Air)) Then
+                            mPrompt("We do not provide Tire Change/Air services to this account in this Zone.", "", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
+                            Detailed_Quote = "Zone Deny: Account Block Tire/Air"
+                            buttAddCall.Enabled = False
+                            Return False
+                        ElseIf sRul.Block_Jump AndAlso Services_Checked(Services.Jump) Then
+                            mPrompt("We do not provide Jump Start services to this account in this Zone.", "", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
+                            Detailed_Quote = "Zone Deny: Account Block Jump"
+                            buttAddCall.Enabled = False
+                            Return False
+                        ElseIf sRul.Block_Battery AndAlso Services_Checked(Services.Battery) Then
+                            mPrompt("We do not provide Battery services to this account in this Zone.", "", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
+                            Detailed_Quote = "Zone Deny: Account Block Battery"
+                            buttAddCall.Enabled = False
+                            Return False
+                        End If
+                    End If
+                End If
+            End If
+        End If
+
+        If Selected_Zone.Services_Excluded.Count > 0 Then
+            For Each x In Selected_Location.Services
+                ' Services with an empty UID cannot be excluded. The first excluded, checked
+                ' service denies the call.
+                If x.UID <> Guid.Empty AndAlso Services_Checked(x.ID) AndAlso Selected_Zone.Services_Excluded.Contains(x.UID) Then
+                    mPrompt("We do not provide " & x.Title & " in this Zone.", "", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
+                    Detailed_Quote = "Zone Deny: Service Block"
+                    buttAddCall.Enabled = False
+                    Return False   'We dont do em
+                End If
+            Next
+        End If
+
+        'need to show the message at this point if we have one.
+        If String.IsNullOrEmpty(Selected_Zone.Message_To_Dispatch) = False AndAlso (zone__Popup = Selected_Zone.Message_To_Dispatch) = False Then
+            zone__Popup = Selected_Zone.Message_To_Dispatch
+            Show__Popup(zone__Popup.Trim, True)
+        End If
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Returns the quote total: the base charge from the chosen time code plus Charge_Additional
+    ''' for every other selected service. For example, a base of 75 with extras of 20 and 15 gives
+    ''' 110. The ETA outputs are only set when a time code is found. On an exception the partial
+    ''' amount so far is returned.
+    ''' </summary>
+    Private Function Refresh__Screen_Price_Service__New(ByRef sPublic_ETA$, ByRef sEDU_ETA$, ByRef sAcc_EDU$) As Decimal
+        Dim xAmt As Decimal
+        Try
+            ' Cleared first because both branches below append to it.
+            Screen_Detail.Current_Task = ""
+            Dim xPre As Double = 0
+            Refresh__Screen_Price_Service__New_CheckAmt_v2(xAmt)
+            ' With no matching time code, the task becomes all selected short titles joined by
+            ' ".". p_TC is reset to 0 and the quote is 0.
+            If IsNothing(Selected_Header_Service) Then
+                For Each ss As PRIRELOR.Location.Service_Header__Detail In Selected_Services
+                    If Not Screen_Detail.Current_Task = "" Then Screen_Detail.Current_Task &= "."
+                    Screen_Detail.Current_Task &= ss.Short_Title
+                Next
+                p_TC = 0
+                Detailed_Quote &= "No Eligible Timecode Available" & vbNewLine
+                Return 0
+            End If
+            Screen_Detail.Current_Task = Selected_Header_Service.Short_Title
+            sPublic_ETA = Selected_TC_Service.ETA_Core
+            sEDU_ETA = Selected_TC_Service.ETA_EDU
+            sAcc_EDU = Selected_TC_Service.ETA_Acc
+            p_TC = Selected_TC_Service.Time_Code_ID
+
+
+            ' The amount is left off the quote line when it is zero or an account is selected.
+            If xAmt = 0 Or IsNothing(Selected_Account) = False Then
+                Detailed_Quote &= Selected_Header_Service.Short_Title & " (" & Selected_TC_Service.Title & ")" & vbNewLine
+            Else
+                Detailed_Quote &= Selected_Header_Service.Short_Title & ": " & xAmt & " (" & Selected_TC_Service.Title & ")" & vbNewLine
+            End If
+            Detailed_Quote &= "TC: " & p_TC & vbNewLine
+
+            Dim sService As WelroTra.PRIRELOR.Location.Service_Header__Detail
+            For Each sService In Selected_Services
+                ' The primary service is priced by its full charge, so it is excluded from the
+                ' add-on sum.
+                If sService.ID <> Selected_Header_Service.ID Then
+                    xPre += Refresh__Screen_Price_Service__New_AdditonalAmt(sService.ID)
+                End If
+            Next
+            xAmt += xPre
+        Catch ex As Exception
+            PRIRELOR.Loggingx.Logger.Record(ex, "Refresh__Screen_Price_Service__New", FILE_TAG, True)
+        End Try
+        Return xAmt
+    End Function
+
+    ''' <summary>
+    ''' Keeps the highest Charge_Full among the time codes that match now. iSer is set to the
+    ''' service that owns it.
+    ''' </summary>
+    Private Sub Refresh__Screen_Price_Service__New_CheckAmt(ByRef oAmt As Double, ByRef iSer As PRIRELOR.Location.Service_Header__Detail, ByRef iTC As Integer)
+        Dim iTC_Loop As Integer
+        For Each ss In Selected_Location.Services
+            If Services_Checked(ss.ID) Then
+                For Each s In ss.Detail_List
+                    If (s.Time_End.Hour = s.Time_Start.Hour And s.Time_End.Minute = s.Time_Start.Minute) OrElse mod_General.Time_Within(NowTime, s.Time_Start, s.Time_End, Selected_Location.TimeAdj - My_Settings.Time_Zone) Then
+                        If s.Days(Weekday(NowTime) - 1) Then
+                            If s.Charge_Full > oAmt Then
+                                oAmt = s.Charge_Full
+                                iSer = ss
+                            End If
+                            iTC = iTC_Loop
+                            Exit For
+                        End If
+                    End If
+                Next s
+            End If
+        Next ss
+    End Sub
+
+
+    ''' <summary>
+    ''' Picks the time code for the checked services. A detail whose start and end hour:minute are
+    ''' equal matches at any time of day.
+    ''' </summary>
+    Sub Refresh__Screen_Price_Service__New_CheckAmt_v2(ByRef oAmt As Decimal)
+        Dim iTC_Loop As Integer = 0
+        Dim iMinutes As Integer = CInt(Selected_Location.TimeAdj - My_Settings.Time_Zone)
+        ' This returns before the selections are cleared, so an empty service list leaves the
+        ' earlier time code in place.
+        If Selected_Services.Count = 0 Then Exit Sub
+        Selected_TC_Service = Nothing
+        Selected_Header_Service = Nothing
+        For Each ss In Selected_Location.Services
+            If Services_Checked(ss.ID) Then
+                For Each s In ss.Detail_List
+                    If (s.Time_End.Hour = s.Time_Start.Hour And s.Time_End.Minute = s.Time_Start.Minute) OrElse mod_General.Time_Within(NowTime, s.Time_Start, s.Time_End, iTC_Loop) Then
+                        ' Weekday counts from Sunday as 1, so Days(0) is Sunday and Days(6) is
+                        ' Saturday.
+                        If s.Days(Weekday(NowTime) - 1) Then
+                            ' A locksmith service sets the base amount to 0 instead of raising it.
+                            If s.Charge_Full > oAmt Then
+                                If ss.is_Locksmith Then
+                                    oAmt = 0
+                                Else
+                                    oAmt = s.Charge_Full
+                                End If
+                            End If
+                            ' Each checked service with a matching time code overwrites these. The
+                            ' last one in Selected_Location.Services order wins, whatever its
+                            ' price.
+                            Selected_Header_Service = ss
+                            lblTimeCode.Text = s.Title
+                            Selected_TC_Service = s
+                            p_TC = Selected_TC_Service.Time_Code_ID
+                            ' This leaves only the inner loop, so each service uses its first
+                            ' matching time code.
+                            Exit For
+                        End If
+                    End If
+                Next s
+            End If
+        Next ss
+    End Sub
+
+    ''' <summary>
+    ''' Returns the Charge_Additional of the first time code that matches now for service i. It
+    ''' returns 0 when nothing matches. The quote and task list are only extended when the charge is
+    ''' above zero.
+    ''' </summary>
+    Private Function Refresh__Screen_Price_Service__New_AdditonalAmt(i As Integer) As Double
+        For Each ss In Selected_Location.Services
+            If ss.ID = i Then
+                For Each s In ss.Detail_List
+                    If (s.Time_End.Hour = s.Time_Start.Hour And s.Time_End.Minute = s.Time_Start.Minute) OrElse mod_General.Time_Within(NowTime, s.Time_Start, s.Time_End, Selected_Location.TimeAdj - My_Settings.Time_Zone) Then
+                        If s.Charge_Additional > 0 Then
+                            Detailed_Quote &= ss.Short_Title & ": +" & s.Charge_Additional & " (" & s.Title & ")" & vbNewLine
+                            Screen_Detail.Current_Task &= "." & ss.Short_Title
+                        End If
+                        Return s.Charge_Additional
+                    End If
+                Next s
+            End If
+        Next ss
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' Returns False and shows an alert when the old zone cannot take the current task right now.
+    ''' It only runs when a task is set and Selected_Zone_ID_OLD is above 0.
+    ''' </summary>
+    Private Function Refresh__Screen_Zone_TaskCheck() As Boolean
+        If Not Screen_Detail.Current_Task = "" And Not Selected_Zone_ID_OLD <= 0 And Not Selected_Zone_ID_OLD = -1 Then
+            Task_Disable = True 'reset the form if they uncheck locksmith
+            With Active_Zones(Selected_Zone_ID_OLD)
+                ' Zone windows are checked against the current time shifted by the location's
+                ' TimeAdj hours.
+                Dim iTime As Date = Now.AddHours(Selected_Location.TimeAdj)
+                ' Unlike time codes, a window with equal start and end is treated as no window and
+                ' skipped.
+                If .NoLS_Start <> .NoLS_End Then
+                    If Time_Within(iTime, .NoLS_Start, .NoLS_End, 0) And Task_Is_Locksmith(Screen_Detail.Current_Task) Then
+                        Task_Disable = False    'reset the form if they uncheck locksmith
+                        Refresh__AddEnable()
+                        Dim f As New frm_Alert("We do not have anyone available to service that area at this time." & vbNewLine & vbNewLine & Active_Zones(Selected_Zone_ID_OLD).Message)
+                        f.ShowDialog()
+                        Return False
+                    End If
+                End If
+                If .NoCore_Start <> .NoCore_End Then
+                    If Time_Within(iTime, .NoCore_Start, .NoCore_End, 0) And Not Task_Is_Locksmith(Screen_Detail.Current_Task) Then
+                        Task_Disable = False    'reset the form if they uncheck locksmith
+                        Refresh__AddEnable()
+                        Dim f As New frm_Alert("We do not have anyone available to service that area at this time." & vbNewLine & vbNewLine & Active_Zones(Selected_Zone_ID_OLD).Message)
+                        f.ShowDialog()
+                        Return False
+                    End If
+                End If
+
+                ' A task allowed as "Pick" returns True here, so the NoCore and NoLocksmith tests
+                ' below are not applied to it.
+                If Screen_Detail.Current_Task.IndexOf("Pick") > -1 Then
+                    If .NoPick Then
+                        Task_Disable = False    'reset the form if they uncheck locksmith
+                        Refresh__AddEnable()
+                        Dim f As New frm_Alert("We do not have anyone available to service that area at this time." & vbNewLine & vbNewLine & Active_Zones(Selected_Zone_ID_OLD).Message)
+                        f.ShowDialog()
+                        Return False
+                    Else
+                        Return True
+                    End If
+                End If
+
+                If .NoCore And Not Task_Is_Locksmith(Screen_Detail.Current_Task) Then
+                    Task_Disable = False    'reset the form if they uncheck locksmith
+                    Refresh__AddEnable()
+                    Dim f As New frm_Alert("We do not have anyone available to service that area at this time." & vbNewLine & vbNewLine & Active_Zones(Selected_Zone_ID_OLD).Message)
+                    f.ShowDialog()
+                    Return False
+                End If
+                If .NoLocksmith And Task_Is_Locksmith(Screen_Detail.Current_Task) Then
+                    Task_Disable = False    'reset the form if they uncheck locksmith
+                    Refresh__AddEnable()
+                    Dim f As New frm_Alert("We do not have anyone available to service that area at this time." & vbNewLine & vbNewLine & Active_Zones(Selected_Zone_ID_OLD).Message)
+                    f.ShowDialog()
+                    Return False
+                End If
+            End With
+        End If
+        Return True
+    End Function
+
+    Dim Selected_Services As List(Of PRIRELOR.Location.Service_Header__Detail)
+
+    Private p_TC As Byte
+    Private Task_Disable As Boolean
+End Class

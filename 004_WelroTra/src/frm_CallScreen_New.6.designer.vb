@@ -1,0 +1,55 @@
+Partial Class frm_CallScreen_New
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtClosePassword As System.Windows.Forms.TextBox
+    Friend WithEvents lblPhoneCitys As System.Windows.Forms.Label
+    Friend WithEvents buttComplaint As System.Windows.Forms.Button
+    Friend WithEvents menu_buttMenu As System.Windows.Forms.Button
+    Friend WithEvents lvAreas As System.Windows.Forms.ListView
+    Friend WithEvents chAreas As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chLocations As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chCoverage As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chState As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chCode As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lvCommonLocList As System.Windows.Forms.ListView
+    Friend WithEvents chAccountName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chAddress As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chLocation As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lvAID As System.Windows.Forms.ColumnHeader
+    Friend WithEvents gbImportantInfo As System.Windows.Forms.GroupBox
+    Friend WithEvents txtImportantInfo As System.Windows.Forms.TextBox
+    Friend WithEvents buttChangeStatus As System.Windows.Forms.Button
+    Friend WithEvents buttReSend As System.Windows.Forms.Button
+    Friend WithEvents buttChangeMem As System.Windows.Forms.Button
+    Friend WithEvents buttChangeInvoice As System.Windows.Forms.Button
+    Friend WithEvents buttChangePO As System.Windows.Forms.Button
+    Friend WithEvents buttChangeTech As System.Windows.Forms.Button
+    Friend WithEvents gbCustomer_Info As System.Windows.Forms.GroupBox
+    Friend WithEvents buttClearArea As System.Windows.Forms.Button
+    Friend WithEvents txtMeetAt As System.Windows.Forms.TextBox
+    Friend WithEvents buttCrossLookup As System.Windows.Forms.Button
+    Friend WithEvents txtCross1 As System.Windows.Forms.TextBox
+    Friend WithEvents buttCornerLookup As System.Windows.Forms.Button
+    Friend WithEvents txtZipCode As System.Windows.Forms.TextBox
+    Friend WithEvents buttLookup As System.Windows.Forms.Button
+    Friend WithEvents txtCross2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents buttGetGPS As System.Windows.Forms.Button
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtPrefix As System.Windows.Forms.TextBox
+    Friend WithEvents lblZone As System.Windows.Forms.Label
+    Friend WithEvents cmbZone As System.Windows.Forms.ComboBox
+    Friend WithEvents buttLive As System.Windows.Forms.Button
+    Friend WithEvents txtBusiness As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents lblLocTime As System.Windows.Forms.Label
+    Friend WithEvents lblOurTime As System.Windows.Forms.Label
+    Friend WithEvents rbExtraCancel As System.Windows.Forms.RadioButton
+    Friend WithEvents rbExtraNotes As System.Windows.Forms.RadioButton
+    Friend WithEvents buttAreaLookup As System.Windows.Forms.Button
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents txtCallID As System.Windows.Forms.TextBox
+    Friend WithEvents cmbRef As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,66 @@
+Partial Class frm_CallScreen_New
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtDT_Arrived As TextBox
+    Friend WithEvents Label26 As Label
+    Friend WithEvents txtDT_Enroute As TextBox
+    Friend WithEvents Label25 As Label
+    Friend WithEvents txtDT_Accepted As TextBox
+    Friend WithEvents Label17 As Label
+    Friend WithEvents txtDT_Dispatch As TextBox
+    Friend WithEvents pLS_Res As Panel
+    Friend WithEvents gbLSRes_Final As GroupBox
+    Friend WithEvents Label55 As Label
+    Friend WithEvents txtLSMsg As TextBox
+    Friend WithEvents Label54 As Label
+    Friend WithEvents txtLSETA As TextBox
+    Friend WithEvents ls_rbSched As RadioButton
+    Friend WithEvents ls_rbCallReq As RadioButton
+    Friend WithEvents buttSubmit As Button
+    Friend WithEvents ls_dtp As DateTimePicker
+    Friend WithEvents cmbLocksmith As ComboBox
+    Friend WithEvents gbLS_5 As GroupBox
+    Friend WithEvents txtLSExtraCount As TextBox
+    Friend WithEvents Label53 As Label
+    Friend WithEvents Label40 As Label
+    Friend WithEvents Label42 As Label
+    Friend WithEvents Label41 As Label
+    Friend WithEvents lblLSExtraCount As Label
+    Friend WithEvents Label39 As Label
+    Friend WithEvents lblLSExtraPer As Label
+    Friend WithEvents gbPriceQuoteD As GroupBox
+    Friend WithEvents Label48 As Label
+    Friend WithEvents Label47 As Label
+    Friend WithEvents lblLS_Res_Tax As Label
+    Friend WithEvents lblLS_Res_Service As Label
+    Friend WithEvents lblKeyHoles As Label
+    Friend WithEvents Label38 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents Label37 As Label
+    Friend WithEvents txtLSKeyHole As TextBox
+    Friend WithEvents lblLS_Res_Total As Label
+    Friend WithEvents Label36 As Label
+    Friend WithEvents gbLS_1 As GroupBox
+    Friend WithEvents Label21 As Label
+    Friend WithEvents rbLS_Res_ChangeLocks As RadioButton
+    Friend WithEvents rbLS_Res_KeepLocks As RadioButton
+    Friend WithEvents gbLS_2 As GroupBox
+    Friend WithEvents lblLS4 As Label
+    Friend WithEvents rbLS_Res_Q1_Yes As RadioButton
+    Friend WithEvents rbLS_Res_Q1_No As RadioButton
+    Friend WithEvents gbLS_4 As GroupBox
+    Friend WithEvents rbLS_Res_Q3_No As RadioButton
+    Friend WithEvents rbLS_Res_Q3_Yes As RadioButton
+    Friend WithEvents lblLS6 As Label
+    Friend WithEvents gbLS_3 As GroupBox
+    Friend WithEvents rbLS_Res_Q2_No As RadioButton
+    Friend WithEvents rbLS_Res_Q2_Yes As RadioButton
+    Friend WithEvents lblLS5 As Label
+    Friend WithEvents gbPriceQuoteC As GroupBox
+    Friend WithEvents Label23 As Label
+    Friend WithEvents lblLSKeyHole As Label
+    Friend WithEvents lblLSService As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents buttCheckPrice As Button
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class frm_CallScreen_Wiz
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents rbTire_CusLug_No As System.Windows.Forms.RadioButton
+    Friend WithEvents rbTire_CusLug_Yes As System.Windows.Forms.RadioButton
+    Friend WithEvents buttNeedAddress As System.Windows.Forms.Button
+    Friend WithEvents pLocation As System.Windows.Forms.Panel
+    Friend WithEvents pMap As System.Windows.Forms.Panel
+    Friend WithEvents buttAreaLookup As System.Windows.Forms.Button
+    Friend WithEvents lbResults As System.Windows.Forms.ListBox
+    Friend WithEvents txtAddress As System.Windows.Forms.TextBox
+    Friend WithEvents txtCross1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblTitle As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cmbCarColor As System.Windows.Forms.ComboBox
+    Friend WithEvents pbCarCar As System.Windows.Forms.PictureBox
+    Friend WithEvents pbCarInt As System.Windows.Forms.PictureBox
+    Friend WithEvents pbCarTrunk As System.Windows.Forms.PictureBox
+    Friend WithEvents lblKeyLocation As System.Windows.Forms.Label
+    Friend WithEvents buttCloseQuote_NoSpare As System.Windows.Forms.Button
+    Friend WithEvents pTire_CusLugKey As System.Windows.Forms.Panel
+    Friend WithEvents rbTire_CusLugKey_No As System.Windows.Forms.RadioButton
+    Friend WithEvents rbTire_CusLugKey_Yes As System.Windows.Forms.RadioButton
+    Friend WithEvents tire_lbl3 As System.Windows.Forms.Label
+    Friend WithEvents buttCloseQuote_NoLugKey As System.Windows.Forms.Button
+    Friend WithEvents gbGas As System.Windows.Forms.GroupBox
+    Friend WithEvents gas_lbl1 As System.Windows.Forms.Label
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents gas_rbPay_Account As System.Windows.Forms.RadioButton
+    Friend WithEvents gas_rbPay_Customer As System.Windows.Forms.RadioButton
+    Friend WithEvents gas_lbl2 As System.Windows.Forms.Label
+    Friend WithEvents lblgas3 As System.Windows.Forms.Label
+    Friend WithEvents lblgas2 As System.Windows.Forms.Label
+    Friend WithEvents txtGasDollars As System.Windows.Forms.TextBox
+    Friend WithEvents txtGasGallons As System.Windows.Forms.TextBox
+    Friend WithEvents gbJumpstart As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents rbJS_Lights_No As System.Windows.Forms.RadioButton
+    Friend WithEvents rbJS_Lights_Yes As System.Windows.Forms.RadioButton
+    Friend WithEvents js_lbl1 As System.Windows.Forms.Label
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents cbDiscount_EDU As System.Windows.Forms.CheckBox
+    Friend WithEvents buttCloseQuote_BrokeJS As System.Windows.Forms.Button
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents cbDiscount_EHU As System.Windows.Forms.CheckBox
+    Friend WithEvents gbPick As System.Windows.Forms.GroupBox
+    Friend WithEvents buttCloseQuote_Proof As System.Windows.Forms.Button
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents rbPick_Lic_No As System.Windows.Forms.RadioButton
+    Friend WithEvents rbPick_Lic_Yes As System.Windows.Forms.RadioButton
+    Friend WithEvents lp_lbl1 As System.Windows.Forms.Label
+    Friend WithEvents lp_lbl2 As System.Windows.Forms.Label
+    Friend WithEvents cmbPick_Locks As System.Windows.Forms.ComboBox
+End Class

@@ -1,0 +1,60 @@
+Partial Class frm_CallScreen_Wiz
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtCB As System.Windows.Forms.TextBox
+    Friend WithEvents cbNoCB As System.Windows.Forms.CheckBox
+    Friend WithEvents lblSayCB As System.Windows.Forms.Label
+    Friend WithEvents cbVerifiedCB As System.Windows.Forms.CheckBox
+    Friend WithEvents cmbZone As System.Windows.Forms.ComboBox
+    Friend WithEvents lblZone As System.Windows.Forms.Label
+    Friend WithEvents info_lbl1 As System.Windows.Forms.Label
+    Friend WithEvents info_lbl2 As System.Windows.Forms.Label
+    Friend WithEvents cmbVehLoc As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtCross2 As System.Windows.Forms.TextBox
+    Friend WithEvents info_lbl3 As System.Windows.Forms.Label
+    Friend WithEvents rbBus As System.Windows.Forms.RadioButton
+    Friend WithEvents txtBusiness As System.Windows.Forms.TextBox
+    Friend WithEvents info_lbl4 As System.Windows.Forms.Label
+    Friend WithEvents rbRes As System.Windows.Forms.RadioButton
+    Friend WithEvents info_lblVehLoc As System.Windows.Forms.Label
+    Friend WithEvents txtExtra As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtMeetAt As System.Windows.Forms.TextBox
+    Friend WithEvents buttVLoc As System.Windows.Forms.Button
+    Friend WithEvents txtZipCode As System.Windows.Forms.TextBox
+    Friend WithEvents buttSearchBusiness As System.Windows.Forms.Button
+    Friend WithEvents buttSearchCorner As System.Windows.Forms.Button
+    Friend WithEvents pbStar2 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbStar1 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbStar5 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbStar4 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbStar3 As System.Windows.Forms.PictureBox
+    Friend WithEvents buttQuote__Price As System.Windows.Forms.Button
+    Friend WithEvents buttQuote__ETA As System.Windows.Forms.Button
+    Friend WithEvents buttAddCall As System.Windows.Forms.Button
+    Friend WithEvents lblOurTime As System.Windows.Forms.Label
+    Friend WithEvents lblLocTime As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtPO As System.Windows.Forms.TextBox
+    Friend WithEvents cmbAccount As System.Windows.Forms.ComboBox
+    Friend WithEvents tmrClock As System.Windows.Forms.Timer
+    Friend WithEvents buttGPS As System.Windows.Forms.Button
+    Friend WithEvents buttQuote As System.Windows.Forms.Button
+    Friend WithEvents buttNotServiceable_CDU As System.Windows.Forms.Button
+    Friend WithEvents buttNotServiceable_Pick As System.Windows.Forms.Button
+    Friend WithEvents buttNotServiceable_Bat As System.Windows.Forms.Button
+    Friend WithEvents buttNotServiceable_Air As System.Windows.Forms.Button
+    Friend WithEvents buttNotServiceable_Gas As System.Windows.Forms.Button
+    Friend WithEvents buttNotServiceable_Jump As System.Windows.Forms.Button
+    Friend WithEvents buttNotServiceable_Tire As System.Windows.Forms.Button
+    Friend WithEvents buttNotServiceable_Locksmith As System.Windows.Forms.Button
+    Friend WithEvents lblSpecialETA As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtSpokeTo As System.Windows.Forms.TextBox
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+
+End Class

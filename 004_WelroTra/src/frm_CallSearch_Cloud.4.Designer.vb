@@ -1,0 +1,52 @@
+Partial Class frm_CallSearch_Cloud
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ReportModeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents buttStop As Button
+    Friend WithEvents pbAccMode As PictureBox
+    Friend WithEvents cmbSearch_Date As ComboBox
+    Friend WithEvents Label24 As Label
+    Friend WithEvents FilterToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShowOnlyPublicAndLocalAccountsCoreToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShowOnlyNationalAccountsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RoadClubsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents cbConfirmed As CheckBox
+    Friend WithEvents ResetToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents FetchCallByIDToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents NumberInclusionToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CommaSepToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TabSepToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents gbSection_TimeRange As GroupBox
+    Friend WithEvents buttSection_TimeRange As Button
+    Friend WithEvents buttSection_Customer As Button
+    Friend WithEvents buttSection_Account As Button
+    Friend WithEvents buttSection_CallCenter As Button
+    Friend WithEvents buttSection_Vehicle As Button
+    Friend WithEvents buttSection_Service As Button
+    Friend WithEvents Label30 As Label
+    Friend WithEvents buttLocMultiSelect As Button
+    Friend WithEvents Label31 As Label
+    Friend WithEvents gbNoneSelected As GroupBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label33 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents Label34 As Label
+    Friend WithEvents txtSelected_Terms As TextBox
+    Friend WithEvents cmbMA As ComboBox
+    Friend WithEvents buttMA_Select As Button
+    Friend WithEvents Label36 As Label
+    Friend WithEvents gbSection_Accounting As GroupBox
+    Friend WithEvents buttSection_Accounting As Button
+    Friend WithEvents txtAccountName As TextBox
+    Friend WithEvents cbIncludePartial As CheckBox
+    Friend WithEvents cbAutoResizeColumns As CheckBox
+    Friend WithEvents DataFontSizeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents menuitemFont8 As ToolStripMenuItem
+    Friend WithEvents menuitemFont10 As ToolStripMenuItem
+    Friend WithEvents menuitemFont12 As ToolStripMenuItem
+    Friend WithEvents CriteriaFontSizeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SmallToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents LargeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents txtVin As TextBox
+    Friend WithEvents Label2 As Label
+End Class

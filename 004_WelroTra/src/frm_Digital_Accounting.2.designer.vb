@@ -1,0 +1,52 @@
+Partial Class frm_Digital_Accounting
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents tpHeader As System.Windows.Forms.TabPage
+    Friend WithEvents tpDetails As System.Windows.Forms.TabPage
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents cmbMasterAccount As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents buttMA_Loc_Lookup As System.Windows.Forms.Button
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents dtpFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cmbPP As System.Windows.Forms.ComboBox
+    Friend WithEvents buttDate_Range As System.Windows.Forms.Button
+    Friend WithEvents gxLocs As Janus.Windows.GridEX.GridEX
+    Friend WithEvents lblTitle As System.Windows.Forms.Label
+    Friend WithEvents pNewDateRange As System.Windows.Forms.Panel
+    Friend WithEvents buttNewDateRange As System.Windows.Forms.Button
+    Friend WithEvents cmbTech As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents gxDetails As Janus.Windows.GridEX.GridEX
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents pbProgress As System.Windows.Forms.ProgressBar
+    Friend WithEvents rbUnReported As System.Windows.Forms.RadioButton
+    Friend WithEvents rbUnconfirmed As System.Windows.Forms.RadioButton
+    Friend WithEvents rbPending As System.Windows.Forms.RadioButton
+    Friend WithEvents rbConfirmed As System.Windows.Forms.RadioButton
+    Friend WithEvents gxDetails__Total As Janus.Windows.GridEX.GridEX
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents buttPersonnel As System.Windows.Forms.Button
+    Friend WithEvents gxSide_Totals As Janus.Windows.GridEX.GridEX
+    Friend WithEvents tmrAnimation As System.Windows.Forms.Timer
+    Friend WithEvents buttConfirm_All_Pending As System.Windows.Forms.Button
+    Friend WithEvents buttNewCall As System.Windows.Forms.Button
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents SettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TaxEverythingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MainListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FiltersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TaxAreaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PullDigitalInvoicesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TotalsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BreakdownTotalsrightSideToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PaymentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents paymentMI_Cash As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents paymentMI_Check As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents paymentMI_Credit As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,54 @@
+Partial Class frm_Digital_Accounting__Edit_Item
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtPO As System.Windows.Forms.TextBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents pCallInfo As System.Windows.Forms.Panel
+    Friend WithEvents txtNotes As System.Windows.Forms.TextBox
+    Friend WithEvents buttChangeTech As System.Windows.Forms.Button
+    Friend WithEvents txtTask As System.Windows.Forms.TextBox
+    Friend WithEvents dtpDispatched As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents cmbTC As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbLocation As System.Windows.Forms.ComboBox
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents txtTechID As System.Windows.Forms.TextBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents cmbStatus As System.Windows.Forms.ComboBox
+    Friend WithEvents dtpDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents txtInvoice As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents buttTask_Selection As System.Windows.Forms.Button
+    Friend WithEvents buttTask_Replace As System.Windows.Forms.Button
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents pAuthA As System.Windows.Forms.Panel
+    Friend WithEvents buttRemove_Auth As System.Windows.Forms.Button
+    Friend WithEvents buttAdd_Auth As System.Windows.Forms.Button
+    Friend WithEvents gxAA As Janus.Windows.GridEX.GridEX
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents pLS_Invoiced As System.Windows.Forms.Panel
+    Friend WithEvents cbTaxes_Applied As System.Windows.Forms.CheckBox
+    Friend WithEvents txtSurcharge_LS__Non_Tax As System.Windows.Forms.TextBox
+    Friend WithEvents lblShort_Over As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents buttRollLabor_W_O_Fix As System.Windows.Forms.Button
+    Friend WithEvents txtLabor__Non_Tax As System.Windows.Forms.TextBox
+    Friend WithEvents txtParts__Non_Tax As System.Windows.Forms.TextBox
+    Friend WithEvents txtTax As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents txtInvoiced_Total As System.Windows.Forms.TextBox
+    Friend WithEvents txtSurcharge_LS As System.Windows.Forms.TextBox
+    Friend WithEvents cmbTaxArea As System.Windows.Forms.ComboBox
+    Friend WithEvents txtParts As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,57 @@
+Partial Class frm_Inventory
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents gxVehicles As Janus.Windows.GridEX.GridEX
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents tpActive_Parts As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents buttMA As System.Windows.Forms.ToolStripButton
+    Friend WithEvents buttPricing As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ExportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tpUsed As System.Windows.Forms.TabPage
+    Friend WithEvents gxUsed As Janus.Windows.GridEX.GridEX
+    Friend WithEvents tpOrders As System.Windows.Forms.TabPage
+    Friend WithEvents gxOrders As Janus.Windows.GridEX.GridEX
+    Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents buttNewOrder As System.Windows.Forms.ToolStripButton
+    Friend WithEvents scOrders As System.Windows.Forms.SplitContainer
+    Friend WithEvents gxOrder_Temp As Janus.Windows.GridEX.GridEX
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents buttNew_Orders_Confirm As System.Windows.Forms.ToolStripButton
+    Friend WithEvents buttNew_Orders_Cancel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents buttRefresh_Used As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents PullCompletedOrdersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PullActiveOrdersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ManagePartGroupsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pbAP As System.Windows.Forms.ProgressBar
+    Friend WithEvents tcParts As System.Windows.Forms.TabControl
+    Friend WithEvents buttRefresh As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripDropDownButton2 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents DeleteAllUsedPartsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents cmbLocation As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents gxUsed_Vehs As Janus.Windows.GridEX.GridEX
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents ToolStrip3 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents cmbFocus As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents cmbPart_Group As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents gxSuppliers As Janus.Windows.GridEX.GridEX
+    Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents cmbUsed_Vehicles As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents pNewOrder As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+End Class

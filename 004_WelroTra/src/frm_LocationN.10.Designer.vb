@@ -1,0 +1,50 @@
+Partial Class frm_LocationN
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Sub_Area__buttSaveArea As System.Windows.Forms.Button
+    Friend WithEvents Sub_Area__buttExport_Excel As System.Windows.Forms.Button
+    Friend WithEvents lvHolidayPricing As System.Windows.Forms.ListView
+    Friend WithEvents chStartDate As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chEndDate As System.Windows.Forms.ColumnHeader
+    Friend WithEvents gpHolidayPricing As System.Windows.Forms.GroupBox
+    Friend WithEvents chAddPrice As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chDayTitle As System.Windows.Forms.ColumnHeader
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtLocationPointer As System.Windows.Forms.TextBox
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents txtPopulation As System.Windows.Forms.TextBox
+    Friend WithEvents buttExportLocs As System.Windows.Forms.Button
+    Friend WithEvents cb5MinReminder As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTireInter As System.Windows.Forms.CheckBox
+    Friend WithEvents cbETAReqNoTech As System.Windows.Forms.CheckBox
+    Friend WithEvents buttNewTCs As System.Windows.Forms.Button
+    Friend WithEvents pricing_tc As System.Windows.Forms.TabControl
+    Friend WithEvents pricing_tpServices As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents pricing_cbChargeService As System.Windows.Forms.CheckBox
+    Friend WithEvents pricing_cbTechsCanOpenTrunks As System.Windows.Forms.CheckBox
+    Friend WithEvents cb10minReminder As System.Windows.Forms.CheckBox
+    Friend WithEvents cbZonesOptional As System.Windows.Forms.CheckBox
+    Friend WithEvents cbFreePet As System.Windows.Forms.CheckBox
+    Friend WithEvents cbPerPoliceDiscount As System.Windows.Forms.CheckBox
+    Friend WithEvents cbShutDown As System.Windows.Forms.CheckBox
+    Friend WithEvents pricing_TpHoliday As System.Windows.Forms.TabPage
+    Friend WithEvents cmbCenter As System.Windows.Forms.ComboBox
+    Friend WithEvents buttHelp As System.Windows.Forms.Button
+    Friend WithEvents cbUseNewCodes As System.Windows.Forms.CheckBox
+    Friend WithEvents buttShowMass As System.Windows.Forms.Button
+    Friend WithEvents buttHelpSettings As System.Windows.Forms.Button
+    Friend WithEvents buttHelpSubAreas As System.Windows.Forms.Button
+    Friend WithEvents cbNOEDUETA As System.Windows.Forms.CheckBox
+    Friend WithEvents Label147 As System.Windows.Forms.Label
+    Friend WithEvents txtFOOAdjust As System.Windows.Forms.TextBox
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents Label149 As System.Windows.Forms.Label
+    Friend WithEvents tpEmailAlerts As System.Windows.Forms.TabPage
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label148 As System.Windows.Forms.Label
+    Friend WithEvents lvEmailAlerts As System.Windows.Forms.ListView
+    Friend WithEvents chEmailAlerts As System.Windows.Forms.ColumnHeader
+End Class

@@ -1,0 +1,59 @@
+Partial Class frm_LocationN
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ser_cbDoW_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ser_cbDoW_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ser_cbDoW_4 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label269 As System.Windows.Forms.Label
+    Friend WithEvents Label266 As System.Windows.Forms.Label
+    Friend WithEvents ser_txtETA_Accounts As System.Windows.Forms.TextBox
+    Friend WithEvents ser_txtETA_Public As System.Windows.Forms.TextBox
+    Friend WithEvents Label267 As System.Windows.Forms.Label
+    Friend WithEvents Label270 As System.Windows.Forms.Label
+    Friend WithEvents Label271 As System.Windows.Forms.Label
+    Friend WithEvents ser_txtETA_EDU As System.Windows.Forms.TextBox
+    Friend WithEvents Label272 As System.Windows.Forms.Label
+    Friend WithEvents ser_txtTitle As System.Windows.Forms.TextBox
+    Friend WithEvents Label273 As System.Windows.Forms.Label
+    Friend WithEvents Label274 As System.Windows.Forms.Label
+    Friend WithEvents Label275 As System.Windows.Forms.Label
+    Friend WithEvents Label276 As System.Windows.Forms.Label
+    Friend WithEvents Label277 As System.Windows.Forms.Label
+    Friend WithEvents ser_txtCharge_Full As System.Windows.Forms.TextBox
+    Friend WithEvents ser_txtCharge_Service As System.Windows.Forms.TextBox
+    Friend WithEvents ser_txtCharge_Additional As System.Windows.Forms.TextBox
+    Friend WithEvents Label278 As System.Windows.Forms.Label
+    Friend WithEvents ser_cmbCodeID As System.Windows.Forms.ComboBox
+    Friend WithEvents ser_buttDelete As System.Windows.Forms.Button
+    Friend WithEvents ser_buttInsert As System.Windows.Forms.Button
+    Friend WithEvents Label279 As System.Windows.Forms.Label
+    Friend WithEvents ser_buttDeleteService As System.Windows.Forms.Button
+    Friend WithEvents ser_buttAddService As System.Windows.Forms.Button
+    Friend WithEvents ser_pAddService As System.Windows.Forms.Panel
+    Friend WithEvents ser_lblNewService As System.Windows.Forms.Label
+    Friend WithEvents ser_pbClose As System.Windows.Forms.PictureBox
+    Friend WithEvents ser_buttCancelService As System.Windows.Forms.Button
+    Friend WithEvents ser_buttAddNewService As System.Windows.Forms.Button
+    Friend WithEvents ser_lvNewService As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader32 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader33 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader34 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader35 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ser_pServices As System.Windows.Forms.Panel
+    Friend WithEvents ColumnHeader36 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ser_lblService As System.Windows.Forms.Label
+    Friend WithEvents Label280 As System.Windows.Forms.Label
+    Friend WithEvents ser_txtShutDownMessage As System.Windows.Forms.TextBox
+    Friend WithEvents Label281 As System.Windows.Forms.Label
+    Friend WithEvents ColumnHeader37 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ser_lblMissing As System.Windows.Forms.Label
+    Friend WithEvents ser_buttAddNewService_WTC As System.Windows.Forms.Button
+    Friend WithEvents ser_buttApplyTitles As System.Windows.Forms.Button
+    Friend WithEvents ser_pPie As System.Windows.Forms.Panel
+    Friend WithEvents ser_buttAddToAll As System.Windows.Forms.Button
+    Friend WithEvents tpLoggedChanges As System.Windows.Forms.TabPage
+    Friend WithEvents buttLocPricing As System.Windows.Forms.Button
+    Friend WithEvents tpPSS As System.Windows.Forms.TabPage
+    Friend WithEvents lvSnapShot As System.Windows.Forms.ListView
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class frm_LocationN
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cbUseNewPricing As CheckBox
+    Friend WithEvents tpOverrides As TabPage
+    Friend WithEvents Panel57 As Panel
+    Friend WithEvents Label283 As Label
+    Friend WithEvents Label282 As Label
+    Friend WithEvents o_txtPrice_Add As TextBox
+    Friend WithEvents o_txtPrice_New As TextBox
+    Friend WithEvents o_txtMsg As TextBox
+    Friend WithEvents o_txtETA As TextBox
+    Friend WithEvents o_rbPrice_None As RadioButton
+    Friend WithEvents o_rbPrice_New As RadioButton
+    Friend WithEvents o_rbPrice_Add As RadioButton
+    Friend WithEvents Label284 As Label
+    Friend WithEvents o_dtpExpireTime As DateTimePicker
+    Friend WithEvents o_cbShutdown As CheckBox
+    Friend WithEvents Label285 As Label
+    Friend WithEvents buttSD_Log As Button
+    Friend WithEvents SplitContainer2 As SplitContainer
+    Friend WithEvents SplitContainer3 As SplitContainer
+    Friend WithEvents Label286 As Label
+    Friend WithEvents cbETA_Req__Reminder_Only As CheckBox
+    Friend WithEvents tpAdmin As TabPage
+    Friend WithEvents txtDisabledPrompt As TextBox
+    Friend WithEvents lblDisabledPrompt As Label
+    Friend WithEvents buttCanned2 As Button
+    Friend WithEvents buttCanned1 As Button
+    Friend WithEvents cbQuote_Sendout__LS As CheckBox
+    Friend WithEvents cbQuote_Sendout__Roadside As CheckBox
+    Friend WithEvents lblNewColor As Label
+    Friend WithEvents Sub_Area__gxAreas As Janus.Windows.GridEX.GridEX
+    Friend WithEvents txtPalCheck As TextBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents cbPartRequired As CheckBox
+    Friend WithEvents ImageList1 As ImageList
+    Friend WithEvents Label11 As Label
+    Friend WithEvents txtStateInit As TextBox
+    Friend WithEvents cmbCountry As ComboBox
+    Friend WithEvents TabPage2 As TabPage
+    Friend WithEvents Panel4 As Panel
+    Friend WithEvents txtPricingCode As TextBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents GroupBox17 As GroupBox
+    Friend WithEvents gxLSCenters As Janus.Windows.GridEX.GridEX
+    Friend WithEvents Label13 As Label
+    Friend WithEvents cmbTimeZone As ComboBox
+    Friend WithEvents cbTorsarixGPS As CheckBox
+    Friend WithEvents Sub_Area__cbQuickAdd As CheckBox
+    Friend WithEvents buttCanned4 As Button
+    Friend WithEvents buttAltMap As Button
+    Friend WithEvents buttImport As Button
+    Friend WithEvents tpGPS As TabPage
+End Class

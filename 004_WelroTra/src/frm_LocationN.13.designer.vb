@@ -1,0 +1,57 @@
+Partial Class frm_LocationN
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbGPS_PW As System.Windows.Forms.RadioButton
+    Friend WithEvents rbGPS_All As System.Windows.Forms.RadioButton
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents tpZipCodes As System.Windows.Forms.TabPage
+    Friend WithEvents gxZips As Janus.Windows.GridEX.GridEX
+    Friend WithEvents pZipSettings As System.Windows.Forms.Panel
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents buttZipDelete As System.Windows.Forms.Button
+    Friend WithEvents buttZipUpdate As System.Windows.Forms.Button
+    Friend WithEvents txtZipNotes As System.Windows.Forms.TextBox
+    Friend WithEvents txtZipPop As System.Windows.Forms.TextBox
+    Friend WithEvents txtZipCode As System.Windows.Forms.TextBox
+    Friend WithEvents buttImportZips As System.Windows.Forms.Button
+    Friend WithEvents buttZipCancel As System.Windows.Forms.Button
+    Friend WithEvents buttZipSave As System.Windows.Forms.Button
+    Friend WithEvents buttZipCreate As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblZipCount As System.Windows.Forms.Label
+    Friend WithEvents buttCopy As System.Windows.Forms.Button
+    Friend WithEvents buttCopyAll As System.Windows.Forms.Button
+    Friend WithEvents tpLocSearch As System.Windows.Forms.TabPage
+    Friend WithEvents txtSearchLoc As System.Windows.Forms.TextBox
+    Friend WithEvents gxResults_Loc As Janus.Windows.GridEX.GridEX
+    Friend WithEvents gxResults_SubArea As Janus.Windows.GridEX.GridEX
+    Friend WithEvents gxResults_Per As Janus.Windows.GridEX.GridEX
+    Friend WithEvents cbAuthAdjReq As System.Windows.Forms.CheckBox
+    Friend WithEvents buttImportZipsOnly As System.Windows.Forms.Button
+    Friend WithEvents txtLocID_New As System.Windows.Forms.TextBox
+    Friend WithEvents txtLocID As System.Windows.Forms.TextBox
+    Friend WithEvents buttViewOnly As System.Windows.Forms.Button
+    Friend WithEvents cbDisableMapAccess As System.Windows.Forms.CheckBox
+    Friend WithEvents tpPricing__Digital_Dispatching As System.Windows.Forms.TabPage
+    Friend WithEvents txtProperTitle As System.Windows.Forms.TextBox
+    Friend WithEvents txtSFAFranID As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents llPalt As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents cbPT_GPS As System.Windows.Forms.CheckBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents cbPT_Active As System.Windows.Forms.CheckBox
+    Friend WithEvents buttDispatchingNumbers__Delete As System.Windows.Forms.Button
+    Friend WithEvents buttDisaptchingNumbers__New As System.Windows.Forms.Button
+    Friend WithEvents lvDispatchedNumbers As System.Windows.Forms.ListView
+    Friend WithEvents GroupBox18 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents ColumnHeader41 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader42 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Panel54 As System.Windows.Forms.Panel
+    Friend WithEvents tpAdvertising As System.Windows.Forms.TabPage
+    Friend WithEvents pSSites As System.Windows.Forms.Panel
+End Class

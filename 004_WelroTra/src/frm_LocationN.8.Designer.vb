@@ -1,0 +1,54 @@
+Partial Class frm_LocationN
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmbLocations As System.Windows.Forms.ComboBox
+    Friend WithEvents tcLocation As System.Windows.Forms.TabControl
+    Friend WithEvents tpPricing As System.Windows.Forms.TabPage
+    Friend WithEvents tpSettings As System.Windows.Forms.TabPage
+    Friend WithEvents gbDiscounts As System.Windows.Forms.GroupBox
+    Friend WithEvents lvDiscounts As System.Windows.Forms.ListView
+    Friend WithEvents gbETADelays As System.Windows.Forms.GroupBox
+    Friend WithEvents txtAddDelay13UP As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddDelay11or12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddDelay9or10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddDelay7or8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddDelay5or6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddDelay3or4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents gbReferrals As System.Windows.Forms.GroupBox
+    Friend WithEvents lvReferrals As System.Windows.Forms.ListView
+    Friend WithEvents cbBlockETASendOuts As System.Windows.Forms.CheckBox
+    Friend WithEvents cbBlockAccepts As System.Windows.Forms.CheckBox
+    Friend WithEvents gbPaymentTypes As System.Windows.Forms.GroupBox
+    Friend WithEvents cbForcePayments As System.Windows.Forms.CheckBox
+    Friend WithEvents cbAcceptCash As System.Windows.Forms.CheckBox
+    Friend WithEvents cbAcceptChecks As System.Windows.Forms.CheckBox
+    Friend WithEvents cbAcceptCredit As System.Windows.Forms.CheckBox
+    Friend WithEvents buttBilling As System.Windows.Forms.Button
+    Friend WithEvents cbTechAssign As System.Windows.Forms.CheckBox
+    Friend WithEvents cbLocksmith_Reminder As System.Windows.Forms.CheckBox
+    Friend WithEvents cbZonesReq As System.Windows.Forms.CheckBox
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents txtAreaCodes As System.Windows.Forms.TextBox
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents txtLocInit As System.Windows.Forms.TextBox
+    Friend WithEvents cbPP As System.Windows.Forms.CheckBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents txtTimeAdj As System.Windows.Forms.TextBox
+    Friend WithEvents gbLocationColor As System.Windows.Forms.GroupBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents hsbForeGreen As System.Windows.Forms.HScrollBar
+End Class

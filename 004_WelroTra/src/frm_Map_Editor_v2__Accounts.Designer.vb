@@ -1,0 +1,93 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_Map_Editor_v2__Accounts
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.buttCancel = New System.Windows.Forms.Button()
+        Me.buttAccept = New System.Windows.Forms.Button()
+        Me.gx = New Janus.Windows.GridEX.GridEX()
+        Me.Panel1.SuspendLayout()
+        CType(Me.gx, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Panel1
+        '
+        Me.Panel1.Controls.Add(Me.buttCancel)
+        Me.Panel1.Controls.Add(Me.buttAccept)
+        Me.Panel1.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Panel1.Location = New System.Drawing.Point(0, 497)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(716, 42)
+        Me.Panel1.TabIndex = 5
+        '
+        'buttCancel
+        '
+        Me.buttCancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.buttCancel.Location = New System.Drawing.Point(607, 5)
+        Me.buttCancel.Name = "buttCancel"
+        Me.buttCancel.Size = New System.Drawing.Size(91, 31)
+        Me.buttCancel.TabIndex = 4
+        Me.buttCancel.Text = "Cancel"
+        Me.buttCancel.UseVisualStyleBackColor = True
+        '
+        'buttAccept
+        '
+        Me.buttAccept.Location = New System.Drawing.Point(12, 5)
+        Me.buttAccept.Name = "buttAccept"
+        Me.buttAccept.Size = New System.Drawing.Size(91, 31)
+        Me.buttAccept.TabIndex = 3
+        Me.buttAccept.Text = "Accept"
+        Me.buttAccept.UseVisualStyleBackColor = True
+        '
+        'gx
+        '
+        Me.gx.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.True
+        Me.gx.BoundMode = Janus.Windows.GridEX.BoundMode.Unbound
+        Me.gx.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.gx.FrozenColumns = 1
+        Me.gx.GroupByBoxVisible = False
+        Me.gx.Location = New System.Drawing.Point(0, 0)
+        Me.gx.Name = "gx"
+        Me.gx.Size = New System.Drawing.Size(716, 497)
+        Me.gx.TabIndex = 6
+        '
+        'frm_Map_Editor_v2__Accounts
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(716, 539)
+        Me.Controls.Add(Me.gx)
+        Me.Controls.Add(Me.Panel1)
+        Me.Name = "frm_Map_Editor_v2__Accounts"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Account Rules"
+        Me.Panel1.ResumeLayout(False)
+        CType(Me.gx, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents buttCancel As System.Windows.Forms.Button
+    Friend WithEvents buttAccept As System.Windows.Forms.Button
+    Friend WithEvents gx As Janus.Windows.GridEX.GridEX
+End Class

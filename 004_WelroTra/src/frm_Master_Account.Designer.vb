@@ -1,0 +1,57 @@
+Partial Class frm_Master_Account
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmbMA As System.Windows.Forms.ComboBox
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents gxLocs As Janus.Windows.GridEX.GridEX
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents tpPricing As System.Windows.Forms.TabPage
+    Friend WithEvents tpVehicles As System.Windows.Forms.TabPage
+    Friend WithEvents tpDetails As System.Windows.Forms.TabPage
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents lblLocations As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents ModifyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CreateNewToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RenameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tpPer As System.Windows.Forms.TabPage
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents tpLogs As System.Windows.Forms.TabPage
+    Friend WithEvents buttLoc_Filter As System.Windows.Forms.Button
+    Friend WithEvents tpAccountingPayroll As TabPage
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents gxLocGroups As Janus.Windows.GridEX.GridEX
+    Friend WithEvents buttLoc_Groups__NewGroup As Button
+    Friend WithEvents buttLoc_Groups__RenameGroup As Button
+    Friend WithEvents buttLoc_Groups__Delete As Button
+    Friend WithEvents buttLoc_Groups__Change_Locations As Button
+    Friend WithEvents tpRoyalties As TabPage
+    Friend WithEvents LocationsWithNoMAToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents tpLORRILIAPricingProfile As TabPage
+    Friend WithEvents buttOTW__Reset As Button
+    Friend WithEvents Label4 As Label
+    Friend WithEvents llOT_Web_Access As LinkLabel
+    Friend WithEvents Label5 As Label
+    Friend WithEvents MoveMAToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents lblMA_ID As Label
+    Friend WithEvents txtMA_ID As TextBox
+    Friend WithEvents AdminModeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TargetMAToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents tpDigitalInvoicing As TabPage
+    Friend WithEvents tcDigialInvoicing As TabControl
+    Friend WithEvents tpEI_Books As TabPage
+    Friend WithEvents tpDI_Agreements As TabPage
+    Friend WithEvents tpInvoiceHeaders As TabPage
+    Friend WithEvents UpdatePersonnelMAsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents tpCustomerPage As TabPage
+    Friend WithEvents tpScheduler As TabPage
+    Friend WithEvents tcSchdeduling As TabControl
+    Friend WithEvents tpScheduleSettings As TabPage
+    Friend WithEvents tpShiftManager As TabPage
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents rbSchedule_SetSchedule As RadioButton
+End Class

@@ -1,0 +1,59 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_PayBreakdown
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.gx = New Janus.Windows.GridEX.GridEX()
+        CType(Me.gx, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'gx
+        '
+        Me.gx.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.[False]
+        Me.gx.BackColor = System.Drawing.Color.White
+        Me.gx.BoundMode = Janus.Windows.GridEX.BoundMode.Bound
+        Me.gx.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.gx.GroupByBoxVisible = False
+        Me.gx.Location = New System.Drawing.Point(0, 0)
+        Me.gx.Name = "gx"
+        Me.gx.SelectionMode = Janus.Windows.GridEX.SelectionMode.MultipleSelection
+        Me.gx.Size = New System.Drawing.Size(304, 269)
+        Me.gx.TabIndex = 88
+        Me.gx.Visible = False
+        '
+        'frm_PayBreakdown
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(304, 269)
+        Me.Controls.Add(Me.gx)
+        Me.Name = "frm_PayBreakdown"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Pay Breakdown"
+        Me.TopMost = True
+        CType(Me.gx, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents gx As Janus.Windows.GridEX.GridEX
+End Class

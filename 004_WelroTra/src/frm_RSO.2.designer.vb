@@ -1,0 +1,57 @@
+Partial Class frm_RSO
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label4 As Label
+    Friend WithEvents txtSO_Customer As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents cmbSO_Account As ComboBox
+    Friend WithEvents buttTestCall As Button
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents txtSO_State As TextBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents txtSO_City As TextBox
+    Friend WithEvents pSO_TM As Panel
+    Friend WithEvents rbSO_Digital As RadioButton
+    Friend WithEvents rbSO_Fax As RadioButton
+    Friend WithEvents rbSO_Pulsar As RadioButton
+    Friend WithEvents rbSO_TowMagic As RadioButton
+    Friend WithEvents cmbSO_Location_Title As Label
+    Friend WithEvents cmbSO_Location As ComboBox
+    Friend WithEvents rbAlert_11 As RadioButton
+    Friend WithEvents rbAlert_10 As RadioButton
+    Friend WithEvents rbAlert_9 As RadioButton
+    Friend WithEvents rbAlert_8 As RadioButton
+    Friend WithEvents rbAlert_7 As RadioButton
+    Friend WithEvents rbAlert_6 As RadioButton
+    Friend WithEvents rbAlert_5 As RadioButton
+    Friend WithEvents Label9 As Label
+    Friend WithEvents txtDisContact As TextBox
+    Friend WithEvents tpPADD As TabPage
+    Friend WithEvents rbAlert_None As RadioButton
+    Friend WithEvents buttSO_Submit_Response As Button
+    Friend WithEvents Label10 As Label
+    Friend WithEvents txtSO_Job_ID As TextBox
+    Friend WithEvents lblDispID As Label
+    Friend WithEvents txtDispID As TextBox
+    Friend WithEvents buttDA_Torsarix As ToolStripButton
+    Friend WithEvents buttDA_ISC As ToolStripButton
+    Friend WithEvents buttDA_Sybevia As ToolStripButton
+    Friend WithEvents cbActivatePADD As CheckBox
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents SybeviaToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents GetJobByPOToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents buttSendCancel As Button
+    Friend WithEvents ColumnHeader1 As ColumnHeader
+    Friend WithEvents buttDA_Obnolio As ToolStripButton
+    Friend WithEvents buttDA_NSD As ToolStripButton
+    Friend WithEvents buttDA_Quest As ToolStripButton
+    Friend WithEvents buttDA_RoadAmerica As ToolStripButton
+    Friend WithEvents Label11 As Label
+    Friend WithEvents txtClubLocID As TextBox
+    Friend WithEvents pAdmin As Panel
+    Friend WithEvents buttVendor_Lookup As Button
+    Friend WithEvents txtVendor_Lookup As TextBox
+    Friend WithEvents buttDA_USAC As ToolStripButton
+    Friend WithEvents buttDA_Allied As ToolStripButton
+End Class

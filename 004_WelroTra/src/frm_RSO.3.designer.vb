@@ -1,0 +1,52 @@
+Partial Class frm_RSO
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents buttReLogin_All As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cbDigital_Test__Push As System.Windows.Forms.CheckBox
+    Friend WithEvents buttNewID As System.Windows.Forms.Button
+    Friend WithEvents buttSubmit_Reject As System.Windows.Forms.Button
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtResponse_ID As System.Windows.Forms.TextBox
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents gxEntries As Janus.Windows.GridEX.GridEX
+    Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
+    Friend WithEvents buttRefresh_Entries As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FetchedFloaterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmbVendorID As System.Windows.Forms.ComboBox
+    Friend WithEvents FilterMyCenterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cbOverrideObnolio As System.Windows.Forms.CheckBox
+    Friend WithEvents buttGOA_Response As System.Windows.Forms.Button
+    Friend WithEvents buttSubmit_Cancel As System.Windows.Forms.Button
+    Friend WithEvents cmbEntries_Account As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents AccountToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miEntries_Keyword As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents buttSubmit_RFS As System.Windows.Forms.Button
+    Friend WithEvents buttRFS_Offer As System.Windows.Forms.Button
+    Friend WithEvents buttRFS_SubmitAccept As System.Windows.Forms.Button
+    Friend WithEvents buttDA_RP As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtSO__Pulsar_Job_ID As System.Windows.Forms.TextBox
+    Friend WithEvents tpHistoryNew As System.Windows.Forms.TabPage
+    Friend WithEvents gxHist As Janus.Windows.GridEX.GridEX
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents buttPull_History As System.Windows.Forms.Button
+    Friend WithEvents dtpHistory As System.Windows.Forms.DateTimePicker
+    Friend WithEvents buttExportHistory As System.Windows.Forms.Button
+    Friend WithEvents buttLogs As System.Windows.Forms.Button
+    Friend WithEvents buttCustom As System.Windows.Forms.Button
+    Friend WithEvents tpLogViewer As System.Windows.Forms.TabPage
+    Friend WithEvents gxLog As Janus.Windows.GridEX.GridEX
+    Friend WithEvents MenuStrip3 As System.Windows.Forms.MenuStrip
+    Friend WithEvents RefreshToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GetSwoopJobByPOToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents buttPaddy As System.Windows.Forms.Button
+    Friend WithEvents buttDA_Beacon As System.Windows.Forms.ToolStripButton
+    Friend WithEvents buttHistoryKey As System.Windows.Forms.Button
+    Friend WithEvents buttDA_SybeviaSwoop As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmbPADD_Short_ID As System.Windows.Forms.ComboBox
+    Friend WithEvents buttAlert_Me As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,352 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_Report__Dispatch_Center
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.TabControl1 = New System.Windows.Forms.TabControl()
+        Me.TabPage2 = New System.Windows.Forms.TabPage()
+        Me.buttExportCenter = New System.Windows.Forms.Button()
+        Me.Panel9 = New System.Windows.Forms.Panel()
+        Me.llToday = New System.Windows.Forms.LinkLabel()
+        Me.llLastMonth = New System.Windows.Forms.LinkLabel()
+        Me.llLast7 = New System.Windows.Forms.LinkLabel()
+        Me.llSoFar = New System.Windows.Forms.LinkLabel()
+        Me.buttExport = New System.Windows.Forms.Button()
+        Me.buttPullReport = New System.Windows.Forms.Button()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.lvLocations = New System.Windows.Forms.ListView()
+        Me.ColumnHeader6 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
+        Me.dtp_To = New System.Windows.Forms.DateTimePicker()
+        Me.cmbPP = New System.Windows.Forms.ComboBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.dtp_From = New System.Windows.Forms.DateTimePicker()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.TabPage1 = New System.Windows.Forms.TabPage()
+        Me.gx = New Janus.Windows.GridEX.GridEX()
+        Me.tpR2 = New System.Windows.Forms.TabPage()
+        Me.gx2 = New Janus.Windows.GridEX.GridEX()
+        Me.TabControl1.SuspendLayout()
+        Me.TabPage2.SuspendLayout()
+        Me.Panel9.SuspendLayout()
+        Me.TabPage1.SuspendLayout()
+        CType(Me.gx, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.tpR2.SuspendLayout()
+        CType(Me.gx2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'TabControl1
+        '
+        Me.TabControl1.Controls.Add(Me.TabPage2)
+        Me.TabControl1.Controls.Add(Me.TabPage1)
+        Me.TabControl1.Controls.Add(Me.tpR2)
+        Me.TabControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TabControl1.Location = New System.Drawing.Point(0, 0)
+        Me.TabControl1.Name = "TabControl1"
+        Me.TabControl1.SelectedIndex = 0
+        Me.TabControl1.Size = New System.Drawing.Size(619, 683)
+        Me.TabControl1.TabIndex = 36
+        '
+        'TabPage2
+        '
+        Me.TabPage2.Controls.Add(Me.buttExportCenter)
+        Me.TabPage2.Controls.Add(Me.Panel9)
+        Me.TabPage2.Controls.Add(Me.buttExport)
+        Me.TabPage2.Controls.Add(Me.buttPullReport)
+        Me.TabPage2.Controls.Add(Me.Label4)
+        Me.TabPage2.Controls.Add(Me.lvLocations)
+        Me.TabPage2.Controls.Add(Me.dtp_To)
+        Me.TabPage2.Controls.Add(Me.cmbPP)
+        Me.TabPage2.Controls.Add(Me.Label2)
+        Me.TabPage2.Controls.Add(Me.Label3)
+        Me.TabPage2.Controls.Add(Me.dtp_From)
+        Me.TabPage2.Controls.Add(Me.Label1)
+        Me.TabPage2.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage2.Name = "TabPage2"
+        Me.TabPage2.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage2.Size = New System.Drawing.Size(611, 657)
+        Me.TabPage2.TabIndex = 1
+        Me.TabPage2.Text = "Report Criteria"
+        Me.TabPage2.UseVisualStyleBackColor = True
+        '
+        'buttExportCenter
+        '
+        Me.buttExportCenter.BackColor = System.Drawing.Color.White
+        Me.buttExportCenter.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.buttExportCenter.Image = My.Resources.Resources.excel
+        Me.buttExportCenter.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.buttExportCenter.Location = New System.Drawing.Point(58, 499)
+        Me.buttExportCenter.Name = "buttExportCenter"
+        Me.buttExportCenter.Size = New System.Drawing.Size(162, 41)
+        Me.buttExportCenter.TabIndex = 51
+        Me.buttExportCenter.Text = "Export By Center"
+        Me.buttExportCenter.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.buttExportCenter.UseVisualStyleBackColor = False
+        '
+        'Panel9
+        '
+        Me.Panel9.BackColor = System.Drawing.Color.Gainsboro
+        Me.Panel9.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel9.Controls.Add(Me.llToday)
+        Me.Panel9.Controls.Add(Me.llLastMonth)
+        Me.Panel9.Controls.Add(Me.llLast7)
+        Me.Panel9.Controls.Add(Me.llSoFar)
+        Me.Panel9.Location = New System.Drawing.Point(58, 216)
+        Me.Panel9.Name = "Panel9"
+        Me.Panel9.Size = New System.Drawing.Size(114, 78)
+        Me.Panel9.TabIndex = 50
+        '
+        'llToday
+        '
+        Me.llToday.AutoSize = True
+        Me.llToday.Location = New System.Drawing.Point(8, 9)
+        Me.llToday.Name = "llToday"
+        Me.llToday.Size = New System.Drawing.Size(37, 13)
+        Me.llToday.TabIndex = 43
+        Me.llToday.TabStop = True
+        Me.llToday.Text = "Today"
+        '
+        'llLastMonth
+        '
+        Me.llLastMonth.AutoSize = True
+        Me.llLastMonth.Location = New System.Drawing.Point(8, 48)
+        Me.llLastMonth.Name = "llLastMonth"
+        Me.llLastMonth.Size = New System.Drawing.Size(60, 13)
+        Me.llLastMonth.TabIndex = 46
+        Me.llLastMonth.TabStop = True
+        Me.llLastMonth.Text = "Last Month"
+        '
+        'llLast7
+        '
+        Me.llLast7.AutoSize = True
+        Me.llLast7.Location = New System.Drawing.Point(8, 22)
+        Me.llLast7.Name = "llLast7"
+        Me.llLast7.Size = New System.Drawing.Size(63, 13)
+        Me.llLast7.TabIndex = 44
+        Me.llLast7.TabStop = True
+        Me.llLast7.Text = "Last 7 Days"
+        '
+        'llSoFar
+        '
+        Me.llSoFar.AutoSize = True
+        Me.llSoFar.Location = New System.Drawing.Point(8, 35)
+        Me.llSoFar.Name = "llSoFar"
+        Me.llSoFar.Size = New System.Drawing.Size(94, 13)
+        Me.llSoFar.TabIndex = 45
+        Me.llSoFar.TabStop = True
+        Me.llSoFar.Text = "So Far This Month"
+        '
+        'buttExport
+        '
+        Me.buttExport.BackColor = System.Drawing.Color.White
+        Me.buttExport.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.buttExport.Image = My.Resources.Resources.excel
+        Me.buttExport.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.buttExport.Location = New System.Drawing.Point(58, 452)
+        Me.buttExport.Name = "buttExport"
+        Me.buttExport.Size = New System.Drawing.Size(162, 41)
+        Me.buttExport.TabIndex = 39
+        Me.buttExport.Text = "Export Results"
+        Me.buttExport.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.buttExport.UseVisualStyleBackColor = False
+        '
+        'buttPullReport
+        '
+        Me.buttPullReport.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.buttPullReport.Location = New System.Drawing.Point(58, 315)
+        Me.buttPullReport.Name = "buttPullReport"
+        Me.buttPullReport.Size = New System.Drawing.Size(144, 41)
+        Me.buttPullReport.TabIndex = 37
+        Me.buttPullReport.Text = "Pull Report"
+        Me.buttPullReport.UseVisualStyleBackColor = True
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label4.Location = New System.Drawing.Point(319, 59)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(53, 13)
+        Me.Label4.TabIndex = 36
+        Me.Label4.Text = "Locations"
+        '
+        'lvLocations
+        '
+        Me.lvLocations.CheckBoxes = True
+        Me.lvLocations.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader6})
+        Me.lvLocations.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lvLocations.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.lvLocations.Location = New System.Drawing.Point(310, 75)
+        Me.lvLocations.Name = "lvLocations"
+        Me.lvLocations.Size = New System.Drawing.Size(221, 570)
+        Me.lvLocations.Sorting = System.Windows.Forms.SortOrder.Ascending
+        Me.lvLocations.TabIndex = 35
+        Me.lvLocations.UseCompatibleStateImageBehavior = False
+        Me.lvLocations.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader6
+        '
+        Me.ColumnHeader6.Width = 140
+        '
+        'dtp_To
+        '
+        Me.dtp_To.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.dtp_To.Location = New System.Drawing.Point(58, 170)
+        Me.dtp_To.Name = "dtp_To"
+        Me.dtp_To.Size = New System.Drawing.Size(97, 20)
+        Me.dtp_To.TabIndex = 5
+        '
+        'cmbPP
+        '
+        Me.cmbPP.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbPP.Font = New System.Drawing.Font("Times New Roman", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPP.Items.AddRange(New Object() {"Pay Period", "January", "January - 1st Half", "January - 2nd Half", "February", "February - 1st Half", "February - 2nd Half", "March", "March - 1st Half", "March - 2nd Half", "April", "April - 1st Half", "April - 2nd Half", "May", "May - 1st Half", "May - 2nd Half", "June", "June - 1st Half", "June - 2nd Half", "July", "July - 1st Half", "July - 2nd Half", "August", "August - 1st Half", "August - 2nd Half", "September", "September - 1st Half", "September - 2nd Half", "October", "October - 1st Half", "October - 2nd Half", "November", "November - 1st Half", "November - 2nd Half", "December", "December - 1st Half", "December - 2nd Half"})
+        Me.cmbPP.Location = New System.Drawing.Point(58, 75)
+        Me.cmbPP.MaxDropDownItems = 40
+        Me.cmbPP.Name = "cmbPP"
+        Me.cmbPP.Size = New System.Drawing.Size(175, 23)
+        Me.cmbPP.TabIndex = 30
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.Location = New System.Drawing.Point(73, 154)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(52, 13)
+        Me.Label2.TabIndex = 32
+        Me.Label2.Text = "End Date"
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.Location = New System.Drawing.Point(70, 59)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(58, 13)
+        Me.Label3.TabIndex = 33
+        Me.Label3.Text = "Pay Period"
+        '
+        'dtp_From
+        '
+        Me.dtp_From.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.dtp_From.Location = New System.Drawing.Point(58, 127)
+        Me.dtp_From.Name = "dtp_From"
+        Me.dtp_From.Size = New System.Drawing.Size(97, 20)
+        Me.dtp_From.TabIndex = 4
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.Location = New System.Drawing.Point(73, 111)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(55, 13)
+        Me.Label1.TabIndex = 31
+        Me.Label1.Text = "Start Date"
+        '
+        'TabPage1
+        '
+        Me.TabPage1.Controls.Add(Me.gx)
+        Me.TabPage1.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage1.Name = "TabPage1"
+        Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage1.Size = New System.Drawing.Size(611, 657)
+        Me.TabPage1.TabIndex = 0
+        Me.TabPage1.Text = "Results"
+        Me.TabPage1.UseVisualStyleBackColor = True
+        '
+        'gx
+        '
+        Me.gx.BoundMode = Janus.Windows.GridEX.BoundMode.Unbound
+        Me.gx.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.gx.GroupByBoxVisible = False
+        Me.gx.Location = New System.Drawing.Point(3, 3)
+        Me.gx.Name = "gx"
+        Me.gx.Size = New System.Drawing.Size(605, 651)
+        Me.gx.TabIndex = 0
+        '
+        'tpR2
+        '
+        Me.tpR2.Controls.Add(Me.gx2)
+        Me.tpR2.Location = New System.Drawing.Point(4, 22)
+        Me.tpR2.Name = "tpR2"
+        Me.tpR2.Padding = New System.Windows.Forms.Padding(3)
+        Me.tpR2.Size = New System.Drawing.Size(611, 657)
+        Me.tpR2.TabIndex = 2
+        Me.tpR2.Text = "By Center"
+        Me.tpR2.UseVisualStyleBackColor = True
+        '
+        'gx2
+        '
+        Me.gx2.BoundMode = Janus.Windows.GridEX.BoundMode.Unbound
+        Me.gx2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.gx2.GroupByBoxVisible = False
+        Me.gx2.Location = New System.Drawing.Point(3, 3)
+        Me.gx2.Name = "gx2"
+        Me.gx2.Size = New System.Drawing.Size(605, 651)
+        Me.gx2.TabIndex = 1
+        '
+        'frm_Report__Dispatch_Center
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(619, 683)
+        Me.Controls.Add(Me.TabControl1)
+        Me.Name = "frm_Report__Dispatch_Center"
+        Me.Text = "Dispatch Center"
+        Me.TabControl1.ResumeLayout(False)
+        Me.TabPage2.ResumeLayout(False)
+        Me.TabPage2.PerformLayout()
+        Me.Panel9.ResumeLayout(False)
+        Me.Panel9.PerformLayout()
+        Me.TabPage1.ResumeLayout(False)
+        CType(Me.gx, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.tpR2.ResumeLayout(False)
+        CType(Me.gx2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents llToday As System.Windows.Forms.LinkLabel
+    Friend WithEvents llLastMonth As System.Windows.Forms.LinkLabel
+    Friend WithEvents llLast7 As System.Windows.Forms.LinkLabel
+    Friend WithEvents llSoFar As System.Windows.Forms.LinkLabel
+    Friend WithEvents buttExport As System.Windows.Forms.Button
+    Friend WithEvents buttPullReport As System.Windows.Forms.Button
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lvLocations As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents dtp_To As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cmbPP As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents dtp_From As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents gx As Janus.Windows.GridEX.GridEX
+    Friend WithEvents tpR2 As System.Windows.Forms.TabPage
+    Friend WithEvents gx2 As Janus.Windows.GridEX.GridEX
+    Friend WithEvents buttExportCenter As System.Windows.Forms.Button
+End Class

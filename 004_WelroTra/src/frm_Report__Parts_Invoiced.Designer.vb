@@ -1,0 +1,386 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_Report__Parts_Invoiced
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.tsbuttExport = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
+        Me.tslblLS = New System.Windows.Forms.ToolStripLabel
+        Me.tscmbLS = New System.Windows.Forms.ToolStripComboBox
+        Me.TabControl1 = New System.Windows.Forms.TabControl
+        Me.TabPage2 = New System.Windows.Forms.TabPage
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.buttReset = New System.Windows.Forms.Button
+        Me.buttStep = New System.Windows.Forms.Button
+        Me.gxParts = New Janus.Windows.GridEX.GridEX
+        Me.gxLocs = New Janus.Windows.GridEX.GridEX
+        Me.Panel9 = New System.Windows.Forms.Panel
+        Me.llToday = New System.Windows.Forms.LinkLabel
+        Me.llLastMonth = New System.Windows.Forms.LinkLabel
+        Me.llLast7 = New System.Windows.Forms.LinkLabel
+        Me.llSoFar = New System.Windows.Forms.LinkLabel
+        Me.buttPullReport = New System.Windows.Forms.Button
+        Me.lblGX = New System.Windows.Forms.Label
+        Me.dtp_To = New System.Windows.Forms.DateTimePicker
+        Me.cmbPP = New System.Windows.Forms.ComboBox
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.dtp_From = New System.Windows.Forms.DateTimePicker
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.TabPage1 = New System.Windows.Forms.TabPage
+        Me.gxOutput = New Janus.Windows.GridEX.GridEX
+        Me.ToolStrip1.SuspendLayout()
+        Me.TabControl1.SuspendLayout()
+        Me.TabPage2.SuspendLayout()
+        CType(Me.gxParts, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.gxLocs, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Panel9.SuspendLayout()
+        Me.TabPage1.SuspendLayout()
+        CType(Me.gxOutput, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'ToolStrip1
+        '
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbuttExport, Me.ToolStripSeparator1, Me.tslblLS, Me.tscmbLS})
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip1.Name = "ToolStrip1"
+        Me.ToolStrip1.Size = New System.Drawing.Size(749, 25)
+        Me.ToolStrip1.TabIndex = 39
+        Me.ToolStrip1.Text = "ToolStrip1"
+        '
+        'tsbuttExport
+        '
+        Me.tsbuttExport.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.tsbuttExport.Name = "tsbuttExport"
+        Me.tsbuttExport.Size = New System.Drawing.Size(76, 22)
+        Me.tsbuttExport.Text = "Export Lanrilix"
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 25)
+        '
+        'tslblLS
+        '
+        Me.tslblLS.Name = "tslblLS"
+        Me.tslblLS.Size = New System.Drawing.Size(67, 22)
+        Me.tslblLS.Text = "Locksmiths"
+        Me.tslblLS.Visible = False
+        '
+        'tscmbLS
+        '
+        Me.tscmbLS.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.tscmbLS.Name = "tscmbLS"
+        Me.tscmbLS.Size = New System.Drawing.Size(121, 25)
+        Me.tscmbLS.Visible = False
+        '
+        'TabControl1
+        '
+        Me.TabControl1.Controls.Add(Me.TabPage2)
+        Me.TabControl1.Controls.Add(Me.TabPage1)
+        Me.TabControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TabControl1.Location = New System.Drawing.Point(0, 25)
+        Me.TabControl1.Name = "TabControl1"
+        Me.TabControl1.SelectedIndex = 0
+        Me.TabControl1.Size = New System.Drawing.Size(749, 616)
+        Me.TabControl1.TabIndex = 40
+        '
+        'TabPage2
+        '
+        Me.TabPage2.Controls.Add(Me.Label4)
+        Me.TabPage2.Controls.Add(Me.buttReset)
+        Me.TabPage2.Controls.Add(Me.buttStep)
+        Me.TabPage2.Controls.Add(Me.gxParts)
+        Me.TabPage2.Controls.Add(Me.gxLocs)
+        Me.TabPage2.Controls.Add(Me.Panel9)
+        Me.TabPage2.Controls.Add(Me.buttPullReport)
+        Me.TabPage2.Controls.Add(Me.lblGX)
+        Me.TabPage2.Controls.Add(Me.dtp_To)
+        Me.TabPage2.Controls.Add(Me.cmbPP)
+        Me.TabPage2.Controls.Add(Me.Label2)
+        Me.TabPage2.Controls.Add(Me.Label3)
+        Me.TabPage2.Controls.Add(Me.dtp_From)
+        Me.TabPage2.Controls.Add(Me.Label1)
+        Me.TabPage2.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage2.Name = "TabPage2"
+        Me.TabPage2.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage2.Size = New System.Drawing.Size(741, 590)
+        Me.TabPage2.TabIndex = 1
+        Me.TabPage2.Text = "Report Criteria"
+        Me.TabPage2.UseVisualStyleBackColor = True
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label4.Location = New System.Drawing.Point(450, 78)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(31, 13)
+        Me.Label4.TabIndex = 59
+        Me.Label4.Text = "Parts"
+        '
+        'buttReset
+        '
+        Me.buttReset.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.buttReset.Location = New System.Drawing.Point(27, 321)
+        Me.buttReset.Name = "buttReset"
+        Me.buttReset.Size = New System.Drawing.Size(144, 41)
+        Me.buttReset.TabIndex = 57
+        Me.buttReset.Text = "Reset"
+        Me.buttReset.UseVisualStyleBackColor = True
+        '
+        'buttStep
+        '
+        Me.buttStep.Enabled = False
+        Me.buttStep.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.buttStep.Location = New System.Drawing.Point(225, 20)
+        Me.buttStep.Name = "buttStep"
+        Me.buttStep.Size = New System.Drawing.Size(437, 41)
+        Me.buttStep.TabIndex = 56
+        Me.buttStep.Text = "Select Location(s) and Click Here"
+        Me.buttStep.UseVisualStyleBackColor = True
+        '
+        'gxParts
+        '
+        Me.gxParts.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.[False]
+        Me.gxParts.BoundMode = Janus.Windows.GridEX.BoundMode.Unbound
+        Me.gxParts.Enabled = False
+        Me.gxParts.Location = New System.Drawing.Point(443, 92)
+        Me.gxParts.Name = "gxParts"
+        Me.gxParts.Size = New System.Drawing.Size(219, 438)
+        Me.gxParts.TabIndex = 55
+        Me.gxParts.Visible = False
+        '
+        'gxLocs
+        '
+        Me.gxLocs.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.[False]
+        Me.gxLocs.BoundMode = Janus.Windows.GridEX.BoundMode.Unbound
+        Me.gxLocs.Location = New System.Drawing.Point(225, 92)
+        Me.gxLocs.Name = "gxLocs"
+        Me.gxLocs.Size = New System.Drawing.Size(219, 438)
+        Me.gxLocs.TabIndex = 53
+        '
+        'Panel9
+        '
+        Me.Panel9.BackColor = System.Drawing.Color.Gainsboro
+        Me.Panel9.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Panel9.Controls.Add(Me.llToday)
+        Me.Panel9.Controls.Add(Me.llLastMonth)
+        Me.Panel9.Controls.Add(Me.llLast7)
+        Me.Panel9.Controls.Add(Me.llSoFar)
+        Me.Panel9.Location = New System.Drawing.Point(27, 239)
+        Me.Panel9.Name = "Panel9"
+        Me.Panel9.Size = New System.Drawing.Size(114, 78)
+        Me.Panel9.TabIndex = 52
+        '
+        'llToday
+        '
+        Me.llToday.AutoSize = True
+        Me.llToday.Location = New System.Drawing.Point(8, 9)
+        Me.llToday.Name = "llToday"
+        Me.llToday.Size = New System.Drawing.Size(37, 13)
+        Me.llToday.TabIndex = 43
+        Me.llToday.TabStop = True
+        Me.llToday.Text = "Today"
+        '
+        'llLastMonth
+        '
+        Me.llLastMonth.AutoSize = True
+        Me.llLastMonth.Location = New System.Drawing.Point(8, 48)
+        Me.llLastMonth.Name = "llLastMonth"
+        Me.llLastMonth.Size = New System.Drawing.Size(60, 13)
+        Me.llLastMonth.TabIndex = 46
+        Me.llLastMonth.TabStop = True
+        Me.llLastMonth.Text = "Last Month"
+        '
+        'llLast7
+        '
+        Me.llLast7.AutoSize = True
+        Me.llLast7.Location = New System.Drawing.Point(8, 22)
+        Me.llLast7.Name = "llLast7"
+        Me.llLast7.Size = New System.Drawing.Size(63, 13)
+        Me.llLast7.TabIndex = 44
+        Me.llLast7.TabStop = True
+        Me.llLast7.Text = "Last 7 Days"
+        '
+        'llSoFar
+        '
+        Me.llSoFar.AutoSize = True
+        Me.llSoFar.Location = New System.Drawing.Point(8, 35)
+        Me.llSoFar.Name = "llSoFar"
+        Me.llSoFar.Size = New System.Drawing.Size(94, 13)
+        Me.llSoFar.TabIndex = 45
+        Me.llSoFar.TabStop = True
+        Me.llSoFar.Text = "So Far This Month"
+        '
+        'buttPullReport
+        '
+        Me.buttPullReport.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.buttPullReport.Location = New System.Drawing.Point(27, 321)
+        Me.buttPullReport.Name = "buttPullReport"
+        Me.buttPullReport.Size = New System.Drawing.Size(144, 41)
+        Me.buttPullReport.TabIndex = 42
+        Me.buttPullReport.Text = "Pull Report"
+        Me.buttPullReport.UseVisualStyleBackColor = True
+        Me.buttPullReport.Visible = False
+        '
+        'lblGX
+        '
+        Me.lblGX.AutoSize = True
+        Me.lblGX.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblGX.Location = New System.Drawing.Point(233, 78)
+        Me.lblGX.Name = "lblGX"
+        Me.lblGX.Size = New System.Drawing.Size(53, 13)
+        Me.lblGX.TabIndex = 41
+        Me.lblGX.Text = "Locations"
+        '
+        'dtp_To
+        '
+        Me.dtp_To.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.dtp_To.Location = New System.Drawing.Point(27, 213)
+        Me.dtp_To.Name = "dtp_To"
+        Me.dtp_To.Size = New System.Drawing.Size(97, 20)
+        Me.dtp_To.TabIndex = 5
+        '
+        'cmbPP
+        '
+        Me.cmbPP.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbPP.Font = New System.Drawing.Font("Times New Roman", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPP.Items.AddRange(New Object() {"Pay Period", "January", "January - 1st Half", "January - 2nd Half", "February", "February - 1st Half", "February - 2nd Half", "March", "March - 1st Half", "March - 2nd Half", "April", "April - 1st Half", "April - 2nd Half", "May", "May - 1st Half", "May - 2nd Half", "June", "June - 1st Half", "June - 2nd Half", "July", "July - 1st Half", "July - 2nd Half", "August", "August - 1st Half", "August - 2nd Half", "September", "September - 1st Half", "September - 2nd Half", "October", "October - 1st Half", "October - 2nd Half", "November", "November - 1st Half", "November - 2nd Half", "December", "December - 1st Half", "December - 2nd Half"})
+        Me.cmbPP.Location = New System.Drawing.Point(27, 108)
+        Me.cmbPP.MaxDropDownItems = 40
+        Me.cmbPP.Name = "cmbPP"
+        Me.cmbPP.Size = New System.Drawing.Size(175, 23)
+        Me.cmbPP.TabIndex = 30
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.Location = New System.Drawing.Point(42, 197)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(52, 13)
+        Me.Label2.TabIndex = 32
+        Me.Label2.Text = "End Date"
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.Location = New System.Drawing.Point(39, 92)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(58, 13)
+        Me.Label3.TabIndex = 33
+        Me.Label3.Text = "Pay Period"
+        '
+        'dtp_From
+        '
+        Me.dtp_From.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.dtp_From.Location = New System.Drawing.Point(27, 160)
+        Me.dtp_From.Name = "dtp_From"
+        Me.dtp_From.Size = New System.Drawing.Size(97, 20)
+        Me.dtp_From.TabIndex = 4
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.Location = New System.Drawing.Point(42, 144)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(55, 13)
+        Me.Label1.TabIndex = 31
+        Me.Label1.Text = "Start Date"
+        '
+        'TabPage1
+        '
+        Me.TabPage1.Controls.Add(Me.gxOutput)
+        Me.TabPage1.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage1.Name = "TabPage1"
+        Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage1.Size = New System.Drawing.Size(741, 590)
+        Me.TabPage1.TabIndex = 0
+        Me.TabPage1.Text = "Results"
+        Me.TabPage1.UseVisualStyleBackColor = True
+        '
+        'gxOutput
+        '
+        Me.gxOutput.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.[False]
+        Me.gxOutput.BoundMode = Janus.Windows.GridEX.BoundMode.Unbound
+        Me.gxOutput.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.gxOutput.Location = New System.Drawing.Point(3, 3)
+        Me.gxOutput.Name = "gxOutput"
+        Me.gxOutput.Size = New System.Drawing.Size(735, 584)
+        Me.gxOutput.TabIndex = 0
+        '
+        'frm_Report__Parts_Invoiced
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(749, 641)
+        Me.Controls.Add(Me.TabControl1)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.Name = "frm_Report__Parts_Invoiced"
+        Me.Text = "Report"
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
+        Me.TabControl1.ResumeLayout(False)
+        Me.TabPage2.ResumeLayout(False)
+        Me.TabPage2.PerformLayout()
+        CType(Me.gxParts, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.gxLocs, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Panel9.ResumeLayout(False)
+        Me.Panel9.PerformLayout()
+        Me.TabPage1.ResumeLayout(False)
+        CType(Me.gxOutput, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbuttExport As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents llToday As System.Windows.Forms.LinkLabel
+    Friend WithEvents llLastMonth As System.Windows.Forms.LinkLabel
+    Friend WithEvents llLast7 As System.Windows.Forms.LinkLabel
+    Friend WithEvents llSoFar As System.Windows.Forms.LinkLabel
+    Friend WithEvents buttPullReport As System.Windows.Forms.Button
+    Friend WithEvents lblGX As System.Windows.Forms.Label
+    Friend WithEvents dtp_To As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cmbPP As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents dtp_From As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents gxOutput As Janus.Windows.GridEX.GridEX
+    Friend WithEvents gxLocs As Janus.Windows.GridEX.GridEX
+    Friend WithEvents gxParts As Janus.Windows.GridEX.GridEX
+    Friend WithEvents buttStep As System.Windows.Forms.Button
+    Friend WithEvents buttReset As System.Windows.Forms.Button
+    Friend WithEvents tscmbLS As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents tslblLS As System.Windows.Forms.ToolStripLabel
+End Class

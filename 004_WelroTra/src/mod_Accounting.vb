@@ -1,0 +1,63 @@
+Module mod_Accounting
+
+    Public Structure strucAccountDetail
+
+        Dim CustomerName As String
+        Dim Acc_Mem As String
+        Dim Acc_PO As String
+        Dim Status As Byte
+        Dim Payment_Account As Decimal
+        Dim Paid As Double
+        Dim Invoice As Long
+        Dim Paid_Status As Byte
+        Dim Ref As String
+        Dim Disp_Date As Date
+        Dim Tech As String
+        Dim Index As Long
+        Dim Task As String
+        Dim Veh_Vin As String
+        Dim Payments As String
+        Dim Notes As String
+        Dim SubArea As String
+        Dim Parts As Double
+        Dim Labor As Double
+        Dim Call_ID As Long
+        Dim Miles As Long 'cost
+        Dim Changed As Boolean
+        Dim Total_Collected As Decimal
+        Dim Tech_Displayed As String
+        Dim Car_Miles As Long
+        Dim Call_UID As Guid
+        Dim Loc_ID As Long
+        Dim Payroll_Notes As String
+
+        Public Function get_St() As String
+            ' Status 4 maps to "C" and 6 to "G". Every other value, including 0, maps to "X".
+            If Status = 4 Then
+                Return "C"
+            ElseIf Status = 6 Then
+                Return "G"
+            Else
+                Return "X"
+            End If
+        End Function
+
+    End Structure
+
+    ''' <summary>
+    ''' Cuts the decimal text after two digits, with no rounding. For example, 2.789 gives 2.78, and
+    ''' -2.789 gives -2.78. Text without a "." is returned unchanged.
+    ''' </summary>
+    Public Function Round_Down(ByVal d As Double) As Double
+        ' The padding keeps Substring in range when fewer than two decimals exist. For example,
+        ' "2.5    " cut to "2.5 " still parses as 2.5.
+        Dim d2 As String = d & "    " 'pads for return val
+
+        If d2.IndexOf(".") > -1 Then
+            Return Val(d2.Substring(0, d2.IndexOf(".") + 3))
+        Else
+            Return d
+        End If
+    End Function
+
+End Module

@@ -1,0 +1,12 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace torbeRia_b
+    
+    Partial Public Class Service1
+        Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
+        
+    End Class
+    
+End Namespace

@@ -1,0 +1,52 @@
+Partial Class uc_Personnel
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents buttFlagged_Filter As System.Windows.Forms.Button
+    Friend WithEvents cbTrace_User As System.Windows.Forms.CheckBox
+    Friend WithEvents cbApp__Disable_GOA As System.Windows.Forms.CheckBox
+    Friend WithEvents cbApp__Access_While_Scheduled As System.Windows.Forms.CheckBox
+    Friend WithEvents cbOpt_Accounting As System.Windows.Forms.CheckBox
+    Friend WithEvents cbOpt_Operations As System.Windows.Forms.CheckBox
+    Friend WithEvents buttDownloadHead As System.Windows.Forms.Button
+    Friend WithEvents buttDownload_Veh As System.Windows.Forms.Button
+    Friend WithEvents cbAccess__Loc_Overrides As System.Windows.Forms.CheckBox
+    Friend WithEvents tpPayrollv2 As System.Windows.Forms.TabPage
+    Friend WithEvents gxPayroll As Janus.Windows.GridEX.GridEX
+    Friend WithEvents buttEmail_LORRILIA As System.Windows.Forms.Button
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents NewEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AllFromATechToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasteCopiedEntriesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReplaceExisitingWithCurrentPayrollToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Label179 As System.Windows.Forms.Label
+    Friend WithEvents Label180 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents cbApp__Ignore_PP As System.Windows.Forms.CheckBox
+    Friend WithEvents Label177 As System.Windows.Forms.Label
+    Friend WithEvents Label181 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents cbApp__Section_Reports As System.Windows.Forms.CheckBox
+    Friend WithEvents cbApp__Section_Map As System.Windows.Forms.CheckBox
+    Friend WithEvents cbApp__Section_Schedule As System.Windows.Forms.CheckBox
+    Friend WithEvents cbApp__Disable_ETA_Updates As System.Windows.Forms.CheckBox
+    Friend WithEvents cmbApp__PPTCIgnore3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbApp__PPTCIgnore2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbApp__PPTCIgnore1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label183 As System.Windows.Forms.Label
+    Friend WithEvents Label182 As System.Windows.Forms.Label
+    Friend WithEvents Label184 As System.Windows.Forms.Label
+    Friend WithEvents cbApp__UberMode As System.Windows.Forms.CheckBox
+    Friend WithEvents cbApp__Disable_EL_View As System.Windows.Forms.CheckBox
+    Friend WithEvents cbApp__Disable_Add_New_Call As System.Windows.Forms.CheckBox
+    Friend WithEvents cbApp__Disable_Direct_Tech As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents cbApp__Section_Comms__T2T As System.Windows.Forms.CheckBox
+    Friend WithEvents cbApp__Section_Comms__LocChat As System.Windows.Forms.CheckBox
+    Friend WithEvents Label176 As System.Windows.Forms.Label
+    Friend WithEvents txtJOBOXID As System.Windows.Forms.TextBox
+    Friend WithEvents txtNameFirst As System.Windows.Forms.TextBox
+    Friend WithEvents Label185 As System.Windows.Forms.Label
+End Class

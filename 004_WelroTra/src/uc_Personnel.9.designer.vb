@@ -1,0 +1,63 @@
+Partial Class uc_Personnel
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents cbPageAUsed4 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents cbGPS_Enable As System.Windows.Forms.CheckBox
+    Friend WithEvents tpPayroll As System.Windows.Forms.TabPage
+    Friend WithEvents gbPayroll As System.Windows.Forms.Panel
+    Friend WithEvents Label140 As System.Windows.Forms.Label
+    Friend WithEvents Label141 As System.Windows.Forms.Label
+    Friend WithEvents Label142 As System.Windows.Forms.Label
+    Friend WithEvents Label143 As System.Windows.Forms.Label
+    Friend WithEvents Label144 As System.Windows.Forms.Label
+    Friend WithEvents txtLaborTC2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLaborTC5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLaborTC4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLaborTC3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label145 As System.Windows.Forms.Label
+    Friend WithEvents txtLaborTC1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label133 As System.Windows.Forms.Label
+    Friend WithEvents Label134 As System.Windows.Forms.Label
+    Friend WithEvents Label135 As System.Windows.Forms.Label
+    Friend WithEvents Label136 As System.Windows.Forms.Label
+    Friend WithEvents Label137 As System.Windows.Forms.Label
+    Friend WithEvents txtPickTC2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPickTC5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPickTC4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPickTC3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label138 As System.Windows.Forms.Label
+    Friend WithEvents txtPickTC1 As System.Windows.Forms.TextBox
+    Friend WithEvents lvTC As System.Windows.Forms.ListView
+    Friend WithEvents chTitle As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chTimeCode As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chRange As System.Windows.Forms.ColumnHeader
+    Friend WithEvents buttExportPayroll As System.Windows.Forms.Button
+    Friend WithEvents cbIncludePer As System.Windows.Forms.CheckBox
+    Friend WithEvents cbexcludeAccounts As System.Windows.Forms.CheckBox
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents txtIncreaseAmt As System.Windows.Forms.TextBox
+    Friend WithEvents buttDecreasePay As System.Windows.Forms.Button
+    Friend WithEvents buttIncreasePay As System.Windows.Forms.Button
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents txtTaxable As System.Windows.Forms.TextBox
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents txtNonTaxable As System.Windows.Forms.TextBox
+    Friend WithEvents txtEDUPickTC1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents txtEDUPickTC3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtEDUPickTC4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtEDUPickTC5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtEDUPickTC2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents txtEDUCDUTC1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' The class declares no members, so it adds no behaviour here.
+''' </summary>
+Public Class wcpMap
+
+End Class
