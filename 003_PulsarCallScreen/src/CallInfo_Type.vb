@@ -3,11 +3,13 @@
 ''' </summary>
 Public Enum CallInfo_Type As Integer
     ''' <summary>
-    ''' Values skip 2, 3 and 16. Every member has an explicit number, so reordering members does not
-    ''' change any value.
+    ''' Date_ETA, Date_Completed and Timer (2, 3 and 16) are the ones 004's call sorter uses. Every
+    ''' member has an explicit number, so reordering members does not change any value.
     ''' </summary>
     Customer_Name = 0
     Date_Dispatched = 1
+    Date_ETA = 2
+    Date_Completed = 3
     Invoice_Number = 4
     Dispatcher_Closed = 5
     Customer_Address = 6
@@ -20,6 +22,7 @@ Public Enum CallInfo_Type As Integer
     Phone_CallerID = 13
     Location = 14
     Area = 15
+    Timer = 16
     Task = 17
     Tech_Direct = 18
     Car_Year = 19

@@ -60,7 +60,25 @@ Public Enum Call_Status As Byte
     Direct = 15
 
     ''' <summary>
-    ''' Navigate is set apart at 30, which leaves 16 to 29 unused.
+    ''' Values 004_WelroTra uses. Gone_On_Arrival, Voided and Nav are other names for GOA, Void and
+    ''' Navigate. Direct_OLD is 18, the number 004's Gen.GetStatus reads as "Direct"; 20 and 21,
+    ''' which it reads as "Scheduled" and "Call Req", are left free.
+    ''' </summary>
+    Gone_On_Arrival = 6
+    Voided = 7
+    Scheduled_Dispatched = 16
+    Approaching = 17
+    Direct_OLD = 18
+    Pending = 19
+    Waiting_on_Parts = 22
+    Waiting_to_Schedule = 23
+    Site_Visit_Required = 24
+    Sheduled_B4_Dispatch = 25
+    Dispatching = 26
+    Nav = 30
+
+    ''' <summary>
+    ''' Navigate is set apart at 30; 20, 21 and 27 to 29 stay unused.
     ''' </summary>
     Navigate = 30
 End Enum

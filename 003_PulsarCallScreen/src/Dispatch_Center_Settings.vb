@@ -6,4 +6,8 @@ Public Enum Dispatch_Center_Settings As Integer
     ''' Does this dispatch center receive emails for new calls?
     ''' </summary>
     Emails_New_Calls = 1
+    ''' <summary>
+    ''' Does the call screen check Five9 on phone numbers?
+    ''' </summary>
+    Check_Five9 = 2
 End Enum

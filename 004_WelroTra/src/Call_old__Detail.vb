@@ -7,7 +7,7 @@ Public Structure Call_old__Detail
     Dim Call_ID_Tracker As Long
     Dim Loc, LocCity, Address, Add_Cross As String
     Dim MeetAt, Task, Tech_Direct_, Tech_Displayed_ID As String
-    Dim Status As Calls.Call_Status
+    Dim Status As Pulsar_Call_Screen.Call_Status
     Dim Dispatched_By As String
     Dim Dispatched_By_Length As Long 'not dated
     Dim Car_Year As Integer

@@ -95,6 +95,25 @@ Partial Public Class uc_Personnel
 
     Dim Search__Settings As New Search_Settings()
     Dim Search__Settings__New As New Search_Settings()
+    ''' <summary>
+    ''' The personnel list filters, copied from the screen's filter boxes (the name of each field is
+    ''' its control's name after the "_").
+    ''' </summary>
+    Private Class Search_Settings
+        Public _cmbFilter_Location As String = "*ALL*"
+        Public _cmbFilter_MasterLoc As String = ""
+        Public _txtFilter As String = ""
+        Public _txtIDFilter As String = ""
+        Public _txtFilterCenter As String = ""
+        Public _cbNoDispatchers As Boolean
+        Public _txtHouseFilter As String = ""
+        Public _txtFilterEmail As String = ""
+        Public _cbMainCenters As Boolean
+        Public _cbCentex_Houston As Boolean
+        Public _cmbHideFilter As String = ""
+        Public _cmbFilter_Title As String = "*ALL*"
+        Public _txtEverythingSearch As String = ""
+    End Class
 
     Dim Search__Stop As Boolean = False
 

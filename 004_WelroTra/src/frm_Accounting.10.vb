@@ -73,7 +73,7 @@ Partial Public Class frm_Accounting
                                 ' naming both tire and gas is charged Charge_Tire. "CDU", "JS" and
                                 ' "JUMP" are matched case-sensitively; the rest compare in upper
                                 ' case.
-                                If Working_Detail(iIndex).Status = IDSS.Callsx.Call_Status.GOA Then
+                                If Working_Detail(iIndex).Status = Pulsar_Call_Screen.Call_Status.GOA Then
                                     dGettingAmount = Acc.Accounts(z).Charge_GOA
                                 ElseIf Working_Detail(iIndex).Task.IndexOf("CDU") > -1 Then
                                     dGettingAmount = Acc.Accounts(z).Charge_CDU
@@ -116,7 +116,7 @@ Partial Public Class frm_Accounting
                         .Changed = True
                         .Processed_By = My_Settings.Login_Name__PHASOUT
                         ' Only Pending becomes Completed; GOA and other statuses are kept.
-                        If .Status = IDSS.Callsx.Call_Status.Pending Then .Status = IDSS.Callsx.Call_Status.Completed
+                        If .Status = Pulsar_Call_Screen.Call_Status.Pending Then .Status = Pulsar_Call_Screen.Call_Status.Completed
                         .Process_Flag = 1
 
                         Auth_Adj__Verify(Working_Detail(iIndex))

@@ -61,19 +61,19 @@ Partial Public Class frm_Accounting
                     TNm = .Task
                     ' GOA calls are renamed before the task filter runs, so the task filter tests
                     ' "GOA" and not the original task.
-                    If .Status = Callsx.Call_Status.GOA Then
+                    If .Status = Pulsar_Call_Screen.Call_Status.GOA Then
                         TNm = "GOA"
                     End If
                     ' AndAlso binds tighter than OrElse, so an empty filter accepts every call,
                     ' and any other text must pass every clause below. Text that matches none of
                     ' the names also passes.
-                    If cmbStatusFilter.Text = "" OrElse Not (cmbStatusFilter.Text = "No Cancel" And .Status = Callsx.Call_Status.Canceled) AndAlso
-                    Not (cmbStatusFilter.Text = "Complete" And .Status <> Callsx.Call_Status.Completed) AndAlso
-                    Not (cmbStatusFilter.Text = "GOA" And .Status <> Callsx.Call_Status.GOA) AndAlso
-                    Not (cmbStatusFilter.Text = "Cancel" And .Status <> Callsx.Call_Status.Canceled) AndAlso
-                    Not (cmbStatusFilter.Text = "Void" And .Status <> Callsx.Call_Status.Void) AndAlso
+                    If cmbStatusFilter.Text = "" OrElse Not (cmbStatusFilter.Text = "No Cancel" And .Status = Pulsar_Call_Screen.Call_Status.Canceled) AndAlso
+                    Not (cmbStatusFilter.Text = "Complete" And .Status <> Pulsar_Call_Screen.Call_Status.Completed) AndAlso
+                    Not (cmbStatusFilter.Text = "GOA" And .Status <> Pulsar_Call_Screen.Call_Status.GOA) AndAlso
+                    Not (cmbStatusFilter.Text = "Cancel" And .Status <> Pulsar_Call_Screen.Call_Status.Canceled) AndAlso
+                    Not (cmbStatusFilter.Text = "Void" And .Status <> Pulsar_Call_Screen.Call_Status.Void) AndAlso
                     Not (cmbStatusFilter.Text = "GOA & Cancel" AndAlso (.Status < 5 Or .Status > 6)) AndAlso
-                    Not (cmbStatusFilter.Text = "Complete & GOA" AndAlso (.Status < 4 Or .Status = Callsx.Call_Status.Canceled Or .Status > 6)) AndAlso
+                    Not (cmbStatusFilter.Text = "Complete & GOA" AndAlso (.Status < 4 Or .Status = Pulsar_Call_Screen.Call_Status.Canceled Or .Status > 6)) AndAlso
                     Not (cmbStatusFilter.Text = "Complete & GOA & Cancel" AndAlso (.Status < 4 Or .Status > 6)) Then
                         If cmbFilter.Text = "" OrElse Not (cmbFilter.Text = "Cash & Check" And .Payment_Cash = 0 And .Payment_Check = 0) AndAlso
                    Not (cmbFilter.Text = "Cash" And .Payment_Cash = 0) AndAlso
@@ -93,7 +93,7 @@ Partial Public Class frm_Accounting
                                 ' for example 3/07.
                                 Dim New_Item As New ListViewItem(CStr(.Date_PayPeriod.Month) & "/" & Format(.Date_PayPeriod.Day, "00"))
 
-                                If .Status = Callsx.Call_Status.GOA Then
+                                If .Status = Pulsar_Call_Screen.Call_Status.GOA Then
                                     If .Account <> "" Then
                                         New_Item.SubItems.Add("AC-GOA")
                                     Else
@@ -105,7 +105,7 @@ Partial Public Class frm_Accounting
 
                                 New_Item.SubItems.Add(.InvoiceNum)
                                 Dim TPayMeth As String = ""
-                                If .Status <> Callsx.Call_Status.Canceled Then
+                                If .Status <> Pulsar_Call_Screen.Call_Status.Canceled Then
                                     ' Canceled calls skip this branch, so their Payment cell stays
                                     ' empty.
                                     numPayMeth = 0

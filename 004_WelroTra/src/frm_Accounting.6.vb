@@ -56,7 +56,7 @@ Partial Public Class frm_Accounting
 
                     ' This runs after Calculate_Pay, so that call still sees the Auth_Adj as
                     ' received. Only unprocessed (flag 0) records are recalculated or cleared.
-                    If Working_Detail(Working_Detail_Spot).Status = PRIRELOR.Callsx.Call_Status.GOA Or Working_Detail(Working_Detail_Spot).Status = PRIRELOR.Callsx.Call_Status.Canceled Then
+                    If Working_Detail(Working_Detail_Spot).Status = Pulsar_Call_Screen.Call_Status.GOA Or Working_Detail(Working_Detail_Spot).Status = Pulsar_Call_Screen.Call_Status.Canceled Then
                         Working_Detail(Working_Detail_Spot).Auth_Adj = ""
                     End If
                 End If
@@ -284,7 +284,7 @@ Partial Public Class frm_Accounting
                 task2 = .Task
                 ' GOA replaces the task text only for filtering and display. .Task itself is
                 ' unchanged.
-                If .Status = PRIRELOR.Callsx.Call_Status.GOA Then
+                If .Status = Pulsar_Call_Screen.Call_Status.GOA Then
                     task2 = "GOA"
                 End If
 
@@ -329,13 +329,13 @@ Partial Public Class frm_Accounting
                 ' For each filter, a text that matches none of the listed options passes every
                 ' row. Only a recognised option can exclude a row.
                 If cmbStatusFilter.Text = "" _
-                    OrElse Not ((cmbStatusFilter.Text = "No Cancel" And .Status = PRIRELOR.Callsx.Call_Status.Canceled) _
-                    OrElse (cmbStatusFilter.Text = "Complete" And Not .Status = PRIRELOR.Callsx.Call_Status.Completed) _
-                    OrElse (cmbStatusFilter.Text = "GOA" And Not .Status = PRIRELOR.Callsx.Call_Status.GOA) _
-                    OrElse (cmbStatusFilter.Text = "Cancel" And Not .Status = PRIRELOR.Callsx.Call_Status.Canceled) _
-                    OrElse (cmbStatusFilter.Text = "Void" And Not .Status = PRIRELOR.Callsx.Call_Status.Void) _
+                    OrElse Not ((cmbStatusFilter.Text = "No Cancel" And .Status = Pulsar_Call_Screen.Call_Status.Canceled) _
+                    OrElse (cmbStatusFilter.Text = "Complete" And Not .Status = Pulsar_Call_Screen.Call_Status.Completed) _
+                    OrElse (cmbStatusFilter.Text = "GOA" And Not .Status = Pulsar_Call_Screen.Call_Status.GOA) _
+                    OrElse (cmbStatusFilter.Text = "Cancel" And Not .Status = Pulsar_Call_Screen.Call_Status.Canceled) _
+                    OrElse (cmbStatusFilter.Text = "Void" And Not .Status = Pulsar_Call_Screen.Call_Status.Void) _
                     OrElse (cmbStatusFilter.Text = "GOA & Cancel" And (.Status < 5 Or .Status > 6)) _
-                    OrElse (cmbStatusFilter.Text = "Complete & GOA" And (.Status < 4 Or .Status = PRIRELOR.Callsx.Call_Status.Canceled Or .Status > 6)) _
+                    OrElse (cmbStatusFilter.Text = "Complete & GOA" And (.Status < 4 Or .Status = Pulsar_Call_Screen.Call_Status.Canceled Or .Status > 6)) _
                     OrElse (cmbStatusFilter.Text = "Complete & GOA & Cancel" And (.Status < 4 Or .Status > 6))) Then
 
                     If cmbFilter.Text = "" _
@@ -369,11 +369,11 @@ Partial Public Class frm_Accounting
                                 ' as the lvCalls columns.
                                 item = New ListViewItem(Working_Detail(i).CustomerName)
 
-                                If .Status = PRIRELOR.Callsx.Call_Status.Canceled Then
+                                If .Status = Pulsar_Call_Screen.Call_Status.Canceled Then
                                     item.BackColor = Color.LightCoral
-                                ElseIf .Status = PRIRELOR.Callsx.Call_Status.GOA Then
+                                ElseIf .Status = Pulsar_Call_Screen.Call_Status.GOA Then
                                     item.BackColor = Color.LimeGreen
-                                ElseIf .Status = PRIRELOR.Callsx.Call_Status.Void Then
+                                ElseIf .Status = Pulsar_Call_Screen.Call_Status.Void Then
                                     item.BackColor = Color.LightGray
                                 Else
                                     ' Khaki marks non-locksmith rows with no account whose
@@ -394,7 +394,7 @@ Partial Public Class frm_Accounting
                                 item.SubItems.Add(Working_Detail(i).InvoiceNum)
 
                                 sPay = ""
-                                If .Status <> PRIRELOR.Callsx.Call_Status.Canceled Then
+                                If .Status <> Pulsar_Call_Screen.Call_Status.Canceled Then
                                     If .Payment_Account > 0 Then
                                         ' The account amount is shown net of Pay_Surcharge. Trim
                                         ' drops the leading spaces when no account part came

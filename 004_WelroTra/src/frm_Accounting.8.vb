@@ -373,7 +373,7 @@ Partial Public Class frm_Accounting
 
             ' A GOA base is taken straight from the GOA pay rule value, not figured from the
             ' payments.
-            If .Status = IDSS.Callsx.Call_Status.GOA Then
+            If .Status = Pulsar_Call_Screen.Call_Status.GOA Then
                 .BasePay = Val(Personnel_OLD_LIST(Person_Used).Payroll.GOA)
             Else
                 If Get_IsFlat(Person_Used, .Task, .TC, .Account <> "") Then
@@ -515,8 +515,8 @@ Partial Public Class frm_Accounting
             If .Account <> "" Then
                 ' A GOA account call with no payment is charged the account's GOA rate, when the
                 ' location and the account can both be found.
-                If .Status = IDSS.Callsx.Call_Status.GOA AndAlso .Payment = 0 Then
-                    Dim ofirmLocation As IDSS.Locations.Location__Detail = IDSS.Locations.Get_Location(.Location)
+                If .Status = Pulsar_Call_Screen.Call_Status.GOA AndAlso .Payment = 0 Then
+                    Dim ofirmLocation As IDSS.Location.Location__Detail = IDSS.Locations.Get_Location(.Location)
                     If IsNothing(ofirmLocation) = False Then
                         Dim oaccount As IDSS.Accountsx.Account__Detail = IDSS.Accounts.Get_Account(ofirmLocation.Loc_ID, .Account)
                         If IsNothing(oaccount) = False Then
@@ -560,7 +560,7 @@ Partial Public Class frm_Accounting
             End If
             ' Calls that are neither GOA nor Completed earn nothing, so every amount, Pay
             ' included, is zeroed and the rest is skipped.
-            If .Status <> IDSS.Callsx.Call_Status.GOA And .Status <> IDSS.Callsx.Call_Status.Completed Then
+            If .Status <> Pulsar_Call_Screen.Call_Status.GOA And .Status <> Pulsar_Call_Screen.Call_Status.Completed Then
                 .OOA = 0
                 .OOA_Paid = 0
                 .HolHaz = 0
@@ -578,17 +578,17 @@ Partial Public Class frm_Accounting
             If My.Settings.Acc__Parts_Labor_Tax Then
                 .Labor_Paid = 0
                 .Parts_Paid = 0
-                If .Status = IDSS.Callsx.Call_Status.GOA Then
+                If .Status = Pulsar_Call_Screen.Call_Status.GOA Then
                     .OOA = 0
                     .OOA_Paid = 0
                     .HolHaz = 0
                     .HolHaz_Paid = 0
                     .Labor = Get_BasePay_Amount(Personnel_OLD_LIST(Person_Used).Payroll.GOA, .Payment)
-                ElseIf .Status = IDSS.Callsx.Call_Status.Completed Then
+                ElseIf .Status = Pulsar_Call_Screen.Call_Status.Completed Then
 
                 End If
             ElseIf Not Task_Is_Locksmith(.Task) Then    'not locksmith
-                If .Status = IDSS.Callsx.Call_Status.GOA Then
+                If .Status = Pulsar_Call_Screen.Call_Status.GOA Then
                     .OOA = 0
                     .OOA_Paid = 0
                     .HolHaz = 0
@@ -598,7 +598,7 @@ Partial Public Class frm_Accounting
                     If .BasePay = 0 Then
                         .BasePay = Get_BasePay_Amount(Personnel_OLD_LIST(Person_Used).Payroll.GOA, .Payment_Account + .Payment_Cash + .Payment_CC + .Payment_Check)
                     End If
-                ElseIf .Status = IDSS.Callsx.Call_Status.Completed Then
+                ElseIf .Status = Pulsar_Call_Screen.Call_Status.Completed Then
                     If Get_IsFlat(Person_Used, .Task, .TC, .Account <> "") Then
                         If .BasePay = 0 Then
                             .BasePay = Get_BasePay(.Task, .Account.Trim = "", .TC, .Payment_Account + .Payment_Cash + .Payment_CC + .Payment_Check)
@@ -625,7 +625,7 @@ Partial Public Class frm_Accounting
                 .OOA = 0
                 .OOA_Paid = 0
 
-                If .Status = IDSS.Callsx.Call_Status.GOA Then
+                If .Status = Pulsar_Call_Screen.Call_Status.GOA Then
                     .HolHaz = 0
                     .HolHaz_Paid = 0
                     If .BasePay = 0 Then

@@ -556,7 +556,7 @@ Partial Public Class frm_Accounting
 
                 With Working_Detail(Index1)
                     .Changed = True
-                    .Status = Callsx.Call_Status.Completed
+                    .Status = Pulsar_Call_Screen.Call_Status.Completed
                     Working_Detail(Index1).BasePay = 0
                     Calculate_Pay(Index1, False)
                     lvCalls_ChangeSubItem(lvCalls.SelectedItems(0), Index1)
@@ -590,7 +590,7 @@ Partial Public Class frm_Accounting
             If Working_Detail(Index1).Index = CLng(lvCalls.SelectedItems(0).SubItems(17).Text) Then
                 With Working_Detail(Index1)
                     .Changed = True
-                    .Status = Callsx.Call_Status.Canceled
+                    .Status = Pulsar_Call_Screen.Call_Status.Canceled
                     Working_Detail(Index1).BasePay = 0
                     Calculate_Pay(Index1, False)
                     lvCalls_ChangeSubItem(lvCalls.SelectedItems(0), Index1)
@@ -619,7 +619,7 @@ Partial Public Class frm_Accounting
             If Working_Detail(Index1).Index = CLng(lvCalls.SelectedItems(0).SubItems(17).Text) Then
                 With Working_Detail(Index1)
                     .Changed = True
-                    .Status = Callsx.Call_Status.GOA
+                    .Status = Pulsar_Call_Screen.Call_Status.GOA
                     Working_Detail(Index1).BasePay = 0
                     Calculate_Pay(Index1, False)
                     lvCalls_ChangeSubItem(lvCalls.SelectedItems(0), Index1)
@@ -649,7 +649,7 @@ Partial Public Class frm_Accounting
 
                 With Working_Detail(Index1)
                     .Changed = True
-                    .Status = Callsx.Call_Status.Void
+                    .Status = Pulsar_Call_Screen.Call_Status.Void
                     Working_Detail(Index1).BasePay = 0
 
                     Calculate_Pay(Index1, False)

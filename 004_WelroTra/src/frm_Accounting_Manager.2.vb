@@ -21,6 +21,9 @@ Partial Public Class frm_Accounting_Manager
     ' This variable will represent the spot in either the Account, and if we're dealing with insurance, the claim 
 #End Region
 #Region " Specialized Variables "
+    ''' <summary>
+    ''' Jobs waiting for Fast Pay; Speed_Pay_All__Next takes one off per call.
+    ''' </summary>
     Dim Speed_Pay_Update_List As Queue(Of Guid) = New Queue(Of Guid)
     Dim Mark_Ref As String = ""
     Dim Pull_Request As Queue(Of IDSS.Call_Storage.Pull_Range__Detail) = New Queue(Of IDSS.Call_Storage.Pull_Range__Detail)

@@ -3,30 +3,6 @@ Imports System.Threading
 Partial Public Class frm_Accounting_Manager
     Inherits System.Windows.Forms.Form
 
-    Dim oFB As New Font("Microsoft Sans Serif", 8.25!, FontStyle.Bold, GraphicsUnit.Point)
-    Dim oFR As New Font("Microsoft Sans Serif", 8.25!, FontStyle.Regular, GraphicsUnit.Point)
-
-    ''' <summary>
-    ''' Identifies this window in the SendData requests it issues.
-    ''' </summary>
-    Dim my_Page_ID As Long = PRIRELOR.Misc.Get_Special_ID()
-
-    Dim Working_AccountDetail_Spot As Integer = 0
-    ''' <summary>
-    ''' Jobs waiting for Fast Pay; Speed_Pay_All__Next takes one off per call.
-    ''' </summary>
-    Dim Speed_Pay_Update_List As New Queue(Of Guid)
-
-    Dim Pull_Request As New Queue(Of PRIRELOR.Call_Storage.Pull_Range__Detail)
-    Dim Pulled_Jobs As New List(Of Guid)
-
-    Dim Selected_Loc_ID As New List(Of Long)
-
-    Private Spark_Data As New List(Of PRIRELOR.AR_Importer.Torsarix_Detail)
-    Private Spark_Total As Integer = 0
-
-    Private Add_Payment_Jobs As New List(Of Guid)
-
     Public Sub New(ByVal bID As Byte)
         ' This call is required by the designer.
         InitializeComponent()

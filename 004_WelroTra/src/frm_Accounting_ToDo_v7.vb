@@ -161,7 +161,7 @@ Public Class frm_Accounting_ToDo_v7
 
         If Not Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Accounting, loc) Then Exit Sub
 
-        For Each per In Personnel.Mgr.Personnel_List
+        For Each per As IDSS.Personnel.Personnel__Detail In Personnel.Mgr.Personnel_List
             If Not IsNothing(per.Location) Then
                 ' A substring match on the location text.
                 If per.Location.IndexOf(loc.ID_String) <> -1 Then

@@ -137,7 +137,7 @@ Public Class frm_Accounting_change7
         New_Detail.Task = Me.cmbTask.Text.Trim
         New_Detail.Date_PayPeriod = CType(Me.dtpDate.Value.Date & " 00:00:00", Date)
         New_Detail.Date_Dispatched = Me.dtpDate.Value
-        New_Detail.Status = CType(Gen.Gen.GetStatus_Num(Me.cmbStatus.Text), IDSS.Calls.Call_Status)
+        New_Detail.Status = CType(Gen.Gen.GetStatus_Num(Me.cmbStatus.Text), Pulsar_Call_Screen.Call_Status)
         New_Detail.TechID = Me.txtTechID.Text.Trim
         New_Detail.Cost_of_Goods = CMv(Me.txtCostofGoods.Text)
         New_Detail.TC = CType(Val(Me.cmbTC.Text), Byte)

@@ -259,7 +259,7 @@ Partial Public Class frm_Accounting_v7
 
     Private Sub buttReports_Click(sender As Object, e As EventArgs) Handles buttReports.Click
         ' Job title 100 opens reports even without the Reports access level.
-        If WelroTra.Per.mod_Per.Check_My_Access(WelroTra.Per.mod_Per.Access_Levels.Reports) Or My_Settings.MeMe.JobTitle = 100 Then
+        If Pulsar_Call_Screen.Per.mod_Per.Check_My_Access(Pulsar_Call_Screen.Per.mod_Per.Access_Levels.Reports) Or My_Settings.MeMe.JobTitle = 100 Then
             Dim tmp_Report As New frm_Report
             tmp_Report.Visible = True
         End If
@@ -285,7 +285,7 @@ Partial Public Class frm_Accounting_v7
         If Target_Tech.ID <> "Lanmenix" Then
 
             ' Job title 100 also bypasses the Personnel access check.
-            If WelroTra.Per.mod_Per.Check_My_Access(WelroTra.Per.mod_Per.Access_Levels.Personnel) Or My_Settings.MeMe.JobTitle = 100 Then
+            If Pulsar_Call_Screen.Per.mod_Per.Check_My_Access(Pulsar_Call_Screen.Per.mod_Per.Access_Levels.Personnel) Or My_Settings.MeMe.JobTitle = 100 Then
                 IDSS.Personnel.Mgr.Open_Personnel()
                 IDSS.Personnel.Mgr.Per_Box.Load_This_Person(Target_Tech.ID, 5)
             Else

@@ -156,7 +156,7 @@ Partial Public Class frm_Accounting_v7
                 mnuChange_Tech2 = New System.Windows.Forms.MenuItem("Change Tech")
 
 
-                For Each per In IDSS.Personnel.Mgr.Personnel_List
+                For Each per As IDSS.Personnel.Personnel__Detail In IDSS.Personnel.Mgr.Personnel_List
                     Dim mnu As New System.Windows.Forms.MenuItem(per.Display_Name & "   (" & per.Displayed_ID & ")", AddressOf ChangeTech)
                     mnuChange_Tech.MenuItems.Add(mnu)
                     ' Name carries the personnel ID alongside the displayed name and ID text.

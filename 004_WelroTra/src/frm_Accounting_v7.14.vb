@@ -241,6 +241,14 @@ found_auth_adj:
 
     End Sub
     ''' <summary>
+    ''' The breakdown of one adjustment over the calls (frm_Accounting.AAB_Detail), with the sum of
+    ''' its stored amounts.
+    ''' </summary>
+    Public Class AAB_Detail
+        Inherits frm_Accounting.AAB_Detail
+        Public Adj_Total As Double
+    End Class
+    ''' <summary>
     ''' The two totals are ByRef accumulators that this method only adds to. Callers must zero them
     ''' first. Affect_Gross adjustments go to the labor total and all others to the no-labor total.
     ''' </summary>

@@ -636,7 +636,7 @@ Partial Public Class frm_Accounts
                     rbDigital_Vis__Field_DispCDU.Checked = True
             End Select
 
-            If WelroTra.Per.mod_Per.Special_Account__Check Then
+            If Pulsar_Call_Screen.Per.mod_Per.Special_Account__Check Then
                 Show_Account__Special_Info()
             End If
             If .Acc_ID = 0 Then

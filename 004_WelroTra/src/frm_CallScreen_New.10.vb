@@ -13,7 +13,6 @@ Imports WelroTra.PRIRELOR.Loggingx
 Partial Public Class frm_CallScreen_New
     Inherits Form
 
-    Private Const FILE_TAG As String = "frm CallScreen New"
     Public Let_This_Close As Boolean
     Private override__Message As String
     Private dStart() As Date

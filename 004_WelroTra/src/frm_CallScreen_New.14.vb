@@ -376,7 +376,7 @@ Partial Public Class frm_CallScreen_New
     Private Function Other__Get_CallCount() As Integer
         Dim i As Integer
         For Each objCall As IDSS.Calls.Call__Detail In IDSS.Calls.Mgr.Active_Call__List()
-            If Not objCall.Status = IDSS.Calls.Call_Status.On_Site AndAlso objCall.Loc_ID = Selected_Location.Loc_ID Then
+            If Not objCall.Status = Pulsar_Call_Screen.Call_Status.On_Site AndAlso objCall.Loc_ID = Selected_Location.Loc_ID Then
                 If objCall.is_Locksmith() = False Then
                     i += 1
                 End If

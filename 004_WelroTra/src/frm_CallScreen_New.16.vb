@@ -4,7 +4,6 @@ Partial Public Class frm_CallScreen_New
     Inherits System.Windows.Forms.Form
 
     Public Schedule_Call As Boolean
-    Private Const FILE_TAG As String = "frm CallScreen New"
 
     Dim PrePay_Mode__Activated As Boolean
     Dim PrePay_Mode__New_ID As Guid
@@ -108,7 +107,7 @@ Partial Public Class frm_CallScreen_New
                 If The_Scheduler.Is_Locked Then
                     Screen_Detail.New_Call_Info.Scheduled_Date = The_Scheduler.dtpSch.Value
                     Screen_Detail.New_Call_Info.Sch_Details = The_Scheduler.get_Screen
-                    Screen_Detail.New_Call_Info.Status = PRIRELOR.Calls.Call_Status.Scheduled_Dispatched
+                    Screen_Detail.New_Call_Info.Status = Pulsar_Call_Screen.Call_Status.Scheduled_Dispatched
                     Screen_Detail.New_Call_Info.Quote_Breakdown &= "Sch: " & Screen_Detail.New_Call_Info.Scheduled_Date.ToString & vbNewLine
                     Dim Target_MA As PRIRELOR.Master_Account.Master_Account__Detail = PRIRELOR.Master_Account.MA_Mgr.Get_MA__By_MA_ID(Selected_Location.MA_ID)
                     If Not IsNothing(Target_MA) AndAlso Target_MA.Schedule_Mode = PRIRELOR.Master_Account.Master_Account__Detail.Schedule_Modes.Set_Schedules Then
@@ -116,7 +115,7 @@ Partial Public Class frm_CallScreen_New
                     End If
                 End If
             ElseIf Schedule_Call Then
-                Screen_Detail.New_Call_Info.Status = PRIRELOR.Calls.Call_Status.Scheduled_Dispatched
+                Screen_Detail.New_Call_Info.Status = Pulsar_Call_Screen.Call_Status.Scheduled_Dispatched
             ElseIf Is_PAD_D AndAlso lblScheduledJobAlert.Visible Then
                 Screen_Detail.New_Call_Info.Sleeper_Schedule_Active = True
                 Screen_Detail.New_Call_Info.Sleeper_Schedule_GMT = Screen_Detail.CallInfo.Sleeper_Schedule_GMT

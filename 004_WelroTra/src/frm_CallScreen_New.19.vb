@@ -84,7 +84,7 @@ Partial Public Class frm_CallScreen_New
             cInfo.Close_Reason = "REQUEST PHONE CALL-QUOTE"
         End If
 
-        cDet.Status = Calls.Call_Status.Quote
+        cDet.Status = Pulsar_Call_Screen.Call_Status.Quote
 
         If Is_PAD_D Then
             cInfo.Closed_By = PADD.Mgr.My_SYS(Target_MA_ID)
@@ -391,14 +391,14 @@ Partial Public Class frm_CallScreen_New
 
         If Task_Is_Locksmith(xDet.Task) = True Then 'Tech Assign
             If Schedule_Call = True Then
-                xDet.Status = Calls.Call_Status.Scheduled_Dispatched
+                xDet.Status = Pulsar_Call_Screen.Call_Status.Scheduled_Dispatched
             Else
-                xDet.Status = Calls.Call_Status.Sheduled_B4_Dispatch
+                xDet.Status = Pulsar_Call_Screen.Call_Status.Sheduled_B4_Dispatch
             End If
 
         Else
 
-            xDet.Status = Calls.Call_Status.Dispatched
+            xDet.Status = Pulsar_Call_Screen.Call_Status.Dispatched
         End If
         xDet.TC = p_TC
         xDet.OOA = p_OOA

@@ -17,7 +17,6 @@ Partial Public Class frm_CallScreen_New
 
     Dim Selected_Call As PRIRELOR.Calls.Call__Detail
 
-    Const FILE_TAG As String = "frm CallScreen New"
 
     Public Auto_Loc_Selection As String
     Dim Active_Settings As List(Of PRIRELOR.Calls.Mgr.Call__Settings)

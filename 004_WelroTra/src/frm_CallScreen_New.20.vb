@@ -13,7 +13,6 @@ Imports WelroTra.PRIRELOR
 Partial Public Class frm_CallScreen_New
 	Inherits System.Windows.Forms.Form
 
-	Private Const FILE_TAG As String = "frm CallScreen New"
     Private Event_Log__List As List(Of EventLog.Event_Log__Detail)
 
     Private Selected_RSOZone As String

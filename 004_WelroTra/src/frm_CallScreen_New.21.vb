@@ -8,7 +8,6 @@ Partial Public Class frm_CallScreen_New
     Inherits System.Windows.Forms.Form
 
     Friend Selected_Schedules As List(Of WelroTra.PRIRELOR.Scheduling.Schedule__Detail)
-    Private Const FILE_TAG = "frm CallScreen New"
     Private Time_Set As Boolean
     Private TempTime As Date
 

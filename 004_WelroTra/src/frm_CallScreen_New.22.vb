@@ -10,7 +10,6 @@ Imports Newtonsoft.Json
 Partial Public Class frm_CallScreen_New
     Inherits System.Windows.Forms.Form
 
-    Const FILE_TAG As String = "frm CallScreen New"
 
     'Detial
     ''' <summary>

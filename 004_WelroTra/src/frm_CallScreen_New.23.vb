@@ -219,7 +219,7 @@ Partial Public Class frm_CallScreen_New
         End Select
 
 
-        sCallData.Status = WelroTra.PRIRELOR.Calls.Call_Status.Nav
+        sCallData.Status = Pulsar_Call_Screen.Call_Status.Nav
 
 
         ' The nav record is sent before the prompt, so answering No keeps the screen open but does

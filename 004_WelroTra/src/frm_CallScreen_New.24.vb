@@ -147,7 +147,7 @@ Partial Public Class frm_CallScreen_New
         Public New_Call_Info As Call_old__Detail
         Public Calling_Line As Phone_Lines
     End Structure
-    Private Structure strucZones
+    Friend Structure strucZones
         Dim Name As String
         Dim NoAccounts As Boolean
         Dim NoCore As Boolean

@@ -18,7 +18,6 @@ Partial Public Class frm_CallScreen_New
     Private Selected_Zone As WelroTra.PRIRELOR.Mapping.Zone__Detail
     Private Applied_Tax_Amount As Decimal
 
-    Const FILE_TAG As String = "frm CallScreen New"
 
     Public Pulsar_Digital As Boolean
 

@@ -5,7 +5,6 @@ Partial Public Class frm_CallScreen_New
 
     Dim Selected_Map As Mapping.Zone_Map__Detail
 
-    Private Const FILE_TAG$ = "frm CallScreen New"
 
     Private overridev2__ETA$
     Public overridev2__Price$

@@ -6,7 +6,6 @@ Partial Public Class frm_CallScreen_New
     Friend WithEvents lvDiscounts As System.Windows.Forms.ListView
 
     Dim Selected_Live_BB As Integer
-    Const FILE_TAG As String = "frm CallScreen New"
     Dim override__ETA As String
     Private p_OOA As Decimal
 

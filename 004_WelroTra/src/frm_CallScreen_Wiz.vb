@@ -49,7 +49,7 @@ Partial Public Class frm_CallScreen_Wiz
     ''' Declared without a size, so the array is Nothing until something assigns it. Reading Length
     ''' or looping over it before that throws a NullReferenceException.
     ''' </summary>
-    Dim Active_Zones() As strucZones
+    Dim Active_Zones() As frm_CallScreen_New.strucZones
     ''' <summary>
     ''' Typed as Object, so every member call on this field is late-bound. Member names and argument
     ''' types are checked only at run time, and this compiles only where Option Strict is Off.

@@ -211,7 +211,7 @@ Partial Public Class frm_CallSearch
     End Sub
 
     Private Sub cmbLocation_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
-        Dim nLoc As Locations.Location__Detail = Locations.Get_Location__By_FullName(cmbLocation.Text)
+        Dim nLoc As IDSS.Location.Location__Detail = Locations.Get_Location__By_FullName(cmbLocation.Text)
         Dim sCurAcc As String = cmbAccounts.Text
 
         ' Only a user's choice resets the selection. A change made in code keeps a multi-location
@@ -276,7 +276,7 @@ Partial Public Class frm_CallSearch
 
         Else
             For Each oLoc In Selected_Locations
-                Dim nLoc As Locations.Location__Detail = Locations.Get_Location(oLoc)
+                Dim nLoc As IDSS.Location.Location__Detail = Locations.Get_Location(oLoc)
                 If IsNothing(nLoc) = False Then
                     If Check_My_Access(Required_Access, nLoc) = True Then
                         locnames = locnames & nLoc.Loc_ID.ToString & ","
@@ -313,7 +313,7 @@ Partial Public Class frm_CallSearch
         ElseIf cmbLocation.Text = "Mixed" Then
             dat = dat & "<"
         Else
-            Dim nLoc As Locations.Location__Detail = Locations.Get_Location__By_FullName(cmbLocation.Text)
+            Dim nLoc As IDSS.Location.Location__Detail = Locations.Get_Location__By_FullName(cmbLocation.Text)
             If IsNothing(nLoc) = False Then
                 dat = dat & nLoc.Loc_Name & "<"
             Else

@@ -427,7 +427,7 @@ Partial Public Class frm_CallSearch
             Next i
             str = Locs.Location.GetUpperBound(0) & "<" & str
         Else
-            Dim zz As IDSS.Locations.Location__Detail = IDSS.Locations.Get_Location__By_FullName(cmbLocation.Text)
+            Dim zz As IDSS.Location.Location__Detail = IDSS.Locations.Get_Location__By_FullName(cmbLocation.Text)
             ' If the combo text matches no location, nothing is sent. The grid has already been
             ' cleared and the menu item disabled by this point.
             If IsNothing(zz) Then Exit Sub
@@ -444,7 +444,7 @@ Partial Public Class frm_CallSearch
     ''' gets 4 whatever the status. Locksmith codes are the non-locksmith codes plus 30. For
     ''' example, Completed is 20 or 50 and a Canceled call is 21 or 51.
     ''' </summary>
-    Private Function LiveCall__Billing_Fetch(ByVal sTask As String, ByVal oForce_Self As Boolean, ByVal sDispatched_By As String, ByVal oStatus As IDSS.Callsx.Call_Status, ByVal sExtra_Notes As String, ByVal DT_Completed As DateTime, ByVal DT_Dispatched As DateTime) As Integer
+    Private Function LiveCall__Billing_Fetch(ByVal sTask As String, ByVal oForce_Self As Boolean, ByVal sDispatched_By As String, ByVal oStatus As Pulsar_Call_Screen.Call_Status, ByVal sExtra_Notes As String, ByVal DT_Completed As DateTime, ByVal DT_Dispatched As DateTime) As Integer
         Dim tmpLocksmith As Boolean = Task_Is_Locksmith(sTask)
         ' Any task whose upper-cased text contains "PICK" is billed as locksmith, even when
         ' Task_Is_Locksmith returns False.
@@ -458,7 +458,7 @@ Partial Public Class frm_CallSearch
         ElseIf oForce_Self = True Then
             ' With oForce_Self set, only a Quote whose completed time equals its dispatched time
             ' gets 0. Every other status, and a Quote with differing times, gets 3.
-            If oStatus = IDSS.Callsx.Call_Status.Quote Then
+            If oStatus = Pulsar_Call_Screen.Call_Status.Quote Then
                 If DT_Completed <> DT_Dispatched Then
                     tmpBilling = 3
                 Else
@@ -475,19 +475,19 @@ Partial Public Class frm_CallSearch
         ElseIf sTask.ToUpper.Contains("MSG") Then
             tmpBilling = 5
         ElseIf tmpLocksmith = True Then
-            If oStatus = IDSS.Callsx.Call_Status.Completed Then
+            If oStatus = Pulsar_Call_Screen.Call_Status.Completed Then
                 tmpBilling = 50
 
-            ElseIf oStatus = IDSS.Callsx.Call_Status.Canceled Then
+            ElseIf oStatus = Pulsar_Call_Screen.Call_Status.Canceled Then
                 tmpBilling = 51
 
-            ElseIf oStatus = IDSS.Callsx.Call_Status.GOA Then
+            ElseIf oStatus = Pulsar_Call_Screen.Call_Status.GOA Then
                 tmpBilling = 52
 
-            ElseIf oStatus = IDSS.Callsx.Call_Status.Void Then
+            ElseIf oStatus = Pulsar_Call_Screen.Call_Status.Void Then
                 tmpBilling = 53
 
-            ElseIf oStatus = IDSS.Callsx.Call_Status.Quote Then
+            ElseIf oStatus = Pulsar_Call_Screen.Call_Status.Quote Then
                 ' Empty notes, "(OTHER-QUOTE)" and notes with no recognised tag all give 61, the
                 ' same code. "(PRICE OR ETA-QUOTE)" does not contain "(PRICE-QUOTE)" or
                 ' "(ETA-QUOTE)", so it reaches its own branch and gets 55.
@@ -520,19 +520,19 @@ Partial Public Class frm_CallSearch
             End If
 
         ElseIf Not tmpLocksmith Then
-            If oStatus = IDSS.Callsx.Call_Status.Completed Then
+            If oStatus = Pulsar_Call_Screen.Call_Status.Completed Then
                 tmpBilling = 20
 
-            ElseIf oStatus = IDSS.Callsx.Call_Status.Canceled Then
+            ElseIf oStatus = Pulsar_Call_Screen.Call_Status.Canceled Then
                 tmpBilling = 21
 
-            ElseIf oStatus = IDSS.Callsx.Call_Status.GOA Then
+            ElseIf oStatus = Pulsar_Call_Screen.Call_Status.GOA Then
                 tmpBilling = 22
 
-            ElseIf oStatus = IDSS.Callsx.Call_Status.Void Then
+            ElseIf oStatus = Pulsar_Call_Screen.Call_Status.Void Then
                 tmpBilling = 23
 
-            ElseIf oStatus = IDSS.Callsx.Call_Status.Quote Then
+            ElseIf oStatus = Pulsar_Call_Screen.Call_Status.Quote Then
                 ' Same tag order as the locksmith branch, offset by 30. Unmatched or empty notes
                 ' give 31.
                 If sExtra_Notes = "" Then

@@ -144,7 +144,7 @@ Partial Public Class frm_CallSearch
         Dim ctm As New ContextMenu
         Dim Load_Sorter As New List(Of MenuItem)
 
-        For Each loc As IDSS.Locations.Location__Detail In IDSS.Locations.Loc_List
+        For Each loc As IDSS.Location.Location__Detail In IDSS.Locations.Loc_List
             Dim tMenu As New MenuItem(loc.Loc_Name__Full)
 
 
@@ -502,7 +502,7 @@ Partial Public Class frm_CallSearch
 
 
         Selected_Locations.Clear()
-        Dim Location As IDSS.Locations.Location__Detail
+        Dim Location As IDSS.Location.Location__Detail
         Dim tData As String = Cut(sData, "-Qg;")
         Dim sTemp As String = Cut(sData, "-Qg;")
         cmbSearch_Date.Text = Cut(sData, "-Qg;")
@@ -546,7 +546,7 @@ Partial Public Class frm_CallSearch
         If Selected_Locations.Count = 0 Then
             cmbLocation.SelectedItem = "*ALL*"
         ElseIf Selected_Locations.Count = 1 Then
-            Dim loc As IDSS.Locations.Location__Detail = IDSS.Locations.Get_Location(Selected_Locations(0))
+            Dim loc As IDSS.Location.Location__Detail = IDSS.Locations.Get_Location(Selected_Locations(0))
             If IsNothing(loc) = False Then
                 cmbLocation.SelectedItem = loc.Loc_Name__Full
             End If

@@ -9,7 +9,7 @@ Partial Public Class frm_CallSearch
         list.Sort(Function(x, y) x.Display_Name.CompareTo(y.Display_Name))
 
 
-        Dim loc As IDSS.Locations.Location__Detail
+        Dim loc As IDSS.Location.Location__Detail
 
         If My.Computer.Keyboard.ShiftKeyDown Then
             Dim menu As New ContextMenu

@@ -7,7 +7,6 @@ Partial Public Class frm_CallSearch
 
     Private Delegate Sub WCF_Data_Arrived__Delegate(ByVal r As WCF_Engine.Request_Details)
     Public Delegate Sub ds__Update_Location_Del(ByVal sLoc As String, ByVal lCall_ID As Long, ByVal sCus_Name As String)
-    Private Delegate Sub numberinclFinisheddel(ByVal sResults As String, ByVal Total As Integer)
 
     Private Structure strucBilling
         Public Call_ID As Long

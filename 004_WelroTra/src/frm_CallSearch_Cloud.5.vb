@@ -422,7 +422,7 @@ Partial Public Class frm_CallSearch_Cloud
     ''' status and quote notes count. sTask and sDispatched_By must not be Nothing, because ToUpper
     ''' and ToLower are called on them.
     ''' </summary>
-    Private Function LiveCall__Billing_Fetch(sTask As String, oForce_Self As Boolean, sDispatched_By As String, oStatus As IDSS.Calls.Call_Status, sExtra_Notes As String, DT_Completed As DateTime, DT_Dispatched As DateTime) As Integer
+    Private Function LiveCall__Billing_Fetch(sTask As String, oForce_Self As Boolean, sDispatched_By As String, oStatus As Pulsar_Call_Screen.Call_Status, sExtra_Notes As String, DT_Completed As DateTime, DT_Dispatched As DateTime) As Integer
         Dim iLocksmith As Boolean = Task_Is_Locksmith(sTask)
 
         ' A task containing "PICK" is billed as locksmith even when Task_Is_Locksmith returns
@@ -440,7 +440,7 @@ Partial Public Class frm_CallSearch_Cloud
         ' Quote whose completed time exactly equals its dispatched time, which gets 0.
         If oForce_Self = True Then
             'Dispatched by self is the only one that sets it as status as quote.
-            If oStatus = IDSS.Calls.Call_Status.Quote Then
+            If oStatus = Pulsar_Call_Screen.Call_Status.Quote Then
                 If DT_Completed <> DT_Dispatched Then
                     Return 3
                 Else
@@ -468,15 +468,15 @@ Partial Public Class frm_CallSearch_Cloud
         ' and 20 below, and an unrecognised quote is 61 against 31. Any status not listed falls to
         ' 100.
         If iLocksmith = True Then
-            If oStatus = IDSS.Calls.Call_Status.Completed Then
+            If oStatus = Pulsar_Call_Screen.Call_Status.Completed Then
                 Return 50
-            ElseIf oStatus = IDSS.Calls.Call_Status.Canceled Then
+            ElseIf oStatus = Pulsar_Call_Screen.Call_Status.Canceled Then
                 Return 51
-            ElseIf oStatus = IDSS.Calls.Call_Status.GOA Then
+            ElseIf oStatus = Pulsar_Call_Screen.Call_Status.GOA Then
                 Return 52
-            ElseIf oStatus = IDSS.Calls.Call_Status.Void Then
+            ElseIf oStatus = Pulsar_Call_Screen.Call_Status.Void Then
                 Return 53
-            ElseIf oStatus = IDSS.Calls.Call_Status.Quote Then
+            ElseIf oStatus = Pulsar_Call_Screen.Call_Status.Quote Then
                 ' The quote reason is read from tags in the notes, and the match is
                 ' case-sensitive. The first tag in this order wins if several are present. A note
                 ' of Nothing also equals "" in Visual Basic, so it gives the same code as an
@@ -513,15 +513,15 @@ Partial Public Class frm_CallSearch_Cloud
         ' Every path through the locksmith block returns, so this block handles all remaining
         ' calls.
         If iLocksmith = False Then
-            If oStatus = IDSS.Calls.Call_Status.Completed Then
+            If oStatus = Pulsar_Call_Screen.Call_Status.Completed Then
                 Return 20
-            ElseIf oStatus = IDSS.Calls.Call_Status.Canceled Then
+            ElseIf oStatus = Pulsar_Call_Screen.Call_Status.Canceled Then
                 Return 21
-            ElseIf oStatus = IDSS.Calls.Call_Status.GOA Then
+            ElseIf oStatus = Pulsar_Call_Screen.Call_Status.GOA Then
                 Return 22
-            ElseIf oStatus = IDSS.Calls.Call_Status.Void Then
+            ElseIf oStatus = Pulsar_Call_Screen.Call_Status.Void Then
                 Return 23
-            ElseIf oStatus = IDSS.Calls.Call_Status.Quote Then
+            ElseIf oStatus = Pulsar_Call_Screen.Call_Status.Quote Then
                 If sExtra_Notes = "" Then
                     Return 31
                 ElseIf sExtra_Notes.Contains("(PRICE-QUOTE)") = True Then

@@ -46,6 +46,20 @@ Partial Public Class frm_Digital_Accounting
     Dim Location_Totals As New List(Of Tot_Detail)
     Dim Tech_Totals As New List(Of Tot_Detail)
 
+    ''' <summary>
+    ''' One row of the tech or location tally: how many of its jobs stand under each process flag.
+    ''' </summary>
+    Public Class Tot_Detail
+        Public Title As String
+        Public Per_ID As String
+        Public Loc_ID As Long
+        Public Complete As Integer
+        Public Unconfirmed As Integer
+        Public Pending As Integer
+        Public Confirmed As Integer
+        Public Unreported As Integer
+    End Class
+
 #End Region
 
 
@@ -104,6 +118,14 @@ Partial Public Class frm_Digital_Accounting
     ''' until assigned.
     ''' </summary>
     Dim AA_Slot(6) As AA_Order_Detail
+
+    ''' <summary>
+    ''' An authorization adjustment and the AA column (1 to 6) of the job grids that shows it.
+    ''' </summary>
+    Public Class AA_Order_Detail
+        Public Title As String
+        Public Slot As Integer
+    End Class
 
 
     Dim Pay_Breakdown__Active As Boolean = False

@@ -72,11 +72,11 @@ Partial Public Class frm_Digital_Accounting
         ' The menu caption must match one of these texts exactly. Any other caption returns
         ' without touching any job.
         Select Case sender.Text
-            Case "Complete" : s = Calls.Call_Status.Completed
-            Case "Cancel" : s = Calls.Call_Status.Canceled
-            Case "GOA" : s = Calls.Call_Status.Gone_On_Arrival
-            Case "Void" : s = Calls.Call_Status.Voided
-            Case "Quote" : s = Calls.Call_Status.Quote
+            Case "Complete" : s = Pulsar_Call_Screen.Call_Status.Completed
+            Case "Cancel" : s = Pulsar_Call_Screen.Call_Status.Canceled
+            Case "GOA" : s = Pulsar_Call_Screen.Call_Status.Gone_On_Arrival
+            Case "Void" : s = Pulsar_Call_Screen.Call_Status.Voided
+            Case "Quote" : s = Pulsar_Call_Screen.Call_Status.Quote
             Case Else : Exit Sub
         End Select
 

@@ -16,6 +16,7 @@ Partial Public Class frm_Digital_Accounting__Edit_Item
 
 
 #Region " -- New Call Event --"
+    Public Delegate Sub New_InputEventHandler(ByVal xCall As WelroTra.PRIRELOR.Calls.Call__Detail, cp As WelroTra.PRIRELOR.Calls.Call_Close__Packet)
     Public Event New_Input As New_InputEventHandler
 #End Region
 

@@ -67,6 +67,7 @@ Partial Public Class frm_Digital_Accounting__Edit_Item
 
     Private Do_Not_Clear_OOA_On_Account As Boolean
 
+    Public Delegate Sub New_CallEventHandler(ByVal aCall As WelroTra.PRIRELOR.Accounting.ACall__Detail)
     Public Event New_Call As New_CallEventHandler
 
 #Region "Page Specific"

@@ -379,13 +379,6 @@ Partial Public Class frm_Inventory
     Private Delegate Sub Import_Parts__StepDel(invList As List(Of Inventory.Inv_Item__Detail))
 
 
-    Private Class Part_Change_Request
-        Public Auto As Long
-        Public New_Value As String
-        Public Col As String
-        Public Is_Vehicle As Boolean
-    End Class
-
     Private Delegate Sub Used_Vehcile_InsertDel(autonum As Long, title As String, used_count As List(Of Used_Vehicle_Counter))
     Private Delegate Sub Connection__Data_Arrived__ActionDel(r As WCF_Engine.Request_Details)
 

@@ -633,7 +633,7 @@ Partial Public Class frm_Live_Map
                                                 ptsCalls.Add(New Mapping.pointGPS(cur_Call.GPS_Lat, cur_Call.GPS_Lon))
                                             End If
                                             Dim est_time = Calls.Mgr.Find_Closest__Job_Time(cur_Call.Task)
-                                            If cur_Call.Status = Calls.Call_Status.On_Site Then
+                                            If cur_Call.Status = Pulsar_Call_Screen.Call_Status.On_Site Then
                                                 ' On-site jobs show the time left: with an estimate
                                                 ' of 3600 s and arrival 1200 s ago, 2400 s is shown.
                                                 ' Negative elapsed time, such as an arrival stamp in

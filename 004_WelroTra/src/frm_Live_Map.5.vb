@@ -76,7 +76,7 @@ Partial Public Class frm_Live_Map
                                             End If
 
                                             Job_Time__Seconds = IDSS.Calls.Mgr.Find_Closest__Job_Time(Call_Detail.Task)
-                                            If Call_Detail.Status = IDSS.Calls.Call_Status.On_Site Then
+                                            If Call_Detail.Status = Pulsar_Call_Screen.Call_Status.On_Site Then
                                                 Dim Time_OnSite = CDec(DateDiff(DateInterval.Second, Call_Detail.StatusDate.Arrived, Date.Now))
                                             End If
                                             New_Closest.Job_Time__Seconds += Job_Time__Seconds
@@ -369,7 +369,7 @@ Partial Public Class frm_Live_Map
         ' Only personnel at the call's location with Opt_Operations set are offered.
         Dim mlist = IDSS.Personnel.Mgr.Build_List(Selected_Call.Loc_ID, True)
         gxDirect.ClearItems()
-        For Each per In mlist
+        For Each per As IDSS.Personnel.Personnel__Detail In mlist
             If per.Opt_Operations Then
                 Dim grow = gxDirect.AddItem
                 grow.BeginEdit()
@@ -391,19 +391,19 @@ Partial Public Class frm_Live_Map
 
 
     Private Sub buttYouAccept_Click(sender As Object, e As EventArgs) Handles buttYouAccept.Click
-        IDSS.Calls.Call_List.Status__You_Update(Selected_Call, IDSS.Calls.Call_Status.Accepted)
+        IDSS.Calls.Call_List.Status__You_Update(Selected_Call, Pulsar_Call_Screen.Call_Status.Accepted)
         Toast.Toast_This("You have accepted " & Selected_Call.Cus_Name & "/" & Selected_Call.Address)
         tmrWait1.Start()
     End Sub
 
     Private Sub buttYouEnroute_Click(sender As Object, e As EventArgs) Handles buttYouEnroute.Click
-        IDSS.Calls.Call_List.Status__You_Update(Selected_Call, IDSS.Calls.Call_Status.Enroute)
+        IDSS.Calls.Call_List.Status__You_Update(Selected_Call, Pulsar_Call_Screen.Call_Status.Enroute)
         Toast.Toast_This("You are now Enroute to " & Selected_Call.Cus_Name & "/" & Selected_Call.Address)
         tmrWait1.Start()
     End Sub
 
     Private Sub buttYouOnsite_Click(sender As Object, e As EventArgs) Handles buttYouOnsite.Click
-        IDSS.Calls.Call_List.Status__You_Update(Selected_Call, IDSS.Calls.Call_Status.On_Site)
+        IDSS.Calls.Call_List.Status__You_Update(Selected_Call, Pulsar_Call_Screen.Call_Status.On_Site)
         Toast.Toast_This("You are now OnSite at " & Selected_Call.Cus_Name & "/" & Selected_Call.Address)
         tmrWait1.Start()
     End Sub
@@ -591,8 +591,6 @@ Partial Public Class frm_Live_Map
         Public lon As Decimal
         Public Title As String
 
-        Private Const key_mid = "<KEY_MID>"
-        Private Const key_end = "<KEY_END>"
 
     End Class
 End Class

@@ -1,9 +1,19 @@
 Partial Class frm_LocationN
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents ser_cbDoW_0 As System.Windows.Forms.CheckBox
+    Friend WithEvents ser_cbDoW_1 As System.Windows.Forms.CheckBox
     Friend WithEvents ser_cbDoW_2 As System.Windows.Forms.CheckBox
     Friend WithEvents ser_cbDoW_3 As System.Windows.Forms.CheckBox
     Friend WithEvents ser_cbDoW_4 As System.Windows.Forms.CheckBox
+    Friend WithEvents ser_cbDoW_5 As System.Windows.Forms.CheckBox
+    Friend WithEvents ser_cbDoW_6 As System.Windows.Forms.CheckBox
+    Friend WithEvents ser_lvServices As System.Windows.Forms.ListView
+    Friend WithEvents ser_dtp_Start As System.Windows.Forms.DateTimePicker
+    Friend WithEvents ser_dtp_End As System.Windows.Forms.DateTimePicker
+    Friend WithEvents ser_tbTime_Start As System.Windows.Forms.TrackBar
+    Friend WithEvents ser_tbTime_End As System.Windows.Forms.TrackBar
+    Friend WithEvents ap_buttClearNew As System.Windows.Forms.Button
     Friend WithEvents Label269 As System.Windows.Forms.Label
     Friend WithEvents Label266 As System.Windows.Forms.Label
     Friend WithEvents ser_txtETA_Accounts As System.Windows.Forms.TextBox

@@ -541,7 +541,7 @@ Partial Public Class frm_LocationN
         ser_lvNewService.Items.Clear()
         If IsNothing(Selected_Service) Then ser_buttAddNewService_WTC.Enabled = False Else ser_buttAddNewService_WTC.Enabled = True
         Do While s <> ""
-            Dim oSer As New Services.Service__Detail
+            Dim oSer As New IDSS.Services.Service__Detail
             oSer.DeCompile(s)
             ' Services already on the location are left out of the list by matching their ID.
             If Not IsNothing(Selected_Services) Then

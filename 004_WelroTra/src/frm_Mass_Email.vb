@@ -77,7 +77,7 @@ href=""https://emailactions.example/unsubscribe.aspx?x=532@#oraS"">Unsubscribe</
                            MessageBoxButtons.YesNoCancel) <> System.Windows.Forms.DialogResult.Yes Then Exit Sub
 
         Dim counter As Integer = 0
-        For Each per In PRIRELOR.Personnel.Mgr.Personnel_List
+        For Each per As IDSS.Personnel.Personnel__Detail In PRIRELOR.Personnel.Mgr.Personnel_List
             ' The empty check comes first so Contains is never called on Nothing. Entries without
             ' "@" or without Alert_Updates are also skipped.
             If String.IsNullOrEmpty(per.Contact_Email) Then Continue For

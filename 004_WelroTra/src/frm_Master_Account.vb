@@ -366,7 +366,7 @@ Partial Public Class frm_Master_Account
                         If Loc.Disabled Then Continue For
                         If MAx.Loc_List.Contains(Loc.Loc_ID) = False Then Continue For
 
-                        If WelroTra.Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Location, Loc) = False Then GoTo NoAccess
+                        If Pulsar_Call_Screen.Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Location, Loc) = False Then GoTo NoAccess
                     Next
                 End If
 

@@ -22,17 +22,17 @@ Public Class frm_NASTF_Reader
         '
         'load last state
         '
-        Pay_Peroid__Set(cmbPP)
+        Settings_Mgr.Pay_Peroid__Set(cmbPP)
         ' The saved string is the location ids, each followed by "*", then "hg95ks", then the pay
         ' period text and "hg95ks". Example: ids 5 and 12 with period P give "5*12*hg95ksPhg95ks".
         ' These Cut calls must follow the order used in Save_Settings.
-        Dim s_Setting As String = get_Settings(Report_Settings__Detail.Forms_Reports.Form_NASTF)
+        Dim s_Setting As String = Settings_Mgr.get_Settings(Report_Settings__Detail.Forms_Reports.Form_NASTF)
         Dim Location_Setting As String = Cut(s_Setting, "hg95ks")
         ' Pay_Peroid__Set must fill cmbPP first. cmbPP is a DropDownList, so this text only takes
         ' when it matches an item; otherwise it stays empty and the default below is applied.
         cmbPP.Text = Cut(s_Setting, "hg95ks")
         If cmbPP.Text = "" Then
-            Pay_Peroid__Set_Default(cmbPP)
+            Settings_Mgr.Pay_Peroid__Set_Default(cmbPP)
         End If
         While Not String.IsNullOrEmpty(Location_Setting)
             Dim temp_id As Long = sLong(Cut(Location_Setting, "*"))
@@ -122,7 +122,7 @@ Public Class frm_NASTF_Reader
         End If
         lblLocations.Text = ""
         For Each i As Long In Selected_Locations
-            lblLocations.Text &= Get__Name_Full(i) & vbNewLine
+            lblLocations.Text &= Locations.Get__Name_Full(i) & vbNewLine
         Next
     End Sub
     Private Sub buttSelectLocations_Click(sender As Object, e As EventArgs) Handles buttSelectLocations.Click
@@ -138,7 +138,7 @@ Public Class frm_NASTF_Reader
         End If
     End Sub
     Private Sub cmbPP_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPP.SelectedIndexChanged
-        Pay_Peroid__Run(cmbPP, dtp_To, dtp_From)
+        Settings_Mgr.Pay_Peroid__Run(cmbPP, dtp_To, dtp_From)
     End Sub
     Private Sub buttPullData_Click(sender As Object, e As EventArgs) Handles buttPullData.Click
         If Selected_Locations.Count = 0 Then

@@ -134,7 +134,7 @@ Public Class frm_Report_Designer__Chart
                 startDate = Now
                 startDate = New Date(startDate.Year, startDate.Month, startDate.Day, 0, 0, 0, 0)
             Case Designer.Report__Detail.Report_Frequencies.Weekly
-                startDate = Weekly.Week(Now).Start_Date
+                startDate = Weekly.get_Week(Now).Start_Date
             Case Designer.Report__Detail.Report_Frequencies.Monthly
                 startDate = New Date(startDate.Year, startDate.Month, 1, 0, 0, 0, 0)
             Case Designer.Report__Detail.Report_Frequencies.Yearly

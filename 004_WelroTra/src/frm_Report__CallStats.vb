@@ -136,15 +136,6 @@ Partial Public Class frm_Report__CallStats
     Public dEnd As DateTime
 
     ''' <summary>
-    ''' This is a value type, so a List(Of Call_Type__Totals) returns a copy; to change a count held
-    ''' in a list, replace the whole element. Array elements can be updated in place.
-    ''' </summary>
-    Structure Call_Type__Totals
-        Dim c__Code As Long
-        Dim c__Count As Long
-    End Structure
-
-    ''' <summary>
     ''' These arrays are declared without bounds, so they are Nothing until ReDim or assignment, and
     ''' reading Length or indexing before then throws.
     ''' </summary>

@@ -444,7 +444,7 @@ Public Class frm_Report__EI__Detail
             Tech_Number_Column.Visible = True
 
             Dim BG_Pay As Color = Color.White
-            For Each EI In Pulled_EIs
+            For Each EI As EI__Parts_Lbor__Item__Detail In Pulled_EIs
 
                 ' The checkbox is enabled only while invoice grouping is selected.
                 If cbHideInvoiceswithoutParts.Checked Then
@@ -832,7 +832,7 @@ Public Class frm_Report__EI__Detail
     Private Sub Pull_Next()
         If Dates_To_Pull.Count = 0 Then
             If Report_Pulling = Report_Type.Parts_Labor Then
-                For Each EI In Pulled_EIs
+                For Each EI As EI__Parts_Lbor__Item__Detail In Pulled_EIs
                     EI.setIndexed()
 
                     ' Pre-tax total is the sum of labor and parts line totals. It is reset first

@@ -522,7 +522,7 @@ Public Class frm_SVP2
         cm.Show(sender, e.Location)
     End Sub
     Private Sub Dup_SVP(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim f1 As New WelroTra.frm_Location_Selection_Single(WelroTra.Per.mod_Per.Access_Levels.SVP)
+        Dim f1 As New WelroTra.frm_Location_Selection_Single(Pulsar_Call_Screen.Per.mod_Per.Access_Levels.SVP)
         If f1.ShowDialog = Windows.Forms.DialogResult.None Then Exit Sub
         Dup_Loc = f1.Selected_Loc
 

@@ -64,7 +64,7 @@ Public Class frm_ServerControl
         Dim i As Integer
         ' Enum values with no named member turn into digit strings, which Val reads as nonzero.
         ' Only named job titles from 1 to 100 reach the filter list.
-        For Places As WelroTra.Per.mod_Per.Job_Titles = 1 To 100
+        For Places As Pulsar_Call_Screen.Per.mod_Per.Job_Titles = 1 To 100
             If Val(Places.ToString) = 0 Then
                 cmbFTitle.Items.Add(Places.ToString)
             End If
@@ -209,7 +209,7 @@ Public Class frm_ServerControl
                 AddPer.SubItems.Add(CStr(sStatus))
                 AddPer.SubItems.Add(Per_D.Locs)
                 ' Administrator colour wins over the empty and at-login colours.
-                If Personnel_OLD_LIST(j).JobTitle = WelroTra.Per.mod_Per.Job_Titles.Administrator Then
+                If Personnel_OLD_LIST(j).JobTitle = Pulsar_Call_Screen.Per.mod_Per.Job_Titles.Administrator Then
                     AddPer.BackColor = Color.LightCoral
                 ElseIf sStatus = 0 Then
                     AddPer.BackColor = Color.MintCream

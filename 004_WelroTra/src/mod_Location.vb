@@ -7,7 +7,7 @@ Imports System.Text.Encoding
 Imports WelroTra.mod_General
 Imports WelroTra.PRIRELOR
 
-Module mod_Location
+Public Module mod_Location
 #Region "Controller"
     Public Locs As New strucLocHost
     Public Sub SubAreas__Save()

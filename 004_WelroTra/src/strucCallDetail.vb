@@ -23,7 +23,7 @@ Public Structure strucCallDetail
     Dim Parts_Paid As Double
     Dim Labor As Double
     Dim Labor_Paid As Double
-    Dim Status As IDSS.Calls.Call_Status
+    Dim Status As Pulsar_Call_Screen.Call_Status
     Dim TechID As String
     Dim Notes As String
     Dim ExtraInfo As String

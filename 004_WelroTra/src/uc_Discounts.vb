@@ -31,8 +31,8 @@ Public Class uc_Discounts
     Dim Refresh_Needed As Boolean = True
     Dim Screen_Setup As Boolean = False
     Dim Screen_InView As Boolean = False
-    Dim Services_Listed As New List(Of Services.Service__Detail)
-    Dim Targeted_Services As New List(Of Services.Service__Detail)
+    Dim Services_Listed As New List(Of IDSS.Services.Service__Detail)
+    Dim Targeted_Services As New List(Of IDSS.Services.Service__Detail)
     Dim Targeted_Locations As New List(Of IDSS.Location.Location__Detail)
 #Region "Screen Start/End"
     Private Sub uc_Discounts_Load(sender As Object, e As EventArgs) Handles Me.Load

@@ -1,3 +1,4 @@
+Namespace PRIRELOR.PADD
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class uc_PADD_Log_Reader
     Inherits System.Windows.Forms.UserControl
@@ -99,3 +100,4 @@ Partial Class uc_PADD_Log_Reader
     Friend WithEvents Label1 As Label
     Friend WithEvents txtFilter As TextBox
 End Class
+End Namespace

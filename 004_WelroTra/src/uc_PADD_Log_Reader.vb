@@ -1,3 +1,4 @@
+Namespace PRIRELOR.PADD
 Public Class uc_PADD_Log_Reader
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Refresh_Logs()
@@ -59,3 +60,4 @@ Public Class uc_PADD_Log_Reader
     End Sub
 
 End Class
+End Namespace

@@ -107,7 +107,6 @@ Partial Public Class uc_Personnel
     Private uc_Access As uc_Access_Assignment
 
 
-    Private _MA_Forced As Boolean
 
     Private Personnel_Storage As String
 

@@ -806,7 +806,7 @@ Public Class uc_Shift_Setup
         Me.mnuBLocksmiths.MenuItems.Clear()
         Me.mnuBOther.MenuItems.Clear()
         personnel_list.Sort(Function(x, Y) x.Get_Name.CompareTo(Y.Get_Name))
-        For Each per In personnel_list
+        For Each per As IDSS.Personnel.Personnel__Detail In personnel_list
             If per.JobTitle = Personnel.E_JobTitle.Tech Then
                 ' Two parallel menu sets are built. The first set assigns straight to the shifts
                 ' selected in the grid. The "B" set only changes the editor's tech button.

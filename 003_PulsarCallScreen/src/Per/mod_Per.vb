@@ -105,6 +105,7 @@ Namespace Per
             Location_Discounts = 35
             Location_Referrals = 36
             Location_Access_Profiles = 37
+            Location_Override = 38
             Forum = 41
             Drop_Sheet_Own = 42
             Drop_Sheet_All = 43
@@ -352,6 +353,20 @@ Namespace Per
 
             Public Master_Loc As Single
             Public Country As String
+            Public Master_Location_New As Long
+            Public GPS__Device_ID As String
+
+            ''' <summary>
+            ''' 004_WelroTra's name for Master_Loc; both read and write the same value.
+            ''' </summary>
+            Public Property Master_Loc__PHASEOUT() As Single
+                Get
+                    Return Master_Loc
+                End Get
+                Set(ByVal value As Single)
+                    Master_Loc = value
+                End Set
+            End Property
 
             ''' <summary>
             ''' Master_Loc 0 means no master location and gives "". A non-zero ID with no matching
@@ -417,6 +432,132 @@ Namespace Per
                 ReDim sch_T_To(22)
                 ReDim sch_Working(22)
             End Sub
+
+            ' The separators of 004_WelroTra's Personnel__Detail.Compile_v5 (its key_mid and key_znd).
+            Private Const v5_Mid As String = "Zw!-"
+            Private Const v5_End As String = "C_w,@"
+
+            ''' <summary>
+            ''' Reads one record written by 004's Personnel__Detail.Compile_v5, whose fields up to
+            ''' Country run in the same order as Compile's, and cuts it off the front of sPer. The
+            ''' fields after GPS__Device_ID have no place here and are skipped.
+            ''' </summary>
+            Public Sub Decompile_v5(ByRef sPer As String)
+                Dim s As String = data_mods.Cut(sPer, v5_End)
+                Setup()
+                Per_Name = data_mods.Cut(s, v5_Mid).Trim
+                Login_Name = data_mods.Cut(s, v5_Mid).Trim
+                ID = data_mods.Cut(s, v5_Mid).Trim
+                JobTitle = data_mods.sInt(data_mods.Cut(s, v5_Mid))
+                Location = data_mods.Cut(s, v5_Mid).Trim
+                Contact_Email = data_mods.Cut(s, v5_Mid).Trim
+                Contact_Home = data_mods.Cut(s, v5_Mid).Trim
+                Contact_Per = data_mods.Cut(s, v5_Mid).Trim
+                Contact_Work = data_mods.Cut(s, v5_Mid).Trim
+                Skill_Set.CDU = data_mods.sBool(data_mods.Cut(s, v5_Mid))
+                Skill_Set.General_Locksmithing = data_mods.sBool(data_mods.Cut(s, v5_Mid))
+                Skill_Set.KeyGen_Mech = data_mods.sBool(data_mods.Cut(s, v5_Mid))
+                Skill_Set.KeyGen_Transponder = data_mods.sBool(data_mods.Cut(s, v5_Mid))
+                Skill_Set.Lockpick = data_mods.sBool(data_mods.Cut(s, v5_Mid))
+                Skill_Set.Mini_Storage = data_mods.sBool(data_mods.Cut(s, v5_Mid))
+                Skill_Set.ReKey = data_mods.sBool(data_mods.Cut(s, v5_Mid))
+                Skill_Set.RS_Gas = data_mods.sBool(data_mods.Cut(s, v5_Mid))
+                Skill_Set.RS_JS = data_mods.sBool(data_mods.Cut(s, v5_Mid))
+                Skill_Set.RS_Tire = data_mods.sBool(data_mods.Cut(s, v5_Mid))
+                Skill_Set.Safe_ATM = data_mods.sBool(data_mods.Cut(s, v5_Mid))
+                OutBound(1) = data_mods.Cut(s, v5_Mid)
+                OutBound_Used(1) = data_mods.Cut(s, v5_Mid)
+                OutBound_Type(1) = data_mods.Cut(s, v5_Mid)
+                OutBound(2) = data_mods.Cut(s, v5_Mid)
+                OutBound_Used(2) = data_mods.Cut(s, v5_Mid)
+                OutBound_Type(2) = data_mods.Cut(s, v5_Mid)
+                OutBound(3) = data_mods.Cut(s, v5_Mid)
+                OutBound_Used(3) = data_mods.Cut(s, v5_Mid)
+                OutBound_Type(3) = data_mods.Cut(s, v5_Mid)
+                OutBound(4) = data_mods.Cut(s, v5_Mid)
+                OutBound_Used(4) = data_mods.Cut(s, v5_Mid)
+                OutBound_Type(4) = data_mods.Cut(s, v5_Mid)
+                Payroll.Core_TC1 = data_mods.Cut(s, v5_Mid)
+                Payroll.Core_TC2 = data_mods.Cut(s, v5_Mid)
+                Payroll.Core_TC3 = data_mods.Cut(s, v5_Mid)
+                Payroll.Core_TC4 = data_mods.Cut(s, v5_Mid)
+                Payroll.Core_TC5 = data_mods.Cut(s, v5_Mid)
+                Payroll.Core_Tire_TC1 = data_mods.Cut(s, v5_Mid)
+                Payroll.Core_Tire_TC2 = data_mods.Cut(s, v5_Mid)
+                Payroll.Core_Tire_TC3 = data_mods.Cut(s, v5_Mid)
+                Payroll.Core_Tire_TC4 = data_mods.Cut(s, v5_Mid)
+                Payroll.Core_Tire_TC5 = data_mods.Cut(s, v5_Mid)
+                Payroll.Account_TC1 = data_mods.Cut(s, v5_Mid)
+                Payroll.Account_TC2 = data_mods.Cut(s, v5_Mid)
+                Payroll.Account_TC3 = data_mods.Cut(s, v5_Mid)
+                Payroll.Account_TC4 = data_mods.Cut(s, v5_Mid)
+                Payroll.Account_TC5 = data_mods.Cut(s, v5_Mid)
+                Payroll.MedDuty_TC1 = data_mods.Cut(s, v5_Mid)
+                Payroll.MedDuty_TC2 = data_mods.Cut(s, v5_Mid)
+                Payroll.MedDuty_TC3 = data_mods.Cut(s, v5_Mid)
+                Payroll.MedDuty_TC4 = data_mods.Cut(s, v5_Mid)
+                Payroll.MedDuty_TC5 = data_mods.Cut(s, v5_Mid)
+                Payroll.Account_Tire_TC1 = data_mods.Cut(s, v5_Mid)
+                Payroll.Account_Tire_TC2 = data_mods.Cut(s, v5_Mid)
+                Payroll.Account_Tire_TC3 = data_mods.Cut(s, v5_Mid)
+                Payroll.Account_Tire_TC4 = data_mods.Cut(s, v5_Mid)
+                Payroll.Account_Tire_TC5 = data_mods.Cut(s, v5_Mid)
+                Payroll.EDU_CDU_TC1 = data_mods.Cut(s, v5_Mid)
+                Payroll.EDU_CDU_TC2 = data_mods.Cut(s, v5_Mid)
+                Payroll.EDU_CDU_TC3 = data_mods.Cut(s, v5_Mid)
+                Payroll.EDU_CDU_TC4 = data_mods.Cut(s, v5_Mid)
+                Payroll.EDU_CDU_TC5 = data_mods.Cut(s, v5_Mid)
+                Payroll.EDU_Pick_TC1 = data_mods.Cut(s, v5_Mid)
+                Payroll.EDU_Pick_TC2 = data_mods.Cut(s, v5_Mid)
+                Payroll.EDU_Pick_TC3 = data_mods.Cut(s, v5_Mid)
+                Payroll.EDU_Pick_TC4 = data_mods.Cut(s, v5_Mid)
+                Payroll.EDU_Pick_TC5 = data_mods.Cut(s, v5_Mid)
+                Payroll.CDU_EDU = data_mods.Cut(s, v5_Mid)
+                Payroll.Pick_EDU = data_mods.Cut(s, v5_Mid)
+                Payroll.GOA = data_mods.Cut(s, v5_Mid)
+                Payroll.Dead = data_mods.Cut(s, v5_Mid)
+                Payroll.HolHaz = data_mods.Cut(s, v5_Mid)
+                Payroll.OOA = data_mods.Cut(s, v5_Mid)
+                Payroll.Pick = data_mods.Cut(s, v5_Mid)
+                Payroll.LS = data_mods.Cut(s, v5_Mid)
+                Payroll.Parts = data_mods.Cut(s, v5_Mid)
+                Payroll.Labor = data_mods.Cut(s, v5_Mid)
+                Payroll.Taxable_Income = data_mods.Cut(s, v5_Mid)
+                Block_CDU = data_mods.Cut(s, v5_Mid)
+                Block_LP = data_mods.Cut(s, v5_Mid)
+                Block_LS = data_mods.Cut(s, v5_Mid)
+                Block_Msg = data_mods.Cut(s, v5_Mid)
+                InActive = data_mods.Cut(s, v5_Mid)
+                Invisible = data_mods.Cut(s, v5_Mid)
+                Working = data_mods.sBool(data_mods.Cut(s, v5_Mid))
+                Access_Levels = data_mods.Cut(s, v5_Mid)
+                House = data_mods.Cut(s, v5_Mid)
+                Devices = data_mods.Cut(s, v5_Mid)
+                Emp_ID = data_mods.sLong(data_mods.Cut(s, v5_Mid))
+                Locs_ = data_mods.Cut(s, v5_Mid)
+                Location_Group = data_mods.sLong(data_mods.Cut(s, v5_Mid))
+                Call_Sign = data_mods.Cut(s, v5_Mid)
+                Dispatch_Center = data_mods.Cut(s, v5_Mid)
+                Location_Access = data_mods.Cut(s, v5_Mid)
+                Access_Set = data_mods.Cut(s, v5_Mid)
+                Displayed_ID = data_mods.Cut(s, v5_Mid)
+                Alert_Emergency = data_mods.Cut(s, v5_Mid)
+                Alert_Updates = data_mods.Cut(s, v5_Mid)
+                Techs_Color_Int = data_mods.sInt(data_mods.Cut(s, v5_Mid))
+                Master_Loc = data_mods.sSingle(data_mods.Cut(s, v5_Mid))
+                Payroll.Pick_TC1 = data_mods.Cut(s, v5_Mid)
+                Payroll.Pick_TC2 = data_mods.Cut(s, v5_Mid)
+                Payroll.Pick_TC3 = data_mods.Cut(s, v5_Mid)
+                Payroll.Pick_TC4 = data_mods.Cut(s, v5_Mid)
+                Payroll.Pick_TC5 = data_mods.Cut(s, v5_Mid)
+                Payroll.Labor_TC1 = data_mods.Cut(s, v5_Mid)
+                Payroll.Labor_TC2 = data_mods.Cut(s, v5_Mid)
+                Payroll.Labor_TC3 = data_mods.Cut(s, v5_Mid)
+                Payroll.Labor_TC4 = data_mods.Cut(s, v5_Mid)
+                Payroll.Labor_TC5 = data_mods.Cut(s, v5_Mid)
+                Country = data_mods.Cut(s, v5_Mid)
+                GPS__Device_ID = data_mods.sLong(data_mods.Cut(s, v5_Mid))
+            End Sub
         End Structure
 
         ''' <summary>
@@ -435,6 +576,17 @@ Namespace Per
                 End Try
             End If
 
+        End Function
+
+        ''' <summary>
+        ''' The main program hands in its check of the signed-in user's access (its profiles per
+        ''' location or account); without one, the user's own access string decides.
+        ''' </summary>
+        Public Access_Check As Func(Of Access_Levels, Object, Boolean)
+
+        Public Function Check_My_Access(ByVal Which_Level As Access_Levels, Optional ByVal Target As Object = Nothing) As Boolean
+            If Access_Check IsNot Nothing Then Return Access_Check(Which_Level, Target)
+            Return Check_Access(MeMe.Access_Levels, Which_Level)
         End Function
 
         Public Function Compile(ByRef tPersonnel As strucPersonnel) As String
@@ -911,7 +1063,33 @@ Namespace Per
             Owner = 90
             Field_Manager = 30
             Accounting = 32
+            General_Manager = 34
+            Super_Admin = 101
         End Enum
+
+        ''' <summary>
+        ''' The title 004_WelroTra compares with as Per.Per_JobTitles; Admin has Job_Titles.Admin's value.
+        ''' </summary>
+        Public Enum Per_JobTitles As Byte
+            Admin = 99
+        End Enum
+
+        ''' <summary>
+        ''' A person's mobile-app settings, held packed in Personnel__Detail.Mobile_Settings (004).
+        ''' Only the GPS transmit rate, the first field, is read; an empty string keeps 60 seconds.
+        ''' </summary>
+        Public Class Mobile_Settings
+            Public GPS_Transmit_Rate As Integer = 60
+
+            Public Function Compile() As String
+                Return GPS_Transmit_Rate & data_mods.Key_Sub
+            End Function
+
+            Public Sub DeCompile(ByVal s As String)
+                If String.Concat(s, "") = "" Then Exit Sub
+                GPS_Transmit_Rate = data_mods.sInt(data_mods.Cut(s, data_mods.Key_Sub))
+            End Sub
+        End Class
 
         Public Structure strucPer_Skills
             Dim CDU As Boolean

@@ -400,8 +400,14 @@ Public Module Gen
         ' Gives yyyyMMddHHmmss in UTC plus 4 random digits, which is 18 digits and fits an Int64.
         Return t.Year & t.Month.ToString("00") & t.Day.ToString("00") & t.Hour.ToString("00") & t.Minute.ToString("00") & t.Second.ToString("00") & Format(Fix(9999 * Rnd()), "0000")
     End Function
+    <System.Runtime.CompilerServices.Extension()>
     Public Function sLong(ByVal s As String) As Long
         If Val(s.Trim) <> 0 Then Return CLng(s.Trim) Else Return 0
+    End Function
+    ''' <summary>mod_General.Cut as a String extension: s.Cut(key) cuts from s itself.</summary>
+    <System.Runtime.CompilerServices.Extension()>
+    Public Function Cut(ByRef sChunk As String, ByVal sKey As String) As String
+        Return mod_General.Cut(sChunk, sKey)
     End Function
     Public Function sLong_Clean(ByVal s As String) As Long ' protects it from gibberish phone #s
         Dim t As String = ""
@@ -418,6 +424,7 @@ Public Module Gen
 
         If Val(t.Trim) > 0 Then Return CLng(t.Trim) Else Return 0
     End Function
+    <System.Runtime.CompilerServices.Extension()>
     Public Function sBool(ByVal s As String) As Boolean
         ' Only "true", in any case and with surrounding spaces, counts as True.
         If s.ToUpper.Trim = "TRUE" Then Return True Else Return False

@@ -36,8 +36,7 @@ Public Class Date_TS
     ''' mins(s)", and 90 minutes prints "1.5 hour(s)". A month here is 43800 minutes, a twelfth of a
     ''' 365-day year, about 30.4 days.
     ''' </summary>
-    Friend Shared ReadOnly Property Shortest_Incrament(value1 As Date) As String
-        Get
+    Friend Shared Function Shortest_Incrament(value1 As Date) As String
             'Sometimes we need to turn a datetime into a pretty incrament size for viewing, either miniutes, hours, days, weeks, weeks or months 
             Dim i As Integer = DateDiff(DateInterval.Minute, Now, value1)
             ' Zero minutes is not caught here and falls through to "0 mins(s)", unlike the
@@ -55,14 +54,12 @@ Public Class Date_TS
             Else
                 Return i & " mins(s)"
             End If
-        End Get
-    End Property
+    End Function
     ''' <summary>
     ''' Counts minutes from value2 to value1, with the same units and thresholds as the one-date
     ''' overload. A value1 at or before value2 gives "".
     ''' </summary>
-    Friend Shared ReadOnly Property Shortest_Incrament(value1 As Date, value2 As Date) As String
-        Get
+    Friend Shared Function Shortest_Incrament(value1 As Date, value2 As Date) As String
             'Sometimes we need to turn a datetime into a pretty incrament size for viewing, either miniutes, hours, days, weeks, weeks or months 
             Dim i As Integer = DateDiff(DateInterval.Minute, value2, value1)
             If i < 0 Or i = 0 Then
@@ -78,8 +75,10 @@ Public Class Date_TS
             Else
                 Return i & " mins(s)"
             End If
-        End Get
-    End Property
+    End Function
+    Friend Shared Function get_Shortest_Incrament(value1 As Date, value2 As Date) As String
+        Return Shortest_Incrament(value1, value2)
+    End Function
 
     ''' <summary>
     ''' 11, 12 and 13 fall in the 4 to 20 range and get "th", not "st", "nd" or "rd". 0 and anything
@@ -151,6 +150,15 @@ Public Class Date_TS
         Else
             Return d.Year.ToString("0000") & d.Month.ToString("00") & d.Day.ToString("00") & d.Hour.ToString("00") & d.Minute.ToString("00") & d.Second.ToString("00") & d.Millisecond.ToString("000")
         End If
+    End Function
+    ''' <summary>
+    ''' The short names of get_SDT and set_SDT.
+    ''' </summary>
+    Shared Function SDT(d As Date) As String
+        Return get_SDT(d)
+    End Function
+    Shared Function SDT(s As String) As Date
+        Return set_SDT(s)
     End Function
     ''' <summary>
     ''' Converts the 24-hour clock to 12-hour. Hour 0 shows as 12 AM, hour 12 as 12 PM, and 13 to 23

@@ -259,7 +259,7 @@ Public Class Email
                     sData &= "Scheduled: " & WeekdayName(tCall.Scheduled_Date.DayOfWeek + 1, True) & " " & MonthName(tCall.Scheduled_Date.Month, True) & " " & Gen.Gen.Day_Pretty(tCall.Scheduled_Date.Day) & ", " & tCall.Scheduled_Date.ToShortTimeString & vbCrLf
                 End If
 
-                If tCall.Status = Calls.Call_Status.Quote Then
+                If tCall.Status = Pulsar_Call_Screen.Call_Status.Quote Then
                     sData &= "** QUOTE ONLY **"
                     ' Appending " " turns a Nothing note into a string, so IndexOf cannot fail on
                     ' it.

@@ -1,5 +1,5 @@
 Namespace PRIRELOR
-Public Class Scheduling
+Partial Public Class Scheduling
 
     'Enumerations:
     Public Enum Schedule_Modes As Integer

@@ -1,5 +1,5 @@
 Namespace PRIRELOR
-Public Class Sub_Areas
+Partial Public Class Sub_Areas
     Public Const FILE_TAG As String = "Sub_Areas"
 
     Public Shared Event PB_Tick(ByVal v As Integer, ByVal owner As String)
@@ -7,6 +7,14 @@ Public Class Sub_Areas
 
     Public Shared SubArea_List As New List(Of Area__Detail)
     Public Shared Sub_Areas__Loaded As Boolean = False
+
+    ''' <summary>Area__Detail.CoverType: 0 - city, 1 - State, 2 - National, 3 - Area Of Effect.</summary>
+    Public Enum CoverType__Enum As Byte
+        City = 0
+        State = 1
+        National = 2
+        Area_Of_Effect = 3
+    End Enum
 
     '4.23
 
@@ -33,7 +41,7 @@ Public Class Sub_Areas
         Public Loc_ID As Long
         Public Tax_Area As String
 
-        Public Location As Locations.Location__Detail
+        Public Location As Location.Location__Detail
 
         Private Const Key_Mid As String = "hg95ks"
         Public Const Key_Znd As String = "juAfj4"

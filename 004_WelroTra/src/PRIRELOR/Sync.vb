@@ -138,6 +138,8 @@ Public Class Sync
         Calls__Stage_Updated = 2070
         Calls__Flags_Added = 2080
         Calls__Flags_Removed = 2081
+        ' The call screen's name for the flag change the Syncer passes on.
+        Call_Flag_Update = 2080
         Calls__Last_Msg = 2090
         Message_Tech = 2300
         Lanmenix__Message_Location = 2310
@@ -162,7 +164,9 @@ Public Class Sync
         Digital__Accepted = 5010
         Digital__Accepted__BigData = 5011
         Digital__Rejected = 5012
+        Digital__Declined = 5013
         Digital__Expired = 5014
+        Digital__Assigned = 5015
         Digital__Cancelled = 5016
         Digital__Account_Offline = 5020
         Digital__Account_Online = 5022

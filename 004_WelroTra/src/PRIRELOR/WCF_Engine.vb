@@ -160,6 +160,13 @@ Public Class WCF_Engine
         Personnel
         Advanced
         RServer
+        ' Older names of the Accounting section, kept by the screens that test r.Section with them.
+        Public_Ledger = Accounting
+        Housekeeping = Accounting
+        ' Headers of frm_Report__Tech_Hourly (Reporting section); never used as a section.
+        Reporting__Hourly_Sheet__Tech = 7110
+        Reporting__Hourly_Sheet__Tech__Range = 7120
+        Reporting__Hourly_Sheet__Tech__Total = 7130
     End Enum
     Public Class New_Data__Details
         Public header As Integer
@@ -1276,7 +1283,7 @@ Public Class WCF_Engine
 
 
                             Dim sp As Boolean = toMA.ScanPay__PrePay
-                            toMA.Stored_Details = s
+                            toMA.set_Stored_Details(s)
                             If sp <> toMA.ScanPay__PrePay Then
                                 For Each dc In toMA.Locations
                                     dc.canScanPay_PrePay = toMA.ScanPay__PrePay
@@ -1565,7 +1572,7 @@ Public Class WCF_Engine
                         Calls.Mgr.Update__Status(si.Target_UID, si.Data_Target, si.Target_ID, 1, False, 0)
 
                     Case 61
-                        Calls.Mgr.Update__Status(si.Data_Target, si.Target_UID, Calls.Call_Status.Dispatching, False)
+                        Calls.Mgr.Update__Status(si.Data_Target, si.Target_UID, Pulsar_Call_Screen.Call_Status.Dispatching, False)
 
                     Case 62
                         Calls.Mgr.Update__Status(si.Target_UID, "", si.Target_ID, 0, False, 0)

@@ -1,5 +1,5 @@
 Namespace PRIRELOR.Access
-    Public Class Actions
+    Partial Public Class Mgr_Access
         Public Shared Function get_Basic_Access_Title(ByVal iWhcih As Integer) As String
             If iWhcih = 0 Then Return "No Access/Assigned Only"
             ' Element 0 is never searched, and the first matching entry's title wins.

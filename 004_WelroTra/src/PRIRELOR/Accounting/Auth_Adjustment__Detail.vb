@@ -294,3 +294,63 @@ Public Class Auth_Adjustment__Detail
 
 End Class
 End Namespace
+Namespace PRIRELOR.Accounting
+''' <summary>
+''' One adjustment applied to a call, as ACall__Detail.Auth_Adj keeps it: the call form of
+''' Auth_Adjustment__Detail (Compile_Call), with Amount as the figured sum. Auth_Set is the
+''' board-wide adjustment of the same title, when the caller has matched one.
+''' </summary>
+Public Class Auth_Adjustment_Item__Detail
+    Public Title As String
+    Public Amount As Decimal
+    ''' <summary>1 = A (affects gross), 2 = L (reduces labor), 0 = neither.</summary>
+    Public Adjusted_Type As Integer
+    Public Auth_Set As Auth_Adjustment__Detail = Nothing
+
+    ' The stored call form; fields this item does not change are written back as they were read.
+    Private Stored As New Auth_Adjustment__Detail
+
+    Public Function get_Adj_Type() As String
+        Select Case Adjusted_Type
+            Case 1 : Return "A"
+            Case 2 : Return "L"
+            Case Else : Return ""
+        End Select
+    End Function
+    Public Function Adj_Type() As String
+        Return get_Adj_Type()
+    End Function
+
+    Public Function Compile() As String
+        If Not IsNothing(Auth_Set) Then Stored.Decompile_Setting(Auth_Set.Compile_Setting)
+        Stored.Title = Title
+        Stored.Amount = Amount.ToString
+        Stored.Affect_Gross = (Adjusted_Type = 1)
+        Stored.Reduce_Labor = (Adjusted_Type = 2)
+        Return Stored.Compile_Call
+    End Function
+    Public Sub Decompile(ByRef sBatch As String)
+        Stored.Decompile_Call(sBatch)
+        Title = Stored.Title
+        Amount = Cleand(Stored.Amount)
+        Adjusted_Type = If(Stored.Affect_Gross, 1, If(Stored.Reduce_Labor, 2, 0))
+    End Sub
+End Class
+End Namespace
+
+Namespace PRIRELOR
+''' <summary>
+''' The adjustment as the older payroll screen (frm_Accounting) names it: the call form of
+''' Accounting.Auth_Adjustment__Detail, read and written with Compile/Decompile.
+''' </summary>
+Public Class Auth_Adjustment
+    Inherits Accounting.Auth_Adjustment__Detail
+
+    Public Function Compile() As String
+        Return Compile_Call()
+    End Function
+    Public Sub Decompile(ByRef sBatch As String)
+        Decompile_Call(sBatch)
+    End Sub
+End Class
+End Namespace

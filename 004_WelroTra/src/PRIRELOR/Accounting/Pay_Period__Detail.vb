@@ -91,4 +91,16 @@ End Class
 Public Class Rule__Detail
 
 End Class
+''' <summary>
+''' The pay-period calendar of a master account (Master_Account__Detail.Accounting__PP__Type, kept
+''' as its number in the account's settings). An account that never set one reads 0, which is both
+''' None and Not_Set.
+''' </summary>
+Public Enum Pay_Period_Types As Integer
+    None = 0
+    Not_Set = 0
+    Weekly = 1
+    Every_2_Weeks = 2
+    Twice_A_Month = 3
+End Enum
 End Namespace

@@ -1048,7 +1048,7 @@ Public Class Call__Detail
     Friend Function Get_ETA() As String
         ' A scheduled call shows the day, e.g. "Tue, 14". DayOfWeek counts from 0 while
         ' WeekdayName counts from 1, hence the +1.
-        If Status = Calls.Call_Status.Scheduled_Dispatched Or Not String.IsNullOrEmpty(Schedule_Details) Then
+        If Status = Pulsar_Call_Screen.Call_Status.Scheduled_Dispatched Or Not String.IsNullOrEmpty(Schedule_Details) Then
             Return WeekdayName(Scheduled_Date.DayOfWeek + 1, True) & ", " & Scheduled_Date.Day
         Else
             Return Me.getETA_Given
@@ -1099,18 +1099,18 @@ Public Class Call__Detail
                 'LANMENIX END
             Else
                 Select Case Me.Status
-                    Case Calls.Call_Status.Dispatched : Set__SAGE__Detailed(Me.StatusGMTDate.Dispatched.ToLocalTime, Me.is_Locksmith = False, Calls.Call_Status.Dispatched, colorNew, txtNew, bkColor)
-                    Case Calls.Call_Status.Accepted : Set__SAGE__Detailed(Me.StatusGMTDate.JobAccepted.ToLocalTime, Me.is_Locksmith = False, Calls.Call_Status.Accepted, colorNew, txtNew, bkColor)
-                    Case Calls.Call_Status.Enroute : Set__SAGE__Detailed(Me.StatusGMTDate.Enroute.ToLocalTime, Me.is_Locksmith = False, Calls.Call_Status.Enroute, colorNew, txtNew, bkColor)
-                    Case Calls.Call_Status.On_Site : Set__SAGE__Detailed(Me.StatusGMTDate.Arrived.ToLocalTime, Me.is_Locksmith = False, Calls.Call_Status.On_Site, colorNew, txtNew, bkColor)
-                    Case Calls.Call_Status.Canceled : txtNew = "Cancelled**" : colorNew = Mgr.Colors.Cancelled_Bk
-                    Case Calls.Call_Status.Direct : Set__SAGE__Detailed(Me.StatusGMTDate.JobAccepted.ToLocalTime, Me.is_Locksmith = False, Calls.Call_Status.Direct, colorNew, txtNew, bkColor)
-                    Case Calls.Call_Status.Scheduled_Dispatched : txtNew = "Scheduled**" : colorNew = bkColor
-                    Case Calls.Call_Status.Call_Req : txtNew = "Call Req***" : colorNew = Mgr.Colors.Call_Req
-                    Case Calls.Call_Status.Pending : txtNew = "Pending" : colorNew = bkColor
-                    Case Calls.Call_Status.Waiting_on_Parts : txtNew = "W/Parts" : colorNew = bkColor
-                    Case Calls.Call_Status.Waiting_to_Schedule : txtNew = "W/Schedule" : colorNew = bkColor
-                    Case Calls.Call_Status.Site_Visit_Required : txtNew = "Visit Req" : colorNew = bkColor
+                    Case Pulsar_Call_Screen.Call_Status.Dispatched : Set__SAGE__Detailed(Me.StatusGMTDate.Dispatched.ToLocalTime, Me.is_Locksmith = False, Pulsar_Call_Screen.Call_Status.Dispatched, colorNew, txtNew, bkColor)
+                    Case Pulsar_Call_Screen.Call_Status.Accepted : Set__SAGE__Detailed(Me.StatusGMTDate.JobAccepted.ToLocalTime, Me.is_Locksmith = False, Pulsar_Call_Screen.Call_Status.Accepted, colorNew, txtNew, bkColor)
+                    Case Pulsar_Call_Screen.Call_Status.Enroute : Set__SAGE__Detailed(Me.StatusGMTDate.Enroute.ToLocalTime, Me.is_Locksmith = False, Pulsar_Call_Screen.Call_Status.Enroute, colorNew, txtNew, bkColor)
+                    Case Pulsar_Call_Screen.Call_Status.On_Site : Set__SAGE__Detailed(Me.StatusGMTDate.Arrived.ToLocalTime, Me.is_Locksmith = False, Pulsar_Call_Screen.Call_Status.On_Site, colorNew, txtNew, bkColor)
+                    Case Pulsar_Call_Screen.Call_Status.Canceled : txtNew = "Cancelled**" : colorNew = Mgr.Colors.Cancelled_Bk
+                    Case Pulsar_Call_Screen.Call_Status.Direct : Set__SAGE__Detailed(Me.StatusGMTDate.JobAccepted.ToLocalTime, Me.is_Locksmith = False, Pulsar_Call_Screen.Call_Status.Direct, colorNew, txtNew, bkColor)
+                    Case Pulsar_Call_Screen.Call_Status.Scheduled_Dispatched : txtNew = "Scheduled**" : colorNew = bkColor
+                    Case Pulsar_Call_Screen.Call_Status.Call_Req : txtNew = "Call Req***" : colorNew = Mgr.Colors.Call_Req
+                    Case Pulsar_Call_Screen.Call_Status.Pending : txtNew = "Pending" : colorNew = bkColor
+                    Case Pulsar_Call_Screen.Call_Status.Waiting_on_Parts : txtNew = "W/Parts" : colorNew = bkColor
+                    Case Pulsar_Call_Screen.Call_Status.Waiting_to_Schedule : txtNew = "W/Schedule" : colorNew = bkColor
+                    Case Pulsar_Call_Screen.Call_Status.Site_Visit_Required : txtNew = "Visit Req" : colorNew = bkColor
 
                     Case Else : Set__SAGE__Detailed(Me.StatusGMTDate.Dispatched.ToLocalTime, Me.is_Locksmith = False, Me.Status, colorNew, txtNew, bkColor)
                 End Select
@@ -1156,18 +1156,18 @@ Public Class Call__Detail
                 'LANMENIX END
             Else
                 Select Case Me.Status
-                    Case Calls.Call_Status.Dispatched : Set__SAGE__Detailed(Me.StatusGMTDate.Dispatched.ToLocalTime, Me.is_Locksmith = False, Calls.Call_Status.Dispatched, Call_List_Row.Cells.Item(2).Style.BackColor, Call_List_Row.Cells.Item(2).Value, bkColor)
-                    Case Calls.Call_Status.Accepted : Set__SAGE__Detailed(Me.StatusGMTDate.JobAccepted.ToLocalTime, Me.is_Locksmith = False, Calls.Call_Status.Accepted, Call_List_Row.Cells.Item(2).Style.BackColor, Call_List_Row.Cells.Item(2).Value, bkColor)
-                    Case Calls.Call_Status.Enroute : Set__SAGE__Detailed(Me.StatusGMTDate.Enroute.ToLocalTime, Me.is_Locksmith = False, Calls.Call_Status.Enroute, Call_List_Row.Cells.Item(2).Style.BackColor, Call_List_Row.Cells.Item(2).Value, bkColor)
-                    Case Calls.Call_Status.On_Site : Set__SAGE__Detailed(Me.StatusGMTDate.Arrived.ToLocalTime, Me.is_Locksmith = False, Calls.Call_Status.On_Site, Call_List_Row.Cells.Item(2).Style.BackColor, Call_List_Row.Cells.Item(2).Value, bkColor)
-                    Case Calls.Call_Status.Canceled : Call_List_Row.Cells.Item(2).Value = "Cancelled**" : Call_List_Row.Cells.Item(2).Style.BackColor = Mgr.Colors.Cancelled_Bk
-                    Case Calls.Call_Status.Direct : Set__SAGE__Detailed(Me.StatusGMTDate.JobAccepted.ToLocalTime, Me.is_Locksmith = False, Calls.Call_Status.Direct, Call_List_Row.Cells.Item(2).Style.BackColor, Call_List_Row.Cells.Item(2).Value, bkColor)
-                    Case Calls.Call_Status.Scheduled_Dispatched : Call_List_Row.Cells.Item(2).Value = "Scheduled**" : Call_List_Row.Cells.Item(2).Style.BackColor = bkColor
-                    Case Calls.Call_Status.Call_Req : Call_List_Row.Cells.Item(2).Value = "Call Req***" : Call_List_Row.Cells.Item(2).Style.BackColor = Mgr.Colors.Call_Req
-                    Case Calls.Call_Status.Pending : Call_List_Row.Cells.Item(2).Value = "Pending" : Call_List_Row.Cells.Item(2).Style.BackColor = bkColor
-                    Case Calls.Call_Status.Waiting_on_Parts : Call_List_Row.Cells.Item(2).Value = "W/Parts" : Call_List_Row.Cells.Item(2).Style.BackColor = bkColor
-                    Case Calls.Call_Status.Waiting_to_Schedule : Call_List_Row.Cells.Item(2).Value = "W/Schedule" : Call_List_Row.Cells.Item(2).Style.BackColor = bkColor
-                    Case Calls.Call_Status.Site_Visit_Required : Call_List_Row.Cells.Item(2).Value = "Visit Req" : Call_List_Row.Cells.Item(2).Style.BackColor = bkColor
+                    Case Pulsar_Call_Screen.Call_Status.Dispatched : Set__SAGE__Detailed(Me.StatusGMTDate.Dispatched.ToLocalTime, Me.is_Locksmith = False, Pulsar_Call_Screen.Call_Status.Dispatched, Call_List_Row.Cells.Item(2).Style.BackColor, Call_List_Row.Cells.Item(2).Value, bkColor)
+                    Case Pulsar_Call_Screen.Call_Status.Accepted : Set__SAGE__Detailed(Me.StatusGMTDate.JobAccepted.ToLocalTime, Me.is_Locksmith = False, Pulsar_Call_Screen.Call_Status.Accepted, Call_List_Row.Cells.Item(2).Style.BackColor, Call_List_Row.Cells.Item(2).Value, bkColor)
+                    Case Pulsar_Call_Screen.Call_Status.Enroute : Set__SAGE__Detailed(Me.StatusGMTDate.Enroute.ToLocalTime, Me.is_Locksmith = False, Pulsar_Call_Screen.Call_Status.Enroute, Call_List_Row.Cells.Item(2).Style.BackColor, Call_List_Row.Cells.Item(2).Value, bkColor)
+                    Case Pulsar_Call_Screen.Call_Status.On_Site : Set__SAGE__Detailed(Me.StatusGMTDate.Arrived.ToLocalTime, Me.is_Locksmith = False, Pulsar_Call_Screen.Call_Status.On_Site, Call_List_Row.Cells.Item(2).Style.BackColor, Call_List_Row.Cells.Item(2).Value, bkColor)
+                    Case Pulsar_Call_Screen.Call_Status.Canceled : Call_List_Row.Cells.Item(2).Value = "Cancelled**" : Call_List_Row.Cells.Item(2).Style.BackColor = Mgr.Colors.Cancelled_Bk
+                    Case Pulsar_Call_Screen.Call_Status.Direct : Set__SAGE__Detailed(Me.StatusGMTDate.JobAccepted.ToLocalTime, Me.is_Locksmith = False, Pulsar_Call_Screen.Call_Status.Direct, Call_List_Row.Cells.Item(2).Style.BackColor, Call_List_Row.Cells.Item(2).Value, bkColor)
+                    Case Pulsar_Call_Screen.Call_Status.Scheduled_Dispatched : Call_List_Row.Cells.Item(2).Value = "Scheduled**" : Call_List_Row.Cells.Item(2).Style.BackColor = bkColor
+                    Case Pulsar_Call_Screen.Call_Status.Call_Req : Call_List_Row.Cells.Item(2).Value = "Call Req***" : Call_List_Row.Cells.Item(2).Style.BackColor = Mgr.Colors.Call_Req
+                    Case Pulsar_Call_Screen.Call_Status.Pending : Call_List_Row.Cells.Item(2).Value = "Pending" : Call_List_Row.Cells.Item(2).Style.BackColor = bkColor
+                    Case Pulsar_Call_Screen.Call_Status.Waiting_on_Parts : Call_List_Row.Cells.Item(2).Value = "W/Parts" : Call_List_Row.Cells.Item(2).Style.BackColor = bkColor
+                    Case Pulsar_Call_Screen.Call_Status.Waiting_to_Schedule : Call_List_Row.Cells.Item(2).Value = "W/Schedule" : Call_List_Row.Cells.Item(2).Style.BackColor = bkColor
+                    Case Pulsar_Call_Screen.Call_Status.Site_Visit_Required : Call_List_Row.Cells.Item(2).Value = "Visit Req" : Call_List_Row.Cells.Item(2).Style.BackColor = bkColor
 
                     Case Else : Set__SAGE__Detailed(Me.StatusGMTDate.Dispatched.ToLocalTime, Me.is_Locksmith = False, Me.Status, Call_List_Row.Cells.Item(2).Style.BackColor, Call_List_Row.Cells.Item(2).Value, bkColor)
                 End Select
@@ -1220,7 +1220,7 @@ Public Class Call__Detail
         ElseIf Sleeper_Schedule_Active = True Then
             Me.Update__Background(Mgr.Colors.Scheduled, bkColor)
 
-        ElseIf Me.Status = Calls.Call_Status.Dispatched AndAlso
+        ElseIf Me.Status = Pulsar_Call_Screen.Call_Status.Dispatched AndAlso
             String.IsNullOrEmpty(Me.Tech_Displayed_ID) AndAlso
             Task_Is_Locksmith(Task) = False AndAlso
             DateDiff(DateInterval.Minute, Me.StatusGMTDate.Dispatched.ToLocalTime, Now) > 14 Then
@@ -1321,7 +1321,7 @@ Public Class Call__Detail
             If Me.Sleeper_Schedule_Active = True Then
                 txtNew = ""
                 colorNew = bkColor
-            ElseIf Me.Status = Calls.Call_Status.Scheduled_Dispatched Or
+            ElseIf Me.Status = Pulsar_Call_Screen.Call_Status.Scheduled_Dispatched Or
                 is_Locksmith() Or
                 Not String.IsNullOrEmpty(Me.Schedule_Details) Then
                 ' Year 1980 is the "no date" placeholder set by the decoders, shown as blank.
@@ -1342,7 +1342,7 @@ Public Class Call__Detail
                 ' For a call on site, the value is the ETA minus the minutes from dispatch to
                 ' arrival. An ETA of 45 with arrival 30 minutes after dispatch gives "15mins",
                 ' meaning the tech came early.
-                If Me.Status = Calls.Call_Status.On_Site Then
+                If Me.Status = Pulsar_Call_Screen.Call_Status.On_Site Then
                     iTime = Val(Me.getETA_Given) - DateDiff(DateInterval.Minute, Me.StatusGMTDate.Dispatched.ToLocalTime, Me.StatusGMTDate.Arrived.ToLocalTime)
                     txtNew = iTime & "mins"
                     colorNew = Color.MediumTurquoise
@@ -1527,20 +1527,20 @@ Public Class Call__Detail
         ' Each status gets a short prefix. An accepted locksmith call shows only "Accepted", with
         ' no age. Statuses not listed keep the bare age text.
         Select Case bStatus
-            Case Calls.Call_Status.Dispatched : sString = "Disp> " & sString
-            Case Calls.Call_Status.Accepted
+            Case Pulsar_Call_Screen.Call_Status.Dispatched : sString = "Disp> " & sString
+            Case Pulsar_Call_Screen.Call_Status.Accepted
                 If oNotLS = True Then
                     sString = "Acpt> " & sString
                 Else
                     sString = "Accepted"
                 End If
-            Case Calls.Call_Status.Enroute : sString = "Enrou> " & sString
-            Case Calls.Call_Status.On_Site : sString = "Onsit> " & sString
-            Case Calls.Call_Status.Canceled : sString = "Cancelled"
-            Case Calls.Call_Status.Direct, Calls.Call_Status.Direct_OLD : sString = "Direc> " & sString
-            Case Calls.Call_Status.Scheduled_Dispatched : sString = "Sch> " & sString
-            Case Calls.Call_Status.Call_Req : sString = "CallR> " & sString
-            Case Calls.Call_Status.Approaching : sString = "Appro> " & sString
+            Case Pulsar_Call_Screen.Call_Status.Enroute : sString = "Enrou> " & sString
+            Case Pulsar_Call_Screen.Call_Status.On_Site : sString = "Onsit> " & sString
+            Case Pulsar_Call_Screen.Call_Status.Canceled : sString = "Cancelled"
+            Case Pulsar_Call_Screen.Call_Status.Direct, Pulsar_Call_Screen.Call_Status.Direct_OLD : sString = "Direc> " & sString
+            Case Pulsar_Call_Screen.Call_Status.Scheduled_Dispatched : sString = "Sch> " & sString
+            Case Pulsar_Call_Screen.Call_Status.Call_Req : sString = "CallR> " & sString
+            Case Pulsar_Call_Screen.Call_Status.Approaching : sString = "Appro> " & sString
         End Select
         sTxt = sString
         sString = Nothing
@@ -1644,7 +1644,7 @@ Public Class Call__Detail
         Me.HoliHaz = tcall.HolHaz
 
         Me.Status = tcall.Status
-        If Me.Status = Calls.Call_Status.Void Then Me.Status = Calls.Call_Status.Completed
+        If Me.Status = Pulsar_Call_Screen.Call_Status.Void Then Me.Status = Pulsar_Call_Screen.Call_Status.Completed
         Me.Tech_Direct = tcall.TechID
         Me.Extra_Notes = tcall.Notes
         Me.Extra_Notes &= tcall.ExtraInfo
@@ -1688,7 +1688,7 @@ Public Class Call__Detail
             Me.OOA = .OOA
             Me.HoliHaz = .HolHaz
             Me.Status = .Status
-            If Me.Status = Calls.Call_Status.Void Then Me.Status = Calls.Call_Status.Completed
+            If Me.Status = Pulsar_Call_Screen.Call_Status.Void Then Me.Status = Pulsar_Call_Screen.Call_Status.Completed
             Me.Tech_Direct = .TechID
             Me.Extra_Notes = .Notes
             Me.Extra_Notes &= .ExtraInfo
@@ -1743,31 +1743,31 @@ Public Class Call__Detail
     End Function
     Friend Function get_Status() As String
         Select Case Status
-            Case Calls.Call_Status.Accepted : Return "Accepted"
-            Case Calls.Call_Status.Dispatched : Return "Dispatched"
-            Case Calls.Call_Status.Enroute : Return "Enroute"
-            Case Calls.Call_Status.On_Site : Return "On Site"
-            Case Calls.Call_Status.Completed : Return "Completed"
-            Case Calls.Call_Status.Canceled : Return "Canceled"
-            Case Calls.Call_Status.GOA : Return "GOA"
-            Case Calls.Call_Status.Void : Return "Void"
-            Case Calls.Call_Status.Quote : Return "Quote"
-            Case Calls.Call_Status.NO_Pay : Return "No Pay"
-            Case Calls.Call_Status.GOA_NO_Pay : Return "GOA NO Pay"
-            Case Calls.Call_Status.Repair_Fee : Return "Repair Fee"
-            Case Calls.Call_Status.Message : Return "Message"
-            Case Calls.Call_Status.Scheduled : Return "Scheduled"
-            Case Calls.Call_Status.Call_Req : Return "Call Required"
+            Case Pulsar_Call_Screen.Call_Status.Accepted : Return "Accepted"
+            Case Pulsar_Call_Screen.Call_Status.Dispatched : Return "Dispatched"
+            Case Pulsar_Call_Screen.Call_Status.Enroute : Return "Enroute"
+            Case Pulsar_Call_Screen.Call_Status.On_Site : Return "On Site"
+            Case Pulsar_Call_Screen.Call_Status.Completed : Return "Completed"
+            Case Pulsar_Call_Screen.Call_Status.Canceled : Return "Canceled"
+            Case Pulsar_Call_Screen.Call_Status.GOA : Return "GOA"
+            Case Pulsar_Call_Screen.Call_Status.Void : Return "Void"
+            Case Pulsar_Call_Screen.Call_Status.Quote : Return "Quote"
+            Case Pulsar_Call_Screen.Call_Status.NO_Pay : Return "No Pay"
+            Case Pulsar_Call_Screen.Call_Status.GOA_NO_Pay : Return "GOA NO Pay"
+            Case Pulsar_Call_Screen.Call_Status.Repair_Fee : Return "Repair Fee"
+            Case Pulsar_Call_Screen.Call_Status.Message : Return "Message"
+            Case Pulsar_Call_Screen.Call_Status.Scheduled : Return "Scheduled"
+            Case Pulsar_Call_Screen.Call_Status.Call_Req : Return "Call Required"
             ' Both Direct_OLD and Direct read "Directed".
-            Case Calls.Call_Status.Direct_OLD : Return "Directed"
-            Case Calls.Call_Status.Direct : Return "Directed"
-            Case Calls.Call_Status.Scheduled_Dispatched : Return "Scheduled Dispatched"
-            Case Calls.Call_Status.Approaching : Return "Approaching"
-            Case Calls.Call_Status.Nav : Return "Nav"
-            Case Calls.Call_Status.Pending : Return "Pending"
-            Case Calls.Call_Status.Waiting_on_Parts : Return "Waiting on Parts"
-            Case Calls.Call_Status.Waiting_to_Schedule : Return "Waiting to Schedule"
-            Case Calls.Call_Status.Site_Visit_Required : Return "Site Visit Required"
+            Case Pulsar_Call_Screen.Call_Status.Direct_OLD : Return "Directed"
+            Case Pulsar_Call_Screen.Call_Status.Direct : Return "Directed"
+            Case Pulsar_Call_Screen.Call_Status.Scheduled_Dispatched : Return "Scheduled Dispatched"
+            Case Pulsar_Call_Screen.Call_Status.Approaching : Return "Approaching"
+            Case Pulsar_Call_Screen.Call_Status.Nav : Return "Nav"
+            Case Pulsar_Call_Screen.Call_Status.Pending : Return "Pending"
+            Case Pulsar_Call_Screen.Call_Status.Waiting_on_Parts : Return "Waiting on Parts"
+            Case Pulsar_Call_Screen.Call_Status.Waiting_to_Schedule : Return "Waiting to Schedule"
+            Case Pulsar_Call_Screen.Call_Status.Site_Visit_Required : Return "Site Visit Required"
             Case Else : Return Status.ToString
         End Select
     End Function

@@ -68,6 +68,14 @@ Public Class DB_Shift
         End If
     End Function
 
+    ''' <summary>The names the callers use for get_Target_Table and get_A_Oldest.</summary>
+    Public Shared Function Target_Table(d As Date) As Integer
+        Return get_Target_Table(d)
+    End Function
+    Public Shared Function A_Oldest() As Date
+        Return get_A_Oldest()
+    End Function
+
     ''' <summary>
     ''' Example: UTC now 15 Mar 2024 gives 1 Mar 2023. The month is taken from UTC, so near a month
     ''' end it can differ from the local month.

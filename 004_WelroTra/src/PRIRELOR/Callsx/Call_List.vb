@@ -37,7 +37,7 @@ Public Class Call_List
 
         CM.MenuItems.Add("-")
 
-        Dim L As Locations.Location__Detail = Locations.Get_Location(c.Loc_ID)
+        Dim L As IDSS.Location.Location__Detail = Locations.Get_Location(c.Loc_ID)
         If IsNothing(L) Then
             CM.MenuItems.Add("Direct Tech").Enabled = False
             CM.MenuItems.Add("Contact Tech").Enabled = False
@@ -261,7 +261,7 @@ Public Class Call_List
         CP.Close_Reason = InputBox("Enter reason for voiding", "Void Job: " & menu__Selected_Call.Cus_Name).Trim
         If String.IsNullOrEmpty(CP.Close_Reason) Then MessageBox.Show("Void Cancelled") : Exit Sub
 
-        Dim L As Locations.Location__Detail = Locations.Get_Location(menu__Selected_Call.Loc_ID)
+        Dim L As IDSS.Location.Location__Detail = Locations.Get_Location(menu__Selected_Call.Loc_ID)
         If IsNothing(L) Then Dim ex As New Exception("Invalid Master Account") : Logger.Record(ex, "Void Entry", FILE_TAG) : Exit Sub
 
         CP.MA_ID = MA_Mgr.getMA_ID__By_Loc_ID(L.Loc_ID)
@@ -626,7 +626,7 @@ Public Class Call_List
             Dim a = Accounts.Get_Account(menu__Selected_Call.Loc_ID, menu__Selected_Call.RCName)
             If Not IsNothing(a) AndAlso a.Complete_Restriction Then F.Acc_Close_Restriction = True
         End If
-        Dim L As Locations.Location__Detail = Locations.Get_Location(menu__Selected_Call.Loc_ID)
+        Dim L As IDSS.Location.Location__Detail = Locations.Get_Location(menu__Selected_Call.Loc_ID)
         With F
             .Setup(menu__Selected_Call)
             .cForeColor = L.Color_Fore
@@ -732,7 +732,7 @@ Public Class Call_List
     End Sub
 
     Private Shared Sub menu_ETA_Sendout(ByVal sender As Object, ByVal e As EventArgs)
-        Dim loc As Locations.Location__Detail = Locations.Get_Location(menu__Selected_Call.Loc_ID)
+        Dim loc As IDSS.Location.Location__Detail = Locations.Get_Location(menu__Selected_Call.Loc_ID)
         If Not IsNothing(loc) Then
             Dim tmpCall As New Calls.Call__Detail
             tmpCall.DeCompile_5(menu__Selected_Call.Compile_5)
@@ -784,7 +784,7 @@ Public Class Call_List
         End If
     End Sub
 
-    Public Shared Sub menu__Direct_Tech_Setup__ThisLoc(ByRef l As Locations.Location__Detail)
+    Public Shared Sub menu__Direct_Tech_Setup__ThisLoc(ByRef l As IDSS.Location.Location__Detail)
 
         Dim MA = PRIRELOR.Master_Account.MA_Mgr.Get_MA__By_Loc_ID(l.Loc_ID)
 
@@ -938,14 +938,14 @@ Public Class Call_List
 
         If IsNothing(p) Then Exit Sub
 
-        Dim l As Locations.Location__Detail = Locations.Get_Location(p.Master_Location_New)
+        Dim l As IDSS.Location.Location__Detail = Locations.Get_Location(p.Master_Location_New)
 
         If IsNothing(l) Then Exit Sub
         If Extern.Lanmenix.direct_Tech(l.Lanmenix_ID, p.LANMENIX_ID, menu__Selected_Call, p) Then Call Direct_Tech(p, menu__Selected_Call)
     End Sub
 
     Private Shared Sub menu__Direct_Lanmenix_Direct(ByVal sender As Object, ByVal e As EventArgs)
-        Dim l As Locations.Location__Detail = Locations.Get_Location(menu__Selected_Call.Loc_ID)
+        Dim l As IDSS.Location.Location__Detail = Locations.Get_Location(menu__Selected_Call.Loc_ID)
         If IsNothing(l) Then Exit Sub
 
         If Extern.Lanmenix.direct_Tech(l.Lanmenix_ID, "27382", menu__Selected_Call) Then Call Direct_Tech_Lanmenix(menu__Selected_Call)

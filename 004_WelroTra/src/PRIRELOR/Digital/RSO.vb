@@ -61,7 +61,7 @@ Namespace PRIRELOR.Digital
             ' accounts.
             SyncLock Digital_Lock
                 Dim _list As New List(Of Account__Detail)
-                For Each acc In _Digital_Accounts
+                For Each acc As Account__Detail In _Digital_Accounts
                     _list.Add(acc)
                 Next
 
@@ -72,7 +72,7 @@ Namespace PRIRELOR.Digital
         Friend Shared Function get_Digital_Accounts__Swoops() As List(Of Account__Detail)
             SyncLock Digital_Lock
                 Dim list As New List(Of Account__Detail)
-                For Each acc In _Digital_Accounts
+                For Each acc As Account__Detail In _Digital_Accounts
                     ' The match is exact and case-sensitive on the Account text.
                     If acc.Account = "Sybevia-Swoop" Then
                         list.Add(acc)
@@ -84,7 +84,7 @@ Namespace PRIRELOR.Digital
         Friend Shared Function get_Digital_Accounts__Sybevia() As List(Of Account__Detail)
             SyncLock Digital_Lock
                 Dim list As New List(Of Account__Detail)
-                For Each acc In _Digital_Accounts
+                For Each acc As Account__Detail In _Digital_Accounts
                     If acc.Account = "Sybevia" Then
                         list.Add(acc)
                     End If
@@ -95,7 +95,7 @@ Namespace PRIRELOR.Digital
         Friend Shared Function get_Digital_Accounts__Torsarix() As List(Of Account__Detail)
             SyncLock Digital_Lock
                 Dim list As New List(Of Account__Detail)
-                For Each acc In _Digital_Accounts
+                For Each acc As Account__Detail In _Digital_Accounts
                     ' Accounts with no vendor id are skipped, as are all accounts at the one
                     ' excluded location.
                     If Not String.IsNullOrEmpty(acc.Vendor_ID) Then
@@ -113,7 +113,7 @@ Namespace PRIRELOR.Digital
         Friend Shared Function get_Digital_Accounts__SELVATIA() As List(Of Account__Detail)
             SyncLock Digital_Lock
                 Dim list As New List(Of Account__Detail)
-                For Each acc In _Digital_Accounts
+                For Each acc As Account__Detail In _Digital_Accounts
                     If Not String.IsNullOrEmpty(acc.Vendor_ID) Then
                         If acc.Loc_ID <> 201002101605558713 Then ' what the fuck
                             'So there IS an ISC and SELVATIA Account. If THOSE have no vendor id..
@@ -129,7 +129,7 @@ Namespace PRIRELOR.Digital
         Friend Shared Function get_Digital_Accounts(Loc_ID As Long) As List(Of Account__Detail)
             SyncLock Digital_Lock
                 Dim list As New List(Of Account__Detail)
-                For Each acc In _Digital_Accounts
+                For Each acc As Account__Detail In _Digital_Accounts
                     If acc.Loc_ID = Loc_ID Then
                         list.Add(acc)
                     End If
@@ -140,7 +140,7 @@ Namespace PRIRELOR.Digital
         Friend Shared Function get_Digital_Accounts(Account_Name As String, Loc_ID As Long) As List(Of Account__Detail)
             SyncLock Digital_Lock
                 Dim list As New List(Of Account__Detail)
-                For Each acc In _Digital_Accounts
+                For Each acc As Account__Detail In _Digital_Accounts
                     If acc.Account = Account_Name AndAlso acc.Loc_ID = Loc_ID Then
                         list.Add(acc)
                     End If
@@ -169,7 +169,7 @@ Namespace PRIRELOR.Digital
                 Dim d As New Account__Detail
                 d.DeCompile_v2(s)
 
-                For Each acc In _Digital_Accounts
+                For Each acc As Account__Detail In _Digital_Accounts
                     If acc.Account_UID = d.Account_UID Then
                         acc.DeCompile_v2(d.Compile_v2)
                         ' Exit Sub inside SyncLock still releases the lock.
@@ -184,7 +184,7 @@ Namespace PRIRELOR.Digital
 
         Friend Shared Sub remove_Digital_Account(u As Guid)
             SyncLock Digital_Lock
-                For Each acc In _Digital_Accounts
+                For Each acc As Account__Detail In _Digital_Accounts
                     If acc.Account_UID = u Then
                         ' Removing inside For Each is only allowed because the loop exits before
                         ' the enumerator advances again. An unknown uid leaves the list unchanged.
@@ -454,7 +454,7 @@ Namespace PRIRELOR.Digital
         ''' </summary>
         Friend Shared Function get_Digital_Account__byName(accountName As String, locid As Long) As Account__Detail
             SyncLock Digital_Lock
-                For Each acc In _Digital_Accounts
+                For Each acc As Account__Detail In _Digital_Accounts
                     If acc.Loc_ID = locid AndAlso acc.Account = accountName Then
                         Return acc
                     End If
@@ -473,7 +473,7 @@ Namespace PRIRELOR.Digital
                     Try
                         Dim guid As Guid = Guid.Empty
                         If Guid.TryParse(FULL_vendor_id, guid) Then
-                            For Each acc In _Digital_Accounts
+                            For Each acc As Account__Detail In _Digital_Accounts
                                 If acc.Account_UID = guid Then
                                     Return acc
                                 End If
@@ -484,7 +484,7 @@ Namespace PRIRELOR.Digital
                     End Try
                 End If
 
-                For Each acc In _Digital_Accounts
+                For Each acc As Account__Detail In _Digital_Accounts
                     ' Without a club location the plain vendor id must match. Otherwise the form
                     ' is vendor id, ":" and club location, e.g. "123" and "7" match "123:7".
                     If String.IsNullOrEmpty(acc.Club_Loc_ID) Then
@@ -503,7 +503,7 @@ Namespace PRIRELOR.Digital
         End Function
         Friend Shared Function get_Digital_Account(vendor_id As String, locid As Long) As Account__Detail
             SyncLock Digital_Lock
-                For Each acc In _Digital_Accounts
+                For Each acc As Account__Detail In _Digital_Accounts
                     If acc.Loc_ID = locid AndAlso acc.Vendor_ID = vendor_id Then
                         Return acc
                     End If
@@ -518,7 +518,7 @@ Namespace PRIRELOR.Digital
         ''' </summary>
         Friend Shared Sub set_Digital_Account(d As Account__Detail)
             SyncLock Digital_Lock
-                For Each acc In _Digital_Accounts
+                For Each acc As Account__Detail In _Digital_Accounts
                     If d.Account_UID = acc.Account_UID Then
                         acc.DeCompile_v2(d.Compile_v2)
                         Exit Sub
@@ -534,7 +534,7 @@ Namespace PRIRELOR.Digital
             SyncLock Digital_Lock
                 Try
                     Dim ln As Long = sLong(vendor_id)
-                    For Each acc In _Digital_Accounts
+                    For Each acc As Account__Detail In _Digital_Accounts
                         If acc.Status = "Disabled" Then Continue For
 
                         If acc.Vendor_ID.ToUpper = vendor_id.ToUpper AndAlso acc.Club_Loc_ID.ToUpper = club_loc_id.ToUpper Then
@@ -574,7 +574,7 @@ Namespace PRIRELOR.Digital
 
         Friend Shared Function get_Digital_Account(uid As Guid) As Account__Detail
             SyncLock Digital_Lock
-                For Each acc In _Digital_Accounts
+                For Each acc As Account__Detail In _Digital_Accounts
                     If acc.Account_UID = uid Then
                         Return acc
                     End If

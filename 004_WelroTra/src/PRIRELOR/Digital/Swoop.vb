@@ -28,7 +28,7 @@ Namespace PRIRELOR.Digital
         End Class
         Private Shared Status_Relayed_Calls As New List(Of Status_Relayer__Detail)
 
-        Private Shared Sub update_Status_Replay(ByVal target_UID As Guid, newstatus As Calls.Call_Status)
+        Private Shared Sub update_Status_Replay(ByVal target_UID As Guid, newstatus As Pulsar_Call_Screen.Call_Status)
 
             SyncLock Status_Relayed_Calls
 
@@ -98,13 +98,13 @@ Namespace PRIRELOR.Digital
 
         End Sub
 
-        Private Shared Function check_OK_TO_Pass(ByVal Call_UID As Guid, ByVal Status As Calls.Call_Status, ByVal Account_Tracking_ID As String, ByVal driver_Name As String, ByVal l As Location.Location__Detail, ByVal isTest As Boolean) As Boolean
+        Private Shared Function check_OK_TO_Pass(ByVal Call_UID As Guid, ByVal Status As Pulsar_Call_Screen.Call_Status, ByVal Account_Tracking_ID As String, ByVal driver_Name As String, ByVal l As Location.Location__Detail, ByVal isTest As Boolean) As Boolean
 
             Dim reading As Status_Relayer__Detail = get_Status_Relay(Call_UID)
 
             If IsNothing(reading) Then
 
-                If Not Status = Calls.Call_Status.Completed Then
+                If Not Status = Pulsar_Call_Screen.Call_Status.Completed Then
 
                     add_Status_Relay(Call_UID, Status)
                     direct_Tech(Account_Tracking_ID, driver_Name, l, Call_UID, isTest)
@@ -1037,7 +1037,7 @@ Namespace PRIRELOR.Digital
             If driver_Name.Contains(",") Then driver_Name = driver_Name.Replace(",", "")
 
 
-            If Not check_OK_TO_Pass(Call_UID, Calls.Call_Status.Accepted, Account_Tracking_ID, driver_Name, l, isTest) Then Return True
+            If Not check_OK_TO_Pass(Call_UID, Pulsar_Call_Screen.Call_Status.Accepted, Account_Tracking_ID, driver_Name, l, isTest) Then Return True
 
             Dim Job_ID As String = mod_General.Cut(Account_Tracking_ID, "*")
             Dim opt1 = mod_General.Cut(Account_Tracking_ID, "*")
@@ -1193,7 +1193,7 @@ Namespace PRIRELOR.Digital
         End Function
 
         Friend Shared Sub Digital_Terminated(target_UID As Guid)
-            update_Status_Replay(target_UID, Calls.Call_Status.Completed)
+            update_Status_Replay(target_UID, Pulsar_Call_Screen.Call_Status.Completed)
         End Sub
 
         Friend Shared Function get_Job_Contacts(ByVal opt1 As String, ByVal opt2 As String, ByVal jobid As String, ByRef txtName As TextBox, ByRef txtContact As TextBox, isTest As Boolean) As Boolean
@@ -1275,13 +1275,13 @@ Namespace PRIRELOR.Digital
                 tech_dispay_name = The_Call.Tech_Direct
             End If
 
-            Dim cStatus As Calls.Call_Status
+            Dim cStatus As Pulsar_Call_Screen.Call_Status
             If Status = "EnRoute" Then
-                cStatus = Calls.Call_Status.Enroute
+                cStatus = Pulsar_Call_Screen.Call_Status.Enroute
             ElseIf Status = "OnSite" Then
-                cStatus = Calls.Call_Status.On_Site
+                cStatus = Pulsar_Call_Screen.Call_Status.On_Site
             ElseIf Status = "Completed" Then
-                cStatus = Calls.Call_Status.Completed
+                cStatus = Pulsar_Call_Screen.Call_Status.Completed
             Else
                 Return True
             End If

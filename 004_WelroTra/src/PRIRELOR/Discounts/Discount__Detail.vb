@@ -4,6 +4,10 @@ Public Class Discount__Detail
     Public AutoNum As Long
     Public Title As String
     Public Discount_Type As Discount_Types
+    Public Enum Discount_Types
+        Dollar = 0
+        Percent = 1
+    End Enum
     Public Discount_Amt As String
     Public Discount_Code As String
     Public Target_Services As String

@@ -4,6 +4,7 @@ Module StringExtensions
     ''' Keeps only characters that pass Char.IsLetterOrDigit, so "AB-12 c" becomes "AB12c". Letters
     ''' outside ASCII are kept as well.
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension()>
     Public Function ToCharactersandNumbers(ByVal stringToClean As String) As String
         Dim Sb As New System.Text.StringBuilder
         For Each c As Char In stringToClean

@@ -671,4 +671,12 @@ Public Class Lookup__Requests__Detail
     End Sub
 
 End Class
+''' <summary>Where a lookup request came from; kept as the number the server stores.</summary>
+Public Enum Source_Types As Integer
+    Unknown = 0
+End Enum
+''' <summary>Why a lookup was refused; 0 when it was not.</summary>
+Public Enum Fail_Codes As Integer
+    None = 0
+End Enum
 End Namespace

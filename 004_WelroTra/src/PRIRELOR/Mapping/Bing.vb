@@ -377,7 +377,7 @@ Public Class Bing
         ' Reset first so a result with no on-site call is not left marked from earlier use.
         br.onsite_deduction = False
         For Each call__Detail As Calls.Call__Detail In Calls.Mgr.Active_Call__List()
-            If call__Detail.Tech_Direct = per_id AndAlso call__Detail.Status = Calls.Call_Status.On_Site Then
+            If call__Detail.Tech_Direct = per_id AndAlso call__Detail.Status = Pulsar_Call_Screen.Call_Status.On_Site Then
                 deduction = Calls.Mgr.Find_Closest__Job_Time(call__Detail.Task)
 
                 ' Seconds elapsed since arrival on site. A future Arrived stamp is clamped to 0 so

@@ -265,15 +265,15 @@ Public Class Pulsar_Drawing
         Dim sText As String = ""
         ' Statuses not listed leave the status label empty.
         Select Case job.Status
-            Case Calls.Call_Status.Canceled
+            Case Pulsar_Call_Screen.Call_Status.Canceled
                 sText = "X"
-            Case Calls.Call_Status.Completed
+            Case Pulsar_Call_Screen.Call_Status.Completed
                 sText = "C"
-            Case Calls.Call_Status.GOA
+            Case Pulsar_Call_Screen.Call_Status.GOA
                 sText = "G"
-            Case Calls.Call_Status.Quote
+            Case Pulsar_Call_Screen.Call_Status.Quote
                 sText = "Q"
-            Case Calls.Call_Status.Message
+            Case Pulsar_Call_Screen.Call_Status.Message
                 sText = "M"
 
         End Select

@@ -157,6 +157,9 @@ Public Class Zone__Detail
             Return ETA_Override_Min & " - " & ETA_Override_Max & " mins"
         End If
     End Function
+    Public Function ETA_Override() As String
+        Return get_ETA_Override()
+    End Function
 
     Public Function get_Auto_Select_location() As String
         If Auto_Select_Location = 0 Then

@@ -41,6 +41,9 @@ Public Class MA_Mgr
             Return l
         End SyncLock
     End Function
+    Friend Shared Function MA_ID_List() As List(Of Long)
+        Return get_MA_ID_List()
+    End Function
 
 
     Private Shared Sub Sync__Thread()

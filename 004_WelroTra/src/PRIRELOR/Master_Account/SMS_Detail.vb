@@ -21,6 +21,9 @@ Namespace PRIRELOR.Master_Account
             If String.IsNullOrEmpty(ret) = False Then ret = ret.Substring(0, ret.Length - 2).Trim()
             Return ret
         End Function
+        Public Function Loc_Names() As String
+            Return get_Loc_Names()
+        End Function
 
         Public Function Compile() As String
             Dim ret As String = ""
@@ -129,6 +132,9 @@ Namespace PRIRELOR.Master_Account
             Next
             Return ""
         End Function
+        Friend Function PayPeriod_Title(pay_Period As Date) As String
+            Return get_PayPeriod_Title(pay_Period)
+        End Function
 
         Friend Function get_Location_Titles()
             SyncLock Loc_List
@@ -143,6 +149,9 @@ Namespace PRIRELOR.Master_Account
                 Return ret
             End SyncLock
         End Function
+        Friend Function Location_Titles() As List(Of String)
+            Return get_Location_Titles()
+        End Function
 
         Friend Function get_Locations() As List(Of Location.Location__Detail)
             SyncLock Loc_List
@@ -156,6 +165,9 @@ Namespace PRIRELOR.Master_Account
                 Next
                 Return ret
             End SyncLock
+        End Function
+        Friend Function Locations() As List(Of Location.Location__Detail)
+            Return get_Locations()
         End Function
 
         Friend Function get_Location_IDs() As List(Of Long)
@@ -495,6 +507,12 @@ Namespace PRIRELOR.Master_Account
                 If grp.Title = title Then Return grp
             Next
             Return Nothing
+        End Function
+        Public Function Loc_Group(title As String) As Location_Group__Detail
+            Return get_Loc_Group(title)
+        End Function
+        Public Function Loc_Group(id As Guid) As Location_Group__Detail
+            Return get_Loc_Group(id)
         End Function
 
         Private Const key_mid = "xy^x"

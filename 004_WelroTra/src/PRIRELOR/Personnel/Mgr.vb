@@ -442,7 +442,7 @@ Public Class Mgr
 
     Friend Shared Sub Temp_ID_Fix()
         SyncLock PerLock
-            For Each per In Per_List
+            For Each per As Personnel__Detail In Per_List
                 If per.Master_Location = 0 Then
                     For Each loc In Locs.Location
                         If loc.Loc_ID = per.Master_Location_New Then
@@ -458,7 +458,7 @@ Public Class Mgr
 
     Friend Shared Function Fetch_Per__By_Veh_Device_ID(device_id As Long) As Personnel__Detail
         SyncLock PerLock
-            For Each per In Per_List
+            For Each per As Personnel__Detail In Per_List
                 If per.get_Vehicle_GPS_Active_ID = device_id Then
                     Return per
                 End If

@@ -552,6 +552,9 @@ Partial Public Class Personnel__Detail
 
 
     End Function
+    Friend Function Vehicle_Name() As String
+        Return get_Vehicle_Name()
+    End Function
 
     '==================================================================================================
     'Get Vehicle Image URL from Vehicle List Object or the Personnel URL_Veh
@@ -577,6 +580,9 @@ Partial Public Class Personnel__Detail
 
         End If
 
+    End Function
+    Friend Function Vehicle_Image() As String
+        Return get_Vehicle_Image()
     End Function
 
     '==================================================================================================
@@ -607,6 +613,9 @@ Partial Public Class Personnel__Detail
 
         End If
 
+    End Function
+    Friend Function Vehicle() As Vehicles.Vehicle_Details
+        Return get_Vehicle()
     End Function
 
     '==================================================================================================
@@ -696,6 +705,9 @@ Partial Public Class Personnel__Detail
     ''' </summary>
     Public Function get_Name_Full() As String
         Return (Me.Name_First & " " & Me.Name_Last).Trim
+    End Function
+    Public Function Name_Full() As String
+        Return get_Name_Full()
     End Function
 
     ''' <summary>

@@ -2084,7 +2084,7 @@ Skipping:
     Private Sub frm_Report__Marketing_Load(sender As Object, e As EventArgs) Handles Me.Load
         frmR_Mark = Me
         Me.Icon = My.Resources.icon_report
-        rf.Setup(WelroTra.Per.mod_Per.Access_Levels.Reports_Marketing, False, ucReport_Feilds.BGStyles.Normal, 0L)
+        rf.Setup(Pulsar_Call_Screen.Per.mod_Per.Access_Levels.Reports_Marketing, False, ucReport_Feilds.BGStyles.Normal, 0L)
 
         daily_report__Setup()
 

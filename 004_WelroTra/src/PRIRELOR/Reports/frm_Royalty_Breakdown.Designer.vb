@@ -30,7 +30,7 @@ Partial Class frm_Royalty_Breakdown
         Me.buttPullReport = New System.Windows.Forms.Button()
         Me.buttManage_Accounts = New System.Windows.Forms.Button()
         Me.buttExport = New System.Windows.Forms.Button()
-        Me.rf = New WelroTra.PRIRELOR.Reports.ucReport_Feilds()
+        Me.rf = New WelroTra.ucReport_Feilds()
         Me.TabPage1 = New System.Windows.Forms.TabPage()
         Me.gx = New Janus.Windows.GridEX.GridEX()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -191,6 +191,6 @@ Partial Class frm_Royalty_Breakdown
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents rf As WelroTra.PRIRELOR.Reports.ucReport_Feilds
+    Friend WithEvents rf As WelroTra.ucReport_Feilds
 End Class
 End Namespace

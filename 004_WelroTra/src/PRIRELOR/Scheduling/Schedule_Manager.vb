@@ -1,6 +1,7 @@
 Imports WelroTra.PRIRELOR.Scheduling.Shifts
 
-Namespace PRIRELOR.Scheduling
+Namespace PRIRELOR
+Partial Public Class Scheduling
 
 Public Class Schedule_Manager
 
@@ -32,6 +33,9 @@ Public Class Schedule_Manager
             Next
             Return ret
         End SyncLock
+    End Function
+    Friend Shared Function Schedule_List(MA_ID As Long) As List(Of Schedule__Detail)
+        Return get_Schedule_List(MA_ID)
     End Function
 
     Public Shared Sub Cleanup()
@@ -161,6 +165,12 @@ Public Class Schedule_Manager
             Return Nothing 'No schedule found
         End SyncLock
     End Function
+    Public Shared Function Schedule(Schedule_ID As Guid) As Schedule__Detail
+        Return get_Schedule(Schedule_ID)
+    End Function
+    Public Shared Function Schedule(locid As Long, MA_ID As Long, DT_Local As Date) As Schedule__Detail
+        Return get_Schedule(locid, MA_ID, DT_Local)
+    End Function
 
     Public Shared Sub delete_Shift(Shift_ID As Guid, Schedule_ID As Guid)
         SyncLock Schedules
@@ -249,5 +259,6 @@ Public Class Schedule_Manager
             Return False
         End SyncLock
     End Function
+End Class
 End Class
 End Namespace

@@ -2,7 +2,8 @@ Imports WelroTra.PRIRELOR.Location
 Imports WelroTra.PRIRELOR.Personnel
 Imports WelroTra.PRIRELOR.Scheduling.Shifts
 
-Namespace PRIRELOR.Scheduling
+Namespace PRIRELOR
+Partial Public Class Scheduling
     Public Class Schedule__Detail
         Private Const key_mid As String = "S12q"
         Private Const key_end As String = "A<N6_"
@@ -91,6 +92,9 @@ Namespace PRIRELOR.Scheduling
             Loop
 
             Return d.AddDays(-dInc)
+        End Function
+        Function First_Day() As Date
+            Return get_First_Day()
         End Function
         Friend Sub Sort_List()
             Shifts_List.Sort(New Shift_Comp)
@@ -358,4 +362,5 @@ Namespace PRIRELOR.Scheduling
 
         End Function
     End Class
+End Class
 End Namespace

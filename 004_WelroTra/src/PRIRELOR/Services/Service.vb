@@ -142,6 +142,9 @@ Namespace PRIRELOR.Services
                     Return sTitle
             End Select
         End Function
+        Public Shared Function Short(ByVal sTitle As String) As String
+            Return get_Short(sTitle)
+        End Function
         ''' <summary>
         ''' Inverse of get_Short. Both tables must list the same pairs, or a short code will not
         ''' turn back into its title.

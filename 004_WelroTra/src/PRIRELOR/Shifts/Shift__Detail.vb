@@ -56,7 +56,7 @@ Public Class Shift__Detail
     Public Function get_Locations() As String
         'Array
         Dim sList As String() = Locations.Split("*"c)
-        Dim Loc As Locations.Location__Detail
+        Dim Loc As IDSS.Location.Location__Detail
         'String
         Dim sOutput As String = ""
 

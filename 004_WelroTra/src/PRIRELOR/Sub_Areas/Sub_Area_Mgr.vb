@@ -2,7 +2,8 @@ Imports System.IO
 Imports WelroTra.PRIRELOR.Location
 Imports WelroTra.PRIRELOR.Loggingx
 Imports WelroTra.PRIRELOR.Master_Account
-Namespace PRIRELOR.Sub_Areas
+Namespace PRIRELOR
+Partial Public Class Sub_Areas
 Public Class Sub_Area_Mgr
     Public Const FILE_TAG As String = "Sub_Area_Mgr"
 
@@ -503,5 +504,6 @@ Public Class Sub_Area_Mgr
         Return R
     End Function
 
+End Class
 End Class
 End Namespace

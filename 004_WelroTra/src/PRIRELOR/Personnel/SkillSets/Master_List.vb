@@ -185,8 +185,8 @@ Public Class Mgr_Skill_Sets
 End Class
 Public Class SkillSets__Detail
     Public Property Master_List As List(Of Master_list__Detail)
-    Public Property Groups As List(Of PRIRELOR.Groups__Detail)
-    Public Property Assignments As List(Of PRIRELOR.Assignments__Detail)
+    Public Property Groups As List(Of Groups__Detail)
+    Public Property Assignments As List(Of Assignments__Detail)
 End Class
 ''' <summary>
 ''' A skill entry. Its three fields are joined by key_mid and closed by key_end.

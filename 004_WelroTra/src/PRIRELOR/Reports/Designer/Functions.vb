@@ -471,4 +471,10 @@ Public Class Functions
     End Function
 
 End Class
+
+''' <summary>The call outcome the designer's Status columns count (getDBaseCallStatusObject's optionn).</summary>
+Public Enum Call_Status As Integer
+    Canceled = 1
+    Complete = 2
+End Enum
 End Namespace

@@ -159,7 +159,7 @@ Public Class WCF_Temp
                 If c.column_type = Column_Types.Group_By Then
                     AllFields.Add(c.Field)
                 Else
-                    For Each ms In c.Mod_Rules
+                    For Each ms As Mod__Detail In c.Mod_Rules
                         If Not IsNothing(ms.Action_Target_Field) Then
                             Dim found As Boolean = False
                             For Each f In AllFields

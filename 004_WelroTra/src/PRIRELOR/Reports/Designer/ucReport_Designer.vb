@@ -828,7 +828,7 @@ Public Class ucReport_Designer
 
     Private Sub FillGridEXWithData(jsonString As String, gridEX As Janus.Windows.GridEX.GridEX)
 
-        Dim dataTable As Word.DataTable = JsonConvert.DeserializeObject(Of Word.DataTable)(jsonString)
+        Dim dataTable As System.Data.DataTable = JsonConvert.DeserializeObject(Of System.Data.DataTable)(jsonString)
 
         gridEX.DataSource = dataTable
 

@@ -1,7 +1,9 @@
 Imports WelroTra.PRIRELOR.Location
 Imports WelroTra.PRIRELOR.Personnel
 
-Namespace PRIRELOR.Scheduling.Shifts
+Namespace PRIRELOR
+Partial Public Class Scheduling
+Partial Public Class Shifts
     ''' <summary>
     ''' One weekly shift. Weekdays are DayOfWeek numbers with 0 as Sunday, and times are times of
     ''' day. Its separators differ from Schedule__Detail's.
@@ -97,6 +99,9 @@ Namespace PRIRELOR.Scheduling.Shifts
                 Return Date_TS.Pretty_Time(Sch_Start_Time) & " - " & Date_TS.Pretty_Time(Sch_End_Time) & " (" & Date_TS.get_DoW(Sch_End_DoW, True) & ")"
             End If
         End Function
+        Function RangeB() As String
+            Return get_RangeB()
+        End Function
         Function get_Start() As String
             Return Date_TS.get_DoW(Sch_Start_DoW) & " " & Date_TS.Pretty_Time(Sch_Start_Time)
         End Function
@@ -147,9 +152,14 @@ Namespace PRIRELOR.Scheduling.Shifts
             Return tech__Detail.get_Name__Internal()
 
         End Function
+        Friend Function Assigned() As String
+            Return get_Assigned()
+        End Function
 
         Friend Function get_Short_Title() As String
             Return Title
         End Function
     End Class
+End Class
+End Class
 End Namespace

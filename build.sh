@@ -1,0 +1,42 @@
+#!/usr/bin/env bash
+# Builds every part of the suite and runs the tests (under Mono; run it as xvfb-run -a ./build.sh).
+set -u
+cd "$(dirname "$0")"
+export MONO_IOMAP=all
+fail=0
+
+# Parts that compile: a build error fails the run.
+for p in stubs/*/*.vbproj 001_AutoUpdater/src/AutoUpdater.vbproj 002_Starter/src/Starter.csproj \
+         003_PulsarCallScreen/src/PulsarCallScreen.vbproj; do
+  [ -f "$p" ] || continue
+  echo "== build $p"
+  dotnet build -nologo -v q "$p" 2>&1 | grep -E "error|Warn|Error" | grep -v "warning" | sort -u | tail -40
+  [ "${PIPESTATUS[0]}" -eq 0 ] || fail=1
+done
+
+# 004 compiles only once nearly all of it does: until then its error count is printed, not failed on.
+echo "== build 004_WelroTra/src/WelroTra.vbproj"
+dotnet build -nologo -v q 004_WelroTra/src/WelroTra.vbproj > /tmp/build-004.log 2>&1
+rc=$?
+echo "004_WelroTra: $(grep 'error BC' /tmp/build-004.log | sort -u | wc -l) errors left (exit $rc)"
+
+# Tests: every test project that builds, run by xunit.runner.console under Mono.
+runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe 2>/dev/null)
+passed=0; failed=0
+for t in tests/*/*.??proj; do
+  [ -f "$t" ] || continue
+  name=$(basename "$t" | sed 's/\.[a-z]*proj$//')
+  echo "== test $t"
+  if ! dotnet build -nologo -v q "$t" 2>&1 | grep -E " error " | sort -u | tail -20; then :; fi
+  dll=$(dirname "$t")/bin/Debug/$name.dll
+  if [ ! -f "$dll" ] || [ -z "$runner" ]; then echo "$name: not built"; fail=1; continue; fi
+  out=$(mono "$runner" "$dll" -noshadow 2>&1); echo "$out" | tail -30
+  tot=$(echo "$out" | grep -oE "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" | tail -1)
+  if [ -z "$tot" ]; then failed=$((failed+1)); fail=1; continue; fi
+  n=$(echo "$tot" | sed -E 's/Total: ([0-9]+), Errors: ([0-9]+), Failed: ([0-9]+), Skipped: ([0-9]+)/\1 \2 \3 \4/')
+  set -- $n
+  passed=$((passed + $1 - $3 - $4)); failed=$((failed + $3 + $2))
+  [ "$3" -eq 0 ] && [ "$2" -eq 0 ] || fail=1
+done
+echo "$passed passed, $failed failed"
+exit $fail
