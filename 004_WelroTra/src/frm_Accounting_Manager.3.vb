@@ -202,7 +202,7 @@ Partial Public Class frm_Accounting_Manager
             ' locations.
             lvLocations.Items.Add("*ALL*").SubItems.Add("0")
 
-            For Each iLoc As Location.Location__Detail In Location.Locations.Loc_List()
+            For Each iLoc As Location.Location__Detail In PRIRELOR.Location.Locations.Loc_List()
                 If Selected_MA.Loc_List.Contains(iLoc.Loc_ID) = True Then
                     If Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Accounting_Manager, iLoc) = True Then
                         lvLocations.Items.Add(iLoc.Loc_Name__Full).SubItems.Add(iLoc.Loc_ID)
@@ -263,7 +263,7 @@ Partial Public Class frm_Accounting_Manager
         If lvLocations.Items(0).Checked = False Then
             For A = 0 To lvLocations.CheckedItems.Count - 1
                 Dim OL As Long = sLong(lvLocations.CheckedItems(A).SubItems(1).Text)
-                Lo = Location.Locations.Get_Location(OL)
+                Lo = PRIRELOR.Location.Locations.Get_Location(OL)
 
                 If IsNothing(Lo) = False Then
                     iCount += 1
@@ -275,7 +275,7 @@ Partial Public Class frm_Accounting_Manager
         Else
             ' With "*ALL*" checked, every location the user has Accounting_Manager access to is
             ' counted, without the master-account filter used in Refresh_Locations.
-            For Each iLo As Location.Location__Detail In Location.Locations.Loc_List()
+            For Each iLo As Location.Location__Detail In PRIRELOR.Location.Locations.Loc_List()
                 If Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Accounting_Manager, iLo) = True Then
                     iCount += 1
                     ret &= iLo.Loc_Name & "<"

@@ -503,7 +503,7 @@ Partial Public Class frm_Accounting_Manager
         pbProgress.Value = 0
         ' DateDiff by day counts date boundaries, so the time on dtpTo does not matter. Seven
         ' calendar days give a maximum of 7.
-        pbProgress.Maximum = DateDiff(DateInterval.Day, dtpFrom.Value.Date & " 00:00:00", dtpTo.Value) + 1
+        pbProgress.Maximum = DateDiff(DateInterval.Day, CDate(dtpFrom.Value.Date & " 00:00:00"), dtpTo.Value) + 1
         pbProgress.Visible = True
 
         Dim Pull_1 As New Threading.Thread(AddressOf Pull_Calls_Weekly_Thread)

@@ -4,10 +4,10 @@ Public Class frm_Accounting_payment
     Private Sel_Per As Integer, Sel_Tax As Double
     Private Tax_Used, Tax_Style As Byte
     Private Selected_Location As Integer
-    Private Auth_Adjustments As List(Of IDSS.Accounting.Auth_Adjustment__Detail)
+    Private Auth_Adjustments As IEnumerable(Of IDSS.Accounting.Auth_Adjustment__Detail)
     Private Auth_Adj As String = ""
     Private MyParent As Object
-    Public Sub New(ByVal dCash As Double, ByVal dCheck As Double, ByVal dCC As Double, ByVal dAccount As Double, ByVal dLabor As Double, ByVal dParts As Double, ByVal dTax As Double, ByVal iPer As Integer, ByVal Call_ID As Integer, ByVal iLoc As Integer, ByVal bTaxUsed As Byte, ByVal AA As List(Of IDSS.Accounting.Auth_Adjustment__Detail), ByVal AuthAdj As String, ByRef my_Parent As Object)
+    Public Sub New(ByVal dCash As Double, ByVal dCheck As Double, ByVal dCC As Double, ByVal dAccount As Double, ByVal dLabor As Double, ByVal dParts As Double, ByVal dTax As Double, ByVal iPer As Integer, ByVal Call_ID As Integer, ByVal iLoc As Integer, ByVal bTaxUsed As Byte, ByVal AA As IEnumerable(Of IDSS.Accounting.Auth_Adjustment__Detail), ByVal AuthAdj As String, ByRef my_Parent As Object)
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
         ' No thousands separator, so Val can read the value back; Val stops at a comma.
@@ -39,6 +39,37 @@ Public Class frm_Accounting_payment
         ' buttAccept_Click is attached here, not with Handles; adding a Handles clause as well
         ' would run it twice.
         AddHandler buttAccept.Click, AddressOf buttAccept_Click
+    End Sub
+    ''' <summary>
+    ''' Hands the amounts back to the payroll screen (ChangePayment_frommenu, late-bound like
+    ''' Continue_Confirm). The checked rows of gxAA become the call's adjustments, each with the
+    ''' amount typed in its Amt cell; one already on the call keeps its stored form.
+    ''' </summary>
+    Private Sub buttAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim sAA As String = ""
+        For Each row As GridEXRow In gxAA.GetRows
+            If row.Cells("Selected").Value = False Then Continue For
+            Dim tAA As IDSS.Accounting.Auth_Adjustment__Detail = Nothing
+            Dim f As String = Auth_Adj
+            While f <> "" AndAlso IsNothing(tAA)
+                Dim L As New IDSS.Accounting.Auth_Adjustment__Detail
+                L.Decompile_Call(f)
+                If L.Title = row.Cells("Auth Adj").Text Then tAA = L
+            End While
+            If IsNothing(tAA) Then
+                For Each a As IDSS.Accounting.Auth_Adjustment__Detail In Auth_Adjustments
+                    If a.Title = row.Cells("Auth Adj").Text Then tAA = New IDSS.Accounting.Auth_Adjustment__Detail : tAA.Decompile_Setting(a.Compile_Setting) : Exit For
+                Next
+            End If
+            If IsNothing(tAA) Then Continue For
+            tAA.Amount = row.Cells("Amt").Text
+            sAA &= tAA.Compile_Call
+        Next
+        Auth_Adj = sAA
+
+        MyParent.Continue_Confirm = True
+        MyParent.ChangePayment_frommenu(CallID, Val(txtCash.Text), Val(txtCheck.Text), Val(txtCreditCard.Text), Val(txtAccount.Text), Val(txtLabor.Text), Val(txtParts.Text), Val(txtTax.Text), Val(txtHoliday.Text), Tax_Used, Val(txtCostofGoods.Text), Auth_Adj)
+        Me.Close()
     End Sub
     Private Sub Refresh_Tax_Style()
         Select Case Tax_Style

@@ -557,7 +557,7 @@ Partial Public Class frm_Accounting_payment_7
             .Pay_Adj_Amount = aCall.Pay_Adj_Amount
             .Pay_Adj_Type = aCall.Pay_Adj_Type
 
-            .Custome_PayPeroid = aCall.Date_PayPeriod()
+            .Custome_PayPeroid = aCall.Date_PayPeriod
             .Labor_Breakdown_Items = aCall.Labor_Breakdown_Items
 
             .Process_Status = 0

@@ -288,7 +288,7 @@ Partial Public Class frm_Accounting_v7
                     mnuAuth_Adjustment.MenuItems.Add("Setup required under settings")
                 Else
                     mnuAuth_Adjustment.MenuItems.Add("*Assign*")
-                    For Each Tax In Auth_Adjustments
+                    For Each Tax As Auth_Adjustment__Detail In Auth_Adjustments
                         mnuAuth_Adjustment.MenuItems.Add(Tax.Title & IIf(Tax.Affect_Gross, " (Adj Labor)", ""), AddressOf Change__Auth_Adjustment)
                     Next
                 End If

@@ -179,7 +179,7 @@ Partial Public Class frm_Accounting_v7
     ''' so an entered charge is kept. Unlike Confirm_Calls, task rates apply only to status 4, and
     ''' any other status except 6 gets 0.
     ''' </summary>
-    Private Sub Figure_Account_Amount(ByVal w As ACall__Detail)
+    Friend Shared Sub Figure_Account_Amount(ByVal w As ACall__Detail)
         If Not String.IsNullOrEmpty(w.Account) Then
             If Not IsNothing(Locations.Get_Location(w.Loc_ID)) Then
                 Dim Taccount As Accountsx.Account__Detail

@@ -344,7 +344,7 @@ Partial Public Class frm_Accounts
             ' available locations.
             Dim bIsState = IsNothing(Selected_Location)
 
-            For Each acc In Accounts.Acc_List
+            For Each acc As Accountsx.Account__Detail In Accounts.Acc_List
                 If bIsState Then
 
                     If Not acc.is_In_Loc(Available_Loc_IDs) Then Continue For
@@ -380,7 +380,7 @@ Partial Public Class frm_Accounts
                     grw.Cells("Type").Value = atext
                     grw.Cells("ID").Value = acc.Acc_ID
                     grw.Cells("UID").Value = acc.UID
-                    grw.Cells("Locations").Value = acc.Locations
+                    grw.Cells("Locations").Value = acc.get_Locations
                     grw.EndEdit()
                 End If
             Next
@@ -531,14 +531,14 @@ Partial Public Class frm_Accounts
 
             ' "##0.00" always gives two decimals and at least one integer digit, for example 7.5
             ' gives "7.50" and 0 gives "0.00".
-            txtCharge_Air.Text = Format(.Charge_Air, "##0.00")
-            txtCharge_CDU.Text = Format(.Charge_CDU, "##0.00")
-            txtCharge_JS.Text = Format(.Charge_JS, "##0.00")
-            txtCharge_GOA.Text = Format(.Charge_GOA, "##0.00")
-            txtCharge_Gas.Text = Format(.Charge_Gas, "##0.00")
-            txtCharge_Tire.Text = Format(.Charge_Tire, "##0.00")
-            txtCharge_MDuty.Text = Format(.Charge_Battery, "##0.00")
-            txtCharge_Pick.Text = Format(.Charge_LockPick, "##0.00")
+            txtCharge_Air.Text = Strings.Format(.Charge_Air, "##0.00")
+            txtCharge_CDU.Text = Strings.Format(.Charge_CDU, "##0.00")
+            txtCharge_JS.Text = Strings.Format(.Charge_JS, "##0.00")
+            txtCharge_GOA.Text = Strings.Format(.Charge_GOA, "##0.00")
+            txtCharge_Gas.Text = Strings.Format(.Charge_Gas, "##0.00")
+            txtCharge_Tire.Text = Strings.Format(.Charge_Tire, "##0.00")
+            txtCharge_MDuty.Text = Strings.Format(.Charge_Battery, "##0.00")
+            txtCharge_Pick.Text = Strings.Format(.Charge_LockPick, "##0.00")
             txtDiscount.Text = .Charge_Discount
 
             cbSendPrice.Checked = .Send_Price

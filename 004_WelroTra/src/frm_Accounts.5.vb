@@ -615,7 +615,7 @@ Found_State:
 
       ' The send-out fields and InState are written only for a special account. Otherwise they
       ' keep whatever a new Account__Detail holds.
-      If Special_Account__Check() Then
+      If Per.mod_Per.Special_Account__Check() Then
         Dim rrs() As GridEXRow = Me.gxStates.GetRows
 
         .SendoutInfo = Me.txtSendOutInfo.Text.Trim

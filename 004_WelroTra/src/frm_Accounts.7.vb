@@ -43,7 +43,7 @@ Partial Public Class frm_Accounts
 
     Private Sub Sites__Refresh_List()
         Me.gxSites.ClearItems()
-        For Each Site In Sites__List
+        For Each Site As Accountsx.Site__Detail In Sites__List
             Dim Row As Janus.Windows.GridEX.GridEXRow = Me.gxSites.AddItem
             Row.BeginEdit()
             Row.Cells("Account_ID").Value = Site.Account_ID
@@ -78,7 +78,7 @@ Partial Public Class frm_Accounts
         If Me.gxSites.SelectedItems.Count = 0 Then Exit Sub
         Dim Sel_Num As Long = Me.gxSites.SelectedItems(0).GetRow.Cells("ID").Value
 
-        For Each Site In Sites__List
+        For Each Site As Accountsx.Site__Detail In Sites__List
             If Site.ANum <> Sel_Num Then Continue For
 
             Dim S As New Accountsx.Site__Detail
@@ -94,7 +94,7 @@ Partial Public Class frm_Accounts
     End Sub
 
     Private Sub frm_Site__Updated(s As Accountsx.Site__Detail)
-        For Each Site In Sites__List
+        For Each Site As Accountsx.Site__Detail In Sites__List
             If Site.ANum <> s.ANum Then Continue For
             Site.DeCompile(s.Compile)
             Me.Invoke(New MethodInvoker(AddressOf Sites__Refresh_List))
@@ -112,7 +112,7 @@ Partial Public Class frm_Accounts
         Me.Invoke(New MethodInvoker(AddressOf Sites__Refresh_List))
     End Sub
     Private Sub frm_Site__Deleted(s As Accountsx.Site__Detail)
-        For Each Site In Sites__List
+        For Each Site As Accountsx.Site__Detail In Sites__List
             If Site.ANum <> s.ANum Then Continue For
 
 
@@ -464,7 +464,7 @@ Partial Public Class frm_Accounts
             LAL.Loc_ID = Rab.Loc_ID
             LAL.Location = Rab.Loc_Name
             LAL.UID = Guid.NewGuid
-            LAL.Acc_ID = Misc.Get_Special_ID()
+            LAL.Acc_ID = IDSS.Misc.Get_Special_ID()
             LAL.Group_UID = G
 
 
@@ -525,7 +525,7 @@ Partial Public Class frm_Accounts
         cmbLocTo.Items.Add("All Locations")
         Available_Locations.Clear()
         Available_Loc_IDs.Clear()
-        For Each Loc In Selected_Master_Account.Locations
+        For Each Loc As IDSS.Location.Location__Detail In Selected_Master_Account.Locations
             If Loc.Disabled Then Continue For
             If Not Check_My_Access(Per.mod_Per.Access_Levels.Accounts, Loc) Then Continue For
 

@@ -175,7 +175,7 @@ Public Class frm_Admin_Settings
 
 
                     Dim AL As List(Of Accountsx.Account__Detail)
-                    AL = Accounts.Account_List(LD1.Loc_ID)
+                    AL = Accounts.get_Account_List(LD1.Loc_ID)
                     Dim IDcol As New List(Of Long)
                     Dim id As Long
                     For Each A As Accountsx.Account__Detail In AL

@@ -9,6 +9,8 @@ Public Class frm_Alarms
     Private cbActive As New CheckBox With {.Text = "Alarms on", .AutoSize = True}
     Private cbAlert(4) As CheckBox
     Private nudAlert(4) As NumericUpDown
+    Private clbLocs As New CheckedListBox With {.CheckOnClick = True, .Height = 140, .Dock = DockStyle.Fill}
+    Private Alarm_Locs As New List(Of Long)
     Private WithEvents buttSave As New Button With {.Text = "Save", .AutoSize = True}
 
     Public Sub New()
@@ -26,6 +28,14 @@ Public Class frm_Alarms
             ' Alerts 1 and 2 are stored as Bytes.
             nudAlert(i) = New NumericUpDown With {.Maximum = IIf(i < 2, 255, 1440), .Width = 70}
             lay.Controls.Add(cbAlert(i)) : lay.Controls.Add(nudAlert(i))
+        Next
+        ' Alerts_locations lists the watched locations as "ID*"; none checked watches every location.
+        Dim lblLocs As New Label With {.Text = "Only these locations (none checked = all):", .AutoSize = True}
+        lay.Controls.Add(lblLocs) : lay.SetColumnSpan(lblLocs, 2)
+        lay.Controls.Add(clbLocs) : lay.SetColumnSpan(clbLocs, 2)
+        For Each L As PRIRELOR.Location.Location__Detail In PRIRELOR.Location.Locations.Loc_List
+            Alarm_Locs.Add(L.Loc_ID)
+            clbLocs.Items.Add(L.Loc_Name__Full, Not String.IsNullOrEmpty(My_Settings.Alerts_locations) AndAlso My_Settings.Alerts_locations.Contains(L.Loc_ID.ToString & "*"))
         Next
         lay.Controls.Add(buttSave)
         Controls.Add(lay)
@@ -50,17 +60,13 @@ Public Class frm_Alarms
             .Alerts_3_Active = cbAlert(2).Checked : .Alerts_3_Setting = nudAlert(2).Value
             .Alerts_4_Active = cbAlert(3).Checked : .Alerts_4_Setting = nudAlert(3).Value
             .Alerts_5_Active = cbAlert(4).Checked : .Alerts_5_Setting = nudAlert(4).Value
+            .Alerts_locations = ""
+            For Each i As Integer In clbLocs.CheckedIndices
+                .Alerts_locations &= Alarm_Locs(i).ToString & "*"
+            Next
         End With
         If cbActive.Checked Then PRIRELOR.Alerts.Enable() Else PRIRELOR.Alerts.Disable()
         PRIRELOR.WCF_Engine.Send_Data__Phaseout(3400, My_Settings.Compile, "", 0, 0, 0, 0, PRIRELOR.WCF_Engine.Sections.Personnel, 0)
         Close()
     End Sub
-End Class
-
-''' <summary>
-''' Stand-in for the contact bulletin-board window that Core.Open__Contact_BB shows; the window
-''' itself is not in the source tree and nothing opens it.
-''' </summary>
-Public Class frm_Contact_BB
-    Inherits System.Windows.Forms.Form
 End Class

@@ -398,3 +398,12 @@ Public Class frm_CallList__LS
         Refresh_Screen()
     End Sub
 End Class
+
+''' <summary>
+''' The one locksmith board window and whether it is up; its Load sets the flag and its FormClosing
+''' clears both.
+''' </summary>
+Public Module mod_LS_Board
+    Public frmLS_Board As frm_CallList__LS
+    Public frmLS_Board__Active As Boolean
+End Module

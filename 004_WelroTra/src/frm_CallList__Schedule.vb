@@ -17,11 +17,11 @@ Partial Public Class frm_CallList__Schedule
     End Sub
 
     Private Sub Sch_Control__Open_Menu(cuid As Guid, loc As Point)
-        IDSS.Calls.Call_List.my_ID = my_ID
-        IDSS.Calls.Call_List.pLocation = loc
+        IDSS.Callsx.Call_List.my_ID = my_ID
+        IDSS.Callsx.Call_List.pLocation = loc
         Dim cd As IDSS.Calls.Call__Detail = IDSS.Calls.Mgr.Get__Call(cuid)
         If Not IsNothing(cd) Then
-            IDSS.Calls.Call_List.menu__Setup(cd, Sch_Control)
+            IDSS.Callsx.Call_List.menu__Setup(cd, Sch_Control)
         End If
     End Sub
 
@@ -43,7 +43,7 @@ Partial Public Class frm_CallList__Schedule
             sd.DeCompile(cd.Schedule_Details.ToString)
             sd.Slot = slot
             cd.Schedule_Details = sd.Compile
-            Dim des As New IDSS.cls_TripleDes(New Byte(23) {}, New Byte(7) {})
+            Dim des As New cls_TripleDes(My.Settings.TripleDES_Key)
             Enc_Data = des.Encrypt_B64(cd.Compile_5)
             IDSS.WCF_Engine.Send_Data__Phaseout(210, Enc_Data, My_Settings.MeMe.ID, 0, 0, cd.Loc_ID, 0, IDSS.WCF_Engine.Sections.Active_Jobs, 0)
         End If

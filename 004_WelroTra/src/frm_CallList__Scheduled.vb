@@ -33,6 +33,22 @@ Public Class frm_CallList__Scheduled
         CallID
     End Enum
     ''' <summary>
+    ''' The field of a scheduled call that SC__Update_Scheduled_Calls changes (its P argument),
+    ''' numbered in the order the server's records hold the fields (the task is in the call info).
+    ''' </summary>
+    Private Enum Sched As Integer
+        Task = 0
+        Date_Scheduled = 1
+        Notes = 2
+        Location = 3
+        Next_Action = 4
+        Parts_Needed = 5
+        Quoted = 6
+        Assigned = 7
+        Customer_Name = 8
+        CallBack = 9
+    End Enum
+    ''' <summary>
     ''' These numbers are what the server stores as the next action. Grid__Add reads them back with
     ''' Val, and 0 or any unlisted number shows as Perform Service. The labels in Add_Actions,
     ''' Grid__Add and menu_Next_Action_1 must stay identical, because the label text is mapped back

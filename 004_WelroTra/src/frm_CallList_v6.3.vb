@@ -97,7 +97,7 @@ Partial Public Class frm_CallList_v6
         Digital.RSO.Setup()
 
         ' Only a server instance opens the RSO through Core.
-        If Personnel.Mgr.Is_Server Then
+        If IDSS.Personnel.Mgr.Is_Server Then
             Core.RSO__Open()
         End If
 
@@ -112,8 +112,8 @@ Partial Public Class frm_CallList_v6
         Email.Setup()
 
 
-        Reports.Settings_Mgr.Setup()
-        Accounts.Setup_Acccounts()
+        IDSS.Reports.Settings_Mgr.Setup()
+        IDSS.Accounts.Setup_Acccounts()
 
         Lookup_Map = New frm_Map_Lookup
 

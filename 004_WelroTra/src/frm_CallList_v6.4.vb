@@ -97,7 +97,7 @@ Partial Public Class frm_CallList_v6
                 ' The display name is looked up once and cached on the call. If the person is not
                 ' found, the raw Dispatched_By value is shown.
                 If String.IsNullOrEmpty(x.Dispatched_By__Local) = True Then
-                    Dim l As Personnel__Detail = Personnel.Mgr.Get_Per(x.Dispatched_By)
+                    Dim l As Personnel__Detail = IDSS.Personnel.Mgr.Get_Per(x.Dispatched_By)
                     If IsNothing(l) Then
                         x.Dispatched_By__Local = x.Dispatched_By
                     Else
@@ -125,7 +125,7 @@ Partial Public Class frm_CallList_v6
             End With
 
         Catch ex As Exception
-            Record(ex, "Refresh_Calls__Values__Set", FILE_TAG, True)
+            Logger.Record(ex, "Refresh_Calls__Values__Set", FILE_TAG, True)
         End Try
     End Sub
     ''' <summary>
@@ -152,7 +152,7 @@ Partial Public Class frm_CallList_v6
             x.Call_List_Row.Cells(4).Value = x.Get_ETA()
             x.Set__Expire(x.Call_List_Row.Cells(5).Value, x.Call_List_Row.Cells(5).Style.BackColor, the_That_Color)
         Catch ex As Exception
-            Record(ex, "Refresh_Calls__Values__Update", FILE_TAG, True)
+            Logger.Record(ex, "Refresh_Calls__Values__Update", FILE_TAG, True)
         End Try
     End Sub
     ''' <summary>
@@ -194,7 +194,7 @@ Partial Public Class frm_CallList_v6
 
             x.Display__Background()
         Catch ex As Exception
-            Record(ex, "Refresh_Calls__Values__Update", FILE_TAG, True)
+            Logger.Record(ex, "Refresh_Calls__Values__Update", FILE_TAG, True)
         End Try
     End Sub
     Public Sub Refresh__Call_Status__Update(ByRef x As Call__Detail, ByVal Include_Tech As Boolean, ByVal Include_Stage As Boolean)
@@ -204,7 +204,7 @@ Partial Public Class frm_CallList_v6
         Try
             x.Call_List_Row.Cells(3).Value = IIf(String.IsNullOrEmpty(x.Call_Status), "", x.Call_Status & " ") & x.get__Scheduled_Top_Line()
         Catch ex As Exception
-            Record(ex, "Refresh_Calls__Values__Update", FILE_TAG, True)
+            Logger.Record(ex, "Refresh_Calls__Values__Update", FILE_TAG, True)
         End Try
     End Sub
     Private Sub Refresh_Calls()
@@ -343,7 +343,7 @@ Partial Public Class frm_CallList_v6
             'Filter 0
             If c.Contains(the_Temp_Filters) Then Return True Else Return False
         ElseIf Refresh_List__Search_Filter__PO__Active = True Then
-            If c.RCPO().ToUpper.Contains(the_Temp_PO) Then Return True Else Return False
+            If c.RCPO.ToUpper.Contains(the_Temp_PO) Then Return True Else Return False
         ElseIf Call_List__All_Locations = False AndAlso Call_List__Location_Filter.Contains(c.Loc_ID) = False Then
             'Filter 3
             Return False
@@ -430,7 +430,7 @@ Partial Public Class frm_CallList_v6
                             'Filter 0
                             If c.Contains(the_Temp_Filters) = False Then GoTo Remove_Job
                         ElseIf Refresh_List__Search_Filter__PO__Active = True Then
-                            If c.RCPO().ToUpper.Contains(the_Temp_PO) = False Then GoTo Remove_Job
+                            If c.RCPO.ToUpper.Contains(the_Temp_PO) = False Then GoTo Remove_Job
                         Else
                             'Filter 3
                             If Call_List__All_Locations = False AndAlso Call_List__Location_Filter.Contains(c.Loc_ID) = False Then GoTo Remove_Job
@@ -494,7 +494,7 @@ Remove_Job:         If IsNothing(c.Call_List_Row) = False Then
             gCalls__Apply_Sort(False)
 
         Catch ex As Exception
-            Record(ex, "Refresh_List__Apply_Filter", FILE_TAG, True)
+            Logger.Record(ex, "Refresh_List__Apply_Filter", FILE_TAG, True)
         End Try
 
         ' Runs even when the filter pass threw, since it is outside the Try.

@@ -225,6 +225,10 @@ Partial Public Class frm_CallList_v6
         RemoveHandler WCF_Engine.Syncer.Update_Board, AddressOf IDSS.Calls.Mgr.Refresh_Tick
         RemoveHandler WCF_Engine.Syncer.Connection_ReEstablished, AddressOf Connection_ReEstablished
         RemoveHandler WCF_Engine.Syncer.Connection_Interrupted, AddressOf Connection_Interrupted
+        Try
+            WCF_Engine.Logoff()
+        Catch ex As Exception
+        End Try
         WCF_Engine.Shutdown()
         Try
             If Not IsNothing(Locations.Location_Form) AndAlso Not Locations.Location_Form.IsDisposed Then
@@ -345,8 +349,7 @@ Partial Public Class frm_CallList_v6
         SD.Notes = iStatus & vbCrLf & SD.Notes
 
         menu__Selected_Call.Schedule_Details = SD.Compile
-        ' Key and IV placeholders
-        Dim TD As New cls_TripleDes(New Byte(23) {}, New Byte(7) {})
+        Dim TD As New cls_TripleDes(My.Settings.TripleDES_Key)
         tStr2 = TD.Encrypt_B64(menu__Selected_Call.Compile_5)
 
         WCF_Engine.Send_Data__Phaseout(210, tStr2, My_Settings.MeMe.ID, 0, 0, menu__Selected_Call.Loc_ID, 0, WCF_Engine.Sections.Active_Jobs, 0)

@@ -88,7 +88,7 @@ Partial Public Class frm_CallList_v6
         ' a resize. For example, a height of 600 with a distance of 200 is saved as "3.0000".
         settings_str &= (CDbl(psize.Height) / CDbl(scMain.SplitterDistance)).ToString("####0.0000") & "U3#8"
 
-        For Each loc_id In Call_List__Location_Filter
+        For Each loc_id In IDSS.Calls.Mgr.Call_List__Location_Filter
             settings_str &= loc_id.ToString & "*"
         Next
         settings_str &= "U3#8"
@@ -182,7 +182,7 @@ Partial Public Class frm_CallList_v6
                             childRow2.BeginEdit()
                             childRow2.Cells("Vis").Value = True
                             childRow2.EndEdit()
-                            Call_List__Location_Filter.Add(tloc_id)
+                            IDSS.Calls.Mgr.Call_List__Location_Filter.Add(tloc_id)
                             ' Leaves both row loops once the ID is matched, then goes on with the
                             ' next ID in tmpstr.
                             GoTo neggit
@@ -195,8 +195,8 @@ neggit:
         Loop
 
         tmpstr = Cut(settings_str, "U3#8")
-        If String.IsNullOrEmpty(tmpstr) = True Then Call_List__All_Locations = True Else Call_List__All_Locations = sBool(tmpstr)
-        cbFilter_All_Locations.Checked = Call_List__All_Locations
+        If String.IsNullOrEmpty(tmpstr) = True Then IDSS.Calls.Mgr.Call_List__All_Locations = True Else IDSS.Calls.Mgr.Call_List__All_Locations = sBool(tmpstr)
+        cbFilter_All_Locations.Checked = IDSS.Calls.Mgr.Call_List__All_Locations
 
         cbCall_Required.Checked = sBool(Cut(settings_str, "U3#8"))
 

@@ -52,7 +52,7 @@ Partial Public Class frm_CallList_v6
             End Get
         End Property
 
-        Friend Shared Function get_Sort_Result(sortCol As gCallList, value1 As Object, value2 As Object) As Integer
+        Friend Shared Function Sort_Result(sortCol As gCallList, value1 As Object, value2 As Object) As Integer
             If sortCol = gCallList.Scheduled_Date Then
                 'special Sort 
                 'Need to do the conversion sDate/sTime -> Date()
@@ -244,7 +244,7 @@ Partial Public Class frm_CallList_v6
 
                     f.BeginEdit()
                     f.Cells.Item("Flag_ID").Value = Flag
-                    f.Cells.Item("Description").Value = IDSS.Calls.Call__Detail.Flag_Description(Flag)
+                    f.Cells.Item("Description").Value = IDSS.Calls.Call__Detail.get_Flag_Description(Flag)
                     f.EndEdit()
                 End If
             Next
@@ -306,7 +306,7 @@ Partial Public Class frm_CallList_v6
 
     Private Sub floater_gxFlags_FormattingRow(sender As Object, e As Janus.Windows.GridEX.RowLoadEventArgs) Handles floater_gxFlags.FormattingRow
         If e.Row.RowType = Janus.Windows.GridEX.RowType.Record Then
-            e.Row.Cells.Item("Flag").Image = IDSS.Calls.Call__Detail.Flag_Img(e.Row.Cells.Item("Flag_ID").Value)
+            e.Row.Cells.Item("Flag").Image = IDSS.Calls.Call__Detail.get_Flag_Img(e.Row.Cells.Item("Flag_ID").Value)
         End If
     End Sub
 

@@ -598,4 +598,19 @@ Area_Over:
             End Try
         End If
     End Sub
+
+    Private Sub txtCallID_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCallID.Leave
+
+        Try
+            Dim Cip As String = Windows.Forms.Clipboard.GetText
+
+            ' If the clipboard still holds the call ID, it is overwritten so the ID cannot be
+            ' pasted elsewhere. Clipboard errors are ignored.
+            If Cip = txtCallID.Text Then
+                Windows.Forms.Clipboard.SetText("Ask for the number!")
+            End If
+        Catch
+        End Try
+
+    End Sub
 End Class

@@ -111,10 +111,10 @@ Partial Public Class frm_CallScreen_New
         pFax_List.Visible = False
     End Sub
 
-    Private Sub txtCusName_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtCusName_TextChanged(sender As Object, e As EventArgs) Handles txtCusName.TextChanged
         Me.Text = txtCusName.Text
     End Sub
-    Private Sub txtCallBack_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtCallBack_TextChanged(sender As Object, e As EventArgs) Handles txtCallBack.TextChanged
         If txtCallBack.Focused Then
 
         End If
@@ -135,7 +135,7 @@ Partial Public Class frm_CallScreen_New
             End If
         End If
     End Sub
-    Private Sub txtArea_Enter(sender As Object, e As EventArgs)
+    Private Sub txtArea_Enter(sender As Object, e As EventArgs) Handles txtArea.Enter
         ' Tab 13 is kept, and any other tab switches to sub-areas.
         If tcView.SelectedIndex = 13 Then
             'Do not switch
@@ -143,12 +143,12 @@ Partial Public Class frm_CallScreen_New
             tcView.SelectTab(tpSubAreas)
         End If
     End Sub
-    Private Sub txtArea_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtArea_KeyDown(sender As Object, e As KeyEventArgs) Handles txtArea.KeyDown
         Try
             If e.KeyCode = Keys.Enter Then txtPrefix.Text = ""
         Catch ex As Exception : pMsgbox("Error " & ex.StackTrace, MsgBoxStyle.OkOnly, "") : End Try
     End Sub
-    Private Sub txtArea_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtArea_TextChanged(sender As Object, e As EventArgs) Handles txtArea.TextChanged
         Try
             ' Three characters with a digit in second position are taken as a prefix. They move to
             ' txtPrefix and the sub-area filter is reset.
@@ -308,7 +308,7 @@ Partial Public Class frm_CallScreen_New
     Private Sub cmbRef_Enter(sender As Object, e As EventArgs) Handles cmbRef.Enter
     End Sub
 
-    Private Sub txtExtra_Enter(sender As Object, e As EventArgs)
+    Private Sub txtExtra_Enter(sender As Object, e As EventArgs) Handles txtExtra.Enter
     End Sub
     Private Sub rbExtraCancel_CheckedChanged(sender As Object, e As EventArgs) Handles rbExtraCancel.CheckedChanged
         txtExtra.Text = Screen_Detail.CallInfo.Cancel_Reason
@@ -321,7 +321,7 @@ Partial Public Class frm_CallScreen_New
         txtExtra.Text = Screen_Detail.CallInfo.Extra_Notes
     End Sub
 
-    Private Sub txtCarYear_Enter(sender As Object, e As EventArgs)
+    Private Sub txtCarYear_Enter(sender As Object, e As EventArgs) Handles txtCarYear.Enter
     End Sub
     ''' <summary>
     ''' An empty year only refreshes models. "u", "uk" and "?" become "?". Anything under 1000 is
@@ -329,7 +329,7 @@ Partial Public Class frm_CallScreen_New
     ''' then it gets 1900. For example, "98" gives 2098, which is too far ahead, so it becomes 1998.
     ''' Non-numeric text has a Val of 0 and becomes 2000.
     ''' </summary>
-    Private Sub txtCarYear_Leave(sender As Object, e As EventArgs)
+    Private Sub txtCarYear_Leave(sender As Object, e As EventArgs) Handles txtCarYear.Leave
         If txtCarYear.Text.Trim = "" Then Refresh__Models() : Exit Sub
         If txtCarYear.Text.ToLower = "u" Or txtCarYear.Text.ToLower = "uk" Or txtCarYear.Text = "?" Then
             txtCarYear.Text = "?"
@@ -347,18 +347,18 @@ Partial Public Class frm_CallScreen_New
         ' The screen refresh needs a four-character year, so "?" skips it.
         If txtCarYear.Text.Length = 4 Then Refresh__Screen()
     End Sub
-    Private Sub cmbMake_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbMake_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbMake.SelectedIndexChanged
         If cmbMake.Focused Then Refresh__Models() : Check_Model_Selection() : Refresh__Screen()
 
     End Sub
-    Private Sub cmbMake_Enter(sender As Object, e As EventArgs)
+    Private Sub cmbMake_Enter(sender As Object, e As EventArgs) Handles cmbMake.Enter
     End Sub
     ''' <summary>
     ''' This completes the text to the first item that starts with what was typed, ignoring case.
     ''' The added tail is selected so the next keystroke replaces it. Back and Delete are skipped so
     ''' the user can erase a completion.
     ''' </summary>
-    Private Sub cmbMake_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub cmbMake_KeyUp(sender As Object, e As KeyEventArgs) Handles cmbMake.KeyUp
         If cmbMake.Text = "" Then Return
         If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then Exit Sub
 
@@ -465,7 +465,7 @@ Partial Public Class frm_CallScreen_New
     ''' This works like the make autocomplete, and also colors the box by whether a prefix match
     ''' exists.
     ''' </summary>
-    Private Sub cmbModel_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub cmbModel_KeyUp(sender As Object, e As KeyEventArgs) Handles cmbModel.KeyUp
         If cmbModel.Text = "" Then Return
         If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then Return
 
@@ -483,10 +483,10 @@ Partial Public Class frm_CallScreen_New
         i = 0 : pos = 0
         cmbModel.BackColor = Color.LightCoral
     End Sub
-    Private Sub cmbModel_Enter(sender As Object, e As EventArgs)
+    Private Sub cmbModel_Enter(sender As Object, e As EventArgs) Handles cmbModel.Enter
     End Sub
 
-    Private Sub cmbColor_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub cmbColor_KeyUp(sender As Object, e As KeyEventArgs) Handles cmbColor.KeyUp
         If cmbColor.Text = "" Then Return
         If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then Exit Sub
 
@@ -502,7 +502,14 @@ Partial Public Class frm_CallScreen_New
         Next
         i = 0 : pos = 0
     End Sub
-    Private Sub cmbColor_Enter(sender As Object, e As EventArgs)
+    Private Sub cmbColor_Enter(sender As Object, e As EventArgs) Handles cmbColor.Enter
     End Sub
 
+
+    ''' <summary>
+    ''' Set from the caller-number lookup (Check_Five9): the account the number belongs to, which the
+    ''' dispatcher is then asked to pick.
+    ''' </summary>
+    Private Account_Selection_Title As String
+    Private Account_Selection_Required As Boolean
 End Class

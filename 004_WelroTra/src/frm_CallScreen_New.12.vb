@@ -16,7 +16,7 @@ Partial Public Class frm_CallScreen_New
     ''' The car picture is split by X position: below 25 is the trunk, above 75 is the car, and
     ''' anything between is the interior.
     ''' </summary>
-    Private Sub pbCar_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub pbCar_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles pbCar.MouseMove
         If e.X < 25 Then
             pbCar.Image = pbCarTrunk.Image
         ElseIf e.X > 75 Then
@@ -25,7 +25,7 @@ Partial Public Class frm_CallScreen_New
             pbCar.Image = pbCarInt.Image
         End If
     End Sub
-    Private Sub pbCar_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub pbCar_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles pbCar.MouseDown
         If e.X < 25 Then
             lblKeyLocation.Text = "Trunk"
         ElseIf e.X > 75 Then
@@ -40,7 +40,7 @@ Partial Public Class frm_CallScreen_New
         Refresh_Requirement_List()
         Refresh__Screen()
     End Sub
-    Private Sub buttServiceNote_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub buttServiceNote_Click(sender As System.Object, e As System.EventArgs) Handles buttServiceNote.Click
         Show__Service_Note()
     End Sub
     Private Sub txtClosePassword_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtClosePassword.KeyDown
@@ -115,13 +115,13 @@ Partial Public Class frm_CallScreen_New
         Refresh__LS_Pricing()
     End Sub
 
-    Private Sub cmbAccount_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cmbAccount_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles cmbAccount.KeyDown
         ' Key code 32 is the space bar, which opens the drop-down.
         If e.KeyCode = 32 Then
             cmbAccount.DroppedDown = True
         End If
     End Sub
-    Private Sub cmbAccount_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cmbAccount_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbAccount.SelectedIndexChanged
         ' Only selections made by the user run this logic, so filling the list in code does not
         ' trigger account checks or site requests.
         If cmbAccount.Focused = True Then
@@ -182,28 +182,28 @@ Partial Public Class frm_CallScreen_New
             txtAccountRequirements.SelectionLength = 0
         End If
     End Sub
-    Private Sub cmbAccount_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbAccount_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbAccount.Enter
         If txtAccountRequirements.Text <> "" Then
             tcView.SelectTab(tpAccountInformation)
         End If
     End Sub
-    Private Sub txtMem_Leave(sender As Object, e As System.EventArgs)
+    Private Sub txtMem_Leave(sender As Object, e As System.EventArgs) Handles txtMem.Leave
         If txtMem.Text.Trim = "" Then
             ' The placeholder text is restored whenever the box is left blank.
             txtMem.Text = "Vin/Miles"
         End If
     End Sub
-    Private Sub txtPO_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPO_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPO.Enter
         If txtAccountRequirements.Text <> "" Then
             tcView.SelectTab(tpAccountInformation)
         End If
     End Sub
-    Private Sub txtMem_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtMem_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMem.Enter
         If txtAccountRequirements.Text <> "" Then
             tcView.SelectTab(tpAccountInformation)
         End If
     End Sub
-    Private Sub txtPO_Leave(sender As Object, e As System.EventArgs)
+    Private Sub txtPO_Leave(sender As Object, e As System.EventArgs) Handles txtPO.Leave
     End Sub
     Private Sub cmbZone_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbZone.SelectedIndexChanged
         ' The older zone array is used only when no map is selected. With a map the zone comes
@@ -247,11 +247,11 @@ Partial Public Class frm_CallScreen_New
             End If
         End If
     End Sub
-    Private Sub lvDiscounts_ItemChecked(sender As Object, e As System.Windows.Forms.ItemCheckedEventArgs)
+    Private Sub lvDiscounts_ItemChecked(sender As Object, e As System.Windows.Forms.ItemCheckedEventArgs) Handles lvDiscounts.ItemChecked
         Refresh__Screen()
 
     End Sub
-    Private Sub lvDiscounts_MouseUp(sender As System.Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub lvDiscounts_MouseUp(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles lvDiscounts.MouseUp
     End Sub
     Private Sub buttClearArea_Click(sender As System.Object, e As System.EventArgs) Handles buttClearArea.Click
         txtPrefix.Text = ""
@@ -633,4 +633,55 @@ Partial Public Class frm_CallScreen_New
         cmbLocksmith.Text = "Did not talk to locksmith"
     End Sub
 
+
+    ''' <summary>
+    ''' The account whose sites were requested (5090) and the sites that came back.
+    ''' </summary>
+    Private Account_Sites__Loaded As Guid
+    Private Sites__Loaded As New List(Of Accountsx.Site__Detail)
+
+    Private Sub buttAccount_Rules_Click(sender As Object, e As EventArgs) Handles buttAccount_Rules.Click
+        Show__Account_Rules()
+    End Sub
+
+    Private Sub buttAccount_Site_Click(sender As Object, e As EventArgs) Handles buttAccount_Site.Click
+        Account_Site__Menu(buttAccount_Site, New Point(0, buttAccount_Site.Height))
+    End Sub
+
+    Private Sub buttAccount_Site_MouseDown(sender As Object, e As MouseEventArgs) Handles buttAccount_Site.MouseDown
+        If e.Button = MouseButtons.Right Then Account_Site__Menu(buttAccount_Site, e.Location)
+    End Sub
+
+    ''' <summary>
+    ''' Lists the account's sites (5090); picking one fills the address fields from it.
+    ''' </summary>
+    Private Sub Account_Site__Menu(c As Control, p As Point)
+        If Sites__Loaded.Count = 0 Then Exit Sub
+        Dim cm As New ContextMenu
+        For Each S In Sites__Loaded
+            Dim mi As New MenuItem(If(String.IsNullOrEmpty(S.Title), S.Address, S.Title & " - " & S.Address), AddressOf Account_Site__Selected)
+            mi.Tag = S
+            cm.MenuItems.Add(mi)
+        Next
+        cm.Show(c, p)
+    End Sub
+
+    Private Sub Account_Site__Selected(sender As Object, e As EventArgs)
+        Dim S As Accountsx.Site__Detail = CType(sender, MenuItem).Tag
+        txtAddress.Text = S.Address
+        txtBusiness.Text = S.Business
+        txtCross1.Text = S.Cross1
+        txtCross2.Text = S.Cross2
+        txtZipCode.Text = S.Zipcode
+        If Not String.IsNullOrEmpty(S.Extra_Info) Then txtExtra.Text = (txtExtra.Text & " " & S.Extra_Info).Trim
+        If String.IsNullOrEmpty(txtCallBack.Text) Then txtCallBack.Text = S.Phone_Callback
+        If String.IsNullOrEmpty(txtEmailAddress.Text) Then txtEmailAddress.Text = S.Email_Address
+        ' A site with coordinates gives the call its GPS.
+        If S.GPS_Lat <> 0 And S.GPS_Lon <> 0 Then
+            Mapped_GPS__Lat = S.GPS_Lat
+            Mapped_GPS__Lon = S.GPS_Lon
+            Other__Grab_GPS_Loc()
+            Refresh_Requirement_List()
+        End If
+    End Sub
 End Class

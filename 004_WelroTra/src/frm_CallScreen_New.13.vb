@@ -744,4 +744,102 @@ Partial Public Class frm_CallScreen_New
     End Function
 
 #End Region
+
+    Private Sub cmbVehLoc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbVehLoc.SelectedIndexChanged
+        ' These places open the detail dialog. Its values are copied back only when the dialog is
+        ' accepted. In every branch the combo is then replaced by the meet-at text box.
+        If cmbVehLoc.Text = "Gas Pump" Or cmbVehLoc.Text = "Garage" Or cmbVehLoc.Text = "Parking Lot" Or cmbVehLoc.Text = "Shopping Center" Or cmbVehLoc.Text = "Mall" Or cmbVehLoc.Text = "Apartment" Or cmbVehLoc.Text = "Walmart" Or cmbVehLoc.Text = "Residential" Or cmbVehLoc.Text = "Roadside" Or cmbVehLoc.Text = "Airport" Then
+
+            Dim frm As New frm_CallScreen_LocInfo
+            frm.StartPosition = FormStartPosition.CenterScreen
+            frm.sBusiness = txtBusiness.Text
+            frm.sExtraInfo = txtExtra.Text
+            frm.cmbVehLoc.Text = cmbVehLoc.Text
+            frm.ShowDialog()
+            If frm.Accepted = True Then
+                txtBusiness.Text = frm.sBusiness
+                txtExtra.Text = frm.sExtraInfo
+                txtMeetAt.Text = frm.Saved_Info
+                cmbVehLoc.Visible = False
+                txtMeetAt.Visible = True
+            End If
+            frm.Close()
+
+
+        ElseIf cmbVehLoc.Text = "House" Then
+            txtMeetAt.Text = "House"
+            cmbVehLoc.Visible = False
+            txtMeetAt.Visible = True
+        ElseIf cmbVehLoc.Text = "Trailer" Then
+            txtMeetAt.Text = "Trailer"
+            cmbVehLoc.Visible = False
+            txtMeetAt.Visible = True
+        Else
+            cmbVehLoc.Visible = False
+            txtMeetAt.Visible = True
+        End If
+    End Sub
+
+    Private Sub buttCallRequired_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttCallRequired.Click
+
+        ' The button toggles the call-back flag. Both branches clear Schedule_Call, so the two
+        ' flags are never both set from here.
+        If Call_Required Then
+            Call_Required = False
+            Schedule_Call = False
+            buttCallRequired.Visible = True
+            buttCallRequired.BackColor = Color.LightYellow
+
+            buttScheduleCall.BackColor = Color.LightYellow
+            buttScheduleCall.Width = 120
+            buttScheduleCall.Text = "Schedule Call"
+        Else
+            Call_Required = True
+            Schedule_Call = False
+            buttCallRequired.Visible = True
+            buttCallRequired.BackColor = Color.Honeydew
+
+            buttScheduleCall.BackColor = Color.LightYellow
+            buttScheduleCall.Width = 120
+            buttScheduleCall.Text = "Schedule Call"
+        End If
+
+    End Sub
+
+    Private Sub buttSch_CallReq_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttSch_CallReq.Click
+        Call_Required = True
+        Schedule_Call = False
+        buttCallRequired.Visible = True
+
+        buttCallRequired.BackColor = Color.Honeydew
+
+        buttScheduleCall.BackColor = Color.LightYellow
+        buttScheduleCall.Width = 120
+        buttScheduleCall.Text = "Schedule Call"
+    End Sub
+
+    Private Sub buttSch_UnSch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttSch_UnSch.Click
+        Schedule_Call = False
+        Call_Required = False
+        buttCallRequired.Visible = True
+        buttCallRequired.BackColor = Color.LightYellow
+
+        buttScheduleCall.BackColor = Color.LightYellow
+        buttScheduleCall.Width = 120
+        buttScheduleCall.Text = "Schedule Call"
+    End Sub
+
+    ''' <summary>
+    ''' The ETA as the screen would give it (uc_Digital_Offer offers it for counters and accepts).
+    ''' </summary>
+    Friend Function Screen_Fix_ETA() As String
+        Return get_Screen_Fix_ETA()
+    End Function
+
+    ''' <summary>
+    ''' A message from the digital interface, shown as MessageBox.Show(text, caption) would.
+    ''' </summary>
+    Friend Sub Show_Message(ByVal sBody As String, ByVal sTitle As String)
+        mPrompt(sBody, sTitle)
+    End Sub
 End Class

@@ -358,7 +358,7 @@ Partial Public Class frm_CallScreen_New
             cmContacts.Show(sender, e.Location)
         End If
     End Sub
-    Private Sub txtCarYear_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtCarYear_TextChanged(sender As Object, e As EventArgs) Handles txtCarYear.TextChanged
         ' The refresh runs only while the user is typing in the box, so text set by code while the
         ' box has no focus does not trigger it. It fires when the length is exactly 4: typing
         ' "2015" refreshes at the fourth digit, "201" does nothing, and a fifth digit does not
@@ -398,5 +398,275 @@ Partial Public Class frm_CallScreen_New
             tpBrowser.Text = "Web - Loading"
         Catch ex As Exception
         End Try
+    End Sub
+
+    Private Sub buttSch_Accept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttSch_Accept.Click
+        Schedule_Call = True
+        Scheduled_Time = dtpSch.Value
+        ' Scheduling and Call Required exclude each other here: scheduling clears the flag and
+        ' hides that button.
+        Call_Required = False
+        buttCallRequired.Visible = False
+        buttCallRequired.BackColor = Color.LightYellow
+
+        buttScheduleCall.BackColor = Color.Honeydew
+        buttScheduleCall.Width = 240
+        ' A Date with a midnight time converts to just its date, so this reads "Scheduled: <date>
+        ' <short time>". The width of 240 leaves room for that text.
+        buttScheduleCall.Text = "Scheduled: " & Scheduled_Time.Date & " " & Scheduled_Time.ToShortTimeString
+
+    End Sub
+
+    Private Sub buttVLoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttVLoc.Click
+        Dim frm As New frm_CallScreen_LocInfo
+
+        frm.StartPosition = FormStartPosition.CenterScreen
+
+        ' The dialog gets the current values before ShowDialog, so cancelling leaves the fields
+        ' here as they were.
+        frm.sBusiness = txtBusiness.Text
+        frm.sExtraInfo = txtExtra.Text
+        frm.cmbVehLoc.Text = cmbVehLoc.Text
+
+        frm.ShowDialog()
+
+        If frm.Accepted Then
+            txtBusiness.Text = frm.sBusiness
+            txtExtra.Text = frm.sExtraInfo
+            txtMeetAt.Text = frm.Saved_Info
+            ' Once accepted, the saved summary in txtMeetAt takes the place of the
+            ' vehicle-location list.
+            cmbVehLoc.Visible = False
+            txtMeetAt.Visible = True
+        End If
+
+        frm.Close()
+
+    End Sub
+
+    Private Sub buttConfirmFax_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttConfirmFax.Click
+
+    End Sub
+
+    Private Sub cmbAccPrompt_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAccPrompt.SelectedIndexChanged
+        ' Picking "*Core Market*" leaves cmbAccount as it was, and the prompt panel closes on any
+        ' choice.
+        If cmbAccPrompt.Text <> "*Core Market*" Then
+            cmbAccount.Text = cmbAccPrompt.Text
+        End If
+        pAccountPrompt.Visible = False
+
+    End Sub
+
+    Private Sub cmbFilter_SubArea_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFilter_SubArea.SelectedIndexChanged
+        ' Only changes made while this list has focus refresh the sub-areas, so values set from
+        ' code do not trigger a refresh.
+        If Not DirectCast(sender, ComboBox).Focused Then Return
+        Refresh__SubAreas()
+        txtArea.Focus()
+    End Sub
+
+    Private Sub cmbFilter_Location_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFilter_Location.SelectedIndexChanged
+        If Not DirectCast(sender, ComboBox).Focused Then Return
+        Refresh__SubAreas()
+        txtArea.Focus()
+
+    End Sub
+
+    Private Sub cmbFilter_AreaType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFilter_AreaType.SelectedIndexChanged
+        If Not DirectCast(sender, ComboBox).Focused Then Return
+        Refresh__SubAreas()
+        txtArea.Focus()
+
+    End Sub
+
+    Private Sub cmbFilter_State_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFilter_State.SelectedIndexChanged
+        If Not DirectCast(sender, ComboBox).Focused Then Return
+        Refresh__SubAreas()
+        txtArea.Focus()
+    End Sub
+
+    Private Sub buttTowPaste_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles buttTowPaste.Click
+        Dim iLine As Byte
+        Dim haveAddress2 As Boolean
+        Dim Tow As String = Clipboard.GetText
+        Dim sLine As String
+        haveAddress2 = False
+
+        iLine = 0
+
+        ' The labels must come in this fixed order. iLine only advances when the expected label is
+        ' found, and any other line is skipped, so one missing label makes every later field be
+        ' ignored. Tow is changed only by CutIt, so the loop relies on it using up the text to
+        ' end.
+        While Tow <> ""
+
+            ' Each value is taken from the label's length onward, so the label is expected at the
+            ' start of the trimmed line, even though IndexOf finds it anywhere.
+            sLine = CutIt(Tow, vbNewLine).Trim
+
+            If iLine = 0 And sLine.IndexOf("Job: ") > -1 Then
+                iLine += 1
+
+            ElseIf iLine = 1 And sLine.IndexOf("Job Description:") > -1 Then
+                ' This replaces whatever txtExtra held. Every later step appends to it on a new
+                ' line, so the description has to stay the first write.
+                txtExtra.Text = sLine.Substring("Job Description: ".Length).Trim
+                iLine += 1
+
+            ElseIf iLine = 2 And sLine.IndexOf("Address 1: ") > -1 Then
+                ' Address 2 is appended to this value further down, so this assignment has to come
+                ' first.
+                txtAddress.Text = sLine.Substring("Address 1: ".Length).Trim
+                iLine += 1
+
+            ElseIf iLine = 3 And sLine.IndexOf("Address 2: ") > -1 Then
+                iLine += 1
+                ' The N/A test goes through ToUpper, so "n/a" and "N/a" are dropped as well.
+                If sLine.Substring("Address 2: ".Length).Trim.ToUpper <> "N/A" Then
+                    txtAddress.Text &= " " & sLine.Substring("Address 2: ".Length).Trim
+                End If
+
+            ElseIf iLine = 4 And sLine.IndexOf("City: ") > -1 Then
+                iLine += 1
+                txtArea.Text = sLine.Substring("City: ".Length).Trim
+
+            ElseIf iLine = 5 And sLine.IndexOf("Cross Street 1: ") > -1 Then
+                iLine += 1
+                txtCross1.Text = sLine.Substring("Cross Street 1: ".Length).Trim
+
+            ElseIf iLine = 6 And sLine.IndexOf("Cross Street 2: ") > -1 Then
+                iLine += 1
+                txtCross2.Text = sLine.Substring("Cross Street 2: ".Length).Trim
+
+            ElseIf iLine = 7 And sLine.IndexOf("Call Box: ") > -1 Then
+                iLine += 1
+                If sLine.Substring("Call Box: ".Length).Trim.ToUpper <> "N/A" Then
+                    txtExtra.Text &= vbNewLine & "CallBox: " & sLine.Substring("Call Box: ".Length).Trim
+                End If
+
+            ElseIf iLine = 8 And sLine.IndexOf("Landmark: ") > -1 Then
+                iLine += 1
+                If sLine.Substring("Landmark: ".Length).Trim.ToUpper <> "N/A" Then
+                    txtExtra.Text &= vbNewLine & "Landmark: " & sLine.Substring("Landmark: ".Length).Trim
+                End If
+
+            ElseIf iLine = 9 And sLine.IndexOf("Mile Marker: ") > -1 Then
+                iLine += 1
+                If sLine.Substring("Mile Marker: ".Length).Trim.ToUpper <> "N/A" Then
+                    txtExtra.Text &= vbNewLine & "Mile Marker: " & sLine.Substring("Mile Marker: ".Length).Trim
+                End If
+
+            ElseIf iLine = 10 And sLine.IndexOf("Driver Location: ") > -1 Then
+                iLine += 1
+                If sLine.Substring("Driver Location: ".Length).Trim.ToUpper <> "N/A" Then
+                    txtExtra.Text &= vbNewLine & "DriverLoc: " & sLine.Substring("Driver Location: ".Length).Trim
+                End If
+
+            ElseIf iLine = 11 And sLine.IndexOf("Year: ") > -1 Then
+                iLine += 1
+                ' Val keeps the leading number and gives 0 when there is none: "2009 Sedan"
+                ' becomes 2009 and "unknown" becomes 0.
+                txtCarYear.Text = Val(sLine.Substring("Year: ".Length).Trim)
+
+            ElseIf iLine = 12 And sLine.IndexOf("Color: ") > -1 Then
+                iLine += 1
+                cmbColor.Text = sLine.Substring("Color: ".Length).Trim
+
+            ElseIf iLine = 13 And sLine.IndexOf("Make: ") > -1 Then
+                iLine += 1
+                cmbMake.Text = sLine.Substring("Make: ".Length).Trim
+
+            ElseIf iLine = 14 And sLine.IndexOf("Model: ") > -1 Then
+                iLine += 1
+                cmbModel.Text = sLine.Substring("Model: ".Length).Trim
+                haveAddress2 = True
+
+            ElseIf iLine = 15 And sLine.IndexOf("License: ") > -1 Then
+                iLine += 1
+                If sLine.Substring("License: ".Length).Trim.ToUpper <> "N/A" Then
+                    txtExtra.Text &= vbNewLine & "Plate: " & sLine.Substring("License: ".Length).Trim
+                End If
+
+            ElseIf iLine = 16 And sLine.IndexOf("State: ") > -1 Then
+                iLine += 1
+                If sLine.Substring("State: ".Length).Trim.ToUpper <> "N/A" Then
+                    txtExtra.Text &= vbNewLine & "Plate State: " & sLine.Substring("State: ".Length).Trim
+                End If
+
+            ElseIf iLine = 17 And sLine.IndexOf("VIN: ") > -1 Then
+                iLine += 1
+                If sLine.Substring("VIN: ".Length).Trim.ToUpper <> "N/A" Then
+                    txtExtra.Text &= vbNewLine & "Vin: " & sLine.Substring("VIN: ".Length).Trim
+                End If
+
+            ElseIf iLine = 18 And sLine.IndexOf("Additional Info: ") > -1 Then
+                iLine += 1
+                If sLine.Substring("Additional Info: ".Length).Trim.ToUpper <> "N/A" Then
+                    txtExtra.Text &= vbNewLine & "Extra: " & sLine.Substring("Additional Info: ".Length).Trim
+                End If
+
+            ElseIf iLine = 19 And sLine.IndexOf("Member's Name ") > -1 Then
+                iLine += 1
+                txtCusName.Text = sLine.Substring("Member's Name ".Length).Trim
+
+            ElseIf iLine = 20 And sLine.IndexOf("Call Back Phone Number: ") > -1 Then
+                iLine += 1
+                txtCallBack.Text = sLine.Substring("Call Back Phone Number: ".Length).Trim
+
+            ElseIf iLine = 21 And sLine.IndexOf("Call From Location: ") > -1 Then
+                iLine += 1
+                If sLine.Substring("Call From Location: ".Length).Trim.ToUpper <> "N/A" Then
+                    txtExtra.Text &= vbNewLine & "Calling Location: " & sLine.Substring("Call From Location: ".Length).Trim
+                End If
+
+            End If
+        End While
+
+        MsgBox("don't forget to get the po!")
+
+    End Sub
+
+    Private Sub buttContactLocksmith_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttContactLocksmith.Click
+
+    End Sub
+
+    Private Sub Contact_Message(ByVal sender As Object, ByVal e As EventArgs)
+
+        MsgBox("This feature can not be used yet", MsgBoxStyle.OkOnly, "")
+    End Sub
+
+    Private Sub txtRequirements_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRequirements.MouseEnter
+        ' The box grows on hover and shrinks back to one line on leave. The width is repeated in
+        ' both handlers and must stay the same in each.
+        txtRequirements.Size = New Size(544, 172)
+    End Sub
+
+    Private Sub txtRequirements_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRequirements.MouseLeave
+        txtRequirements.Size = New Size(544, 20)
+    End Sub
+
+    Private Sub txtCallID_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCallID.TextChanged
+
+    End Sub
+
+    Private Sub cmbAdjPrice_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAdjPrice.SelectedIndexChanged
+        ' The same focus guard applies here: only a pick made while the list has focus
+        ' recalculates the screen.
+        If cmbAdjPrice.Focused Then Refresh__Screen()
+    End Sub
+
+    Private Sub lblTitle_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles lblTitle.Paint
+        ' The title takes the selected location's colours; until one is selected it keeps its own.
+        If IsNothing(Selected_Location) Then Exit Sub
+        DrawFormGradient(e.Graphics, sender, Get_Location_Color(Selected_Location.Color_Back), Selected_Location.Color_Back, Selected_Location.Color_Fore)
+    End Sub
+
+    Private Sub buttComplaint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttComplaint.Click
+        If IsNothing(Selected_Location) Then Return
+        ' The callback number goes on the clipboard so it can be pasted into the complaint.
+        If txtCallBack.Text <> "" Then My.Computer.Clipboard.SetText(txtCallBack.Text)
+        Dim frm As New frm_Complaint_Form
+        frm.Visible = True
     End Sub
 End Class

@@ -146,7 +146,7 @@ Partial Public Class frm_CallScreen_New
                 Screen_Detail.New_Call_Info.Call_Type &= "-LSQuoted"
             End If
 
-            If Selected_Location.Setting_Read(Location.Loc_Settings.Treat_All_Jobs_as_LS_Phaseout) AndAlso Not Task_Is_Locksmith(Screen_Detail.New_Call_Info.Task) Then
+            If Selected_Location.Setting_Read(PRIRELOR.Location.Loc_Settings.Treat_All_Jobs_as_LS_Phaseout) AndAlso Not Task_Is_Locksmith(Screen_Detail.New_Call_Info.Task) Then
                 If Screen_Detail.New_Call_Info.Task.Contains("Pick") Then
                     Screen_Detail.New_Call_Info.Task = "Res.LS." & Screen_Detail.New_Call_Info.Task
                 Else

@@ -221,4 +221,8 @@ Partial Public Class frm_CallScreen_New
         End If
     End Sub
 
+
+    Private Sub lvAreas_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvAreas.SelectedIndexChanged
+
+    End Sub
 End Class

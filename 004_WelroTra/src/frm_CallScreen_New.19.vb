@@ -10,7 +10,7 @@ Partial Public Class frm_CallScreen_New
     Private Function Other__Close_Quoted(ByVal bType As Byte, Optional ByVal sReason As String = "", Optional ByVal Override_Call_Type As String = "") As Boolean
 
         Dim cInfo As Calls.Call_Close__Packet
-        Dim cModEncrypt As IDSS.cls_TripleDes
+        Dim cModEncrypt As cls_TripleDes
 
 
         Dim cDet As Call_old__Detail = Other__Get_Screen()
@@ -118,10 +118,10 @@ Partial Public Class frm_CallScreen_New
             If Not IsNothing(Selected_Location) Then
 
                 'Check if allowed
-                If Selected_Location.Setting_Read(Location.Loc_Settings.Shopper_Calls) = True Then
+                If Selected_Location.Setting_Read(PRIRELOR.Location.Loc_Settings.Shopper_Calls) = True Then
 
                     'Check if limited to Locksmith
-                    If Selected_Location.Setting_Read(Location.Loc_Settings.Shopper_Calls__Locksmith_Only) Then
+                    If Selected_Location.Setting_Read(PRIRELOR.Location.Loc_Settings.Shopper_Calls__Locksmith_Only) Then
 
                         'Only generate Locksmith shoppers
                         If Task_Is_Locksmith(cDet.Task_ID) = True Then
@@ -153,7 +153,7 @@ Partial Public Class frm_CallScreen_New
 
         'Encryption
         'Key and IV placeholders: supply the real values
-        cModEncrypt = New IDSS.cls_TripleDes(New Byte(23) {}, New Byte(7) {})
+        cModEncrypt = New cls_TripleDes(My.Settings.TripleDES_Key)
         Dim decrypted As String
 
         decrypted = cDet.Compile_4()
@@ -301,7 +301,7 @@ Partial Public Class frm_CallScreen_New
 
         If Schedule_Call = True Then
             xDet.Scheduled_Date = dtpSch.Value
-            xDet.Sch_Details = uc_Scheduler.Screen_Default
+            xDet.Sch_Details = uc_Scheduler.get_Screen_Default
 
         Else
             xDet.Scheduled_Date = #6/6/1980#
@@ -425,7 +425,7 @@ Partial Public Class frm_CallScreen_New
         If txtLSQuote.Visible = True Then
             Detailed_Quote = "LS Quote: " & String.Format("{0:c}", Val(txtLSQuote.Text.Trim())) & vbCrLf
 
-            Amt_to_Quote = New Currency(txtLSQuote.Text.Trim)
+            Amt_to_Quote = New Currency(sDouble(txtLSQuote.Text.Trim))
 
             xDet.Price_Quoted = Amt_to_Quote.Value
 

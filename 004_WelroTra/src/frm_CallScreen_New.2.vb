@@ -36,7 +36,7 @@ Partial Public Class frm_CallScreen_New
     ''' Each stage has its own Try, so a failure while wiring handlers or running setup is logged
     ''' and the later stages still run.
     ''' </summary>
-    Private Sub frm_CallScreen_New_Load(sender As Object, e As EventArgs)
+    Private Sub frm_CallScreen_New_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Icon = My.Resources.icon_pal
         ' This ID is the Page_ID that Connection__Response uses to pick out replies meant for this
         ' screen.
@@ -563,4 +563,77 @@ Partial Public Class frm_CallScreen_New
 
     End Sub
 
+
+    ''' <summary>
+    ''' Replies meant for this screen (Page_ID = My_ID), on the UI thread.
+    ''' </summary>
+    Private Sub Connection__Response__Action(r As WCF_Engine.Request_Details)
+        Try
+            Select Case r.header
+                Case 202
+                    ' The new call was sent and the screen disabled; the server's answer closes
+                    ' it, or hands it back for another try.
+                    If r.Result_to_Boolean Then
+                        Me.Close()
+                    Else
+                        Let_This_Close = False
+                        Me.Enabled = True
+                        buttResubmit.Visible = True
+                        pMsgbox("The server did not take this call, please try again.", MsgBoxStyle.Exclamation, "Add Call")
+                    End If
+
+                Case 3300
+                    ' The e-commerce settings of a location, kept per location for the quoter.
+                    If r.Result_Is_Empty Then Exit Sub
+                    Dim ES As New Ecomm.EComm_Settings
+                    ES.DeCompile(r.Results.ToString)
+                    Selected_Settings_List.RemoveAll(Function(x) x.Loc_ID = ES.Loc_ID)
+                    Selected_Settings_List.Add(ES)
+                    If AutoPricingActive() Then AutoV2Pricing()
+
+                Case 5090
+                    ' The sites of the selected account.
+                    Sites__Loaded.Clear()
+                    Dim Data As String = r.Results
+                    While Not String.IsNullOrEmpty(Data)
+                        Dim Site As New Accountsx.Site__Detail
+                        Site.DeCompile(Data)
+                        Sites__Loaded.Add(Site)
+                    End While
+                    buttAccount_Site.Enabled = Sites__Loaded.Count > 0
+
+                Case 6012
+                    ' The call's event log; s(0) asks for a printout once it is in, s(1) for the
+                    ' system entries as well.
+                    If sBool(r.s2) Then
+                        Event_Log__System__Decompile(r.Results)
+                    Else
+                        Event_Log__Decompile(r.Results)
+                    End If
+                    If sBool(r.s1) Then Other__Print_Detailed()
+
+                Case 4100
+                    ' Names for the people the log only held by ID.
+                    Event_Log_Name__Update(r.Results, False)
+
+                Case 4110
+                    Event_Log_Name__Update(r.Results, True)
+
+                Case WCF_Engine.Action_Table.Pull_Tracker_History
+                    ' A locksmith call's tracker history, shown as interactions in the log.
+                    Interactions__Decompile(r.Results)
+
+                Case 12000
+                    ' The location's LORRILIA pricing profile.
+                    LORRILIA_Profile_InLookup = False
+                    If r.Result_Is_Empty Then Exit Sub
+                    Selected_LORRILIA_Profile = New LORRILIA.Pricing_Profile__Detail
+                    Selected_LORRILIA_Profile.Decompile(r.Results.ToString)
+                    Temp_Storage.update_Profile(Selected_LORRILIA_Profile)
+                    Refresh__LORRILIA__Pricing()
+            End Select
+        Catch ex As Exception
+            Loggingx.Logger.Record(ex, "Connection__Response__Action " & r.header, FILE_TAG, False)
+        End Try
+    End Sub
 End Class

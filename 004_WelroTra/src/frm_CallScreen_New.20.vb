@@ -133,7 +133,7 @@ D1:
 
 
 
-	Private Sub txtAddress_TextChanged(sender As Object, e As EventArgs)
+	Private Sub txtAddress_TextChanged(sender As Object, e As EventArgs) Handles txtAddress.TextChanged
 
 	End Sub
 
@@ -501,7 +501,7 @@ D1:
 			End If
 
 			' With both options N/A, the override is always active.
-			If O.Start_Option = PRIRELOR.Location.Override__Detail.DT_Options.DO_N_A And O.Expire_Option = PRIRELOR.Location.Override__Detail.DT_Options.DO_N_A Then
+			If O.Start_Option = PRIRELOR.Location.Override__Detail.DT_Options.DT_Not_Used And O.Expire_Option = PRIRELOR.Location.Override__Detail.DT_Options.DT_Not_Used Then
 				Active_Overrides.Add(O)
 			Else
 				Dim Start_Good As Boolean = False
@@ -513,13 +513,13 @@ D1:
 				' side.
 				If O.Start_Option = PRIRELOR.Location.Override__Detail.DT_Options.DT_Used And NowTime >= O.Start_DT Then
 					Start_Good = True
-				ElseIf O.Start_Option = PRIRELOR.Location.Override__Detail.DT_Options.DO_N_A Then
+				ElseIf O.Start_Option = PRIRELOR.Location.Override__Detail.DT_Options.DT_Not_Used Then
 					Start_Good = True
 				End If
 
 				If O.Expire_Option = PRIRELOR.Location.Override__Detail.DT_Options.DT_Used AndAlso NowTime <= O.Expire_DT Then
 					Expire_Good = True
-				ElseIf O.Expire_Option = PRIRELOR.Location.Override__Detail.DT_Options.DO_N_A Then
+				ElseIf O.Expire_Option = PRIRELOR.Location.Override__Detail.DT_Options.DT_Not_Used Then
 					Expire_Good = True
 				End If
 
@@ -624,7 +624,7 @@ D1:
 					Continue Do
 				End If
 
-				If O.Start_Option = PRIRELOR.Location.Override__Detail.DT_Options.DO_N_A And O.Expire_Option = PRIRELOR.Location.Override__Detail.DT_Options.DO_N_A Then
+				If O.Start_Option = PRIRELOR.Location.Override__Detail.DT_Options.DT_Not_Used And O.Expire_Option = PRIRELOR.Location.Override__Detail.DT_Options.DT_Not_Used Then
 					Active_Overrides.Add(O)
 				Else
 					Dim Start_Good As Boolean = False
@@ -632,13 +632,13 @@ D1:
 
 					If O.Start_Option = PRIRELOR.Location.Override__Detail.DT_Options.DT_Used And NowTime >= O.Start_DT Then
 						Start_Good = True
-					ElseIf O.Start_Option = PRIRELOR.Location.Override__Detail.DT_Options.DO_N_A Then
+					ElseIf O.Start_Option = PRIRELOR.Location.Override__Detail.DT_Options.DT_Not_Used Then
 						Start_Good = True
 					End If
 
 					If O.Expire_Option = PRIRELOR.Location.Override__Detail.DT_Options.DT_Used AndAlso NowTime <= O.Expire_DT Then
 						Expire_Good = True
-					ElseIf O.Expire_Option = PRIRELOR.Location.Override__Detail.DT_Options.DO_N_A Then
+					ElseIf O.Expire_Option = PRIRELOR.Location.Override__Detail.DT_Options.DT_Not_Used Then
 						Expire_Good = True
 					End If
 

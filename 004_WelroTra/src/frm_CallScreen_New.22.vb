@@ -489,7 +489,7 @@ Next_One:
         End If
     End Sub
 
-    Private Sub txtMem_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtMem_TextChanged(sender As Object, e As EventArgs) Handles txtMem.TextChanged
     End Sub
 
 
@@ -516,7 +516,7 @@ Next_One:
 
     End Sub
 
-    Private Sub txtEventLog_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtEventLog_TextChanged(sender As Object, e As EventArgs) Handles txtEventLog.TextChanged
     End Sub
 
 
@@ -541,4 +541,60 @@ Next_One:
         ' there. This thread waits until the handler returns.
         Me.Invoke(New PassStringDelegate(AddressOf Discount_Lookup__Finished), New Object() {My_Code})
     End Sub
+
+#Region "Services"
+    ''' <summary>
+    ''' Lists the selected location's services; each item's Tag is the service ID. Services that are
+    ''' still checked keep their tick.
+    ''' </summary>
+    Private Sub Setup_Services()
+        lvServices.BeginUpdate()
+        lvServices.Items.Clear()
+        If Not IsNothing(Selected_Location) Then
+            For Each Serv In Selected_Location.Services
+                Dim itm As ListViewItem = lvServices.Items.Add(Serv.Title, Serv.getIconID)
+                itm.Tag = Serv.ID
+                If Serv.ID >= 0 AndAlso Serv.ID <= Services_Checked.GetUpperBound(0) AndAlso Services_Checked(Serv.ID) Then itm.Checked = True
+            Next
+        End If
+        lvServices.EndUpdate()
+    End Sub
+
+    Private Sub Services_Check_This(ByVal ID As Integer)
+        If IsNothing(Selected_Location) Then Exit Sub
+        For Each Serv In Selected_Location.Services
+            If Serv.ID = ID Then
+                Services_Check_This(Serv)
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Marks a service as asked for: its flag, the selected list (once) and the task it gives.
+    ''' </summary>
+    Private Sub Services_Check_This(ByVal Serv As PRIRELOR.Location.Service_Header__Detail)
+        If Serv.ID >= 0 AndAlso Serv.ID <= Services_Checked.GetUpperBound(0) Then Services_Checked(Serv.ID) = True
+        If Not Selected_Services.Contains(Serv) Then Selected_Services.Add(Serv)
+        Selected_Header_Service = Serv
+        Screen_Detail.Current_Task = Get_Task_Short()
+    End Sub
+
+    Private Sub Services_UnCheck_This(ByVal ID As Integer)
+        If ID >= 0 AndAlso ID <= Services_Checked.GetUpperBound(0) Then Services_Checked(ID) = False
+        Selected_Services.RemoveAll(Function(x) x.ID = ID)
+        If IsNothing(Selected_Header_Service) OrElse Selected_Header_Service.ID = ID Then
+            Selected_Header_Service = If(Selected_Services.Count > 0, Selected_Services(0), Nothing)
+        End If
+        Screen_Detail.Current_Task = Get_Task_Short()
+    End Sub
+
+    ''' <summary>
+    ''' Only ticks made by the dispatcher (the list has focus) are handled; ticks set by code are not.
+    ''' </summary>
+    Private Sub lvServices_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles lvServices.ItemChecked
+        If lvServices.Focused = False Then Exit Sub
+        lvServices__Item_Check(e.Item.Text, e.Item.Checked, False, sInt(e.Item.Tag))
+    End Sub
+#End Region
 End Class

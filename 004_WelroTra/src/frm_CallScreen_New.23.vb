@@ -319,7 +319,7 @@ Partial Public Class frm_CallScreen_New
 
     End Sub
 
-    Private Sub txtPO_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtPO_TextChanged(sender As Object, e As EventArgs) Handles txtPO.TextChanged
 
     End Sub
 
@@ -593,7 +593,7 @@ Passed:
 
     End Function
 
-    Private Sub lvDiscounts_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub lvDiscounts_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lvDiscounts.SelectedIndexChanged
 
     End Sub
 
@@ -646,4 +646,129 @@ Passed:
 
     End Sub
 
+
+    Private Sub buttAddCall_MouseUp(sender As Object, e As MouseEventArgs) Handles buttAddCall.MouseUp
+        If e.Button = MouseButtons.Left Then Add_Call(False)
+    End Sub
+
+    Private Sub buttScheduleCall_MouseUp(sender As Object, e As MouseEventArgs) Handles buttScheduleCall.MouseUp
+        tcView.SelectTab(tpSchedule)
+    End Sub
+
+    ''' <summary>
+    ''' Loads the event log again with the system entries included (6012, second parameter).
+    ''' </summary>
+    Private Sub buttEvent_Log__Include_Sys_Click(sender As Object, e As EventArgs) Handles buttEvent_Log__Include_Sys.Click
+        If Screen_Detail.CallInfo.Call_ID_Tracker = 0 And Screen_Detail.CallInfo.Call_ID = 0 Then Exit Sub
+        Event_Log__List.Clear()
+        gxEventLog.ClearItems()
+        Dim call_id As Long = If(Screen_Detail.CallInfo.Call_ID_Tracker = 0, Screen_Detail.CallInfo.Call_ID, Screen_Detail.CallInfo.Call_ID_Tracker)
+        WCF_Engine.SendData(6012, WCF_Engine.Sections.Active_Jobs, 0, My_ID, {False.ToString, True.ToString}, {call_id}, {Screen_Detail.CallInfo.Call_UID})
+        gxEventLog.Visible = True : gxEventLog.Enabled = False : buttRefreshLog.Enabled = False
+        tcView.SelectedTab = tpEventlog
+    End Sub
+
+    ''' <summary>
+    ''' The callback number is on another open call (its UID is the Tag): that call is opened.
+    ''' </summary>
+    Private Sub buttFoundOnAnother_Click(sender As Object, e As EventArgs) Handles buttFoundOnAnother.Click
+        If Not TypeOf buttFoundOnAnother.Tag Is Guid Then Exit Sub
+        Dim c As Calls.Call__Detail = Calls.Mgr.Get__Call(CType(buttFoundOnAnother.Tag, Guid))
+        If IsNothing(c) Then Exit Sub
+        WCF_Engine.Send_Data__Phaseout(97002, c.Loc_ID, WCF_Engine.Sections.Active_Jobs, 0, Nothing, Nothing, {My_Settings.MeMe.UID, c.Call_UID})
+        Dim f As New frm_CallScreen_New(c, CallTypes.Management, Nothing)
+        f.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' The callback number is on earlier calls: the keyword search opens with it (the Tag).
+    ''' </summary>
+    Private Sub buttFoundOnOldCall_Click(sender As Object, e As EventArgs) Handles buttFoundOnOldCall.Click
+        Core.Keyword_Search__Open(CStr(buttFoundOnOldCall.Tag))
+    End Sub
+
+    Private Sub buttIsShutdown_Click(sender As Object, e As EventArgs) Handles buttIsShutdown.Click
+        Show__Popup((overridev2__Popup & "").Trim, True)
+    End Sub
+
+    ''' <summary>
+    ''' Says why the SVP charge is off for this call.
+    ''' </summary>
+    Private Sub buttSVPDisabled_Click(sender As Object, e As EventArgs) Handles buttSVPDisabled.Click
+        Dim s As String = ""
+        If overridev2__LocShutdown Then s &= "An override has this location shut down." & vbNewLine
+        If svp_Disabled Then s &= "SVP is disabled." & vbNewLine
+        If svp_LS_on_Trunk Then s &= "SVP sends a locksmith on trunk openings." & vbNewLine
+        If svp_No_Tire_Changes Then s &= "SVP allows no tire changes." & vbNewLine
+        If s <> "" Then mPrompt(s.Trim, "SVP", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>
+    ''' The LS quoter stops after its profile requests failed; this starts it over.
+    ''' </summary>
+    Private Sub buttReactivateQuoter_Click(sender As Object, e As EventArgs) Handles buttReactivateQuoter.Click
+        LORRILIA_Lookup_Attempts = 0
+        LORRILIA_Profile_InLookup = False
+        buttReactivateQuoter.Visible = False
+        Refresh__LORRILIA__Pricing()
+    End Sub
+
+    Private Sub pbClipboard_Calluid_Click(sender As Object, e As EventArgs) Handles pbClipboard_Calluid.Click
+        If Not String.IsNullOrEmpty(txtCallUID.Text) Then Clipboard.SetText(txtCallUID.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Right-click on an event log row copies its details.
+    ''' </summary>
+    Private Sub gxEventLog_MouseUp(sender As Object, e As MouseEventArgs) Handles gxEventLog.MouseUp
+        If e.Button <> MouseButtons.Right Then Exit Sub
+        If gxEventLog.SelectedItems.Count = 0 Then Exit Sub
+        Dim r = gxEventLog.SelectedItems(0).GetRow
+        Dim s As String = r.Cells("Date/Time").Text & " " & r.Cells("Action").Text & " " & r.Cells("Details").Text
+        Dim cm As New ContextMenu
+        cm.MenuItems.Add("Copy", Sub() Clipboard.SetText(s.Trim))
+        cm.Show(gxEventLog, e.Location)
+    End Sub
+
+    ''' <summary>
+    ''' A stored call's invoice number, PO, member number or tech is changed on the call and sent
+    ''' as a call update (210).
+    ''' </summary>
+    Private Sub buttChangeInvoice_Click(sender As Object, e As EventArgs) Handles buttChangeInvoice.Click
+        Dim s As String = InputBox("Enter the new invoice number.", "Change Invoice", lblInvoiceNumber.Text).Trim
+        If s = "" Or IsNothing(Selected_Call) Then Exit Sub
+        Selected_Call.InvoiceNum = sLong(s)
+        lblInvoiceNumber.Text = Selected_Call.InvoiceNum
+        Change_Call__Send()
+    End Sub
+
+    Private Sub buttChangePO_Click(sender As Object, e As EventArgs) Handles buttChangePO.Click
+        Dim s As String = InputBox("Enter the new PO.", "Change PO", txtPO.Text).Trim
+        If s = "" Or IsNothing(Selected_Call) Then Exit Sub
+        Selected_Call.RCPO = s
+        txtPO.Text = s
+        Change_Call__Send()
+    End Sub
+
+    Private Sub buttChangeMem_Click(sender As Object, e As EventArgs) Handles buttChangeMem.Click
+        Dim s As String = InputBox("Enter the new member number.", "Change Member", txtMem.Text).Trim
+        If s = "" Or IsNothing(Selected_Call) Then Exit Sub
+        Selected_Call.RCMem = s
+        txtMem.Text = s
+        Change_Call__Send()
+    End Sub
+
+    Private Sub buttChangeTech_Click(sender As Object, e As EventArgs) Handles buttChangeTech.Click
+        If IsNothing(Selected_Call) Then Exit Sub
+        Dim s As String = InputBox("Enter the ID of the tech.", "Change Tech", Selected_Call.Tech_Direct).Trim
+        If s = "" Then Exit Sub
+        Selected_Call.Tech_Direct = s
+        Change_Call__Send()
+    End Sub
+
+    Private Sub Change_Call__Send()
+        Dim TripleDes As New cls_TripleDes(My.Settings.TripleDES_Key)
+        Dim Encrypted As String = TripleDes.Encrypt_B64(Selected_Call.Compile_5)
+        WCF_Engine.Send_Data__Phaseout(210, Encrypted, My_Settings.MeMe.ID, 0, 0, Selected_Call.Loc_ID, 0, WCF_Engine.Sections.Active_Jobs, 0)
+    End Sub
 End Class

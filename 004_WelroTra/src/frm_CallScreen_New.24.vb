@@ -15,7 +15,7 @@ Partial Public Class frm_CallScreen_New
     ''' Reformats the callback number on leaving the box, then checks it against open and old calls.
     ''' Text that is already dashed, or of any other length, is left as typed.
     ''' </summary>
-    Private Async Sub txtCallBack_Leave(sender As Object, e As EventArgs)
+    Private Async Sub txtCallBack_Leave(sender As Object, e As EventArgs) Handles txtCallBack.Leave
 
         If Country_Code = "AU" Then
             ' For "AU", 8 characters become "12-34-5678".
@@ -46,7 +46,7 @@ Partial Public Class frm_CallScreen_New
         Me.buttFoundOnAnother.Visible = False
         Me.buttFoundOnOldCall.Visible = False
 
-        Dim ss As String = Misc.PhoneNumber_Clean(Me.txtCallBack.Text.Trim)
+        Dim ss As String = PRIRELOR.Misc.PhoneNumber_Clean(Me.txtCallBack.Text.Trim)
         If ss.Length = 7 Or ss.Length = 10 Then
             Dim cc As Guid = Calls.Mgr.check_Number(ss)
             ' An empty Guid means no open call holds the number. Only then is the old-call check
@@ -102,6 +102,44 @@ Partial Public Class frm_CallScreen_New
         New_Digital = 4
         Transfer__New_Call = 5
         Digital_From_Club = 6
+        ' How the other screens open this one. The constructors turn each into one of the six
+        ' screen types above (get_Screen_Type), which is all that Load and the rest read.
+        Phone = 7
+        Sub_Call = 8
+        Call_ = 9
+        Digital = 10
+        Digital_Dispatch_Pulsar = 11
+        Existing_Call__Active_Form = 12
+        Management = 13
+        BreakInOpen = 14
+        Open_Existing = 15
+        LanmenixMessage = 16
+        Pending = 17
+        RSO = 18
+        Shopper_Callback = 19
+        Archived = 20
+        Call_Search = 21
+        Accounting = 22
+        Direct = 23
+        Read_Only = 24
+    End Enum
+    ''' <summary>
+    ''' Which copy of the SOAP services answers (mod_Local.IP_Active_Now): 0 the primary (_p), 1 the
+    ''' backup (_b), 2 the third (_t).
+    ''' </summary>
+    Private Enum eIP_Active_Now As Integer
+        Primary = 0
+        Backup = 1
+        Tertiary = 2
+    End Enum
+    ''' <summary>
+    ''' The close-as-quote kinds of Other__Close_Quoted that have a name; 1 to 5, 9 and 11 are passed
+    ''' as numbers.
+    ''' </summary>
+    Private Enum OutBoundCalls As Byte
+        QuoteETA = 6
+        Quote_Disconnected = 7
+        Other_Quote = 8
     End Enum
     ''' <summary>
     ''' The values are set explicitly, so reordering the members does not change them.

@@ -39,6 +39,92 @@ Partial Public Class frm_CallScreen_New
     Private Selected_Zone_ID_OLD As Integer
     Public Detailed_Quote As String
 
+    ''' <summary>
+    ''' Each array holds 17 entries, indexes 0 to 16, one per Services value.
+    ''' </summary>
+    Private Services_Checked(16) As Boolean
+    Private p_HolHaz As Decimal
+    Private p_Tax As Decimal
+    Public Time_Tracker As Date
+
+    ''' <summary>
+    ''' Opens an existing call: the board, search, schedule, messages, RSO and accounting screens.
+    ''' Settings with header 500 run Change_Call__Open once the screen has loaded.
+    ''' </summary>
+    Public Sub New(ByVal Call_Detail As Calls.Call__Detail, ByVal Call_Type As CallTypes, Optional ByVal Settings() As Calls.Mgr.Call__Settings = Nothing)
+        Me.New(Call_Type, Nothing, "", "", Phone_Lines.USA, "", "", "", "", "", False, "", False, 0)
+        Selected_Call = Call_Detail
+        If Not IsNothing(Call_Detail) Then
+            New_Call_Info_v2 = Call_Detail
+            Screen_Detail.CallInfo_New = Call_Detail
+            Screen_Detail.CallInfo.DeCompile_3(Call_Detail.Compile_5)
+            Screen_Detail.New_Call_Info = Screen_Detail.CallInfo
+        End If
+        If Not IsNothing(Settings) Then Active_Settings.AddRange(Settings)
+    End Sub
+
+    ''' <summary>
+    ''' Opens a new call, or one handed over with its details (digital job, transfer, live map). The
+    ''' fields are those 003 read from its command line: caller number, calling from, phone line,
+    ''' RSO zone, digital job ID, call type, member, digital account, digital fax, location,
+    ''' PAD_D and the target master account.
+    ''' </summary>
+    Public Sub New(ByVal Call_Type As CallTypes, ByVal Call_Info As Call_old__Detail, ByVal Calling_Number As String, ByVal Calling_From As String, ByVal Calling_Line As Phone_Lines, ByVal RSO_Zone As String, ByVal Digital_Job_ID As String, ByVal The_Call_Type As String, ByVal Member As String, ByVal Digital_Acc As String, ByVal Is_Digital_Fax As Boolean, ByVal Location_Selection As String, ByVal PAD_D As Boolean, ByVal MA_ID As Long)
+        InitializeComponent()
+
+        Screen_Detail.CallType = get_Screen_Type(Call_Type)
+        Screen_Detail.CallInfo = Call_Info
+        Screen_Detail.Calling_Number = Calling_Number
+        Screen_Detail.Calling_From = Calling_From
+        Screen_Detail.Calling_Line = Calling_Line
+        Selected_RSOZone = RSO_Zone
+        Digital_JobID = Digital_Job_ID
+        sThe_CallType = The_Call_Type
+        If Not String.IsNullOrEmpty(Member) Then Screen_Detail.CallInfo.RCMem = Member
+        Digital_Account = Digital_Acc
+        Digital_Fax = Is_Digital_Fax
+        Auto_Loc_Selection = Location_Selection
+        Is_PAD_D = PAD_D
+        Target_MA_ID = MA_ID
+
+        Time_Tracker = Now
+        TempTime = Now
+        Task_Disable = True
+        General_Models_Listed = True
+        Fax_Langth = 30
+        Amt_to_Quote = New Currency
+        Active_Overrides = New List(Of IDSS.Location.Override__Detail)
+        Active_Settings = New List(Of PRIRELOR.Calls.Mgr.Call__Settings)
+        Auth_Adj__List = New List(Of WelroTra.PRIRELOR.Accounting.Auth_Adjustment__Detail)
+        Selected_Auth_Adj = New WelroTra.PRIRELOR.Accounting.Auth_Adjustment__Detail
+        Selected_Services = New List(Of PRIRELOR.Location.Service_Header__Detail)
+        Event_Log__List = New List(Of EventLog.Event_Log__Detail)
+        Digital_GPS = New Mapping.pointGPS
+        New_Call_Info_v2 = New Calls.Call__Detail
+    End Sub
+
+    ''' <summary>
+    ''' The screen type that Load sets up for each way of opening: new calls, digital jobs, calls
+    ''' carried over with their details, active calls, and calls out of storage or accounting.
+    ''' </summary>
+    Private Shared Function get_Screen_Type(ByVal Call_Type As CallTypes) As CallTypes
+        Select Case Call_Type
+            Case CallTypes.Phone, CallTypes.Sub_Call, CallTypes.Call_
+                Return CallTypes.New_Call
+            Case CallTypes.Digital
+                Return CallTypes.New_Digital
+            Case CallTypes.Digital_Dispatch_Pulsar
+                Return CallTypes.Digital_From_Club
+            Case CallTypes.Existing_Call__Active_Form, CallTypes.Management, CallTypes.BreakInOpen, CallTypes.Open_Existing, CallTypes.LanmenixMessage,
+                 CallTypes.Pending, CallTypes.RSO, CallTypes.Shopper_Callback
+                Return CallTypes.CallView_Active
+            Case CallTypes.Archived, CallTypes.Call_Search, CallTypes.Accounting, CallTypes.Direct, CallTypes.Read_Only
+                Return CallTypes.CallView_Storage
+            Case Else
+                Return Call_Type
+        End Select
+    End Function
+
 #Region "Sub: Refresh__Screen"
     'Purpose: 
     'This module allows me to can blanketly manage the screen. It's designed to capture everything, then go through each section setting it up by priorty.
@@ -310,7 +396,7 @@ Partial Public Class frm_CallScreen_New
             End If
         Catch ex As Exception
             ' Errors are logged and swallowed, so the screen can be left partly refreshed.
-            IDSS.Loggingx.Logger.Record_transmit(ex, "Refresh__Screen", FILE_TAG)
+            IDSS.Loggingx.Logger.Record_transmit(ex, "Refresh__Screen", FILE_TAG, "")
         End Try
     End Sub
 #End Region
@@ -528,4 +614,22 @@ Break_Subs_TaskCheck:
     End Function
 #End Region
 
+
+    ''' <summary>
+    ''' Only the exact code "AU" changes the layout; every other country keeps the designer layout.
+    ''' </summary>
+    Private Sub Setup__Country()
+        If Country_Code = "AU" Then
+            pbCash.Image = My.Resources.cash
+            txtBusiness.Width = 145
+            buttBusinessLookup.Location = New System.Drawing.Point(225, 87)
+            lblArea.Text = "Suburb"
+        End If
+    End Sub
+
+    Private ReadOnly Property Country_Code As String
+        Get
+            Return My.Settings.Country_Code
+        End Get
+    End Property
 End Class

@@ -23,7 +23,7 @@ Partial Public Class frm_CallScreen_New
         If String.IsNullOrEmpty(o.Message_To_Customer) = False Then sMsg &= o.Message_To_Customer & vbNewLine & vbNewLine
 
         'ETA 
-        If o.ETA_Option <> PRIRELOR.Location.Override__Detail.ETA_Options.No_Adjustments Then
+        If o.ETA_Option <> PRIRELOR.Location.Override__Detail.ETA_Options.No_ETA_Changes Then
             If o.ETA_Change_Type_Option = PRIRELOR.Location.Override__Detail.ETA_Change_Type_Options.Specific_Zones Then
                 If Not IsNothing(Selected_Zone) Then
                     ' The list is matched as comma-separated names. A leading comma is added here,
@@ -91,7 +91,7 @@ Partial Public Class frm_CallScreen_New
         End If
 
         'Service Shutdown
-        If o.Service_Option <> PRIRELOR.Location.Override__Detail.Service_Options.No_Adjustments Then
+        If o.Service_Option <> PRIRELOR.Location.Override__Detail.Service_Options.No_Serviec_Changes Then
             If o.Service_Option = PRIRELOR.Location.Override__Detail.Service_Options.Diable_Specific_Services Then
                 ' The early return inside the loop means the first shut-down service found ends
                 ' the whole check. The location shutdown below is then not reached.
@@ -486,4 +486,342 @@ Partial Public Class frm_CallScreen_New
 
     Private p_TC As Byte
     Private Task_Disable As Boolean
+
+    ''' <summary>
+    ''' Fills the screen from Screen_Detail.CallInfo for a call that already exists: location and
+    ''' area, customer, vehicle, account, times, schedule, GPS and tasks. The fields are then
+    ''' locked until Change Call opens them.
+    ''' </summary>
+    Private Sub Setup_CallView()
+        With Screen_Detail.CallInfo
+            ' The location is found by ID, else by name. Without one the title and the zone limits
+            ' stay as they were.
+            Selected_Location = PRIRELOR.Location.Locations.Get_Location(.Loc_ID)
+            If IsNothing(Selected_Location) AndAlso Not String.IsNullOrEmpty(.Loc) Then Selected_Location = PRIRELOR.Location.Locations.Get_Location(.Loc)
+            If Not IsNothing(Selected_Location) Then
+                lblTitle.Text = Selected_Location.Loc_Name
+                Select_Sub_Area__From_Loc__By_Title(.LocCity)
+                Refresh__ZoneLimits()
+            End If
+
+            tcView.SelectTab(tpDetails)
+            buttCloseCallAsQuote.Visible = False
+            lblTook.Visible = True
+            lblClosed.Visible = True
+            txtCClosed.Visible = True
+            txtCTook.Visible = True
+            buttChangeCall.Visible = True
+            buttAddCall.Visible = False
+            txtETA.Visible = False
+
+            Screen_Detail.Current_Task = .Task
+            ' "Main St & 5th Ave" gives "Main St" and "5th Ave".
+            If (.Add_Cross & " ").IndexOf("&") > -1 Then
+                txtCross1.Text = .Add_Cross.Substring(0, .Add_Cross.IndexOf("&") - 1).Trim
+                txtCross2.Text = .Add_Cross.Substring(.Add_Cross.IndexOf("&") + 1).Trim
+            Else
+                txtCross1.Text = .Add_Cross
+                txtCross2.Text = ""
+            End If
+            txtAddress.Text = .Address
+            txtBusiness.Text = .Business
+            cmbColor.Text = .Car_Color
+            cmbMake.Text = .Car_Make
+            cmbModel.Text = .Car_Model
+            ' A year of 0 is shown as "?".
+            If .Car_Year = 0 Then txtCarYear.Text = "?" Else txtCarYear.Text = .Car_Year
+            txtCusName.Text = .Cus_Name
+            txtCTook.Text = .Dispatched_By__Lookup
+            txtCClosed.Text = ""
+            txtExtra.Text = .Extra_Notes
+            txtArea.Text = .LocCity
+            cmbAdjPrice.Text = .Price_ADJ.ToString
+
+            Refresh__Screen()
+
+            ' The discount is kept as the location's discount slot, which is each item's Tag.
+            If .Discount > 0 Then
+                For Each itm As ListViewItem In lvDiscounts.Items
+                    If sInt(itm.Tag) = .Discount Then
+                        itm.Checked = True
+                        Exit For
+                    End If
+                Next
+            End If
+            txtMeetAt.Text = .MeetAt
+            txtCallBack.Text = .Phone_CallBack
+            txtCallID.Text = .Phone_CallID
+            lblPriceQ.Text = .Price_Quoted
+            txtMem.Text = .RCMem
+            ' An account no longer in the list is added so the call still shows it.
+            If Not String.IsNullOrEmpty(.RCName) AndAlso Not cmbAccount.Items.Contains(.RCName) Then cmbAccount.Items.Add(.RCName)
+            cmbAccount.Text = .RCName
+            txtPO.Text = .RCPO
+            cmbRef.Text = .Referral
+            For Each rAcc In Accounts.Acc_List
+                If rAcc.Account_Name = .RCName AndAlso rAcc.is_In_Loc(.Loc_ID) Then
+                    txtAccountRequirements.Text = rAcc.Requirements
+                    Exit For
+                End If
+            Next
+            txtETA.Text = .ETA_Given
+            txtETA.Visible = True
+            txtZipCode.Text = .Customer_ZipCode
+            txtVIN.Text = .Veh_Vin
+            txtEmailAddress.Text = .Email_Address
+            If .Scheduled_Date > dtpSch.MinDate Then dtpSch.Value = .Scheduled_Date
+
+            ' A roadside schedule locks its picker and shows its time in the label.
+            If .Sleeper_Schedule_Active Then
+                If IsNothing(Selected_Location) Then
+                    dtpSchTech.Value = .Sleeper_Schedule_GMT.ToLocalTime
+                Else
+                    dtpSchTech.Value = .Sleeper_Schedule_GMT.AddHours(Selected_Location.TimeAdj - My_Settings.Time_Zone).ToLocalTime
+                End If
+                dtpSchTech.Enabled = False
+                lblTechSch.Text = "Roadside - " & dtpSchTech.Value
+            End If
+
+            ' A scheduled date after the dispatch time means the call was scheduled; a held call
+            ' needs a call back.
+            If .Scheduled_Date > .StatusDate.Dispatched Then
+                Schedule_Call = True
+                Scheduled_Time = dtpSch.Value
+                Call_Required = False
+                buttCallRequired.Visible = False
+                buttCallRequired.BackColor = Color.LightYellow
+                buttScheduleCall.BackColor = Color.Honeydew
+                buttScheduleCall.Width = 240
+                buttScheduleCall.Text = "Scheduled: " & Scheduled_Time.Date & " " & Scheduled_Time.ToShortTimeString
+            ElseIf .Status = Call_Status.Call_Req Then
+                Call_Required = True
+                Schedule_Call = False
+                buttCallRequired.Visible = True
+                buttCallRequired.BackColor = Color.Honeydew
+                buttScheduleCall.BackColor = Color.LightYellow
+                buttScheduleCall.Width = 120
+                buttScheduleCall.Text = "Schedule Call"
+            End If
+
+            NowTime = .StatusDate.Dispatched
+            TempTime = NowTime
+            Screen_Detail.Call_Lon = .GPS_Lon
+            Screen_Detail.Call_Lat = .GPS_Lat
+            ' GPS counts as stored only when both coordinates are nonzero.
+            If .GPS_Lon <> 0 And .GPS_Lat <> 0 Then buttGetGPS.BackColor = Color.LightGreen : buttGetGPS.Text = "GPS Stored"
+            If Not IsNothing(Selected_Location) Then Other__Check_Task_Boxes(If(String.IsNullOrEmpty(.Task_ID), .Task, .Task_ID))
+            ' The key location comes from the markers in the notes, Interior before Trunk.
+            If (.Extra_Notes & "").IndexOf("K/Interior") > -1 Then
+                lblKeyLocation.Text = "Interior"
+            ElseIf (.Extra_Notes & "").IndexOf("K/Trunk") > -1 Then
+                lblKeyLocation.Text = "Trunk"
+            End If
+            p_TC = .TC
+            p_OOA = .OOA
+            lblOOA.Text = String.Format("{0:c}", p_OOA)
+            p_HolHaz = .HoliHaz
+            p_Tax = .Tax
+            p_GOA = .GOA_Amt
+        End With
+
+        Other__LockDown(True)
+        ' Locksmith calls use the schedule panel, a pick uses both, anything else roadside only.
+        If Services_Checked(Services.LS_Auto) Or Services_Checked(Services.LS_Bus) Or Services_Checked(Services.LS_Res) Then
+            pSchedule.Enabled = True
+            pScheduleRoadSide.Enabled = False
+        ElseIf Services_Checked(Services.Pick) Then
+            pSchedule.Enabled = True
+            pScheduleRoadSide.Enabled = True
+        Else
+            pScheduleRoadSide.Enabled = True
+            pSchedule.Enabled = False
+        End If
+        txtRequirements.Text = ""
+        txtRequirements.BackColor = Color.MintCream
+    End Sub
+
+    ''' <summary>
+    ''' The times of the call's stages, in the centre's time (GMT shown local) and at the location.
+    ''' </summary>
+    Private Sub Setup__Times()
+        With Screen_Detail.CallInfo
+            txtDT_Dispatch.Text = .StatusGMTDate.Dispatched.ToLocalTime.ToString
+            txtDT_Accepted.Text = .StatusGMTDate.JobAccepted.ToLocalTime.ToString
+            txtDT_Enroute.Text = .StatusGMTDate.Enroute.ToLocalTime.ToString
+            txtDT_Arrived.Text = .StatusGMTDate.Arrived.ToLocalTime.ToString
+            txtDT_Complete.Text = .StatusGMTDate.CompleteJob.ToLocalTime.ToString
+            txtDT_DispatchL.Text = .StatusDate.Dispatched.ToString
+            txtDT_AcceptedL.Text = .StatusDate.JobAccepted.ToString
+            txtDT_EnrouteL.Text = .StatusDate.Enroute.ToString
+            txtDT_ArrivedL.Text = .StatusDate.Arrived.ToString
+            txtDT_CompleteL.Text = .StatusDate.CompleteJob.ToString
+        End With
+        gbTimes.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' A call on the board: its times and type are shown, and Change Call unlocks it.
+    ''' </summary>
+    Private Sub Setup_Active_View()
+        Setup__Times()
+        lblCallType.Text = Screen_Detail.CallInfo.Call_Type
+        buttChangeCall.Text = "Change Call"
+        buttChangeCall.Visible = True
+        NoClose = False
+    End Sub
+
+    ''' <summary>
+    ''' A closed call out of storage: shown with its times, and only Resend turns it into a new call.
+    ''' </summary>
+    Private Sub Setup_Storage_View()
+        Setup__Times()
+        buttReSend.Visible = True
+        NoClose = False
+    End Sub
+
+    ''' <summary>
+    ''' Opens the fields of an existing call for changes; Change Call then reads "Accept".
+    ''' </summary>
+    Private Sub Change_Call__Open()
+        Other__LockDown(False)
+        txtETA.Visible = True
+        buttChangeCall.Text = "Accept"
+    End Sub
+
+    ''' <summary>
+    ''' The setup every screen gets before its call type is set up: tabs, filters, pickers, makes,
+    ''' colours, the tech menu and the grid columns.
+    ''' </summary>
+    Private Sub Setup__General()
+        tcView.TabPages.Remove(tpRes)
+        tcView.TabPages.Remove(TabPage3)
+
+        ' Special-account users see only their own account, and the account box is locked.
+        If My_Settings.MeMe.JobTitle = Per.mod_Per.Job_Titles.Special_Account Then
+            cmbAccount.Items.Clear()
+            cmbAccount.Items.Add(My_Settings.MeMe.Display_Name)
+            cmbAccount.Text = My_Settings.MeMe.Display_Name
+            cmbAccount.Enabled = False
+        End If
+
+        Fax_List = New strucFaxInfo(0) {}
+
+        cmbFilter_AreaType.Items.Clear()
+        cmbFilter_AreaType.Items.Add("Type")
+        cmbFilter_AreaType.Text = "Type"
+        cmbFilter_SubArea.Items.Clear()
+        cmbFilter_SubArea.Items.Add("Sub Areas")
+        ' Character codes 65 to 90 are the letters A to Z.
+        For X As Integer = 65 To 90
+            cmbFilter_SubArea.Items.Add(Chr(X))
+        Next
+        cmbFilter_SubArea.Text = "Sub Areas"
+
+        cmbFilter_State.Items.Clear()
+        cmbFilter_State.Items.Add("State")
+        cmbFilter_State.Items.AddRange(New Object() {"AL - ALABAMA", "AK - ALASKA", "AZ - ARIZONA ", "AR - ARKANSAS", "CA - CALIFORNIA", "CO - COLORADO ", "CT - CONNECTICUT",
+            "DE - DELAWARE", "FL - FLORIDA", "GA - GEORGIA", "HI - HAWAII", "ID - IDAHO", "IL - ILLINOIS", "IN - INDIANA", "IA - IOWA", "KS - KANSAS", "KY - KENTUCKY",
+            "LA - LOUISIANA", "ME - MAINE", "MD - MARYLAND", "MA - MASSACHUSETTS", "MI - MICHIGAN", "MN - MINNESOTA", "MS - MISSISSIPPI", "MO - MISSOURI", "MT - MONTANA",
+            "NE - NEBRASKA", "NV - NEVADA", "NH - NEW HAMPSHIRE", "NJ - NEW JERSEY", "NM - NEW MEXICO", "NY - NEW YORK", "NC - NORTH CAROLINA", "ND - NORTH DAKOTA",
+            "OH - OHIO", "OK - OKLAHOMA", "OR - OREGON", "PA - PENNSYLVANIA", "RI - RHODE ISLAND", "SC - SOUTH CAROLINA", "SD - SOUTH DAKOTA", "TN - TENNESSEE",
+            "TX - TEXAS", "UT - UTAH", "VT - VERMONT", "VA - VIRGINIA", "WA - WASHINGTON", "WV - WEST VIRGINIA", "WI - WISCONSIN", "WY - WYOMING"})
+        cmbFilter_State.Text = "State"
+
+        cmbFilter_Location.Items.Clear()
+        cmbFilter_Location.Items.Add("Location")
+        For Each L In PRIRELOR.Location.Locations.Loc_List
+            cmbFilter_Location.Items.Add(L.Loc_Name__Full)
+        Next
+        cmbFilter_Location.Text = "Location"
+
+        ReDim cExtra(0)
+        ReDim dStart(0)
+        ReDim dEnd(0)
+        ReDim Active_Zones(0)
+
+        ' Defaults for a new call; Setup_CallView puts the call's own times in.
+        NowTime = Now
+        TempTime = NowTime
+        dtpSch.Value = Now
+        dtpSch.CustomFormat = "MMMM dd (dddd), yyyy  hh:mm tt"
+        dtpSchTech.Value = Now
+        dtpSchTech.CustomFormat = "MMMM dd (dddd), yyyy  hh:mm tt"
+        ls_dtp.Value = Now
+        ls_dtp.CustomFormat = "MMM dd(ddd), yyyy  hh:mm tt"
+
+        Refresh__MM()
+        Setup__Car_Colors()
+        lvServices.Columns.Add("Services", 150, HorizontalAlignment.Center)
+
+        cmbRef.Items.Add("Account")
+        ' When referral is not required, the address starts empty and editable.
+        If My_Settings.Disable_Req_Referral Then
+            txtAddress.Text = ""
+            txtAddress.ReadOnly = False
+        End If
+
+        Refresh__Clocks()
+        Setup__Techs_Menu()
+        pSchedule.BringToFront()
+        cmbRef.Text = "Could Not Ask"
+
+        ' Assigning a new RootTable drops any columns the grid had.
+        gxEventLog.RootTable = New Janus.Windows.GridEX.GridEXTable
+        Dim tColum As Janus.Windows.GridEX.GridEXColumn
+        tColum = New Janus.Windows.GridEX.GridEXColumn("Date/Time")
+        tColum.Width = 70
+        tColum.TextAlignment = Janus.Windows.GridEX.TextAlignment.Far
+        gxEventLog.RootTable.Columns.Add(tColum)
+        tColum = New Janus.Windows.GridEX.GridEXColumn("Action")
+        tColum.Width = 80
+        gxEventLog.RootTable.Columns.Add(tColum)
+        tColum = New Janus.Windows.GridEX.GridEXColumn("Details")
+        tColum.Width = 320
+        tColum.WordWrap = True
+        gxEventLog.RootTable.Columns.Add(tColum)
+        tColum = New Janus.Windows.GridEX.GridEXColumn("Msg")
+        tColum.Visible = False
+        gxEventLog.RootTable.Columns.Add(tColum)
+        gxEventLog.RootTable.PreviewRow = True
+        gxEventLog.RootTable.PreviewRowLines = 10
+        gxEventLog.AlternatingColors = True
+        txtEventLog.Visible = False
+
+        ' ID, TID and CallBack are hidden, so each row carries them without showing them.
+        gxETACalls.RootTable = New Janus.Windows.GridEX.GridEXTable
+        For Each c In New String() {"ID", "TID", "CallBack", "Customer Name", "Business", "Address", "Area", "Task"}
+            tColum = New Janus.Windows.GridEX.GridEXColumn(c)
+            tColum.Visible = (c <> "ID" And c <> "TID" And c <> "CallBack")
+            gxETACalls.RootTable.Columns.Add(tColum)
+        Next
+        gxETACalls.GroupByBoxVisible = False
+
+        gxNav.RootTable = New Janus.Windows.GridEX.GridEXTable
+        For Each c In New String() {"ID", "TID", "Age", "ETA Given", "Status", "Tech", "CallBack", "Customer Name", "Business", "Address", "Area", "Task"}
+            tColum = New Janus.Windows.GridEX.GridEXColumn(c)
+            tColum.Visible = (c <> "ID" And c <> "TID" And c <> "CallBack")
+            Select Case c
+                Case "Age", "Tech" : tColum.Width = 50
+                Case "ETA Given" : tColum.Width = 60
+                Case "Status" : tColum.Width = 70
+            End Select
+            gxNav.RootTable.Columns.Add(tColum)
+        Next
+
+        gxSearch.RootTable = New Janus.Windows.GridEX.GridEXTable
+        For Each c In New String() {"Area", "Tech", "CallBack", "Customer Name", "Business", "Address", "Task", "Account", "PO", "Location"}
+            tColum = New Janus.Windows.GridEX.GridEXColumn(c)
+            tColum.Visible = (c <> "CallBack")
+            If c = "Tech" Then tColum.Width = 50
+            gxSearch.RootTable.Columns.Add(tColum)
+        Next
+    End Sub
+
+    Private Sub Setup__Car_Colors()
+        ' Cleared first so a repeated setup does not duplicate colours; Sorted orders them.
+        cmbColor.Items.Clear()
+        cmbColor.Sorted = True
+        cmbColor.Items.AddRange(New Object() {"Beige", "Black", "Blue", "Bronze", "Brown", "Burgundy", "Candy Apple Red", "Champagne", "Cherry", "Copper", "Gold",
+            "Green", "Grey", "Maroon", "Orange", "Pewter", "Pink", "Purple", "Red", "Rust", "Silver", "Tan", "Teal", "Turquoise", "White", "Yellow"})
+    End Sub
 End Class

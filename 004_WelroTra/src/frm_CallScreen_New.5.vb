@@ -194,4 +194,48 @@ Partial Public Class frm_CallScreen_New
             Return True
         End If
     End Function
+
+    ''' <summary>
+    ''' The complaint button's menu lists the techs: all of them with their ID when no location is
+    ''' selected, else those whose locations hold the selected one.
+    ''' </summary>
+    Private Sub Setup__Techs_Menu()
+        Dim mySubMnuItem As New ContextMenu
+        If IsNothing(Selected_Location) Then
+            For i As Integer = 1 To Personnel_OLD_LIST.GetUpperBound(0)
+                mySubMnuItem.MenuItems.Add(Personnel_OLD_LIST(i).Per_Name & vbTab & " | " & Personnel_OLD_LIST(i).ID)
+            Next i
+        Else
+            For i As Integer = 1 To Personnel_OLD_LIST.GetUpperBound(0)
+                If Not String.IsNullOrEmpty(Personnel_OLD_LIST(i).Location) Then
+                    If Personnel_OLD_LIST(i).Location.IndexOf(Selected_Location.ID_String) > -1 Then
+                        mySubMnuItem.MenuItems.Add(Personnel_OLD_LIST(i).Per_Name)
+                    End If
+                End If
+            Next i
+        End If
+        buttComplaint.ContextMenu = mySubMnuItem
+    End Sub
+
+    ''' <summary>
+    ''' Add Call is enabled unless the area or a service is blocked, the location is shut down, the
+    ''' zone takes no accounts and one is selected, the zone check failed, or an unexpired override
+    ''' shuts the location.
+    ''' </summary>
+    Private Sub Refresh__AddEnable()
+        Dim EnabledXX As Boolean = True
+        If SubArea_Disabled = True Then EnabledXX = False
+        If Service_Disbled = True Then EnabledXX = False
+        If Not IsNothing(Selected_Location) AndAlso Selected_Location.Setting_Read(PRIRELOR.Location.Loc_Settings.Shutdown_Location) Then EnabledXX = False
+        ' A zone of 0 or -1 means no zone, so Active_Zones is not read.
+        If Selected_Zone_ID_OLD > 0 AndAlso Selected_Zone_ID_OLD <= Active_Zones.GetUpperBound(0) Then
+            If Active_Zones(Selected_Zone_ID_OLD).NoAccounts = True AndAlso cmbAccount.Text <> "" Then EnabledXX = False
+        End If
+        ' Task_Disable reads inverted: True means the zone check passed.
+        If Task_Disable = False Then EnabledXX = False
+        If Now.ToUniversalTime < override__Expire Then
+            If override__Shutdown = True Then EnabledXX = False
+        End If
+        buttAddCall.Enabled = EnabledXX
+    End Sub
 End Class

@@ -261,4 +261,52 @@ Partial Public Class frm_CallScreen_New
         End Select
     End Function
 
+
+    ''' <summary>
+    ''' Area__Detail.CoverType as the area list shows it: 0 all day, 1 daytime only, 2 nighttime
+    ''' only, 3 do not cover, 4 ask if able, 5 no road club / cash only.
+    ''' </summary>
+    Private NotInheritable Class Structures
+        Public Enum ProgramType As Byte
+            None = 0
+            D = 1
+            N = 2
+            X = 3
+            A = 4
+            C = 5
+        End Enum
+    End Class
+
+    ''' <summary>
+    ''' Selects the area of the selected location with this name (case and outer spaces ignored).
+    ''' False, and the selection unchanged, when there is none.
+    ''' </summary>
+    Private Function Select_Sub_Area__From_Loc__By_Title(ByVal sTitle As String) As Boolean
+        If IsNothing(Selected_Location) Or String.IsNullOrEmpty(sTitle) Then Return False
+        For Each SA In IDSS.Sub_Areas.Sub_Area_Mgr.SubArea_List
+            If SA.Loc_ID = Selected_Location.Loc_ID AndAlso String.Equals(SA.Area_Name.Trim, sTitle.Trim, StringComparison.OrdinalIgnoreCase) Then
+                Selected_Sub_Area = SA
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Selects the area with this name in any location of the master account, and its location.
+    ''' </summary>
+    Private Function Select_Sub_Area__From_MA_ID__By_Title(ByVal MA_ID As Long, ByVal sTitle As String) As Boolean
+        If String.IsNullOrEmpty(sTitle) Then Return False
+        For Each SA In IDSS.Sub_Areas.Sub_Area_Mgr.SubArea_List
+            If String.Equals(SA.Area_Name.Trim, sTitle.Trim, StringComparison.OrdinalIgnoreCase) AndAlso
+                    IDSS.Master_Account.MA_Mgr.getMA_ID__By_Loc_ID(SA.Loc_ID) = MA_ID Then
+                Dim L = PRIRELOR.Location.Locations.Get_Location(SA.Loc_ID)
+                If IsNothing(L) Then Continue For
+                Selected_Location = L
+                Selected_Sub_Area = SA
+                Return True
+            End If
+        Next
+        Return False
+    End Function
 End Class

@@ -79,7 +79,7 @@ Partial Public Class frm_CallScreen_New
             If cmbMake.Text = "*ALL*" Or
                 cmbMake.Text = "" Then
                 cmbModel.Items.Clear()
-                For Each itm In Mgr.Model_List
+                For Each itm In MM.Mgr.Model_List
                     If IsNothing(itm.Make) = False Then
                         If itm.Name <> "" Then
                             ' A year of zero or less turns off year filtering.
@@ -96,10 +96,10 @@ Partial Public Class frm_CallScreen_New
                     End If
                 Next
             Else
-                For Each itm In Mgr.Make_List
+                For Each itm In MM.Mgr.Make_List
                     If cmbMake.Text = itm.Name Then
                         cmbModel.Items.Clear()
-                        For Each it2 In Mgr.Model_List
+                        For Each it2 In MM.Mgr.Model_List
                             If it2.Name <> "" Then
                                 If it2.VMake_ID = itm.MyID Then
                                     If Year <= 0 OrElse it2.Years.Contains(Year) Then
@@ -121,7 +121,7 @@ Partial Public Class frm_CallScreen_New
             If cmbMake.Text = "*ALL*" Or
                 cmbMake.Text = "" Then
                 cmbModel.Items.Clear()
-                For Each it2 In Mgr.LSModels
+                For Each it2 In MM.Mgr.LSModels
                     If it2.Name <> "" Then
                         If Year <= 0 OrElse it2.Years.Contains(Year) Then
                             Dim b As New ucAutomotive.ComboBoxItem(it2.Name & "    --" & it2.Make.Name, it2.MyID)
@@ -130,10 +130,10 @@ Partial Public Class frm_CallScreen_New
                     End If
                 Next
             Else
-                For Each itm In Mgr.LSMakes
+                For Each itm In MM.Mgr.LSMakes
                     If cmbMake.Text = itm.Name Then
                         cmbModel.Items.Clear()
-                        For Each it2 In Mgr.LSModels
+                        For Each it2 In MM.Mgr.LSModels
                             If it2.Name <> "" Then
                                 If it2.VMake_ID = itm.MyID Then
                                     If Year <= 0 OrElse it2.Years.Contains(Year) Then
@@ -366,14 +366,14 @@ Partial Public Class frm_CallScreen_New
                         Exit Sub
                     End If
 
-                    Dim MyReq As Make__Detail = Mgr.get_Make(cmbMake.Text.Trim, False)
+                    Dim MyReq As Make__Detail = MM.Mgr.get_Make(cmbMake.Text.Trim, False)
                     If IsNothing(MyReq) Then
                         lblLS_Pricing__Notsetup.Text = cmbMake.Text & " does not match any listed makes"
                         lblLS_Pricing__Notsetup.Visible = True
                         Exit Sub
                     End If
 
-                    Dim mymod As Model__Detail = Mgr.get_Model(MyReq.MyID, cmbModel.Text, False)
+                    Dim mymod As Model__Detail = MM.Mgr.get_Model(MyReq.MyID, cmbModel.Text, False)
                     If IsNothing(mymod) Then
                         lblLS_Pricing__Notsetup.Text = cmbModel.Text & " does not match any listed models"
                         lblLS_Pricing__Notsetup.Visible = True
@@ -441,7 +441,7 @@ Partial Public Class frm_CallScreen_New
         cmbRef.Text = "Could Not Ask"
         ccx = cmbAccount.Text
         ' Locksmith users do not get the account list rebuilt.
-        If My_Settings.MeMe.JobTitle <> Accounts.Job_Titles.Locksmith Then
+        If My_Settings.MeMe.JobTitle <> Per.mod_Per.Job_Titles.Locksmith Then
             cmbAccount.Items.Clear()
             cmbAccount.Items.Add("")
 
@@ -486,4 +486,28 @@ Partial Public Class frm_CallScreen_New
         Next
     End Sub
 
+
+    ''' <summary>
+    ''' E-commerce settings already received (3300), one per location.
+    ''' </summary>
+    Private Selected_Settings_List As New List(Of Ecomm.EComm_Settings)
+    Private Selected_LORRILIA_Profile As LORRILIA.Pricing_Profile__Detail
+    Private LORRILIA_Profile_InLookup As Boolean
+    Private LORRILIA_Lookup_Attempts As Integer
+
+    ''' <summary>
+    ''' The automotive pricing tab (tpLSPricingV2 holding ucLSPricingV2 and its ucAutomotive) is in
+    ''' use only when the screen has it.
+    ''' </summary>
+    Private Function AutoPricingActive() As Boolean
+        Return tcView.TabPages.ContainsKey("tpLSPricingV2")
+    End Function
+
+    ''' <summary>
+    ''' The account list was just rebuilt, which drops the fixed account of the special call types;
+    ''' Refresh_Lowes puts it back.
+    ''' </summary>
+    Private Sub Refresh_Pelvevex()
+        Refresh_Lowes()
+    End Sub
 End Class

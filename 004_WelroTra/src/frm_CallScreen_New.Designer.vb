@@ -1239,4 +1239,40 @@ Partial Class frm_CallScreen_New
         InitializeComponentPart4()
         InitializeComponentPart5()
     End Sub
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblArea As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents gbAccounts As System.Windows.Forms.GroupBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents gbCarService As System.Windows.Forms.GroupBox
+    Friend WithEvents pExtraLocks As System.Windows.Forms.Panel
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents txtLockCount As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblgas3 As System.Windows.Forms.Label
+    Friend WithEvents lblgas2 As System.Windows.Forms.Label
+    Friend WithEvents txtGasDollars As System.Windows.Forms.TextBox
+    Friend WithEvents lblgas1 As System.Windows.Forms.Label
+    Friend WithEvents txtGasGallons As System.Windows.Forms.TextBox
+    Friend WithEvents rbCustomerCovers As System.Windows.Forms.RadioButton
+    Friend WithEvents rbRCCovers As System.Windows.Forms.RadioButton
+    Friend WithEvents pbGasLoc As System.Windows.Forms.PictureBox
+    Friend WithEvents buttServiceNote As System.Windows.Forms.Button
+    Friend WithEvents pbCarTrunk As System.Windows.Forms.PictureBox
+    Friend WithEvents pbCarCar As System.Windows.Forms.PictureBox
+    Friend WithEvents pbCarInt As System.Windows.Forms.PictureBox
+    Friend WithEvents lvServices As System.Windows.Forms.ListView
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents cbDalradex As System.Windows.Forms.CheckBox
 End Class

@@ -51,14 +51,14 @@ Partial Public Class frm_CallScreen_New
 #Region "  Forms Events  "
 
 
-    Private Sub frm_CallScreen_New_Activated(sender As Object, e As EventArgs)
+    Private Sub frm_CallScreen_New_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Try
             ' The clipboard import runs at most once per form, on the first activation that finds
             ' quoter data.
             If Me.LS_Imported = False Then Check__LS_Import()
         Catch : End Try
     End Sub
-    Private Sub frm_CallScreen_New_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub frm_CallScreen_New_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If Is_PAD_D = False Then
             ' Unless in PAD_D mode, the close can be vetoed by Other__I_Am_Closing.
             If Other__I_Am_Closing() = False Then
@@ -278,7 +278,7 @@ Partial Public Class frm_CallScreen_New
 #End Region
 
 
-    Private Sub frm_CallScreen_New_GotFocus(sender As Object, e As EventArgs)
+    Private Sub frm_CallScreen_New_GotFocus(sender As Object, e As EventArgs) Handles Me.GotFocus
 
     End Sub
 
@@ -379,4 +379,130 @@ Partial Public Class frm_CallScreen_New
 
 
 
+
+    Public Call_Required As Boolean
+    Public fromAccounting As Boolean
+    Private Digital_Account As String
+    Private Discount__Viewing As mod_Discounts_Promotions.strucDiscount_Promotions
+    Private LiveNotes As frm_CallScreen_Area
+
+    ''' <summary>
+    ''' The payment icon follows the call's flags: 1 payment applied, 2 partial or deposit applied.
+    ''' </summary>
+    Private Sub PrePay_Icon__Refresh()
+        If New_Call_Info_v2.hasFlag(1) Then
+            pbPaymentArrived.Image = Calls.Call__Detail.get_Flag_Img("1")
+            pbPaymentArrived.Visible = True
+        ElseIf New_Call_Info_v2.hasFlag(2) Then
+            pbPaymentArrived.Image = Calls.Call__Detail.get_Flag_Img("2")
+            pbPaymentArrived.Visible = True
+        Else
+            pbPaymentArrived.Visible = False
+        End If
+    End Sub
+
+#Region "  Lookup Map  "
+    ' The map window is shared by every open call screen; each handler only acts on lookups this
+    ' screen started (Web_Lookup passes My_ID as the Source_ID).
+
+    ''' <summary>
+    ''' The dispatcher confirmed the pin: its coordinates become the call's GPS.
+    ''' </summary>
+    Private Sub Lookup_Map__GPS_Success(point As PRIRELOR.Mapping.PointD, Source_ID As Long)
+        If Source_ID <> My_ID Then Exit Sub
+        Mapped_GPS__Lat = point.Lat
+        Mapped_GPS__Lon = point.Lon
+        Other__Grab_GPS_Loc()
+        Refresh_Requirement_List()
+    End Sub
+
+    ''' <summary>
+    ''' Every pin is remembered; PAD_D, with nobody to confirm it, takes it as the call's GPS.
+    ''' </summary>
+    Private Sub Lookup_Map__GPS_Success_AutoClicked(point As PRIRELOR.Mapping.PointD, Source_ID As Long)
+        If Source_ID <> My_ID Then Exit Sub
+        Mapped_GPS__Lat = point.Lat
+        Mapped_GPS__Lon = point.Lon
+        If Is_PAD_D Then
+            PAD_D__Controller.GPS_Failed = False
+            Other__Grab_GPS_Loc()
+        End If
+    End Sub
+
+    Private Sub Lookup_Map__GPS_Failed(Source_ID As Long)
+        If Source_ID <> My_ID Then Exit Sub
+        If Is_PAD_D Then PAD_D__Controller.GPS_Failed = True
+    End Sub
+
+    Private Sub Lookup_Map__Could_Not_Locate(Source_ID As Long)
+        If Source_ID <> My_ID Then Exit Sub
+        If Is_PAD_D Then
+            PAD_D__Controller.GPS_Failed = True
+            PAD_D__Controller.Zone_Failed = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The address is on the map but in none of the location's zones: the zone has to be picked.
+    ''' </summary>
+    Private Sub GPS_Locate__Found_But_Not_In_Zone(Source_ID As Long)
+        If Source_ID <> My_ID Then Exit Sub
+        If Is_PAD_D Then PAD_D__Controller.Zone_Failed = True
+        Selected_Zone = Nothing
+        If cmbZone.Visible Then
+            cmbZone.Text = "*Select*"
+            cmbZone.BackColor = Color.Yellow
+        End If
+    End Sub
+
+    Private Sub Lookup_Map__Zone_Selected(z As PRIRELOR.Mapping.Zone__Detail, Source_ID As Long)
+        If Source_ID <> My_ID Then Exit Sub
+        Selected_Zone = z
+        cmbZone.BackColor = Color.White
+        cmbZone.Text = z.Zone_Name
+        If Is_PAD_D Then
+            PAD_D__Controller.Zone_Failed = False
+            If z.No_Coverage Then PAD_D__Controller.Update__Needs_to_Decline(z)
+        End If
+        Refresh__Screen()
+    End Sub
+
+    ''' <summary>
+    ''' The address matched several places; the dispatcher picks one on the map.
+    ''' </summary>
+    Private Sub GPS_Locate__Multiple_Options(Source_ID As Long)
+        If Source_ID <> My_ID Then Exit Sub
+        If Is_PAD_D Then
+            PAD_D__Controller.GPS_Failed = True
+        Else
+            Lookup_Map.BringToFront()
+        End If
+    End Sub
+#End Region
+
+    ''' <summary>
+    ''' The in-screen browser of the Web tab (WebBrowser1), used for the address and reverse phone
+    ''' lookups when the map is not windowed.
+    ''' </summary>
+    Private ReadOnly Property cBrowser As Browser_Tab
+        Get
+            Return New Browser_Tab(WebBrowser1)
+        End Get
+    End Property
+    Private Class Browser_Tab
+        Private ReadOnly wb As WebBrowser
+        Public Sub New(w As WebBrowser)
+            wb = w
+        End Sub
+        Public Function IsBrowserInitialized() As Boolean
+            Return Not IsNothing(wb) AndAlso Not wb.IsDisposed
+        End Function
+        Public Sub Load(url As String)
+            wb.Visible = True
+            wb.Navigate(url)
+        End Sub
+        Public Sub Refresh()
+            If IsBrowserInitialized() Then wb.Refresh()
+        End Sub
+    End Class
 End Class

@@ -4,6 +4,21 @@ Imports WelroTra.Per
 Partial Public Class frm_CallSearch
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' The status codes the search request carries for the status box, the same numbers the cloud
+    ''' search sends (4 complete ... 48 cancel and GOA).
+    ''' </summary>
+    Private Enum enuStatus
+        Closed = 4
+        Cancel = 5
+        GO10_22 = 6
+        Void = 7
+        Quote = 8
+        CloseGO = 46
+        CloseCa = 47
+        CancelGO = 48
+    End Enum
+
     Private Sub Setup_Columns()
         gxData.RootTable = New Janus.Windows.GridEX.GridEXTable
         gxColumns.RootTable = New Janus.Windows.GridEX.GridEXTable
@@ -195,11 +210,11 @@ Partial Public Class frm_CallSearch
 
         For Each oAcc In Accounts.Acc_List
             ' Gov accounts are never listed. Names already present are not added twice.
-            If oAcc.Account_Type = Accountsx.Account__Detail.enuType.Gov Then
+            If oAcc.Account_Type = 1 Then
                 'Dont Add ITs Nothing
             ElseIf oAcc.is_In_Loc(Selected_Locations) Then
                 If cmbAccounts.Items.Contains(oAcc.Account_Name) = False Then cmbAccounts.Items.Add(oAcc.Account_Name)
-                If oAcc.Account_Type = Accountsx.Account__Detail.enuType.National Then
+                If oAcc.Account_Type = Accountsx.Account__Detail.Account_Type_Options.National Then
                     If cmbNational.Items.Contains(oAcc.Account_Name) = False Then cmbNational.Items.Add(oAcc.Account_Name)
                 End If
             End If

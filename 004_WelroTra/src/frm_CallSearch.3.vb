@@ -66,7 +66,7 @@ Partial Public Class frm_CallSearch
             Catch ex As Exception
                 ' A record that fails to decode is logged and skipped, and the rest of the page
                 ' still loads.
-                IDSS.Logger.Record(ex, "Decompile Call Search Cloud", "Call Search C", False)
+                IDSS.Loggingx.Logger.Record(ex, "Decompile Call Search Cloud", "Call Search C", False)
             End Try
 
         Loop
@@ -485,7 +485,7 @@ Partial Public Class frm_CallSearch
         xEmail.Visible = True
     End Sub
     Private Sub Menu_Invoice(sender As System.Object, e As System.EventArgs)
-        IDSS.WCF_Engine.Send_Data__Phaseout(111, "", "", Selected_Call.Call_ID_Tracker__PHASEOUT, 1, , , IDSS.WCF_Engine.Sections.Active_Jobs, My_Page_ID)
+        IDSS.WCF_Engine.Send_Data__Phaseout(111, "", "", Selected_Call.Call_ID_Tracker__PHASEOUT, 1, Selected_Call.Loc_ID, 0, IDSS.WCF_Engine.Sections.Active_Jobs, My_Page_ID)
 
     End Sub
     Private Sub Menu_Open_EI(sender As System.Object, e As System.EventArgs)

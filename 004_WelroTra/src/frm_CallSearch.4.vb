@@ -427,7 +427,7 @@ Partial Public Class frm_CallSearch
             Next i
             str = Locs.Location.GetUpperBound(0) & "<" & str
         Else
-            Dim zz As IDSS.Location.Location__Detail = IDSS.Locations.Get_Location__By_FullName(cmbLocation.Text)
+            Dim zz As IDSS.Location.Location__Detail = IDSS.Location.Locations.Get_Location__By_FullName(cmbLocation.Text)
             ' If the combo text matches no location, nothing is sent. The grid has already been
             ' cleared and the menu item disabled by this point.
             If IsNothing(zz) Then Exit Sub

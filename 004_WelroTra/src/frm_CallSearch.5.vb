@@ -144,7 +144,7 @@ Partial Public Class frm_CallSearch
         Dim ctm As New ContextMenu
         Dim Load_Sorter As New List(Of MenuItem)
 
-        For Each loc As IDSS.Location.Location__Detail In IDSS.Locations.Loc_List
+        For Each loc As IDSS.Location.Location__Detail In IDSS.Location.Locations.Loc_List
             Dim tMenu As New MenuItem(loc.Loc_Name__Full)
 
 
@@ -518,7 +518,7 @@ Partial Public Class frm_CallSearch
                 sTemp = Cut(tData, "*")
                 If String.IsNullOrEmpty(sTemp) = False Then
                     ' Names with no matching location are dropped without notice.
-                    Location = IDSS.Locations.Get_Location__By_FullName(sTemp)
+                    Location = IDSS.Location.Locations.Get_Location__By_FullName(sTemp)
                     If IsNothing(Location) = False Then
                         Selected_Locations.Add(Location.Loc_ID)
                     End If
@@ -546,7 +546,7 @@ Partial Public Class frm_CallSearch
         If Selected_Locations.Count = 0 Then
             cmbLocation.SelectedItem = "*ALL*"
         ElseIf Selected_Locations.Count = 1 Then
-            Dim loc As IDSS.Location.Location__Detail = IDSS.Locations.Get_Location(Selected_Locations(0))
+            Dim loc As IDSS.Location.Location__Detail = IDSS.Location.Locations.Get_Location(Selected_Locations(0))
             If IsNothing(loc) = False Then
                 cmbLocation.SelectedItem = loc.Loc_Name__Full
             End If

@@ -16,7 +16,7 @@ Partial Public Class frm_CallSearch
             Dim mMenu As List(Of MenuItem) = New List(Of MenuItem)
 
             For Each Person In list
-                loc = IDSS.Locations.Get_Location(Person.Master_Location_New)
+                loc = IDSS.Location.Locations.Get_Location(Person.Master_Location_New)
                 ' People with no location, or a disabled one, are left out of the menu.
                 If Not IsNothing(loc) = True Then
                     If Not loc.Disabled = True Then
@@ -54,7 +54,7 @@ NextPerson2:
                 ' Without Shift, only these five job title codes are listed. Holding Shift lists
                 ' every person.
                 If Person.JobTitle = 10 Or Person.JobTitle = 33 Or Person.JobTitle = 29 Or Person.JobTitle = 31 Or Person.JobTitle = 11 Then
-                    loc = IDSS.Locations.Get_Location(Person.Master_Location_New)
+                    loc = IDSS.Location.Locations.Get_Location(Person.Master_Location_New)
                     If Not IsNothing(loc) = True Then
                         If Not loc.Disabled = True Then
                             For Each locmenu As MenuItem In mMenu
@@ -283,9 +283,9 @@ NextPerson:
             ' An empty Guid counts as an invalid entry. Any failure here, including one from
             ' Open_Call, is only logged and nothing is shown to the user.
             If g = Guid.Empty Then Throw New Exception("Invalid ID")
-            IDSS.Callsx.Storage.Open_Call(g)
+            IDSS.Calls.Storage.Open_Call(g)
         Catch ex As Exception
-            IDSS.Logger.Record("Invalid ID", "Fetch Call", FILE_TAG, False, "")
+            IDSS.Loggingx.Logger.Record("Invalid ID", "Fetch Call", FILE_TAG, False, "")
         End Try
     End Sub
 

@@ -32,7 +32,7 @@ Partial Public Class frm_CallSearch
         If (NetworkProvidersToolStripMenuItem.Checked = True) Then
             'dealing with special provider locations only
             Dim xLoc As Location__Detail
-            For Each xLoc In Loc_List
+            For Each xLoc In IDSS.Location.Locations.Loc_List
                 If (Not Check_My_Access(Required_Access, xLoc)) Then Continue For
                 ' Provider locations are the ones whose name contains a dot. Locations the user
                 ' cannot access are skipped first.
@@ -42,7 +42,7 @@ Partial Public Class frm_CallSearch
             Next
         Else
             If (cmbLocation.Text = "*ALL*") Then
-                For Each xLoc In Loc_List
+                For Each xLoc In IDSS.Location.Locations.Loc_List
                     If (Check_My_Access(Required_Access, xLoc) = False) Then Continue For
                     lLocs.Add(xLoc.Loc_ID)
                     Pulled_Locations.Add(xLoc.Loc_ID)
@@ -52,7 +52,7 @@ Partial Public Class frm_CallSearch
                 ' Selected IDs that no longer resolve to a location are dropped silently rather
                 ' than failing the search.
                 For Each Loc_ID In Selected_Locations
-                    xLoc = Get_Location(Loc_ID)
+                    xLoc = IDSS.Location.Locations.Get_Location(Loc_ID)
                     If (IsNothing(xLoc)) Then Continue For
                     If (Check_My_Access(Required_Access, xLoc) = False) Then Continue For
                     lLocs.Add(xLoc.Loc_ID)
@@ -79,7 +79,7 @@ Partial Public Class frm_CallSearch
         ElseIf (cmbLocation.Text = "Mixed") Then
             sSearchString &= "" & sC
         Else
-            Dim xLoc As Location__Detail = Get_Location__By_FullName(cmbLocation.Text)
+            Dim xLoc As Location__Detail = IDSS.Location.Locations.Get_Location__By_FullName(cmbLocation.Text)
             If (IsNothing(xLoc)) Then Return
             sSearchString &= xLoc.Loc_Name & sC
         End If

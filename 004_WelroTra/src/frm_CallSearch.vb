@@ -143,7 +143,7 @@ Partial Public Class frm_CallSearch
 
         cmbLocation.Items.Add("*ALL*")
 
-        For Each v In IDSS.Locations.Loc_List
+        For Each v In IDSS.Location.Locations.Loc_List
             If Per.Check_My_Access(Required_Access, v) = True Then
                 cmbLocation.Items.Add(v.Loc_Name__Full)
             End If
@@ -223,7 +223,7 @@ Partial Public Class frm_CallSearch
 
             cmbNational.Items.Add("")
 
-            For Each acc In IDSS.Accounts.Acc_List
+            For Each acc As IDSS.Accountsx.Account__Detail In IDSS.Accounts.Acc_List
                 If acc.Account_Type <> 1 Then
 
                     If cmbAccounts.Items.Contains(acc.Account_Name) = False Then

@@ -143,7 +143,7 @@ Partial Public Class frm_CallSearch_Cloud
         If Accounting_Mode = True Then
             Required_Access = Per.mod_Per.Access_Levels.Accounting
         Else
-            For Each loc In IDSS.Location.Locations.Loc_List
+            For Each loc As IDSS.Location.Location__Detail In IDSS.Location.Locations.Loc_List
 
                 If Check_My_Access(Per.mod_Per.Access_Levels.Accounting, loc) = True Then
                     cbAccountingCallSearch.Visible = True

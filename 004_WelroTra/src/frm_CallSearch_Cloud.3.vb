@@ -606,7 +606,7 @@ Partial Public Class frm_CallSearch_Cloud
             txtAccountName.Text = ""
 
 
-            For Each Acc In Accounts.Acc_List
+            For Each Acc As IDSS.Accountsx.Account__Detail In Accounts.Acc_List
                 If Acc.Account_Type = 1 Then Continue For
 
                 If Loc_Bool AndAlso Not Acc.is_In_Loc(Selected_Locations) Then Continue For

@@ -124,7 +124,7 @@ Skip_Tech:
             Valid_RCNames(i) = New List(Of String)
         Next
 
-        For Each acc In IDSS.Accounts.Acc_List
+        For Each acc As IDSS.Accountsx.Account__Detail In IDSS.Accounts.Acc_List
             ' Only accounts with Account_Type 2 feed this filter.
             If Not String.IsNullOrEmpty(acc.Account_Name) AndAlso Pulled_Locations.Contains(acc.Loc_ID) AndAlso acc.Account_Type = 2 Then
                 For i = 0 To Pulled_Locations.Count - 1
@@ -175,7 +175,7 @@ Skip:
             Valid_RCNames(i) = New List(Of String)
         Next
 
-        For Each acc In IDSS.Accounts.Acc_List
+        For Each acc As IDSS.Accountsx.Account__Detail In IDSS.Accounts.Acc_List
             ' Only accounts with Account_Type 4 feed this filter.
             If Not String.IsNullOrEmpty(acc.Account_Name) AndAlso Pulled_Locations.Contains(acc.Loc_ID) AndAlso acc.Account_Type = 4 Then
                 For i = 0 To Pulled_Locations.Count - 1
@@ -218,7 +218,7 @@ Skip:
             Valid_RCNames(i) = New List(Of String)
         Next
 
-        For Each acc In IDSS.Accounts.Acc_List
+        For Each acc As IDSS.Accountsx.Account__Detail In IDSS.Accounts.Acc_List
             ' Only accounts with Account_Type 3 feed this filter.
             If Not String.IsNullOrEmpty(acc.Account_Name) AndAlso Pulled_Locations.Contains(acc.Loc_ID) AndAlso acc.Account_Type = 3 Then
                 For i = 0 To Pulled_Locations.Count - 1

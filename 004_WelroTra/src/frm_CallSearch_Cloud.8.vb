@@ -97,7 +97,7 @@ Partial Public Class frm_CallSearch_Cloud
         'Service
         Dim service As String = ""
         If String.IsNullOrEmpty(Selected_Task) = False Then
-            service &= "Task: " & Me.sTask & ", "
+            service &= "Task: " & Me.get_sTask() & ", "
         End If
         If String.IsNullOrEmpty(txtInvoice.Text) = False Then
             service &= "Invoice#: " & txtInvoice.Text & ", "

@@ -53,7 +53,7 @@ Partial Public Class frm_CallSearch_Cloud
         ' otherwise only that MA's locations are taken.
         If cmbLocation.Text = "*ALL*" Then
 
-            For Each _Location In Locs.Loc_List
+            For Each _Location In IDSS.Location.Locations.Loc_List
                 If mod_Per.Check_My_Access(Required_Access, _Location) = True Then
                     If IsNothing(Selected_MA) = True OrElse _Location.MA_ID = Selected_MA.AutoNum Then
                         Locations.Add(_Location.Loc_ID)
@@ -66,7 +66,7 @@ Partial Public Class frm_CallSearch_Cloud
             ' Selected locations that no longer resolve, or that the user lacks access to, are
             ' skipped without notice.
             For Each _Location In Selected_Locations
-                Dim Loc = Locs.Get_Location(_Location)
+                Dim Loc = IDSS.Location.Locations.Get_Location(_Location)
                 If IsNothing(Loc) = False Then
                     If mod_Per.Check_My_Access(Required_Access, Loc) = True Then
                         Locations.Add(Loc.Loc_ID)

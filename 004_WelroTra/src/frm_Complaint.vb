@@ -89,7 +89,7 @@ Public Class frm_Complaint
         ' These handlers are attached to shared objects. FormClosing removes them, or a closed
         ' form would keep receiving replies and task selections.
         AddHandler WCF_Engine.Req.Response, AddressOf Connection__Response
-        AddHandler Services.Mgr.Task_Selected, AddressOf Task_Selected
+        AddHandler IDSS.Services.Mgr.Task_Selected, AddressOf Task_Selected
         ' The detail pane stays hidden until a complaint is selected.
         Me.SplitContainer1.Panel2Collapsed = True
     End Sub
@@ -680,7 +680,7 @@ Public Class frm_Complaint
 
     Private Sub frm_Complaint_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         RemoveHandler WCF_Engine.Req.Response, AddressOf Connection__Response
-        RemoveHandler Services.Mgr.Task_Selected, AddressOf Task_Selected
+        RemoveHandler IDSS.Services.Mgr.Task_Selected, AddressOf Task_Selected
     End Sub
 
     Private Sub gx_FormattingRow(sender As Object, e As RowLoadEventArgs) Handles gx.FormattingRow
@@ -977,7 +977,7 @@ Public Class frm_Complaint
     Private Sub buttGetTask_MouseUp(sender As Object, e As MouseEventArgs) Handles buttGetTask.MouseUp
         ' The chosen task comes back through the Services.Mgr.Task_Selected event and is handled
         ' in Task_Selected.
-        Services.Mgr.show_Task_Selection(sender, e.Location, Selected_MA, txtTask.Text, True)
+        IDSS.Services.Mgr.show_Task_Selection(sender, e.Location, Selected_MA, txtTask.Text, True)
     End Sub
 
     Private Sub Task_Selected(newTask As Service_Header__Detail)

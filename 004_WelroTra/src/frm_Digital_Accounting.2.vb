@@ -58,6 +58,34 @@ Partial Public Class frm_Digital_Accounting
         Public Pending As Integer
         Public Confirmed As Integer
         Public Unreported As Integer
+
+        ''' <summary>
+        ''' Adds n jobs under process flag pf (0 to 3); Complete counts them all. Any other flag,
+        ''' such as the -1 of Location_Tech_Totals__Update, changes nothing.
+        ''' </summary>
+        Public Sub Add(ByVal pf As Integer, ByVal n As Integer)
+            Select Case pf
+                Case 0 : Unconfirmed += n
+                Case 1 : Pending += n
+                Case 2 : Confirmed += n
+                Case 3 : Unreported += n
+                Case Else : Exit Sub
+            End Select
+            Complete += n
+        End Sub
+        ''' <summary>
+        ''' One record of the tally replies (2010/2012 per tech, 2020/2022 per location): the tech or
+        ''' location ID, then the job counts under process flags 0 to 3, each ended by "|"; "~" ends
+        ''' the record.
+        ''' </summary>
+        Public Sub DeCompile(ByRef sBlock As String)
+            Dim s As String = Cut(sBlock, "~")
+            Per_ID = Cut(s, "|")
+            Loc_ID = sLong(Per_ID)
+            For pf As Integer = 0 To 3
+                Add(pf, sInt(Cut(s, "|")))
+            Next
+        End Sub
     End Class
 
 #End Region

@@ -454,7 +454,7 @@ Partial Public Class frm_Digital_Accounting
     ''' that table: the old table (101) then hands over to the new table (110), and the new table
     ''' finishes the pull.
     ''' </summary>
-    Private Sub Pull_digital_Invoices__Step(r As WCF_Engine.Request_Details, is_Old_Table As Boolean)
+    Private Sub Pull_digital_Invoices__Step(r As WCF_Engine.Request_Details, Optional is_Old_Table As Boolean = True)
         Dim new_start As Long = 0
         Dim x = r.Results
         Dim loops As Integer = 0

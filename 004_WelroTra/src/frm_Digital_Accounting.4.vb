@@ -426,7 +426,7 @@ Partial Public Class frm_Digital_Accounting
     End Sub
 
 
-    Private Sub Pull_Calls__Decompile__Cloud(r As WCF_Engine.Request_Details, Only_A_Single As Boolean)
+    Private Sub Pull_Calls__Decompile__Cloud(r As WCF_Engine.Request_Details, Optional Only_A_Single As Boolean = True)
         Try
             Dim str As String = r.Results
             Dim PP As Integer

@@ -71,7 +71,7 @@ Partial Public Class frm_Digital_Accounting
                 If r.Result_to_Boolean Then
                     Dim n As New Accountsx.Account__Detail
                     n.DeCompile_v5(r.s(0).ToString)
-                    Accounts.Add_Update(r.s(0))
+                    Accounts.Add_Update(r.s(0), False)
                     Me.Selected_Accounts.Add(n)
                 End If
             Case 5102, 5104                     'Update Call Info

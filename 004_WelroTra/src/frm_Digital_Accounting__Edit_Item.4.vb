@@ -642,6 +642,31 @@ Partial Public Class frm_Digital_Accounting__Edit_Item
         Call AA__Remove_Item()
 
     End Sub
+    ''' <summary>
+    ''' Drops the first adjustment titled as the remove button's Tag, and rebuilds Auth_Adj from the
+    ''' ones left, as the payment screen does.
+    ''' </summary>
+    Private Sub AA__Remove_Item()
+        If Me.gxAA.SelectedItems.Count = 0 Then Exit Sub
+
+        For Each aaI In Selected_Auth_Adjustments
+            If aaI.Title = Me.buttRemove_Auth.Tag Then
+                Selected_Auth_Adjustments.Remove(aaI)
+                Exit For
+            End If
+        Next
+        Me.gxAA.SelectedItems(0).GetRow.Delete()
+
+        Auth_Adj = ""
+        For Each aaI In Selected_Auth_Adjustments
+            Auth_Adj &= aaI.Compile
+        Next
+        Selected_Call.Auth_Adj = Auth_Adj
+        Call Refresh_Totals()
+
+        Me.buttRemove_Auth.Enabled = False
+        Me.buttRemove_Auth.Text = "Remove Auth"
+    End Sub
     Private Sub gxAA_SelectionChanged(sender As Object, e As EventArgs) Handles gxAA.SelectionChanged
 
         ' With no selection, the remove button keeps its previous text, tag and enabled state.

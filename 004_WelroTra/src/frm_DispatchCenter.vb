@@ -124,6 +124,19 @@ Public Class frm_DispatchCenter
         End Select
     End Sub
 
+    ''' <summary>
+    ''' The centre list comes from the background sync (7400, Dispatch_Centers.Sync__Start); this
+    ''' starts it if it never ran and waits up to ten seconds for it to finish.
+    ''' </summary>
+    Private Function Setup_Dispatch_Centers() As Boolean
+        If IsNothing(IDSS.Dispatch_Centers.Main_List) Then IDSS.Dispatch_Centers.Sync__Start()
+        For i As Integer = 1 To 100
+            If IDSS.Dispatch_Centers.Dispatch_Centers__Loaded Then Return True
+            Threading.Thread.Sleep(100)
+        Next
+        Return False
+    End Function
+
     Private Sub Load_Thread()
         If Setup_Dispatch_Centers() = False Then MessageBox.Show("Failed Loading Dispatch Center Settings", "Load Settings") : Exit Sub
 
@@ -156,7 +169,7 @@ Public Class frm_DispatchCenter
         End If
 
         'ADD LOCATION SELECTION
-        For Each loc In Location_List
+        For Each loc As IDSS.Location.Location__Detail In Location_List
             eLI = New ListViewItem(loc.Loc_Name__Full)
             eLI.SubItems.Add(loc.ID_String)
 

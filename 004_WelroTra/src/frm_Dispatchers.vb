@@ -638,6 +638,7 @@ Public Class frm_Dispatchers
             lvDispatchers.Items.Add(CutIt(Data, "<"))
         Next
     End Sub
+    Private Sup_Dispatch As frm_Sup_Dispatchers
     Private Sub buttConnections_Click(sender As Object, e As EventArgs) Handles buttConnections.Click
         ' Each click replaces Sup_Dispatch with a new form.
         Sup_Dispatch = New frm_Sup_Dispatchers

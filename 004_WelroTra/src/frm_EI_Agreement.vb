@@ -105,7 +105,7 @@ Public Class frm_EI_Agreement
         Dim Locid_Collection As New List(Of Long)
         Dim Service_Collection As New List(Of Guid)
 
-        For Each loc In Selected_MasterAccount.Locations
+        For Each loc As PRIRELOR.Location.Location__Detail In Selected_MasterAccount.Locations
             For Each serv In loc.Services
                 ' A service on several locations is listed once, under the first location's entry,
                 ' in order of first appearance.

@@ -262,7 +262,7 @@ Public Class frm_Inv_Manage_Groups
         ' The limit is kept as text. An empty value means no limit.
         Dim f As New frm_Prompt_Value("Re-Order Limit Requirement", init_str & vbNewLine & vbNewLine & init_str2 & vbNewLine & vbNewLine & init_str3 & vbNewLine & vbNewLine & init_str4, "Limit", Me.menu__Selected_Item.ReOrder_Amount, frm_Prompt_Value.Value_Types.String_Value, "", False, False, 250)
         If f.ShowDialog = DialogResult.OK Then
-            Me.menu__Selected_Item.ReOrder_Amount = f.String_Value
+            Me.menu__Selected_Item.ReOrder_Amount = f.get_String_Value
 
             Me.update_Entry(Me.menu__Selected_Item)
         End If

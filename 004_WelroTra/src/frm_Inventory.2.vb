@@ -40,7 +40,7 @@ Partial Public Class frm_Inventory
         End If
         ' A location whose ID_Num matches Master_Location overrides the pick above, taking the
         ' first master account whose Loc_List holds that location's Loc_ID.
-        For Each partition In Locs.Locations
+        For Each partition As mod_Location.strucLocation In Locs.Locations
             If partition.ID_Num = My_Settings.MeMe.Master_Location Then
                 For Each MA In MA_Mgr.Master_Accounts
                     If MA.Loc_List.Contains(partition.Loc_ID) Then
@@ -70,7 +70,7 @@ Partial Public Class frm_Inventory
     Private Sub frm_Inventory_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Icon = My.Resources.pulsar40_2
 
-        For Each group In Pricing_Groups
+        For Each group In IDSS.Pricing.Pricing_Groups
             ' The first pricing group whose MA_ID matches the selected account is used.
             If group.MA_ID = inv.Selected_MA.AutoNum Then
                 inv.Selected_Pricing_Group = group
@@ -110,7 +110,7 @@ Partial Public Class frm_Inventory
         ' they refresh.
         Selected_Vehicle = get_Vehicle(cmbFocus.ComboBox.Text)
         For Each prt In Active_List_List
-            prt.Vehicle_Focus = Selected_Vehicle
+            prt.set_Vehicle_Focus(Selected_Vehicle)
         Next
         Refresh_ALL_Lists()
     End Sub

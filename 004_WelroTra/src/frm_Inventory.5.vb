@@ -238,7 +238,7 @@ exit_loop:
         buttNew_Orders_Confirm.Enabled = False
         ' Only the order count is sent here, not the orders. Confirm stays disabled, and nothing
         ' in this method enables it again.
-        IDSS.WCF_Engine.Send_Data__Phaseout("4645", "",, inv.Selected_Pricing_Group.AutoNum, Order_Temp_List.Count,, inv.Selected_MA.AutoNum)
+        IDSS.WCF_Engine.Send_Data__Phaseout("4645", "", "", inv.Selected_Pricing_Group.AutoNum, Order_Temp_List.Count, 0, inv.Selected_MA.AutoNum, IDSS.WCF_Engine.Sections.Accounting)
         Refresh_Temp_Orders()
     End Sub
 
@@ -308,7 +308,7 @@ exit_loop:
             ' All orders are joined into a single payload and sent in one request.
             s &= ord.Compile()
         Next
-        IDSS.WCF_Engine.Send_Data__Phaseout(4650, s, r,,,, inv.Selected_MA.AutoNum)
+        IDSS.WCF_Engine.Send_Data__Phaseout(4650, s, r, 0, 0, 0, inv.Selected_MA.AutoNum, IDSS.WCF_Engine.Sections.Accounting)
     End Sub
 
     Private Sub New_Orders__Reset()
@@ -362,7 +362,7 @@ exit_loop:
     Private Sub Order__Open(anum As Int64)
         ' The grid stays disabled while the request is out.
         gxOrders.Enabled = False
-        IDSS.WCF_Engine.Send_Data__Phaseout("4680",,, anum,,, inv.Selected_MA.AutoNum)
+        IDSS.WCF_Engine.Send_Data__Phaseout("4680", "", "", anum, 0, 0, inv.Selected_MA.AutoNum, IDSS.WCF_Engine.Sections.Accounting)
     End Sub
     Private Sub menu__Cancel_Order(sender As Object, e As EventArgs)
     End Sub
@@ -373,7 +373,7 @@ exit_loop:
         If anum = 0 Then Exit Sub
         ' The default button is Cancel, so pressing Enter does not complete the order.
         If MessageBox.Show("Are you sure you want to complete this order?" & vbCrLf & vbCrLf & gxOrders.SelectedItems(0).GetRow.Cells("PO").Value, "Complete Order", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3) = Windows.Forms.DialogResult.Yes Then
-            IDSS.WCF_Engine.Send_Data__Phaseout("4660",,, anum,,, inv.Selected_MA.AutoNum)
+            IDSS.WCF_Engine.Send_Data__Phaseout("4660", "", "", anum, 0, 0, inv.Selected_MA.AutoNum, IDSS.WCF_Engine.Sections.Accounting)
             gxOrders.Enabled = False
         End If
     End Sub

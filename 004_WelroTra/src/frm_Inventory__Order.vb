@@ -671,7 +671,7 @@ next_item:
             Dim itms As New List(Of Long)
             ' Each vehicle ID found on the order is collected once. A single vehicle gets a direct
             ' menu entry, and vehicles not found in inventory are left out.
-            For Each str In Order_Items
+            For Each str As IDSS.Inventory.Used_Stock_Item In Order_Items
                 If Not itms.Contains(str.Vehicle_ID) Then itms.Add(str.Vehicle_ID)
             Next
             Dim v As IDSS.Vehicles.Vehicle_Details
@@ -681,7 +681,7 @@ next_item:
                 cm.MenuItems.Add("Unbox for this Vehicle: " & v.Title, AddressOf menu__UnBox).Tag = v
             Else
                 Dim unbox_one = New MenuItem("Unbox for this Vehicle")
-                For Each str In itms
+                For Each str As Long In itms
                     v = inv.get_Vehicle(str)
                     If IsNothing(v) Then Continue For
                     unbox_one.MenuItems.Add(v.Title, AddressOf menu__UnBox).Tag = v

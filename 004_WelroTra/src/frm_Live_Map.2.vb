@@ -419,7 +419,7 @@ Partial Public Class frm_Live_Map
                         Exit Sub
                     End If
                 Catch ex As Exception
-                    Loggingx.Logger.Record(ex, "Live Map- Update GPS", False, True)
+                    Loggingx.Logger.Record(ex, "Live Map- Update GPS", FILE_TAG, True)
                 End Try
             Next
 
@@ -479,7 +479,7 @@ Partial Public Class frm_Live_Map
 
                 GPS_Profiles.Add(tmp_P)
             Catch ex As Exception
-                Loggingx.Logger.Record(ex, "Live Map- Update GPS-b", False, True)
+                Loggingx.Logger.Record(ex, "Live Map- Update GPS-b", FILE_TAG, True)
             End Try
 
         Catch ex As Exception

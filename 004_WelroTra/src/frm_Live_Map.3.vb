@@ -166,7 +166,7 @@ Partial Public Class frm_Live_Map
                                 If Not IsNothing(GPS_Profile.per_detail) Then
                                     ' The profile is stored in Tag because tech_icon__Mouse_Up and
                                     ' tech_icon__Mouse_Enter read it back from the sender.
-                                    GPS_Profile.mapTechImg.Tag = GPS_Profile : AddHandler GPS_Profile.mapTechImg.MouseDown, AddressOf tech_icon__Mouse_Up
+                                    GPS_Profile.mapTechImg.Tag = GPS_Profile : AddHandler GPS_Profile.mapTechImg.MouseDown, AddressOf tech_icon__Mouse_Up : AddHandler GPS_Profile.mapTechImg.MouseEnter, AddressOf tech_icon__Mouse_Enter
                                     GPS_Profile.mapTechName.Tag = GPS_Profile : AddHandler GPS_Profile.mapTechName.MouseDown, AddressOf tech_icon__Mouse_Up
                                     GPS_Profile.mapCount.Tag = GPS_Profile : AddHandler GPS_Profile.mapCount.MouseDown, AddressOf tech_icon__Mouse_Up
                                 End If
@@ -510,6 +510,115 @@ Partial Public Class frm_Live_Map
 #End Region
 
 #Region "Form Open/Close"
+
+    Private Sub frm_Live_Map_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Try
+            If String.IsNullOrEmpty(Pulsar_Drawing.Image_Folder) Then Pulsar_Drawing.Image_Folder = IDSS.Paths.Install & "images\"
+            Toast = New IDSS.Toaster(lblToast)
+
+            MapUserControl1.Map.CredentialsProvider = New ApplicationIdCredentialsProvider("YOUR_BING_MAPS_KEY")
+            The_Map = MapUserControl1.Map
+            ' Layers draw in the order they are added: zones at the bottom, then jobs, trails and
+            ' techs, with the highlight pin on top.
+            layerZones = New MapLayer() : layerZoneTitles = New MapLayer() : layerJob = New MapLayer()
+            layerTech_History = New MapLayer() : layerDots = New MapLayer() : layerTechs = New MapLayer()
+            layerTech_Highlight = New MapLayer() : layerTest = New MapLayer()
+            For Each lyr As MapLayer In {layerZones, layerZoneTitles, layerJob, layerTech_History, layerDots, layerTechs, layerTech_Highlight, layerTest}
+                The_Map.Children.Add(lyr)
+            Next
+
+            GPS_Profiles = New List(Of GPS_Profile)
+            Setup_GX()
+            Load_Settings()
+            Load_Groups()
+            Setup_Locations()
+            Setup_Device_IDs()
+            Refresh_Filter_Highlight()
+
+            AddHandler Pulsar_Drawing.Job__Right_Clicked, AddressOf Call__Right_Clicked
+            AddHandler Pulsar_Drawing.Job_Opened, AddressOf Call_Opened
+            AddHandler WCF_Engine.Syncer.New_Data, AddressOf Connection__New_Data
+
+            ' tmrWait1 gives the server a moment after a direct/release/status action before the
+            ' jobs are redrawn.
+            tmrWait1 = New Windows.Forms.Timer With {.Interval = 3000}
+            AddHandler tmrWait1.Tick, AddressOf tmrWait1__Tick
+            tmrGPS = New Windows.Forms.Timer With {.Interval = 60000}
+            AddHandler tmrGPS.Tick, AddressOf tmrGPS_Tick
+            ReStart()
+        Catch ex As Exception
+            Logger.Record(ex, "Load", FILE_TAG, True)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Fills the device ID sets the GPS thread asks for: cell devices from GPS__Device_ID and
+    ''' vehicle devices from the tech's GPS-active vehicle, at most 100 IDs per request.
+    ''' </summary>
+    Private Sub Setup_Device_IDs()
+        Tech_Device_IDs.Clear()
+        Vehicle_Device_IDs.Clear()
+        For Each p As Personnel.Personnel__Detail In Personnel.Mgr.Personnel_List
+            If p.GPS__Device_ID <> 0 Then Setup_Device_IDs__Add(Tech_Device_IDs, p.GPS__Device_ID)
+            Dim Veh_ID As Long = p.get_Vehicle_GPS_Active_ID
+            If Veh_ID <> 0 Then Setup_Device_IDs__Add(Vehicle_Device_IDs, Veh_ID)
+        Next
+    End Sub
+    Private Sub Setup_Device_IDs__Add(ByRef Sets As List(Of List(Of Long)), ByVal id As Long)
+        If Sets.Count = 0 OrElse Sets(Sets.Count - 1).Count >= 100 Then Sets.Add(New List(Of Long))
+        Sets(Sets.Count - 1).Add(id)
+    End Sub
+    Private Sub tmrWait1__Tick(sender As Object, e As EventArgs)
+        tmrWait1.Stop()
+        Refresh_Jobs()
+        If Not IsNothing(Selected_Call) AndAlso pCallDetails.Visible Then
+            Dim c As Call__Detail = Mgr.Get__Call(Selected_Call.Call_UID)
+            If Not IsNothing(c) Then Call_Opened(c)
+        End If
+    End Sub
+    ''' <summary>
+    ''' A job clicked on the map (Pulsar_Drawing.Job_Opened) is shown in the call panel.
+    ''' </summary>
+    Private Sub Call_Opened(ByVal c As Call__Detail)
+        Selected_Call = c
+        lblCall_Name.Text = c.Cus_Name
+        lblCall_Callback.Text = c.Phone_CallBack
+        lblCall_Task.Text = c.Task
+        lblCall_Zone.Text = c.Selected_Zone
+        Dim Tech As Personnel.Personnel__Detail = Personnel.Mgr.Get_Per(c.Tech_Direct)
+        lblCall_Tech.Text = If(IsNothing(Tech), "", Tech.Get_Name)
+        txtCall_Notes.Text = c.Extra_Notes
+        pCallDetails.Visible = True
+        pCallDetails.BringToFront()
+    End Sub
+    ''' <summary>
+    ''' A right-click on a job opens the board's call menu at the mouse.
+    ''' </summary>
+    Private Sub Call__Right_Clicked(ByVal c As Call__Detail)
+        Selected_Call = c
+        IDSS.Callsx.Call_List.menu__Setup(c, ElementHost1, ElementHost1.PointToClient(System.Windows.Forms.Cursor.Position))
+    End Sub
+    ''' <summary>
+    ''' Tech log on/off and status pushes refresh the tech list.
+    ''' </summary>
+    Private Sub Connection__New_Data(ByVal e As WCF_Engine.New_Data__Details)
+        Select Case e.header
+            Case Sync.Header_Types.Personnel_Status__Logon, Sync.Header_Types.Personnel_Status__Update, Sync.Header_Types.Personnel_Status__Logoff
+                If Me.IsHandleCreated AndAlso Me.Visible Then Me.BeginInvoke(New System.Windows.Forms.MethodInvoker(AddressOf Refresh_Techs))
+        End Select
+    End Sub
+    ''' <summary>
+    ''' Shutdown button: stops the timers and closes the GPS connection before the window goes.
+    ''' </summary>
+    Private Sub Cleanup()
+        If Not IsNothing(tmrGPS) Then tmrGPS.Stop()
+        If Not IsNothing(tmrWait1) Then tmrWait1.Stop()
+        tmrMove__Stop()
+        Try
+            If Not IsNothing(GPS_Connection) Then GPS_Connection.Close()
+        Catch ex As Exception
+        End Try
+        GPS_Connection = Nothing
+    End Sub
 
     Private Sub frm_Live_Map_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 

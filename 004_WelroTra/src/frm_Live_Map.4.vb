@@ -164,6 +164,34 @@ Partial Public Class frm_Live_Map
 
     End Sub
 
+    ''' <summary>
+    ''' Live movement: every second each moving tech's drawn position steps from its last ping
+    ''' toward its current ping by the rate worked out per ping (Move_Adj, degrees per second).
+    ''' </summary>
+    Private Sub tmrMove__Start()
+        If IsNothing(tmrMove) Then
+            tmrMove = New Windows.Forms.Timer With {.Interval = 1000}
+            AddHandler tmrMove.Tick, AddressOf tmrMove__Tick
+        End If
+        tmrMove.Start()
+    End Sub
+    Private Sub tmrMove__Stop()
+        If Not IsNothing(tmrMove) Then tmrMove.Stop()
+    End Sub
+    Private Sub tmrMove__Tick(sender As Object, e As EventArgs)
+        If IsNothing(GPS_Profiles) Then Exit Sub
+        For Each p As Mapping.GPS_Profile In GPS_Profiles.ToArray
+            If p.Stopped OrElse Not p.mapIsSetup Then Continue For
+            p.Current_Position.Lat = tmrMove__Step(p.Current_Position.Lat, p.Current_Ping.Lat, p.Move_Adj__lat)
+            p.Current_Position.Lon = tmrMove__Step(p.Current_Position.Lon, p.Current_Ping.Lon, p.Move_Adj__lon)
+            Mapping.Pulsar_Drawing.Move_Tech(layerTechs, p, Prediction_Mode)
+        Next
+    End Sub
+    Private Function tmrMove__Step(ByVal from_Val As Decimal, ByVal to_Val As Decimal, ByVal rate As Decimal) As Decimal
+        If Math.Abs(to_Val - from_Val) <= rate Then Return to_Val
+        Return from_Val + If(to_Val > from_Val, rate, -rate)
+    End Function
+
     Private Sub Refresh_Images()
 
         If IsNothing(Selected_Tech) Then Exit Sub

@@ -35,7 +35,7 @@ Partial Public Class frm_Live_Map
         For Each GPS_Profile In GPS_Profiles
             ' Both checks are needed. At 00:30 a ping from 23:50 is within the hour but not today,
             ' so it is excluded.
-            If GPS_Profile.Current_Ping.GMT_Stamp.ToLocalTime.Is_Today Then
+            If Is_Today(GPS_Profile.Current_Ping.GMT_Stamp.ToLocalTime) Then
                 If GPS_Profile.Current_Ping.GMT_Stamp.ToLocalTime >= One_Hour_Ago Then
                     Max_Distance__Rough = IDSS.Mapping.geo.Distance(Job_Pin.Lat, Job_Pin.Lon, GPS_Profile.Current_Ping.Lat, GPS_Profile.Current_Ping.Lon)
                     If Max_Distance__Rough <= Max_Distance Then
@@ -337,7 +337,7 @@ Partial Public Class frm_Live_Map
 
         If IsNothing(Tech) Then Exit Sub
 
-        IDSS.Calls.Call_List.Direct_Tech(Tech, Selected_Call)
+        IDSS.Callsx.Call_List.Direct_Tech(Tech, Selected_Call)
         Toast.Toast_This(Tech.Get_Name & " has been Directed to " & Selected_Call.Cus_Name & "/" & Selected_Call.Address)
         pTechETAs.Visible = False
         pDirect_Tech.Visible = False
@@ -355,7 +355,7 @@ Partial Public Class frm_Live_Map
 
         If IsNothing(Tech) Then Exit Sub
 
-        IDSS.Calls.Call_List.Release_Tech(Selected_Call)
+        IDSS.Callsx.Call_List.Release_Tech(Selected_Call)
         Toast.Toast_This(Tech.Get_Name & " has been released from " & Selected_Call.Cus_Name & "/" & Selected_Call.Address)
         tmrWait1.Start()
 
@@ -391,19 +391,19 @@ Partial Public Class frm_Live_Map
 
 
     Private Sub buttYouAccept_Click(sender As Object, e As EventArgs) Handles buttYouAccept.Click
-        IDSS.Calls.Call_List.Status__You_Update(Selected_Call, Pulsar_Call_Screen.Call_Status.Accepted)
+        IDSS.Callsx.Call_List.Status__You_Update(Selected_Call, Pulsar_Call_Screen.Call_Status.Accepted)
         Toast.Toast_This("You have accepted " & Selected_Call.Cus_Name & "/" & Selected_Call.Address)
         tmrWait1.Start()
     End Sub
 
     Private Sub buttYouEnroute_Click(sender As Object, e As EventArgs) Handles buttYouEnroute.Click
-        IDSS.Calls.Call_List.Status__You_Update(Selected_Call, Pulsar_Call_Screen.Call_Status.Enroute)
+        IDSS.Callsx.Call_List.Status__You_Update(Selected_Call, Pulsar_Call_Screen.Call_Status.Enroute)
         Toast.Toast_This("You are now Enroute to " & Selected_Call.Cus_Name & "/" & Selected_Call.Address)
         tmrWait1.Start()
     End Sub
 
     Private Sub buttYouOnsite_Click(sender As Object, e As EventArgs) Handles buttYouOnsite.Click
-        IDSS.Calls.Call_List.Status__You_Update(Selected_Call, Pulsar_Call_Screen.Call_Status.On_Site)
+        IDSS.Callsx.Call_List.Status__You_Update(Selected_Call, Pulsar_Call_Screen.Call_Status.On_Site)
         Toast.Toast_This("You are now OnSite at " & Selected_Call.Cus_Name & "/" & Selected_Call.Address)
         tmrWait1.Start()
     End Sub
@@ -429,7 +429,7 @@ Partial Public Class frm_Live_Map
     End Sub
 
     Private Sub buttMenuAction_MouseUp(sender As Object, e As MouseEventArgs) Handles buttMenuAction.MouseUp
-        IDSS.Calls.Call_List.menu__Setup(Selected_Call, sender, e.Location)
+        IDSS.Callsx.Call_List.menu__Setup(Selected_Call, sender, e.Location)
     End Sub
 
     Private Sub ButtRefresh_Click(sender As Object, e As EventArgs) Handles buttRefresh.Click

@@ -70,6 +70,8 @@ Partial Public Class frm_Live_Map
         Cell
         Vehicle
         Both
+        TCP_Phone = Cell
+        TCP_GPS = Vehicle
     End Enum
     '-----------------------------------------------------
     Private Delegate Sub Update_GPS__Draw_TechsDel()

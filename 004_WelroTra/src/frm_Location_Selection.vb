@@ -46,7 +46,7 @@ Public Class frm_Location_Selection
         ' This call is required by the designer.
         InitializeComponent()
         Filter__MA_ID = MA_ID_Filter
-        For Each loc In Already_Selected_Locations
+        For Each loc As Location__Detail In Already_Selected_Locations
             ' Only Loc_ID is kept from each detail record.
             Pre_Selected_Locations.Add(loc.Loc_ID)
         Next

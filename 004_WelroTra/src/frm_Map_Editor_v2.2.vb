@@ -114,7 +114,7 @@ Partial Public Class frm_Map_Editor_v2
 
         ' The leading blank entry lets a zone have no automatic location change.
         cmbAutoChangeToLoc.Items.Add("")
-        For Each loc In IDSS.Location.Locations.Loc_List
+        For Each loc As IDSS.Location.Location__Detail In IDSS.Location.Locations.Loc_List
             cmbAutoChangeToLoc.Items.Add(loc.Loc_Name__Full)
 
         Next

@@ -130,14 +130,14 @@ NL:
             .Cells("Locksmith Only").Value = IIf(z.Locksmith_Only, "LS Only", "")
             .Cells("Sub-Area Pricing").Value = IIf(z.Sub_Area_Pricing, "Sub-Area Pricing", "")
             .Cells("Auto Change to Loc").Value = z.Auto_Select_location
-            Dim S As String = z.Account_Rules
+            Dim S As String = z.get_Account_Rules
             ' The placeholder text for "none" is shown as a blank cell.
             .Cells("Account Rules").Value = IIf(S = "No Account Rules", "", S)
             S = get_Services_Excluded(z)
             .Cells("Services Excluded").Value = IIf(S = "No Services Excluded", "", S)
             .Cells("Message to Dispatch").Value = z.Message_To_Dispatch
 
-            .Cells("Lanmenix").Value = z.Lanmenix_Setting
+            .Cells("Lanmenix").Value = z.get_Lanmenix_Setting
 
             .EndEdit()
         End With
@@ -220,7 +220,7 @@ L:
     Private Sub Refresh__Selected_Zone()
         If IsNothing(Selected_Zone) Then Exit Sub
         lblSelected_Zone.Text = Selected_Zone.Zone_Name
-        lblSelected_Zone.BackColor = Selected_Zone.Color_Brighter
+        lblSelected_Zone.BackColor = Selected_Zone.get_Color_Brighter
         With Selected_Zone
             txtOOAPayroll.Text = IDSS.Currency.Empty_Or_Money(.OOA_To_Payroll)
             ' Zero shows as an empty field rather than "0".

@@ -227,9 +227,9 @@ Partial Public Class frm_Map_Editor_v2
 
             Dim x_Title As String
             If Is_Altmap Then
-                x_Title = Title_This("Alt Zone Map")
+                x_Title = Logger.Title_This("Alt Zone Map")
             Else
-                x_Title = Title_This("Primary Zone Map")
+                x_Title = Logger.Title_This("Primary Zone Map")
             End If
 
             Selected_Map.Loc_ID = Selected_Location.Loc_ID
@@ -262,9 +262,9 @@ Partial Public Class frm_Map_Editor_v2
         Dim x_Title As String
         ' The title names the map being replaced, which is the one that is not being viewed.
         If Not Is_Altmap Then
-            x_Title = Title_This("Alt Zone Map Replaced with Primary Map")
+            x_Title = Logger.Title_This("Alt Zone Map Replaced with Primary Map")
         Else
-            x_Title = Title_This("Primary Zone Map Replaced with Alt Map")
+            x_Title = Logger.Title_This("Primary Zone Map Replaced with Alt Map")
         End If
 
         buttCopyMap.Text = "Please Wait..."
@@ -308,7 +308,7 @@ Partial Public Class frm_Map_Editor_v2
             End If
 
             'Show Color
-            lblSelected_Zone.BackColor = Selected_Zone.Color_Brighter
+            lblSelected_Zone.BackColor = Selected_Zone.get_Color_Brighter
 
             'Mark List in Bold to show that changes are being made
             Changes_Made()
@@ -541,7 +541,7 @@ Partial Public Class frm_Map_Editor_v2
     Private Sub Refresh__Account_Rules()
         Dim txt As String = ""
         If Not IsNothing(Selected_Zone) Then
-            txt = Selected_Zone.Account_Rules
+            txt = Selected_Zone.get_Account_Rules
         Else
             txt = ""
         End If
@@ -557,7 +557,7 @@ Partial Public Class frm_Map_Editor_v2
             If IsNothing(act) Then Continue For
 
             'Update Rule Text
-            txt = ar.Rule
+            txt = ar.get_Rule
             If String.IsNullOrEmpty(txt) Then Continue For
             lvAccount_Rules.Items.Add(act.Account_Name).SubItems.Add(txt)
         Next

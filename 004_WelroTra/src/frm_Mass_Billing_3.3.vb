@@ -18,7 +18,7 @@ Partial Public Class frm_Mass_Billing_3
         Dim l As ListViewItem
 
         '   Populate LvKeys
-        For Each Loc In Locations.Loc_List
+        For Each Loc As Location__Detail In Locations.Loc_List
             l = New ListViewItem
             l.Text = Loc.Loc_Name__Full
             ' Show_Account reads this second column (SubItems(1)) to match locations against the
@@ -39,7 +39,7 @@ Partial Public Class frm_Mass_Billing_3
             cmbMonth.Items.Add(iOption & ") " & MonthName(iOption))
         Next
 
-        For Each Loc In Loc_Totals
+        For Each Loc As Loc_Detail In Loc_Totals
             ' Keeps any existing amounts and grows the array to 1001 slots (0 to 1000), then
             ' resets Seconds for a fresh count.
             ReDim Preserve Loc.Amounts(1000)
@@ -489,7 +489,7 @@ Partial Public Class frm_Mass_Billing_3
         Dim Profiles(6) As Int64
         Dim sProfile(6) As String
 
-        For Each Loc In Locations.Loc_List
+        For Each Loc As Location__Detail In Locations.Loc_List
             sRate = sProfiles
 
             ' Each pass takes one record off the front of sRate with Cut, so the loop depends on
@@ -574,7 +574,7 @@ Loc_Finished:
 
         Dim Billing_Account As Billing.Billing_Account__Detail
         Dim Loc_Total As Loc_Detail
-        For Each Loc In Locations.Loc_List
+        For Each Loc As Location__Detail In Locations.Loc_List
             Dim MA As Master_Account.Master_Account__Detail = Master_Account.MA_Mgr.Get_MA__By_MA_ID(Loc.MA_ID)
             ' Locations whose master account is not found are left out entirely, not shown as
             ' blank rows.

@@ -605,6 +605,63 @@ Partial Public Class frm_Master_Account
         Update_Settings(4, Post.Get_Stored_Details)
     End Sub
 
+    Private Sub buttAccessProfiles_Click(sender As Object, e As EventArgs) Handles buttAccessProfiles.Click
+        If IsNothing(Selected_MA) Then Exit Sub
+        IDSS.Core.Access_Profiles__Open(Selected_MA)
+    End Sub
+
+    ''' <summary>
+    ''' Offers the account's personnel with a cell number; the one picked is added to the direct
+    ''' dispatch list. The list is saved by the lock (lckDD_SMS), so it must be unlocked.
+    ''' </summary>
+    Private Sub buttDD_Add_Click(sender As Object, e As EventArgs) Handles buttDD_Add.Click
+        If IsNothing(Selected_MA) Then Exit Sub
+        Dim cm As New ContextMenu
+        Dim L As New List(Of IDSS.Personnel.Personnel__Detail)
+        For Each per As IDSS.Personnel.Personnel__Detail In IDSS.Personnel.Mgr.Personnel_List
+            If per.MA_ID <> Selected_MA.AutoNum Then Continue For
+            If String.IsNullOrEmpty(per.Contact_Per) Then Continue For
+            L.Add(per)
+        Next
+        L.Sort(Function(x, y) x.Get_Name.CompareTo(y.Get_Name))
+        For Each p As IDSS.Personnel.Personnel__Detail In L
+            cm.MenuItems.Add(p.Get_Name & "  " & IDSS.Misc.PhoneNumber_Pretty(p.Contact_Per), AddressOf menu__DD_Add).Tag = p
+        Next
+        If cm.MenuItems.Count = 0 Then cm.MenuItems.Add("No personnel with a cell number").Enabled = False
+        cm.Show(buttDD_Add, New Point(0, buttDD_Add.Height))
+    End Sub
+    Private Sub menu__DD_Add(sender As Object, e As EventArgs)
+        Dim per As IDSS.Personnel.Personnel__Detail = CType(CType(sender, MenuItem).Tag, IDSS.Personnel.Personnel__Detail)
+        With gxDD_SMS.AddItem
+            .BeginEdit()
+            .Cells("Per_ID").Value = per.ID
+            .Cells("Tech_Name").Value = per.Get_Name
+            .Cells("Tech").Value = per.Get_Name
+            .Cells("Number").Value = per.Contact_Per
+            .Cells("Phone Number").Value = IDSS.Misc.PhoneNumber_Pretty(per.Contact_Per)
+            .EndEdit()
+        End With
+        gxDD_SMS.AutoSizeColumns()
+    End Sub
+    Private Sub gxDD_SMS_MouseUp(sender As Object, e As MouseEventArgs) Handles gxDD_SMS.MouseUp
+        If e.Button <> MouseButtons.Right OrElse gxDD_SMS.SelectedItems.Count = 0 OrElse Not buttDD_Add.Enabled Then Exit Sub
+        Dim cm As New ContextMenu
+        cm.MenuItems.Add("Remove " & CStr(gxDD_SMS.SelectedItems(0).GetRow.Cells("Tech").Value), AddressOf menu__DD_Remove)
+        cm.Show(gxDD_SMS, e.Location)
+    End Sub
+    Private Sub menu__DD_Remove(sender As Object, e As EventArgs)
+        If gxDD_SMS.SelectedItems.Count = 0 Then Exit Sub
+        gxDD_SMS.SelectedItems(0).GetRow.Delete()
+    End Sub
+
+    Private Sub cbSMSCustomer_Portal_CheckedChanged(sender As Object, e As EventArgs) Handles cbSMSCustomer_Portal.CheckedChanged
+        ' The link is only sent when the portal is on, so the moment to send it is only chosen then.
+        rbSMS_Portal__Enroute.Enabled = cbSMSCustomer_Portal.Checked
+        rbSMS_Portal__Accepted.Enabled = cbSMSCustomer_Portal.Checked
+        rbSMS_Portal__Dispatched.Enabled = cbSMSCustomer_Portal.Checked
+        Label22.Enabled = cbSMSCustomer_Portal.Checked
+    End Sub
+
     Private Sub CreateNewLocationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CreateNewLocationToolStripMenuItem.Click
         Dim State, Loc As String
         ' Both prompts are shown before either answer is checked.

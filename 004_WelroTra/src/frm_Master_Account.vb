@@ -24,6 +24,38 @@ Partial Public Class frm_Master_Account
     ''' </summary>
     Dim My_Page_ID As Long = PRIRELOR.Misc.Get_Special_ID()
     Dim Admin_Mode As Boolean = False
+    Private Const FILE_TAG As String = "frm_Master_Account"
+    ''' <summary>
+    ''' The location whose master account is shown first; 0 for the user's own master location.
+    ''' </summary>
+    Private Select_This_Loc_ID As Long = 0
+    Private Delegate Sub Connection__Data_Arrived__ActionDel(r As PRIRELOR.WCF_Engine.Request_Details)
+
+    ' The tabs' user controls, created in Setup_Screen.
+    Private ucVM As uc_Vehicle_Mgr
+    Private ucPricing As uc_Pricing_Groups
+    Private ucScanPay As uc_ScanPay
+    Private ucSquare As ucSquareSettings
+    Private ucReportDesigner As PRIRELOR.Reports.Designer.ucReport_Designer
+    Private ucAvailable_Reports As uc_Published_Reports
+    Private ucEI_Books As uc_EI_Books
+    Private ucPer As uc_Personnel
+    Private ucLogs As uc_Logs
+    Private ucLORRILIA_Profiles As uc_LORRILIA_Pricing_Profiles
+    Private ucSMS_Msgs As uc_SMS_Messages
+    Private ucDiscounts As uc_Discounts
+    Private ucCustomerPage As uc_Customer_Page
+    Private ucAssess As uc_Assessment__Setup
+    Private ucShiftMgr As uc_Schedule_List
+    Private ucRoyalty As PRIRELOR.Master_Account.Royalties.uc_Royalty
+    Private ucDI_Agreement As uc_Digital_Agreements
+    Private ucDI_Agreementv2 As uc_Digital_Agreements
+    Private ucEI_Header_Edit As uc_EI_Header_Edit
+
+    ' Edit locks of the company profile, SMS settings and direct-dispatch SMS boxes.
+    Private lckDD_SMS As PRIRELOR.Control_Lock
+    Private lckCompany_Profile As PRIRELOR.Control_Lock
+    Private lckSMS_Settings As PRIRELOR.Control_Lock
 
     Public Sub New()
         ' This call is required by the designer.
@@ -362,7 +394,7 @@ Partial Public Class frm_Master_Account
                 If MAx.is_Dsiabled Then Continue For
 
                 If My_Settings.MeMe.JobTitle <> 100 Then
-                    For Each Loc In PRIRELOR.Location.Locations.Loc_List
+                    For Each Loc As IDSS.Location.Location__Detail In PRIRELOR.Location.Locations.Loc_List
                         If Loc.Disabled Then Continue For
                         If MAx.Loc_List.Contains(Loc.Loc_ID) = False Then Continue For
 

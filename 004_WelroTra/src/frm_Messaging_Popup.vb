@@ -10,6 +10,10 @@ Public Class frm_Messaging_Popup
     Private sTech As String, sMsg As String
     Private iCall As Integer, iPer As Integer
     Private Admin_Message As Boolean
+    ''' <summary>
+    ''' Screen slots in use by open popups (slot, taken); Mark Call frees its slot.
+    ''' </summary>
+    Public Shared Msg_Holder As New Dictionary(Of Integer, Boolean)
 #End Region
 
 
@@ -29,6 +33,7 @@ Public Class frm_Messaging_Popup
     End Sub
 
     Private Sub frm_Messaging_Popup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Msg_Holder(Msg_Slot) = True
         Location_Me()
 
         ' With an empty Guid, Open Call stays disabled, as the designer leaves it.

@@ -10,7 +10,7 @@ Public Class frm_Overrides
         ' Both constructors call Setup before setting Location_Detail and choosing an override;
         ' keep that order.
         Me.Uc_Overrides1.Setup(True)
-        Me.Uc_Overrides1.Location_Detail = Target_Location
+        Me.Uc_Overrides1.set_Location_Detail(Target_Location)
         Me.Uc_Overrides1.New_Override(is_MA, False)
 
     End Sub
@@ -21,7 +21,7 @@ Public Class frm_Overrides
 
         ' Add any initialization after the InitializeComponent() call.
         Me.Uc_Overrides1.Setup(True)
-        Me.Uc_Overrides1.Location_Detail = Target_Location
+        Me.Uc_Overrides1.set_Location_Detail(Target_Location)
         Me.Uc_Overrides1.Select_Override(Target_O, isMA)
         IDSS.Core.setDefault_Font(Me)
     End Sub

@@ -455,6 +455,13 @@ Partial Public Class frm_RSO
             ElseIf r.Section = IDSS.WCF_Engine.Sections.Location_Settings Then
                 Select Case r.header
 
+                    Case 15000 ' PADD hosts
+                        PADD.Mgr.Hosts__Decompile(r.Results)
+                        cmbPADD_Short_ID.Items.Clear()
+                        For Each h In PADD.Mgr.Hosts
+                            cmbPADD_Short_ID.Items.Add(h.Pseudo_Name)
+                        Next
+
                     Case 6600
                         ' 800 is the only result treated as a successful login. An account not
                         ' found locally is ignored.

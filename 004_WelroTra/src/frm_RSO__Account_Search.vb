@@ -106,7 +106,7 @@ Public Class frm_RSO__Account_Search
                         ' Location item 0.
                         If A.Location_Pointer = 0 Then
                             'Nothing
-                        ElseIf Approved_Locations.Contains(Locs.Location.Item(A.Location_Pointer).Loc_ID) = False Then
+                        ElseIf Approved_Locations.Contains(Locs.Location(A.Location_Pointer).Loc_ID) = False Then
                             'Nothing
                         ElseIf A.Area_Name.ToUpper.Contains(Search_Term) Then
                             ' Invoke runs the insert on the UI thread that owns the grid, and
@@ -140,8 +140,8 @@ Public Class frm_RSO__Account_Search
         GRow.Cells("Area").Value = a.Area_Name
         GRow.Cells("State").Value = a.State_Initial
         GRow.Cells("Cover").Value = a.Cover_Type__toString
-        GRow.Cells("LocID").Value = Locs.Location.Item(a.Location_Pointer).Loc_ID
-        GRow.Cells("Location").Value = Locs.Location.Item(a.Location_Pointer).Loc_Name
+        GRow.Cells("LocID").Value = Locs.Location(a.Location_Pointer).Loc_ID
+        GRow.Cells("Location").Value = Locs.Location(a.Location_Pointer).Loc_Name
         GRow.EndEdit()
     End Sub
 

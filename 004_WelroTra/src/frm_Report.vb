@@ -246,6 +246,21 @@ Public Class frm_Report
         ' 100. The BRAVEBEX panel is left closed.
         If My_Settings.MeMe.JobTitle = 100 Then
             Me.pAdmin.Closed = False
+
+            ' The administrator reports: one button for each of their cases in bbStat_ItemClick.
+            For Each adm In {New With {.Key = "Lanrilix Detail", .Text = "Lanrilix Detail", .Image = CType(My.Resources.ss_lanrilix_detail, Image)},
+                             New With {.Key = "didtotal", .Text = "DID Totals", .Image = CType(My.Resources.ss_marketing, Image)},
+                             New With {.Key = "lsparts", .Text = "Locksmith Parts", .Image = CType(My.Resources.ss_locksmith_parts, Image)},
+                             New With {.Key = "lspartstotals", .Text = "Locksmith Parts Totals", .Image = CType(My.Resources.ss_locksmith_parts, Image)},
+                             New With {.Key = "accountsbilling", .Text = "Accounts Billing", .Image = CType(My.Resources.ss_Accounts_Billing, Image)},
+                             New With {.Key = "locTotals", .Text = "Location Totals", .Image = CType(My.Resources.report_pic, Image)},
+                             New With {.Key = "centerTotals", .Text = "Dispatch Center Totals", .Image = CType(My.Resources.ss_dispatcher_totals, Image)}}
+                mnuItem = New Janus.Windows.ButtonBar.ButtonBarItem()
+                mnuItem.Key = adm.Key
+                mnuItem.Text = adm.Text
+                mnuItem.Image = adm.Image
+                Me.bbAdmin.Groups("Group1").Items.Add(mnuItem)
+            Next
         End If
 
     End Sub

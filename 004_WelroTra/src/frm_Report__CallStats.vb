@@ -142,8 +142,8 @@ Partial Public Class frm_Report__CallStats
     Private tLY2Core() As Call_Type__Totals
     Private tLY2RC() As Call_Type__Totals
     ''' <summary>
-    ''' This is a single structure, so it is never Nothing; until it is set, both c__Code and
-    ''' c__Count read as 0.
+    ''' Call_Type__Totals is a class (frm_Report__CallStats.10), so this is Nothing until the
+    ''' report setup in .2 creates it.
     ''' </summary>
     Private tLY2Total As Call_Type__Totals
     Private lLY2CoreTotal As Long = 0

@@ -7,6 +7,12 @@ Public Class frm_Report__PaySummary_Child
     Public Cycle_Mode As Boolean
     Public In_Date As Date
     Private lvTotal As ListViewItem
+    ''' <summary>IP_Active_Now, by the names this screen gives it: 0 the primary services, 1 the backup, 2 the offline copy.</summary>
+    Private Enum action As Integer
+        Primary = 0
+        Back_Up = 1
+        Current_Offline = 2
+    End Enum
     Private Sub frm_Report__PaySummary_Child_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub

@@ -183,7 +183,7 @@ Public Class frm_Request_GOA
             Dim T As New Thread(AddressOf send_GOA)
             T.Start()
         Else
-            Submit_GOA(Selected_Call.Call_ID, Selected_Call.Call_UID, Selected_Code, Selected_Call.RCPO, cbTowRequired.Checked, cbCustomerContacted.Checked, Selected_Call.Account__Tracking_ID, Selected_Reason)
+            Digital.mgr.Submit_GOA(Selected_Call.Call_ID, Selected_Call.Call_UID, Selected_Code, Selected_Call.RCPO, cbTowRequired.Checked, cbCustomerContacted.Checked, Selected_Call.Account__Tracking_ID, Selected_Reason)
 
             buttSubmit.Enabled = False
             lblStatus.Text = "Status:  Please Wait..."

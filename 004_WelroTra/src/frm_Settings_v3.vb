@@ -791,4 +791,16 @@ Public Class frm_Settings_v3
         End Try
         MessageBox.Show("All Cache files have been deleted, please close Pulsar.")
     End Sub
+    ''' <summary>
+    ''' Writes the locally kept files again, so they follow the encryption setting just changed.
+    ''' </summary>
+    Private Sub zBoot_Save_Everything()
+        My.Settings.Save()
+        PRIRELOR.Settingsx.Mgr.Save()
+        PRIRELOR.Mapping.Map_Manager.Save()
+    End Sub
+
+    Private Sub Load_Audio2()
+        PRIRELOR.Audio.Load_Audio()
+    End Sub
 End Class

@@ -23,7 +23,7 @@ Public Class frm_Square_Lookup
         Tech_Totals = TechTotals
     End Sub
     Private Sub frm_Square_Lookup_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Pay_Peroid__Set(cmbPP)
+        Reports.Settings_Mgr.Pay_Peroid__Set(cmbPP)
         If String.IsNullOrEmpty(My.Settings.AP__Last_DateRange) = True Then
             ' Picks the latest finished half-month: on the 20th of March it shows "March - 1st
             ' Half", on the 10th "February - 2nd Half".
@@ -149,7 +149,7 @@ Public Class frm_Square_Lookup
     End Sub
 
     Private Sub cmbPP_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPP.SelectedIndexChanged
-        Pay_Peroid__Run(cmbPP, dtpTo, dtpFrom)
+        Reports.Settings_Mgr.Pay_Peroid__Run(cmbPP, dtpTo, dtpFrom)
     End Sub
 
     Private Sub buttPull_Click(sender As Object, e As EventArgs) Handles buttPull.Click

@@ -36,3 +36,11 @@ Public Class frm_TTS
 
     End Sub
 End Class
+
+''' <summary>
+''' The program's text-to-speech voice (a SAPI SpVoice, used late-bound: Voice, GetVoices). Nothing
+''' creates one here: there is no SAPI (COM) on this machine, so the voice list stays empty.
+''' </summary>
+Public Module mod_TTS
+    Public The_Voice As Object
+End Module

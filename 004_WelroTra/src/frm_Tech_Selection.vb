@@ -68,7 +68,7 @@ Public Class frm_Tech_Selection
 
         Dim Tech_Counter As Integer = 0
         If All_But_Target Then
-            For Each Loc In IDSS.Location.Locations.Loc_List
+            For Each Loc As IDSS.Location.Location__Detail In IDSS.Location.Locations.Loc_List
                 If Target_Access > 0 AndAlso Not Per.mod_Per.Check_My_Access(Target_Access, Loc) Then
                     Continue For
                 End If
@@ -81,7 +81,7 @@ Public Class frm_Tech_Selection
             Next
         Else
 
-            For Each Loc In IDSS.Location.Locations.Loc_List
+            For Each Loc As IDSS.Location.Location__Detail In IDSS.Location.Locations.Loc_List
                 If Target_Access > 0 AndAlso Not Per.mod_Per.Check_My_Access(Target_Access, Loc) Then
                     Continue For
                 End If

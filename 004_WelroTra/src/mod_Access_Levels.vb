@@ -12,6 +12,53 @@ Module mod_Access_Levels
     ''' so readers must handle blank entries.
     ''' </summary>
     Public Access_Details(100) As strucAccess_Details
+
+    ''' <summary>
+    ''' Location_Access holds one "location ID_Num:profile ID" entry per location, each closed by "*".
+    ''' Returns the index in Access_Lvls of the profile given for that location, or 0 when there is
+    ''' none.
+    ''' </summary>
+    Public Function Fetch_Profile(ByVal Location_Access As String, ByVal Loc As Object) As Integer
+        Dim s As String = If(Location_Access, "")
+        Do Until String.IsNullOrEmpty(s)
+            Dim sEntry As String = Cut(s, "*")
+            Dim sLoc As String = Cut(sEntry, ":")
+            If Val(sLoc) = Val(CStr(Loc)) Then
+                For i As Integer = 1 To Access_Lvls.GetUpperBound(0)
+                    If Access_Lvls(i).ID = sEntry.Trim Then Return i
+                Next
+                Return 0
+            End If
+        Loop
+        Return 0
+    End Function
+    ''' <summary>
+    ''' Fetch_Profile for the location at index iLoc of Locs.Location.
+    ''' </summary>
+    Public Function Check_Acc_Profile(ByVal Location_Access As String, ByVal iLoc As Integer) As Integer
+        If iLoc < 0 OrElse iLoc > Locs.Location.GetUpperBound(0) Then Return 0
+        Return Fetch_Profile(Location_Access, Locs.Location(iLoc).ID_Num)
+    End Function
+    ''' <summary>
+    ''' Lists, one per line as "Title (Section)", the levels set in sWanted that sHave lacks; "" when
+    ''' sHave covers them all.
+    ''' </summary>
+    Public Function Profile_Compare(ByVal sHave As String, ByVal sWanted As String) As String
+        Setup_Access_Details()
+        Dim sReturn As String = ""
+        sHave = If(sHave, "")
+        sWanted = If(sWanted, "")
+        For i As Integer = 0 To sWanted.Length - 1
+            If sWanted(i) <> "1"c Then Continue For
+            If i < sHave.Length AndAlso sHave(i) = "1"c Then Continue For
+            If i <= Access_Details.GetUpperBound(0) AndAlso Not String.IsNullOrEmpty(Access_Details(i).Title) Then
+                sReturn &= Access_Details(i).Title & " (" & Access_Details(i).Section & ")" & vbCrLf
+            Else
+                sReturn &= "Level " & i & vbCrLf
+            End If
+        Next
+        Return sReturn
+    End Function
     ''' <summary>
     ''' Must run before Access_Details is read, or every slot stays blank. Calling it again rewrites
     ''' the same values. Description is never set here.

@@ -41,8 +41,42 @@ Module mod_Accounting
                 Return "X"
             End If
         End Function
+        Public Function St() As String
+            Return get_St()
+        End Function
 
     End Structure
+
+    ''' <summary>strucAccountDetail.Status of an account job: the call status numbers that get_St shows as C, X and G.</summary>
+    Public Enum Paid_Type As Byte
+        Completed = 4
+        Cancelled = 5
+        Guaranty = 6
+    End Enum
+
+    ''' <summary>
+    ''' Calls.DB_Shift.Target_Table gives 10 for dates older than its last tier; those jobs are
+    ''' kept by the RServer section.
+    ''' </summary>
+    Public Enum Enum_Shift_Target_Table As Integer
+        RServer = 10
+    End Enum
+
+    ''' <summary>The three copies of the SOAP services, numbered as IP_Active_Now picks them (_p, _b, _t).</summary>
+    Public Enum E_Locations As Integer
+        Nevada = 0
+        Montana = 1
+        Texas = 2
+    End Enum
+
+    ''' <summary>
+    ''' Field titles the accounting to-do leaves out of its tech list: Locksmith as
+    ''' Personnel.Mgr.Job_Titles numbers it, and SDT next to it.
+    ''' </summary>
+    Public Enum JobTitles As Byte
+        Locksmith = 21
+        SDT = 22
+    End Enum
 
     ''' <summary>
     ''' Cuts the decimal text after two digits, with no rounding. For example, 2.789 gives 2.78, and

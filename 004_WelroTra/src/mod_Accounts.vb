@@ -1,5 +1,14 @@
 Module mod_Accounts
   Public Acc As IDSS.Account_Manager
+  ''' <summary>
+  ''' Where the account store stands in its load and save (Account_Manager): the AutoNum of the
+  ''' last save and whether the load has finished.
+  ''' </summary>
+  Public Class Login_Sync__Detail
+    Public Updating__Accounts_Load__ANum As Long
+    Public Updating__Accounts_Load__Finished As Boolean
+  End Class
+  Public login_sync As New Login_Sync__Detail
   Public Enum Account_Types
     Not_Account = 1
     Local = 2

@@ -801,4 +801,53 @@ Module mod_General
     End Sub
 
 
+#Region "From 003's Goodies: the call screen's server lock, title painting and error report"
+    ''' <summary>
+    ''' True once the server has been locked for shutdown; new calls are then not sent.
+    ''' </summary>
+    Public Server_ShuttingDown As Boolean
+
+    ''' <summary>
+    ''' Paints a label with a diagonal gradient and draws its text over it in Pen_Color: indented 10
+    ''' pixels for MiddleLeft, centred otherwise.
+    ''' </summary>
+    Public Sub DrawFormGradient(ByVal Gfx As Graphics, ByVal Lbl As Label, ByVal StartColour As Color, ByVal EndColour As Color, ByVal Pen_Color As Color)
+        Using gb As New Drawing2D.LinearGradientBrush(Lbl.DisplayRectangle, StartColour, EndColour, Drawing2D.LinearGradientMode.BackwardDiagonal)
+            Gfx.FillRectangle(gb, Lbl.DisplayRectangle)
+        End Using
+
+        Dim _SizeF As SizeF = Gfx.MeasureString(Lbl.Text, Lbl.Font)
+        Dim txtX As Integer
+        Dim txtY As Integer = (Lbl.Height - _SizeF.Height) / 2
+        If Lbl.TextAlign = ContentAlignment.MiddleLeft Then
+            txtX = 10
+        Else
+            txtX = (Lbl.Width - _SizeF.Width) / 2
+        End If
+        Using p As New SolidBrush(Pen_Color)
+            Gfx.DrawString(Lbl.Text, Lbl.Font, p, txtX, txtY)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A lighter copy of the colour: each channel, alpha included, gains 120, and one that would
+    ''' pass 250 becomes 255.
+    ''' </summary>
+    Public Function Get_Location_Color(ByVal c As Color) As Color
+        Dim a As Integer = c.A, r As Integer = c.R, g As Integer = c.G, b As Integer = c.B
+        If a + 120 <= 250 Then a += 120 Else a = 255
+        If b + 120 <= 250 Then b += 120 Else b = 255
+        If r + 120 <= 250 Then r += 120 Else r = 255
+        If g + 120 <= 250 Then g += 120 Else g = 255
+        Return Color.FromArgb(a, r, g, b)
+    End Function
+
+    ''' <summary>
+    ''' Records an error of a screen's step in the log; unless quietly, the user is told as well.
+    ''' </summary>
+    Public Sub Local_Report_Error(ByVal ex As Exception, ByVal owner As String, ByVal Subject As String, Optional ByVal Quietly As Boolean = False)
+        PRIRELOR.Loggingx.Logger.Record(ex, owner & " (" & Subject & ")", owner, Quietly)
+    End Sub
+#End Region
+
 End Module

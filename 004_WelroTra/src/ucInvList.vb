@@ -260,7 +260,7 @@ Public Class ucInvList
             row.Cells("Notes").Value = Active_Part.Notes
 
             row.Cells("Invoice_Alias").Value = Active_Part.Invoice_Alias
-            row.Cells("Part_Color").Value = Active_Part.Color
+            row.Cells("Part_Color").Value = Active_Part.get_Color
             row.Cells("Part_Type").Value = Active_Part.Part_Type
             row.Cells("Groups").Value = Active_Part.Tracking_Group_Titles
             row.Cells("GroupIDs").Value = Active_Part.Tracking_Groups
@@ -355,7 +355,7 @@ Public Class ucInvList
                 row.Cells("Notes").Value = Active_Part.Notes
 
                 row.Cells("Invoice_Alias").Value = Active_Part.Invoice_Alias
-                row.Cells("Part_Color").Value = Active_Part.Color
+                row.Cells("Part_Color").Value = Active_Part.get_Color
                 row.Cells("Part_Type").Value = Active_Part.Part_Type
 
                 row.Cells("Groups").Value = Active_Part.Tracking_Group_Titles
@@ -918,7 +918,7 @@ Public Class ucInvList
             If IsNothing(item) Then
                 Exit Sub
             End If
-            d.Color = item.Color
+            d.Color = item.get_Color
         End If
 
 

@@ -189,7 +189,7 @@ Public Class ucMap_Lookup
                 Next
                 'Titles______________________________________________________________
                 If Not do_not_reset Then
-                    For Each loc In zone.Title_Point_List()
+                    For Each loc As IDSS.Mapping.PointD In zone.Title_Point_List
                         IDSS.Mapping.Pulsar_Drawing.PlaceText(New Location(loc.x, loc.y), titleLayer, zone.Zone_Name, False)
                     Next
                 End If

@@ -36,7 +36,7 @@ Public Class ucSwoopAPSettings
 
         gx.ClearItems()
 
-        For Each loc In Selected_MA.Locations
+        For Each loc As IDSS.Location.Location__Detail In Selected_MA.Locations
             Dim s As String = ""
             ' A missing account and an empty Logins value each show their own message. Only
             ' otherwise is the location shown as ready.
@@ -152,7 +152,7 @@ Public Class ucSwoopAPSettings
         End If
 
         IDSS.WCF_Engine.SendData(5300, IDSS.WCF_Engine.Sections.Location_Settings, 0, My_Page_ID,
-                                 {Selected_MA.Stored_Details}, {Selected_MA.AutoNum, newID, IDSS.Core.My_Connection_ID}, Nothing)
+                                 {Selected_MA.get_Stored_Details}, {Selected_MA.AutoNum, newID, IDSS.Core.My_Connection_ID}, Nothing)
 
     End Sub
 End Class

@@ -97,7 +97,7 @@ Public Class uc_Discounts
     Private Sub Refresh_Coupon_Code_List()
         Dim loops As Integer = 0
         gxCodes.ClearItems()
-        For Each cc In Coupon_Code_List
+        For Each cc As Discounts.Coupon_Code__Detail In Coupon_Code_List
             Refresh_Coupon_Code_List__Add_Item(cc)
             loops += 1
             If loops > 999 Then Exit For
@@ -140,7 +140,7 @@ Public Class uc_Discounts
                 h.Decompile(hs)
                 If Not Added.Contains(h.UID) Then
                     Added.Add(h.UID)
-                    Dim S As New Services.Service__Detail
+                    Dim S As New IDSS.Services.Service__Detail
                     S.UID = h.UID
                     S.Title = h.Title
                     S.Short_Title = h.Short_Title

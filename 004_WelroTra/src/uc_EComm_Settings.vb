@@ -145,10 +145,10 @@ Public Class uc_EComm_Settings
 
         pbStatus1.Image = IIf(Status_1_Check, My.Resources.check_0_1x, My.Resources.checkx_0_1x)
 
-        pbStatus2.Tag = sInt(Selected_Settings.Check_List_Item(Ecomm.EComm_Settings.Check_List_Items.Pricing))
+        pbStatus2.Tag = sInt(Selected_Settings.get_Check_List_Item(Ecomm.EComm_Settings.Check_List_Items.Pricing))
         pbStatus2.Image = get_Status_Image(pbStatus2.Tag)
 
-        Dim i As Integer = sInt(Selected_Settings.Check_List_Item(Ecomm.EComm_Settings.Check_List_Items.Enable_EComm))
+        Dim i As Integer = sInt(Selected_Settings.get_Check_List_Item(Ecomm.EComm_Settings.Check_List_Items.Enable_EComm))
         ' An unset Enable flag (0) is shown as the X state, and the click cycle below never
         ' returns it to 0.
         If i = 0 Then i = 2
@@ -260,7 +260,7 @@ Public Class uc_EComm_Settings
                         Else
                             Dim pp As New LORRILIA.Pricing_Profile__Detail
                             pp.Decompile(r.Results.ToString)
-                            If pp.Profile_Type = LORRILIA.Pricing_Profile__Base.Pricing_Profile_Types.Pricing Then
+                            If pp.Profile_Type = LORRILIA.Pricing_Profile__Detail.Profile_Types.LSConnect Then
                                 If pp.is_New_Ver Then
                                     Dim pp1 As New LORRILIA.frm_Pricing_Profile_v3
                                     ' Only one v3 profile editor may be open at a time. An open
@@ -377,13 +377,13 @@ Public Class uc_EComm_Settings
             txtASAPPriceBump.Text = Currency.Empty_Or_Money_String(Selected_Settings.ASAP_Price_Bump)
         End If
 
-        txtBump_CDU.Text = Selected_Settings.ASAP_CDU
-        txtBump_AutoLS.Text = Selected_Settings.ASAP_AutoLS
-        txtBump_Pick.Text = Selected_Settings.ASAP_Pick
-        txtBump_BusLS.Text = Selected_Settings.ASAP_BusLS
-        txtBump_Tire.Text = Selected_Settings.ASAP_Tire
-        txtBump_Jump.Text = Selected_Settings.ASAP_Jump
-        txtBump_Gas.Text = Selected_Settings.ASAP_Gas
+        txtBump_CDU.Text = Selected_Settings.get_ASAP_CDU
+        txtBump_AutoLS.Text = Selected_Settings.get_ASAP_AutoLS
+        txtBump_Pick.Text = Selected_Settings.get_ASAP_Pick
+        txtBump_BusLS.Text = Selected_Settings.get_ASAP_BusLS
+        txtBump_Tire.Text = Selected_Settings.get_ASAP_Tire
+        txtBump_Jump.Text = Selected_Settings.get_ASAP_Jump
+        txtBump_Gas.Text = Selected_Settings.get_ASAP_Gas
 
         If Me.Selected_Settings.Part_Values.Count = 0 Then
             Selected_Settings.Generate_Blanks()
@@ -623,7 +623,7 @@ RemoveDups:
         End If
         pbStatus2.Tag = i
         pbStatus2.Image = get_Status_Image(pbStatus2.Tag)
-        Selected_Settings.Check_List_Item(Ecomm.EComm_Settings.Check_List_Items.Pricing) = i
+        Selected_Settings.set_Check_List_Item(Ecomm.EComm_Settings.Check_List_Items.Pricing, i)
     End Sub
 
     Private Sub pbStatus3_Click(sender As Object, e As EventArgs) Handles pbStatus3.Click
@@ -635,7 +635,7 @@ RemoveDups:
         End If
         pbStatus3.Tag = i
         pbStatus3.Image = get_Status_Image(pbStatus3.Tag)
-        Selected_Settings.Check_List_Item(Ecomm.EComm_Settings.Check_List_Items.Enable_EComm) = i
+        Selected_Settings.set_Check_List_Item(Ecomm.EComm_Settings.Check_List_Items.Enable_EComm, i)
     End Sub
 
     Private Sub txtASAPPriceBump_TextChanged(sender As Object, e As EventArgs) Handles txtASAPPriceBump.TextChanged

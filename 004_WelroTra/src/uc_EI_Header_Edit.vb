@@ -104,7 +104,7 @@ Public Class uc_EI_Header_Edit
         txtDI_Box5.Text = ""
         txtDI_Box6.Text = ""
         cmbLoc.Items.Clear()
-        For Each loc In PRIRELOR.Location.Locations.Loc_List
+        For Each loc As PRIRELOR.Location.Location__Detail In PRIRELOR.Location.Locations.Loc_List
             ' Only locations the user may manage at Location_Pricing level and that belong to the
             ' selected master account are listed.
             If Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Location_Pricing, loc) = True Then

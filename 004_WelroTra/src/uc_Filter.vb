@@ -56,13 +56,13 @@ Public Class uc_Filter
         lstBox1.Items.Clear()
         lstBox2.Items.Clear()
         lstBox3.Items.Clear()
-        For Each value In mainList
+        For Each value As String In mainList
             lstBox1.Items.Add(value)
         Next
-        For Each value In perferredList
+        For Each value As String In perferredList
             lstBox2.Items.Add(value)
         Next
-        For Each value In exclusionList
+        For Each value As String In exclusionList
             lstBox3.Items.Add(value)
         Next
     End Sub

@@ -425,8 +425,8 @@ Public Class uc_Overridesv3
             r.BeginEdit()
             r.Cells("ID").Value = x.ID
             r.Cells("Title").Value = x.Title
-            r.Cells("Start").Value = x.Start_Friendly
-            r.Cells("Expire").Value = x.Expire_Friendly
+            r.Cells("Start").Value = x.get_Start_Friendly
+            r.Cells("Expire").Value = x.get_Expire_Friendly
             r.Cells("Category").Value = x.Category
             r.Cells("Description").Value = x.Get_Description(False)
             ' Disabled rows and expired non-holiday rows are flagged so gx_FormattingRow greys
@@ -464,8 +464,8 @@ Public Class uc_Overridesv3
             r.BeginEdit()
             r.Cells("ID").Value = x.ID
             r.Cells("Title").Value = x.Title
-            r.Cells("Start").Value = x.Start_Friendly
-            r.Cells("Expire").Value = x.Expire_Friendly
+            r.Cells("Start").Value = x.get_Start_Friendly
+            r.Cells("Expire").Value = x.get_Expire_Friendly
             r.Cells("Category").Value = x.Category
             r.Cells("Description").Value = x.Get_Description(False)
             ' In this MA loop the expiry test has no isHoliday exclusion.
@@ -1211,11 +1211,11 @@ Public Class uc_Overridesv3
                 ' Mardi Gras and Thanksgiving change date each year, so the label shows the date
                 ' computed by Date_TS.
                 Dim x As Date = Date_TS.get_MardiGras
-                lblHolidayDetail.Text = Day_Pretty(x.Day) & " of " & MonthName(x.Month, False) & " " & x.Year
+                lblHolidayDetail.Text = Date_TS.Day_Pretty(x.Day) & " of " & MonthName(x.Month, False) & " " & x.Year
                 Selected_Holiday = WelroTra.PRIRELOR.Location.Override__Detail.Holidays.Mardi_Gras
             Case "Thanksgiving"
                 Dim x As Date = Date_TS.get_Thanksgiving
-                lblHolidayDetail.Text = Day_Pretty(x.Day) & " of " & MonthName(x.Month, False) & " " & x.Year
+                lblHolidayDetail.Text = Date_TS.Day_Pretty(x.Day) & " of " & MonthName(x.Month, False) & " " & x.Year
                 Selected_Holiday = WelroTra.PRIRELOR.Location.Override__Detail.Holidays.Thanksgiving
             Case "4th of July"
                 lblHolidayDetail.Text = "4th of July"
@@ -1477,14 +1477,14 @@ Public Class uc_Overridesv3
     Private Sub menu__Action_Message_Customer(ByVal sender As Object, ByVal e As EventArgs)
         Dim f As New frm_Prompt_Value("Message To Customer", "Enter below the Message to Customer", "Message", action_Message_Customer, frm_Prompt_Value.Value_Types.MultiLine_Value, "", False, False, 0)
         If f.ShowDialog = Windows.Forms.DialogResult.OK Then
-            action_Message_Customer = f.String_Value
+            action_Message_Customer = f.get_String_Value
             refresh_Actions()
         End If
     End Sub
     Private Sub menu__Action_Message_Dispatch(ByVal sender As Object, ByVal e As EventArgs)
         Dim f As New frm_Prompt_Value("Message To Dispatcher", "Enter below the Message to Dispatcher", "Message", action_Message_Op, frm_Prompt_Value.Value_Types.MultiLine_Value, "", False, False, 0)
         If f.ShowDialog = Windows.Forms.DialogResult.OK Then
-            action_Message_Op = f.String_Value
+            action_Message_Op = f.get_String_Value
             refresh_Actions()
         End If
     End Sub
@@ -1494,8 +1494,8 @@ Public Class uc_Overridesv3
         ' US culture settings.
         Dim f As New frm_Prompt_Value("Quoted Amount", "Enter how much to increase Quoted Amounts by", "Quoted Amount", action_Quoted_Increase.ToString("c"), frm_Prompt_Value.Value_Types.Decimal_w_Check, "Treat Amount as Holiday/Hazard Labor In Accounting", action_Pass_Price_Increase_As_Holiday, disable_HolHaz_Check, 0)
         If f.ShowDialog = Windows.Forms.DialogResult.OK Then
-            action_Quoted_Increase = f.Currency_Value
-            action_Pass_Price_Increase_As_Holiday = f.Check_Value
+            action_Quoted_Increase = f.get_Currency_Value
+            action_Pass_Price_Increase_As_Holiday = f.get_Check_Value
             ' The holiday or hazard flag is not kept with a zero increase.
             If action_Quoted_Increase = 0 Then action_Pass_Price_Increase_As_Holiday = False
             refresh_Actions()
@@ -1504,7 +1504,7 @@ Public Class uc_Overridesv3
     Private Sub menu__Action_Replace_ETAs(ByVal sender As Object, ByVal e As EventArgs)
         Dim f As New frm_Prompt_Value("Repalce ETAs", "Enter below what you want to replace ETAs with", "New ETA", action_ETAs_Replace, frm_Prompt_Value.Value_Types.String_Value, "", False, False, 0)
         If f.ShowDialog = Windows.Forms.DialogResult.OK Then
-            action_ETAs_Replace = f.String_Value
+            action_ETAs_Replace = f.get_String_Value
             ' A replacement and an increase exclude each other, so setting one clears the other.
             action_ETAs_Increase = Nothing
             refresh_Actions()
@@ -1513,7 +1513,7 @@ Public Class uc_Overridesv3
     Private Sub menu__Action_Increase_ETAs(ByVal sender As Object, ByVal e As EventArgs)
         Dim f As New frm_Prompt_Value("Increase ETAs", "Enter below what you want to increase ETAs by", "ETA Increase", action_ETAs_Increase, frm_Prompt_Value.Value_Types.Int_Value, "", False, False, 0)
         If f.ShowDialog = Windows.Forms.DialogResult.OK Then
-            action_ETAs_Increase = f.Int_Value
+            action_ETAs_Increase = f.get_Int_Value
             action_ETAs_Replace = ""
             refresh_Actions()
         End If

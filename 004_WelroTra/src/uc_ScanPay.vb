@@ -108,12 +108,12 @@ Public Class uc_ScanPay
                 Select Case r.header
                     Case 5300
                         'setting stored 
-                        If r.l.Item(1) = 20 Then
+                        If r.l(1) = 20 Then
                             cbPrePay_Dispatch.Enabled = True
                             If r.Result_to_Boolean = True Then
                                 Selected_MA.ScanPay__PrePay = True
                                 cbPrePay_Dispatch.Checked = True
-                                For Each loc In Selected_MA.Locations
+                                For Each loc As PRIRELOR.Location.Location__Detail In Selected_MA.Locations
                                     loc.canScanPay_PrePay = Selected_MA.ScanPay__PrePay
                                 Next
                             Else
@@ -131,7 +131,7 @@ Public Class uc_ScanPay
                         ' Assignment saves send key 201 and header saves send key 202. Local state
                         ' already holds those changes, so they skip the full refresh, which would
                         ' clear Selected_Account and Keys. Status saves send 200 and do refresh.
-                        If r.s.Item(1) <> "201" AndAlso r.s.Item(1) <> "202" Then
+                        If r.s(1) <> "201" AndAlso r.s(1) <> "202" Then
                             Refresh_Screen(Selected_MA)
                         End If
                     Case 5330

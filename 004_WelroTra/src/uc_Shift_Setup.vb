@@ -807,12 +807,12 @@ Public Class uc_Shift_Setup
         Me.mnuBOther.MenuItems.Clear()
         personnel_list.Sort(Function(x, Y) x.Get_Name.CompareTo(Y.Get_Name))
         For Each per As IDSS.Personnel.Personnel__Detail In personnel_list
-            If per.JobTitle = Personnel.E_JobTitle.Tech Then
+            If per.JobTitle = Personnel.Mgr.Job_Titles.Tech Then
                 ' Two parallel menu sets are built. The first set assigns straight to the shifts
                 ' selected in the grid. The "B" set only changes the editor's tech button.
                 Me.mnuTechs.MenuItems.Add(per.Get_Name, New EventHandler(AddressOf menu__Assign_Tech)).Tag = per.ID
                 Me.mnuBTechs.MenuItems.Add(per.Get_Name, New EventHandler(AddressOf menu__Assign_Tech_Button)).Tag = per.ID
-            ElseIf per.JobTitle = Personnel.E_JobTitle.Locksmith Then
+            ElseIf per.JobTitle = Personnel.Mgr.Job_Titles.Locksmith Then
                 Me.mnuLocksmiths.MenuItems.Add(per.Get_Name, New EventHandler(AddressOf menu__Assign_Tech)).Tag = per.ID
                 Me.mnuBLocksmiths.MenuItems.Add(per.Get_Name, New EventHandler(AddressOf menu__Assign_Tech_Button)).Tag = per.ID
             Else

@@ -65,7 +65,7 @@ Public Class uc_Vehicle_Mgr
 
         '   load locations
         Me.gxLocs.ClearItems()
-        For Each l As mod_Location.strucLocation In mod_Location.Locs.Location()
+        For Each l As mod_Location.strucLocation In mod_Location.Locs.Location
             ' Location 0 is skipped, and only locations on the account's Loc_List are offered, all
             ' unchecked.
             If l.Loc_ID = 0 Then Continue For

@@ -683,7 +683,8 @@ Namespace Janus.Windows.GridEX
 
         ''' <summary>Puts a row's values (or group caption, or child-table values) into its DataGridView row.</summary>
         Private Sub FillCells(r As GridEXRow, dr As DataGridViewRow)
-            Dim textCols = Dgv.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible AndAlso TypeOf c Is DataGridViewTextBoxColumn).OrderBy(Function(c) c.DisplayIndex).ToList()
+            Dim textCols = If(r.RowType = RowType.Record AndAlso r.Table Is RootTable, Nothing,
+                              Dgv.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible AndAlso TypeOf c Is DataGridViewTextBoxColumn).OrderBy(Function(c) c.DisplayIndex).ToList())
             If r.RowType = RowType.GroupHeader Then
                 dr.ReadOnly = True
                 If textCols.Count > 0 Then SetCell(dr.Cells(textCols(0).Index), r.GroupCaption)

@@ -151,6 +151,10 @@ Namespace Janus.Windows.GridEX
         Cell
         Header
     End Enum
+    Public Enum HierarchicalMode
+        UseChildTables
+        SelfReferencing
+    End Enum
     Public Enum RowHeaderContent
         Empty
         RowPosition
@@ -495,7 +499,7 @@ Namespace Janus.Windows.GridEX
         Public Property PreviewRowLines As Integer = 1
         Public Property RowFormatStyle As New GridEXFormatStyle
         Public Property HeaderFormatStyle As New GridEXFormatStyle
-        Public Property HierarchicalMode As Object
+        Public Property HierarchicalMode As HierarchicalMode
         Public Property ColumnHeaders As InheritableBoolean = InheritableBoolean.Default
         Public Property AllowChildTableGroups As Boolean
 

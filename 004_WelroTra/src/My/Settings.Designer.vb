@@ -571,6 +571,18 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("US")>  _
+        Public Property Country_Code() As String
+            Get
+                Return CType(Me("Country_Code"),String)
+            End Get
+            Set
+                Me("Country_Code") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
         Public Property Settings__Disable_Max_New_Call() As Boolean
             Get

@@ -15,7 +15,7 @@ Public Class Account_Manager
 
     Public Sub New()
 
-        For Each Acc In WelroTra.PRIRELOR.Accounts.Acc_List
+        For Each Acc As Accountsx.Account__Detail In WelroTra.PRIRELOR.Accounts.Acc_List
             Dim newAcc As New strucAccounts
             newAcc.DeCompile_v5(Acc.Compile_v5)
             Me.Account_List.Add(newAcc)

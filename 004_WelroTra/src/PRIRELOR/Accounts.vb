@@ -7,6 +7,16 @@ Public Class Accounts
     Public Const FILE_TAG As String = "Accounts"
     Private Shared Account_Groups As New List(Of Account_Group__Detail)
     Public Shared Acc_List As New List(Of Account__Detail)
+    ''' <summary>
+    ''' Account_Type values (as mod_Accounts.Account_Types): User accounts are no commercial
+    ''' accounts and stay out of the title lists; User_National are the national accounts.
+    ''' </summary>
+    Public Enum Account__Types
+        User = 1
+        User_Local = 2
+        User_Common = 3
+        User_National = 4
+    End Enum
     Public Shared Accounts_Loaded As Boolean = False
     Public Shared Acc_Titles_All As String()
     Public Shared Acc_Titles_Nat As String()
@@ -94,7 +104,7 @@ Public Class Accounts
 
             ' Each location gets a file named "L" plus its id. A location with no accounts still
             ' gets an empty file.
-            For Each loc In Location.Locations.Loc_List()
+            For Each loc As IDSS.Location.Location__Detail In Location.Locations.Loc_List()
                 sFile = sFolder & "L" & loc.Loc_ID.ToString
                 sData = ""
                 For Each a In Accounts.Acc_List

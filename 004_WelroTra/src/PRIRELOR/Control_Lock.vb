@@ -13,7 +13,7 @@ Public Class Control_Lock
 	''' Starts locked. GridEx_Can_Edit is still False here, so a grid starts disabled until the next
 	''' Disable_All.
 	''' </summary>
-	Public Sub New(ByVal pb As PictureBox, ByVal targetObjects As Object())
+	Public Sub New(ByVal pb As PictureBox, ByVal ParamArray targetObjects As Object())
 		Controls = New List(Of Object)
 		Controls.AddRange(targetObjects)
 

@@ -28,6 +28,7 @@ Public Class Core
     Friend Shared Accounting_Payroll__V7 As frm_Accounting_v7 = Nothing
     Friend Shared Keyword_Search As frm_Call_Search_v6 = Nothing
     Friend Shared Call_Search_Cloud As frm_CallSearch_Cloud = Nothing
+    Friend Shared Call_Search As frm_CallSearch = Nothing
     Friend Shared Live_Map As frm_Live_Map = Nothing
     Friend Shared Memos_Page As frm_Memos = Nothing
     Friend Shared Reports As frm_Report

@@ -262,7 +262,7 @@ Public Class Server
         ' From Run_Maintenance this is reached only with an empty Tech_Direct, so CT stays Create
         ' there. Call_List is updated only when direct_Direct_Tech reports success.
         If Lanmenix.direct_Direct_Tech(l.Lanmenix_ID, c, CT) Then
-            Call_List.Direct_Tech_Lanmenix(c)
+            Callsx.Call_List.Direct_Tech_Lanmenix(c)
         End If
     End Sub
 

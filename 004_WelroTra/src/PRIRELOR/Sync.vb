@@ -66,6 +66,11 @@ Public Class Sync
 
     End Class
 
+    ''' <summary>Status of a synced record; 0 is a record in use.</summary>
+    Public Enum Sync_Status As Integer
+        Deleted = 1
+        Archived = 2
+    End Enum
     ''' <summary>
     ''' These codes travel as numbers, so existing values must never be renumbered. They are not
     ''' contiguous, and declaration order does not matter.

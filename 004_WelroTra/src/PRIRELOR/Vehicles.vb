@@ -285,7 +285,7 @@ Public Class Vehicles
         SyncLock Vehicle_List
             Try
                 Dim Acc_IDs As String = ""
-                For Each acc In Master_Account.MA_Mgr.Master_Accounts
+                For Each acc As Master_Account.Master_Account__Detail In Master_Account.MA_Mgr.Master_Accounts
                     Acc_IDs &= acc.AutoNum & "*"
                 Next
                 Dim sVehicles As String = Send_Data__Direct__PHASOUT(500, Acc_IDs, "", 0, 0, 0, 0, Sections.Location_Settings)

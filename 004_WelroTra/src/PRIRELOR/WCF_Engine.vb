@@ -90,9 +90,9 @@ Public Class WCF_Engine
 
     End Sub
     Public Shared Sub Send_Data__Phaseout(ByVal Header As Integer, _
-                                          _Loc_ID As Long, _
-                                          ByVal Sec As Sections, _
-                                          ByVal Page_ID As Long, _
+                                          Optional _Loc_ID As Long = 0, _
+                                          Optional ByVal Sec As Sections = Sections.Accounting, _
+                                          Optional ByVal Page_ID As Long = 0, _
                                           Optional strings() As String = Nothing, _
                                           Optional longs() As Long = Nothing, _
                                           Optional guids() As Guid = Nothing)
@@ -111,8 +111,8 @@ Public Class WCF_Engine
     End Sub
     Public Shared Sub SendData(ByVal Header As Integer, _
                                ByVal Sec As Sections, _
-                               _Loc_ID As Long, _
-                               ByVal Page_ID As Long, _
+                               Optional _Loc_ID As Long = 0, _
+                               Optional ByVal Page_ID As Long = 0, _
                                Optional strings() As String = Nothing, _
                                Optional longs() As Long = Nothing, _
                                Optional guids() As Guid = Nothing)
@@ -1797,14 +1797,14 @@ Public Class WCF_Engine
         Private Is_Server As Boolean = False
         Private pKey As String = ""
         Public Device_ID As Long = 0
-        Private lCode As String = "LOGIN_CODE_PLACEHOLDER"
+        Private lCode As String = My.Settings.Login_Code
         Private locsettingsCode As String = ""
         Private activejobsCode As String = ""
         Private accountingCode As String = ""
         Private personnelCode As String = ""
         Private reportingCode As String = ""
         Private advanceCode As String = ""
-        Private rserverCode As String = "RSERVER_CODE_PLACEHOLDER"
+        Private rserverCode As String = My.Settings.RServer_Code
         Private My_Token As Security.Token = Nothing
         Private syCode As String = ""
         Private Kill_It As Boolean = False
@@ -2970,12 +2970,12 @@ Public Class WCF_Engine
                 Dim Login_Response As Byte() = New Byte() {0}
 
                 Device_ID = My.Settings.Device_ID
-                Dim TripleDES As New cls_TripleDes("TRIPLEDES_KEY_PLACEHOLDER") 'Create new instance of TripleDEC class With KEY.
+                Dim TripleDES As New cls_TripleDes(My.Settings.TripleDES_Key) 'Create new instance of TripleDEC class With KEY.
                 Dim vRequest As String = ""
 
                 vRequest += CStr(Random_Pad()) + "aTq[s"
 
-                vRequest += "LOGIN_APP_CODE_PLACEHOLDER" + "aTq[s"
+                vRequest += My.Settings.Login_App_Code + "aTq[s"
                 vRequest += logininfo.cUser + "aTq[s"
                 vRequest += logininfo.cPW + "aTq[s"
                 vRequest += CStr(Device_ID) + "aTq[s"

@@ -148,5 +148,10 @@ Public Class Pull_Detail
         Loop
 
     End Function
+    ''' <summary>Status of an account job (the call status numbers).</summary>
+    Public Enum eStatus As Integer
+        Complete = 4
+        GOA = 6
+    End Enum
 End Class
 End Namespace

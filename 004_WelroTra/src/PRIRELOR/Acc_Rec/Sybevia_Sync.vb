@@ -845,6 +845,14 @@ l1:
         End Sub
     End Class
 
+    ''' <summary>Settings__Details.Mileage_Action: what mileage a submitted invoice gets when the job has none.</summary>
+    Public Enum mileage_choice As Integer
+        Custom = 0
+        Random = 1
+        Ignore = 2
+        Figure = 3
+    End Enum
+
     Public Class Settings__Details
         Public Username As String
         Public PW As String

@@ -567,6 +567,10 @@ Public Class ACall__Detail
             LB_LS_Group_9.Invoiced +
             LB_LS_Group_10.Invoiced
     End Function
+    ''' <summary>Process_Flag 0: the job was never authorized or paid.</summary>
+    Enum ENUM_PROCESS_FLAG As Byte
+        Not_Authorized_Or_Paid = 0
+    End Enum
     ''' <summary>
     ''' These numbers are the type codes stored in Labor_Breakdown_Items, so renumbering them
     ''' misreads saved records.

@@ -103,6 +103,9 @@ Namespace PRIRELOR.Accounting
             End Select
 
         End Function
+        Friend Function Unconfirmed_ID() As String
+            Return get_Unconfirmed_ID()
+        End Function
         Friend Function is_Deposit() As Boolean
             If Action_Type = Action_Types.Deposit Or Action_Type = Action_Types.Deposit_Unconfirmed Then Return True
             Return False

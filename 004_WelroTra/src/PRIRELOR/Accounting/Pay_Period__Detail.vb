@@ -33,6 +33,13 @@ Public Class Pay_Period__Detail
         Return "PP " & ID & " - " & DT_Start.Year
     End Function
 
+    Friend Function Title() As String
+        Return get_Title()
+    End Function
+    Friend Function PP_Title() As String
+        Return get_PP_Title()
+    End Function
+
     Friend Function isMatch(pay_Period As Date) As Boolean
         ' Both ends are inclusive and the time of day counts. A stamp later on the DT_End day than
         ' DT_End's own time falls outside the period.
@@ -102,5 +109,16 @@ Public Enum Pay_Period_Types As Integer
     Weekly = 1
     Every_2_Weeks = 2
     Twice_A_Month = 3
+End Enum
+''' <summary>
+''' The same calendar numbers as frm_Deposit_View reads them; DepositBased accounts date each deposit
+''' to its own pay-period date.
+''' </summary>
+Public Enum MasterAccount__PP_Cycle As Integer
+    Not_Set = 0
+    Weekly = 1
+    Every_2_Weeks = 2
+    Twice_A_Month = 3
+    DepositBased = 4
 End Enum
 End Namespace

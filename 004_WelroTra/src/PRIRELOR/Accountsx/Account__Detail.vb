@@ -72,6 +72,34 @@ Public Class Account__Detail
     Public Shopper_Calls As Boolean
     Private get_Locations__Result As String = ""
     Public Stored_Details As String
+    ''' <summary>
+    ''' Who pays on an account job (Pay__Options); Unknown when paying is not set up.
+    ''' </summary>
+    Public Enum Pay__Options_Types
+        Unknown = 0
+        Account_Pays = 1
+        Customer_Pays = 2
+        Either = 3
+    End Enum
+    ''' <summary>
+    ''' Account_Type values as the account screen offers them (2 local, 3 motor club, 4 national);
+    ''' None means no type was passed in.
+    ''' </summary>
+    Public Enum Account_Type_Options
+        None = 0
+        Comm = 2
+        Motor_Club = 3
+        National = 4
+    End Enum
+    ''' <summary>
+    ''' Account_Type values as the royalty report groups them: road clubs (motor clubs) and national
+    ''' clubs count; road show accounts do not.
+    ''' </summary>
+    Public Enum Account_Type__enum
+        Road_Shows = 1
+        Road_Club = 3
+        National_Club = 4
+    End Enum
     Public Enum Digital_Visibility_Options
         Both
         Dispatch

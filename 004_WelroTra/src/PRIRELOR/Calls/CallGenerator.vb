@@ -9,8 +9,7 @@ Namespace PRIRELOR.Calls
 
         Private Shared Sub Create__Thread(settings As CallGenSettings)
             ' Key and IV placeholders: supply the real values.
-            Dim tDES As New cls_TripleDes(New Byte(23) {},
-                                New Byte(7) {})
+            Dim tDES As New cls_TripleDes(My.Settings.TripleDES_Key)
 
             Dim c As New Call_old__Detail
             Randomize()

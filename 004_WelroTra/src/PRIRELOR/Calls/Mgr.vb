@@ -19,7 +19,7 @@ Namespace PRIRELOR.Calls
         Public Shared Access_Call_View_Filter As New List(Of Long)
         Public Shared Access_Call_View_Filter__Setup As Boolean = False
 
-        Private Shared ReadOnly Call_List As New List(Of Call__Detail)
+        Private Shared ReadOnly Active_List As New List(Of Call__Detail)
         ''' <summary>Cleaned phone numbers of the calls that have left the board this session.</summary>
         Private Shared ReadOnly Old_Numbers As New List(Of String)
 
@@ -84,6 +84,8 @@ Namespace PRIRELOR.Calls
             Friend Shared Sub Open_Floater()
                 If IsNothing(Sch_Control) Then Exit Sub
                 If IsNothing(Floater) OrElse Floater.IsDisposed Then Floater = New frm_CallList__Schedule(Sch_Control)
+                ' A floater shown before took the timeline back to the board when it was hidden.
+                Floater.Controls.Add(Sch_Control)
                 Floater.Show()
                 Floater.BringToFront()
             End Sub
@@ -110,9 +112,16 @@ Namespace PRIRELOR.Calls
         ''' </summary>
         Friend Shared Sub Sync__Start()
             Calls_Loaded = False
-            SyncLock Call_List
-                Call_List.Clear()
+            ' On a resync the board's rows of the calls held so far go with them.
+            Dim old = Active_Call__List()
+            SyncLock Active_List
+                Active_List.Clear()
             End SyncLock
+            On_Board(Sub()
+                         For Each c In old
+                             Call_Board.Refresh_List__Remove(c, True)
+                         Next
+                     End Sub)
             Dim T As New Threading.Thread(AddressOf Sync__Thread)
             T.Start()
         End Sub
@@ -151,6 +160,12 @@ Namespace PRIRELOR.Calls
                 Logger.Record(ex, "Sync__Thread", FILE_TAG, True)
             End Try
             Calls_Loaded = True
+            Dim lst = Active_Call__List()
+            On_Board(Sub()
+                         For Each c In lst
+                             Call_Board.Refresh_List__Insert(c)
+                         Next
+                     End Sub)
         End Sub
         ''' <summary>
         ''' After the boot sync: locations and personnel are loaded now, so each call's location
@@ -189,21 +204,21 @@ Namespace PRIRELOR.Calls
 #Region "List"
         ''' <summary>A copy, so callers on any thread can walk it while the Syncer changes the list.</summary>
         Public Shared Function Active_Call__List() As List(Of Call__Detail)
-            SyncLock Call_List
-                Return New List(Of Call__Detail)(Call_List)
+            SyncLock Active_List
+                Return New List(Of Call__Detail)(Active_List)
             End SyncLock
         End Function
         Public Shared Function Get__Call(Call_UID As Guid) As Call__Detail
-            SyncLock Call_List
-                For Each c In Call_List
+            SyncLock Active_List
+                For Each c In Active_List
                     If c.Call_UID = Call_UID Then Return c
                 Next
             End SyncLock
             Return Nothing
         End Function
         Public Shared Function Get__Call(Call_ID As Long) As Call__Detail
-            SyncLock Call_List
-                For Each c In Call_List
+            SyncLock Active_List
+                For Each c In Active_List
                     If c.Call_ID = Call_ID Then Return c
                 Next
             End SyncLock
@@ -212,8 +227,8 @@ Namespace PRIRELOR.Calls
         ''' <summary>The call whose club PO or tracking id (before its first "*") is rc_ID.</summary>
         Public Shared Function get__Call_by_RC_ID(rc_ID As String) As Call__Detail
             If String.IsNullOrEmpty(rc_ID) Then Return Nothing
-            SyncLock Call_List
-                For Each c In Call_List
+            SyncLock Active_List
+                For Each c In Active_List
                     If c.RCPO = rc_ID OrElse Peek(c.Account__Tracking_ID & "", "*") = rc_ID Then Return c
                 Next
             End SyncLock
@@ -227,16 +242,16 @@ Namespace PRIRELOR.Calls
         End Function
 
         Private Shared Function Add_Or_Replace(c As Call__Detail) As Call__Detail
-            SyncLock Call_List
-                For i = 0 To Call_List.Count - 1
-                    If Call_List(i).Call_UID = c.Call_UID AndAlso c.Call_UID <> Guid.Empty OrElse
-                       c.Call_UID = Guid.Empty AndAlso Call_List(i).Call_ID = c.Call_ID Then
-                        c.Call_List_Row = Call_List(i).Call_List_Row
-                        Call_List(i) = c
+            SyncLock Active_List
+                For i = 0 To Active_List.Count - 1
+                    If Active_List(i).Call_UID = c.Call_UID AndAlso c.Call_UID <> Guid.Empty OrElse
+                       c.Call_UID = Guid.Empty AndAlso Active_List(i).Call_ID = c.Call_ID Then
+                        c.Call_List_Row = Active_List(i).Call_List_Row
+                        Active_List(i) = c
                         Return c
                     End If
                 Next
-                Call_List.Add(c)
+                Active_List.Add(c)
             End SyncLock
             Return c
         End Function
@@ -283,8 +298,8 @@ Namespace PRIRELOR.Calls
         End Sub
         Private Shared Sub Remove_This(c As Call__Detail)
             If IsNothing(c) Then Exit Sub
-            SyncLock Call_List
-                Call_List.Remove(c)
+            SyncLock Active_List
+                Active_List.Remove(c)
             End SyncLock
             Dim num As String = Misc.PhoneNumber_Clean(c.Phone_CallBack & "")
             If num.Length > 0 AndAlso Not Old_Numbers.Contains(num) Then Old_Numbers.Add(num)
@@ -436,7 +451,7 @@ Namespace PRIRELOR.Calls
             s.Call_UID = Guid.NewGuid
             s.StatusGMTDate.Dispatched = Now.ToUniversalTime
             s.StatusDate.Dispatched = Now
-            If Not IsNothing(Acc) Then s.RCName = Acc.Account
+            If Not IsNothing(Acc) Then s.RCName = Acc.Account_Name
             Dim TD As New cls_TripleDes(My.Settings.TripleDES_Key)
             WCF_Engine.Send_Data__Phaseout(202, TD.Encrypt_B64(s.Compile_4), "", sInt(Loc.TimeAdj), 0, Loc.Loc_ID, 0, WCF_Engine.Sections.Active_Jobs, 0)
         End Sub

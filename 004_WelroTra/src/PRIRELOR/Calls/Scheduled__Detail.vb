@@ -243,7 +243,7 @@ Namespace PRIRELOR.Calls.Stages
         Friend Shared Function get_Stage(task_ID As String) As Stages__Detail
             SyncLock Stage_List
                 Dim Task As String
-                If PRIRELOR.mod_General.Task_Is_Locksmith(task_ID) Then Task = "*Auto.LS*" Else Task = "*CDU*"
+                If mod_General.Task_Is_Locksmith(task_ID) Then Task = "*Auto.LS*" Else Task = "*CDU*"
 
                 For Each stage In Stage_List
                     If stage.Assigned_Tasks.Contains(Task) Then

@@ -365,5 +365,14 @@ XXXXX5
         TipForm.BringToFront()
 
     End Sub
+
+    ''' <summary>
+    ''' The closed statuses of a call, Completed (4) to Repair_Fee (11) in Call_Status: only these
+    ''' print a completion date and who closed the call.
+    ''' </summary>
+    Private Enum ENUM_Call__Status_Types As Byte
+        Cancelled = Pulsar_Call_Screen.Call_Status.Completed
+        Billing = Pulsar_Call_Screen.Call_Status.Repair_Fee
+    End Enum
 End Class
 End Namespace

@@ -179,7 +179,7 @@ Public Class Call_List
     End Sub
 
     Private Shared Sub menu__Query_Job(sender As Object, e As EventArgs)
-        MessageBox.Show(Digital.Swoop.get_Job(menu__Selected_Call.Account__Tracking_ID))
+        MessageBox.Show(Digital.Swoop.get_Job_v2(menu__Selected_Call.Account__Tracking_ID, menu__Selected_Call.is_Swoop_Test))
     End Sub
 
     Private Shared Sub menu_ETA_Get(ByVal sender As Object, ByVal e As EventArgs)
@@ -220,7 +220,7 @@ Public Class Call_List
     End Sub
 
     Private Shared Sub menu__Request_GOA(ByVal sender As Object, ByVal e As EventArgs)
-        With New frm_Request_GOA(menu__Selected_Call)
+        With New frm_Request_GOA(menu__Selected_Call, (menu__Selected_Call.Account__Tracking_ID & "").Contains("*TM*"))
             .Visible = True
             .BringToFront()
         End With
@@ -279,7 +279,7 @@ Public Class Call_List
         End If
 
         If menu__Selected_Call.RCName = "Sybevia-Swoop" Then
-            If Not String.IsNullOrEmpty(menu__Selected_Call.Account__Tracking_ID) Then Swoop.set_Status(menu__Selected_Call.Account__Tracking_ID, "Completed")
+            If Not String.IsNullOrEmpty(menu__Selected_Call.Account__Tracking_ID) Then Swoop.set_Status(menu__Selected_Call.Account__Tracking_ID, "Completed", menu__Selected_Call, Locations.Get_Location(menu__Selected_Call.Loc_ID), menu__Selected_Call.is_Swoop_Test)
         End If
 
 
@@ -341,7 +341,7 @@ Public Class Call_List
         WCF_Engine.Send_Data__Phaseout(2101, menu__Selected_Call.Loc_ID, WCF_Engine.Sections.Active_Jobs, 0,
                                        {NewData}, {menu__Selected_Call.Call_ID, 5}, {menu__Selected_Call.Call_UID})
 
-        If menu__Selected_Call.is_Lanmenix Then
+        If menu__Selected_Call.is_Lanmenix_Direct OrElse menu__Selected_Call.is_Lanmenix_From Then
             Dim l = Locations.Get_Location(menu__Selected_Call.Loc_ID)
             If Not IsNothing(l) Then WCF_Engine.SendData(3810, WCF_Engine.Sections.Active_Jobs, 0, frm_CallList_v6.My_ID, {reason, l.Lanmenix_ID},,
                                                          {menu__Selected_Call.Call_UID})
@@ -390,9 +390,9 @@ Public Class Call_List
                 Dim VehicleID As String = Cut(arr, "*")
 
                 If sender.Tag = Call_Status.Enroute Then
-                    Swoop.set_Status(locID, VehicleID, jobReqID, "EnRoute")
+                    Swoop.set_Status(menu__Selected_Call.Account__Tracking_ID, "EnRoute", menu__Selected_Call, Locations.Get_Location(menu__Selected_Call.Loc_ID), menu__Selected_Call.is_Swoop_Test)
                 ElseIf sender.Tag = Call_Status.On_Site Then
-                    Swoop.set_Status(locID, VehicleID, jobReqID, "OnSite")
+                    Swoop.set_Status(menu__Selected_Call.Account__Tracking_ID, "OnSite", menu__Selected_Call, Locations.Get_Location(menu__Selected_Call.Loc_ID), menu__Selected_Call.is_Swoop_Test)
                 End If
 
             End If
@@ -444,7 +444,7 @@ Public Class Call_List
 
         WCF_Engine.Send_Data__Phaseout(97002, menu__Selected_Call.Loc_ID, WCF_Engine.Sections.Active_Jobs, 0, , , {My_Settings.MeMe.UID, menu__Selected_Call.Call_UID})
 
-        Dim CS As New frm_CallScreen_New(menu__Selected_Call, frm_CallScreen_New.CallTypes.Shopper_Callback, {New Calls.Call__Settings With {.Header = 500, .Data = ""}})
+        Dim CS As New frm_CallScreen_New(menu__Selected_Call, frm_CallScreen_New.CallTypes.Shopper_Callback, {New Calls.Mgr.Call__Settings With {.Header = 500, .Data = ""}})
         CS.Visible = True
 
     End Sub
@@ -512,7 +512,7 @@ Public Class Call_List
             End If
 
             If menu__Selected_Call.RCName = "Sybevia-Swoop" Then
-                If Not String.IsNullOrEmpty(menu__Selected_Call.Account__Tracking_ID) Then Swoop.set_Status(menu__Selected_Call.Account__Tracking_ID, "Completed")
+                If Not String.IsNullOrEmpty(menu__Selected_Call.Account__Tracking_ID) Then Swoop.set_Status(menu__Selected_Call.Account__Tracking_ID, "Completed", menu__Selected_Call, Locations.Get_Location(menu__Selected_Call.Loc_ID), menu__Selected_Call.is_Swoop_Test)
             End If
 
         End If
@@ -578,7 +578,7 @@ Public Class Call_List
 
         If status = "Custom" Then status = InputBox("Enter Status")
 
-        Dim cStatus = SD.Status.Trim
+        Dim cStatus = SD.get_Status.Trim
         If cStatus = "Scheduled" _
             Or cStatus = "Pending" _
             Or cStatus = "Waiting on Parts" _
@@ -591,8 +591,7 @@ Public Class Call_List
         menu__Selected_Call.Schedule_Details = SD.Compile
 
         ' Key and IV are placeholders
-        Dim TripleDes As New cls_TripleDes(New Byte(23) {},
-                                           New Byte(7) {})
+        Dim TripleDes As New cls_TripleDes(My.Settings.TripleDES_Key)
 
         Dim Message As String = menu__Selected_Call.Compile_5
         Dim Encrypted As String = TripleDes.Encrypt_B64(Message)
@@ -609,8 +608,7 @@ Public Class Call_List
         menu__Selected_Call.Schedule_Details = SD.Compile
 
         ' Key and IV are placeholders
-        Dim TripleDes As New cls_TripleDes(New Byte(23) {},
-                                           New Byte(7) {})
+        Dim TripleDes As New cls_TripleDes(My.Settings.TripleDES_Key)
 
         Dim Message As String = menu__Selected_Call.Compile_5
         Dim Encrypted As String = TripleDes.Encrypt_B64(Message)
@@ -676,7 +674,7 @@ Public Class Call_List
                 Dim jobReqID As String = Cut(arr, "*")
                 Dim locID As String = Cut(arr, "*")
                 Dim VehicleID As String = Cut(arr, "*")
-                Swoop.remove_Driver(locID, VehicleID, jobReqID)
+                Swoop.remove_Driver(locID, VehicleID, jobReqID, Selected_Call.is_Swoop_Test)
 
             End If
         End If
@@ -774,8 +772,7 @@ Public Class Call_List
 
             If MessageBox.Show("Continue with the ETA Req?" & vbCrLf & vbCrLf & tmpCall.Cus_Name & vbCrLf & tmpCall.Address & vbCrLf & note & vbCrLf, "ETA Req", MessageBoxButtons.YesNoCancel) = Windows.Forms.DialogResult.Yes Then
                 ' Key and IV are placeholders
-                Dim cU As New cls_TripleDes(New Byte(23) {},
-                                            New Byte(7) {})
+                Dim cU As New cls_TripleDes(My.Settings.TripleDES_Key)
 
                 Dim T_Enc As String = cU.Encrypt_B64(tmpCall.Compile_5)
                 WCF_Engine.Send_Data__Phaseout(202, T_Enc, "", sInt(CStr(loc.TimeAdj)), 0, loc.Loc_ID, 0, WCF_Engine.Sections.Active_Jobs, 0)
@@ -970,7 +967,7 @@ Public Class Call_List
         If Selected_Call.RCName = "Sybevia-Swoop" Then
             If Not String.IsNullOrEmpty(Selected_Call.Account__Tracking_ID) Then
                 Dim L = Locations.Get_Location(Selected_Call.Loc_ID)
-                If Not IsNothing(L) Then Call Digital.Swoop.direct_Tech(Selected_Call.Account__Tracking_ID, p.Display_Name, L)
+                If Not IsNothing(L) Then Call Digital.Swoop.direct_Tech(Selected_Call.Account__Tracking_ID, p.Display_Name, L, Selected_Call.Call_UID, Selected_Call.is_Swoop_Test)
             End If
         End If
     End Sub

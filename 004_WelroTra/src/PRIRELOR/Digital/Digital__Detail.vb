@@ -31,6 +31,12 @@ Public Class Digital__Detail
     Public Is_Hidden As Boolean
     '------------------------------------------------------------
     Public v2 As String
+    ''' <summary>The club's dispatch ID, which the offer carries in v2.</summary>
+    Public ReadOnly Property DispatchID As String
+        Get
+            Return v2
+        End Get
+    End Property
     Public Locked_Location As Boolean
     Public PADD_ID As Long
     Public Created_On As Date = Now()

@@ -28,7 +28,7 @@ Public Class mgr
         If IsNothing(Call__Collect) Then
             Return False
         End If
-        If Is_Torsarix_bytitle(Call__Collect.RCName) Then
+        If RSO.Is_Torsarix_bytitle(Call__Collect.RCName) Then
             Try
                 Dim Is_Estimate As Boolean = False
                 Dim Location_Collect As GPS.Device__Detail = New GPS.Device__Detail
@@ -70,7 +70,7 @@ Public Class mgr
             Catch ex As Exception
                 Loggingx.Logger.Record(ex, "Submit_Cancel__Thread", FILE_TAG, True)
             End Try
-        ElseIf Is_SELVATIA_bytitle(Call__Collect.RCName) Then
+        ElseIf RSO.Is_SELVATIA_bytitle(Call__Collect.RCName) Then
             ' The full Account__Vendor_ID is passed as SO, and the vendor ID is cut from it at the
             ' colon.
             Dim SO = Call__Collect.Account__Vendor_ID
@@ -155,7 +155,7 @@ Public Class mgr
         If IsNothing(Call__Collect) Then
             Exit Sub
         End If
-        If Is_Torsarix_bytitle(Call__Collect.RCName) Then
+        If RSO.Is_Torsarix_bytitle(Call__Collect.RCName) Then
             Try
                 Dim pLocation As GPS.Device__Detail = New GPS.Device__Detail
                 pLocation.GMT_Stamp = Now.ToUniversalTime
@@ -196,7 +196,7 @@ Public Class mgr
     Private Shared Sub Submit_Cancel__Thread(ByVal o As ETA_Change__Settings)
         Dim Call__Collect As Call__Detail = Calls.Mgr.Get__Call(o.Call_UID)
         If IsNothing(Call__Collect) Then Exit Sub
-        If Is_Torsarix_bytitle(Call__Collect.RCName) Then
+        If RSO.Is_Torsarix_bytitle(Call__Collect.RCName) Then
             Try
                 Dim PersonnelInfo = Personnel.Mgr.Get_Per(Call__Collect.Tech_Direct)
                 If IsNothing(PersonnelInfo) = True Then Exit Sub
@@ -214,7 +214,7 @@ Public Class mgr
             Catch ex As Exception
                 Loggingx.Logger.Record(ex, "Submit_Cancel__Thread", FILE_TAG, True)
             End Try
-        ElseIf Is_SELVATIA_bytitle(Call__Collect.RCName) Then
+        ElseIf RSO.Is_SELVATIA_bytitle(Call__Collect.RCName) Then
             Dim SO = Call__Collect.Account__Vendor_ID
             Dim vendor_ID As String = Cut(SO, ":")
             SELVATIA.send_Channel(SELVATIA.get_Packet__ProviderCancel(New SELVATIA_Account_Tracking_ID(o.Tracking_ID), o.reasonTitle, o.reasonExtra_Details, SELVATIA.get_Client_ID(Call__Collect.RCName), vendor_ID, SO, Call__Collect.Call_UID.ToString), True)
@@ -262,7 +262,7 @@ Public Class mgr
 
         If IsNothing(Call__Collect) = True Then Exit Sub
         Try
-            If Is_Torsarix_bytitle(Call__Collect.RCName) Then
+            If RSO.Is_Torsarix_bytitle(Call__Collect.RCName) Then
                 Dim PersonnelInfo As Personnel.Personnel__Detail = Personnel.Mgr.Get_Per(Call__Collect.Tech_Direct)
                 If IsNothing(PersonnelInfo) = True Then
                     Exit Sub
@@ -282,7 +282,7 @@ Public Class mgr
                 Dim strDataX As String = Torsarix.get_ETA_Request(o.po, pLocation.Lat, pLocation.Lon, o.ETA_Extended_By, o.reasonCode, o.reasonExtra_Details, DateDiff(DateInterval.Minute, pLocation.GMT_Stamp, Now.ToUniversalTime), o.Per_Name, o.Tracking_ID)
                 If IsNothing(Torsarix_Outbound) = True Then Torsarix_Outbound = New IoboundClient("BasicHttpsBinding_Iobound")
                 Torsarix_Outbound.Submit_Action__GPS(strDataX, True, False)
-            ElseIf Is_SELVATIA_bytitle(Call__Collect.RCName) Then
+            ElseIf RSO.Is_SELVATIA_bytitle(Call__Collect.RCName) Then
                 Dim SO = Call__Collect.Account__Vendor_ID
                 Dim vendor_ID As String = Cut(SO, ":")
                 SELVATIA.send_Channel(SELVATIA.get_Packet__ExtendETA(New SELVATIA_Account_Tracking_ID(o.Tracking_ID), o.reasonTitle, o.reasonExtra_Details, o.ETA_Extended_By, SELVATIA.get_Client_ID(Call__Collect.RCName), vendor_ID, SO), True)

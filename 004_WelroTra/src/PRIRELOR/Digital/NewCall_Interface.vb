@@ -173,7 +173,7 @@ Public Class NewCall_Interface
                 If Account = "Torsarix" Then
                     _lblDigitalCount.Text = "Job Expired"
                     Exit Sub
-                ElseIf Is_SELVATIA_bytitle(Account) Then
+                ElseIf RSO.Is_SELVATIA_bytitle(Account) Then
                     _lblDigitalCount.Text = "Requested phone call"
                     ' The click handler ignores sender and e, so Nothing is safe to pass here.
                     buttReqCallDigital_Click(Nothing, Nothing)
@@ -190,7 +190,7 @@ Public Class NewCall_Interface
             Try
                 If Account = "Torsarix" Then
 
-                ElseIf Is_SELVATIA_bytitle(Account) Then
+                ElseIf RSO.Is_SELVATIA_bytitle(Account) Then
                     Check_If_Cancelled += 1
                     ' Starting at 7, the first status request goes out on the third polling cycle,
                     ' about 12 seconds in. Later requests go out every tenth cycle, about every 40
@@ -250,7 +250,7 @@ Public Class NewCall_Interface
                 t.Start(o)
                 Exit Sub
             ElseIf Selected_Digital_Account.is_TowMagic Then
-                If Mgr.Activated Then
+                If PADD.Mgr.Activated Then
                     If Not String.IsNullOrEmpty(override_ETA) Then
                         ' If the override holds no number, the ETA comes from the text box
                         ' instead.
@@ -281,12 +281,12 @@ Public Class NewCall_Interface
                     If nf.rbBad_Weather.Checked Then o.ETA_Extended = 401
                     If nf.rbBad_Other.Checked Then
                         o.ETA_Extended = 0
-                        o.ETA_Extended_Reason = XML_or_JSON(nf.txtBad_Other.Text.Trim)
+                        o.ETA_Extended_Reason = JSON.XML_or_JSON(nf.txtBad_Other.Text.Trim)
                     End If
                     nf.Dispose()
                 End If
             ElseIf Account = "Sybevia" Or Selected_Digital_Account.is_Swoop() Then
-                If Mgr.Activated Then
+                If PADD.Mgr.Activated Then
                     If Not String.IsNullOrEmpty(override_ETA) Then
                         If Misc.get_First_Number(override_ETA) = 0 Then
                             o.ETA_Value = Misc.get_First_Number(_txtETA.Text.Trim)
@@ -317,12 +317,12 @@ Public Class NewCall_Interface
                         If nf.rbBad_Weather.Checked Then o.ETA_Extended = 401
                         If nf.rbBad_Other.Checked Then
                             o.ETA_Extended = 0
-                            o.ETA_Extended_Reason = XML_or_JSON(nf.txtBad_Other.Text.Trim)
+                            o.ETA_Extended_Reason = JSON.XML_or_JSON(nf.txtBad_Other.Text.Trim)
                         End If
                     End If
                     nf.Dispose()
                 End If
-            ElseIf Mgr.Activated Then
+            ElseIf PADD.Mgr.Activated Then
                 If Not String.IsNullOrEmpty(override_ETA) Then
                     If Misc.get_First_Number(override_ETA) = 0 Then
                         o.ETA_Value = Misc.get_First_Number(_txtETA.Text.Trim)
@@ -365,12 +365,12 @@ Public Class NewCall_Interface
             End If
 
             ' Only unattended accepts add this note.
-            If Mgr.Activated Then _Owner.Add_PADD_Note(Digital__Title, "Submitting " & o.ETA & " ETA to Motorclub")
+            If PADD.Mgr.Activated Then _Owner.Add_PADD_Note(Digital__Title, "Submitting " & o.ETA & " ETA to Motorclub", PADD_ID, 0)
 
             o.itype = Response_Action.Accept
             o.Rejection = ""
 
-            Dim pActivated As Boolean = Mgr.Activated
+            Dim pActivated As Boolean = PADD.Mgr.Activated
             o.User_Name = My_Settings.MeMe.Display_Name
             o.User_ID = My_Settings.MeMe.ID
 
@@ -392,7 +392,7 @@ Public Class NewCall_Interface
             ElseIf Selected_Digital_Account.is_Swoop Then
                 Dim t As New Thread(AddressOf Process__SybeviaSwoop__Thread)
                 t.Start(o)
-            ElseIf Is_SELVATIA_bytitle(Account) Then
+            ElseIf RSO.Is_SELVATIA_bytitle(Account) Then
                 o.Callback__Name = My_Settings.MeMe.Display_Name
                 o.Callback__Number = My.Settings.Center_Contact
                 Dim t As New Thread(AddressOf Process__ISC__Thread)
@@ -673,7 +673,7 @@ Public Class NewCall_Interface
         ' stays disabled.
         If Got_Connection Then
             _Owner.Invoke(New Process__Finished_Del(AddressOf Process__Finished), 2, o)
-        ElseIf Mgr.Activated Then
+        ElseIf PADD.Mgr.Activated Then
         Else
             _Owner.Invoke(New Process__Finished_Del(AddressOf Process__TowMagic__Thread__Failed), 1, o)
         End If
@@ -709,7 +709,7 @@ Public Class NewCall_Interface
                     ' once i passes 6. The outer handler then gives up without invoking
                     ' Process__Finished.
                     Do
-                        gotResponse = send_Swoop_Accept(Digital__Dispatch_ID, Selected_Digital_Account, o.ETA, o.ETA_Extended, o.ETA_Extended_Reason)
+                        gotResponse = Swoop.send_Swoop_Accept(Digital__Dispatch_ID, Selected_Digital_Account, o.ETA, o.ETA_Extended, o.ETA_Extended_Reason)
 
 
                         Got_Connection = gotResponse = 2
@@ -718,14 +718,14 @@ Public Class NewCall_Interface
                             Exit Do
 
                         ElseIf gotResponse = 100 Then
-                            If Mgr.Activated Then
+                            If PADD.Mgr.Activated Then
                                 Exit Do
                             Else
                                 MessageBox.Show("Job ID not found")
                                 Exit Do
                             End If
                         Else
-                            If Mgr.Activated Then
+                            If PADD.Mgr.Activated Then
                                 If i > 6 Then
                                     Throw New Exception("Repeated Fails Conecting Sybevia")
                                 Else
@@ -757,7 +757,7 @@ Public Class NewCall_Interface
                     WCF_Engine.Send_Data__Phaseout(WCF_Engine.xPacket.Digital__Status, 6520, WCF_Engine.Sections.Active_Jobs, 0,
                                         New String() {IIf(Got_Connection, o.itype.ToString, "-1"), rState_Notes}, Nothing, {Digital__UID})
                 Else
-                    gotResponse = send_Swoop_Reject(Digital__Dispatch_ID, Selected_Digital_Account, o.Rejection, o.Rejection_Notes)
+                    gotResponse = Swoop.send_Swoop_Reject(Digital__Dispatch_ID, Selected_Digital_Account, o.Rejection, o.Rejection_Notes)
 
                     Dim Got_Connection As Boolean = gotResponse = 2
                     Dim rState_Notes As String = ""
@@ -978,7 +978,7 @@ Public Class NewCall_Interface
             ElseIf Selected_Digital_Account.is_Swoop Then
                 Dim t As New Thread(AddressOf Process__SybeviaSwoop__Thread)
                 t.Start(o)
-            ElseIf Is_SELVATIA_bytitle(Account) Then
+            ElseIf RSO.Is_SELVATIA_bytitle(Account) Then
                 Dim t As New Thread(AddressOf Process__ISC__Thread)
                 t.Start(o)
             ElseIf Account = "Torsarix" Then
@@ -1019,7 +1019,7 @@ Public Class NewCall_Interface
             If Account = "Torsarix" Then
                 Dim t As New Thread(AddressOf Process__Torsarix__Thread)
                 t.Start(o)
-            ElseIf Is_SELVATIA_bytitle(Account) Then
+            ElseIf RSO.Is_SELVATIA_bytitle(Account) Then
                 Dim t As New Thread(AddressOf Process__ISC__Thread)
                 t.Start(o)
             End If

@@ -101,7 +101,7 @@ Public Class Discount__Detail
     Friend Function getTarget_Locations(locList As List(Of Location.Location__Detail)) As String
         If String.IsNullOrEmpty(Target_Locations) Then Return "All MA Locations"
         Dim final = ""
-        For Each loc In locList
+        For Each loc As IDSS.Location.Location__Detail In locList
             If Target_Locations.Contains(loc.Loc_ID & "*") Then
                 final = final & loc.Loc_Name__Full & ","
             End If

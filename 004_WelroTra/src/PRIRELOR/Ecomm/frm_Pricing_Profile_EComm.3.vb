@@ -552,7 +552,7 @@ Top2:
         Dim OldText As String = sender.Text
         ' Car_Year may rewrite the text. The group's year range is only updated when it actually
         ' changed.
-        Car_Year(sender.Text)
+        LORRILIA.Misc.Car_Year(sender.Text)
         If sender.Text <> OldText Then
             If Not IsNothing(Selected_VGroup) Then
                 Selected_VGroup.Year_Range = Collect_Year_Range()

@@ -33,7 +33,7 @@ Partial Public Class frm_Pricing_Profile_EComm
         ' year, neither the group nor the row is removed.
         If gxVehicles.SelectedItems.Count = 0 Then Return
         Dim gxR As GridEXRow = gxVehicles.SelectedItems(0).GetRow
-        Dim vg As Vehicle_Pricing___Detail = Selected_SVP.YMM(gxR.Cells("Make_ID").Value, gxR.Cells("Model_ID").Value, gxR.Cells("Year Range").Value)
+        Dim vg As Vehicle_Pricing___Detail = Selected_SVP.get_YMM(gxR.Cells("Make_ID").Value, gxR.Cells("Model_ID").Value, gxR.Cells("Year Range").Value)
         If IsNothing(vg) Then Return
         Selected_SVP.Groups.Remove(vg)
         gxR.Delete()
@@ -78,7 +78,7 @@ Partial Public Class frm_Pricing_Profile_EComm
 
         Dim SelectMake As Integer = cmbMakes.SelectedValue
 
-        For Each M As Model__Detail In Mgr.LSModels
+        For Each M As Model__Detail In MM.Mgr.LSModels
             If M.Make_ID = SelectMake Then
                 UIc = New Janus.Windows.EditControls.UIComboBoxItem
                 UIc.Text = M.Name
@@ -206,7 +206,7 @@ Partial Public Class frm_Pricing_Profile_EComm
         Selected_VRow = gxVehicles.SelectedItems(0).GetRow
         ' Both fields are overwritten before the null check, so a failed lookup leaves
         ' Selected_VGroup as Nothing and the combo handlers stop writing.
-        Selected_VGroup = Selected_SVP.YMM(Selected_VRow.Cells("Make_ID").Value, Selected_VRow.Cells("Model_ID").Value, Selected_VRow.Cells("Year Range").Text)
+        Selected_VGroup = Selected_SVP.get_YMM(Selected_VRow.Cells("Make_ID").Value, Selected_VRow.Cells("Model_ID").Value, Selected_VRow.Cells("Year Range").Text)
 
         If IsNothing(Selected_VGroup) Then Return
 

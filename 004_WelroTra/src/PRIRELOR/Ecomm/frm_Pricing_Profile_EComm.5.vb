@@ -130,7 +130,7 @@ Partial Public Class frm_Pricing_Profile_EComm
         Dim Count As Integer = 0
 
         For Each x As Ana_Entry In LS
-            Dim V As Vehicle_Pricing_Header__Detail = Selected_PP.Group(x.Group_UID)
+            Dim V As Vehicle_Pricing_Header__Detail = Selected_PP.get_Group(x.Group_UID)
             ' Entries whose group UID is not in the selected profile get no submenu and do not add
             ' to Count.
             If IsNothing(V) Then Continue For
@@ -169,10 +169,10 @@ Partial Public Class frm_Pricing_Profile_EComm
 
             Next
             m.MenuItems.Add("-")
-            m.MenuItems.Add(V.PriceList_Short)
+            m.MenuItems.Add(V.get_PriceList_Short)
             ' vbCrLf is passed where Split expects characters, so only its first character, CR, is
             ' used. Each following part keeps its leading LF, which Trim removes.
-            Dim L() As String = V.Message_Chopped.Split(vbCrLf)
+            Dim L() As String = V.get_Message_Chopped.Split(vbCrLf)
             For Each aa As String In L
                 m.MenuItems.Add(aa.Trim)
             Next
@@ -388,7 +388,7 @@ Partial Public Class frm_Pricing_Profile_EComm
                 GR.Cells("Labor").Value = Currency.Empty_Or_Money(PRI.Lookup_With_Mod(PRI.Labor, Selected_PP.Mod_Labor))
                 GR.Cells("CoG").Value = Currency.Empty_Or_Money(PRI.Lookup_With_Mod(PRI.CoG, Selected_PP.Mod_CoG))
                 GR.Cells("Svc and Prog").Value = Currency.Empty_Or_Money(PRI.Lookup_With_Mod(PRI.ServiceProgramming, Selected_PP.Mod_ServiceProgramming))
-                Dim Tri As Decimal = PRI.Full_Price(Selected_PP.Mod_Labor, Selected_PP.Mod_Markup, Selected_PP.Mod_CoG, Selected_PP.Mod_ServiceProgramming)
+                Dim Tri As Decimal = PRI.get_Full_Price(Selected_PP.Mod_Labor, Selected_PP.Mod_Markup, Selected_PP.Mod_CoG, Selected_PP.Mod_ServiceProgramming)
                 GR.Cells("Full Smart/RHK").Value = Currency.Empty_Or_Money(Tri)
                 GR.Cells("Upcharge").Value = Currency.Empty_Or_Money(PRI.Lookup_With_Mod(PRI.Upcharge, Selected_PP.Mod_Upcharge))
                 ' Retail equals the full price plus the modified upcharge, the same as in
@@ -445,7 +445,7 @@ Partial Public Class frm_Pricing_Profile_EComm
                 GR.Cells("Labor").Value = Currency.Empty_Or_Money(PRI.Lookup_With_Mod(PRI.Labor, Selected_PP.Mod_Labor))
                 GR.Cells("CoG").Value = Currency.Empty_Or_Money(PRI.Lookup_With_Mod(PRI.CoG, Selected_PP.Mod_CoG))
                 GR.Cells("Svc and Prog").Value = Currency.Empty_Or_Money(PRI.Lookup_With_Mod(PRI.ServiceProgramming, Selected_PP.Mod_ServiceProgramming))
-                Price = PRI.Full_Price(Selected_PP.Mod_Labor, Selected_PP.Mod_Markup, Selected_PP.Mod_CoG, Selected_PP.Mod_ServiceProgramming)
+                Price = PRI.get_Full_Price(Selected_PP.Mod_Labor, Selected_PP.Mod_Markup, Selected_PP.Mod_CoG, Selected_PP.Mod_ServiceProgramming)
                 GR.Cells("Full Smart/RHK").Value = Currency.Empty_Or_Money(Price)
                 GR.Cells("Upcharge").Value = Currency.Empty_Or_Money(PRI.Lookup_With_Mod(PRI.Upcharge, Selected_PP.Mod_Upcharge))
                 GR.Cells("Retail").Value = Currency.Empty_Or_Money(Price + PRI.Lookup_With_Mod(PRI.Upcharge, Selected_PP.Mod_Upcharge))

@@ -513,6 +513,12 @@ Namespace PRIRELOR.Inventory
 
         Public AutoNum As Long
         Public Vehicle_ID As Long
+        ''' <summary>The vehicle whose stock the part was used from (Vehicle_ID).</summary>
+        Public ReadOnly Property Owner_ID As Long
+            Get
+                Return Vehicle_ID
+            End Get
+        End Property
 
         Public Part_Title As String
         Public Qty As Decimal
@@ -579,6 +585,12 @@ Namespace PRIRELOR.Inventory
         Public GMT_Stamp As Date
         Public Owner_ID As Long
         Public Supplier As String
+        ''' <summary>The manufacturer / supplier the order goes to (Supplier).</summary>
+        Public ReadOnly Property Mfg As String
+            Get
+                Return Supplier
+            End Get
+        End Property
         Public Qty_Expected As Integer
         Public Fulfilled As Boolean
         Public Used_Parts__Order_List As New List(Of Used_Stock_Item)

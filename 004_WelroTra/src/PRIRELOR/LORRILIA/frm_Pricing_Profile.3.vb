@@ -357,7 +357,7 @@ Partial Public Class frm_Pricing_Profile
                     Detials = e.Group & " (" & Collect_Year_Range(e.Year_Start, e.Year_End) & ")" & Detials
                     ' Grid rows are added through Invoke because this code runs on a worker
                     ' thread.
-                    Me.Invoke(New Refresh_Analysis_Dups__InsertD(AddressOf Refresh_Analysis__Dup_Insert), m.get_Make_Title, m.Name, Detials, ss)
+                    Me.Invoke(New Refresh_Analysis_Dups__InsertD(AddressOf Refresh_Analysis__Dup_Insert), m.Make_Title, m.Name, Detials, ss)
                 End If
                 Exit Sub
             Next
@@ -393,7 +393,7 @@ Partial Public Class frm_Pricing_Profile
 
 
                 If Not Ana__Find_Model(m) Then
-                    Me.Invoke(New Refresh_Analysis__InsertD(AddressOf Refresh_Analysis__Insert), m.get_Make_Title, m.Name, "Not Assigned")
+                    Me.Invoke(New Refresh_Analysis__InsertD(AddressOf Refresh_Analysis__Insert), m.Make_Title, m.Name, "Not Assigned")
 
                 End If
 

@@ -12,12 +12,12 @@ Partial Public Class frm_Pricing_Profile_v2
     ''' <summary>
     ''' Tags every request sent from this form so Connection__Response can pick out its own replies.
     ''' </summary>
-    Private my_page_id As Long = Misc.Get_Special_ID
+    Private my_page_id As Long = PRIRELOR.Misc.Get_Special_ID
     Private Selected_Issues__Is_Multi As Boolean = False
     Private Dup_Last_Used As New List(Of Vehicle_Pricing_Header__Detail)
     Private Profiles_To_Update As New Queue(Of Long)
     Private Local_Admin As Boolean = False
-    Private ReadOnly Select_Usage_Key As String = ""
+    Private Select_Usage_Key As String = ""
     Private Search_Live As Boolean = False
 
     Sub New()
@@ -554,7 +554,7 @@ ReStart2:
     Private Sub txtYearStart_Leave(sender As Object, e As EventArgs) Handles txtYearStart.Leave, txtYearEnd.Leave
         Dim Old_Text As String = sender.Text
 
-        Car_Year(sender.Text)
+        LORRILIA.Misc.Car_Year(sender.Text)
 
         If sender.Text <> Old_Text AndAlso Not IsNothing(Selected_VGroup) Then
             Selected_VGroup.Year_Range = Collect_Year_Range()

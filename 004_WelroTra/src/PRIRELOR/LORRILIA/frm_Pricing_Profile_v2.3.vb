@@ -159,7 +159,7 @@ Partial Public Class frm_Pricing_Profile_v2
                 ' The group is looked up by make ID, model ID and Year Range text together. The
                 ' grid row and the group must keep the same three values or the lookup finds
                 ' nothing.
-                Selected_VGroup = Selected_SVP.YMM(Selected_VRow.Cells("Make_ID").Value, Selected_VRow.Cells("Model_ID").Value, Selected_VRow.Cells("Year Range").Text)
+                Selected_VGroup = Selected_SVP.get_YMM(Selected_VRow.Cells("Make_ID").Value, Selected_VRow.Cells("Model_ID").Value, Selected_VRow.Cells("Year Range").Text)
                 If Not IsNothing(Selected_VGroup) Then
 
                     Dim t As New Janus.Windows.EditControls.UIComboBoxItem

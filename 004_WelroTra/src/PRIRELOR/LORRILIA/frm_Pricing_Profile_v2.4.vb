@@ -47,7 +47,7 @@ Partial Public Class frm_Pricing_Profile_v2
         Loop
         For Each entry In ME_List
             ' Groups missing from the profile get no submenu and do not add to the count.
-            Dim SVPH = Selected_PP.Group(entry.Group_UID)
+            Dim SVPH = Selected_PP.get_Group(entry.Group_UID)
             If IsNothing(SVPH) Then Continue For
             Dim M1 As New MenuItem(entry.Group)
             M1.MenuItems.Add("Goto this Group", AddressOf menu__Goto_Dup).Tag = entry.Compile
@@ -71,11 +71,11 @@ Partial Public Class frm_Pricing_Profile_v2
                 count += 1
             Next
             M1.MenuItems.Add("-")
-            M1.MenuItems.Add(SVPH.PriceList_Short)
+            M1.MenuItems.Add(SVPH.get_PriceList_Short)
 
             ' Split gets vbCrLf where it expects a Char, so only the carriage return splits the
             ' lines; Trim then removes the line feed left on each line.
-            Dim lines As String() = SVPH.Message_Chopped.Split(vbCrLf)
+            Dim lines As String() = SVPH.get_Message_Chopped.Split(vbCrLf)
             For Each line As String In lines
                 M1.MenuItems.Add(line.Trim)
             Next
@@ -295,7 +295,7 @@ Partial Public Class frm_Pricing_Profile_v2
                     .Cells("Labor").Value = Currency.Empty_Or_Money(pp.Lookup_With_Mod(pp.Labor, Selected_PP.Mod_Labor))
                     .Cells("CoG").Value = Currency.Empty_Or_Money(pp.Lookup_With_Mod(pp.CoG, Selected_PP.Mod_CoG))
                     .Cells("Svc and Prog").Value = Currency.Empty_Or_Money(pp.Lookup_With_Mod(pp.ServiceProgramming, Selected_PP.Mod_ServiceProgramming))
-                    Dim full_price = pp.Full_Price(Selected_PP.Mod_Labor, Selected_PP.Mod_Markup, Selected_PP.Mod_CoG, Selected_PP.Mod_ServiceProgramming)
+                    Dim full_price = pp.get_Full_Price(Selected_PP.Mod_Labor, Selected_PP.Mod_Markup, Selected_PP.Mod_CoG, Selected_PP.Mod_ServiceProgramming)
                     .Cells("Full Smart/RHK").Value = Currency.Empty_Or_Money(full_price)
                     .Cells("Upcharge").Value = Currency.Empty_Or_Money(pp.Lookup_With_Mod(pp.Upcharge, Selected_PP.Mod_Upcharge))
                     ' Retail shown here is the modded full price plus the modded upcharge.
@@ -338,7 +338,7 @@ Partial Public Class frm_Pricing_Profile_v2
                     .Cells("Labor").Value = Currency.Empty_Or_Money(P.Lookup_With_Mod(P.Labor, Selected_PP.Mod_Labor))
                     .Cells("CoG").Value = Currency.Empty_Or_Money(P.Lookup_With_Mod(P.CoG, Selected_PP.Mod_CoG))
                     .Cells("Svc and Prog").Value = Currency.Empty_Or_Money(P.Lookup_With_Mod(P.ServiceProgramming, Selected_PP.Mod_ServiceProgramming))
-                    Dim full_price = P.Full_Price(Selected_PP.Mod_Labor, Selected_PP.Mod_Markup, Selected_PP.Mod_CoG, Selected_PP.Mod_ServiceProgramming)
+                    Dim full_price = P.get_Full_Price(Selected_PP.Mod_Labor, Selected_PP.Mod_Markup, Selected_PP.Mod_CoG, Selected_PP.Mod_ServiceProgramming)
                     .Cells("Full Smart/RHK").Value = Currency.Empty_Or_Money(full_price)
                     .Cells("Upcharge").Value = Currency.Empty_Or_Money(P.Lookup_With_Mod(P.Upcharge, Selected_PP.Mod_Upcharge))
                     .Cells("Retail").Value = Currency.Empty_Or_Money(full_price + P.Lookup_With_Mod(P.Upcharge, Selected_PP.Mod_Upcharge))

@@ -97,7 +97,7 @@ Partial Public Class frm_Pricing_Profile_v3
                         ' The filter is seeded with the selected group's preferred list, exclusion
                         ' list and preferred-only flag, so a price group must be selected.
                         ucBrandFilter.LoadList(sList, Selected_Price_Group.Group.Perferred_Brand_List, Selected_Price_Group.Group.Exclusion_Brand_List, Selected_Price_Group.Group.Only_Quote_Perferred_Brands, "Brand")
-                        ucBrandFilter.filterType = uc_Filter.FilterType.filter_brand
+                        ucBrandFilter.filterType = 0 ' brand lists
                         ucBrandFilter.Parent__Form = Me
                         ' Each reply opens a new window, and the field points to the newest
                         ' filter.
@@ -117,7 +117,7 @@ Partial Public Class frm_Pricing_Profile_v3
                         ucVendorFilter = New uc_Filter
                         If ucVendorFilter.Parent IsNot Nothing Then ucVendorFilter.Parent.Controls.Remove(ucVendorFilter)
                         ucVendorFilter.LoadList(sList, Selected_Price_Group.Group.Perferred_Vendor_List, Selected_Price_Group.Group.Exclusion_Vendor_List, Selected_Price_Group.Group.Only_Quote_Perferred_Vendors, "Vendor")
-                        ucVendorFilter.filterType = uc_Filter.FilterType.filter_vendor
+                        ucVendorFilter.filterType = 1 ' vendor lists
                         ucVendorFilter.Parent__Form = Me
 
                         Dim nForm As New Form
@@ -450,7 +450,7 @@ Remove_Vehicle_Loop:
     Private Sub txtYearStart_Leave(sender As Object, e As EventArgs) Handles txtYearEnd.Leave, txtYearStart.Leave
 
         Dim s As String = sender.Text
-        Car_Year(sender.Text)
+        LORRILIA.Misc.Car_Year(sender.Text)
         ' The range is written back only when Car_Year changed the text, for example after
         ' reformatting a typed year.
         If sender.Text <> s AndAlso Not IsNothing(Selected_VGroup) Then

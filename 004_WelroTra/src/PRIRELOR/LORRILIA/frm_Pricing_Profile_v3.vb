@@ -54,7 +54,7 @@ Partial Public Class frm_Pricing_Profile_v3
     ''' Taken when the form is constructed, before Load runs, and used to tag outgoing Load
     ''' requests.
     ''' </summary>
-    Private my_page_id As Long = Misc.Get_Special_ID
+    Private my_page_id As Long = PRIRELOR.Misc.Get_Special_ID
     Private Selected_Issues__Is_Multi As Boolean = False
 
     Public Selected_PPRow As GridEXRow = Nothing

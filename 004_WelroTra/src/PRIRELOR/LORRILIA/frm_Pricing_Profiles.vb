@@ -474,7 +474,7 @@ Partial Public Class frm_Pricing_Profile
 
     Private Sub txtYearStart_Leave(sender As Object, e As System.EventArgs) Handles txtYearStart.Leave, txtYearEnd.Leave
         ' sender is late-bound here, so one handler serves both year boxes.
-        Car_Year(sender.Text)
+        LORRILIA.Misc.Car_Year(sender.Text)
     End Sub
     Private Sub txtYearStart_TextChanged(sender As Object, e As System.EventArgs) Handles txtYearStart.TextChanged
         ' The label works as a placeholder that shows only while the box is empty. Clicking it

@@ -88,6 +88,10 @@ Public Class Mgr
         End If
         Return Nothing
     End Function
+    ''' <summary>The model with this ID (get_Model); the locksmith list unless Is_Roadside.</summary>
+    Public Shared Function Model(ByVal Model_ID As Integer, Optional ByVal Is_Roadside As Boolean = False) As Model__Detail
+        Return get_Model(Model_ID, Is_Roadside)
+    End Function
     Public Shared Function get_Model(ByVal Make_ID As Integer, ByVal sModel As String, ByVal Is_Roadside As Boolean) As Model__Detail
         ' Unlike get_Make, the model name is upper-cased but not trimmed.
         sModel = sModel.ToUpper

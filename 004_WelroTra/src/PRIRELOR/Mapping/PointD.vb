@@ -427,7 +427,7 @@ Public Class Zone_Map__Detail
                             o = New PointD(0, 0)
                             o.x = sDecimal(Cut(br, ",")) : o.y = sDecimal(Cut(br, "*"))
                             '.....Place the Zone Name.
-                            PlaceText(New Microsoft.Maps.MapControl.WPF.Location(o.x, o.y), title_Layer, z.Zone_Name, True)
+                            Pulsar_Drawing.PlaceText(New Microsoft.Maps.MapControl.WPF.Location(o.x, o.y), title_Layer, z.Zone_Name, True)
                             Exit While
                         End While
                         '
@@ -462,7 +462,7 @@ Public Class Zone_Map__Detail
             u = New PointD(0, 0)
             u.x = sDecimal(Cut(data, ",")) : u.y = sDecimal(Cut(data, "*"))
             '.....Place the Zone Name.
-            PlaceText(New Microsoft.Maps.MapControl.WPF.Location(u.x, u.y), title_Layer, t, False)
+            Pulsar_Drawing.PlaceText(New Microsoft.Maps.MapControl.WPF.Location(u.x, u.y), title_Layer, t, False)
         End While
 
     End Sub

@@ -694,12 +694,12 @@ Public Class Pulsar_Drawing
     Public Shared Sub Move_Tech(ByRef layerTechs As MapLayer, ByRef p As GPS_Profile, ByRef Prediction_Mode As Boolean)
         If IsNothing(p.mapTechImg) Then Return
 
-        Dim center As Location
+        Dim center As Microsoft.Maps.MapControl.WPF.Location
         If Prediction_Mode Then
-            center = New Location(Convert.ToDouble(p.Current_Position.Lat), Convert.ToDouble(p.Current_Position.Lon))
+            center = New Microsoft.Maps.MapControl.WPF.Location(Convert.ToDouble(p.Current_Position.Lat), Convert.ToDouble(p.Current_Position.Lon))
 
         Else
-            center = New Location(Convert.ToDouble(p.Current_Ping.Lat), Convert.ToDouble(p.Current_Ping.Lon))
+            center = New Microsoft.Maps.MapControl.WPF.Location(Convert.ToDouble(p.Current_Ping.Lat), Convert.ToDouble(p.Current_Ping.Lon))
         End If
         Dim paddingOrigin1 As PositionOrigin = PositionOrigin.BottomCenter
         ' An element can be in Children only once, so each one is removed before being added back

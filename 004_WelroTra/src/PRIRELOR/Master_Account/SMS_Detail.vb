@@ -241,6 +241,14 @@ Namespace PRIRELOR.Master_Account
             End Set
         End Property
 
+        ''' <summary>
+        ''' When the customer portal link is sent (SMS_Cloud__CustomerPortal_At).
+        ''' </summary>
+        Public Enum SMS_Portal_Records
+            Enroute = 0
+            Accepted = 1
+            Dispatched = 2
+        End Enum
         Public Property SMS_Cloud__CustomerPortal_At As Integer
             Get
                 Return sInt(Get_Value("SMSA"))
@@ -656,7 +664,7 @@ Namespace PRIRELOR.Master_Account
             cmbLocation.Items.Clear()
             Dim stLoc As Location.Location__Detail
 
-            For Each loc In Loc_Groups
+            For Each loc As Location_Group__Detail In Loc_Groups
                 cmbLocation.Items.Add(loc.Title)
             Next
             For Each locID In Loc_List

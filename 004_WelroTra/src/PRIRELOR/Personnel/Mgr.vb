@@ -362,7 +362,7 @@ Public Class Mgr
         SyncLock PerLock
             Dim ID_List As New List(Of String)
 
-            For Each loc In Loc_List
+            For Each loc As Long In Loc_List
                 Dim Loca As WelroTra.PRIRELOR.Location.Location__Detail = WelroTra.PRIRELOR.Location.Locations.Get_Location(loc)
                 If IsNothing(Loca) = False Then
                     ' Unknown location IDs are skipped; if none resolve, the method returns no
@@ -444,7 +444,7 @@ Public Class Mgr
         SyncLock PerLock
             For Each per As Personnel__Detail In Per_List
                 If per.Master_Location = 0 Then
-                    For Each loc In Locs.Location
+                    For Each loc As strucLocation In Locs.Location
                         If loc.Loc_ID = per.Master_Location_New Then
                             per.Master_Location = per.Master_Location
                             Exit For

@@ -25,7 +25,7 @@ Partial Class frm_Payroll_Pro_Item
     Private Sub InitializeComponent()
         Me.buttSave = New System.Windows.Forms.Button()
         Me.buttCancel = New System.Windows.Forms.Button()
-        Me.Uc_Payroll_v21 = New WelroTra.PRIRELOR.Personnel.uc_Payroll_v2()
+        Me.Uc_Payroll_v21 = New WelroTra.uc_Payroll_v2()
         Me.SuspendLayout()
         '
         'buttSave

@@ -142,7 +142,7 @@ Namespace PRIRELOR.Services
                     Return sTitle
             End Select
         End Function
-        Public Shared Function Short(ByVal sTitle As String) As String
+        Public Shared Function [Short](ByVal sTitle As String) As String
             Return get_Short(sTitle)
         End Function
         ''' <summary>

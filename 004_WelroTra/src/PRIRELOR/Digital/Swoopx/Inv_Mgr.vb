@@ -23,7 +23,7 @@ Public Class Inv_Mgr
     Public Sub New()
         wv = New WebView2()
         ftest.Controls.Add(wv)
-        wv.Setup("Swoop")
+        PRIRELOR.WebView.Setup(wv, "Swoop")
         wv.Dock = DockStyle.Fill
         ftest.Visible = False
         ftest.ControlBox = False

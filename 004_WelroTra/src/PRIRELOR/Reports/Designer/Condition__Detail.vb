@@ -21,6 +21,7 @@ Namespace PRIRELOR.Reports.Designer
 
         Public Enum Condition_Types
             Not_Used = 0
+            none = 0
             Field_Check = 1
             List_of_Conditions = 2
         End Enum

@@ -2,15 +2,17 @@ Namespace PRIRELOR.Reports.Designer
 
     ''' <summary>
     ''' Kind of a report column (Column__Detail.column_type), in the order getColumnType lists them.
+    ''' Stored designs carry 5 for the group-by column, 7 for calculations and 8 for field results
+    ''' (the global-by-location design in ucReport_Designer).
     ''' </summary>
     Public Enum Column_Types As Integer
-        Regular_Column = 0
-        sumcolumn = 1
-        functioncolumn = 2
-        countcolumn = 3
-        Group_By = 4
-        Calculation = 5
-        Show_Results = 6
+        Regular_Column = 1
+        sumcolumn = 2
+        functioncolumn = 3
+        countcolumn = 4
+        Group_By = 5
+        Calculation = 7
+        Show_Results = 8
     End Enum
 
     ''' <summary>
@@ -26,8 +28,8 @@ Namespace PRIRELOR.Reports.Designer
     ''' Layout of a designed report (getReport_Type).
     ''' </summary>
     Public Enum Report_Types As Integer
-        Single_Group_By = 0
-        Global_Report_By_Location = 1
+        Single_Group_By = 1
+        Global_Report_By_Location = 2
     End Enum
 
 End Namespace

@@ -1,5 +1,17 @@
 Namespace PRIRELOR.Reports.Designer
 Public Class Report_Designer_Detail
+    ''' <summary>Status codes, as getStatus names them.</summary>
+    Public Enum Report_Statuses As Integer
+        Under_Construction = 0
+        Published = 100
+    End Enum
+
+    ''' <summary>The layout sent with a new design (20000), in the numbers of Report_Type.</summary>
+    Public Enum Report_Designer_Types As Integer
+        Group_By = 1
+        Location = 2
+    End Enum
+
     Public AutoNum As Long
     Public Title As String
     Public GMT_Stamp As System.DateTime

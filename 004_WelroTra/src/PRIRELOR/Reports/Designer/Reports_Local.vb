@@ -474,6 +474,14 @@ Namespace PRIRELOR.Reports.Designer
 
 
     Public Class Sub__Detail
+        ''' <summary>Sub_Status codes, as getStatus names them.</summary>
+        Public Enum Sub_Statuses As Integer
+            Ready_To_Setup = 0
+            Populating_Current = 10
+            Building_Historical = 100
+            Complete = 200
+        End Enum
+
         Public Enum Target_Types As Integer
             Loc_ID = 1
             Loc_Group_ID = 2
