@@ -14,11 +14,10 @@ for p in stubs/*/*.vbproj 001_AutoUpdater/src/AutoUpdater.vbproj 002_Starter/src
   [ "${PIPESTATUS[0]}" -eq 0 ] || fail=1
 done
 
-# 004 compiles only once nearly all of it does: until then its error count is printed, not failed on.
+# 004, the main program: a build error fails the run.
 echo "== build 004_WelroTra/src/WelroTra.vbproj"
-dotnet build -nologo -v q 004_WelroTra/src/WelroTra.vbproj > /tmp/build-004.log 2>&1
-rc=$?
-echo "004_WelroTra: $(grep 'error BC' /tmp/build-004.log | sort -u | wc -l) errors left (exit $rc)"
+dotnet build -nologo -v q 004_WelroTra/src/WelroTra.vbproj 2>&1 | grep -E " error |rror\(s\)" | sort -u | tail -40
+[ "${PIPESTATUS[0]}" -eq 0 ] || fail=1
 
 # Tests: every test project that builds, run by xunit.runner.console under Mono.
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe 2>/dev/null)

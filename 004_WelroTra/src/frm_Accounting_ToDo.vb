@@ -185,8 +185,8 @@ Public Class frm_Accounting_ToDo
                     ' This is a substring test on the staff member's location string.
                     If .Location.IndexOf(Locs.Location(icount).ID_String) <> -1 Then
                         If .Per_Name <> "" And .JobTitle > 19 And Not .Invisible Then
-                            If .JobTitle <> Job_Titles.Administrator Then
-                                If .JobTitle <> Job_Titles.Supervisor Then
+                            If .JobTitle <> Per.mod_Per.Job_Titles.Administrator Then
+                                If .JobTitle <> Per.mod_Per.Job_Titles.Supervisor Then
 
                                     ' Column 0 holds the index into Personnel_OLD_LIST, not an ID.
                                     ' Refresh_All and Refresh_List read it back through Val, and

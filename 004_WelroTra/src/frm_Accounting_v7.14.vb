@@ -241,11 +241,20 @@ found_auth_adj:
 
     End Sub
     ''' <summary>
-    ''' The breakdown of one adjustment over the calls (frm_Accounting.AAB_Detail), with the sum of
-    ''' its stored amounts.
+    ''' The breakdown of one adjustment over the listed calls (as v6's frm_Accounting.AAB_Detail),
+    ''' with the sum of its stored amounts.
     ''' </summary>
     Public Class AAB_Detail
-        Inherits frm_Accounting.AAB_Detail
+        Public Selected As String
+        Public NumOfAdjCalls As Integer
+        Public Adj_Rate As Double
+        Public Fig1 As Double
+        Public Labor As Double
+        Public Fig2 As Double
+        Public Result1 As Double
+        Public LaborForPay As Double
+        Public PayRate As String
+        Public Result2 As Double
         Public Adj_Total As Double
     End Class
     ''' <summary>

@@ -140,7 +140,7 @@ DoNotClearOOAoutOfAreaForAccountCallsToolStripMenuItem.Checked, TreatLockPicksAs
             If C.Call_UID = sGuid(lvCalls.SelectedItems(0).SubItems(30).Text) Then
                 Dim L As IDSS.Location.Location__Detail = IDSS.Location.Locations.Get_Location(C.Loc_ID)
                 If IsNothing(L) = True Then Exit Sub
-                Dim Per As IDSS.Personnel.Personnel__Detail = IDSS.Personnel.Get_Per(C.TechID)
+                Dim Per As IDSS.Personnel.Personnel__Detail = IDSS.Personnel.Mgr.Get_Per(C.TechID)
 
                 Dim Sub_Area As IDSS.Sub_Areas.Area__Detail
                 Dim TA As IDSS.Accounting.Taxes.Tax_Detail
@@ -243,7 +243,7 @@ DoNotClearOOAoutOfAreaForAccountCallsToolStripMenuItem.Checked, SelectedIs)
 
         ' Without the technician's payroll record no pay can be computed, and the call is left
         ' unchanged.
-        Dim Per As IDSS.Personnel.Personnel__Detail = IDSS.Personnel.Get_Per(w.TechID)
+        Dim Per As IDSS.Personnel.Personnel__Detail = IDSS.Personnel.Mgr.Get_Per(w.TechID)
 
         If IsNothing(Per) = True Then Exit Sub
 
@@ -429,7 +429,7 @@ DoNotClearOOAoutOfAreaForAccountCallsToolStripMenuItem.Checked, SelectedIs)
             For Each C In Working_Jobs
                 If C.Call_UID = sGuid(lvItem.SubItems(30).Text) Then
 
-                    Dim Per As IDSS.Personnel.Personnel__Detail = IDSS.Personnel.Get_Per(C.TechID)
+                    Dim Per As IDSS.Personnel.Personnel__Detail = IDSS.Personnel.Mgr.Get_Per(C.TechID)
                     ' A missing technician ends the whole loop. Calls earlier in the selection
                     ' keep their new OOA and have already been sent, while the rest stay
                     ' unchanged.

@@ -97,7 +97,7 @@ Partial Public Class frm_CallList_v6
     End Sub
     Private Sub gCalls_MouseDown(sender As Object, e As MouseEventArgs) Handles gCalls.MouseDown
         Me.pLoc = e.Location
-        IDSS.Calls.Call_List.pLocation = e.Location
+        IDSS.Callsx.Call_List.pLocation = e.Location
     End Sub
     Private Sub gCalls_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles gCalls.ColumnHeaderMouseClick
         Dim tmp As frm_CallList_v6.Call_Column__Detail
@@ -334,7 +334,7 @@ Partial Public Class frm_CallList_v6
 
 #Region "Menu"
     Private Sub menu__Setup(ByRef c As Call__Detail, owner As Object)
-        Call_List.menu__Setup(c, owner)
+        Callsx.Call_List.menu__Setup(c, owner)
     End Sub
     Private Sub menu__Change_Status(sender As System.Windows.Forms.MenuItem, e As System.EventArgs)
         Dim SD As New IDSS.Calls.Scheduled__Detail
@@ -342,7 +342,7 @@ Partial Public Class frm_CallList_v6
         Dim iStatus As String = sender.Text
         Dim tStr As String, tStr2 As String
         If iStatus = "Custom" Then iStatus = InputBox("Enter Status")
-        tStr = SD.Status.Trim
+        tStr = SD.get_Status.Trim
         If tStr = "Scheduled" Or tStr = "Pending" Or tStr = "Waiting on Parts" Or tStr = "Waiting to Schedule" Or tStr = "Waiting on Customer CB" Or tStr = "Customer needs Contacted" Or tStr = "Site Visit Required" Then
             mod_General.Cut(SD.Notes, vbLf)
         End If

@@ -26,7 +26,7 @@ Partial Public Class frm_CallList_v6
             End If
 
 
-            Call_List.menu__Direct_Tech_Setup__ThisLoc(tmploc)
+            Callsx.Call_List.menu__Direct_Tech_Setup__ThisLoc(tmploc)
 
         Next
 

@@ -458,7 +458,7 @@ Partial Public Class frm_CallScreen_New
             End If
             For Each itm In Accounts.Acc_List
                 If itm.Account_Active AndAlso itm.is_In_Loc(Selected_Location.Loc_ID) AndAlso
-                    Not String.IsNullOrEmpty(itm.Account_Name) AndAlso itm.Account_Type >= Account__Detail.Account_Types.Call_Center Then
+                    Not String.IsNullOrEmpty(itm.Account_Name) AndAlso itm.Account_Type >= Accountsx.Account_Types.Call_Center Then
                     cmbAccount.Items.Add(itm.Account_Name)
                     If Screen_Detail.CallType = CallTypes.New_Call And
                         cmbAccPrompt.Text = "" And

@@ -84,7 +84,7 @@ Partial Public Class frm_CallSearch
             sSearchString &= xLoc.Loc_Name & sC
         End If
         'accounts
-        If (My_Settings.MeMe.JobTitle = Job_Titles.General_Manager) Then
+        If (My_Settings.MeMe.JobTitle = Per.mod_Per.Job_Titles.General_Manager) Then
             'ignore accounts
             sSearchString &= cmbAccounts.Text.Trim & sC
         ElseIf (cmbAccounts.Enabled = False) Then

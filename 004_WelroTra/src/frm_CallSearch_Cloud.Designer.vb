@@ -293,7 +293,6 @@ Partial Class frm_CallSearch_Cloud
         Me.gbSearchC.Controls.Add(Me.buttView_Card)
         Me.gbSearchC.Controls.Add(Me.buttView_SCard)
         Me.gbSearchC.Controls.Add(Me.lblTotal)
-        Me.gbSearchC.Dock = System.Windows.Forms.DockStyle.Top
         Me.gbSearchC.TabStop = False
         Me.gbSearchC.Location = New System.Drawing.Point(0, 0)
         Me.gbSearchC.Name = "gbSearchC"
@@ -1969,7 +1968,7 @@ Partial Class frm_CallSearch_Cloud
         Me.SplitContainer1.Location = New System.Drawing.Point(0, 24)
         Me.SplitContainer1.Name = "SplitContainer1"
         Me.SplitContainer1.Size = New System.Drawing.Size(1028, 702)
-        Me.SplitContainer1.SplitterDistance = 330
+        Me.SplitContainer1.SplitterDistance = 350
         Me.SplitContainer1.TabIndex = 138
         '
         'ToolTip1

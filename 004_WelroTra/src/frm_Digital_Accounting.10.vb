@@ -124,7 +124,7 @@ Partial Public Class frm_Digital_Accounting
         Do Until String.IsNullOrEmpty(results)
             Dim t As New Tot_Detail
             t.DeCompile(results)
-            Dim l As Location.Location__Detail = Location.Locations.Get_Location(t.Loc_ID)
+            Dim l As Location.Location__Detail = PRIRELOR.Location.Locations.Get_Location(t.Loc_ID)
             t.Title = If(IsNothing(l), t.Per_ID, l.Loc_Name__Full)
             Location_Totals.Add(t)
         Loop
@@ -221,7 +221,7 @@ Partial Public Class frm_Digital_Accounting
     ''' </summary>
     Private Sub buttMA_Loc_Lookup_Click(sender As Object, e As EventArgs) Handles buttMA_Loc_Lookup.Click
         Dim mnu As New ContextMenu
-        For Each l As Location.Location__Detail In Location.Locations.Loc_List
+        For Each l As Location.Location__Detail In PRIRELOR.Location.Locations.Loc_List
             If Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Accounting, l) Then
                 mnu.MenuItems.Add(l.Loc_Name__Full, AddressOf menu__MA_Loc_Lookup).Tag = l.Loc_ID
             End If
@@ -570,7 +570,7 @@ Partial Public Class frm_Digital_Accounting
             TaxAreaToolStripMenuItem.DropDownItems.Add(mi)
         Next
         For Each lid In Locs
-            Dim l As Location.Location__Detail = Location.Locations.Get_Location(lid)
+            Dim l As Location.Location__Detail = PRIRELOR.Location.Locations.Get_Location(lid)
             Dim mi As New ToolStripMenuItem(If(IsNothing(l), lid.ToString, l.Loc_Name__Full)) With {.Checked = (Filtered_Location = lid), .Tag = lid}
             AddHandler mi.Click, AddressOf Filter__Location_Click
             LocationToolStripMenuItem.DropDownItems.Add(mi)
@@ -1081,7 +1081,7 @@ Partial Public Class frm_Digital_Accounting
 
     Private Sub TaxAreasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TaxAreasToolStripMenuItem.Click
         ' The tax-area section of the location screen, on the selected location when there is one.
-        Location.Locations.Open_Locations(If(Selected_Loc_IDs.Count = 1, Selected_Loc_IDs(0), 0), 1)
+        PRIRELOR.Location.Locations.Open_Locations(If(Selected_Loc_IDs.Count = 1, Selected_Loc_IDs(0), 0), 1)
     End Sub
 
     ''' <summary>
@@ -1100,8 +1100,8 @@ Partial Public Class frm_Digital_Accounting
     End Sub
     Private Sub Verify__Push_To_Pending(ByVal CCLst As List(Of Accounting.CC.CC__Detail), ByVal sender As ucCC_Lookup)
         menu__Selected_Jobs.Clear()
-        For Each cc In CCLst
-            Dim w As Accounting.ACall__Detail = get_Call(cc.Call_UID)
+        For Each charge As Accounting.CC.CC__Detail In CCLst
+            Dim w As Accounting.ACall__Detail = get_Call(charge.Call_UID)
             If Not IsNothing(w) AndAlso w.Process_Flag = Accounting.Process_Flags.UnConfirmed Then menu__Selected_Jobs.Add(w)
         Next
         If menu__Selected_Jobs.Count > 0 Then Confirm_Call(Accounting.Process_Flags.Completed)

@@ -84,7 +84,7 @@ Public Class frm_Personnel_Schedule
                 ' Dispatch_Manager) at the selected location, and only for workers who are neither
                 ' invisible nor inactive.
                 If .JobTitle >= 20 And .JobTitle <= 90 Then
-                    If .JobTitle <> Job_Titles.Supervisor And .JobTitle <> Job_Titles.Dispatch_Manager Then
+                    If .JobTitle <> IDSS.Personnel.Mgr.Job_Titles.Supervisor And .JobTitle <> IDSS.Personnel.Mgr.Job_Titles.Dispatch_Manager Then
                         If .Location.IndexOf(Locs.Location(Selected_Location).ID_String) <> -1 Then
                             If Not .Invisible Then
                                 If Not .InActive Then

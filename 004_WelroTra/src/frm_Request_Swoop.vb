@@ -116,12 +116,13 @@ Public Class frm_Request_Swoop
 
     Private Sub run_UnSuccessfull()
 
-        ' send_Unsuccessful and send_GOA return codes: 1 sent, 2 rejected, 3 already in that
-        ' state, 0 connection failure. Rejected and already-in-state keep the controls locked.
+        ' send_Unsuccessful and send_GOA return Digital.Response_Types: Accepted (sent), Rejected,
+        ' Already_Done (already in that state), or 0 on a connection failure. Rejected and
+        ' already-in-state keep the controls locked.
         Dim send_results As Integer = IDSS.Digital.Swoop.send_Unsuccessful(Selected_Reason.Reason, Selected_Reason.ID, Target_Call.Account__Tracking_ID, Target_Call.is_Swoop_Test)
 
         Select Case send_results
-            Case 1
+            Case IDSS.Digital.Response_Types.Accepted
 
                 tmrStatus = "Unsuccessful request sent, waiting on response.."
                 Target_Call.update_Event_Log("", IDSS.Loggingx.Event_Log.Tech_Actions.Digital__Request, "Unsuccessful request submitted to Swoop")
@@ -130,10 +131,10 @@ Public Class frm_Request_Swoop
                 lblStatus.Text = tmrStatus
                 tmr.Start()
 
-            Case 2
+            Case IDSS.Digital.Response_Types.Rejected
                 lblStatus.Text = "Unsuccessful Rejected"
 
-            Case 3
+            Case IDSS.Digital.Response_Types.Already_Done
                 lblStatus.Text = "Job was already in Unsuccessful state"
             Case Else
                 lblStatus.Text = "Failed to connect to Swoop"
@@ -147,7 +148,7 @@ Public Class frm_Request_Swoop
         Dim send_results As Integer = IDSS.Digital.Swoop.send_GOA(Selected_Reason.Reason, Selected_Reason.ID, Target_Call.Account__Tracking_ID, Target_Call.is_Swoop_Test)
 
         Select Case send_results
-            Case 1 'Success
+            Case IDSS.Digital.Response_Types.Accepted 'Success
                 Target_Call.update_Event_Log("", IDSS.Loggingx.Event_Log.Tech_Actions.Digital__Request, "GOA request submitted to Swoop")
                 IDSS.WCF_Engine.SendData(15040, IDSS.WCF_Engine.Sections.Active_Jobs, Target_Call.Loc_ID, my_id, {"207"}, {Target_Call.Loc_ID}, Nothing)
                 Target_Call.set_Live_ID(IDSS.Extern.Party_ID.Swoop_Reassigned)
@@ -155,10 +156,10 @@ Public Class frm_Request_Swoop
                 lblStatus.Text = tmrStatus
                 tmr.Start()
                 Return
-            Case 2
+            Case IDSS.Digital.Response_Types.Rejected
                 lblStatus.Text = "GOA Request Rejected"
                 Return
-            Case 3
+            Case IDSS.Digital.Response_Types.Already_Done
                 lblStatus.Text = "Job was already in goa state"
                 Return
             Case 0

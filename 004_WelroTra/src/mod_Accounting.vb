@@ -62,6 +62,14 @@ Module mod_Accounting
         RServer = 10
     End Enum
 
+    ''' <summary>
+    ''' A job's status as the v7 pay change tests it: the GOA status (6), which the v6 screen tests as
+    ''' Call_Status.GOA and pays at the tech's GOA rate.
+    ''' </summary>
+    Public Enum Mid_Status As Integer
+        Completed_Pending_Invoice = 6
+    End Enum
+
     ''' <summary>The three copies of the SOAP services, numbered as IP_Active_Now picks them (_p, _b, _t).</summary>
     Public Enum E_Locations As Integer
         Nevada = 0

@@ -1826,6 +1826,8 @@ Public Module mod_Location
         Public Charge_Trunk As Double
         Public Charge_Pick As Double
         Public Charge_Bat As Double
+        ' The emergency (PIT) rate; the time-code text carries none, so it stays 0.
+        Public Charge_Emergency As Double
         Public Used_CDU As Boolean
         Public Used_Jump As Boolean
         Public Used_Tire As Boolean

@@ -218,6 +218,12 @@ Partial Public Class uc_Personnel
                     buttUpdate.Enabled = True
                     buttAddNew.Enabled = True
                 End If
+            Case srv_IDSS_Enums.IDSS_Requests.Settings__Profile_Request
+                ' The phone's answer to buttAnalyse_Device: its device profile.
+                If Not String.IsNullOrEmpty(r.Results) Then
+                    Dim f As New frm_Personnel__Device_Report(r.Results)
+                    f.Show()
+                End If
             Case 5113
                 If r.Result_to_Boolean Then
                     Personnel_Action_Update_Center(0)

@@ -1,6 +1,20 @@
 Imports WelroTra.PRIRELOR.Location
 
 Namespace PRIRELOR.Accountsx
+''' <summary>
+''' Account__Detail.Account_Type values: 1 is no customer account (a user); from Call_Center up the
+''' types are customer accounts offered on the call screen (2 local/core, 3 road club, 4 national,
+''' 5 the location's e-commerce account, 6 light-billing accounts left off the billing report).
+''' </summary>
+Public Enum Account_Types As Byte
+    User = 1
+    Call_Center = 2
+    Customer__Core = 2
+    Customer__Road_Club = 3
+    Customer__National = 4
+    eCommerce = 5
+    Light_Billings = 6
+End Enum
 Public Class Account__Detail
     Private Const Key_Mid As String = "hg95ks"
     Public Const Key_Znd As String = "juAfj4"

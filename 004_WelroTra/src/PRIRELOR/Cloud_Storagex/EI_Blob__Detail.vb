@@ -13,6 +13,11 @@ Public Class EI_Blob__Detail
     Public Access_Level As Byte ' 0 = Customer Viewable, 1 =  Agents Only
     Public EID As String
 
+    ''' <summary>File_Type values; 5 is a linked document (see GetPicType and getURL).</summary>
+    Public Enum FiletypeEnum As Byte
+        ef_O365_Document = 5
+    End Enum
+
     Public Function getAccess() As String
         If Access_Level = 0 Then Return "Customer Visible" Else Return "All Visible"
     End Function

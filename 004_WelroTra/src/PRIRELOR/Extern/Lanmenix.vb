@@ -143,6 +143,19 @@ Namespace PRIRELOR.Extern
             ReDirect = 2
         End Enum
 
+        ''' <summary>
+        ''' Sends the job to one Lanmenix user (targetID) as a new job: a tech of ours (p) with
+        ''' his fee and fraction, or, without p, the direct account with neither.
+        ''' </summary>
+        Friend Shared Function direct_Tech(ByVal locjid As String, ByVal targetID As String, ByVal c As Calls.Call__Detail, Optional ByVal p As Personnel.Personnel__Detail = Nothing) As Boolean
+            If IsNothing(p) Then
+                p = New Personnel.Personnel__Detail
+                p.LANMENIX_Fee = 0
+                p.LANMENIX_Fraction_NEVERSEND = 0
+            End If
+            Return direct_Specific_Tech(locjid, targetID, c, p, Create_Types.Create)
+        End Function
+
         Friend Shared Function direct_Direct_Tech(ByVal locjid As String, ByVal c As Calls.Call__Detail, ct As Create_Types) As Boolean
 
             Dim p As New Personnel.Personnel__Detail

@@ -413,6 +413,7 @@ Remove_Vehicle_Loop:
     End Sub
 
     Public Sub Save_Changes()
+        Sync_Groups_From_Headers()
         If Selected_Price_Group IsNot Nothing AndAlso Selected_Price_Group.Group IsNot Nothing Then
             Selected_Price_Group.Group.Message_To_Operator = txtMessage.Text
             Selected_Price_Group.Group.Message_To_Customer = txtMessage_To_Customer.Text

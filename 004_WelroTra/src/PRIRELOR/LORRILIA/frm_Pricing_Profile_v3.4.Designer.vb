@@ -1642,6 +1642,7 @@ Partial Class frm_Pricing_Profile_v3
 		Me.ucOverride.Dock = System.Windows.Forms.DockStyle.Fill
 		Me.SplitContainer6.Panel1.Controls.Add(Me.ucOverride)
 		Me.ucOverride.BringToFront()
+		AddHandler Me.ucOverride.Item_Changed, AddressOf Me.ucOverride_Item_Changed
 
 		Me.ResumeLayout(False)
 		Me.PerformLayout()

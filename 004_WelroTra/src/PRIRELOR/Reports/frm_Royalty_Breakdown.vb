@@ -146,15 +146,15 @@ Cont:
                 ' club and national names go into both their own list and s, which the core
                 ' request carries.
                 Select Case a.Account_Type
-                    Case Account__Detail.Account_Types.Customer__Core
+                    Case Accountsx.Account_Types.Customer__Core
                         Continue For
-                    Case Account__Detail.Account_Types.Customer__Road_Club
+                    Case Accountsx.Account_Types.Customer__Road_Club
                         ' Names are joined with a trailing "*!" after each one, for example
                         ' "A*!B*!".
                         sr &= a.Account_Name & "*!"
                         s &= a.Account_Name & "*!"
 
-                    Case Account__Detail.Account_Types.Customer__National
+                    Case Accountsx.Account_Types.Customer__National
                         sn &= a.Account_Name & "*!"
                         s &= a.Account_Name & "*!"
 

@@ -1,0 +1,77 @@
+' TPopServer: the stand-in for the maker's servers, which can't be had. It hosts TPop's own WCF
+' contracts with basicHttpBinding on this machine (the addresses TPop's app.config names), signs
+' users in against its personnel, keeps everything the program saves in its data folder and
+' announces each save in the sync log. Start it before TPop:
+'     cd bin && mono TPopServer.exe   (or: mono TPopServer.exe --data <folder>)
+Imports System.ServiceModel
+Imports System.Threading
+Imports WelroTra.com.pulsar
+
+Public Module Program
+    Private ReadOnly Hosts As New List(Of ServiceHost)
+
+    ''' <summary>"--data folder" keeps the data there instead of in the Data_Folder setting's folder (the tests use their own).</summary>
+    Public Function Main(args As String()) As Integer
+        Dim data As String = Nothing
+        For i = 0 To args.Length - 2
+            If args(i) = "--data" Then data = args(i + 1)
+        Next
+        Try
+            Start(data)
+        Catch ex As Exception
+            Console.Error.WriteLine("TPopServer could not start: " & ex.ToString())
+            Return 1
+        End Try
+        ' Runs until killed (no console is needed, so it can run in the background).
+        Thread.Sleep(Timeout.Infinite)
+        Return 0
+    End Function
+
+    ''' <summary>Opens the store (seeding it on the first run) and starts the services.</summary>
+    Public Sub Start(Optional data As String = Nothing)
+        If String.IsNullOrEmpty(data) Then data = Config.Folder("Data_Folder", "ServerData")
+        Store.Open(data)
+        Log.Open(data)
+        SyncLog.Open(data)
+        Seed.Run(Config.Folder("Seed_Folder", "ServerSeed"))
+        Sessions.Open()
+
+        Dim bind As New BasicHttpBinding With {.MaxReceivedMessageSize = Integer.MaxValue, .MaxBufferSize = Integer.MaxValue,
+                                               .MaxBufferPoolSize = Integer.MaxValue}
+        bind.ReaderQuotas.MaxStringContentLength = Integer.MaxValue
+        bind.ReaderQuotas.MaxArrayLength = Integer.MaxValue
+        bind.ReaderQuotas.MaxBytesPerRead = Integer.MaxValue
+        bind.ReaderQuotas.MaxDepth = 128
+        bind.ReaderQuotas.MaxNameTableCharCount = Integer.MaxValue
+
+        Dim baseAddress = Config.Base_Address
+        Dim cloud As New Cloud_Service
+        Host(cloud, bind, {(GetType(full.clientI), Config.Value("Path_Full", "pulsar/full")),
+                           (GetType(fullb.clientI), Config.Value("Path_FullB", "pulsar/fullb"))})
+        Host(New Sync_Service, bind, {(GetType(WelroTra.com.pulsar.sync.syncI), Config.Value("Path_Sync", "pulsar/sync"))})
+        Host(New Primary_Service, bind, {(GetType(primary.clientI), Config.Value("Path_Primary", "pulsar/primary"))})
+        Host(New Reporting_Service, bind, {(GetType(reporting.IService1), Config.Value("Path_Reporting", "pulsar/reporting"))})
+        Log.Write("TPopServer listening on " & baseAddress & " (data in " & data & ")")
+    End Sub
+
+    Private Sub Host(service As Object, bind As BasicHttpBinding, endpoints As (Contract As Type, Path As String)())
+        Dim h As New ServiceHost(service)
+        For Each ep In endpoints
+            h.AddServiceEndpoint(ep.Contract, bind, Config.Base_Address & ep.Path)
+            Log.Write("  " & ep.Contract.FullName & " at " & Config.Base_Address & ep.Path)
+        Next
+        h.Open()
+        Hosts.Add(h)
+    End Sub
+
+    Public Sub [Stop]()
+        For Each h In Hosts
+            Try
+                h.Close()
+            Catch
+                h.Abort()
+            End Try
+        Next
+        Hosts.Clear()
+    End Sub
+End Module

@@ -1,0 +1,124 @@
+' Stand-in server (TPopServer): the first run's data, from the seed folder (ServerSeed beside the
+' exe). Each file holds records of one client class, one "Field = Value" a line (the class's own
+' field names), records apart by a blank line; the server builds the object and stores what its own
+' Compile writes. A table is seeded only while the data folder has none of it yet.
+Imports System.Drawing
+Imports System.Reflection
+Imports WelroTra.PRIRELOR
+
+Public Module Seed
+    Public Sub Run(folder As String)
+        If Not Directory.Exists(folder) Then
+            Log.Write("no seed folder " & folder)
+            Return
+        End If
+        Seed_Table(folder, "master_accounts",
+                   Function(v) New Master_Account.Master_Account__Detail(),
+                   Sub(o, v)
+                       Dim m = CType(o, Master_Account.Master_Account__Detail)
+                       Store.T("master_accounts").Put(m.AutoNum.ToString, m.AutoNum, m.AutoNum, m.Compile())
+                   End Sub)
+        Seed_Table(folder, "locations",
+                   Function(v) New Location.Location__Detail(),
+                   Sub(o, v)
+                       Dim l = CType(o, Location.Location__Detail)
+                       Store.T("locations").Put(l.Loc_ID.ToString, l.Loc_ID, l.MA_ID, l.Compile_v5())
+                   End Sub)
+        Seed_Table(folder, "personnel",
+                   Function(v) New Personnel.Personnel__Detail(),
+                   Sub(o, v)
+                       Dim p = CType(o, Personnel.Personnel__Detail)
+                       If p.UID = Guid.Empty Then p.UID = Guid.NewGuid
+                       Store.T("personnel").Put(p.ID, p.Emp_ID, p.MA_ID, p.Compile_v5())
+                       ' Password is no field of the record: it goes to the auth table with the user name.
+                       If Not String.IsNullOrEmpty(p.Login_Name) AndAlso v.ContainsKey("Password") Then
+                           Dim a As New Auth_Entry With {.Per_ID = p.ID, .Login_Name = p.Login_Name}
+                           Sessions.Set_Password(a, v("Password"))
+                           Sessions.Put_Auth(a)
+                       End If
+                   End Sub)
+    End Sub
+
+    Private Sub Seed_Table(folder As String, table As String, make As Func(Of Dictionary(Of String, String), Object),
+                           keep As Action(Of Object, Dictionary(Of String, String)))
+        Dim file = Path.Combine(folder, table & ".txt")
+        If Not IO.File.Exists(file) OrElse Store.T(table).Exists_On_Disk Then Return
+        Dim n = 0
+        For Each v In Read(file)
+            Dim o = make(v)
+            Fill_Arrays(o)
+            For Each kv In v
+                If kv.Key = "Password" Then Continue For
+                Set_Member(o, kv.Key, kv.Value)
+            Next
+            keep(o, v)
+            n += 1
+        Next
+        Log.Write("seeded " & table & ": " & n & " from " & file)
+    End Sub
+
+    ''' <summary>The records of a seed file: "Name = Value" lines, "#" comments, a blank line between records.</summary>
+    Public Function Read(file As String) As List(Of Dictionary(Of String, String))
+        Dim list As New List(Of Dictionary(Of String, String))
+        Dim cur As Dictionary(Of String, String) = Nothing
+        For Each raw In IO.File.ReadAllLines(file)
+            Dim line = raw.Trim
+            If line.StartsWith("#") Then Continue For
+            If line.Length = 0 Then
+                cur = Nothing
+                Continue For
+            End If
+            Dim i = line.IndexOf("="c)
+            If i < 0 Then Continue For
+            If cur Is Nothing Then
+                cur = New Dictionary(Of String, String)
+                list.Add(cur)
+            End If
+            cur(line.Substring(0, i).Trim) = line.Substring(i + 1).Trim
+        Next
+        Return list
+    End Function
+
+    ''' <summary>Array fields the class's constructor sizes but leaves holding Nothing (Location__Detail.Discount) get new elements, as its reader does.</summary>
+    Private Sub Fill_Arrays(o As Object)
+        For Each fi In o.GetType().GetFields(BindingFlags.Public Or BindingFlags.Instance)
+            If Not fi.FieldType.IsArray Then Continue For
+            Dim et = fi.FieldType.GetElementType()
+            If et Is GetType(String) OrElse et.IsValueType OrElse et.GetConstructor(Type.EmptyTypes) Is Nothing Then Continue For
+            Dim arr = CType(fi.GetValue(o), Array)
+            If arr Is Nothing Then Continue For
+            For i = 0 To arr.Length - 1
+                If arr.GetValue(i) Is Nothing Then arr.SetValue(Activator.CreateInstance(et), i)
+            Next
+        Next
+    End Sub
+
+    Private Sub Set_Member(o As Object, name As String, value As String)
+        Dim t = o.GetType()
+        Dim fl = BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase
+        Dim fi = t.GetField(name, fl)
+        If fi IsNot Nothing Then
+            fi.SetValue(o, Convert_To(fi.FieldType, value))
+            Return
+        End If
+        Dim pi = t.GetProperty(name, fl)
+        If pi IsNot Nothing AndAlso pi.CanWrite Then
+            pi.SetValue(o, Convert_To(pi.PropertyType, value), Nothing)
+            Return
+        End If
+        Log.Write("seed: " & t.Name & " has no member " & name)
+    End Sub
+
+    Private Function Convert_To(t As Type, v As String) As Object
+        If t Is GetType(String) Then Return v
+        If t Is GetType(Guid) Then Return If(v.ToLowerInvariant = "new", Guid.NewGuid, Guid.Parse(v))
+        If t Is GetType(Date) Then Return Stamps.Parse(v)
+        If t Is GetType(Color) Then
+            Dim argb As Integer
+            If Integer.TryParse(v, argb) Then Return Color.FromArgb(argb)
+            Return ColorTranslator.FromHtml(v)
+        End If
+        If t.IsEnum Then Return [Enum].Parse(t, v, True)
+        Return System.Convert.ChangeType(v, t, Globalization.CultureInfo.InvariantCulture)
+    End Function
+End Module
