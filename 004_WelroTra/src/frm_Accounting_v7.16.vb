@@ -105,6 +105,8 @@ Partial Public Class frm_Accounting_v7
         rb.BackColor = If(rb.Checked, Color.LightGray, Color.WhiteSmoke)
         If Not rb.Checked Then Exit Sub
         Current_View = CByte(Array.IndexOf(New RadioButton() {rbUnconfirmed, rbPending, rbConfirmed, rbUnReported}, rb))
+        ' The designer checks the first view while the form is being built.
+        If Not IsHandleCreated Then Exit Sub
         Refresh_DetailList()
     End Sub
 #End Region

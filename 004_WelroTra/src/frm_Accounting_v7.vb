@@ -76,7 +76,7 @@ Partial Public Class frm_Accounting_v7
     ''' True, but calling .Length or .Trim on Nothing throws.
     ''' </summary>
     Private Filter__Tax_Area As String
-    Private Filter__Tax_Areas As List(Of String)
+    Private Filter__Tax_Areas As New List(Of String)
 
 #End Region
 
@@ -103,7 +103,7 @@ Partial Public Class frm_Accounting_v7
     ''' This list, like the other List fields here, is Nothing until assigned. Calling Add or Count
     ''' before New throws NullReferenceException.
     ''' </summary>
-    Private Digital_Invoice_List As List(Of Invoice_Builder)
+    Private Digital_Invoice_List As New List(Of Invoice_Builder)
 
 #End Region
 
@@ -141,7 +141,7 @@ Partial Public Class frm_Accounting_v7
     ''' Guid compares by value, so Contains finds a job even from a separate Guid instance with the
     ''' same value. The lookup is a linear scan.
     ''' </summary>
-    Dim Pulled_Jobs As List(Of Guid)
+    Dim Pulled_Jobs As New List(Of Guid)
 
     ''' <summary>
     ''' Byte holds only 0 to 255. Assigning a larger Integer or Long raises OverflowException,
@@ -184,14 +184,14 @@ Partial Public Class frm_Accounting_v7
     ''' This list is Nothing until created. Code that loops over it must assign it first or test for
     ''' Nothing.
     ''' </summary>
-    Private Auth_Adjustments As List(Of Auth_Adjustment__Detail)
+    Private Auth_Adjustments As New List(Of Auth_Adjustment__Detail)
 
-    Dim Techs_DI_Pulled As List(Of String)
+    Dim Techs_DI_Pulled As New List(Of String)
     ''' <summary>
     ''' First in, first out: strings come out in the order they were enqueued. Dequeue on an empty
     ''' queue throws InvalidOperationException.
     ''' </summary>
-    Dim Techs_DI_To_Pull As Queue(Of String)
+    Dim Techs_DI_To_Pull As New Queue(Of String)
 
 #End Region
 
@@ -212,7 +212,7 @@ Partial Public Class frm_Accounting_v7
     ''' Friend, so any code in this assembly can read or replace the list. Its contents can change
     ''' outside this form.
     ''' </summary>
-    Friend Working_Jobs As List(Of ACall__Detail)
+    Friend Working_Jobs As New List(Of ACall__Detail)
 
     Dim Selected_Job As ACall__Detail
     Dim Working_To_Change As Integer

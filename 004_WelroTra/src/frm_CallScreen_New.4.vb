@@ -749,7 +749,6 @@ Partial Public Class frm_CallScreen_New
         ls_dtp.Value = Now
         ls_dtp.CustomFormat = "MMM dd(ddd), yyyy  hh:mm tt"
 
-        Refresh__MM()
         Setup__Car_Colors()
         lvServices.Columns.Add("Services", 150, HorizontalAlignment.Center)
 
@@ -815,6 +814,9 @@ Partial Public Class frm_CallScreen_New
             If c = "Tech" Then tColum.Width = 50
             gxSearch.RootTable.Columns.Add(tColum)
         Next
+
+        ' The makes come last: they are there only once the makes and models are loaded.
+        Refresh__MM()
     End Sub
 
     Private Sub Setup__Car_Colors()

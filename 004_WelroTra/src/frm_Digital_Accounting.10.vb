@@ -191,7 +191,8 @@ Partial Public Class frm_Digital_Accounting
     Private Sub gxLocs_SelectionChanged(sender As Object, e As EventArgs) Handles gxLocs.SelectionChanged
         If gxLocs.SelectedItems.Count = 0 OrElse Not gxLocs.Enabled Then Exit Sub
         Dim r As Janus.Windows.GridEX.GridEXRow = gxLocs.SelectedItems(0).GetRow
-        Select_This_Location(sLong(r.Cells("LID").Value & ""), sGuid(r.Cells("GID").Value & ""))
+        Dim gid As Object = r.Cells("GID").Value
+        Select_This_Location(sLong(r.Cells("LID").Value & ""), If(TypeOf gid Is Guid, CType(gid, Guid), Guid.Empty))
     End Sub
 
     ''' <summary>

@@ -119,7 +119,7 @@ Partial Public Class frm_Digital_Accounting
     Private Sub gxTechs_SelectionChanged(sender As Object, e As EventArgs) Handles gxTech_List.SelectionChanged
         If gxTech_List.SelectedItems.Count = 0 Then Exit Sub
 
-        Dim Tech As Personnel.Personnel__Detail = Personnel.Mgr.Get_Per(gxTech_List.SelectedItems(0).GetRow.Cells("PID").Value)
+        Dim Tech As Personnel.Personnel__Detail = Personnel.Mgr.Get_Per(CStr(gxTech_List.SelectedItems(0).GetRow.Cells("PID").Value))
         ' A PID that isn't in the personnel list gets a placeholder, so its calls can still be
         ' pulled by ID.
         If IsNothing(Tech) Then

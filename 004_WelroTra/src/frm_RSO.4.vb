@@ -354,7 +354,7 @@ Partial Public Class frm_RSO
 
         Me.pSO.AutoSize = True
         Me.pSO.BorderStyle = BorderStyle.FixedSingle
-        Me.pSO.Width = 640
+        Me.pSO.MaximumSize = New Size(700, 0)
         Me.pSO_TM.AutoSize = True
         Me.rbSO_Digital.Text = "Digital" : Me.rbSO_Fax.Text = "Fax" : Me.rbSO_Pulsar.Text = "Pulsar" : Me.rbSO_TowMagic.Text = "TowMagic"
         Me.rbSO_Digital.Checked = True
@@ -386,7 +386,17 @@ Partial Public Class frm_RSO
                                                  Me.buttTestCall, Me.buttSubmitSO, Me.buttNewID, Me.buttSO_Submit_Response, Me.buttSubmit_Reject, Me.buttSubmit_Cancel,
                                                  Me.buttSendCancel, Me.buttGOA_Response, Me.Panel1, Me.Panel2}
             If TypeOf c Is Label OrElse TypeOf c Is Button OrElse TypeOf c Is CheckBox Then c.AutoSize = True
-            Me.pSO.Controls.Add(c)
+            ' A label stays on one line with the box after it.
+            Dim last As Control = If(Me.pSO.Controls.Count = 0, Nothing, Me.pSO.Controls(Me.pSO.Controls.Count - 1))
+            If TypeOf last Is Label AndAlso Not TypeOf c Is Label AndAlso Not TypeOf c Is Button AndAlso Not TypeOf c Is CheckBox Then
+                Dim pair As New FlowLayoutPanel With {.AutoSize = True, .WrapContents = False, .Margin = New Padding(0)}
+                Me.pSO.Controls.Remove(last)
+                pair.Controls.Add(last)
+                pair.Controls.Add(c)
+                Me.pSO.Controls.Add(pair)
+            Else
+                Me.pSO.Controls.Add(c)
+            End If
         Next
         pOptions.Controls.Add(Me.pSO)
 

@@ -89,7 +89,7 @@ Public Class frm_Sign_In
                            buttSignIn.Enabled = False
                            txtUser.Enabled = True
                            txtPassword.Enabled = True
-                           lblStatus.Text = "Unable to connect to the Pulsar servers."
+                           lblStatus.Text = "Could not connect to the Pulsar Server."
                            buttConnect.Visible = True
                        End Sub)
     End Sub

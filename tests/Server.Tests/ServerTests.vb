@@ -68,11 +68,29 @@ Public Class Server_Fixture
                                                                           Connected = update
                                                                           done.Set()
                                                                       End Sub
+        Dim d As WCF_Engine.Requester__Thread.DisconnectedEventHandler = Sub()
+                                                                            Connected = 0
+                                                                            done.Set()
+                                                                        End Sub
         AddHandler WCF_Engine.Req.Connected, h
+        AddHandler WCF_Engine.Req.Disconnected, d
         WCF_Engine.Connect(1)
         done.Wait(TimeSpan.FromSeconds(60))
         RemoveHandler WCF_Engine.Req.Connected, h
+        RemoveHandler WCF_Engine.Req.Disconnected, d
+        If Connected <> 1 Then
+            ' What the engine logged away: the error of making its client from the configuration.
+            Try
+                Call New com.pulsar.full.clientIClient("BasicHttpBinding_clientI2").Connect()
+            Catch ex As Exception
+                Connect_Error = ex.GetType().Name & ": " & ex.Message & If(TypeOf ex Is ReflectionTypeLoadException,
+                    " " & String.Join("; ", CType(ex, ReflectionTypeLoadException).LoaderExceptions.Select(Function(x) x.Message).Distinct()), "")
+            End Try
+        End If
     End Sub
+
+    ''' <summary>Why the engine could not connect, when it could not.</summary>
+    Public Connect_Error As String = ""
 
     ''' <summary>The address TPop's configuration gives its cloud endpoint.</summary>
     Private Shared Function Client_Address() As String
@@ -91,6 +109,7 @@ Public Class Server_Fixture
 
     ''' <summary>The engine's sign-in (Requester__Thread.Login, which the sign-in screen calls): the Login_Result it raises.</summary>
     Public Function Sign_In(user As String, password As String) As (Result As Integer, Message As String)
+        If Connected <> 1 Then Return (-1, "not connected: " & Connect_Error)
         Dim done As New ManualResetEventSlim
         Dim res As Integer = -1
         Dim msg As String = "no answer"
@@ -146,7 +165,7 @@ Public Class ServerTests
 
     <Fact>
     Public Sub Connect_Passes_The_Version_Check()
-        Assert.Equal(1, F.Connected)
+        Assert.True(F.Connected = 1, "Connected(" & F.Connected & ") " & F.Connect_Error)
     End Sub
 
     <Fact>

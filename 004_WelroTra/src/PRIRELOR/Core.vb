@@ -180,10 +180,9 @@ Public Class Core
         Dim min_allowed As Integer = mod_General.sInt(mod_General.Cut(s, "*"))
         Dim cur_allowed As Integer = mod_General.sInt(mod_General.Cut(s, "*"))
 
-        ' Returns 3 below the current version, else 2 below the minimum, else 1. The current
-        ' version is tested first, so 3 wins whenever both tests hold.
-        If local_ver < cur_allowed Then Return 3
+        ' Returns 2 below the minimum, else 3 below the current version, else 1.
         If local_ver < min_allowed Then Return 2
+        If local_ver < cur_allowed Then Return 3
         Return 1
     End Function
 

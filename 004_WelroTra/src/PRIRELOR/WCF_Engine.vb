@@ -3087,6 +3087,9 @@ Public Class WCF_Engine
                 ME_DATA.Decompile_v5(sReturn)
 
                 My_Settings.MeMe = ME_DATA
+                ' 003's screens and access checks (Per.mod_Per.Check_My_Access) read their own copy.
+                Global.Pulsar_Call_Screen.My_Settings.MeMe.Decompile_v5(ME_DATA.Compile_v5)
+                Global.Pulsar_Call_Screen.My_Settings.View_Tech_Names = My_Settings.View_Tech_Names
 
                 If Not logininfo.Save_PW Then
                     My.Settings.AA_Stamp = ""

@@ -21,7 +21,7 @@ Public Class ucEI_Service
     Public Sub Setup(ByRef target_ib As Invoice_Builder)
         EI_Page.Fill(Me, {"Invoice Number", target_ib.Invoice_Number__Loc.ToString,
                           "Tech Sequence", target_ib.Invoice_Number__Tech.ToString,
-                          "Issued On (your time)", IIf(target_ib.GMT_Created = Date.MinValue, "", target_ib.GMT_Created.ToLocalTime.ToString),
+                          "Issued On (your time)", IIf(target_ib.GMT_Created.Year < 2000, "", target_ib.GMT_Created.ToLocalTime.ToString),
                           "Status", target_ib.Status,
                           "Service", target_ib.Service_Performed,
                           "VIN", target_ib.Veh_Vin,

@@ -869,37 +869,18 @@ Partial Public Class frm_Pricing_Profile_v3
     ''' Finds the lowest free slot from 1 to 9 and names the new key "%n". For example, with %1 and
     ''' %2 taken the new key is %3. When all nine are taken, nothing is added.
     ''' </summary>
+    ''' <summary>New match item ("%n", the first free n) in the selected group.</summary>
     Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
+        If IsNothing(Selected_Price_Group) Then Return
         Dim iCount = 0
         Do
             iCount += 1
-            If iCount > 9 Then
-                MessageBox.Show("Max Prices Listed")
-                Return
-            End If
-            For Each x In Selected_SVP.Price_List
-                ' Any key containing "%n" marks slot n as used. GoTo moves on to the next slot,
-                ' and Exit Do below is reached only for a free slot.
-                If x.ID_Key.Contains("%" & iCount.ToString) Then GoTo jmp_jump
-            Next
-            Exit Do
-jmp_jump:
-        Loop
-        Dim y As New Part_Price__Detail
-        y.ID_Key = "%" & iCount.ToString
-        Selected_PPRow = gxPrices.AddItem
-        Selected_PPItem = y
-        Selected_SVP.Price_List.Add(y)
-        With Selected_PPRow
-            .BeginEdit()
-            .Cells("Usage Key").Value = y.ID_Key
-            .Cells("Retail").Value = y.Retail.ToString("c")
-            .Cells("Markup").Value = y.Markup
-            .Cells("Labor").Value = y.Labor
-            .EndEdit()
-        End With
-        gxPrices.SelectedItems.Clear()
-        gxPrices.SelectedItems.Add(Selected_PPRow.Position)
+        Loop While Selected_Price_Group.Match_Items_List.Exists(Function(x) (x.ID_Key & "").Contains("%" & iCount.ToString))
+        Dim y As New Ecomm.Pricing__Match_Items_v3.ItemType With {.ID_Key = "%" & iCount.ToString}
+        Selected_Price_Group.Match_Items_List.Add(y)
+        Refresh_Price_List()
+        Selected_Price_Item = y
+        Loaditem(y)
         Changes_Made()
     End Sub
 
@@ -1028,8 +1009,8 @@ jmp:
 
     Private Sub cbLockPrice_CheckedChanged(sender As Object, e As EventArgs) Handles cbLockPrice.CheckedChanged
         If cbLockPrice.Focused = False Then Return
-        If IsNothing(Selected_PPItem) Then Return
-        Selected_PPItem.Lock_Price = cbLockPrice.Checked
+        If IsNothing(Selected_Price_Item) OrElse Not cbLockPrice.Focused Then Return
+        Selected_Price_Item.Lock_Price = cbLockPrice.Checked
         Refresh_Price_List()
         Changes_Made()
     End Sub

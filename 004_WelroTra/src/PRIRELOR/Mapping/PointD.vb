@@ -135,7 +135,9 @@ Public Class Zone_Map__Detail
     ' Center_ZL, Center_Point in Master File Map
 
     '
-    Private title_Layer As MapLayer
+    ' A MapLayer, held As Object so that the zone maps (Map_Manager, at the board's load) load where
+    ' WPF can't (Mono).
+    Private title_Layer As Object
 
     Public Last_Changed As DateTime
 
