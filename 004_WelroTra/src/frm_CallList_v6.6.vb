@@ -307,16 +307,24 @@ neggit:
 
     End Sub
     Private Sub buttChat_New_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles buttChat_New.MouseDown
-
+        ' A right click offers a new conversation with a center, a user or a location (the kinds
+        ' the new-conversation window has).
+        If e.Button <> MouseButtons.Right Then Exit Sub
+        Dim m As New ContextMenu
+        m.MenuItems.Add("Dispatch Center", AddressOf chat_menu__New_Center)
+        m.MenuItems.Add("User", AddressOf chat_menu__New_User)
+        m.MenuItems.Add("Location", AddressOf chat_menu__New_Location)
+        m.Show(buttChat_New, e.Location)
     End Sub
 
     Private Sub chat_menu__New_Center(ByVal sender As System.Windows.Forms.MenuItem, ByVal e As System.EventArgs)
+        Chat.Open__New_Chat()
     End Sub
     Private Sub chat_menu__New_User(ByVal sender As System.Windows.Forms.MenuItem, ByVal e As System.EventArgs)
-
+        Chat.Open__New_Chat()
     End Sub
     Private Sub chat_menu__New_Location(ByVal sender As System.Windows.Forms.MenuItem, ByVal e As System.EventArgs)
-
+        Chat.Open__New_Chat()
     End Sub
     Private Sub chat_menu__New_MA(ByVal sender As System.Windows.Forms.MenuItem, ByVal e As System.EventArgs)
 

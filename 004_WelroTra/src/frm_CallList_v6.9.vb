@@ -117,7 +117,8 @@ Partial Public Class frm_CallList_v6
         buttLocation.Enabled = Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Location) Or dev
         buttSVP.Enabled = Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.SVP) Or dev
         buttAccounts.Enabled = Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Accounts) Or dev
-        buttReport.Enabled = Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Reports) Or dev
+        ' Job title 100 opens reports even without the Reports access level (as Accounting's Reports button).
+        buttReport.Enabled = Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Reports) Or My_Settings.MeMe.JobTitle = 100 Or dev
         buttAccountManager.Enabled = Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Accounting_Manager) Or dev
         buttAccountsPayable.Enabled = buttAccountManager.Enabled
         buttComplaints.Enabled = Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Misc_Complaint) Or dev
@@ -229,7 +230,7 @@ Partial Public Class frm_CallList_v6
         f.Visible = True
     End Sub
     Private Sub buttCallTotals_Click(sender As Object, e As EventArgs) Handles buttCallTotals.Click
-        Dim f As New frm_Dispatchers(0)
+        Dim f As New frm_Report__Today
         f.Visible = True
     End Sub
     Private Sub buttComplaints_Click(sender As Object, e As EventArgs) Handles buttComplaints.Click
@@ -246,15 +247,19 @@ Partial Public Class frm_CallList_v6
         Dim f As New frm_Talvadex_List
         f.Visible = True
     End Sub
+    ''' <summary>The one locksmith board (frmLS_Board, which its closing clears): opened once, then brought up.</summary>
     Private Sub buttScheduledLocksmith_Click(sender As Object, e As EventArgs) Handles buttScheduledLocksmith.Click
-        Dim f As New frm_CallList__LS
-        f.Visible = True
+        If IsNothing(frmLS_Board) OrElse frmLS_Board.IsDisposed Then frmLS_Board = New frm_CallList__LS
+        If frmLS_Board.WindowState = FormWindowState.Minimized Then frmLS_Board.WindowState = FormWindowState.Normal
+        frmLS_Board.Show()
+        frmLS_Board.BringToFront()
     End Sub
     Private Sub buttOpenings_Click(sender As Object, e As EventArgs) Handles buttOpenings.Click
         Vehicles.Open_OT()
     End Sub
+    ''' <summary>The signed-in tech's own drop sheet (frm_Report__Tech_Totals, "Tech Drop Sheet").</summary>
     Private Sub buttTechSheet_Click(sender As Object, e As EventArgs) Handles buttTechSheet.Click
-        Dim f As New frm_Sheet("")
+        Dim f As New frm_Report__Tech_Totals(True)
         f.Visible = True
     End Sub
     Private Sub buttFAQ_Click(sender As Object, e As EventArgs) Handles buttFAQ.Click
