@@ -115,13 +115,7 @@ Partial Public Class frm_CallList_v6
         IDSS.Reports.Settings_Mgr.Setup()
         IDSS.Accounts.Setup_Acccounts()
 
-        ' The lookup map is a WPF map: where WPF can't be loaded (Mono) it can't be made, and the
-        ' board loads on without it.
-        Try
-            Lookup_Map = New frm_Map_Lookup
-        Catch ex As Exception
-            Logger.Record(ex, "Load", FILE_TAG, True)
-        End Try
+        Lookup_Map = New frm_Map_Lookup
 
         Digital.RSO.Check_Loaded()
 

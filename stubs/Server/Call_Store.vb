@@ -1,10 +1,14 @@
-' Stand-in server (TPopServer): the calls. A new call (202) and its changes (230, 210) are kept
-' in the calls table as Call__Detail.Compile_5 records and announced in the sync log (70 new,
-' 1031 changed), so every board fetches them (260 by Call_UID, 251/252 by Call_ID); the call
-' list's load (250, WCF_Engine.Commands.Get_Call_List) pages through them.
+' Stand-in server (TPopServer): the calls. A new call (202) and its changes (230, 210, the board's
+' status packets 2101 and ETA 1500) are kept in the calls table as Call__Detail.Compile_5 records
+' and announced in the sync log (70 new, 1031 changed, the Syncer's status headers), so every
+' board fetches or applies them (260 by Call_UID, 251/252 by Call_ID); the call list's load (250,
+' WCF_Engine.Commands.Get_Call_List) pages through them. A closed call (5000/5001/5020) moves to
+' the closed_calls table with its close packet and leaves the boards (1033/1032); 155 opens any
+' call by its UID as the full record.
 Imports WelroTra
 Imports WelroTra.PRIRELOR
 Imports WelroTra.PRIRELOR.Calls
+Imports Pulsar_Call_Screen
 
 Public Module Call_Store
     ' Call__Detail's record delimiters (Calls/Call__Detail.vb key_mid, key_znd).
@@ -37,8 +41,8 @@ Public Module Call_Store
         Return Store.T("calls").Put(c.Call_UID.ToString, c.Call_ID, c.Loc_ID, c.Compile_5())
     End Function
 
-    Private Function Find(call_UID As Guid, call_ID As Long) As Record
-        Dim t = Store.T("calls")
+    Private Function Find(call_UID As Guid, call_ID As Long, Optional table As String = "calls") As Record
+        Dim t = Store.T(table)
         If call_UID <> Guid.Empty Then
             Dim r = t.Get(call_UID.ToString)
             If r IsNot Nothing Then Return r
@@ -47,21 +51,21 @@ Public Module Call_Store
         Return Nothing
     End Function
 
-    ''' <summary>202: s1 = 3DES-Base64 of the call's Compile_4, l1 = the location's time offset, LID = its location. Reply: the Call_ID.</summary>
+    ''' <summary>202: s1 = 3DES-Base64 of the call's Compile_4, l1 = the location's time offset, LID = its location. Reply "True" (the call screen closes on it).</summary>
     Public Function New_Call(r As Req) As String
         Dim c = Read(Key.Decrypt_B64(r.S_(0)))
         SyncLock Lock
             If c.Call_UID = Guid.Empty Then c.Call_UID = Guid.NewGuid
             ' The same call sent again (a retry whose reply was lost) is the call already kept.
             Dim again = Store.T("calls").Get(c.Call_UID.ToString)
-            If again IsNot Nothing Then Return again.Num.ToString
+            If again IsNot Nothing Then Return "True"
             If c.Call_ID = 0 OrElse Find(Guid.Empty, c.Call_ID) IsNot Nothing Then c.Call_ID = Store.T("calls").Next_Num(100001)
             If c.Loc_ID = 0 Then c.Loc_ID = r.LID
             Keep(c)
         End SyncLock
         SyncLog.Add(70, c.Call_ID, c.Call_UID, c.Loc_ID, r.PID)
         Log.Write("new call " & c.Call_ID & " " & c.Call_UID.ToString & " at location " & c.Loc_ID & ": " & c.Cus_Name & " / " & c.Task)
-        Return c.Call_ID.ToString
+        Return "True"
     End Function
 
     ''' <summary>
@@ -109,6 +113,108 @@ Public Module Call_Store
         Dim l = body.Split({key_mid}, StringSplitOptions.None).ToList()
         If l.Count > 0 AndAlso l(l.Count - 1) = "" Then l.RemoveAt(l.Count - 1)
         Return l
+    End Function
+
+    ' The sync header each board applies for a status of the status packet (WCF_Engine.Syncer:
+    ' 62 tech released, 67 accepted, 68 enroute, 69 on site, 71 status 25, 61 dispatching, 63
+    ' cancelled); any other status goes out as the changed call (1031), which each board fetches.
+    Private ReadOnly Status_Headers As New Dictionary(Of Integer, Integer) From {{0, 62}, {1, 67}, {2, 68}, {3, 69}, {25, 71}, {26, 61}, {5, 63}}
+
+    ''' <summary>
+    ''' 2101 (the board's status packet): s1 = "tech(}F0shown id" l}^w Loc_ID l}^w tech l}^w status
+    ''' l}^w stamp l}^w account l}^w by l}^w reason, l = {Call_ID, status}, g1 = Call_UID. Status 5
+    ''' marks the call cancelled; any other sets the status, its time and the tech (none for 0), as
+    ''' Calls.Mgr.Update__Status does on each board.
+    ''' </summary>
+    Public Function Change_Status(r As Req) As String
+        Dim tech = r.S_(0).Split({"l}^w"}, StringSplitOptions.None)(0)
+        Dim status = CInt(r.L_(1))
+        Dim c As Call__Detail
+        SyncLock Lock
+            Dim old = Find(r.G_(0), r.L_(0))
+            If old Is Nothing Then Return "False"
+            c = Read(old.Data)
+            If status = Call_Status.Canceled Then
+                c.Cancelled = True
+            Else
+                c.Status = CType(status, Call_Status)
+                Select Case c.Status
+                    Case Call_Status.Accepted : c.StatusGMTDate.JobAccepted = Date.UtcNow : c.StatusDate.JobAccepted = Now
+                    Case Call_Status.Enroute : c.StatusGMTDate.Enroute = Date.UtcNow : c.StatusDate.Enroute = Now
+                    Case Call_Status.On_Site : c.StatusGMTDate.Arrived = Date.UtcNow : c.StatusDate.Arrived = Now
+                End Select
+                If status = 0 Then
+                    c.Tech_Direct = ""
+                ElseIf tech <> "" Then
+                    c.Tech_Direct = tech.Split({"(}F0"}, StringSplitOptions.None)(0)
+                End If
+            End If
+            Keep(c)
+        End SyncLock
+        Dim h As Integer
+        If Not Status_Headers.TryGetValue(status, h) Then h = 1031
+        SyncLog.Add(h, c.Call_ID, c.Call_UID, c.Loc_ID, tech)
+        Return "True"
+    End Function
+
+    ''' <summary>1500 (a new ETA): l = {ETA, account, Call_ID, minutes added}, g1 = Call_UID; announced as 1090 with the ETA.</summary>
+    Public Function Change_ETA(r As Req) As String
+        Dim c As Call__Detail
+        SyncLock Lock
+            Dim old = Find(r.G_(0), r.L_(2))
+            If old Is Nothing Then Return "False"
+            c = Read(old.Data)
+            c.ETA_Updates = CInt(r.L_(0))
+            Keep(c)
+        End SyncLock
+        SyncLog.Add(1090, c.Call_ID, c.Call_UID, c.Loc_ID, c.ETA_Updates.ToString)
+        Return "True"
+    End Function
+
+    ''' <summary>
+    ''' 5001 / 5000 (a call closed: s1 = its Call_Close__Packet, s2 = Call_UID or "", l1 = Call_ID)
+    ''' and 5020 (a shopper closed: s1 = the packet, g1 = Call_UID): the call moves to closed_calls
+    ''' with the packet's status and the packet as its Close_Information, and leaves every board
+    ''' (1033 by UID, 1032 by Call_ID). Reply 1, or 3 for a call already closed (frm_CloseCall).
+    ''' </summary>
+    Public Function Close_Call(r As Req) As String
+        Dim uid As Guid = r.G_(0)
+        If r.Header <> 5020 Then Guid.TryParse(r.S_(1), uid)
+        Dim packet = r.S_(0)
+        Dim cp As New Call_Close__Packet
+        cp.DeCompile(String.Copy(packet))
+        Dim c As Call__Detail
+        SyncLock Lock
+            Dim old = Find(uid, If(r.Header = 5020, 0, r.L_(0)))
+            If old Is Nothing Then Return If(Find(uid, r.L_(0), "closed_calls") Is Nothing, "0", "3")
+            c = Read(old.Data)
+            c.Status = CType(cp.Close_Status, Call_Status)
+            c.StatusGMTDate.CompleteJob = Date.UtcNow : c.StatusDate.CompleteJob = Now
+            c.Close_Information = packet
+            Store.T("closed_calls").Put(old.Key, c.Call_ID, c.Loc_ID, c.Compile_5())
+            Store.T("calls").Remove(old.Key)
+        End SyncLock
+        If c.Call_UID = Guid.Empty Then SyncLog.Add(1032, c.Call_ID, , c.Loc_ID) Else SyncLog.Add(1033, c.Call_ID, c.Call_UID, c.Loc_ID)
+        Log.Write("call " & c.Call_ID & " closed, status " & cp.Close_Status & " by " & cp.Closed_By)
+        Return "1"
+    End Function
+
+    ''' <summary>
+    ''' 155 (Calls.Storage.Open_Call, the complaint and accounting screens: g1 = Call_UID): the call,
+    ''' active or closed, as Call__Detail.DeCompile__Full reads it: Compile_5's fields up to
+    ''' Account__Tracking_ID, the invoice number, Attached_Forms, then the close packet's reason,
+    ''' work time, pay period, tech mileage and closer. Empty when there is none.
+    ''' </summary>
+    Public Function Full_Call(r As Req) As String
+        Dim rec = If(Find(r.G_(0), 0), Find(r.G_(0), 0, "closed_calls"))
+        If rec Is Nothing Then Return ""
+        Dim f = Fields(rec.Data)
+        Dim cp As New Call_Close__Packet
+        Dim packet = Read(rec.Data).Close_Information
+        If Not String.IsNullOrEmpty(packet) Then cp.DeCompile(packet)
+        Dim full = f.Take(78).Concat({cp.Invoice_Number.ToString, f(79), cp.Close_Reason, cp.Work_Time.ToString,
+                                      Date_TS.get_SDT(cp.Custome_PayPeroid), cp.Tech_Mileage.ToString, cp.Closed_By})
+        Return String.Join(key_mid, full) & key_mid & key_znd
     End Function
 
     ''' <summary>260 (g1 = Call_UID), 251/252 (l1 = Call_ID): the call's record, "X" when there is none.</summary>

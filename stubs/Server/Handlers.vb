@@ -34,6 +34,10 @@ Public Module Handlers
         ' 102: the people's app status (Personnel.Mgr.Per_Status__Detail), paged by position.
         Add("Personnel", 102, Function(r) Paging.By_Offset(Store.T("per_status").All().OrderBy(Function(x) x.Key).ToList(), Offset_Of(r.S_(0))))
         ' 3400: the user's settings (strucMy_Settings.Compile), given back at the next sign-in.
+        ' 5111 a person saved; 110 (s1 = Per_ID) and 111 (l1 = Emp_ID) one person, as the Syncer fetches on 1020.
+        Add("Personnel", 5111, AddressOf Admin_Store.Save_Person)
+        Add("Personnel", 110, Function(r) Admin_Store.One("personnel", r.S_(0)))
+        Add("Personnel", 111, AddressOf Admin_Store.Person_By_Emp_ID)
         Add("Personnel", 3400, Function(r)
                                    Store.T("user_settings").Put(r.Session.Per_ID, r.Session.Emp_ID, r.Session.MA_ID, r.S_(0))
                                    Return "True"
@@ -82,6 +86,27 @@ Public Module Handlers
         ' 5600 (Messaging.Codes.Location_Gather): the locations this user works, "*"-separated Loc_IDs.
         Add("Location_Settings", 5600, AddressOf Location_Gather)
 
+        '--- Location_Settings: saves of the boot's records, and the fetches the Syncer makes on their sync entries
+        Add("Location_Settings", 5001, AddressOf Admin_Store.Save_Location)
+        Add("Location_Settings", 5020, Function(r) Admin_Store.One("locations", r.L_(0).ToString))
+        Add("Location_Settings", 5150, AddressOf Admin_Store.Save_Sub_Area)
+        Add("Location_Settings", 5160, AddressOf Admin_Store.Save_Sub_Area)
+        Add("Location_Settings", 5050, AddressOf Admin_Store.Save_Account)
+        Add("Location_Settings", 5061, AddressOf Admin_Store.Save_Account)
+        Add("Location_Settings", 5071, AddressOf Admin_Store.Delete_Account)
+        Add("Location_Settings", 5080, Function(r) Admin_Store.One("accounts", r.G_(0).ToString))
+        Add("Location_Settings", 200, AddressOf Admin_Store.New_Master_Account)
+        Add("Location_Settings", 210, AddressOf Admin_Store.Save_Master_Account)
+        Add("Location_Settings", WCF_Engine.Commands.MA_Action, AddressOf Admin_Store.Save_MA_Settings)
+        Add("Location_Settings", 320, Function(r) Admin_Store.One("master_accounts", r.L_(0).ToString))
+        Add("Location_Settings", 5310, AddressOf Admin_Store.MA_Settings)
+        ' Pricing profiles: 12000 one by its ID (l1), 12105 a save; 12500 (the board's "LS pricing
+        ' profile" buttons, l1 = which button) the master pricing profile.
+        Add("Location_Settings", 12000, Function(r) Admin_Store.One("pricing_profiles", r.L_(0).ToString))
+        Add("Active_Jobs", 12000, Function(r) Admin_Store.One("pricing_profiles", r.L_(0).ToString))
+        Add("Location_Settings", 12105, AddressOf Admin_Store.Save_Profile)
+        Add("Location_Settings", 12500, Function(r) Admin_Store.One("pricing_profiles", Admin_Store.Master_Profile_ID.ToString))
+
         '--- Active_Jobs -----------------------------------------------------------------------
         Add("Active_Jobs", 250, AddressOf Call_Store.Call_List)
         Add("Active_Jobs", 202, AddressOf Call_Store.New_Call)
@@ -90,6 +115,13 @@ Public Module Handlers
         Add("Active_Jobs", 260, Function(r) Call_Store.Get_Call(r.G_(0), 0))
         Add("Active_Jobs", 251, Function(r) Call_Store.Get_Call(Guid.Empty, r.L_(0)))
         Add("Active_Jobs", 252, Function(r) Call_Store.Get_Call(Guid.Empty, r.L_(0)))
+        Add("Active_Jobs", 155, AddressOf Call_Store.Full_Call)
+        ' The board's status packets (status, tech, cancel), ETA, and closes.
+        Add("Active_Jobs", 2101, AddressOf Call_Store.Change_Status)
+        Add("Active_Jobs", 1500, AddressOf Call_Store.Change_ETA)
+        Add("Active_Jobs", 5000, AddressOf Call_Store.Close_Call)
+        Add("Active_Jobs", 5001, AddressOf Call_Store.Close_Call)
+        Add("Active_Jobs", 5020, AddressOf Call_Store.Close_Call)
         ' 7600 device logon (s = {"1", "", Login_Fields JSON}, g1 = the device), 7700 logoff, 7500 heartbeat.
         Add("Active_Jobs", 7600, Function(r) Device(r, True))
         Add("Active_Jobs", 7700, Function(r) Device(r, False))

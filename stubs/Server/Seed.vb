@@ -24,6 +24,18 @@ Public Module Seed
                        Dim l = CType(o, Location.Location__Detail)
                        Store.T("locations").Put(l.Loc_ID.ToString, l.Loc_ID, l.MA_ID, l.Compile_v5())
                    End Sub)
+        Seed_Table(folder, "sub_areas",
+                   Function(v) New Sub_Areas.Area__Detail(),
+                   Sub(o, v)
+                       Dim a = CType(o, Sub_Areas.Area__Detail)
+                       Store.T("sub_areas").Put(a.UID.ToString, a.UID, a.Loc_ID, a.Compile())
+                   End Sub)
+        Seed_Table(folder, "pricing_profiles",
+                   Function(v) New LORRILIA.Pricing_Profile__Detail(),
+                   Sub(o, v)
+                       Dim p = CType(o, LORRILIA.Pricing_Profile__Detail)
+                       Store.T("pricing_profiles").Put(p.ID.ToString, p.ID, 0, p.Compile())
+                   End Sub)
         Seed_Table(folder, "personnel",
                    Function(v) New Personnel.Personnel__Detail(),
                    Sub(o, v)

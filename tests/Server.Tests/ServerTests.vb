@@ -17,21 +17,60 @@ Public Class Server_Fixture
     Implements IDisposable
 
     Public ReadOnly Data As String = Path.Combine(Path.GetTempPath(), "tpopserver-test-" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly Server As Process
+    Private Server As Process
     Private ReadOnly Output As New Text.StringBuilder
     Public Connected As Integer = -1
 
     Public Sub New()
+        Start_Server()
+
+        ' The program's version setup reads ver.dat beside it (Versioning.Setup_Version, a Friend
+        ' member); then the engine's own connect: Connect() and the version check against it.
+        Paths.Install = Path.GetDirectoryName(GetType(Server_Fixture).Assembly.Location) & Path.DirectorySeparatorChar
+        GetType(Versioning).GetMethod("Setup_Version", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Nothing, Nothing)
+        Dim done As New ManualResetEventSlim
+        Dim h As WCF_Engine.Requester__Thread.ConnectedEventHandler = Sub(update)
+                                                                          Connected = update
+                                                                          done.Set()
+                                                                      End Sub
+        Dim d As WCF_Engine.Requester__Thread.DisconnectedEventHandler = Sub()
+                                                                            Connected = 0
+                                                                            done.Set()
+                                                                        End Sub
+        AddHandler WCF_Engine.Req.Connected, h
+        AddHandler WCF_Engine.Req.Disconnected, d
+        WCF_Engine.Connect(1)
+        done.Wait(TimeSpan.FromSeconds(60))
+        RemoveHandler WCF_Engine.Req.Connected, h
+        RemoveHandler WCF_Engine.Req.Disconnected, d
+        If Connected <> 1 Then
+            ' What the engine logged away: the error of making its client from the configuration.
+            Try
+                Call New com.pulsar.full.clientIClient("BasicHttpBinding_clientI2").Connect()
+            Catch ex As Exception
+                Connect_Error = ex.GetType().Name & ": " & ex.Message & If(TypeOf ex Is ReflectionTypeLoadException,
+                    " " & String.Join("; ", CType(ex, ReflectionTypeLoadException).LoaderExceptions.Select(Function(x) x.Message).Distinct()), "")
+            End Try
+        End If
+    End Sub
+
+    ''' <summary>Starts TPopServer.exe on the data folder, once the port TPop's configuration names is free.</summary>
+    Private Sub Start_Server()
         Dim here = Path.GetDirectoryName(GetType(Server_Fixture).Assembly.Location)
         Dim exe = Path.Combine(here, "TPopServer.exe")
         Dim port = New Uri(Client_Address()).Port
-        Dim probe As New TcpListener(IPAddress.Loopback, port)
-        Try
-            probe.Start()
-            probe.Stop()
-        Catch ex As SocketException
-            Throw New InvalidOperationException("Port " & port & " is in use: stop the running TPopServer before the tests.")
-        End Try
+        ' A server just stopped (Restart) may hold the port a moment longer.
+        For attempt = 1 To 20
+            Dim probe As New TcpListener(IPAddress.Loopback, port)
+            Try
+                probe.Start()
+                probe.Stop()
+                Exit For
+            Catch ex As SocketException
+                If attempt = 20 Then Throw New InvalidOperationException("Port " & port & " is in use: stop the running TPopServer before the tests.")
+                Thread.Sleep(500)
+            End Try
+        Next
 
         Dim onMono = Type.GetType("Mono.Runtime") IsNot Nothing
         Dim psi As New ProcessStartInfo(If(onMono, "mono", exe), If(onMono, """" & exe & """ ", "") & "--data """ & Data & """") With {
@@ -58,35 +97,20 @@ Public Class Server_Fixture
             Dispose()
             Throw New InvalidOperationException("TPopServer did not start:" & vbLf & Log_Text())
         End If
+    End Sub
 
-        ' The program's version setup reads ver.dat beside it (Versioning.Setup_Version, a Friend
-        ' member); then the engine's own connect: Connect() and the version check against it.
-        Paths.Install = here & Path.DirectorySeparatorChar
-        GetType(Versioning).GetMethod("Setup_Version", BindingFlags.Static Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Nothing, Nothing)
-        Dim done As New ManualResetEventSlim
-        Dim h As WCF_Engine.Requester__Thread.ConnectedEventHandler = Sub(update)
-                                                                          Connected = update
-                                                                          done.Set()
-                                                                      End Sub
-        Dim d As WCF_Engine.Requester__Thread.DisconnectedEventHandler = Sub()
-                                                                            Connected = 0
-                                                                            done.Set()
-                                                                        End Sub
-        AddHandler WCF_Engine.Req.Connected, h
-        AddHandler WCF_Engine.Req.Disconnected, d
-        WCF_Engine.Connect(1)
-        done.Wait(TimeSpan.FromSeconds(60))
-        RemoveHandler WCF_Engine.Req.Connected, h
-        RemoveHandler WCF_Engine.Req.Disconnected, d
-        If Connected <> 1 Then
-            ' What the engine logged away: the error of making its client from the configuration.
-            Try
-                Call New com.pulsar.full.clientIClient("BasicHttpBinding_clientI2").Connect()
-            Catch ex As Exception
-                Connect_Error = ex.GetType().Name & ": " & ex.Message & If(TypeOf ex Is ReflectionTypeLoadException,
-                    " " & String.Join("; ", CType(ex, ReflectionTypeLoadException).LoaderExceptions.Select(Function(x) x.Message).Distinct()), "")
-            End Try
-        End If
+    ''' <summary>Stops the server and starts it again on the same data folder: what it kept must come back.</summary>
+    Public Sub Restart()
+        Stop_Server()
+        Start_Server()
+    End Sub
+
+    Private Sub Stop_Server()
+        Try
+            If Not Server.HasExited Then Server.Kill()
+            Server.WaitForExit(10000)
+        Catch
+        End Try
     End Sub
 
     ''' <summary>Why the engine could not connect, when it could not.</summary>
@@ -142,11 +166,7 @@ Public Class Server_Fixture
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Try
-            If Not Server.HasExited Then Server.Kill()
-            Server.WaitForExit(10000)
-        Catch
-        End Try
+        Stop_Server()
         Try
             Directory.Delete(Data, True)
         Catch
@@ -154,7 +174,7 @@ Public Class Server_Fixture
     End Sub
 End Class
 
-Public Class ServerTests
+Partial Public Class ServerTests
     Implements IClassFixture(Of Server_Fixture)
 
     Private ReadOnly F As Server_Fixture
@@ -203,9 +223,9 @@ Public Class ServerTests
         c.Loc_ID = 1
         c.Loc = "Springfield"
         Dim td As New cls_TripleDes(Server_Fixture.TPop_Setting("TripleDES_Key"))
+        ' The call screen closes on "True" (frm_CallScreen_New's reply to 202).
         Dim reply = WCF_Engine.Send_Data__Direct__PHASOUT(202, td.Encrypt_B64(c.Compile_4()), "", 0, 0, c.Loc_ID, 0, WCF_Engine.Sections.Active_Jobs)
-        Dim call_ID As Long
-        Assert.True(Long.TryParse(reply, call_ID) AndAlso call_ID > 0, "202 replied """ & reply & """" & vbLf & F.Log_Text())
+        Assert.True(reply = "True", "202 replied """ & reply & """" & vbLf & F.Log_Text())
 
         ' Read back as the Syncer does (260 by Call_UID), into the board's Call__Detail.
         Dim rec = WCF_Engine.Send_Data__Direct(260, 0, WCF_Engine.Sections.Active_Jobs, Nothing, Nothing, {c.Call_UID})
@@ -213,7 +233,8 @@ Public Class ServerTests
         Dim back As New Calls.Call__Detail
         back.DeCompile_5(String.Copy(rec))
         Assert.Equal(c.Call_UID, back.Call_UID)
-        Assert.Equal(call_ID, back.Call_ID)
+        Dim call_ID = back.Call_ID
+        Assert.True(call_ID > 0)
         Assert.Equal("Test Caller", back.Cus_Name)
         Assert.Equal("Lockout", back.Task)
         Assert.Equal(1L, back.Loc_ID)

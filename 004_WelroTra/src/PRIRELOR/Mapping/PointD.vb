@@ -135,9 +135,7 @@ Public Class Zone_Map__Detail
     ' Center_ZL, Center_Point in Master File Map
 
     '
-    ' A MapLayer, held As Object so that the zone maps (Map_Manager, at the board's load) load where
-    ' WPF can't (Mono).
-    Private title_Layer As Object
+    Private title_Layer As MapLayer
 
     Public Last_Changed As DateTime
 

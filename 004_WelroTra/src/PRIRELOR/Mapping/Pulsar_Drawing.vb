@@ -20,9 +20,7 @@ Public Class Pulsar_Drawing
     ''' from it on first use.
     ''' </summary>
     Public Shared Image_Folder As String
-    ' BitmapImage()s, held As Object so that this class (whose Image_Folder Paths.Setup sets at the
-    ' start) loads where WPF can't (Mono).
-    Public Shared Dots() As Object = Nothing
+    Public Shared Dots() As BitmapImage = Nothing
 
     Friend Shared Event Zone_Title_Enter(ByVal title As String)
 
