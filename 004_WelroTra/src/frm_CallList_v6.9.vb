@@ -170,6 +170,13 @@ Partial Public Class frm_CallList_v6
                                End Sub)
             Case 1020
                 If pTechs.Visible Then Me.BeginInvoke(Sub() Refresh_Tech_Duty())
+            Case Sync.Header_Types.Digital__New_Job, Sync.Header_Types.Digital__New_MA_Job
+                ' A new digital offer (s1 vendor id, s2 the offer's details, l1 its location) pops a toaster while toasters are on.
+                If Not Digital.RSO.Popup_Enabled OrElse IsNothing(e.g) Then Exit Sub
+                Dim acc = Digital.RSO.get_Digital_Account(e.s1, e.l1)
+                If IsNothing(acc) Then acc = Digital.RSO.get_Digital_Account(e.s1)
+                If IsNothing(acc) Then Exit Sub
+                Me.BeginInvoke(Sub() Digital.Toaster.Show_Digital(e.s1, e.g(0), e.l1, e.s2, acc))
         End Select
     End Sub
 
@@ -298,7 +305,8 @@ Partial Public Class frm_CallList_v6
         f.Visible = True
     End Sub
     Private Sub buttBilling_Click(sender As Object, e As EventArgs) Handles buttBilling.Click
-        FormArray_Load(Forms.Billing)
+        Dim f As New frm_Mass_Billing_3
+        f.Visible = True
     End Sub
     Private Sub buttAccountsPayable_Click(sender As Object, e As EventArgs) Handles buttAccountsPayable.Click
         Dim f As New frm_Accounting_Payables

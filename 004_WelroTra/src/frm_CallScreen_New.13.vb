@@ -742,6 +742,48 @@ Partial Public Class frm_CallScreen_New
         ' Passes the trimmed ETA text to the overload that takes a string.
         Return get_Screen_Fix_ETA(txtETA.Text.Trim)
     End Function
+    ''' <summary>
+    ''' Reduces free ETA text to "N" or "N to M". "30 min" gives "30", "30 to 45 min" gives "30 to
+    ''' 45" and "About 20" gives "20". Empty input gives "No ETA". Any exception is shown and gives
+    ''' "".
+    ''' </summary>
+    Friend Function get_Screen_Fix_ETA(ByVal ETA As String) As String
+        If ETA = "" Then Return "No ETA"
+        Dim sETA As String = ETA.Trim
+        Dim sETA2 As String = ""
+        Try
+            If Char.IsDigit(sETA.Chars(0)) And sETA.IndexOf(" ") > -1 Then
+                sETA = Val((sETA & " ").Substring(0, sETA.IndexOf(" ")).Trim)
+            Else
+                While Char.IsDigit(sETA.Chars(0)) = False And sETA <> ""
+                    sETA = sETA.Remove(0, 1)
+                    If sETA = "" Then Return ""
+                End While
+                sETA = Val(sETA)
+            End If
+
+            ' The second number is searched for after the first word that follows the first
+            ' number, so units such as "min" end the search with the first number alone.
+            sETA2 = ETA.Substring(ETA.IndexOf(sETA))
+            While Char.IsLetter(sETA2.Chars(0)) = False And sETA2 <> ""
+                sETA2 = sETA2.Remove(0, 1)
+                If sETA2 = "" Then Return sETA
+            End While
+            While Char.IsDigit(sETA2.Chars(0)) = False And sETA2 <> ""
+                sETA2 = sETA2.Remove(0, 1)
+                If sETA2 = "" Then Return sETA
+            End While
+            sETA2 = Val(sETA2)
+        Catch ex As Exception
+
+            MessageBox.Show("Fix ETA: " & ex.Message)
+            Return ""
+        End Try
+        ' A second value of 0 is treated as absent.
+        If Val(sETA2) = 0 Then Return sETA
+        Return sETA & " to " & sETA2
+
+    End Function
 
 #End Region
 

@@ -485,11 +485,13 @@ Namespace Janus.Windows.GridEX
                 _columnsDirty = False : _rowsDirty = False
                 BuildView()
                 FillGrid()
-                ' The current row stays current; on a fresh fill the first row becomes current.
+                ' The current row stays current; on a fresh fill the first row becomes current but not
+                ' selected (the Janus grid selects no row the program adds, so a click on it selects it).
                 Dim fc = FirstVisibleColumn()
                 If fc IsNot Nothing AndAlso _shown.Count > 0 Then
                     Dim idx = If(current IsNot Nothing AndAlso current.ShownIndex >= 0, current.ShownIndex, 0)
                     Dgv.CurrentCell = Dgv.Rows(idx).Cells(fc.Index)
+                    If current Is Nothing OrElse current.ShownIndex < 0 Then Dgv.ClearSelection()
                     For Each r In selected
                         If r.ShownIndex >= 0 Then Dgv.Rows(r.ShownIndex).Selected = True
                     Next
@@ -498,10 +500,10 @@ Namespace Janus.Windows.GridEX
             Finally
                 _quiet -= 1
             End Try
+            ' Rows added, removed or refilled by the program raise no SelectionChanged (as the Janus grid).
             For Each r In _shown.ToArray()
                 RaiseFormatting(r)
             Next
-            If GetRowQuiet() IsNot current Then RaiseEvent SelectionChanged(Me, EventArgs.Empty)
         End Sub
 
         Private Sub MakeColumns()

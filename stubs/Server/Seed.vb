@@ -22,6 +22,7 @@ Public Module Seed
                    Function(v) New Location.Location__Detail(),
                    Sub(o, v)
                        Dim l = CType(o, Location.Location__Detail)
+                       l.Services_Block &= Services_Of(folder, l.Loc_ID)
                        Store.T("locations").Put(l.Loc_ID.ToString, l.Loc_ID, l.MA_ID, l.Compile_v5())
                    End Sub)
         Seed_Table(folder, "sub_areas",
@@ -68,6 +69,30 @@ Public Module Seed
         Next
         Log.Write("seeded " & table & ": " & n & " from " & file)
     End Sub
+
+    ''' <summary>
+    ''' The services a seeded location offers (location_services.txt: Loc_ID and the
+    ''' Service_Header__Detail fields), each open all day on every day, as its Services_Block: what
+    ''' the call screen lists for a call's task.
+    ''' </summary>
+    Private Function Services_Of(folder As String, loc_ID As Long) As String
+        Dim file = Path.Combine(folder, "location_services.txt")
+        If Not IO.File.Exists(file) Then Return ""
+        Dim block As String = ""
+        For Each v In Read(file).Where(Function(x) x.ContainsKey("Loc_ID") AndAlso CLng(x("Loc_ID")) = loc_ID)
+            Dim h As New Location.Service_Header__Detail
+            For Each kv In v.Where(Function(x) x.Key <> "Loc_ID")
+                Set_Member(h, kv.Key, kv.Value)
+            Next
+            Dim hours As New WelroTra.mod_Location.TC_Service__Detail With {.Title = h.Title}
+            For d = 0 To 6
+                hours.Days(d) = True
+            Next
+            h.Detail_List.Add(hours)
+            block &= h.Compile()
+        Next
+        Return block
+    End Function
 
     ''' <summary>The records of a seed file: "Name = Value" lines, "#" comments, a blank line between records.</summary>
     Public Function Read(file As String) As List(Of Dictionary(Of String, String))

@@ -41,6 +41,31 @@ Namespace System.Windows.Media
                 Return Color.FromArgb(255, 0, 0, 0)
             End Get
         End Property
+        Public Shared ReadOnly Property Blue As Color
+            Get
+                Return Color.FromArgb(255, 0, 0, 255)
+            End Get
+        End Property
+        Public Shared ReadOnly Property Cyan As Color
+            Get
+                Return Color.FromArgb(255, 0, 255, 255)
+            End Get
+        End Property
+        Public Shared ReadOnly Property Green As Color
+            Get
+                Return Color.FromArgb(255, 0, 128, 0)
+            End Get
+        End Property
+        Public Shared ReadOnly Property Red As Color
+            Get
+                Return Color.FromArgb(255, 255, 0, 0)
+            End Get
+        End Property
+        Public Shared ReadOnly Property Yellow As Color
+            Get
+                Return Color.FromArgb(255, 255, 255, 0)
+            End Get
+        End Property
     End Class
 
     Public MustInherit Class Brush
