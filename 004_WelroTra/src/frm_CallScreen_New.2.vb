@@ -574,6 +574,7 @@ Partial Public Class frm_CallScreen_New
                     ' The new call was sent and the screen disabled; the server's answer closes
                     ' it, or hands it back for another try.
                     If r.Result_to_Boolean Then
+                        Me.Enabled = True ' Mono closes no disabled form
                         Me.Close()
                     Else
                         Let_This_Close = False

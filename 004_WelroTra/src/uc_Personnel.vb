@@ -171,6 +171,8 @@ Partial Public Class uc_Personnel
         tpSkillSets.Controls.Add(uc_SkillSets)
         uc_Access = New uc_Access_Assignment With {.Dock = DockStyle.Fill}
         tpAccessV2.Controls.Add(uc_Access)
+        Log_Lookup = New uc_Logs(uc_Logs.LModes.Personnel) With {.Dock = DockStyle.Fill}
+        tpChanges.Controls.Add(Log_Lookup)
 
         AddHandler IDSS.WCF_Engine.Req.Response, AddressOf Connection__Response
         AddHandler IDSS.WCF_Engine.Syncer.New_Data, AddressOf Connection__New_Data
@@ -294,6 +296,9 @@ Partial Public Class uc_Personnel
     ''' </summary>
     Private Sub Update_Addnew()
         Dim CanAdd As Boolean = I_Admin OrElse Check_My_Access(Access_Levels.Personnel)
+        ' Both buttons sit in one place; the mode shows one of them.
+        buttAddNew.Visible = rbAddNew.Checked
+        buttUpdate.Visible = Not rbAddNew.Checked AndAlso Not IsNothing(Selected_Per)
         If rbAddNew.Checked Then
             buttAddNew.Enabled = CanAdd AndAlso txtName.Text.Trim <> "" AndAlso cmbTitle.Text <> ""
             buttUpdate.Enabled = False
@@ -392,6 +397,7 @@ Partial Public Class uc_Personnel
             Refresh_Assigned_Locations()
 
             App_Settings__Show(.Mobile_Settings)
+            Log_Lookup.Setup(.UID, .Display_Name)
         End With
         Hold_While_Load = False
         buttUpdate.Enabled = False
@@ -726,6 +732,11 @@ Partial Public Class uc_Personnel
     End Sub
     Private Sub buttCDUEDU_Click(sender As Object, e As EventArgs) Handles buttCDUEDU.Click, buttPickEDU.Click
         MessageBox.Show("EDU pay is paid when the tech educates the customer instead of doing the job (lockout or pick).  Enter an amount, or a percent such as 40%.", "EDU Pay")
+    End Sub
+    Private Sub buttLogRequest_Click(sender As Object, e As EventArgs) Handles buttLogRequest.Click
+        ' The person's logged changes.
+        If IsNothing(Selected_Per) Then Exit Sub
+        tbPersonnel.SelectedTab = tpChanges
     End Sub
     Private Sub buttSchedule_Click(sender As Object, e As EventArgs) Handles buttSchedule.Click
         Dim f As New frm_Personnel_Schedule

@@ -1855,16 +1855,16 @@ Public Class WCF_Engine
 
             sReturn &= "Logged In," & Logged_In & vbNewLine
             sReturn &= "Connected," & Is_Connected & vbNewLine
-            sReturn &= "Per ID Provided," & Not String.IsNullOrEmpty(Per_ID) & vbNewLine
-            sReturn &= "Emp ID Provided," & Not String.IsNullOrEmpty(Emp_ID) & vbNewLine
-            sReturn &= "Access Settings," & Not String.IsNullOrEmpty(locsettingsCode) & vbNewLine
-            sReturn &= "Access Jobs," & Not String.IsNullOrEmpty(activejobsCode) & vbNewLine
-            sReturn &= "Access Accounting," & Not String.IsNullOrEmpty(accountingCode) & vbNewLine
-            sReturn &= "Access Personnel," & Not String.IsNullOrEmpty(personnelCode) & vbNewLine
-            sReturn &= "Access Reporting," & Not String.IsNullOrEmpty(reportingCode) & vbNewLine
-            sReturn &= "Access Advanced," & Not String.IsNullOrEmpty(advanceCode) & vbNewLine
-            sReturn &= "Access RServer," & Not String.IsNullOrEmpty(rserverCode) & vbNewLine
-            sReturn &= "Sync Access," & Not String.IsNullOrEmpty(syCode) & vbNewLine
+            sReturn &= "Per ID Provided," & (Not String.IsNullOrEmpty(Per_ID)) & vbNewLine
+            sReturn &= "Emp ID Provided," & (Not String.IsNullOrEmpty(Emp_ID)) & vbNewLine
+            sReturn &= "Access Settings," & (Not String.IsNullOrEmpty(locsettingsCode)) & vbNewLine
+            sReturn &= "Access Jobs," & (Not String.IsNullOrEmpty(activejobsCode)) & vbNewLine
+            sReturn &= "Access Accounting," & (Not String.IsNullOrEmpty(accountingCode)) & vbNewLine
+            sReturn &= "Access Personnel," & (Not String.IsNullOrEmpty(personnelCode)) & vbNewLine
+            sReturn &= "Access Reporting," & (Not String.IsNullOrEmpty(reportingCode)) & vbNewLine
+            sReturn &= "Access Advanced," & (Not String.IsNullOrEmpty(advanceCode)) & vbNewLine
+            sReturn &= "Access RServer," & (Not String.IsNullOrEmpty(rserverCode)) & vbNewLine
+            sReturn &= "Sync Access," & (Not String.IsNullOrEmpty(syCode)) & vbNewLine
             sReturn &= "Shutdown Command Active," & Kill_It & vbNewLine
             sReturn &= "DID," & Device_ID.ToString & vbNewLine
 

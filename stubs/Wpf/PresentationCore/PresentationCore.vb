@@ -4,21 +4,86 @@
 
 Namespace System.Windows
 
+    Public Interface IInputElement
+    End Interface
+
     Public Class UIElement
+        Implements IInputElement
+
         Public Property Opacity As Double = 1
 
         Public Event MouseEnter As Input.MouseEventHandler
+        Public Event MouseLeave As Input.MouseEventHandler
+        Public Event MouseMove As Input.MouseEventHandler
+        Public Event MouseDown As Input.MouseButtonEventHandler
+        Public Event MouseUp As Input.MouseButtonEventHandler
+    End Class
+
+    Public Enum TextAlignment
+        Left
+        Right
+        Center
+        Justify
+    End Enum
+
+    Public Structure FontWeight
+        Private ReadOnly _weight As Integer
+
+        Friend Sub New(weight As Integer)
+            _weight = weight
+        End Sub
+
+        Public Function ToOpenTypeWeight() As Integer
+            Return _weight
+        End Function
+    End Structure
+
+    Public NotInheritable Class FontWeights
+        Public Shared ReadOnly Property Bold As FontWeight
+            Get
+                Return New FontWeight(700)
+            End Get
+        End Property
     End Class
 
 End Namespace
 
 Namespace System.Windows.Input
 
+    Public Enum MouseButton
+        Left
+        Middle
+        Right
+        XButton1
+        XButton2
+    End Enum
+
+    Public Enum MouseButtonState
+        Released
+        Pressed
+    End Enum
+
     Public Class MouseEventArgs
         Inherits EventArgs
+
+        ' Where the pointer was, relative to the element that raised the event.
+        Protected Position As Global.System.Windows.Point
+
+        Public Property RightButton As MouseButtonState
+
+        Public Function GetPosition(relativeTo As IInputElement) As Global.System.Windows.Point
+            Return Position
+        End Function
+    End Class
+
+    Public Class MouseButtonEventArgs
+        Inherits MouseEventArgs
+
+        Public Property ChangedButton As MouseButton
     End Class
 
     Public Delegate Sub MouseEventHandler(sender As Object, e As MouseEventArgs)
+    Public Delegate Sub MouseButtonEventHandler(sender As Object, e As MouseButtonEventArgs)
 
 End Namespace
 
@@ -46,6 +111,21 @@ Namespace System.Windows.Media
                 Return Color.FromArgb(255, 0, 0, 255)
             End Get
         End Property
+        Public Shared ReadOnly Property DarkGray As Color
+            Get
+                Return Color.FromArgb(255, 169, 169, 169)
+            End Get
+        End Property
+        Public Shared ReadOnly Property LightGray As Color
+            Get
+                Return Color.FromArgb(255, 211, 211, 211)
+            End Get
+        End Property
+        Public Shared ReadOnly Property White As Color
+            Get
+                Return Color.FromArgb(255, 255, 255, 255)
+            End Get
+        End Property
         Public Shared ReadOnly Property Cyan As Color
             Get
                 Return Color.FromArgb(255, 0, 255, 255)
@@ -69,7 +149,31 @@ Namespace System.Windows.Media
     End Class
 
     Public MustInherit Class Brush
+        Public Property Opacity As Double = 1
     End Class
+
+    ' The gradient from the centre colour out to the edge colour.
+    Public NotInheritable Class RadialGradientBrush
+        Inherits Brush
+
+        Public Sub New(startColor As Color, endColor As Color)
+            Me.StartColor = startColor
+            Me.EndColor = endColor
+        End Sub
+
+        Public ReadOnly Property StartColor As Color
+        Public ReadOnly Property EndColor As Color
+    End Class
+
+    Public MustInherit Class ImageSource
+    End Class
+
+    Public Enum Stretch
+        None
+        Fill
+        Uniform
+        UniformToFill
+    End Enum
 
     Public NotInheritable Class SolidColorBrush
         Inherits Brush
@@ -85,8 +189,17 @@ End Namespace
 
 Namespace System.Windows.Media.Imaging
 
-    ' The type of Pulsar_Drawing's cached map dots.
+    ' The type of Pulsar_Drawing's cached map dots: the picture's address, set between BeginInit and EndInit.
     Public NotInheritable Class BitmapImage
+        Inherits ImageSource
+
+        Public Property UriSource As Uri
+
+        Public Sub BeginInit()
+        End Sub
+
+        Public Sub EndInit()
+        End Sub
     End Class
 
 End Namespace

@@ -11,7 +11,31 @@ Namespace System.Windows
 
         Public Property Tag As Object
         Public Property ToolTip As Object
+        Public Property Width As Double = Double.NaN
+        Public Property Height As Double = Double.NaN
+        Public Property Margin As Thickness
     End Class
+
+    Public Structure Thickness
+        Public Sub New(uniformLength As Double)
+            Left = uniformLength
+            Top = uniformLength
+            Right = uniformLength
+            Bottom = uniformLength
+        End Sub
+
+        Public Property Left As Double
+        Public Property Top As Double
+        Public Property Right As Double
+        Public Property Bottom As Double
+    End Structure
+
+    Public Enum HorizontalAlignment
+        Left
+        Center
+        Right
+        Stretch
+    End Enum
 
 End Namespace
 
@@ -32,6 +56,26 @@ Namespace System.Windows.Controls
         Public Sub Clear()
             _items.Clear()
         End Sub
+
+        Public Sub Remove(element As UIElement)
+            _items.Remove(element)
+        End Sub
+
+        Public ReadOnly Property Count As Integer
+            Get
+                Return _items.Count
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(index As Integer) As UIElement
+            Get
+                Return _items(index)
+            End Get
+        End Property
+
+        Public Function GetEnumerator() As Collections.IEnumerator
+            Return _items.GetEnumerator()
+        End Function
     End Class
 
     Public MustInherit Class Panel
@@ -55,6 +99,12 @@ Namespace System.Windows.Controls
 
         Public Property Foreground As Brush
         Public Property FontSize As Double = 12
+        Public Property Background As Brush
+        Public Property BorderBrush As Brush
+        Public Property BorderThickness As Thickness
+        Public Property Padding As Thickness
+        Public Property FontWeight As FontWeight
+        Public Property HorizontalContentAlignment As HorizontalAlignment
     End Class
 
     Public Class ContentControl
@@ -76,6 +126,16 @@ Namespace System.Windows.Controls
 
         Public Property Text As String = ""
         Public Property FontSize As Double = 12
+        Public Property Foreground As Brush
+        Public Property Background As Brush
+        Public Property TextAlignment As TextAlignment
+    End Class
+
+    Public Class Image
+        Inherits FrameworkElement
+
+        Public Property Source As Media.ImageSource
+        Public Property Stretch As Media.Stretch = Media.Stretch.Uniform
     End Class
 
 End Namespace

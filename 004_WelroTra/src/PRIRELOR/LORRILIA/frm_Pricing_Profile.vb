@@ -35,10 +35,11 @@ Partial Public Class frm_Pricing_Profile
     Friend WithEvents UpgradeToV2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
     ''' <summary>
-    ''' Class-level Dim fields are Private and start as Nothing. Code reading Colors, Selected_Row
-    ''' or Selected_PP must allow for Nothing until they are first assigned.
+    ''' Class-level Dim fields are Private and start as Nothing. Code reading Selected_Row or
+    ''' Selected_PP must allow for Nothing until they are first assigned. Colors holds the eleven
+    ''' shades (0 to 10) that Load fills.
     ''' </summary>
-    Dim Colors() As Color
+    Dim Colors(10) As Color
     Dim Selected_Row As Janus.Windows.GridEX.GridEXRow
 
     ''' <summary>
