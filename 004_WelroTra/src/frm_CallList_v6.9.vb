@@ -315,6 +315,10 @@ Partial Public Class frm_CallList_v6
     Private Sub buttAccountManager_Click(sender As Object, e As EventArgs) Handles buttAccountManager.Click
         FormArray_Load(Forms.Accounting_Manager)
     End Sub
+    ''' <summary>Accounting/Payroll v7, for the same users as the Reporting menu's item.</summary>
+    Private Sub buttAcc_Payroll_v7_Click(sender As Object, e As EventArgs) Handles buttAcc_Payroll_v7.Click
+        If Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Accounting) Or My_Settings.MeMe.JobTitle = 100 Then Core.Accounting7__Open(False)
+    End Sub
     Private Sub buttYellowPages_Click(sender As Object, e As EventArgs) Handles buttYellowPages.Click
         Dim f As New frm_Browser("http://www.yellowpages.com/")
         f.Visible = True
