@@ -910,6 +910,23 @@ Namespace Janus.Windows.GridEX
             If e.Button = MouseButtons.Right AndAlso e.RowIndex >= 0 AndAlso Not Dgv.Rows(e.RowIndex).Selected Then MoveToRowIndex(e.RowIndex)
         End Sub
 
+        ' Mono's DataGridView begins editing at a press on the current cell, and its editor would then take
+        ' a double-click's second click, so the grid's DoubleClick / MouseDoubleClick / RowDoubleClick never
+        ' came. Editing a press begins waits until no second click has come; typing or F2 begins it at once.
+        Private WithEvents EditDelay As New System.Windows.Forms.Timer With {.Interval = SystemInformation.DoubleClickTime}
+        Private _pressClicks As Integer
+
+        Private Sub Dgv_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles Dgv.CellBeginEdit
+            If Control.MouseButtons = MouseButtons.None OrElse TypeOf Dgv.CurrentCell Is DataGridViewCheckBoxCell Then Return
+            e.Cancel = True
+            If _pressClicks = 1 Then EditDelay.Start()
+        End Sub
+
+        Private Sub EditDelay_Tick(sender As Object, e As EventArgs) Handles EditDelay.Tick
+            EditDelay.Stop()
+            If Not IsDisposed Then Dgv.BeginEdit(True)
+        End Sub
+
         ' Check boxes take their new value at the click, not when the cell is left.
         Private Sub Dgv_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles Dgv.CurrentCellDirtyStateChanged
             If Dgv.IsCurrentCellDirty AndAlso TypeOf Dgv.CurrentCell Is DataGridViewCheckBoxCell Then Dgv.CommitEdit(DataGridViewDataErrorContexts.Commit)
@@ -1031,6 +1048,8 @@ Namespace Janus.Windows.GridEX
 
         ' The DataGridView fills the control, so its mouse and key events are the grid's.
         Private Sub Dgv_MouseDown(sender As Object, e As MouseEventArgs) Handles Dgv.MouseDown
+            EditDelay.Stop()
+            _pressClicks = If(e.Button = MouseButtons.Left, e.Clicks, 0)
             OnMouseDown(e)
         End Sub
         Private Sub Dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles Dgv.MouseUp

@@ -54,6 +54,19 @@ Namespace My
             End Get
         End Property
         
+        'Mono's LocalFileSettingsProvider writes every value it is handed, and one this run never read or left
+        'at its default goes in empty (a String then loses its default, RoadClubs its Nothing, on the next start).
+        'As on .NET, only the values changed in this run are handed over; the others keep what user.config holds.
+        Public Overrides Sub Save()
+            Dim kept = PropertyValues.Cast(Of Global.System.Configuration.SettingsPropertyValue)().Where(Function(v) Not v.IsDirty).ToList()
+            For Each v In kept : PropertyValues.Remove(v.Name) : Next
+            Try
+                MyBase.Save()
+            Finally
+                For Each v In kept : PropertyValues.Add(v) : Next
+            End Try
+        End Sub
+        
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("")>  _
