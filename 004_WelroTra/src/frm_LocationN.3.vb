@@ -15,9 +15,6 @@ Partial Public Class frm_LocationN
         ' The record starts as a copy of the selected location, so any section this user has no
         ' access to keeps its stored values instead of defaults.
         l.Decompile_v5(Selected_Location.Compile_v5)
-        ' Set_Loc needs the flag string to reach every Loc_Settings position (up to 122); a shorter
-        ' one is filled out with "0" (off).
-        l.Settings = If(l.Settings, "").PadRight(123, "0"c)
         l.Override = Overrides__Get()
 
         ' Only job title 100 can change map edit access. For others the stored setting stays.

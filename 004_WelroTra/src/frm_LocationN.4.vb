@@ -9,7 +9,7 @@ Partial Public Class frm_LocationN
 
 #Region "Sub Areas"
 
-    Dim subarea__Tax_Rates As List(Of Tax_Entry)
+    Dim subarea__Tax_Rates As New List(Of Tax_Entry)
 
     Dim Selected_Area As IDSS.Sub_Areas.Area__Detail
 

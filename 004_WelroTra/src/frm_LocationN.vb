@@ -149,7 +149,6 @@ Partial Public Class frm_LocationN
                 r.EndEdit()
             Next
         End If
-        subarea__Tax_Rates = New List(Of Tax_Entry)
         Sub_Area__Load()
 
         cmbTimeZone.Items.Clear()

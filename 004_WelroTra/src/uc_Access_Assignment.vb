@@ -58,9 +58,8 @@ Public Class uc_Access_Assignment
         gxTarget.RootTable.Columns.Add("Access")
         gxTarget.RootTable.Columns.Add("bg").Visible = False
         gxTarget.RootTable.Columns.Add("isMA").Visible = False
-        ' Refresh_Access_Profiles reads Selected_MA, so New_User_Selected must have run before the
-        ' control loads.
-        Refresh_Access_Profiles()
+        ' Refresh_Access_Profiles reads Selected_MA, so New_User_Selected runs it once that is set:
+        ' the control loads when its tab is first shown, which may be before anyone is chosen.
 
         ' This is set only after the columns exist, so Refresh_Screen never fills a grid that has
         ' no columns.
@@ -353,6 +352,7 @@ NextOne:
     Friend Sub New_User_Selected(selectedMA As PRIRELOR.Master_Account.Master_Account__Detail, selectedPer As PRIRELOR.Personnel.Personnel__Detail)
         Selected_User = selectedPer
         Selected_MA = selectedMA
+        Refresh_Access_Profiles()
         isUserSetup = True
         ' The data flags are reset and the cache cleared before refreshing. This way the previous
         ' user's profiles are never drawn for the new user, and a fresh 7280 request goes out.
