@@ -809,6 +809,10 @@ Partial Public Class frm_Pricing_Profile_v3
         ' The new vehicle is added to the group before its row, so Selected_VGroup points at the
         ' object that is stored.
         Selected_SVP.Groups.Add(new__group)
+        ' Its v3 entry goes in at the same index, as the model and year edits read it there.
+        Dim y As New Ecomm.Pricing__Match_YMM_v3.YMMType
+        y.Decompile(new__group.Compile)
+        Selected_Price_Group.Match_YMM_List.Add(y)
         Selected_VGroup = new__group
         Selected_VRow = Me.gxVehicles.AddItem()
         With Selected_VRow
