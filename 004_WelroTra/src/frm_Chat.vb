@@ -162,7 +162,7 @@ Public Class frm_Chat
             m.Room_ID = Room_ID
             Scan_For_WWW(m.Msg_Body)
             Send_Data__Phaseout(20021, Loc_ID, WCF_Engine.Sections.Active_Jobs, My_ID,
-                                   {m.Compile, My_Settings.MeMe.ID, Target_User.Per_Detail.ID},
+                                   {m.Compile, My_Settings.MeMe.ID, If(IsNothing(Target_User), "", Target_User.Per_Detail.ID)},
                                    {Call_ID_Old},
                                    {Call_UID})
             txtMessage.Text = ""

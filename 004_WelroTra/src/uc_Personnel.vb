@@ -298,6 +298,7 @@ Partial Public Class uc_Personnel
         Dim CanAdd As Boolean = I_Admin OrElse Check_My_Access(Access_Levels.Personnel)
         ' Both buttons sit in one place; the mode shows one of them.
         buttAddNew.Visible = rbAddNew.Checked
+        txtID.ReadOnly = Not rbAddNew.Checked   ' the System ID is typed for a new person only
         buttUpdate.Visible = Not rbAddNew.Checked AndAlso Not IsNothing(Selected_Per)
         If rbAddNew.Checked Then
             buttAddNew.Enabled = CanAdd AndAlso txtName.Text.Trim <> "" AndAlso cmbTitle.Text <> ""
@@ -489,7 +490,7 @@ Partial Public Class uc_Personnel
                 .Pick_TC1 = v(35) : .Pick_TC2 = v(36) : .Pick_TC3 = v(37) : .Pick_TC4 = v(38) : .Pick_TC5 = v(39)
                 .Labor_TC1 = v(40) : .Labor_TC2 = v(41) : .Labor_TC3 = v(42) : .Labor_TC4 = v(43) : .Labor_TC5 = v(44)
                 .GOA = v(45) : .OOA = v(46) : .HolHaz = v(47) : .Pick = v(48) : .Dead = v(49) : .LS = v(50) : .Labor = v(51) : .Parts = v(52)
-                .CDU_EDU = v(53) : .Pick_EDU = v(54) : .Taxable_Income = v(55)
+                .CDU_EDU = v(53) : .Pick_EDU = v(54) : .Taxable_Income = CByte(Val(v(55)))   ' a blank box is 0
             End With
 
             Dim sSettings As String = ""

@@ -30,6 +30,9 @@ Public Module Admin_Store
             Dim old = t.Get(p.ID)
             If old IsNot Nothing AndAlso r.S_(1).ToUpperInvariant = "TRUE" Then Return "False"
             If p.Emp_ID = 0 Then p.Emp_ID = If(old Is Nothing, t.Next_Num(1001), old.Num)
+            ' The user name is the one 7320 set (the screen sends back the one it last showed).
+            Dim a = Sessions.Auth_Of(p.ID)
+            If a IsNot Nothing Then p.Login_Name = a.Login_Name
             t.Put(p.ID, p.Emp_ID, p.MA_ID, p.Compile_v5())
         End SyncLock
         Dim gone = p.Status = Sync.Sync_Status.Deleted OrElse p.Status = Sync.Sync_Status.Archived
@@ -169,6 +172,18 @@ Public Module Admin_Store
     Public Const Master_Profile_ID As Long = 2
 
     ''' <summary>
+    ''' MM.Mgr's makes and models from the makes and models tables, read by the client's own readers of
+    ''' its 6020/6030 replies: Save_Profile's Pricing_Profile__Detail looks its vehicles' names up there.
+    ''' </summary>
+    Public Sub Load_Makes_Models()
+        Dim f = BindingFlags.NonPublic Or BindingFlags.Static
+        MM.Mgr.LSMakes = New List(Of MM.Make__Detail)
+        MM.Mgr.LSModels = New List(Of MM.Model__Detail)
+        GetType(MM.Mgr).GetMethod("Sync__Process__Makes", f).Invoke(Nothing, {Paging.Concat(Store.T("makes").All().OrderBy(Function(x) x.Num)), MM.Mgr.LSMakes})
+        GetType(MM.Mgr).GetMethod("Sync__Process__Models", f).Invoke(Nothing, {Paging.Concat(Store.T("models").All().OrderBy(Function(x) x.Num)), MM.Mgr.LSModels})
+    End Sub
+
+    ''' <summary>
     ''' 12105 (the profile screens' save): s1 = Pricing_Profile__Detail.Compile_v2, which carries the
     ''' ID, users, groups, modifiers, sync flags, title and type; the stored profile keeps its other
     ''' fields. Kept in the Compile format the gets answer with.
@@ -185,7 +200,7 @@ Public Module Admin_Store
                 p.Decompile_v2(r.S_(0))
             End If
             p.DT_Changed = Date.UtcNow
-            Store.T("pricing_profiles").Put(p.ID.ToString, p.ID, 0, p.Compile())
+            Store.T("pricing_profiles").Put(p.ID.ToString, p.ID, If(old Is Nothing, 0, old.Group), p.Compile())
         End SyncLock
         Return "True"
     End Function

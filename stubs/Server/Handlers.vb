@@ -132,6 +132,13 @@ Public Module Handlers
                                        Log.Write("tune-up: " & r.Session.Per_ID & " version " & r.S_(0) & If(r.pKey = r.Session.pKey, "", " (wrong key)"))
                                        Return "0"
                                    End Function)
+        Chat.Register(AddressOf Add)
+        Admin.Register(AddressOf Add)
+        Reports.Register(AddressOf Add)
+        Board.Register(AddressOf Add)
+        Search.Register(AddressOf Add)
+        Digitals.Register(AddressOf Add)
+        Saves.Register(AddressOf Add)
     End Sub
 
     Private Function Off_Roster(x As Record) As Boolean
@@ -187,6 +194,7 @@ Public Module Handlers
         End If
         t.Put(id.ToString, r.Session.Device_ID, r.Session.Emp_ID, JsonConvert.SerializeObject(d))
         If logged_On.HasValue Then Log.Write("device " & id.ToString & If(logged_On.Value, " logged on", " logged off") & " (" & r.Session.Per_ID & ")")
+        Chat.App_Status(r, logged_On)
         Return "True"
     End Function
 End Module

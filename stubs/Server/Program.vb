@@ -34,6 +34,7 @@ Public Module Program
         Log.Open(data)
         SyncLog.Open(data)
         Seed.Run(Config.Folder("Seed_Folder", "ServerSeed"))
+        Admin_Store.Load_Makes_Models()
         Sessions.Open()
 
         Dim bind As New BasicHttpBinding With {.MaxReceivedMessageSize = Integer.MaxValue, .MaxBufferSize = Integer.MaxValue,

@@ -37,6 +37,25 @@ Public Module Seed
                        Dim p = CType(o, LORRILIA.Pricing_Profile__Detail)
                        Store.T("pricing_profiles").Put(p.ID.ToString, p.ID, 0, p.Compile())
                    End Sub)
+        Seed_Table(folder, "makes",
+                   Function(v) New MM.Make__Detail(),
+                   Sub(o, v)
+                       Dim m = CType(o, MM.Make__Detail)
+                       Store.T("makes").Put(m.MyID.ToString, m.MyID, 0, m.Compile())
+                   End Sub)
+        Seed_Table(folder, "models",
+                   Function(v) New MM.Model__Detail(),
+                   Sub(o, v)
+                       Dim m = CType(o, MM.Model__Detail)
+                       Store.T("models").Put(m.MyID.ToString, m.MyID, m.Make_ID, m.Compile())
+                   End Sub)
+        Seed_Table(folder, "digital_accounts",
+                   Function(v) New Digital.Account__Detail(),
+                   Sub(o, v)
+                       Dim a = CType(o, Digital.Account__Detail)
+                       Store.T("digital_accounts").Put(a.Account_UID.ToString, a.Auto_Num, a.Loc_ID, a.Compile_v2())
+                   End Sub)
+        Seed_Table(folder, "digital_offers", Function(v) New Digital.Digital__Detail(), Sub(o, v) Digitals.Keep_Offer(CType(o, Digital.Digital__Detail)))
         Seed_Table(folder, "personnel",
                    Function(v) New Personnel.Personnel__Detail(),
                    Sub(o, v)
@@ -133,6 +152,16 @@ Public Module Seed
     Private Sub Set_Member(o As Object, name As String, value As String)
         Dim t = o.GetType()
         Dim fl = BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase
+        ' "T.Cus_Name": a field of the structure held in field T, set on its boxed copy, which is put back.
+        Dim dot = name.IndexOf("."c)
+        If dot > 0 AndAlso t.GetField(name.Substring(0, dot), fl) IsNot Nothing Then
+            Dim outer = t.GetField(name.Substring(0, dot), fl)
+            Dim inner As ValueType = outer.GetValue(o)
+            Dim f = outer.FieldType.GetField(name.Substring(dot + 1), fl)
+            f.SetValue(inner, Convert_To(f.FieldType, value))
+            outer.SetValue(o, inner)
+            Return
+        End If
         Dim fi = t.GetField(name, fl)
         If fi IsNot Nothing Then
             fi.SetValue(o, Convert_To(fi.FieldType, value))

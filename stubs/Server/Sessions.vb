@@ -79,8 +79,26 @@ Public Module Sessions
         Return JsonConvert.DeserializeObject(Of Auth_Entry)(r.Data)
     End Function
 
+    ''' <summary>Keyed by the user name; a person's entry without one (a password set first) by "#" and the Per_ID.</summary>
     Public Sub Put_Auth(a As Auth_Entry)
-        Store.T("auth").Put(a.Login_Name.Trim.ToLowerInvariant, 0, 0, JsonConvert.SerializeObject(a))
+        Store.T("auth").Put(Auth_Key(a), 0, 0, JsonConvert.SerializeObject(a))
+    End Sub
+
+    Private Function Auth_Key(a As Auth_Entry) As String
+        Return If(String.IsNullOrWhiteSpace(a.Login_Name), "#" & a.Per_ID, a.Login_Name.Trim.ToLowerInvariant)
+    End Function
+
+    ''' <summary>The user name and password of this person, Nothing when none was set.</summary>
+    Public Function Auth_Of(per_ID As String) As Auth_Entry
+        Dim r = Store.T("auth").Find(Function(x) JsonConvert.DeserializeObject(Of Auth_Entry)(x.Data).Per_ID = per_ID)
+        Return If(r Is Nothing, Nothing, JsonConvert.DeserializeObject(Of Auth_Entry)(r.Data))
+    End Function
+
+    ''' <summary>A person's new user name (empty: none, which no sign-in matches); the entry moves to its new key.</summary>
+    Public Sub Rename_Auth(a As Auth_Entry, login_Name As String)
+        Store.T("auth").Remove(Auth_Key(a))
+        a.Login_Name = login_Name.Trim
+        Put_Auth(a)
     End Sub
 
     Public Sub Set_Password(a As Auth_Entry, password As String)
@@ -120,7 +138,7 @@ Public Module Sessions
         Long.TryParse(f(4), device_ID)
 
         Dim a = If(String.IsNullOrWhiteSpace(user), Nothing, Get_Auth(user))
-        If a Is Nothing Then Return Refuse("no user " & user)
+        If a Is Nothing OrElse String.IsNullOrWhiteSpace(a.Login_Name) Then Return Refuse("no user " & user)
         Dim ok As Boolean = Hash(a.Salt, pw) = a.Hash
         If Not ok AndAlso Not String.IsNullOrEmpty(packet) AndAlso packet = a.Remember Then ok = True
         If Not ok Then Return Refuse("wrong password for " & user)

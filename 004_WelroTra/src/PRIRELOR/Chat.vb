@@ -93,6 +93,9 @@ Namespace PRIRELOR
 
         Friend Shared Sub Setup(ByRef _gx As Janus.Windows.GridEX.GridEX)
             gx = _gx
+            ' The chat panel starts hidden, so the grid's handle is made here, on the board's thread:
+            ' gx.Invoke then runs the chat windows there (on a control without one Mono runs it in place).
+            Dim gx_Handle As IntPtr = gx.Handle
 
             'Setup Grid
             gx.RootTable = New Janus.Windows.GridEX.GridEXTable
