@@ -274,6 +274,16 @@ Namespace Janus.Windows.EditControls
             MyBase.Dispose(disposing)
         End Sub
 
+        ''' <summary>
+        ''' A click takes the focus before the box changes, as the Janus box does on Windows, so
+        ''' handlers that act only on a change the user made (sender.Focused) see it. Mono leaves the
+        ''' focus where it was when the form was not activated again after another window closed.
+        ''' </summary>
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            Focus()
+            MyBase.OnMouseDown(e)
+        End Sub
+
         Private Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
