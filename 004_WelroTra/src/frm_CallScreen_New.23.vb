@@ -715,6 +715,7 @@ Passed:
 
     Private Sub pbClipboard_Calluid_Click(sender As Object, e As EventArgs) Handles pbClipboard_Calluid.Click
         If Not String.IsNullOrEmpty(txtCallUID.Text) Then Clipboard.SetText(txtCallUID.Text)
+        Core.Clipboarded_Call_UID = sGuid(txtCallUID.Text)   ' the complaint screen's Set invoice reads it
     End Sub
 
     ''' <summary>

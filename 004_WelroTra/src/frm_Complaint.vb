@@ -35,6 +35,8 @@ Public Class frm_Complaint
         Select Case Settingsx.Core_Settings.Screen_Font_Size
             Case Settingsx.Core_Settings.Screen_Font_Sizes.Normal
                 Me.SplitContainer3.Panel1MinSize = 682
+                ' .NET moves the splitter up to a larger minimum; Mono leaves it, hiding the lock.
+                Me.SplitContainer3.SplitterDistance = 682
                 Me.pbItemLock.Left = 650
         End Select
         Me.Icon = My.Resources.icon_dispatcher

@@ -139,6 +139,11 @@ Public Module Handlers
         Search.Register(AddressOf Add)
         Digitals.Register(AddressOf Add)
         Saves.Register(AddressOf Add)
+        Complaints.Register(AddressOf Add)
+        Calls_Extra.Register(AddressOf Add)
+        Board_Extra.Register(AddressOf Add)
+        Location_Extra.Register(AddressOf Add)
+        Accountings.Register(AddressOf Add)
     End Sub
 
     Private Function Off_Roster(x As Record) As Boolean

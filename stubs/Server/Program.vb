@@ -52,6 +52,7 @@ Public Module Program
         Host(New Sync_Service, bind, {(GetType(WelroTra.com.pulsar.sync.syncI), Config.Value("Path_Sync", "pulsar/sync"))})
         Host(New Primary_Service, bind, {(GetType(primary.clientI), Config.Value("Path_Primary", "pulsar/primary"))})
         Host(New Reporting_Service, bind, {(GetType(reporting.IService1), Config.Value("Path_Reporting", "pulsar/reporting"))})
+        Host(New Other_Service, bind, {(GetType(IOther), Config.Value("Path_Other", "Other_p/other.asmx"))})
         Log.Write("TPopServer listening on " & baseAddress & " (data in " & data & ")")
     End Sub
 

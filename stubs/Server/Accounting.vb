@@ -1,0 +1,262 @@
+' Stand-in server (TPopServer): the payroll screens (frm_Digital_Accounting, frm_Accounting_v7) and
+' mass billing (frm_Mass_Billing_3). A closed call (Call_Store's closed_calls, with its close
+' packet) is a payroll job: read as Accounting.ACall__Detail, its pay period the packet's (else its
+' completion), and once the screen changes it, kept as that record in the `acalls` table; the close
+' packet follows the change (process flag, tech, location, amounts), so the tallies of Board.vb and
+' the call's full record (155) show it, and it is announced as 6000 (the payroll screens re-tally).
+' The techs' deposits and expenses are kept in `deposits` (Deposit__Detail), the billing accounts
+' in `billing_accounts` (Billing_Account__Detail, group = the billing centre) and the billing notes
+' in `billing_notes` (Billing_Notes__Detail).
+Imports System.Globalization
+Imports WelroTra
+Imports WelroTra.PRIRELOR
+Imports WelroTra.PRIRELOR.Calls
+Imports Pulsar_Call_Screen
+Imports ACall = WelroTra.PRIRELOR.Accounting.ACall__Detail
+Imports Deposit = WelroTra.PRIRELOR.Accounting.Deposit__Detail
+
+Public Module Accountings
+    Private ReadOnly Lock As New Object
+
+    Public Sub Register(add As Action(Of String, Integer, Func(Of Req, String)))
+        ' 5021 (a tech's jobs: s = {from, to, Per_ID, table}, l1 = MA_ID) and 5024 (a location's:
+        ' s3 = Loc_ID): the jobs whose pay period falls in the range, ACall__Detail.Compile_v2 records.
+        add("Accounting", 5021, Function(r) Jobs(r, False))
+        add("Accounting", 5024, Function(r) Jobs(r, True))
+        ' A job changed (s1 = its Compile_v2, g1 = Call_UID): 5102/5103 (frm_Accounting_v7), 5104 /
+        ' 5105 (a field, its process flag), 5106 (its tech), 5110 (its master account and location).
+        For Each h In {5102, 5103, 5104, 5105, 5106, 5110}
+            add("Accounting", h, AddressOf Save_Job)
+        Next
+        ' Deposits and expenses: 7000 a tech's (s = {Per_ID, from, to}) and 7090 those of the techs
+        ' in s1 ("12,15,"), by pay period; 7010 / 7017 a new one (s1, l1 = MA_ID; answers its
+        ' number), 7020 a delete, 7030 its comments, 7040 its amount, 7060 its date (s2 = "1" the
+        ' date deposited, else the pay period); l1 = its number.
+        add("Accounting", 7000, Function(r) Deposits({r.S_(0)}, r.S_(1), r.S_(2)))
+        add("Accounting", 7090, Function(r) Deposits(r.S_(0).Split({","c}, StringSplitOptions.RemoveEmptyEntries), r.S_(1), r.S_(2)))
+        add("Accounting", 7010, AddressOf New_Deposit)
+        add("Accounting", 7017, AddressOf New_Deposit)
+        add("Accounting", 7020, Function(r) If(Store.T("deposits").Remove(r.L_(0).ToString), "True", "False"))
+        add("Accounting", 7030, Function(r) Change_Deposit(r, Sub(d) d.Comments = r.S_(0)))
+        add("Accounting", 7040, Function(r) Change_Deposit(r, Sub(d) d.Amount_Cash = Currency.Cleand(r.S_(0))))
+        add("Accounting", 7060, Function(r) Change_Deposit(r, Sub(d)
+                                                                  If r.S_(1) = "1" Then d.DateTime_Entered = Date_TS.set_SDT(r.S_(0)) Else d.Pay_Period = Date_TS.set_SDT(r.S_(0))
+                                                              End Sub))
+        ' Reporting 7000 (Tech Detail): s = {"12<15<", "from*to*deposits*", confirmed only}, l1 = MA_ID.
+        add("Reporting", 7000, AddressOf Tech_Detail)
+        ' Mass billing: 9000 the billing accounts of centre l1, 9080 a new one (s1, l1 = the centre),
+        ' 9040 a change (s1), 9050 a delete (s1 = its ID); Advanced 9500 the notes, 9510 a new note
+        ' (s1; answers its number); Location_Settings 15000 the add-on (PADD) hosts.
+        add("Accounting", 9000, Function(r) Paging.Concat(Store.T("billing_accounts").All().Where(Function(x) x.Group = r.L_(0)).OrderBy(Function(x) x.Num)))
+        add("Accounting", 9080, AddressOf New_Billing_Account)
+        add("Accounting", 9040, AddressOf Save_Billing_Account)
+        add("Accounting", 9050, Function(r) If(Store.T("billing_accounts").Remove(r.S_(0)), "True", "False"))
+        add("Advanced", 9500, Function(r) Paging.Concat(Store.T("billing_notes").All().OrderBy(Function(x) x.Num)))
+        add("Advanced", 9510, AddressOf New_Billing_Note)
+        add("Location_Settings", 15000, Function(r) Paging.Concat(Store.T("padd_hosts").All().OrderBy(Function(x) x.Num)))
+    End Sub
+
+#Region "Payroll jobs"
+    Private Function Packet_Of(c As Call__Detail) As Call_Close__Packet
+        Dim cp As New Call_Close__Packet
+        If Not String.IsNullOrEmpty(c.Close_Information) Then cp.DeCompile(String.Copy(c.Close_Information))
+        Return cp
+    End Function
+
+    ''' <summary>A closed call as the payroll job the screens read: the kept job once changed, else one made from the call and its close packet.</summary>
+    Private Function Job_Of(rec As Record) As ACall
+        Dim j As New ACall
+        Dim kept = Store.T("acalls").Get(rec.Key)
+        If kept IsNot Nothing Then
+            j.DeCompile_v2(String.Copy(kept.Data), True)
+            Return j
+        End If
+        Dim c As New Call__Detail
+        c.DeCompile_5(String.Copy(rec.Data))
+        Dim cp = Packet_Of(c)
+        Dim loc = Store.T("locations").Get(c.Loc_ID.ToString)
+        With j
+            .Call_UID = Guid.Parse(rec.Key) : .Call_Tracking_ID = c.Call_ID : .Index = c.Call_ID
+            .CustomerName = c.Cus_Name : .InvoiceNum = If(cp.Invoice_Number <> 0, cp.Invoice_Number, c.InvoiceNum)
+            .Date_Dispatched = c.StatusDate.Dispatched : .GMT_Completed = c.StatusGMTDate.CompleteJob
+            .Date_PayPeriod = If(cp.Custome_PayPeroid.Year > 1980, cp.Custome_PayPeroid, c.StatusDate.CompleteJob)
+            .Task = c.Task : .Task_ID = c.Task_ID : .Quoted = c.Price_Quoted : .TC = c.TC
+            .Account = c.RCName : .Acc_Mem = c.RCMem : .Acc_PO = c.RCPO
+            .Payment_Cash = cp.Collected_Cash : .Payment_CC = cp.Collected_CC : .Payment_Check = cp.Collected_Check : .Payment_Account = cp.Collected_Account
+            .OOA = cp.Collected_OOA : .HolHaz = cp.Collected_Holiday_Haz : .Tax = cp.Collected_Tax : .Tax_Area = cp.Tax_Area
+            .Labor = cp.Charged_Labor : .Parts = cp.Charged_Parts : .Labor__Non_Tax = cp.Charged_Labor_NonTax : .Parts__Non_Tax = cp.Charged_Parts_NonTax
+            .Charged_Surcharge = cp.Charged_Surcharge : .Charged_Surcharge__Non_Tax = cp.Charged_Surcharge__Non_Tax : .Cost_of_Goods = cp.Cost_of_Goods
+            .Status = If(c.Cancelled, CInt(Call_Status.Canceled), CInt(c.Status)) : .TechID = c.Tech_Direct
+            .Notes = cp.Payroll_Notes : .ExtraInfo = cp.Close_Notes : .CancelReason = cp.Close_Reason
+            .Process_Flag = CByte(Math.Max(0, Math.Min(3, cp.Process_Status))) : .Pay = cp.Gross_Pay
+            .Tech_Mileage = cp.Tech_Mileage : .Pay_Adj_Type = cp.Pay_Adj_Type : .Pay_Adj_Amount = cp.Pay_Adj_Amount : .Auth_Adj = cp.Auth_Adj
+            .Location = c.Loc : .Loc_ID = c.Loc_ID : .Sub_Area = c.LocCity : .Attached_Forms = c.Attached_Forms
+            .MA_ID = If(cp.MA_ID <> 0, cp.MA_ID, If(loc Is Nothing, 0, loc.Group))
+            .Target_Table = DB_Shift.get_Target_Table(.Date_PayPeriod)
+        End With
+        Return j
+    End Function
+
+    ''' <summary>5021 / 5024: the jobs of the tech (or location) of the master account l1 with a pay period in the range, oldest first.</summary>
+    Private Function Jobs(r As Req, by_Location As Boolean) As String
+        Dim a = Date_TS.set_SDT(r.S_(0)), b = Date_TS.set_SDT(r.S_(1))
+        Dim who = r.S_(2), ma = r.L_(0)
+        Dim hits = Store.T("closed_calls").All().Select(AddressOf Job_Of) _
+                        .Where(Function(j) j.Date_PayPeriod >= a AndAlso j.Date_PayPeriod <= b AndAlso (ma = 0 OrElse j.MA_ID = ma) AndAlso
+                                           If(by_Location, j.Loc_ID.ToString = who, String.Equals(j.TechID, who, StringComparison.OrdinalIgnoreCase)))
+        Return String.Concat(hits.OrderBy(Function(j) j.Date_PayPeriod).Select(Function(j) j.Compile_v2()))
+    End Function
+
+    ''' <summary>
+    ''' A changed job is kept as sent; its closed call follows it (the close packet's process flag,
+    ''' status, invoice, amounts and pay period; the call's tech and location). Announced as 6000
+    ''' (Data_Target = the new and the old pay period, each ended by "*") at each location it touches.
+    ''' </summary>
+    Private Function Save_Job(r As Req) As String
+        Dim j As New ACall
+        j.DeCompile_v2(r.S_(0), True)
+        If j.Call_UID = Guid.Empty Then j.Call_UID = r.G_(0)
+        Dim old As ACall
+        SyncLock Lock
+            Dim rec = Store.T("closed_calls").Get(j.Call_UID.ToString)
+            If rec Is Nothing Then Return "False"
+            old = Job_Of(rec)
+            Store.T("acalls").Put(rec.Key, rec.Num, j.MA_ID, j.Compile_v2())
+            Dim c As New Call__Detail
+            c.DeCompile_5(String.Copy(rec.Data))
+            Dim cp = Packet_Of(c)
+            cp.Process_Status = j.Process_Flag : cp.Close_Status = j.Status : cp.MA_ID = j.MA_ID
+            cp.Invoice_Number = j.InvoiceNum : cp.Custome_PayPeroid = j.Date_PayPeriod
+            cp.Collected_Cash = j.Payment_Cash : cp.Collected_CC = j.Payment_CC : cp.Collected_Check = j.Payment_Check : cp.Collected_Account = j.Payment_Account
+            cp.Collected_Tax = j.Tax : cp.Collected_OOA = j.OOA : cp.Collected_Holiday_Haz = j.HolHaz : cp.Tax_Area = j.Tax_Area
+            cp.Charged_Labor = j.Labor : cp.Charged_Parts = j.Parts : cp.Charged_Labor_NonTax = j.Labor__Non_Tax : cp.Charged_Parts_NonTax = j.Parts__Non_Tax
+            cp.Charged_Surcharge = j.Charged_Surcharge : cp.Charged_Surcharge__Non_Tax = j.Charged_Surcharge__Non_Tax : cp.Cost_of_Goods = j.Cost_of_Goods
+            cp.Gross_Pay = j.Pay : cp.Payroll_Notes = j.Notes : cp.Pay_Adj_Type = j.Pay_Adj_Type : cp.Pay_Adj_Amount = j.Pay_Adj_Amount : cp.Auth_Adj = j.Auth_Adj
+            c.Close_Information = cp.Compile()
+            c.InvoiceNum = j.InvoiceNum : c.Tech_Direct = j.TechID : c.Loc_ID = j.Loc_ID : c.Loc = j.Location
+            c.Cancelled = j.Status = Call_Status.Canceled
+            If Not c.Cancelled Then c.Status = CType(j.Status, Call_Status)
+            Store.T("closed_calls").Put(rec.Key, rec.Num, c.Loc_ID, c.Compile_5())
+        End SyncLock
+        Dim dates = Date_TS.get_SDT(j.Date_PayPeriod) & "*" & Date_TS.get_SDT(old.Date_PayPeriod) & "*"
+        SyncLog.Add(6000, 0, j.Call_UID, j.Loc_ID, dates)
+        If old.Loc_ID <> j.Loc_ID Then SyncLog.Add(6000, 0, j.Call_UID, old.Loc_ID, dates)
+        Return "True"
+    End Function
+
+    ''' <summary>
+    ''' Reporting 7000 (frm_Reports_Chart.Display_Tech_Detail2): "<techs><", then per tech its ID,
+    ''' account, cancelled, cash, check, completed, GOA, pay, labor, credit, other, parts, tax,
+    ''' surcharge and deposited, each ended by "<"; over the jobs of the locations in s1 with a pay
+    ''' period in s2's range (only the confirmed ones when s3 = "True").
+    ''' </summary>
+    Private Function Tech_Detail(r As Req) As String
+        Dim locs = Paging.Id_List(r.S_(0).Replace("<", "*"))
+        Dim p = r.S_(1).Split("*"c)
+        Dim a = Date_TS.set_SDT(p(0)), b = Date_TS.set_SDT(If(p.Length > 1, p(1), ""))
+        Dim with_Deposits = p.Length > 2 AndAlso p(2) = "True"
+        Dim confirmed = r.S_(2) = "True"
+        Dim jobs = Store.T("closed_calls").All().Select(AddressOf Job_Of) _
+                        .Where(Function(j) locs.Contains(j.Loc_ID) AndAlso j.Date_PayPeriod >= a AndAlso j.Date_PayPeriod <= b AndAlso
+                                           Not String.IsNullOrEmpty(j.TechID) AndAlso (Not confirmed OrElse j.Process_Flag = Accounting.Process_Flags.Confirmed)).ToList()
+        Dim n = Function(v As Decimal) v.ToString(CultureInfo.InvariantCulture) & "<"
+        Dim sb As New Text.StringBuilder
+        Dim techs = jobs.GroupBy(Function(j) j.TechID, StringComparer.OrdinalIgnoreCase).OrderBy(Function(g) g.Key).ToList()
+        sb.Append(techs.Count & "<")
+        For Each g In techs
+            Dim count = Function(s As Call_Status) g.Count(Function(j) j.Status = s)
+            Dim deposited As Decimal = 0
+            If with_Deposits Then deposited = Deposit_List({g.Key}, a, b).Where(Function(d) d.Action_Type = Deposit.Action_Types.Deposit OrElse d.Action_Type = Deposit.Action_Types.Deposit_Unconfirmed).Sum(Function(d) d.Amount_Cash)
+            sb.Append(g.Key & "<").Append(n(g.Sum(Function(j) j.Payment_Account))).Append(count(Call_Status.Canceled) & "<") _
+              .Append(n(g.Sum(Function(j) j.Payment_Cash))).Append(n(g.Sum(Function(j) j.Payment_Check))) _
+              .Append(count(Call_Status.Completed) & "<").Append(count(Call_Status.GOA) & "<") _
+              .Append(n(g.Sum(Function(j) j.Pay))).Append(n(g.Sum(Function(j) j.Labor_Total))).Append(n(g.Sum(Function(j) j.Payment_CC))) _
+              .Append(g.Count(Function(j) j.Status <> Call_Status.Canceled AndAlso j.Status <> Call_Status.Completed AndAlso j.Status <> Call_Status.GOA) & "<") _
+              .Append(n(g.Sum(Function(j) j.Parts_Total))).Append(n(g.Sum(Function(j) j.Tax))).Append(n(g.Sum(Function(j) j.Surcharge_Total))).Append(n(deposited))
+        Next
+        Return sb.ToString
+    End Function
+#End Region
+
+#Region "Deposits"
+    Private Function Deposit_List(techs As IEnumerable(Of String), a As Date, b As Date) As List(Of Deposit)
+        Dim h As New HashSet(Of String)(techs, StringComparer.OrdinalIgnoreCase)
+        Dim l As New List(Of Deposit)
+        For Each x In Store.T("deposits").All().OrderBy(Function(y) y.Num)
+            Dim d As New Deposit
+            d.DeCompile(String.Copy(x.Data))
+            If h.Contains(d.Tech_ID & "") AndAlso d.Pay_Period >= a AndAlso d.Pay_Period <= b Then l.Add(d)
+        Next
+        Return l
+    End Function
+
+    ''' <summary>7000 / 7090: the deposits and expenses of these techs with a pay period in the range.</summary>
+    Private Function Deposits(techs As IEnumerable(Of String), from As String, until As String) As String
+        Return String.Concat(Deposit_List(techs, Date_TS.set_SDT(from), Date_TS.set_SDT(until)).Select(Function(d) d.Compile()))
+    End Function
+
+    Private Function New_Deposit(r As Req) As String
+        Dim d As New Deposit
+        d.DeCompile(r.S_(0))
+        Dim t = Store.T("deposits")
+        SyncLock Lock
+            d.Auto_Num = t.Next_Num(1)
+            d.GMT_Stamp = Date.UtcNow
+            t.Put(d.Auto_Num.ToString, d.Auto_Num, r.L_(0), d.Compile())
+        End SyncLock
+        Return d.Auto_Num.ToString
+    End Function
+
+    Private Function Change_Deposit(r As Req, change As Action(Of Deposit)) As String
+        Dim t = Store.T("deposits")
+        SyncLock Lock
+            Dim x = t.Get(r.L_(0).ToString)
+            If x Is Nothing Then Return "False"
+            Dim d As New Deposit
+            d.DeCompile(String.Copy(x.Data))
+            change(d)
+            t.Put(x.Key, x.Num, x.Group, d.Compile())
+        End SyncLock
+        Return "True"
+    End Function
+#End Region
+
+#Region "Mass billing"
+    ''' <summary>9080: a new billing account (keyed by its ID) of centre l1; "True" (the screen adds what it sent).</summary>
+    Private Function New_Billing_Account(r As Req) As String
+        Dim b As New Billing.Billing_Account__Detail
+        b.DeCompile(r.S_(0))
+        If String.IsNullOrEmpty(b.ID) Then Return "False"
+        Dim t = Store.T("billing_accounts")
+        SyncLock Lock
+            If t.Get(b.ID) IsNot Nothing Then Return "False"
+            t.Put(b.ID, t.Next_Num(1), r.L_(0), b.Compile())
+        End SyncLock
+        Return "True"
+    End Function
+
+    ''' <summary>9040: a kept billing account changed (its preference, contact, self-dispatch, notes).</summary>
+    Private Function Save_Billing_Account(r As Req) As String
+        Dim b As New Billing.Billing_Account__Detail
+        b.DeCompile(r.S_(0))
+        Dim t = Store.T("billing_accounts")
+        SyncLock Lock
+            Dim old = t.Get(If(b.ID, ""))
+            If old Is Nothing Then Return "False"
+            t.Put(old.Key, old.Num, old.Group, b.Compile())
+        End SyncLock
+        Return "True"
+    End Function
+
+    Private Function New_Billing_Note(r As Req) As String
+        Dim n As New Billing.Billing_Notes__Detail
+        n.Decompile(r.S_(0))
+        Dim t = Store.T("billing_notes")
+        SyncLock Lock
+            n.AutoNum = t.Next_Num(1)
+            t.Put(n.AutoNum.ToString, n.AutoNum, 0, n.Compile())
+        End SyncLock
+        Return n.AutoNum.ToString
+    End Function
+#End Region
+End Module
