@@ -52,6 +52,11 @@ Public Module Call_Store
     End Function
 
     ''' <summary>202: s1 = 3DES-Base64 of the call's Compile_4, l1 = the location's time offset, LID = its location. Reply "True" (the call screen closes on it).</summary>
+    ''' <summary>The number after every call kept, open or closed (a closed call keeps its number).</summary>
+    Private Function Next_Call_ID() As Long
+        Return Math.Max(Store.T("calls").Next_Num(100001), Store.T("closed_calls").Next_Num(100001))
+    End Function
+
     Public Function New_Call(r As Req) As String
         Dim c = Read(Key.Decrypt_B64(r.S_(0)))
         SyncLock Lock
@@ -59,7 +64,7 @@ Public Module Call_Store
             ' The same call sent again (a retry whose reply was lost) is the call already kept.
             Dim again = Store.T("calls").Get(c.Call_UID.ToString)
             If again IsNot Nothing Then Return "True"
-            If c.Call_ID = 0 OrElse Find(Guid.Empty, c.Call_ID) IsNot Nothing Then c.Call_ID = Store.T("calls").Next_Num(100001)
+            If c.Call_ID = 0 OrElse Find(Guid.Empty, c.Call_ID) IsNot Nothing Then c.Call_ID = Next_Call_ID()
             If c.Loc_ID = 0 Then c.Loc_ID = r.LID
             Keep(c)
         End SyncLock
@@ -84,7 +89,7 @@ Public Module Call_Store
                 c = n
             End If
             If c.Call_UID = Guid.Empty Then c.Call_UID = If(old Is Nothing, Guid.NewGuid, Guid.Parse(old.Key))
-            If c.Call_ID = 0 Then c.Call_ID = If(old Is Nothing, Store.T("calls").Next_Num(100001), old.Num)
+            If c.Call_ID = 0 Then c.Call_ID = If(old Is Nothing, Next_Call_ID(), old.Num)
             If old IsNot Nothing AndAlso old.Key <> c.Call_UID.ToString Then Store.T("calls").Remove(old.Key)
             Keep(c)
             If compile_4 AndAlso Not String.IsNullOrEmpty(r.S_(1)) Then
