@@ -144,6 +144,8 @@ Public Module Handlers
         Board_Extra.Register(AddressOf Add)
         Location_Extra.Register(AddressOf Add)
         Accountings.Register(AddressOf Add)
+        Reports_2.Register(AddressOf Add)
+        Extra_2.Register(AddressOf Add)
     End Sub
 
     Private Function Off_Roster(x As Record) As Boolean

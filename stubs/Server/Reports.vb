@@ -214,7 +214,7 @@ Public Module Reports
     ''' record a period, its date (and one character, which the form drops) "*" the core calls'
     ''' block "*" the motor-club calls' block (those with an RC name) "*", "Zv&amp;f" after each.
     ''' </summary>
-    Private Function Call_Stats(r As Req) As String
+    Friend Function Call_Stats(r As Req) As String
         Dim locs = Loc_List(r.S_(0))
         Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
         Dim period = Function(d As Date) As Date
