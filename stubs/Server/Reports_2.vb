@@ -22,9 +22,10 @@ Public Module Reports_2
         add("Reporting", 7120, AddressOf Tech_Hourly)
         ' 7130 (the range's totals): s = {locations, from, to, gap, resets, first, others, new-day gap, ignore voids}.
         add("Reporting", 7130, AddressOf Tech_Hourly_Total)
-        ' 2212 / 2213 / 2214 (Call Stats with trends: two years back, one year back, the range): as 2210.
+        ' 2212 / 2213 / 2214 (Call Stats with trends: two years back, one year back, the range): as 2210,
+        ' with a record for every period of the range, so the three years line up period by period.
         For Each h In {2212, 2213, 2214}
-            add("Reporting", h, AddressOf Reports.Call_Stats)
+            add("Reporting", h, AddressOf Call_Stats_Every_Period)
         Next
         ' 6150 / 6152 (aging by account): s = {now, MA_ID}, l = locations.
         add("Reporting", 6150, Function(r) Aging(r, False))
@@ -34,6 +35,22 @@ Public Module Reports_2
         ' RServer 6140 (bad debt of a year): the invoices marked bad debt; no mark is kept, so none.
         add("RServer", 6140, Function(r) "")
     End Sub
+
+    ''' <summary>2210's answer with an empty record ("date ***") for each period of the range without calls.</summary>
+    Private Function Call_Stats_Every_Period(r As Req) As String
+        Dim res = Reports.Call_Stats(r)
+        Dim recs = res.Substring(res.IndexOf("<"c) + 1).Split({"Zv&f"}, StringSplitOptions.RemoveEmptyEntries).ToDictionary(Function(x) x.Substring(0, 10))
+        Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
+        Dim d = If(r.S_(3) = "Weekly", a.Date.AddDays(-CInt(a.DayOfWeek)), If(r.S_(3) = "Monthly", New Date(a.Year, a.Month, 1), a.Date))
+        Dim sb As New StringBuilder, n = 0
+        Do While d <= b
+            Dim k = d.ToString("yyyy-MM-dd", Inv), rec As String = Nothing
+            sb.Append(If(recs.TryGetValue(k, rec), rec, k & " ***")).Append("Zv&f")
+            n += 1
+            d = If(r.S_(3) = "Weekly", d.AddDays(7), If(r.S_(3) = "Monthly", d.AddMonths(1), d.AddDays(1)))
+        Loop
+        Return n & "<" & sb.ToString
+    End Function
 
     ''' <summary>The kept calls, open and closed, with their close packets (empty for open calls).</summary>
     Private Function Calls() As List(Of KeyValuePair(Of Call__Detail, Call_Close__Packet))
