@@ -667,6 +667,16 @@ Partial Public Class frm_CallScreen_New
         ' The callback number goes on the clipboard so it can be pasted into the complaint.
         If txtCallBack.Text <> "" Then My.Computer.Clipboard.SetText(txtCallBack.Text)
         Dim frm As New frm_Complaint_Form
+        ' The form starts with this call's customer, location, vehicle and task.
+        With frm
+            .txtCustomerName.Text = txtCusName.Text
+            .Selected_Location = Selected_Location
+            .Call_UID = sGuid(txtCallUID.Text)
+            .txtCarMake.Text = cmbMake.Text
+            .txtCarModel.Text = cmbModel.Text
+            .txtCarYear.Text = txtCarYear.Text
+            .txtTask.Text = Screen_Detail.Current_Task
+        End With
         frm.Visible = True
     End Sub
 End Class

@@ -146,6 +146,7 @@ Public Module Handlers
         Accountings.Register(AddressOf Add)
         Reports_2.Register(AddressOf Add)
         Extra_2.Register(AddressOf Add)
+        Receivables.Register(AddressOf Add)
     End Sub
 
     Private Function Off_Roster(x As Record) As Boolean
