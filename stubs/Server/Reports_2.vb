@@ -181,7 +181,7 @@ Public Module Reports_2
         Return sb.ToString
     End Function
 
-    ''' <summary>The invoices billed to an account at these locations: closed calls whose close packet has an account amount, with their date (completion, else dispatch).</summary>
+    ''' <summary>The invoices billed to an account at these locations: closed calls whose close packet has an account amount, less what was paid on them, with their date (completion, else dispatch).</summary>
     Private Function Invoices(r As Req) As List(Of Tuple(Of String, Decimal, Date))
         Dim ls As New HashSet(Of Long)(r.l)
         Dim ma = CLng(Val(r.S_(1)))
@@ -194,7 +194,8 @@ Public Module Reports_2
                                                          Return New With {c, cp, d}
                                                      End Function) _
             .Where(Function(x) x.cp.Collected_Account <> 0 AndAlso (ls.Count = 0 OrElse ls.Contains(x.c.Loc_ID)) AndAlso (ma = 0 OrElse x.cp.MA_ID = 0 OrElse x.cp.MA_ID = ma)) _
-            .Select(Function(x) Tuple.Create(If(String.IsNullOrEmpty(x.c.RCName), "(no account)", x.c.RCName), x.cp.Collected_Account, x.d)).ToList()
+            .Select(Function(x) Tuple.Create(If(String.IsNullOrEmpty(x.c.RCName), "(no account)", x.c.RCName), x.cp.Collected_Account - Receivables.Paid(x.c.Call_UID), x.d)) _
+            .Where(Function(t) t.Item2 > 0).ToList()
     End Function
 
     ''' <summary>
