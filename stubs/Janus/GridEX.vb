@@ -491,7 +491,7 @@ Namespace Janus.Windows.GridEX
                 If fc IsNot Nothing AndAlso _shown.Count > 0 Then
                     Dim idx = If(current IsNot Nothing AndAlso current.ShownIndex >= 0, current.ShownIndex, 0)
                     Dgv.CurrentCell = Dgv.Rows(idx).Cells(fc.Index)
-                    If current Is Nothing OrElse current.ShownIndex < 0 Then Dgv.ClearSelection()
+                    Dgv.ClearSelection()      ' Mono selects the row it makes current
                     For Each r In selected
                         If r.ShownIndex >= 0 Then Dgv.Rows(r.ShownIndex).Selected = True
                     Next
