@@ -37,6 +37,12 @@ Public Module Seed
                        Dim p = CType(o, LORRILIA.Pricing_Profile__Detail)
                        Store.T("pricing_profiles").Put(p.ID.ToString, p.ID, 0, p.Compile())
                    End Sub)
+        Seed_Table(folder, "dispatch_centers",
+                   Function(v) New Dispatch_Centers.Dispatch_Center__Detail(),
+                   Sub(o, v)
+                       Dim c = CType(o, Dispatch_Centers.Dispatch_Center__Detail)
+                       Store.T("dispatch_centers").Put(c.Center_ID, CLng(Val(c.Center_ID)), 0, c.Compile())
+                   End Sub)
         Seed_Table(folder, "makes",
                    Function(v) New MM.Make__Detail(),
                    Sub(o, v)
