@@ -392,7 +392,7 @@ Partial Public Class frm_CallSearch_Cloud
         If e.KeyCode = Keys.Enter Then buttSearch.PerformClick()
     End Sub
 
-    Private Sub txtTechID_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtTechID_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtTechID.KeyDown
         If e.KeyCode = Keys.Enter Then buttSearch.PerformClick()
     End Sub
 

@@ -124,7 +124,7 @@ Partial Public Class frm_CallSearch_Cloud
         End If
     End Sub
 
-    Private Sub txtEverything_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtEverything_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtEverything.KeyDown
         If e.KeyCode = Keys.Enter Then
             Me.buttSearch.PerformClick()
         End If

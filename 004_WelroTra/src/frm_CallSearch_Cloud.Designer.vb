@@ -266,7 +266,6 @@ Partial Class frm_CallSearch_Cloud
         Me.gbSearchC.Controls.Add(Me.buttSection_CallCenter)
         Me.gbSearchC.Controls.Add(Me.buttSection_Accounting)
         Me.gbSearchC.Controls.Add(Me.gbNoneSelected)
-        Me.gbSearchC.Controls.Add(Me.gbSection_Everything)
         Me.gbSearchC.Controls.Add(Me.gbSection_Service)
         Me.gbSearchC.Controls.Add(Me.gbSection_Vehicle)
         Me.gbSearchC.Controls.Add(Me.gbSection_TimeRange)
@@ -274,6 +273,7 @@ Partial Class frm_CallSearch_Cloud
         Me.gbSearchC.Controls.Add(Me.gbSection_Account)
         Me.gbSearchC.Controls.Add(Me.gbSection_CallCenter)
         Me.gbSearchC.Controls.Add(Me.gbSection_Accounting)
+        Me.gbSearchC.Controls.Add(Me.gbSection_Everything)
         Me.gbSearchC.Controls.Add(Me.Label34)
         Me.gbSearchC.Controls.Add(Me.txtSelected_Terms)
         Me.gbSearchC.Controls.Add(Me.buttSearch)
@@ -597,7 +597,8 @@ Partial Class frm_CallSearch_Cloud
         '
         Me.gbSection_Everything.Controls.Add(Me.Label38)
         Me.gbSection_Everything.Controls.Add(Me.txtEverything)
-        Me.gbSection_Everything.Visible = False
+        Me.gbSection_Everything.Controls.Add(Me.Label9)
+        Me.gbSection_Everything.Controls.Add(Me.txtTechID)
         Me.gbSection_Everything.TabStop = False
         Me.gbSection_Everything.Location = New System.Drawing.Point(100, 186)
         Me.gbSection_Everything.Name = "gbSection_Everything"
@@ -624,8 +625,6 @@ Partial Class frm_CallSearch_Cloud
         '
         'gbSection_Service
         '
-        Me.gbSection_Service.Controls.Add(Me.Label9)
-        Me.gbSection_Service.Controls.Add(Me.txtTechID)
         Me.gbSection_Service.Controls.Add(Me.Label10)
         Me.gbSection_Service.Controls.Add(Me.buttTask)
         Me.gbSection_Service.Controls.Add(Me.Label11)
@@ -647,7 +646,7 @@ Partial Class frm_CallSearch_Cloud
         '
         Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label9.BackColor = System.Drawing.Color.Transparent
-        Me.Label9.Location = New System.Drawing.Point(3, 20)
+        Me.Label9.Location = New System.Drawing.Point(3, 66)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(70, 16)
         Me.Label9.TabIndex = 33
@@ -658,7 +657,7 @@ Partial Class frm_CallSearch_Cloud
         Me.txtTechID.ButtonStyle = Janus.Windows.GridEX.EditControls.EditButtonStyle.TextButton
         Me.txtTechID.ButtonText = "Select"
         Me.txtTechID.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
-        Me.txtTechID.Location = New System.Drawing.Point(75, 18)
+        Me.txtTechID.Location = New System.Drawing.Point(75, 64)
         Me.txtTechID.Name = "txtTechID"
         Me.txtTechID.Size = New System.Drawing.Size(140, 20)
         Me.txtTechID.TabIndex = 34
