@@ -57,12 +57,6 @@ Public Module Accountings
     End Sub
 
 #Region "Payroll jobs"
-    Private Function Packet_Of(c As Call__Detail) As Call_Close__Packet
-        Dim cp As New Call_Close__Packet
-        If Not String.IsNullOrEmpty(c.Close_Information) Then cp.DeCompile(String.Copy(c.Close_Information))
-        Return cp
-    End Function
-
     ''' <summary>A closed call as the payroll job the screens read: the kept job once changed, else one made from the call and its close packet.</summary>
     Private Function Job_Of(rec As Record) As ACall
         Dim j As New ACall

@@ -58,8 +58,7 @@ Public Module Board
             If c.StatusDate.CompleteJob < dt_From OrElse c.StatusDate.CompleteJob > dt_To Then Continue For
             Dim key = If(by_Tech, c.Tech_Direct, c.Loc_ID.ToString)
             If String.IsNullOrEmpty(key) Then Continue For
-            Dim cp As New Call_Close__Packet
-            If Not String.IsNullOrEmpty(c.Close_Information) Then cp.DeCompile(String.Copy(c.Close_Information))
+            Dim cp = Packet_Of(c)
             If cp.Process_Status < 0 OrElse cp.Process_Status > 3 Then Continue For
             If Not counts.ContainsKey(key) Then counts(key) = New Integer(3) {}
             counts(key)(cp.Process_Status) += 1

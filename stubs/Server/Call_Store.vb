@@ -37,6 +37,13 @@ Public Module Call_Store
         Return c
     End Function
 
+    ''' <summary>A call's close packet (empty while the call is open).</summary>
+    Friend Function Packet_Of(c As Call__Detail) As Call_Close__Packet
+        Dim cp As New Call_Close__Packet
+        If Not String.IsNullOrEmpty(c.Close_Information) Then cp.DeCompile(String.Copy(c.Close_Information))
+        Return cp
+    End Function
+
     Private Function Keep(c As Call__Detail) As Record
         Return Store.T("calls").Put(c.Call_UID.ToString, c.Call_ID, c.Loc_ID, c.Compile_5())
     End Function
@@ -214,9 +221,7 @@ Public Module Call_Store
         Dim rec = If(Find(r.G_(0), 0), Find(r.G_(0), 0, "closed_calls"))
         If rec Is Nothing Then Return ""
         Dim f = Fields(rec.Data)
-        Dim cp As New Call_Close__Packet
-        Dim packet = Read(rec.Data).Close_Information
-        If Not String.IsNullOrEmpty(packet) Then cp.DeCompile(packet)
+        Dim cp = Packet_Of(Read(rec.Data))
         Dim full = f.Take(78).Concat({cp.Invoice_Number.ToString, f(79), cp.Close_Reason, cp.Work_Time.ToString,
                                       Date_TS.get_SDT(cp.Custome_PayPeroid), cp.Tech_Mileage.ToString, cp.Closed_By})
         Return String.Join(key_mid, full) & key_mid & key_znd

@@ -148,8 +148,7 @@ Public Module Extra_2
             c.DeCompile_5(String.Copy(rec.Data))
             If Not locs.Contains(c.Loc_ID) OrElse c.StatusDate.Dispatched < a OrElse c.StatusDate.Dispatched > b Then Continue For
             If names.Contains(If(c.RCName, "").Trim) = core Then Continue For
-            Dim cp As New Call_Close__Packet
-            If Not String.IsNullOrEmpty(c.Close_Information) Then cp.DeCompile(String.Copy(c.Close_Information))
+            Dim cp = Packet_Of(c)
             Dim paid = cp.Collected_Cash + cp.Collected_CC + cp.Collected_Check + cp.Collected_Account
             If c.Cancelled OrElse c.Status = Call_Status.Canceled Then
                 plus("RS_Dead_Count", 1) : Continue For

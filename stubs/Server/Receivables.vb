@@ -21,14 +21,13 @@ Public Module Receivables
     End Sub
 
     ''' <summary>The closed calls billed to an account, with their close packet and invoice date (completion, else dispatch).</summary>
-    Private Function Billed(locs As Long(), ma As Long, a As Date, b As Date) As List(Of Tuple(Of Call__Detail, Call_Close__Packet, Date))
+    Friend Function Billed(locs As Long(), ma As Long, a As Date, b As Date) As List(Of Tuple(Of Call__Detail, Call_Close__Packet, Date))
         Dim ls As New HashSet(Of Long)(locs)
         Dim list As New List(Of Tuple(Of Call__Detail, Call_Close__Packet, Date))
         For Each rec In Store.T("closed_calls").All()
             Dim c As New Call__Detail
             c.DeCompile_5(String.Copy(rec.Data & ""))
-            Dim cp As New Call_Close__Packet
-            If Not String.IsNullOrEmpty(c.Close_Information) Then cp.DeCompile(String.Copy(c.Close_Information))
+            Dim cp = Packet_Of(c)
             Dim d = If(c.StatusDate.CompleteJob.Year > 1980, c.StatusDate.CompleteJob, c.StatusDate.Dispatched)
             If cp.Collected_Account = 0 OrElse d < a OrElse d > b Then Continue For
             If ls.Count > 0 AndAlso Not ls.Contains(c.Loc_ID) Then Continue For

@@ -58,8 +58,7 @@ Public Module Reports_2
         For Each rec In Store.T("calls").All().Concat(Store.T("closed_calls").All())
             Dim c As New Call__Detail
             c.DeCompile_5(String.Copy(rec.Data & ""))
-            Dim cp As New Call_Close__Packet
-            If Not String.IsNullOrEmpty(c.Close_Information) Then cp.DeCompile(String.Copy(c.Close_Information))
+            Dim cp = Packet_Of(c)
             list.Add(New KeyValuePair(Of Call__Detail, Call_Close__Packet)(c, cp))
         Next
         Return list
@@ -183,18 +182,8 @@ Public Module Reports_2
 
     ''' <summary>The invoices billed to an account at these locations: closed calls whose close packet has an account amount, less what was paid on them, with their date (completion, else dispatch).</summary>
     Private Function Invoices(r As Req) As List(Of Tuple(Of String, Decimal, Date))
-        Dim ls As New HashSet(Of Long)(r.l)
-        Dim ma = CLng(Val(r.S_(1)))
-        Return Store.T("closed_calls").All().Select(Function(rec)
-                                                         Dim c As New Call__Detail
-                                                         c.DeCompile_5(String.Copy(rec.Data & ""))
-                                                         Dim cp As New Call_Close__Packet
-                                                         If Not String.IsNullOrEmpty(c.Close_Information) Then cp.DeCompile(String.Copy(c.Close_Information))
-                                                         Dim d = If(c.StatusDate.CompleteJob.Year > 1980, c.StatusDate.CompleteJob, c.StatusDate.Dispatched)
-                                                         Return New With {c, cp, d}
-                                                     End Function) _
-            .Where(Function(x) x.cp.Collected_Account <> 0 AndAlso (ls.Count = 0 OrElse ls.Contains(x.c.Loc_ID)) AndAlso (ma = 0 OrElse x.cp.MA_ID = 0 OrElse x.cp.MA_ID = ma)) _
-            .Select(Function(x) Tuple.Create(If(String.IsNullOrEmpty(x.c.RCName), "(no account)", x.c.RCName), x.cp.Collected_Account - Receivables.Paid(x.c.Call_UID), x.d)) _
+        Return Receivables.Billed(r.l, CLng(Val(r.S_(1))), Date.MinValue, Date.MaxValue) _
+            .Select(Function(x) Tuple.Create(If(String.IsNullOrEmpty(x.Item1.RCName), "(no account)", x.Item1.RCName), x.Item2.Collected_Account - Receivables.Paid(x.Item1.Call_UID), x.Item3)) _
             .Where(Function(t) t.Item2 > 0).ToList()
     End Function
 
