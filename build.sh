@@ -19,8 +19,7 @@ echo "== build 004_WelroTra/src/WelroTra.vbproj"
 dotnet build -nologo -v q 004_WelroTra/src/WelroTra.vbproj 2>&1 | grep -E " error |rror\(s\)" | sort -u | tail -40
 [ "${PIPESTATUS[0]}" -eq 0 ] || fail=1
 
-# Tests: every test project that builds, run by xunit.runner.console under Mono.
-runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe 2>/dev/null)
+# Tests: every test project that builds, run by xunit.runner.console under Mono (restored with the first test project).
 passed=0; failed=0
 for t in tests/*/*.??proj; do
   [ -f "$t" ] || continue
@@ -28,6 +27,7 @@ for t in tests/*/*.??proj; do
   echo "== test $t"
   if ! dotnet build -nologo -v q "$t" 2>&1 | grep -E " error " | sort -u | tail -20; then :; fi
   dll=$(dirname "$t")/bin/Debug/$name.dll
+  runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe 2>/dev/null)
   if [ ! -f "$dll" ] || [ -z "$runner" ]; then echo "$name: not built"; fail=1; continue; fi
   out=$(mono "$runner" "$dll" -noshadow 2>&1); echo "$out" | tail -30
   tot=$(echo "$out" | grep -oE "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" | tail -1)
