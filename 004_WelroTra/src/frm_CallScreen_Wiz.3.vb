@@ -649,7 +649,7 @@ Partial Public Class frm_CallScreen_Wiz
         End Select
     End Sub
 
-    Private Sub cmbCarMake_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbCarMake.KeyUp, ge_cmbCarMake.KeyUp
+    Private Sub cmbCarMake_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbCarMake.KeyUp, ge_cmbCarMake.KeyUp, cmbCarColor.KeyUp, ge_cmbCarColor.KeyUp
         Dim i As Long, curpos As Long
         If sender.Text = "" Then Exit Sub
         If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then Exit Sub
