@@ -60,7 +60,7 @@ Partial Public Class frm_Accounting
                     .ClearFormatting()
                     .Replacement.ClearFormatting()
                     .Text = "Tech"
-                    .Replacement.Text = Personnel_OLD_LIST.Item(Person_Used).Per_Name
+                    .Replacement.Text = Personnel_OLD_LIST(Person_Used).Per_Name
                     .Execute(Replace:=Word.WdReplace.wdReplaceAll)
 
 
@@ -323,7 +323,7 @@ Partial Public Class frm_Accounting
 
             tmp.MenuItems.Add("*ALL*", AddressOf Filter_Location)
 
-            For Each tmp2 As IDSS.Location.Location__Detail In Loc_List
+            For Each tmp2 As IDSS.Location.Location__Detail In IDSS.Location.Locations.Loc_List
                 If Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Accounting, tmp2) = True Then
                     tmp.MenuItems.Add(tmp2.Loc_Name__Full, AddressOf Filter_Location)
                 End If
@@ -340,7 +340,7 @@ Partial Public Class frm_Accounting
         If snd.Text = "*ALL*" Then
             Setup_Personnel_List("")
         Else
-            Dim tmpLoc As IDSS.Location.Location__Detail = Get_Location__By_FullName(snd.Text)
+            Dim tmpLoc As IDSS.Location.Location__Detail = IDSS.Location.Locations.Get_Location__By_FullName(snd.Text)
             If IsNothing(tmpLoc) = False Then Setup_Personnel_List(tmpLoc.ID_String)
         End If
     End Sub

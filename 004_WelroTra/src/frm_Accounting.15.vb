@@ -444,7 +444,7 @@ Partial Public Class frm_Accounting
         My.Settings.Auth_Adjustments = ""
 
         Locs.Location(Master_Location).Auth_Adj = sTemp
-        TCP_Con.Send_Data("120" & "40" & Locs.Location(Master_Location).ID_String() & "BJFWm" & sTemp)
+        TCP_Con.Send_Data("120" & "40" & Locs.Location(Master_Location).ID_String & "BJFWm" & sTemp)
         My.Settings.Save()
 
         aa_Refresh()

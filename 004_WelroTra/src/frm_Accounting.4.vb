@@ -293,8 +293,8 @@ Loc_Found:
 
             ' An empty sFilter matches every location.
             If (Personnel_OLD_LIST(i).Per_Name <> "") And (Personnel_OLD_LIST(i).JobTitle > 19) And
-                (Not Personnel_OLD_LIST(i).Invisible) AndAlso (Personnel_OLD_LIST(i).JobTitle <> Job_Titles.Administrator) _
-                AndAlso (Personnel_OLD_LIST(i).JobTitle <> Job_Titles.Supervisor) AndAlso (Personnel_OLD_LIST(i).Location.IndexOf(sFilter) <> -1) _
+                (Not Personnel_OLD_LIST(i).Invisible) AndAlso (Personnel_OLD_LIST(i).JobTitle <> Per.mod_Per.Job_Titles.Administrator) _
+                AndAlso (Personnel_OLD_LIST(i).JobTitle <> Per.mod_Per.Job_Titles.Supervisor) AndAlso (Personnel_OLD_LIST(i).Location.IndexOf(sFilter) <> -1) _
                 AndAlso (Not Personnel_OLD_LIST(i).Invisible) Then
                 Try
                     cmbWho.Items.Add(Personnel_OLD_LIST(i).Displayed_ID + " ---  " + Personnel_OLD_LIST(i).Per_Name)
@@ -345,7 +345,7 @@ Try_Exit:
         nc.Call_ID = Get_Special_ID()
         nc.Call_Type = "Input"
 
-        Dim cp = New Callsx.Call_Close__Packet
+        Dim cp = New Calls.Call_Close__Packet
         cp.Auth_Adj = tcall.Auth_Adj
         cp.Charged_Labor = tcall.Labor
         cp.Charged_Parts = tcall.Parts

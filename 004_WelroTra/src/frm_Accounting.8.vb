@@ -516,7 +516,7 @@ Partial Public Class frm_Accounting
                 ' A GOA account call with no payment is charged the account's GOA rate, when the
                 ' location and the account can both be found.
                 If .Status = Pulsar_Call_Screen.Call_Status.GOA AndAlso .Payment = 0 Then
-                    Dim ofirmLocation As IDSS.Location.Location__Detail = IDSS.Locations.Get_Location(.Location)
+                    Dim ofirmLocation As IDSS.Location.Location__Detail = IDSS.Location.Locations.Get_Location(.Location)
                     If IsNothing(ofirmLocation) = False Then
                         Dim oaccount As IDSS.Accountsx.Account__Detail = IDSS.Accounts.Get_Account(ofirmLocation.Loc_ID, .Account)
                         If IsNothing(oaccount) = False Then
