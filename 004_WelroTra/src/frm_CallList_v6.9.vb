@@ -60,8 +60,8 @@ Partial Public Class frm_CallList_v6
         gxLocs.RootTable.Columns.Add("Location")
         gxLocs.RootTable.Columns.Add("State")
         gxLocs.RootTable.Columns.Add("ID").Visible = False
-        gxLocs.RootTable.Columns.Add("LS Test")
-        gxLocs.RootTable.Columns.Add("Test")
+        gxLocs.RootTable.Columns.Add("LS Test").ButtonStyle = ColumnButtonStyle.ButtonCell
+        gxLocs.RootTable.Columns.Add("Test").ButtonStyle = ColumnButtonStyle.ButtonCell
         gxLocs.RootTable.Groups.Add(New GridEXGroup(gxLocs.RootTable.Columns("State")))
         cmbTech_Location.Items.Clear()
         For Each l In IDSS.Location.Locations.Loc_List()

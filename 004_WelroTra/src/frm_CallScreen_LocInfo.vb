@@ -189,14 +189,14 @@ Public Class frm_CallScreen_LocInfo
         End If
 
         Accepted = True
-        ' The form is hidden, not closed, so the caller can still read Accepted, sBusiness,
-        ' sExtraInfo and Saved_Info. A reused instance also keeps its field values.
-        Me.Visible = False
+        ' DialogResult ends ShowDialog with the form hidden, not disposed, so the caller can still read
+        ' Accepted, sBusiness, sExtraInfo and Saved_Info. A reused instance also keeps its field values.
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub buttCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttCancel.Click
         Accepted = False
-        Me.Visible = False
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     ''' <summary>

@@ -90,6 +90,11 @@ Partial Public Class frm_CallScreen_New
 
     End Sub
 
+    ''' <summary>The location overrides' keyword check reads the business and cross streets: re-run it on leaving them.</summary>
+    Private Sub txtBusiness_Leave(sender As Object, e As EventArgs) Handles txtBusiness.Leave, txtCross1.Leave, txtCross2.Leave
+        Me.Refresh__Screen()
+    End Sub
+
     Private Async Sub Button1_Click(sender As Object, e As EventArgs)
         Dim S1 = Await Call_Center.Lookup.get_Account(Me.txtCallBack.Text.Trim)
         MsgBox(S1)

@@ -520,6 +520,8 @@ Namespace Janus.Windows.GridEX
                 ElseIf c.ColumnType = ColumnType.Image Then
                     dc = New DataGridViewImageColumn
                     dc.DefaultCellStyle.NullValue = Nothing
+                ElseIf c.ButtonStyle = ColumnButtonStyle.ButtonCell Then
+                    dc = New DataGridViewButtonColumn
                 Else
                     dc = New DataGridViewTextBoxColumn
                 End If
@@ -892,6 +894,12 @@ Namespace Janus.Windows.GridEX
             If r Is Nothing Then Return
             RaiseEvent RowDoubleClick(Me, New RowActionEventArgs(r))
             If r.RowType = RowType.GroupHeader Then Toggle(r)
+        End Sub
+
+        Private Sub Dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Dgv.CellContentClick
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse TypeOf Dgv.Columns(e.ColumnIndex) IsNot DataGridViewButtonColumn Then Return
+            PostedSelectionChanged()
+            RaiseEvent ColumnButtonClick(Me, New ColumnActionEventArgs(DirectCast(Dgv.Columns(e.ColumnIndex).Tag, GridEXColumn)))
         End Sub
 
         Private Sub Dgv_RowHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles Dgv.RowHeaderMouseClick

@@ -49,6 +49,10 @@ Namespace Janus.Windows.GridEX
         Image
         ImageAndText
     End Enum
+    Public Enum ColumnButtonStyle
+        NoButton
+        ButtonCell
+    End Enum
     Public Enum EditType
         [Default]
         NoEdit
@@ -224,6 +228,8 @@ Namespace Janus.Windows.GridEX
         Public Property Selectable As Boolean = True
         Public Property MaxLines As Integer = 1
         Public Property ColumnSet As GridEXColumnSet
+        ''' <summary>ButtonCell shows the cell as a button whose click raises the grid's ColumnButtonClick.</summary>
+        Public Property ButtonStyle As ColumnButtonStyle
 
         ''' <summary>Header text; the key until set.</summary>
         Public Property Caption As String

@@ -90,6 +90,14 @@ Public Module Call_Store
         Dim c As Call__Detail
         SyncLock Lock
             Dim old = Find(n.Call_UID, n.Call_ID)
+            ' A closed call's change (a PO, member, tech or status set from its view) stays on the
+            ' closed record with its close packet and goes to no board.
+            Dim closed = If(old Is Nothing, Find(n.Call_UID, n.Call_ID, "closed_calls"), Nothing)
+            If closed IsNot Nothing Then
+                If String.IsNullOrEmpty(n.Close_Information) Then n.Close_Information = Read(closed.Data).Close_Information
+                Store.T("closed_calls").Put(closed.Key, closed.Num, n.Loc_ID, n.Compile_5())
+                Return "True"
+            End If
             If old IsNot Nothing AndAlso compile_4 Then
                 c = Read(Merge(old.Data, incoming))
             Else
