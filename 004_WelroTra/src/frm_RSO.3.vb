@@ -284,9 +284,9 @@ Partial Public Class frm_RSO
         Dim FSLS As New frm_Location_Selection_Single(Per.mod_Per.Access_Levels.Call_View_Call_Change)
 
         Dim iResp As DialogResult = FSLS.ShowDialog
-        ' Only a Yes result applies the location. Any other result leaves the current location and
-        ' vendor list unchanged.
-        If iResp = Windows.Forms.DialogResult.Yes Then
+        ' Yes (double-click) or OK (Accept) applies the location. Any other result leaves the current
+        ' location and vendor list unchanged.
+        If iResp = Windows.Forms.DialogResult.Yes OrElse iResp = Windows.Forms.DialogResult.OK Then
             TestDig__Selected_Loc = FSLS.Selected_Loc
 
             cmbVendorID.Items.Clear()

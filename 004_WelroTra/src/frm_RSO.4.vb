@@ -348,6 +348,7 @@ Partial Public Class frm_RSO
         Dim alert_Titles As String() = {"Alert 1", "Alert 2", "Alert 3", "Alert 4", "Bell 1", "Bell 2", "Bulb Horn", "Clong", "Magic Chime", "Squeeze Toy", "Whistle", "Text to Speech", "None"}
         For i As Integer = 0 To alerts.Length - 1
             alerts(i).Text = alert_Titles(i)
+            alerts(i).Name = "rbAlert_" & If(i < 11, CStr(i + 1), If(i = 11, "TTS", "None"))
             alerts(i).AutoSize = True
             pOptions.Controls.Add(alerts(i))
         Next
