@@ -47,7 +47,7 @@ Public Module Digitals
             {"Title", d.Customer_Name_and_Address}, {"Client_ID", d.Client_ID}, {"Club_Loc_ID", d.Club_Loc_ID},
             {"Response_ID", d.Response_ID}, {"PO", d.PO}, {"Source_Type", d.Source_Type.ToString},
             {"Seconds", d.Seconds_to_Respond.ToString}, {"Call", c.Compile_3()},
-            {"Round", ""}, {"Fetched_By", ""}, {"Fetched_At", ""}, {"Response", ""}, {"Response_Notes", ""}}
+            {"Round", ""}, {"Fetched_By", ""}, {"Fetched_At", ""}, {"Response", ""}, {"Response_Notes", ""}, {"Offered", Now.ToUniversalTime.ToString(Stamps.Format)}}
         Put(d.Digital_UID.ToString, d.Loc_ID, o)
     End Sub
 
@@ -119,6 +119,7 @@ Public Module Digitals
             Dim o = Read(x)
             o("Response") = r.S_(0)
             o("Response_Notes") = r.S_(1)
+            o("Responded_At") = Now.ToUniversalTime.ToString(Stamps.Format)
             Put(x.Key, x.Group, o)
         End SyncLock
         Log.Write("digital offer " & r.G_(0).ToString & " answered: " & r.S_(0) & " " & r.S_(1))
