@@ -131,7 +131,7 @@ Partial Public Class frm_Accounting_Manager
 
         ' Selected_Invoice is set even if the Guid lookup below fails.
         Selected_Invoice = iCall
-        Selected_Entry = get_Working(lvList.SelectedItems(0).Tag)
+        Selected_Entry = get_Working(CType(lvList.SelectedItems(0).Tag, Guid))
         If IsNothing(Selected_Entry) Then
             Clear_Screen()
             Exit Sub

@@ -235,7 +235,7 @@ Partial Public Class frm_Accounting_v7
     ''' A non-generic Queue stores items as Object, so each item needs a cast when dequeued. Dequeue
     ''' and Peek on an empty queue throw InvalidOperationException, so check Count first.
     ''' </summary>
-    Dim Auth_Q As System.Collections.Queue
+    Dim Auth_Q As New System.Collections.Queue
 
 #End Region
 

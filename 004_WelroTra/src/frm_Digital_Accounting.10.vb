@@ -1149,4 +1149,8 @@ Partial Public Class frm_Digital_Accounting
     End Sub
 #End Region
 
+    Private Sub PayPeriodSetupToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PayPeriodSetupToolStripMenuItem.Click
+        Process.Start("https://youtu.be/mb_uMmTtP04")
+    End Sub
+
 End Class

@@ -91,13 +91,14 @@ Public Module Accountings
         Return j
     End Function
 
-    ''' <summary>5021 / 5024: the jobs of the tech (or location) of the master account l1 with a pay period in the range, oldest first.</summary>
+    ''' <summary>5021 / 5024: the jobs of the tech (or location) of the master account l1 with a pay period in the range, oldest first; "X" when there are none.</summary>
     Private Function Jobs(r As Req, by_Location As Boolean) As String
         Dim a = Date_TS.set_SDT(r.S_(0)), b = Date_TS.set_SDT(r.S_(1))
         Dim who = r.S_(2), ma = r.L_(0)
         Dim hits = Store.T("closed_calls").All().Select(AddressOf Job_Of) _
                         .Where(Function(j) j.Date_PayPeriod >= a AndAlso j.Date_PayPeriod <= b AndAlso (ma = 0 OrElse j.MA_ID = ma) AndAlso
                                            If(by_Location, j.Loc_ID.ToString = who, String.Equals(j.TechID, who, StringComparison.OrdinalIgnoreCase)))
+        If Not hits.Any() Then Return "X"
         Return String.Concat(hits.OrderBy(Function(j) j.Date_PayPeriod).Select(Function(j) j.Compile_v2()))
     End Function
 
