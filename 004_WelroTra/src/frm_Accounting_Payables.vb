@@ -108,6 +108,7 @@ Public Class frm_Accounting_Payables
 	End Sub
 	Private Sub Load_data()
 		'Loads in data
+		sBulk = ws_torbeRia.Accounts_Payable__GetData("YOUR_SERVICE_KEY", dStart, dEnd, sLocs)
 		Me.Invoke(New MethodInvoker(AddressOf Data_Arrived))
 
 	End Sub
@@ -265,11 +266,18 @@ Public Class frm_Accounting_Payables
         dtpNewDate.Focus()
     End Sub
     Private Function Payable__Update(ByVal i As Integer) As Boolean
-        Return False
+        Return Payable__Update(Payable(i))
     End Function
 	Private Function Payable__Update(ByVal oP As strucPayable) As Boolean
-        Return False
+        Return ws_torbeRia.Accounts_Payable__Update("YOUR_SERVICE_KEY", Payable__Compile(oP))
     End Function
+	''' <summary>
+	''' One record as Data_Arrived reads it: the fields in its order, each ended by "Ǵ", and "ǵ"
+	''' ending the record.
+	''' </summary>
+	Private Function Payable__Compile(ByVal o As strucPayable) As String
+		Return o.UID & "Ǵ" & o.DT_Stamp & "Ǵ" & Str(o.Amt_Owned).Trim & "Ǵ" & o.Amt_Paid_List & "Ǵ" & o.Recipient & "Ǵ" & o.Reference & "Ǵ" & o.Notes & "Ǵ" & o.Invoice_Detail & "Ǵ" & Str(o.Loc_ID).Trim & "Ǵ" & "ǵ"
+	End Function
     Private Sub Change__Amount_Owed()
 
         ' Cancelling the input box returns an empty string, which Val reads as 0; only the
@@ -332,7 +340,19 @@ Public Class frm_Accounting_Payables
 
     End Sub
 	Private Sub Payable__Delete()
+        If MessageBox.Show("Are you sure you want to delete this payable?" & vbCrLf & vbCrLf & Payable(Selected_Payable).Recipient & " " & String.Format("{0:c}", Payable(Selected_Payable).Amt_Owned), "Delete Payable", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+        If ws_torbeRia.Accounts_Payable__Delete("YOUR_SERVICE_KEY", Payable(Selected_Payable).UID) = False Then Exit Sub
 
+        For Each v As ListViewItem In lvItems.Items
+            If CLng(v.Text) = Payable(Selected_Payable).UID Then
+                lvItems.Items.Remove(v)
+                Exit For
+            End If
+        Next v
+        ' The record stays in the array with no UID, so no row matches it again.
+        Payable(Selected_Payable) = New strucPayable
+        Selected_Payable = 0
+        lvPayments.Items.Clear()
     End Sub
     Private Sub Payment__Add()
 
@@ -659,7 +679,7 @@ Public Class frm_Accounting_Payables
         p.Recipient = Clean_Key(txtRecipient.Text)
         p.Reference = Clean_Key(txtReference.Text)
 
-        i = 0
+        i = ws_torbeRia.Accounts_Payable__Insert("YOUR_SERVICE_KEY", Payable__Compile(p))
         If i = 0 Then
             buttAccept_Payble.Enabled = True
             Exit Sub

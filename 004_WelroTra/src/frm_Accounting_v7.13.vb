@@ -416,7 +416,8 @@ Partial Public Class frm_Accounting_v7
 
     End Sub
     Sub Changes_NotSaved()
-
+        buttSaveChanges2.Text = "Save Changes"
+        buttSaveChanges2.Enabled = True
     End Sub
 
 #End Region

@@ -663,7 +663,8 @@ Loc_Finished:
 
 #Region "   All"
     Private Sub Refresh_All()
-
+        Refresh_Accounts()
+        Refresh_Simple()
     End Sub
 #End Region
 

@@ -14,6 +14,7 @@ Imports WelroTra.PRIRELOR.Calls
 Imports Pulsar_Call_Screen
 Imports ACall = WelroTra.PRIRELOR.Accounting.ACall__Detail
 Imports Deposit = WelroTra.PRIRELOR.Accounting.Deposit__Detail
+Imports CC = WelroTra.PRIRELOR.Accounting.CC
 
 Public Module Accountings
     Private ReadOnly Lock As New Object
@@ -42,6 +43,11 @@ Public Module Accountings
         add("Accounting", 7060, Function(r) Change_Deposit(r, Sub(d)
                                                                   If r.S_(1) = "1" Then d.DateTime_Entered = Date_TS.set_SDT(r.S_(0)) Else d.Pay_Period = Date_TS.set_SDT(r.S_(0))
                                                               End Sub))
+        ' 7100 (frm_Accounting_ToDo_v7): the location's (LID) jobs in the range s = {from, to}, counted per tech by process flag.
+        add("Accounting", 7100, AddressOf To_Do)
+        ' 11510 / 11500: the card payments of the jobs in a range (the Square and card lookups).
+        add("Accounting", 11510, AddressOf Card_Payments)
+        add("Accounting", 11500, AddressOf Card_Payments)
         ' Reporting 7000 (Tech Detail): s = {"12<15<", "from*to*deposits*", confirmed only}, l1 = MA_ID.
         add("Reporting", 7000, AddressOf Tech_Detail)
         ' Mass billing: 9000 the billing accounts of centre l1, 9080 a new one (s1, l1 = the centre),
@@ -51,6 +57,13 @@ Public Module Accountings
         add("Accounting", 9080, AddressOf New_Billing_Account)
         add("Accounting", 9040, AddressOf Save_Billing_Account)
         add("Accounting", 9050, Function(r) If(Store.T("billing_accounts").Remove(r.S_(0)), "True", "False"))
+        ' Billing profiles: 9010 those of centre l1, 9030 a new one, 9070 a change, 9060 a delete (l1 = its number).
+        add("Accounting", 9010, Function(r) Paging.Concat(Store.T("billing_profiles").All().Where(Function(x) x.Group = r.L_(0)).OrderBy(Function(x) x.Num)))
+        add("Accounting", 9030, Function(r) Save_Profile(r, True))
+        add("Accounting", 9070, Function(r) Save_Profile(r, False))
+        add("Accounting", 9060, Function(r) If(Store.T("billing_profiles").Remove(r.L_(0).ToString), "True", "False"))
+        ' Advanced 8020: the billing report of a master account, its calls by location and billing type.
+        add("Advanced", 8020, AddressOf Billing_Report)
         add("Advanced", 9500, Function(r) Paging.Concat(Store.T("billing_notes").All().OrderBy(Function(x) x.Num)))
         add("Advanced", 9510, AddressOf New_Billing_Note)
         add("Location_Settings", 15000, Function(r) Paging.Concat(Store.T("padd_hosts").All().OrderBy(Function(x) x.Num)))
@@ -137,6 +150,46 @@ Public Module Accountings
         SyncLog.Add(6000, 0, j.Call_UID, j.Loc_ID, dates)
         If old.Loc_ID <> j.Loc_ID Then SyncLog.Add(6000, 0, j.Call_UID, old.Loc_ID, dates)
         Return "True"
+    End Function
+
+    ''' <summary>
+    ''' 7100: a record a tech ("oz`a" after each field, "iqfsl" ends it): the tech, then its jobs of
+    ''' location LID with a pay period in the range that are unconfirmed, pending, confirmed,
+    ''' unreported and to reconcile (no process flag stands for that: 0).
+    ''' </summary>
+    Private Function To_Do(r As Req) As String
+        Dim a = Date_TS.set_SDT(r.S_(0)), b = Date_TS.set_SDT(r.S_(1))
+        Dim sb As New Text.StringBuilder
+        For Each g In Store.T("closed_calls").All().Select(AddressOf Job_Of) _
+                          .Where(Function(j) j.Loc_ID = r.LID AndAlso j.Date_PayPeriod >= a AndAlso j.Date_PayPeriod <= b AndAlso Not String.IsNullOrEmpty(j.TechID)) _
+                          .GroupBy(Function(j) j.TechID, StringComparer.OrdinalIgnoreCase).OrderBy(Function(x) x.Key)
+            sb.Append(g.Key).Append("oz`a")
+            For Each f In {0, 1, 2, 3, 4}
+                sb.Append(g.Count(Function(j) j.Process_Flag = f)).Append("oz`a")
+            Next
+            sb.Append("iqfsl")
+        Next
+        Return sb.ToString
+    End Function
+
+    ''' <summary>
+    ''' 11510 (frm_Square_Lookup; s = {Per_ID or "", from, to}, l = {MA_ID, Loc_ID or 0}) and 11500
+    ''' (ucCC_Lookup; s alike, l1 = MA_ID): the card payments kept here, those the jobs were closed
+    ''' with (Payment_CC), CC__Detail records by completion: its call number, the invoice number as
+    ''' EI_Loc_ID.
+    ''' </summary>
+    Private Function Card_Payments(r As Req) As String
+        Dim a = Date_TS.set_SDT(r.S_(1)), b = Date_TS.set_SDT(r.S_(2))
+        Dim sb As New Text.StringBuilder
+        For Each j In Store.T("closed_calls").All().Select(AddressOf Job_Of) _
+                          .Where(Function(x) x.Payment_CC > 0 AndAlso (r.L_(0) = 0 OrElse x.MA_ID = r.L_(0)) AndAlso (r.L_(1) = 0 OrElse x.Loc_ID = r.L_(1)) AndAlso
+                                             (r.S_(0) = "" OrElse String.Equals(x.TechID, r.S_(0), StringComparison.OrdinalIgnoreCase))) _
+                          .Select(Function(x) New CC.CC__Detail With {.AutoNum = x.Index, .GMT_Stamp = x.GMT_Completed, .MA_ID = x.MA_ID, .Loc_ID = x.Loc_ID,
+                                                                      .EI_Loc_ID = CLng(x.InvoiceNum), .Amount = x.Payment_CC, .Call_UID = x.Call_UID, .Tech_ID = x.TechID}) _
+                          .Where(Function(c) c.GMT_Stamp.ToLocalTime >= a AndAlso c.GMT_Stamp.ToLocalTime <= b).OrderBy(Function(c) c.GMT_Stamp)
+            sb.Append(j.Compile())
+        Next
+        Return sb.ToString
     End Function
 
     ''' <summary>
@@ -241,6 +294,43 @@ Public Module Accountings
             t.Put(old.Key, old.Num, old.Group, b.Compile())
         End SyncLock
         Return "True"
+    End Function
+
+    ''' <summary>
+    ''' Advanced 8020 (frm_Mass_Billing_3's report, one master account l1, s = {from, to}): the
+    ''' calls of its locations taken in the range, counted by billing type (Call__Detail.Billed): a
+    ''' record a location, its ID "Z(4" then "type<count<" pairs "Z(4", "L[zb`" ending it.
+    ''' </summary>
+    Private Function Billing_Report(r As Req) As String
+        Dim a = Date_TS.set_SDT(r.S_(0)), b = Date_TS.set_SDT(r.S_(1))
+        Dim locs As New HashSet(Of Long)(Store.T("locations").All().Where(Function(x) x.Group = r.L_(0)).Select(Function(x) x.Num))
+        Dim calls As New List(Of Call__Detail)
+        For Each rec In Store.T("calls").All().Concat(Store.T("closed_calls").All())
+            Dim c As New Call__Detail
+            c.DeCompile_5(String.Copy(rec.Data & ""))
+            If locs.Contains(c.Loc_ID) AndAlso c.StatusDate.Dispatched >= a AndAlso c.StatusDate.Dispatched <= b Then calls.Add(c)
+        Next
+        Dim sb As New Text.StringBuilder
+        For Each g In calls.GroupBy(Function(c) c.Loc_ID).OrderBy(Function(x) x.Key)
+            sb.Append(g.Key).Append("Z(4")
+            For Each k In g.GroupBy(Function(c) CInt(c.Billed)).OrderBy(Function(x) x.Key)
+                sb.Append(k.Key).Append("<").Append(k.Count()).Append("<")
+            Next
+            sb.Append("Z(4").Append("L[zb`")
+        Next
+        Return sb.ToString
+    End Function
+
+    ''' <summary>9030 a new billing profile of centre l1 (s = {title, call types, rate}; answers its number), 9070 a change (l1 = its number; "True").</summary>
+    Private Function Save_Profile(r As Req, is_New As Boolean) As String
+        Dim t = Store.T("billing_profiles")
+        SyncLock Lock
+            Dim old = If(is_New, Nothing, t.Get(r.L_(0).ToString))
+            If Not is_New AndAlso old Is Nothing Then Return "False"
+            Dim p As New Billing.Profile__Detail With {.AutoNum = If(is_New, t.Next_Num(1), old.Num), .Title = r.S_(0), .Call_Types = r.S_(1), .Rate = Currency.Cleand(r.S_(2))}
+            t.Put(p.AutoNum.ToString, p.AutoNum, If(is_New, r.L_(0), old.Group), p.Compile())
+            Return If(is_New, p.AutoNum.ToString, "True")
+        End SyncLock
     End Function
 
     Private Function New_Billing_Note(r As Req) As String

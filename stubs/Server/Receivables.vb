@@ -18,6 +18,9 @@ Public Module Receivables
         add("Accounting", 6012, AddressOf Keep)
         ' 6100 (accounts by date): s = {from, to, MA_ID}, l = locations; billed, paid, paid - billed an account.
         add("Reporting", 6100, AddressOf By_Account)
+        ' 6500 a statement row's payment (the importer), 6510 a job's payments as the importer made them.
+        add("Accounting", 6500, AddressOf Import_Payment)
+        add("Accounting", 6510, AddressOf Import_Payments)
     End Sub
 
     ''' <summary>The closed calls billed to an account, with their close packet and invoice date (completion, else dispatch).</summary>
@@ -86,6 +89,42 @@ Public Module Receivables
         Dim uid = If(r.G_(0) <> Guid.Empty, r.G_(0), p.Call_UID)
         Store.T("receivables").Put(uid.ToString, p.Call_ID, p.Loc_ID, r.S_(0))
         Log.Write("receivable " & p.Call_ID & " saved (" & r.Header & "), paid " & p.Total_Collected.ToString(CultureInfo.InvariantCulture))
+        Return "True"
+    End Function
+
+    ''' <summary>
+    ''' 6500 (frm_Accounting_Manager__Importer, a statement row): s = {service date, account, PO,
+    ''' amount, check, paid date, MA_ID}, l = locations. The job billed to the account whose PO is
+    ''' the row's gets the payment ("amount<check<date<"), unless that check and amount are already
+    ''' on it; answers the row's result as the importer shows it.
+    ''' </summary>
+    Private Function Import_Payment(r As Req) As String
+        Dim acct = r.S_(1).Trim, po = r.S_(2).Trim
+        Dim amt = Currency.Cleand(r.S_(3)), chk = r.S_(4).Trim
+        Dim x = Billed(r.l, CLng(Val(r.S_(6))), Date.MinValue, Date.MaxValue).OrderBy(Function(t) t.Item3) _
+                    .FirstOrDefault(Function(t) String.Equals(If(t.Item1.RCName, "").Trim, acct, StringComparison.OrdinalIgnoreCase) AndAlso
+                                                String.Equals(Detail(t.Item1, t.Item2, t.Item3, 0).Account_PO.Trim, po, StringComparison.OrdinalIgnoreCase))
+        If po = "" OrElse x Is Nothing Then Return "Not Updated:  No Job Found"
+        Dim p = Detail(x.Item1, x.Item2, x.Item3, CInt(Calls.DB_Shift.get_Target_Table(x.Item3)))
+        Dim f = (p.Account_Payments & "").Split("<"c)
+        For i = 0 To f.Length - 3 Step 3
+            If Currency.Cleand(f(i)) = amt AndAlso String.Equals(f(i + 1).Trim, chk, StringComparison.OrdinalIgnoreCase) Then Return "Not Updated:  Already Assigned"
+        Next
+        p.Account_Payments &= amt.ToString(CultureInfo.InvariantCulture) & "<" & chk & "<" & Date_TS.set_SDT(r.S_(5)).ToShortDateString & "<"
+        p.Update_Total_Collected()
+        Store.T("receivables").Put(p.Call_UID.ToString, p.Call_ID, p.Loc_ID, p.Compile())
+        Log.Write("receivable " & p.Call_ID & " paid " & amt.ToString(CultureInfo.InvariantCulture) & " by import (" & chk & ")")
+        If p.Total_Collected = p.Collected_Account Then Return "Updated: Paid Full"
+        Return If(p.Total_Collected > p.Collected_Account, "Updated: Over Paid ", "Updated: Under Paid ") & p.Total_Collected.ToString("c") & " / " & p.Collected_Account.ToString("c")
+    End Function
+
+    ''' <summary>6510: the importer's payments of a job found by the report server: s1 = its payments, g1 = Call_UID; "True" once kept.</summary>
+    Private Function Import_Payments(r As Req) As String
+        Dim x = Billed({}, 0, Date.MinValue, Date.MaxValue).FirstOrDefault(Function(t) t.Item1.Call_UID = r.G_(0))
+        If x Is Nothing Then Return "False"
+        Dim p = Detail(x.Item1, x.Item2, x.Item3, CInt(Calls.DB_Shift.get_Target_Table(x.Item3)))
+        p.Account_Payments = r.S_(0)
+        Store.T("receivables").Put(p.Call_UID.ToString, p.Call_ID, p.Loc_ID, p.Compile())
         Return "True"
     End Function
 

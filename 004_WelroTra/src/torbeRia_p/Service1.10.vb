@@ -106,6 +106,34 @@ Namespace torbeRia_p
             End If
         End Sub
         
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://services.example/pulsar/actions/Accounts_Payable__GetData", RequestNamespace:="http://services.example/pulsar/actions/", ResponseNamespace:="http://services.example/pulsar/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Accounts_Payable__GetData(ByVal sCode As String, ByVal dStart As Date, ByVal dEnd As Date, ByVal sLocs As String) As String
+            Dim results() As Object = Me.Invoke("Accounts_Payable__GetData", New Object() {sCode, dStart, dEnd, sLocs})
+            Return CType(results(0),String)
+        End Function
+        
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://services.example/pulsar/actions/Accounts_Payable__Insert", RequestNamespace:="http://services.example/pulsar/actions/", ResponseNamespace:="http://services.example/pulsar/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Accounts_Payable__Insert(ByVal sCode As String, ByVal sData As String) As Long
+            Dim results() As Object = Me.Invoke("Accounts_Payable__Insert", New Object() {sCode, sData})
+            Return CType(results(0),Long)
+        End Function
+        
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://services.example/pulsar/actions/Accounts_Payable__Update", RequestNamespace:="http://services.example/pulsar/actions/", ResponseNamespace:="http://services.example/pulsar/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Accounts_Payable__Update(ByVal sCode As String, ByVal sData As String) As Boolean
+            Dim results() As Object = Me.Invoke("Accounts_Payable__Update", New Object() {sCode, sData})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://services.example/pulsar/actions/Accounts_Payable__Delete", RequestNamespace:="http://services.example/pulsar/actions/", ResponseNamespace:="http://services.example/pulsar/actions/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Accounts_Payable__Delete(ByVal sCode As String, ByVal lUID As Long) As Boolean
+            Dim results() As Object = Me.Invoke("Accounts_Payable__Delete", New Object() {sCode, lUID})
+            Return CType(results(0),Boolean)
+        End Function
+        
     End Class
     
 End Namespace
