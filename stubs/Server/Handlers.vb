@@ -148,6 +148,7 @@ Public Module Handlers
         Extra_2.Register(AddressOf Add)
         Receivables.Register(AddressOf Add)
         Digital_Monitor.Register(AddressOf Add)
+        Invoice_Settings.Register(AddressOf Add)
     End Sub
 
     Private Function Off_Roster(x As Record) As Boolean
