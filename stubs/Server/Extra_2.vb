@@ -33,7 +33,7 @@ Public Module Extra_2
         add("Location_Settings", 5500, AddressOf Save_Part_Groups)
         add("Location_Settings", 5510, AddressOf Save_Part_Groups)
         add("Location_Settings", 5520, AddressOf Save_Part_Groups)
-        ' Reporting 500 (uc_Royalty, frm_Royalty_Breakdown): s = {"n<id<..", from, to, account names "A*!B*!", kind "1" | "2" | "3"}.
+        ' Reporting 500 (uc_Royalty, frm_Royalty_Breakdown): s = {"n<id<.." (uc_Royalty, led by the count) or "id<.." (frm_Royalty_Breakdown), from, to, account names "A*!B*!", kind "1" | "2" | "3"}.
         add("Reporting", 500, AddressOf Royalty_Pull)
         ' 4015 (Logging.Tech_Activity__Insert: server mode) and 4020 (Call__Detail.update_Event_Log, the
         ' digital requests): s = {tech, person, message}, l = {Call_ID, action}, g1 = Call_UID.
@@ -137,7 +137,8 @@ Public Module Extra_2
     ''' to the dead calls. A Royalty_Breakdown__Detail, in its own Compile.
     ''' </summary>
     Private Function Royalty_Pull(r As Req) As String
-        Dim locs As New HashSet(Of Long)(r.S_(0).Split("<"c).Skip(1).Where(Function(x) x.Trim <> "").Select(Function(x) CLng(Val(x))))
+        Dim ids = r.S_(0).Split("<"c).Where(Function(x) x.Trim <> "").Select(Function(x) CLng(Val(x))).ToList()
+        Dim locs As New HashSet(Of Long)(ids.Skip(If(ids.Count > 1 AndAlso ids(0) = ids.Count - 1, 1, 0)))
         Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
         Dim names As New HashSet(Of String)(r.S_(3).Split({"*!"}, StringSplitOptions.RemoveEmptyEntries), StringComparer.OrdinalIgnoreCase)
         Dim core = r.S_(4) = "1"
