@@ -932,6 +932,11 @@ Namespace Janus.Windows.GridEX
             If Dgv.IsCurrentCellDirty AndAlso TypeOf Dgv.CurrentCell Is DataGridViewCheckBoxCell Then Dgv.CommitEdit(DataGridViewDataErrorContexts.Commit)
         End Sub
 
+        ' Mono toggles a check box at the click without raising the dirty state: commit it there.
+        Private Sub Dgv_CheckBoxContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Dgv.CellContentClick
+            If TypeOf Dgv.CurrentCell Is DataGridViewCheckBoxCell Then Dgv.CommitEdit(DataGridViewDataErrorContexts.Commit)
+        End Sub
+
         Private Sub Dgv_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles Dgv.CellValueChanged
             If _quiet > 0 OrElse e.ColumnIndex < 0 Then Return
             PostedSelectionChanged()
