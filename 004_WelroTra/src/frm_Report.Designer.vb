@@ -217,7 +217,7 @@ Partial Class frm_Report
         Me.pStats.Name = "pStats"
         Me.pStats.Size = New System.Drawing.Size(228, 662)
         Me.pStats.TabIndex = 4
-        Me.pStats.Text = "Panel 0"
+        Me.pStats.Text = "Statistical"
         '
         'pStatsContainer
         '
@@ -235,7 +235,7 @@ Partial Class frm_Report
         Me.pFin.Name = "pFin"
         Me.pFin.Size = New System.Drawing.Size(230, 662)
         Me.pFin.TabIndex = 4
-        Me.pFin.Text = "Panel 0"
+        Me.pFin.Text = "Financial"
         '
         'pFinContainer
         '
@@ -253,7 +253,7 @@ Partial Class frm_Report
         Me.pPayroll.Name = "pPayroll"
         Me.pPayroll.Size = New System.Drawing.Size(225, 662)
         Me.pPayroll.TabIndex = 4
-        Me.pPayroll.Text = "Panel 0"
+        Me.pPayroll.Text = "Payroll"
         '
         'pPayrollContainer
         '
@@ -271,7 +271,7 @@ Partial Class frm_Report
         Me.pDisp.Name = "pDisp"
         Me.pDisp.Size = New System.Drawing.Size(227, 662)
         Me.pDisp.TabIndex = 4
-        Me.pDisp.Text = "Panel 0"
+        Me.pDisp.Text = "Dispatch Center"
         '
         'pDispContainer
         '
