@@ -1,0 +1,304 @@
+' Stand-in server (TPopServer): the Financial, Payroll and Dispatch Center reports of the reports
+' hub (frm_Marketing, frm_Report__Commissions_Control, frm_Report__PaySummary_Control,
+' frm_Report__Dispatch_Totals, frm_Report__Tax) and the Log Viewer (frm_Log_Viewer), worked out
+' from the calls the server keeps (Call_Store's calls and closed_calls, a closed call's close
+' packet in its Close_Information) and from the error logs TPop sends (Reporting 10000, kept in
+' the logs table), in the text each screen's own code parses.
+Imports System.Globalization
+Imports System.Text
+Imports WelroTra.PRIRELOR
+Imports WelroTra.PRIRELOR.Calls
+Imports Pulsar_Call_Screen
+
+Public Module Reports_3
+    Private ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
+
+    Public Sub Register(add As Action(Of String, Integer, Func(Of Req, String)))
+        ' 1002 / 1010 (frm_Marketing, the e-commerce buttons 1010): s = {locations "1<2<", "0" projected |
+        ' "2" confirmed, from, to, phone numbers "A*B*"}, l1 = master account.
+        add("Reporting", 1002, AddressOf Marketing)
+        add("Reporting", 1010, AddressOf Marketing)
+        ' 2850 (Commissions): s = {the tech's payroll settings, from, to, tech ID}, l1 = master account.
+        add("Reporting", 2850, AddressOf Commissions)
+        ' 2800 (Pay Summary) and 2810 (its cycle times): s = {from, to, tech ID}, l1 = master account.
+        add("Reporting", 2800, AddressOf Pay_Summary)
+        add("Reporting", 2810, AddressOf Cycle_Times)
+        ' 200 (Dispatcher Totals): s = {"from*to*overnight from*overnight to*", dispatch centre, by completion}, l = locations.
+        add("Reporting", 200, AddressOf Dispatcher_Totals)
+        ' 8110 (Tax Breakdown v3): s = {locations "1<2<", from, to}, l1 = master account.
+        add("Reporting", 8110, AddressOf Tax_Breakdown)
+        ' 10000 (Logger.Submit_Report, Send Error Log): s = {Log_Detail records, the sender's name}, l1 = Emp_ID.
+        add("Reporting", 10000, AddressOf Keep_Logs)
+        ' 9000 (frm_Log_Viewer): s = {from, to, database, search term, last 50 only}.
+        add("Reporting", 9000, AddressOf Pull_Logs)
+    End Sub
+
+    ''' <summary>The kept calls, open and closed, each with its close packet (empty for an open call).</summary>
+    Private Function Calls() As List(Of Tuple(Of Call__Detail, Call_Close__Packet))
+        Dim list As New List(Of Tuple(Of Call__Detail, Call_Close__Packet))
+        For Each rec In Store.T("calls").All().Concat(Store.T("closed_calls").All())
+            Dim c As New Call__Detail
+            c.DeCompile_5(String.Copy(rec.Data & ""))
+            list.Add(Tuple.Create(c, Packet_Of(c)))
+        Next
+        Return list
+    End Function
+
+    Private Function Locs(s As String) As HashSet(Of Long)
+        Return New HashSet(Of Long)(s.Split("<"c).Where(Function(x) x.Trim <> "").Select(Function(x) CLng(Val(x))))
+    End Function
+
+    Private Function D(x As Decimal) As String
+        Return x.ToString(Inv)
+    End Function
+
+    ''' <summary>What the customer paid on a call: cash, card, check and account.</summary>
+    Private Function Paid(cp As Call_Close__Packet) As Decimal
+        Return cp.Collected_Cash + cp.Collected_CC + cp.Collected_Check + cp.Collected_Account
+    End Function
+
+    ''' <summary>A call's line on the Marketing report, tested in the order Extra_2's royalty lines are.</summary>
+    Private Function Line(task As String) As String
+        Dim t = If(task, "").ToUpperInvariant
+        If t.Contains("EDU") Then Return "EDU"
+        If t.Contains("TRUNK") Then Return "Trunk"
+        If t.Contains("CDU") OrElse t.Contains("CAR DOOR") Then Return "CDU"
+        If t.Contains("JS") OrElse t.Contains("JUMP") Then Return "JS"
+        If t.Contains("PICK") Then Return "LP"
+        If t.Contains("GAS") OrElse t.Contains("FUEL") Then Return "Gas"
+        If t.Contains("TIRE") Then Return "Tire"
+        If t.Contains("MED") Then Return "Med"
+        If t.Contains("BAT") Then Return "Batt"
+        If t.Contains(".LS") OrElse t.Contains("LOCKSMITH") Then Return "LS"
+        Return "Other"
+    End Function
+
+    Private Function Is_LS(task As String) As Boolean
+        Return {"LP", "LS", "Trunk"}.Contains(Line(task))
+    End Function
+
+#Region "Marketing"
+    ''' <summary>
+    ''' 1002: the locations' calls taken in the range (those of the phone numbers asked for, when
+    ''' given). Confirmed ("2") counts the completed calls, projected ("0") every call still to be
+    ''' worked as well. For each line the count, the techs' pay (Gross_Pay, the "Payroll" column)
+    ''' and what was paid (the "Invoiced" column), public and road club (calls of an RC name) apart
+    ''' for CDU, tire, gas, jump start and medium duty; then the dead calls (public GOAs), the
+    ''' void / cancelled / quoted / completed counts, the road-club GOAs, labor, parts and tax of
+    ''' locksmith and other work, the other calls, cost of goods, the taxed and non-taxed charges,
+    ''' the surcharges, EDU's amount and batteries: "&lt;" after each field, in Setup_View's order.
+    ''' </summary>
+    Private Function Marketing(r As Req) As String
+        Dim locs_ = Locs(r.S_(0))
+        Dim confirmed = r.S_(1) = "2"
+        Dim a = Stamps.Parse(r.S_(2)), b = Stamps.Parse(r.S_(3))
+        Dim phones = r.S_(4).Split({"*"c}, StringSplitOptions.RemoveEmptyEntries)
+        Dim calls_ = Calls().Where(Function(x) locs_.Contains(x.Item1.Loc_ID) AndAlso x.Item1.StatusDate.Dispatched >= a AndAlso x.Item1.StatusDate.Dispatched <= b _
+                                       AndAlso (phones.Length = 0 OrElse phones.Contains(x.Item1.Phone_CallBack))).ToList()
+        Dim voided = Function(c As Call__Detail) c.Status = Call_Status.Void
+        Dim cancelled = Function(c As Call__Detail) c.Cancelled OrElse c.Status = Call_Status.Canceled
+        Dim goa = Function(c As Call__Detail) c.Status = Call_Status.GOA OrElse c.Status = Call_Status.GOA_NO_Pay
+        Dim worked = calls_.Where(Function(x) If(confirmed, x.Item1.Status = Call_Status.Completed,
+                                                 Not (voided(x.Item1) OrElse cancelled(x.Item1) OrElse goa(x.Item1) OrElse x.Item1.Status = Call_Status.Quote))).ToList()
+        Dim sb As New StringBuilder
+        Dim f = Sub(v As Object) sb.Append(If(TypeOf v Is Decimal, D(CDec(v)), CStr(v))).Append("<")
+        Dim three = Sub(list As IEnumerable(Of Tuple(Of Call__Detail, Call_Close__Packet)))
+                        f(list.Count) : f(list.Sum(Function(x) x.Item2.Gross_Pay)) : f(list.Sum(Function(x) Paid(x.Item2)))
+                    End Sub
+        Dim pub = Function(k As String) worked.Where(Function(x) Line(x.Item1.Task) = k AndAlso String.IsNullOrEmpty(x.Item1.RCName))
+        Dim rc = Function(k As String) worked.Where(Function(x) Line(x.Item1.Task) = k AndAlso Not String.IsNullOrEmpty(x.Item1.RCName))
+        Dim all = Function(k As String) worked.Where(Function(x) Line(x.Item1.Task) = k)
+        f(If(confirmed, "2", "0")) : f(String.Join(",", locs_))
+        For Each k In {"CDU", "Tire", "Gas", "JS", "Med"}
+            three(pub(k)) : three(rc(k))
+        Next
+        three(all("LP")) : three(all("LS"))
+        For Each k In {"RES.LS", "AUTO.LS", "BUS.LS"}
+            Dim kk = k
+            three(all("LS").Where(Function(x) If(x.Item1.Task, "").ToUpperInvariant.Contains(kk)))
+        Next
+        three(all("Trunk"))
+        f(all("EDU").Count) : f(all("EDU").Sum(Function(x) x.Item2.Gross_Pay))
+        Dim dead = calls_.Where(Function(x) goa(x.Item1) AndAlso String.IsNullOrEmpty(x.Item1.RCName)).ToList()
+        f(dead.Sum(Function(x) x.Item2.Gross_Pay)) : f(dead.Count) : f(dead.Sum(Function(x) Paid(x.Item2)))
+        f(calls_.Where(Function(x) voided(x.Item1)).Count) : f(calls_.Where(Function(x) cancelled(x.Item1)).Count)
+        f(calls_.Where(Function(x) x.Item1.Status = Call_Status.Quote).Count) : f(calls_.Where(Function(x) x.Item1.Status = Call_Status.Completed).Count)
+        three(calls_.Where(Function(x) goa(x.Item1) AndAlso Not String.IsNullOrEmpty(x.Item1.RCName)))
+        For Each ls In {True, False}
+            Dim l_ = ls
+            Dim part = worked.Where(Function(x) Is_LS(x.Item1.Task) = l_).ToList()
+            f(part.Sum(Function(x) x.Item2.Charged_Labor + x.Item2.Charged_Labor_NonTax))
+            f(part.Sum(Function(x) x.Item2.Charged_Parts + x.Item2.Charged_Parts_NonTax))
+            f(part.Sum(Function(x) x.Item2.Collected_Tax))
+        Next
+        three(all("Other"))
+        f(String.Join(", ", all("Other").Select(Function(x) x.Item1.Task).Distinct()))
+        f(worked.Sum(Function(x) x.Item2.Cost_of_Goods)) : f(0D) : f("")
+        f(worked.Sum(Function(x) x.Item2.Charged_Labor + x.Item2.Charged_Parts + x.Item2.Charged_Surcharge))
+        f(worked.Sum(Function(x) x.Item2.Charged_Labor_NonTax + x.Item2.Charged_Parts_NonTax + x.Item2.Charged_Surcharge__Non_Tax))
+        For Each ls In {True, False}
+            Dim l_ = ls
+            f(worked.Where(Function(x) Is_LS(x.Item1.Task) = l_).Sum(Function(x) x.Item2.Charged_Surcharge + x.Item2.Charged_Surcharge__Non_Tax))
+        Next
+        f(all("EDU").Sum(Function(x) Paid(x.Item2)))
+        three(all("Batt"))
+        Return sb.ToString
+    End Function
+#End Region
+
+#Region "Payroll"
+    ''' <summary>The tech's calls completed in the range (the call's Tech_Direct is the tech's ID).</summary>
+    Private Function Completed_By(tech As String, d1 As String, d2 As String) As List(Of Tuple(Of Call__Detail, Call_Close__Packet))
+        Dim a = Stamps.Parse(d1), b = Stamps.Parse(d2)
+        Return Calls().Where(Function(x) String.Equals(x.Item1.Tech_Direct, tech, StringComparison.OrdinalIgnoreCase) AndAlso x.Item1.Status = Call_Status.Completed _
+                                 AndAlso x.Item1.StatusDate.CompleteJob >= a AndAlso x.Item1.StatusDate.CompleteJob <= b) _
+                      .OrderBy(Function(x) x.Item1.StatusDate.CompleteJob).ToList()
+    End Function
+
+    Private Function Invoice_Of(x As Tuple(Of Call__Detail, Call_Close__Packet)) As Long
+        Return If(x.Item2.Invoice_Number <> 0, x.Item2.Invoice_Number, x.Item1.InvoiceNum)
+    End Function
+
+    ''' <summary>
+    ''' 2850: a record an invoice of the tech ("Av4A" after each, "&lt;t" after each field): the
+    ''' completion date, invoice, service, notes, amount paid, labor, parts, tax, the tech's pay,
+    ''' an unread field, the pay adjustment and its kind, and the surcharge.
+    ''' </summary>
+    Private Function Commissions(r As Req) As String
+        Const f As String = "<t"
+        Dim sb As New StringBuilder
+        For Each x In Completed_By(r.S_(3), r.S_(1), r.S_(2))
+            Dim cp = x.Item2
+            sb.Append(Date_TS.get_SDT(x.Item1.StatusDate.CompleteJob)).Append(f).Append(Invoice_Of(x)).Append(f).Append(x.Item1.Task).Append(f) _
+              .Append(cp.Payroll_Notes).Append(f).Append(D(Paid(cp))).Append(f).Append(D(cp.Charged_Labor + cp.Charged_Labor_NonTax)).Append(f) _
+              .Append(D(cp.Charged_Parts + cp.Charged_Parts_NonTax)).Append(f).Append(D(cp.Collected_Tax)).Append(f).Append(D(cp.Gross_Pay)).Append(f) _
+              .Append(f).Append(D(cp.Pay_Adj_Amount)).Append(f).Append(cp.Pay_Adj_Type).Append(f) _
+              .Append(D(cp.Charged_Surcharge + cp.Charged_Surcharge__Non_Tax)).Append(f).Append("Av4A")
+        Next
+        Return sb.ToString
+    End Function
+
+    ''' <summary>2800: a record an invoice of the tech: invoice, completion date, the tech's pay, notes, the pay adjustment and its kind, the surcharge.</summary>
+    Private Function Pay_Summary(r As Req) As String
+        Const f As String = "<t"
+        Dim sb As New StringBuilder
+        For Each x In Completed_By(r.S_(2), r.S_(0), r.S_(1))
+            Dim cp = x.Item2
+            sb.Append(Invoice_Of(x)).Append(f).Append(Date_TS.get_SDT(x.Item1.StatusDate.CompleteJob)).Append(f).Append(D(cp.Gross_Pay)).Append(f) _
+              .Append(cp.Payroll_Notes).Append(f).Append(D(cp.Pay_Adj_Amount)).Append(f).Append(cp.Pay_Adj_Type).Append(f) _
+              .Append(D(cp.Charged_Surcharge + cp.Charged_Surcharge__Non_Tax)).Append(f).Append("Av4A")
+        Next
+        Return sb.ToString
+    End Function
+
+    ''' <summary>2810: a record an invoice of the tech: service, call, start (on site, else dispatched), completion, status, the close's work minutes, invoice.</summary>
+    Private Function Cycle_Times(r As Req) As String
+        Const f As String = "<t"
+        Dim sb As New StringBuilder
+        For Each x In Completed_By(r.S_(2), r.S_(0), r.S_(1))
+            Dim c = x.Item1
+            Dim start = If(c.StatusDate.Arrived > c.StatusDate.Dispatched, c.StatusDate.Arrived, c.StatusDate.Dispatched)
+            sb.Append(c.Task).Append(f).Append(c.Call_ID).Append(f).Append(Date_TS.get_SDT(start)).Append(f).Append(Date_TS.get_SDT(c.StatusDate.CompleteJob)).Append(f) _
+              .Append(c.Status.ToString).Append(f).Append(x.Item2.Work_Time).Append(f).Append(Invoice_Of(x)).Append(f).Append("Av4A")
+        Next
+        Return sb.ToString
+    End Function
+#End Region
+
+#Region "Dispatcher totals"
+    ''' <summary>
+    ''' 200: for each dispatcher (the call's Dispatched_By) of the locations' calls taken (or, by
+    ''' completion, completed) between the dates: name and ID, then the completed and cancelled
+    ''' calls of roadside work, the completed, cancelled and quoted locksmith calls, the digital
+    ''' calls (those a club sent: a vendor job ID) and the rest, first of the day, then of the calls taken
+    ''' in the overnight hours (between the overnight times' hours of day); "`" after each field.
+    ''' </summary>
+    Private Function Dispatcher_Totals(r As Req) As String
+        Dim p = r.S_(0).Split("*"c)
+        Dim a = Stamps.Parse(p(0)), b = Stamps.Parse(If(p.Length > 1, p(1), ""))
+        Dim n1 = Stamps.Parse(If(p.Length > 2, p(2), "")).TimeOfDay, n2 = Stamps.Parse(If(p.Length > 3, p(3), "")).TimeOfDay
+        Dim byDone = r.S_(2).ToUpperInvariant = "TRUE"
+        Dim locs_ As New HashSet(Of Long)(r.l)
+        Dim at_ = Function(c As Call__Detail) If(byDone, c.StatusDate.CompleteJob, c.StatusDate.Dispatched)
+        Dim night = Function(c As Call__Detail) As Boolean
+                        Dim t = c.StatusDate.Dispatched.TimeOfDay
+                        Return If(n1 <= n2, t >= n1 AndAlso t < n2, t >= n1 OrElse t < n2)
+                    End Function
+        Dim sb As New StringBuilder
+        For Each g In Calls().Select(Function(x) x.Item1).Where(Function(c) locs_.Contains(c.Loc_ID) AndAlso Not String.IsNullOrEmpty(c.Dispatched_By) _
+                                                                   AndAlso at_(c) >= a AndAlso at_(c) <= b).GroupBy(Function(c) c.Dispatched_By.ToUpperInvariant).OrderBy(Function(x) x.Key)
+            Dim per = Store.T("personnel").All().Select(Function(x)
+                                                            Dim pd As New Personnel.Personnel__Detail
+                                                            pd.Decompile_v5(x.Data & "")
+                                                            Return pd
+                                                        End Function).FirstOrDefault(Function(pd) String.Equals(pd.ID, g.Key, StringComparison.OrdinalIgnoreCase))
+            sb.Append(If(per Is Nothing, g.First.Dispatched_By, per.Display_Name)).Append("`").Append(g.First.Dispatched_By).Append("`")
+            For Each overnight In {False, True}
+                Dim o = overnight
+                Dim cs = g.Where(Function(c) night(c) = o).ToList()
+                Dim done = Function(c As Call__Detail) c.Status = Call_Status.Completed
+                Dim gone = Function(c As Call__Detail) c.Cancelled OrElse c.Status = Call_Status.Canceled
+                Dim digital = Function(c As Call__Detail) Not String.IsNullOrEmpty(c.Account__Vendor_ID)
+                Dim counts = {cs.Where(Function(c) Not digital(c) AndAlso Not Is_LS(c.Task) AndAlso done(c)).Count, cs.Where(Function(c) Not digital(c) AndAlso Not Is_LS(c.Task) AndAlso gone(c)).Count,
+                              cs.Where(Function(c) Not digital(c) AndAlso Is_LS(c.Task) AndAlso done(c)).Count, cs.Where(Function(c) Not digital(c) AndAlso Is_LS(c.Task) AndAlso gone(c)).Count,
+                              cs.Where(Function(c) Not digital(c) AndAlso Is_LS(c.Task) AndAlso c.Status = Call_Status.Quote).Count, cs.Where(digital).Count, 0}
+                counts(6) = cs.Count - counts.Take(6).Sum()
+                For Each n In counts : sb.Append(n).Append("`") : Next
+            Next
+        Next
+        Return sb.ToString
+    End Function
+#End Region
+
+#Region "Tax breakdown"
+    ''' <summary>
+    ''' 8110: for each tax area ("area|rate") of the locations' calls completed in the range: the
+    ''' tax, then the taxed and non-taxed labor, parts and surcharge; "S93#" after each field,
+    ''' "Z391" after each record.
+    ''' </summary>
+    Private Function Tax_Breakdown(r As Req) As String
+        Dim locs_ = Locs(r.S_(0))
+        Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
+        Dim sb As New StringBuilder
+        For Each g In Calls().Where(Function(x) locs_.Contains(x.Item1.Loc_ID) AndAlso x.Item1.Status = Call_Status.Completed _
+                                        AndAlso x.Item1.StatusDate.CompleteJob >= a AndAlso x.Item1.StatusDate.CompleteJob <= b) _
+                             .GroupBy(Function(x) If(If(x.Item2.Tax_Area, x.Item1.Tax_Area), "") & If(String.IsNullOrEmpty(x.Item1.Tax_Rate), "", "|" & x.Item1.Tax_Rate)).OrderBy(Function(x) x.Key)
+            Dim cps = g.Select(Function(x) x.Item2).ToList()
+            For Each v In {g.Key, D(cps.Sum(Function(x) x.Collected_Tax)), D(cps.Sum(Function(x) x.Charged_Labor)), D(cps.Sum(Function(x) x.Charged_Labor_NonTax)),
+                           D(cps.Sum(Function(x) x.Charged_Parts)), D(cps.Sum(Function(x) x.Charged_Parts_NonTax)), D(cps.Sum(Function(x) x.Charged_Surcharge)), D(cps.Sum(Function(x) x.Charged_Surcharge__Non_Tax))}
+                sb.Append(v).Append("S93#")
+            Next
+            sb.Append("Z391")
+        Next
+        Return sb.ToString
+    End Function
+#End Region
+
+#Region "Logs"
+    ''' <summary>10000: each Log_Detail record sent is kept in the logs table, under its time and the sender.</summary>
+    Private Function Keep_Logs(r As Req) As String
+        Dim rest = r.S_(0)
+        Do While rest <> ""
+            Dim x As New Loggingx.Log_Detail
+            x.DeCompile_NOLIMIT(rest)
+            x.File = If(x.File, "") & If(r.S_(1) = "", "", " (" & r.S_(1) & ")")
+            Store.T("logs").Put(Stamps.Next_Stamp(), r.L_(0), r.L_(0), x.Compile())
+        Loop
+        Return "True"
+    End Function
+
+    ''' <summary>9000: the kept log entries dated in the range whose section, message or trace holds the term (or the last 50), Log_Detail records, newest first.</summary>
+    Private Function Pull_Logs(r As Req) As String
+        Dim logs = Store.T("logs").All().Select(Function(x)
+                                                      Dim l As New Loggingx.Log_Detail
+                                                      l.DeCompile_NOLIMIT(String.Copy(x.Data & ""))
+                                                      Return l
+                                                  End Function).OrderByDescending(Function(l) l.DT).ToList()
+        If r.S_(4).ToUpperInvariant = "TRUE" Then Return String.Concat(logs.Take(50).Select(Function(l) l.Compile()))
+        Dim a = Stamps.Parse(r.S_(0)).ToUniversalTime, b = Stamps.Parse(r.S_(1)).ToUniversalTime
+        Dim term = r.S_(3).ToUpperInvariant
+        Return String.Concat(logs.Where(Function(l) l.DT >= a AndAlso l.DT <= b AndAlso (If(l.Section, "") & vbLf & If(l.Exception_Message, "") & vbLf & If(l.STrace, "")).ToUpperInvariant.Contains(term)) _
+                                 .Select(Function(l) l.Compile()))
+    End Function
+#End Region
+End Module
