@@ -149,6 +149,7 @@ Public Module Handlers
         Receivables.Register(AddressOf Add)
         Digital_Monitor.Register(AddressOf Add)
         Invoice_Settings.Register(AddressOf Add)
+        Reports_3.Register(AddressOf Add)
     End Sub
 
     Private Function Off_Roster(x As Record) As Boolean
