@@ -25,7 +25,8 @@ Public Class frm_Veh__Roadside
     Private Sub frm_Veh__Roadside_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim makes = If(Is_Roadside, PRIRELOR.MM.Mgr.Make_List, PRIRELOR.MM.Mgr.LSMakes)
         If IsNothing(makes) Then Exit Sub
-        lstMakes.DisplayMember = "Name"
+        lstMakes.FormattingEnabled = True
+        AddHandler lstMakes.Format, Sub(s, ev) ev.Value = ev.ListItem.Name
         For Each m In makes.OrderBy(Function(x) x.Name)
             lstMakes.Items.Add(m)
         Next

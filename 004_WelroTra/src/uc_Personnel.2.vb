@@ -223,7 +223,7 @@ Partial Public Class uc_Personnel
 
                 '' TITLE FILTER
                 If Not Search__Settings._cmbFilter_Title = "*ALL*" Then
-                    If Not Per.mod_Per.GetJob_Num(Search__Settings._cmbFilter_Title) = Person.JobTitle Then Continue For
+                    If Not IDSS.Personnel.Mgr.GetJob_Num(Search__Settings._cmbFilter_Title) = Person.JobTitle Then Continue For
                 End If
 
                 '' LOCATION FILTER
@@ -407,7 +407,7 @@ Next_Person:
 
             '' TITLE FILTER
             If Not cmbFilter_Title.Text = "*ALL*" Then
-                If Not Per.mod_Per.GetJob_Num(cmbFilter_Title.Text) = Person.JobTitle Then Continue For
+                If Not IDSS.Personnel.Mgr.GetJob_Num(cmbFilter_Title.Text) = Person.JobTitle Then Continue For
             End If
 
             '' LOCATION FILTER

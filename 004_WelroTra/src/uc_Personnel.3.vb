@@ -68,7 +68,9 @@ Partial Public Class uc_Personnel
         ' disabled but still shows blank fields, not the previous record's values.
         txtID.Text = ""
         txtDID.Text = ""
-        cmbTitle.Text = ""
+        txtNameFirst.Text = ""
+        txtNameLast.Text = ""
+        cmbTitle.SelectedIndex = -1
         cbInvis.Checked = False
         txtHouse.Text = ""
         cbBlockView.Checked = False

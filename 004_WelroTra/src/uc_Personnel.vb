@@ -309,6 +309,7 @@ Partial Public Class uc_Personnel
             buttAddNew.Enabled = False
             buttDelete.Enabled = Not IsNothing(Selected_Per) AndAlso (I_Admin OrElse Check_My_Access(Access_Levels.Personnel_Delete))
             buttStoreEmp.Enabled = buttDelete.Enabled
+            buttDisableTech.Enabled = buttDelete.Enabled
         End If
     End Sub
 
@@ -439,7 +440,7 @@ Partial Public Class uc_Personnel
             If isNew Then .ID = txtID.Text.Trim
             .Displayed_ID = txtDID.Text.Trim
             .Call_Sign = txtNickName.Text.Trim
-            .JobTitle = Per.mod_Per.GetJob_Num(cmbTitle.Text)
+            .JobTitle = IDSS.Personnel.Mgr.GetJob_Num(cmbTitle.Text)
             .Invisible = cbInvis.Checked
             .InActive = cbBlockView.Checked
             .House = txtHouse.Text.Trim
