@@ -87,6 +87,9 @@ Public Class ucMasterList
                     If String.IsNullOrWhiteSpace(r.Results) Then
                     End If
                     UpdateGrid()
+                    ' The skills the people's menus offer (loaded at sign-in) are fetched again.
+                    Dim th As New Threading.Thread(Sub() IDSS.Personnel.SkillSets.Mgr_Skill_Sets.Sync__Check_Skill_Sets(New IDSS.Sync.Sync_Header(False, False))) With {.IsBackground = True}
+                    th.Start()
                 Case 60001
                     Dim T_Str As String = r.Results
                     ' Clearing first keeps Skills an exact copy of the latest reply. An empty

@@ -156,6 +156,10 @@ Partial Public Class uc_Personnel
         cmbAC_Cat.Items.Clear()
         cmbAC_Cat.Items.Add("Basic")
         cmbAC_Cat.Items.AddRange(Names.ToArray)
+        cmbStorage_Loc.Items.Clear()
+        cmbStorage_Loc.Items.AddRange(Names.ToArray)
+        cmbStorage_MA.Items.Clear()
+        cmbStorage_MA.Items.AddRange(IDSS.Master_Account.MA_Mgr.get_MA_Title_List.ToArray)
 
         gxAssigned_Locations.RootTable = New Janus.Windows.GridEX.GridEXTable
         gxAssigned_Locations.RootTable.Columns.Add("ID").Visible = False
@@ -226,6 +230,16 @@ Partial Public Class uc_Personnel
                     Dim f As New frm_Personnel__Device_Report(r.Results)
                     f.Show()
                 End If
+            Case srv_IDSS_Enums.IDSS_Requests.Store__Query
+                ' The stored people of the searched master account; the search locked the tab.
+                Stored__Decompile(r.Results)
+                SplitContainer1.Enabled = True
+                buttStorage_Search.Enabled = True
+                txtStorage_Filter.Enabled = True
+            Case srv_IDSS_Enums.IDSS_Requests.Store__UnStore
+                ' The restored person comes back through the sync (1020); the list is searched again.
+                SplitContainer1.Enabled = True
+                If r.Result_to_Boolean Then Storage__Search()
             Case 5113
                 If r.Result_to_Boolean Then
                     Personnel_Action_Update_Center(0)

@@ -1512,6 +1512,7 @@ Public Class WCF_Engine
                     Case 1021
 
                         Personnel.Mgr.Per__Delete(si.Data_Target)
+                        RaiseEvent New_Data(New New_Data__Details(si.Data_Header, si.Data_Target))
 
                     Case 1020
 
