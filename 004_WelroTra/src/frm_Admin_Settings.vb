@@ -101,7 +101,9 @@ Public Class frm_Admin_Settings
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-
+        ' Fix Personnel Records waits 4 seconds a person, so it runs beside the screen.
+        Dim th As New Threading.Thread(AddressOf Process_This) With {.IsBackground = True}
+        th.Start()
     End Sub
 
 

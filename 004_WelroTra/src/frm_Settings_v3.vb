@@ -319,6 +319,7 @@ Public Class frm_Settings_v3
     End Sub
 
     Private Sub buttSound_Alert_Click(sender As Object, e As EventArgs) Handles buttSound_Alert.Click
+        PRIRELOR.Audio.Play_Alert()
     End Sub
 
     Private Sub cbUseAlert_ContextMenuChanged(sender As Object, e As EventArgs)

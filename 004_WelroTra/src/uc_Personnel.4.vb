@@ -206,8 +206,7 @@ Partial Public Class uc_Personnel
     End Sub
 
     Private Sub buttExportPer_Click(sender As Object, e As EventArgs) Handles buttExportPer.Click
-
-
+        IDSS.Export_PHASEOUT.v2(lvPersonnel, "Personnel", "", "")
     End Sub
 
 End Class

@@ -211,7 +211,9 @@ Partial Public Class uc_Personnel
 
     'Used
     Public Sub Personnel_Action_Update_Center(ByVal iPer As Integer)
-
+        ' The person's new centre comes back through the sync (1020).
+        lvPersonnel.Enabled = True
+        buttCenter.Enabled = True
     End Sub
     'Used
     Public Sub Personnel_Action_Update_Failed()

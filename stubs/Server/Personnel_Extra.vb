@@ -1,5 +1,5 @@
 ' Stand-in server (TPopServer): the personnel screen's storage tab (people put in storage are
-' listed and restored), the access profiles screen (frm_AccessProfiles: new, changed and deleted
+' listed and restored) and its Set Center, the access profiles screen (frm_AccessProfiles: new, changed and deleted
 ' profiles, kept where the 7210 profile load reads them) and the master account's ScanPay tab
 ' (uc_ScanPay: its accounts, assignments and status kept on the master account, its keys in a
 ' table of their own). Records in the client's own formats, replies as the screens' reply
@@ -14,6 +14,8 @@ Public Module Personnel_Extra
         ' s1; 7370 one restored (s = {Per_ID, UID}, l = {Emp_ID, location, master account}).
         add("Personnel", 7360, AddressOf Stored_People)
         add("Personnel", 7370, AddressOf Unstore)
+        ' 5113 (Set Center): the person l1 (Emp_ID) given the dispatch centre s1 ("" removes it).
+        add("Personnel", 5113, AddressOf Set_Center)
         ' Access profiles (frm_AccessProfiles): 7220 a new one (answers its number), 7230 its title
         ' and description changed, 7240 its levels changed, 7250 deleted (s1 = its number).
         add("Location_Settings", 7220, AddressOf New_Profile)
@@ -67,6 +69,21 @@ Public Module Personnel_Extra
             p = Person_Of(rec)
             If p.Status <> Sync.Sync_Status.Archived Then Return "False"
             p.Status = 0
+            t.Put(rec.Key, rec.Num, rec.Group, p.Compile_v5())
+        End SyncLock
+        SyncLog.Add(1020, p.Emp_ID, p.UID, p.Master_Location_New, p.ID)
+        Return "True"
+    End Function
+
+    ''' <summary>5113: the centre kept on the person, announced as a change (1020).</summary>
+    Private Function Set_Center(r As Req) As String
+        Dim t = Store.T("personnel")
+        Dim p As Personnel.Personnel__Detail
+        SyncLock Lock
+            Dim rec = t.Find(Function(x) x.Num = r.L_(0))
+            If rec Is Nothing Then Return "False"
+            p = Person_Of(rec)
+            p.Dispatch_Center = r.S_(0)
             t.Put(rec.Key, rec.Num, rec.Group, p.Compile_v5())
         End SyncLock
         SyncLog.Add(1020, p.Emp_ID, p.UID, p.Master_Location_New, p.ID)
