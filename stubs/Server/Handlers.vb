@@ -150,6 +150,7 @@ Public Module Handlers
         Digital_Monitor.Register(AddressOf Add)
         Invoice_Settings.Register(AddressOf Add)
         Reports_3.Register(AddressOf Add)
+        Personnel_Extra.Register(AddressOf Add)
     End Sub
 
     Private Function Off_Roster(x As Record) As Boolean
