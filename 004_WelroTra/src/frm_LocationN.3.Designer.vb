@@ -154,6 +154,8 @@ Partial Class frm_LocationN
         'lvDiscounts
         '
         Me.lvDiscounts.CheckBoxes = True
+        Me.lvDiscounts.Columns.Add("Discount", 200)
+        Me.lvDiscounts.Columns.Add("Amount", 90)
         Me.lvDiscounts.FullRowSelect = True
         Me.lvDiscounts.GridLines = True
         Me.lvDiscounts.HideSelection = False

@@ -1197,6 +1197,7 @@ Partial Class frm_LocationN
         '
         'lvReferrals
         '
+        Me.lvReferrals.Columns.Add("Referral", 280)
         Me.lvReferrals.FullRowSelect = True
         Me.lvReferrals.GridLines = True
         Me.lvReferrals.HideSelection = False

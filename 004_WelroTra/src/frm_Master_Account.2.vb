@@ -502,6 +502,15 @@ Partial Public Class frm_Master_Account
 
     End Sub
 
+    Private Sub PokeToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PokeToolStripMenuItem.Click
+        Dim PokeT As New Threading.Thread(AddressOf Fire_PokeMA)
+        PokeT.Start(Selected_MA.AutoNum)
+    End Sub
+
+    Private Sub Fire_PokeMA(ByVal l As Long)
+        Ecomm.Mgr.Force_Ecom_Refresh__MasterAccount(l)
+    End Sub
+
     Private Sub UpdatePersonnelMAsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles UpdatePersonnelMAsToolStripMenuItem.Click
         Dim loc_ID As Long = 0
         ' The clipboard only pre-fills the prompt. Any failure reading it is ignored and loc_ID

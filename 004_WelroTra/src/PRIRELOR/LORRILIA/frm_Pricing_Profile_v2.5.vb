@@ -74,6 +74,7 @@ jmp_jump:
         End With
         gxPrices.SelectedItems.Clear()
         gxPrices.SelectedItems.Add(Selected_PPRow.Position)
+        Show_Prices()
         Changes_Made()
     End Sub
 
