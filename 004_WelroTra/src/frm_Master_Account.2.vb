@@ -255,7 +255,7 @@ Partial Public Class frm_Master_Account
     End Sub
 
     Private Sub DeleteToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
-        IDSS.WCF_Engine.Send_Data__Phaseout(220, Selected_MA.AutoNum, IDSS.WCF_Engine.Sections.Location_Settings, My_Page_ID, Nothing, Nothing, Nothing)
+        IDSS.WCF_Engine.Send_Data__Phaseout(220, Selected_MA.AutoNum, IDSS.WCF_Engine.Sections.Location_Settings, My_Page_ID, Nothing, New Long() {Selected_MA.AutoNum}, Nothing)
     End Sub
 
     Private Sub buttLoc_Filter_Click(sender As System.Object, e As System.EventArgs) Handles buttLoc_Filter.Click
