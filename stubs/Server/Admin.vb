@@ -208,7 +208,7 @@ Public Module Admin
         Dim sb As New Text.StringBuilder
         For Each rec In Store.T("pricing_profiles").All().Where(Function(x) x.Group = r.LID).OrderBy(Function(x) x.Num)
             Dim p As New LORRILIA.Pricing_Profile__Detail
-            p.Decompile(rec.Data)
+            p.Decompile(rec.Data & "")
             sb.Append(p.ID).Append("MZ84a").Append(p.Title).Append("MZ84a").Append(Date_TS.get_SDT(p.DT_Changed)).Append("MZ84a").Append("Z921a")
         Next
         Return sb.ToString

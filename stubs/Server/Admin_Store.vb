@@ -162,7 +162,7 @@ Public Module Admin_Store
         Dim rec = Store.T("master_accounts").Get(r.L_(0).ToString)
         If rec Is Nothing Then Return ""
         Dim m As New Master_Account.Master_Account__Detail
-        m.DeCompile(rec.Data)
+        m.DeCompile(rec.Data & "")
         Return CStr(Stored_Details.GetValue(m))
     End Function
 #End Region
