@@ -1,0 +1,89 @@
+Imports WelroTra
+Imports WelroTra.PRIRELOR
+Imports Xunit
+
+' The master account screen's saves, its vehicles, a location's overrides and SVP rules, and the
+' pricing profiles a master account lists, through TPop's own record classes against the stand-in
+' server, as the screens send them.
+Partial Public Class ServerTests
+
+    Private Shared Function MA_Of(ma As Long) As Master_Account.Master_Account__Detail
+        Dim m As New Master_Account.Master_Account__Detail
+        m.DeCompile(Settings(320, l:={ma}))
+        Return m
+    End Function
+
+    <Fact>
+    Public Sub A_Master_Accounts_Settings_Groups_And_Delete_Are_Kept()
+        Signed_In()
+        Dim ma = CLng(WCF_Engine.Send_Data__Direct__PHASOUT(200, "1*", "Gulf Coast Towing", 0, 0, 0, 0, WCF_Engine.Sections.Location_Settings))
+
+        ' The SMS settings' lock (5300, section 6), as frm_Master_Account.Update_Settings sends them.
+        Assert.Equal("True", Settings(5300, {"PP_Type:+:1k?v+"}, {ma, 6, 0}))
+        Assert.StartsWith("PP_Type:+:1k?v+", Settings(5310, l:={ma}))
+        Dim m = MA_Of(ma)
+
+        ' A location group (230: the groups compiled, the new one behind).
+        Dim g As New Master_Account.Location_Group__Detail With {.ID = Guid.NewGuid, .Title = "Central Illinois"}
+        g.Location_IDs.Add(1)
+        Assert.Equal("True", Settings(230, {m.Complile_Loc_Groups & g.Compile}, {ma, 1}))
+        Assert.Equal("Central Illinois", MA_Of(ma).get_Loc_Group(g.ID).Title)
+
+        ' Deleted (220, the account as the location): gone from the list (240).
+        Assert.Equal("True", WCF_Engine.Send_Data__Direct(220, ma, WCF_Engine.Sections.Location_Settings, Nothing, {ma}))
+        Assert.DoesNotContain("Gulf Coast Towing", Settings(WCF_Engine.Commands.Get_MA_List))
+    End Sub
+
+    <Fact>
+    Public Sub A_Master_Accounts_Vehicles_Are_Made_Changed_And_Deleted()
+        Signed_In()
+        ' uc_Vehicle_Mgr's New Entry (600: the vehicle, the sender's connection), answered with its number.
+        Dim v As New Vehicles.Vehicle_Details With {.Title = "Truck 1", .MA_ID = 1, .Locations = "1*", .Initials = "T1"}
+        Dim num = CLng(WCF_Engine.Send_Data__Direct__PHASOUT(600, v.Compile, "", 0, 0, 0, 0, WCF_Engine.Sections.Location_Settings))
+        Assert.True(num > 0)
+        v.AutoNum = num
+        v.Title = "Truck One"
+        Assert.Equal("1", WCF_Engine.Send_Data__Direct__PHASOUT(700, v.Compile, "", 0, 0, 0, 0, WCF_Engine.Sections.Location_Settings))
+        Assert.Contains("Truck One", Settings(500, {"1*"}))
+        Assert.Equal("1", WCF_Engine.Send_Data__Direct__PHASOUT(800, "", "", num, 0, 0, 0, WCF_Engine.Sections.Location_Settings))
+        Assert.DoesNotContain("Truck One", Settings(500, {"1*"}))
+    End Sub
+
+    <Fact>
+    Public Sub A_Locations_Override_And_SVP_Rule_Are_Kept_And_Removed()
+        Signed_In()
+        ' uc_Overridesv3's save of a new location override (5200: s = {override, log}, l = {location, 1, page}).
+        Dim o As New Location.Override__Detail With {.ID = 424242, .Title = "Ice storm", .ETA_Amount = "15", .Message_To_Customer = "Delays"}
+        Assert.Equal("True", Settings(5200, {o.Compile, "New Override"}, {1, 1, 0}))
+        Dim loc As New Location.Location__Detail
+        loc.Decompile_v5(Settings(5020, l:={1}))
+        Assert.Contains("Ice storm", loc.Overrides_v2)
+        Assert.Equal(loc.Overrides_v2, Settings(5210, l:={1}))
+        Assert.Equal("True", Settings(5220, {"Override deleted"}, {1, 1, 0, o.ID}))
+        Assert.DoesNotContain("Ice storm", Settings(5210, l:={1}))
+
+        ' frm_SVP2's new rule (7020) is in the SVP boot (7000); deleted (7030), the boot marks it.
+        Dim s As New SVP.SVP__Detail With {.SVP_ID = 515151, .SVP_Name = "Ford trucks", .Make = "Ford", .Year_Start = 2015, .Year_End = 2020, .Amt = 25, .Loc_ID = 1}
+        Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(7020, s.Compile, "", 0, 0, 1, 0, WCF_Engine.Sections.Location_Settings))
+        Assert.Contains("Ford trucks", Settings(7000, {"19800101000000000*TRUE"}))
+        Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(7030, "", "", s.SVP_ID, 0, 1, 0, WCF_Engine.Sections.Location_Settings))
+        Dim back As New SVP.SVP__Detail
+        Dim page = Settings(7000, {"19800101000000000*TRUE"})
+        back.DeCompile(page.Substring(page.IndexOf("Ford trucks")))
+        Assert.Equal("DELETED", back.Notes)
+    End Sub
+
+    <Fact>
+    Public Sub A_Listed_Pricing_Profile_Still_Opens()
+        Signed_In()
+        ' uc_EComm_Settings' new exception profile (12010), then the lists (12200) and Edit (12000).
+        Dim id As Long = 717171
+        Assert.Equal("True", WCF_Engine.Send_Data__Direct(12010, 1, WCF_Engine.Sections.Location_Settings, {"Springfield Web Exceptions"}, {id}))
+        Assert.Contains("Springfield Web Exceptions", Settings(12200))
+        Assert.Contains("Springfield Web Exceptions", Settings(12200))
+        Dim pp As New LORRILIA.Pricing_Profile__Detail
+        pp.Decompile(Settings(12000, l:={id}))
+        Assert.Equal(id, pp.ID)
+        Assert.Equal("Springfield Web Exceptions", pp.Title)
+    End Sub
+End Class
