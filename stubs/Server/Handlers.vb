@@ -151,6 +151,7 @@ Public Module Handlers
         Invoice_Settings.Register(AddressOf Add)
         Reports_3.Register(AddressOf Add)
         Personnel_Extra.Register(AddressOf Add)
+        Location_More.Register(AddressOf Add)
     End Sub
 
     Private Function Off_Roster(x As Record) As Boolean
