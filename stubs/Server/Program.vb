@@ -53,6 +53,8 @@ Public Module Program
         Host(New Primary_Service, bind, {(GetType(primary.clientI), Config.Value("Path_Primary", "pulsar/primary"))})
         Host(New Reporting_Service, bind, {(GetType(reporting.IService1), Config.Value("Path_Reporting", "pulsar/reporting"))})
         Host(New Other_Service, bind, {(GetType(IOther), Config.Value("Path_Other", "Other_p/other.asmx"))})
+        Host(New AlsaVan_Service, bind, {(GetType(IAlsaVan), Config.Value("Path_AlsaVan", "alsaVan_p/Service1.asmx"))})
+        Host(New Reports_Service, bind, {(GetType(IReports), Config.Value("Path_Reports", "Reports_p/reports.asmx"))})
         Log.Write("TPopServer listening on " & baseAddress & " (data in " & data & ")")
     End Sub
 

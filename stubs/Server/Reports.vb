@@ -19,7 +19,7 @@ Public Module Reports
     End Sub
 
     ''' <summary>Every call kept, open and closed, as the client's Call__Detail.</summary>
-    Private Function All_Calls() As List(Of Call__Detail)
+    Friend Function All_Calls() As List(Of Call__Detail)
         Dim list As New List(Of Call__Detail)
         For Each rec In Store.T("calls").All().Concat(Store.T("closed_calls").All())
             Dim c As New Call__Detail
@@ -161,7 +161,7 @@ Public Module Reports
     End Function
 
     ''' <summary>Call Stats' kind of a task: Kind's, with car door unlocking as CDU, and batteries, tows, medium duty and locksmith work (AUTO/BUS/RES.LS) apart.</summary>
-    Private Function Stats_Kind(task As String) As String
+    Friend Function Stats_Kind(task As String) As String
         Dim t = If(task, "").ToUpperInvariant
         If t.Contains("CAR DOOR") Then Return "CDU"
         Dim k = Kind(task)

@@ -1,0 +1,51 @@
+Imports WelroTra
+Imports WelroTra.PRIRELOR
+Imports Xunit
+
+' The other services TPop's configuration points at, as the stand-in hosts them, each through
+' TPop's own proxy class and record classes: the report web services (Call Totals, Dispatch
+' Ranking).
+Partial Public Class ServerTests
+
+    ''' <summary>A call taken now at Springfield by the administrator (202, as the call screen sends it), as the server keeps it.</summary>
+    Private Function Taken(task As String, rc As String, seconds As Long) As Calls.Call__Detail
+        Dim c As New Call_old__Detail With {.Call_UID = Guid.NewGuid, .Cus_Name = "Hosted " & task, .Task = task, .RCName = rc, .Address = "3 Oak St", .Loc_ID = 1,
+                                             .Loc = "Springfield", .Dispatched_By = "ADMIN", .Dispatched_By_Length = seconds, .ETA_Given = "30"}
+        c.StatusDate.Dispatched = Now
+        Dim td As New cls_TripleDes(Server_Fixture.TPop_Setting("TripleDES_Key"))
+        Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(202, td.Encrypt_B64(c.Compile_4()), "", 0, 0, 1, 0, WCF_Engine.Sections.Active_Jobs))
+        Dim back As New Calls.Call__Detail
+        back.DeCompile_5(WCF_Engine.Send_Data__Direct(260, 0, WCF_Engine.Sections.Active_Jobs, Nothing, Nothing, {c.Call_UID}))
+        Return back
+    End Function
+
+    <Fact>
+    Public Sub Call_Totals_Count_Todays_Calls_Of_The_Location()
+        Signed_In()
+        Dim before = New alsaVan_p.Service1().Report__Today("YOUR_SERVICE_KEY", Now, "1<Springfield<")
+        Taken("CDU", "", 40)
+        Taken("Tire Change", "Torsarix", 70)
+        Dim reply = New alsaVan_p.Service1().Report__Today("YOUR_SERVICE_KEY", Now, "1<Springfield<")
+        ' Today's six fields then last week's, as frm_Report__Today.Show_Report cuts them.
+        Dim a = before.Split({"hg95ks"}, StringSplitOptions.None), b = reply.Split({"hg95ks"}, StringSplitOptions.None)
+        Assert.Equal(13, b.Length)
+        Assert.Equal(CInt(a(0)) + 1, CInt(b(0)))   ' CDUs
+        Assert.Equal(CInt(a(2)) + 1, CInt(b(2)))   ' public
+        Assert.Equal(CInt(a(3)) + 1, CInt(b(3)))   ' account
+        Assert.Equal(CInt(a(4)) + 1, CInt(b(4)))   ' tire/air/gas/jump
+    End Sub
+
+    <Fact>
+    Public Sub Dispatch_Ranking_Scores_The_Dispatchers_Calls()
+        Signed_In()
+        Taken("Lockout", "", 45)
+        Taken("Lockout", "", 150)
+        Dim reply = New Reports_p.reports().report__Dispatch_Ranking("YOUR_REPORT_KEY")
+        ' frm_Ranking.Pull_Report's layout: name, centre, then inform, EDUs, the four bands and the score.
+        Dim rec = reply.Split({"juAfj4"}, StringSplitOptions.RemoveEmptyEntries).First(Function(x) x.StartsWith("Administrator" & "hg95ks"))
+        Dim n = rec.Split({"hg95ks"}, StringSplitOptions.None)(2).Split("<"c).Select(Function(x) CLng(Val(x))).ToArray()
+        Assert.True(n(2) >= 1 AndAlso n(5) >= 1, rec)
+        Assert.Equal(n(2) * 4 + n(3) * 3 + n(4) * 2 + n(5), n(6))
+        Assert.True(n(0) >= 2, rec)
+    End Sub
+End Class
