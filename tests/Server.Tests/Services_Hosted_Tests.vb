@@ -4,7 +4,7 @@ Imports Xunit
 
 ' The other services TPop's configuration points at, as the stand-in hosts them, each through
 ' TPop's own proxy class and record classes: the report web services (Call Totals, Dispatch
-' Ranking).
+' Ranking); the motor clubs' outbound services.
 Partial Public Class ServerTests
 
     ''' <summary>A call taken now at Springfield by the administrator (202, as the call screen sends it), as the server keeps it.</summary>
@@ -47,5 +47,19 @@ Partial Public Class ServerTests
         Assert.True(n(2) >= 1 AndAlso n(5) >= 1, rec)
         Assert.Equal(n(2) * 4 + n(3) * 3 + n(4) * 2 + n(5), n(6))
         Assert.True(n(0) >= 2, rec)
+    End Sub
+    <Fact>
+    Public Sub A_Club_Takes_An_Offers_First_Accept_And_Refuses_The_Second()
+        ' The seeded Torsarix offer (job 5550001, dispatch 880001), as the digital call screen answers it.
+        Dim tors As New com.digital.torsarix.outbound.IoboundClient("BasicHttpBinding_Iobound")
+        Assert.True(tors.Submit_RET("TX1001", False, "880001", "5550001", "Administrator", "0", "30"))
+        Assert.False(tors.Submit_RET("TX1001", False, "880001", "5550001", "Administrator", "0", "30"))
+        ' A GOA for the accepted job is taken; one for a job the club never sent is a fault.
+        tors.Submit_Action__GPS("""eventType"": ""GOA_EVENT"", ""authorizationNumber"": ""PO880001""", True, False)
+        Assert.Throws(Of ServiceModel.FaultException)(Sub() tors.Submit_Action__GPS("""eventType"": ""GOA_EVENT"", ""authorizationNumber"": ""PO000000""", True, False))
+        ' Tow Magic's reject of the other offer (job 5550002).
+        Dim tm As New com.towmagic.outbound.Service1Client("BasicHttpsBinding_IService12")
+        Assert.Equal("True", tm.send_Data("XCODE_PLACEHOLDER", 2, {"5550002", "NoUnitsAvailable", ""}))
+        Assert.Equal("False", tm.send_Data("XCODE_PLACEHOLDER", 1, {"5550002", 30, 0, 0, 0D, "", ""}))
     End Sub
 End Class
