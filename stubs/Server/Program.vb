@@ -58,6 +58,7 @@ Public Module Program
         Host(New Torsarix_Service, bind, {(GetType(WelroTra.com.digital.torsarix.outbound.Iobound), Config.Value("Path_Torsarix", "torsarix/outbound"))})
         Host(New TowMagic_Service, bind, {(GetType(WelroTra.com.towmagic.outbound.IService1), Config.Value("Path_TowMagic", "towmagic/outbound"))})
         Host(New Outbound2_Service, bind, {(GetType(IOutbound2), Config.Value("Path_Outbound2", "outbound2"))})
+        Host(New Email_Service, bind, {(GetType(IEmailport), Config.Value("Path_Emailport", "pulsar/emailport"))})
         Log.Write("TPopServer listening on " & baseAddress & " (data in " & data & ")")
     End Sub
 

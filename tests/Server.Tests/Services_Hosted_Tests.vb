@@ -4,7 +4,7 @@ Imports Xunit
 
 ' The other services TPop's configuration points at, as the stand-in hosts them, each through
 ' TPop's own proxy class and record classes: the report web services (Call Totals, Dispatch
-' Ranking); the motor clubs' outbound services.
+' Ranking); the motor clubs' outbound services; the e-mail service.
 Partial Public Class ServerTests
 
     ''' <summary>A call taken now at Springfield by the administrator (202, as the call screen sends it), as the server keeps it.</summary>
@@ -61,5 +61,15 @@ Partial Public Class ServerTests
         Dim tm As New com.towmagic.outbound.Service1Client("BasicHttpsBinding_IService12")
         Assert.Equal("True", tm.send_Data("XCODE_PLACEHOLDER", 2, {"5550002", "NoUnitsAvailable", ""}))
         Assert.Equal("False", tm.send_Data("XCODE_PLACEHOLDER", 1, {"5550002", 30, 0, 0, 0D, "", ""}))
+    End Sub
+    <Fact>
+    Public Sub An_Emailed_Call_Is_Kept_As_A_Message_File()
+        ' As Email.Send_Email (frm_EmailCall) sends it.
+        Dim mail As New com.pulsar.emailport.Service1Client("BasicHttpsBinding_IService13")
+        mail.Email_Submit__Fire("YOUR_SIGNATURE_CODE", "ops@example.com", "Pulsar Call", "Call 100001 - 1 Main St", "Dispatch", False)
+        Dim kept = Directory.GetFiles(Path.Combine(F.Data, "mail")).Select(Function(x) File.ReadAllText(x)).Where(Function(x) x.Contains("To: ops@example.com")).ToList()
+        Assert.Single(kept)
+        Assert.Contains("Subject: Pulsar Call", kept(0))
+        Assert.EndsWith("Call 100001 - 1 Main St", kept(0))
     End Sub
 End Class
