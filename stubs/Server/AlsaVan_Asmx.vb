@@ -5,6 +5,7 @@
 ' text the calling form parses.
 Imports System.ServiceModel
 Imports System.Text
+Imports Newtonsoft.Json
 Imports WelroTra.PRIRELOR
 Imports WelroTra.PRIRELOR.Calls
 Imports Pulsar_Call_Screen
@@ -48,6 +49,95 @@ Public Module AlsaVan_Asmx
         Next
         Return sb.ToString
     End Function
+
+    ''' <summary>The kept people by their sign-in name (Personnel_OLD_LIST's Login_Name).</summary>
+    Private Function People_By_Login() As Dictionary(Of String, Personnel.Personnel__Detail)
+        Dim d As New Dictionary(Of String, Personnel.Personnel__Detail)(StringComparer.OrdinalIgnoreCase)
+        For Each rec In Store.T("personnel").All()
+            Dim p As New Personnel.Personnel__Detail
+            p.Decompile_v5(rec.Data & "")
+            If Not String.IsNullOrEmpty(p.Login_Name) Then d(p.Login_Name) = p
+        Next
+        Return d
+    End Function
+
+    ''' <summary>"login&lt;count&lt;" for each login of "a&lt;b&lt;" whose person has any of the items counted.</summary>
+    Private Function Per_Login(per_List As String, count As Func(Of Personnel.Personnel__Detail, Integer)) As String
+        Dim people = People_By_Login()
+        Dim sb As New StringBuilder
+        For Each who In If(per_List, "").Split("<"c).Where(Function(x) x.Trim <> "")
+            If Not people.ContainsKey(who) Then Continue For
+            Dim n = count(people(who))
+            If n > 0 Then sb.Append(who).Append("<").Append(n).Append("<")
+        Next
+        Return sb.ToString
+    End Function
+
+    ''' <summary>disp__Error_Report_Totals (frm_Report__Call_Errors): each dispatcher's calls taken (Dispatched_By) between the dates.</summary>
+    Public Function Error_Report_Totals(dateS As Date, dateE As Date, per_List As String) As String
+        Dim calls = Reports.All_Calls().Where(Function(c) c.StatusDate.Dispatched >= dateS AndAlso c.StatusDate.Dispatched <= dateE).ToList()
+        Return Per_Login(per_List, Function(p) calls.Where(Function(c) String.Equals(c.Dispatched_By, p.ID, StringComparison.OrdinalIgnoreCase)).Count)
+    End Function
+
+    ''' <summary>disp__Error_Report_Count_Totals: each dispatcher's mistakes kept by per__Call_Mistakes_Add for calls taken between the dates.</summary>
+    Public Function Error_Report_Count_Totals(dateS As Date, dateE As Date, per_List As String) As String
+        Dim kept = Store.T("call_mistakes").All().Select(Function(x) JsonConvert.DeserializeObject(Of Dictionary(Of String, String))(x.Data)) _
+                                           .Where(Function(m)
+                                                      Dim d = Stamps.Parse(m("Date"))
+                                                      Return d >= dateS AndAlso d <= dateE
+                                                  End Function).ToList()
+        Return Per_Login(per_List, Function(p) kept.Where(Function(m) String.Equals(m("Taker"), p.Display_Name, StringComparison.OrdinalIgnoreCase) OrElse
+                                                                       String.Equals(m("Taker"), p.ID, StringComparison.OrdinalIgnoreCase)).Count)
+    End Function
+
+    ''' <summary>
+    ''' per__Call_Mistakes_Add (the call screen's "Dispatcher Error"): sBox = "callback&lt;call taker&lt;" (the
+    ''' taker as the screen shows Dispatched_By), ss the call, dDate when it was taken, notes the
+    ''' description; kept in call_mistakes. Answers "" (the screen shows any text as a warning).
+    ''' </summary>
+    Public Function Call_Mistakes_Add(sBox As String, ss As String, dDate As Date, notes As String) As String
+        Dim f = If(sBox, "").Split("<"c)
+        Dim t = Store.T("call_mistakes")
+        SyncLock t
+            Dim num = t.Next_Num(1)
+            t.Put(num.ToString, num, 0, JsonConvert.SerializeObject(New Dictionary(Of String, String) From {
+                  {"CallBack", f(0)}, {"Taker", If(f.Length > 1, f(1), "")}, {"Date", dDate.ToString(Stamps.Format)}, {"Notes", If(notes, "")}, {"Call", If(ss, "")}}))
+        End SyncLock
+        Log.Write("dispatcher error kept for " & If(f.Length > 1, f(1), "") & ": " & notes)
+        Return ""
+    End Function
+
+    ''' <summary>The DID codes frm_Report__SEM names, by the referral a call was given (its Referral).</summary>
+    Private ReadOnly DID_Codes As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
+        {"411", "411"}, {"CitySearch", "1975"}, {"locksmithdotcom", "1976"}, {"MSN", "1971"}, {"Superpages.com", "1974"}, {"Yahoo.com", "1972"}, {"YellowPages.com", "1973"}}
+
+    ''' <summary>
+    ''' Report__SEM_Calls_Load (frm_Report__SEM, "DID Totals"): the named locations' calls taken
+    ''' between the dates whose referral is one of the report's DIDs, one record a DID in its own
+    ''' "Ǵ" chunk: the code, then completes, GOA, cancels, quotes, other status, roadside (CDU, tire,
+    ''' gas, jump), all calls, the completed calls' quoted prices, locksmith and lockpick calls, each
+    ''' ended by "&lt;".
+    ''' </summary>
+    Public Function SEM_Calls_Load(sDate As Date, eDate As Date, sLocs As String) As String
+        Dim locs = Loc_IDs_Named(sLocs)
+        Dim calls = Reports.All_Calls().Where(Function(c) locs.Contains(c.Loc_ID) AndAlso c.StatusDate.Dispatched >= sDate AndAlso c.StatusDate.Dispatched <= eDate _
+                                                  AndAlso DID_Codes.ContainsKey(If(c.Referral, "").Trim)).ToList()
+        Dim sb As New StringBuilder
+        For Each g In calls.GroupBy(Function(c) DID_Codes(c.Referral.Trim)).OrderBy(Function(x) x.Key)
+            Dim done = g.Where(Function(c) c.Status = Call_Status.Completed).ToList()
+            Dim goa = g.Where(Function(c) c.Status = Call_Status.GOA OrElse c.Status = Call_Status.GOA_NO_Pay).Count
+            Dim cancels = g.Where(Function(c) c.Cancelled OrElse c.Status = Call_Status.Canceled).Count
+            Dim quotes = g.Where(Function(c) c.Status = Call_Status.Quote).Count
+            For Each v In {g.Key, done.Count.ToString, goa.ToString, cancels.ToString, quotes.ToString, (g.Count - done.Count - goa - cancels - quotes).ToString,
+                           g.Where(Function(c) {"CDU", "Tire", "Gas", "JS"}.Contains(Reports.Stats_Kind(c.Task))).Count.ToString, g.Count.ToString,
+                           done.Sum(Function(c) c.Price_Quoted).ToString(Globalization.CultureInfo.InvariantCulture),
+                           g.Where(Function(c) Reports.Stats_Kind(c.Task) = "LS").Count.ToString, g.Where(Function(c) Reports.Stats_Kind(c.Task) = "Pick").Count.ToString}
+                sb.Append(v).Append("<")
+            Next
+            sb.Append("Ǵ")
+        Next
+        Return sb.ToString
+    End Function
 End Module
 
 ''' <summary>The alsaVan_p proxy's web methods that the program's jobs call (namespace and actions as its SoapDocumentMethod attributes name them).</summary>
@@ -55,13 +145,40 @@ End Module
 Public Interface IAlsaVan
     <OperationContract(Action:="http://wser.telsania.com/pserv/Report__Today")>
     Function Report__Today(sCode As String, o As Date, sLocs As String) As String
+    <OperationContract(Action:="http://wser.telsania.com/pserv/disp__Error_Report_Totals")>
+    Function disp__Error_Report_Totals(ByRef Er As String, dateS As Date, dateE As Date, sCode As String, Per_List As String) As String
+    <OperationContract(Action:="http://wser.telsania.com/pserv/disp__Error_Report_Count_Totals")>
+    Function disp__Error_Report_Count_Totals(ByRef Er As String, dateS As Date, dateE As Date, sCode As String, Per_List As String) As String
+    <OperationContract(Action:="http://wser.telsania.com/pserv/Report__SEM_Calls_Load")>
+    Function Report__SEM_Calls_Load(sCode As String, sDate As Date, eDate As Date, sLocs As String) As String
+End Interface
+
+''' <summary>The alsaVan_p web methods under the proxy's other namespace (the same address).</summary>
+<ServiceContract(Namespace:="http://services.example/pserv/")>
+Public Interface IAlsaVan_Services
+    <OperationContract(Action:="http://services.example/pserv/per__Call_Mistakes_Add")>
+    Function per__Call_Mistakes_Add(sBox As String, sCode As String, ss As String, dDate As Date, Notes As String) As String
 End Interface
 
 <ServiceBehavior(InstanceContextMode:=InstanceContextMode.Single, ConcurrencyMode:=ConcurrencyMode.Multiple)>
 Public Class AlsaVan_Service
-    Implements IAlsaVan
+    Implements IAlsaVan, IAlsaVan_Services
 
     Public Function Report__Today(sCode As String, o As Date, sLocs As String) As String Implements IAlsaVan.Report__Today
         Return AlsaVan_Asmx.Report__Today(o, sLocs)
+    End Function
+    Public Function disp__Error_Report_Totals(ByRef Er As String, dateS As Date, dateE As Date, sCode As String, Per_List As String) As String Implements IAlsaVan.disp__Error_Report_Totals
+        Er = ""
+        Return AlsaVan_Asmx.Error_Report_Totals(dateS, dateE, Per_List)
+    End Function
+    Public Function disp__Error_Report_Count_Totals(ByRef Er As String, dateS As Date, dateE As Date, sCode As String, Per_List As String) As String Implements IAlsaVan.disp__Error_Report_Count_Totals
+        Er = ""
+        Return AlsaVan_Asmx.Error_Report_Count_Totals(dateS, dateE, Per_List)
+    End Function
+    Public Function Report__SEM_Calls_Load(sCode As String, sDate As Date, eDate As Date, sLocs As String) As String Implements IAlsaVan.Report__SEM_Calls_Load
+        Return AlsaVan_Asmx.SEM_Calls_Load(sDate, eDate, sLocs)
+    End Function
+    Public Function per__Call_Mistakes_Add(sBox As String, sCode As String, ss As String, dDate As Date, Notes As String) As String Implements IAlsaVan_Services.per__Call_Mistakes_Add
+        Return AlsaVan_Asmx.Call_Mistakes_Add(sBox, ss, dDate, Notes)
     End Function
 End Class

@@ -53,7 +53,8 @@ Public Module Program
         Host(New Primary_Service, bind, {(GetType(primary.clientI), Config.Value("Path_Primary", "pulsar/primary"))})
         Host(New Reporting_Service, bind, {(GetType(reporting.IService1), Config.Value("Path_Reporting", "pulsar/reporting"))})
         Host(New Other_Service, bind, {(GetType(IOther), Config.Value("Path_Other", "Other_p/other.asmx"))})
-        Host(New AlsaVan_Service, bind, {(GetType(IAlsaVan), Config.Value("Path_AlsaVan", "alsaVan_p/Service1.asmx"))})
+        Host(New AlsaVan_Service, bind, {(GetType(IAlsaVan), Config.Value("Path_AlsaVan", "alsaVan_p/Service1.asmx")),
+                                         (GetType(IAlsaVan_Services), Config.Value("Path_AlsaVan", "alsaVan_p/Service1.asmx"))})
         Host(New Reports_Service, bind, {(GetType(IReports), Config.Value("Path_Reports", "Reports_p/reports.asmx"))})
         Host(New Torsarix_Service, bind, {(GetType(WelroTra.com.digital.torsarix.outbound.Iobound), Config.Value("Path_Torsarix", "torsarix/outbound"))})
         Host(New TowMagic_Service, bind, {(GetType(WelroTra.com.towmagic.outbound.IService1), Config.Value("Path_TowMagic", "towmagic/outbound"))})

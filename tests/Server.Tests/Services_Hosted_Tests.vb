@@ -4,13 +4,14 @@ Imports Xunit
 
 ' The other services TPop's configuration points at, as the stand-in hosts them, each through
 ' TPop's own proxy class and record classes: the report web services (Call Totals, Dispatch
-' Ranking); the motor clubs' outbound services; the e-mail service.
+' Ranking, the Call Error Report and its dispatcher errors, DID Totals); the motor clubs' outbound
+' services; the e-mail service.
 Partial Public Class ServerTests
 
     ''' <summary>A call taken now at Springfield by the administrator (202, as the call screen sends it), as the server keeps it.</summary>
-    Private Function Taken(task As String, rc As String, seconds As Long) As Calls.Call__Detail
+    Private Function Taken(task As String, rc As String, seconds As Long, Optional referral As String = "") As Calls.Call__Detail
         Dim c As New Call_old__Detail With {.Call_UID = Guid.NewGuid, .Cus_Name = "Hosted " & task, .Task = task, .RCName = rc, .Address = "3 Oak St", .Loc_ID = 1,
-                                             .Loc = "Springfield", .Dispatched_By = "ADMIN", .Dispatched_By_Length = seconds, .ETA_Given = "30"}
+                                             .Loc = "Springfield", .Dispatched_By = "ADMIN", .Dispatched_By_Length = seconds, .ETA_Given = "30", .Referral = referral}
         c.StatusDate.Dispatched = Now
         Dim td As New cls_TripleDes(Server_Fixture.TPop_Setting("TripleDES_Key"))
         Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(202, td.Encrypt_B64(c.Compile_4()), "", 0, 0, 1, 0, WCF_Engine.Sections.Active_Jobs))
@@ -71,5 +72,31 @@ Partial Public Class ServerTests
         Assert.Single(kept)
         Assert.Contains("Subject: Pulsar Call", kept(0))
         Assert.EndsWith("Call 100001 - 1 Main St", kept(0))
+    End Sub
+    <Fact>
+    Public Sub The_Call_Error_Report_Counts_A_Dispatchers_Calls_And_Errors()
+        Signed_In()
+        Taken("Lockout", "", 30)
+        Dim av As New alsaVan_p.Service1()
+        ' The call screen's "Dispatcher Error": callback and call taker (as the screen shows Dispatched_By).
+        Assert.Equal("", av.per__Call_Mistakes_Add("2175550123<Administrator<", "And don't call me Surley", "", Now, "Wrong address"))
+        Dim er As String = "", er2 As String = ""
+        Dim calls = av.disp__Error_Report_Totals(er, Today, Today.AddDays(1), "SERVICE_KEY_PLACEHOLDER", "admin<tom<")
+        Dim errors = av.disp__Error_Report_Count_Totals(er2, Today, Today.AddDays(1), "SERVICE_KEY_PLACEHOLDER", "admin<tom<")
+        Assert.Equal("", er)
+        Assert.StartsWith("admin<", calls)
+        Assert.True(CInt(calls.Split("<"c)(1)) >= 1, calls)
+        Assert.Equal("admin<1<", errors)
+    End Sub
+
+    <Fact>
+    Public Sub DID_Totals_Count_The_Calls_Of_A_Referral()
+        Signed_In()
+        Taken("Lockout", "", 30, "Yahoo.com")
+        Dim reply = New alsaVan_p.Service1().Report__SEM_Calls_Load("YOUR_SERVICE_PASSPHRASE", Today, Today.AddDays(1), "1<Springfield<")
+        ' frm_Report__SEM.Show_Report: a "Ǵ" chunk a DID, its code then ten fields.
+        Dim yahoo = reply.Split("Ǵ"c).First(Function(x) x.StartsWith("1972<")).Split("<"c)
+        Assert.Equal(12, yahoo.Length)
+        Assert.True(CInt(yahoo(7)) >= 1)
     End Sub
 End Class
