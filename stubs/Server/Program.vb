@@ -60,6 +60,8 @@ Public Module Program
         Host(New TowMagic_Service, bind, {(GetType(WelroTra.com.towmagic.outbound.IService1), Config.Value("Path_TowMagic", "towmagic/outbound"))})
         Host(New Outbound2_Service, bind, {(GetType(IOutbound2), Config.Value("Path_Outbound2", "outbound2"))})
         Host(New Email_Service, bind, {(GetType(IEmailport), Config.Value("Path_Emailport", "pulsar/emailport"))})
+        Host(New Gps_Service, bind, {(GetType(ICynelix_Gps), Config.Value("Path_Cynelix_Gps", "cynelix/gps"))})
+        Host(New Gps_V2_Service, bind, {(GetType(IGps), Config.Value("Path_Gps", "gps"))})
         Log.Write("TPopServer listening on " & baseAddress & " (data in " & data & ")")
     End Sub
 

@@ -5,7 +5,7 @@ Imports Xunit
 ' The other services TPop's configuration points at, as the stand-in hosts them, each through
 ' TPop's own proxy class and record classes: the report web services (Call Totals, Dispatch
 ' Ranking, the Call Error Report and its dispatcher errors, DID Totals); the motor clubs' outbound
-' services; the e-mail service.
+' services; the e-mail service; the GPS services.
 Partial Public Class ServerTests
 
     ''' <summary>A call taken now at Springfield by the administrator (202, as the call screen sends it), as the server keeps it.</summary>
@@ -98,5 +98,23 @@ Partial Public Class ServerTests
         Dim yahoo = reply.Split("Ǵ"c).First(Function(x) x.StartsWith("1972<")).Split("<"c)
         Assert.Equal(12, yahoo.Length)
         Assert.True(CInt(yahoo(7)) >= 1)
+    End Sub
+    <Fact>
+    Public Sub A_Devices_Inserted_Position_Comes_Back_In_Its_History_And_As_Its_Newest()
+        Dim cy As New com.cynelix.gps.GPS_FetchIClient()
+        cy.Insert_Point(77, 39.78D, -89.65D, 1)
+        ' The Tech Analyst's read (frm_Report__Mobile_Analyse): "next page*" then the records.
+        Dim hist = cy.Collect_History("GPS", 77, Now.AddHours(-1).ToUniversalTime, Now.AddHours(1).ToUniversalTime)
+        Assert.StartsWith("*", hist)
+        Dim p As New GPS.Device__Detail
+        p.DeCompile__v2(hist.Substring(1))
+        Assert.Equal(77L, p.Device_ID)
+        Assert.Equal(39.78D, CDec(p.Lat))
+        ' The board's Get ETA (frm_ETA_Lookup): the newest fix, none for a device that never reported.
+        Dim g As New com.gps.GPS_FetchIClient()
+        Dim newest As New GPS.Device__Detail
+        newest.DeCompile__v2(Text.Encoding.UTF8.GetString(g.Collect_Points__v2("YOUR_GPS_API_KEY_V2", 77)))
+        Assert.Equal(-89.65D, CDec(newest.Lon))
+        Assert.Null(g.Collect_Points__v2("YOUR_GPS_API_KEY_V2", 78))
     End Sub
 End Class
