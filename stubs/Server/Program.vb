@@ -54,6 +54,15 @@ Public Module Program
         Host(New Reporting_Service, bind, {(GetType(reporting.IService1), Config.Value("Path_Reporting", "pulsar/reporting"))})
         Host(New Other_Service, bind, {(GetType(IOther), Config.Value("Path_Other", "Other_p/other.asmx"))})
         Host(New TorbeRia_Payables_Service, bind, {(GetType(ITorbeRia_Payables), Config.Value("Path_TorbeRia", "torbeRia_p/Service1.asmx"))})
+        Host(New AlsaVan_Service, bind, {(GetType(IAlsaVan), Config.Value("Path_AlsaVan", "alsaVan_p/Service1.asmx")),
+                                         (GetType(IAlsaVan_Services), Config.Value("Path_AlsaVan", "alsaVan_p/Service1.asmx"))})
+        Host(New Reports_Service, bind, {(GetType(IReports), Config.Value("Path_Reports", "Reports_p/reports.asmx"))})
+        Host(New Torsarix_Service, bind, {(GetType(WelroTra.com.digital.torsarix.outbound.Iobound), Config.Value("Path_Torsarix", "torsarix/outbound"))})
+        Host(New TowMagic_Service, bind, {(GetType(WelroTra.com.towmagic.outbound.IService1), Config.Value("Path_TowMagic", "towmagic/outbound"))})
+        Host(New Outbound2_Service, bind, {(GetType(IOutbound2), Config.Value("Path_Outbound2", "outbound2"))})
+        Host(New Email_Service, bind, {(GetType(IEmailport), Config.Value("Path_Emailport", "pulsar/emailport"))})
+        Host(New Gps_Service, bind, {(GetType(ICynelix_Gps), Config.Value("Path_Cynelix_Gps", "cynelix/gps"))})
+        Host(New Gps_V2_Service, bind, {(GetType(IGps), Config.Value("Path_Gps", "gps"))})
         Log.Write("TPopServer listening on " & baseAddress & " (data in " & data & ")")
     End Sub
 

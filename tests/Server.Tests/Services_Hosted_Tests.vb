@@ -1,0 +1,120 @@
+Imports WelroTra
+Imports WelroTra.PRIRELOR
+Imports Xunit
+
+' The other services TPop's configuration points at, as the stand-in hosts them, each through
+' TPop's own proxy class and record classes: the report web services (Call Totals, Dispatch
+' Ranking, the Call Error Report and its dispatcher errors, DID Totals); the motor clubs' outbound
+' services; the e-mail service; the GPS services.
+Partial Public Class ServerTests
+
+    ''' <summary>A call taken now at Springfield by the administrator (202, as the call screen sends it), as the server keeps it.</summary>
+    Private Function Taken(task As String, rc As String, seconds As Long, Optional referral As String = "") As Calls.Call__Detail
+        Dim c As New Call_old__Detail With {.Call_UID = Guid.NewGuid, .Cus_Name = "Hosted " & task, .Task = task, .RCName = rc, .Address = "3 Oak St", .Loc_ID = 1,
+                                             .Loc = "Springfield", .Dispatched_By = "ADMIN", .Dispatched_By_Length = seconds, .ETA_Given = "30", .Referral = referral}
+        c.StatusDate.Dispatched = Now
+        Dim td As New cls_TripleDes(Server_Fixture.TPop_Setting("TripleDES_Key"))
+        Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(202, td.Encrypt_B64(c.Compile_4()), "", 0, 0, 1, 0, WCF_Engine.Sections.Active_Jobs))
+        Dim back As New Calls.Call__Detail
+        back.DeCompile_5(WCF_Engine.Send_Data__Direct(260, 0, WCF_Engine.Sections.Active_Jobs, Nothing, Nothing, {c.Call_UID}))
+        Return back
+    End Function
+
+    <Fact>
+    Public Sub Call_Totals_Count_Todays_Calls_Of_The_Location()
+        Signed_In()
+        Dim before = New alsaVan_p.Service1().Report__Today("YOUR_SERVICE_KEY", Now, "1<Springfield<")
+        Taken("CDU", "", 40)
+        Taken("Tire Change", "Torsarix", 70)
+        Dim reply = New alsaVan_p.Service1().Report__Today("YOUR_SERVICE_KEY", Now, "1<Springfield<")
+        ' Today's six fields then last week's, as frm_Report__Today.Show_Report cuts them.
+        Dim a = before.Split({"hg95ks"}, StringSplitOptions.None), b = reply.Split({"hg95ks"}, StringSplitOptions.None)
+        Assert.Equal(13, b.Length)
+        Assert.Equal(CInt(a(0)) + 1, CInt(b(0)))   ' CDUs
+        Assert.Equal(CInt(a(2)) + 1, CInt(b(2)))   ' public
+        Assert.Equal(CInt(a(3)) + 1, CInt(b(3)))   ' account
+        Assert.Equal(CInt(a(4)) + 1, CInt(b(4)))   ' tire/air/gas/jump
+    End Sub
+
+    <Fact>
+    Public Sub Dispatch_Ranking_Scores_The_Dispatchers_Calls()
+        Signed_In()
+        Taken("Lockout", "", 45)
+        Taken("Lockout", "", 150)
+        Dim reply = New Reports_p.reports().report__Dispatch_Ranking("YOUR_REPORT_KEY")
+        ' frm_Ranking.Pull_Report's layout: name, centre, then inform, EDUs, the four bands and the score.
+        Dim rec = reply.Split({"juAfj4"}, StringSplitOptions.RemoveEmptyEntries).First(Function(x) x.StartsWith("Administrator" & "hg95ks"))
+        Dim n = rec.Split({"hg95ks"}, StringSplitOptions.None)(2).Split("<"c).Select(Function(x) CLng(Val(x))).ToArray()
+        Assert.True(n(2) >= 1 AndAlso n(5) >= 1, rec)
+        Assert.Equal(n(2) * 4 + n(3) * 3 + n(4) * 2 + n(5), n(6))
+        Assert.True(n(0) >= 2, rec)
+    End Sub
+    <Fact>
+    Public Sub A_Club_Takes_An_Offers_First_Accept_And_Refuses_The_Second()
+        ' The seeded Torsarix offer (job 5550001, dispatch 880001), as the digital call screen answers it.
+        Dim tors As New com.digital.torsarix.outbound.IoboundClient("BasicHttpBinding_Iobound")
+        Assert.True(tors.Submit_RET("TX1001", False, "880001", "5550001", "Administrator", "0", "30"))
+        Assert.False(tors.Submit_RET("TX1001", False, "880001", "5550001", "Administrator", "0", "30"))
+        ' A GOA for the accepted job is taken; one for a job the club never sent is a fault.
+        tors.Submit_Action__GPS("""eventType"": ""GOA_EVENT"", ""authorizationNumber"": ""PO880001""", True, False)
+        Assert.Throws(Of ServiceModel.FaultException)(Sub() tors.Submit_Action__GPS("""eventType"": ""GOA_EVENT"", ""authorizationNumber"": ""PO000000""", True, False))
+        ' Tow Magic's reject of the other offer (job 5550002).
+        Dim tm As New com.towmagic.outbound.Service1Client("BasicHttpsBinding_IService12")
+        Assert.Equal("True", tm.send_Data("XCODE_PLACEHOLDER", 2, {"5550002", "NoUnitsAvailable", ""}))
+        Assert.Equal("False", tm.send_Data("XCODE_PLACEHOLDER", 1, {"5550002", 30, 0, 0, 0D, "", ""}))
+    End Sub
+    <Fact>
+    Public Sub An_Emailed_Call_Is_Kept_As_A_Message_File()
+        ' As Email.Send_Email (frm_EmailCall) sends it.
+        Dim mail As New com.pulsar.emailport.Service1Client("BasicHttpsBinding_IService13")
+        mail.Email_Submit__Fire("YOUR_SIGNATURE_CODE", "ops@example.com", "Pulsar Call", "Call 100001 - 1 Main St", "Dispatch", False)
+        Dim kept = Directory.GetFiles(Path.Combine(F.Data, "mail")).Select(Function(x) File.ReadAllText(x)).Where(Function(x) x.Contains("To: ops@example.com")).ToList()
+        Assert.Single(kept)
+        Assert.Contains("Subject: Pulsar Call", kept(0))
+        Assert.EndsWith("Call 100001 - 1 Main St", kept(0))
+    End Sub
+    <Fact>
+    Public Sub The_Call_Error_Report_Counts_A_Dispatchers_Calls_And_Errors()
+        Signed_In()
+        Taken("Lockout", "", 30)
+        Dim av As New alsaVan_p.Service1()
+        ' The call screen's "Dispatcher Error": callback and call taker (as the screen shows Dispatched_By).
+        Assert.Equal("", av.per__Call_Mistakes_Add("2175550123<Administrator<", "And don't call me Surley", "", Now, "Wrong address"))
+        Dim er As String = "", er2 As String = ""
+        Dim calls = av.disp__Error_Report_Totals(er, Today, Today.AddDays(1), "SERVICE_KEY_PLACEHOLDER", "admin<tom<")
+        Dim errors = av.disp__Error_Report_Count_Totals(er2, Today, Today.AddDays(1), "SERVICE_KEY_PLACEHOLDER", "admin<tom<")
+        Assert.Equal("", er)
+        Assert.StartsWith("admin<", calls)
+        Assert.True(CInt(calls.Split("<"c)(1)) >= 1, calls)
+        Assert.Equal("admin<1<", errors)
+    End Sub
+
+    <Fact>
+    Public Sub DID_Totals_Count_The_Calls_Of_A_Referral()
+        Signed_In()
+        Taken("Lockout", "", 30, "Yahoo.com")
+        Dim reply = New alsaVan_p.Service1().Report__SEM_Calls_Load("YOUR_SERVICE_PASSPHRASE", Today, Today.AddDays(1), "1<Springfield<")
+        ' frm_Report__SEM.Show_Report: a "Ǵ" chunk a DID, its code then ten fields.
+        Dim yahoo = reply.Split("Ǵ"c).First(Function(x) x.StartsWith("1972<")).Split("<"c)
+        Assert.Equal(12, yahoo.Length)
+        Assert.True(CInt(yahoo(7)) >= 1)
+    End Sub
+    <Fact>
+    Public Sub A_Devices_Inserted_Position_Comes_Back_In_Its_History_And_As_Its_Newest()
+        Dim cy As New com.cynelix.gps.GPS_FetchIClient()
+        cy.Insert_Point(77, 39.78D, -89.65D, 1)
+        ' The Tech Analyst's read (frm_Report__Mobile_Analyse): "next page*" then the records.
+        Dim hist = cy.Collect_History("GPS", 77, Now.AddHours(-1).ToUniversalTime, Now.AddHours(1).ToUniversalTime)
+        Assert.StartsWith("*", hist)
+        Dim p As New GPS.Device__Detail
+        p.DeCompile__v2(hist.Substring(1))
+        Assert.Equal(77L, p.Device_ID)
+        Assert.Equal(39.78D, CDec(p.Lat))
+        ' The board's Get ETA (frm_ETA_Lookup): the newest fix, none for a device that never reported.
+        Dim g As New com.gps.GPS_FetchIClient()
+        Dim newest As New GPS.Device__Detail
+        newest.DeCompile__v2(Text.Encoding.UTF8.GetString(g.Collect_Points__v2("YOUR_GPS_API_KEY_V2", 77)))
+        Assert.Equal(-89.65D, CDec(newest.Lon))
+        Assert.Null(g.Collect_Points__v2("YOUR_GPS_API_KEY_V2", 78))
+    End Sub
+End Class
