@@ -22,6 +22,14 @@ Public Class Server_Fixture
     Public Connected As Integer = -1
 
     Public Sub New()
+        ' Mono's System.Web puts its own configuration system in ConfigurationManager's place the
+        ' first time a web-service proxy is made, and that one reads the runner's configuration, not
+        ' this test's: one proxy is made here and the test's configuration put back, so TPop's WCF
+        ' clients keep their endpoints.
+        Dim cs = GetType(System.Configuration.ConfigurationManager).GetField("configSystem", BindingFlags.Static Or BindingFlags.NonPublic)
+        Dim keep = cs?.GetValue(Nothing)
+        Call New alsaVan_p.Service1().Dispose()
+        If keep IsNot Nothing Then cs.SetValue(Nothing, keep)
         Start_Server()
 
         ' The program's version setup reads ver.dat beside it (Versioning.Setup_Version, a Friend
