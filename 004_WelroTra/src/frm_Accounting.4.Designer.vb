@@ -2481,8 +2481,8 @@ Partial Public Class frm_Accounting
         Me.Label33 = New System.Windows.Forms.Label() With {.Text = "Invoice #:", .Location = New System.Drawing.Point(5, 33), .Size = New System.Drawing.Size(62, 18)}
         Me.txtFindInvoice = New System.Windows.Forms.TextBox() With {.Location = New System.Drawing.Point(70, 30), .Size = New System.Drawing.Size(125, 22)}
         Me.Label41 = New System.Windows.Forms.Label() With {.Text = "Month:", .Location = New System.Drawing.Point(5, 60), .Size = New System.Drawing.Size(62, 18)}
-        Me.cmbFindMonth = New System.Windows.Forms.ComboBox() With {.Location = New System.Drawing.Point(70, 57), .Size = New System.Drawing.Size(60, 24)}
-        Me.cmbFindMonth.Items.AddRange(New Object() {"1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12"})
+        Me.cmbFindMonth = New System.Windows.Forms.ComboBox() With {.Location = New System.Drawing.Point(70, 57), .Size = New System.Drawing.Size(60, 24), .DropDownWidth = 110}
+        Me.cmbFindMonth.Items.AddRange(New Object() {"1) January", "2) February", "3) March", "4) April", "5) May", "6) June", "7) July", "8) August", "9) September", "10) October", "11) November", "12) December"})
         Me.buttFindIT = New System.Windows.Forms.Button() With {.Text = "Find", .Location = New System.Drawing.Point(135, 56), .Size = New System.Drawing.Size(60, 25)}
         Me.gbCallID = New System.Windows.Forms.GroupBox() With {.Text = "Call ID", .Visible = False, .Location = New System.Drawing.Point(200, 0), .Size = New System.Drawing.Size(480, 100)}
         Me.Label35 = New System.Windows.Forms.Label() With {.Text = "Location", .Location = New System.Drawing.Point(6, 18), .Size = New System.Drawing.Size(70, 16)}
