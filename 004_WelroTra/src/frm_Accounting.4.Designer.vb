@@ -2454,56 +2454,56 @@ Partial Public Class frm_Accounting
         Me.tmrSaveCalls.Interval = 60000
         Me.tmrRepopButton = New System.Windows.Forms.Timer(Me.components)
         Me.tmrRepopButton.Interval = 5000
-        Me.buttSaveChanges = New System.Windows.Forms.Button() With {.Text = "Save Changes", .Location = New System.Drawing.Point(1125, 4), .Size = New System.Drawing.Size(100, 30)}
-        Me.buttCancelChanges = New System.Windows.Forms.Button() With {.Text = "Cancel Changes", .Location = New System.Drawing.Point(1125, 38), .Size = New System.Drawing.Size(100, 30)}
-        Me.buttSave2 = New System.Windows.Forms.Button() With {.Text = "Save", .Location = New System.Drawing.Point(1125, 72), .Size = New System.Drawing.Size(100, 30)}
-        Me.buttTechDetail = New System.Windows.Forms.Button() With {.Text = "Tech Detail", .Location = New System.Drawing.Point(1230, 4), .Size = New System.Drawing.Size(100, 30)}
-        Me.buttDropDetail = New System.Windows.Forms.Button() With {.Text = "Drop Detail", .Location = New System.Drawing.Point(1230, 38), .Size = New System.Drawing.Size(100, 30)}
-        Me.buttTechSheet = New System.Windows.Forms.Button() With {.Text = "Tech Sheet", .Location = New System.Drawing.Point(1230, 72), .Size = New System.Drawing.Size(100, 30)}
-        Me.Panel2 = New System.Windows.Forms.Panel() With {.Location = New System.Drawing.Point(1335, 2), .Size = New System.Drawing.Size(120, 100)}
-        Me.rbTotals = New System.Windows.Forms.RadioButton() With {.Text = "Totals", .Checked = True, .Location = New System.Drawing.Point(3, 2), .Size = New System.Drawing.Size(110, 22)}
-        Me.rbCallInfo = New System.Windows.Forms.RadioButton() With {.Text = "Call Info", .Location = New System.Drawing.Point(3, 26), .Size = New System.Drawing.Size(110, 22)}
-        Me.rbCallLookup = New System.Windows.Forms.RadioButton() With {.Text = "Call Lookup", .Location = New System.Drawing.Point(3, 50), .Size = New System.Drawing.Size(110, 22)}
-        Me.rbSettings = New System.Windows.Forms.RadioButton() With {.Text = "Settings", .Location = New System.Drawing.Point(3, 74), .Size = New System.Drawing.Size(110, 22)}
+        Me.buttSaveChanges = New System.Windows.Forms.Button() With {.Name = "buttSaveChanges", .Text = "Save Changes", .Location = New System.Drawing.Point(1125, 4), .Size = New System.Drawing.Size(100, 30)}
+        Me.buttCancelChanges = New System.Windows.Forms.Button() With {.Name = "buttCancelChanges", .Text = "Cancel Changes", .Location = New System.Drawing.Point(1125, 38), .Size = New System.Drawing.Size(100, 30)}
+        Me.buttSave2 = New System.Windows.Forms.Button() With {.Name = "buttSave2", .Text = "Save", .Location = New System.Drawing.Point(1125, 72), .Size = New System.Drawing.Size(100, 30)}
+        Me.buttTechDetail = New System.Windows.Forms.Button() With {.Name = "buttTechDetail", .Text = "Tech Detail", .Location = New System.Drawing.Point(1230, 4), .Size = New System.Drawing.Size(100, 30)}
+        Me.buttDropDetail = New System.Windows.Forms.Button() With {.Name = "buttDropDetail", .Text = "Drop Detail", .Location = New System.Drawing.Point(1230, 38), .Size = New System.Drawing.Size(100, 30)}
+        Me.buttTechSheet = New System.Windows.Forms.Button() With {.Name = "buttTechSheet", .Text = "Tech Sheet", .Location = New System.Drawing.Point(1230, 72), .Size = New System.Drawing.Size(100, 30)}
+        Me.Panel2 = New System.Windows.Forms.Panel() With {.Name = "Panel2", .Location = New System.Drawing.Point(1335, 2), .Size = New System.Drawing.Size(120, 100)}
+        Me.rbTotals = New System.Windows.Forms.RadioButton() With {.Name = "rbTotals", .Text = "Totals", .Checked = True, .Location = New System.Drawing.Point(3, 2), .Size = New System.Drawing.Size(110, 22)}
+        Me.rbCallInfo = New System.Windows.Forms.RadioButton() With {.Name = "rbCallInfo", .Text = "Call Info", .Location = New System.Drawing.Point(3, 26), .Size = New System.Drawing.Size(110, 22)}
+        Me.rbCallLookup = New System.Windows.Forms.RadioButton() With {.Name = "rbCallLookup", .Text = "Call Lookup", .Location = New System.Drawing.Point(3, 50), .Size = New System.Drawing.Size(110, 22)}
+        Me.rbSettings = New System.Windows.Forms.RadioButton() With {.Name = "rbSettings", .Text = "Settings", .Location = New System.Drawing.Point(3, 74), .Size = New System.Drawing.Size(110, 22)}
         Me.Panel2.Controls.AddRange(New System.Windows.Forms.Control() {Me.rbTotals, Me.rbCallInfo, Me.rbCallLookup, Me.rbSettings})
         Me.SplitContainer1.Panel1.Controls.AddRange(New System.Windows.Forms.Control() {Me.buttSaveChanges, Me.buttCancelChanges, Me.buttSave2, Me.buttTechDetail, Me.buttDropDetail, Me.buttTechSheet, Me.Panel2})
-        Me.cmbWho = New System.Windows.Forms.ComboBox() With {.Location = New System.Drawing.Point(5, 40), .Size = New System.Drawing.Size(198, 28)}
+        Me.cmbWho = New System.Windows.Forms.ComboBox() With {.Name = "cmbWho", .Location = New System.Drawing.Point(5, 40), .Size = New System.Drawing.Size(198, 28)}
         Me.tpPullRange.Controls.Add(Me.cmbWho)
-        Me.tpAuthAdj = New System.Windows.Forms.TabPage() With {.Text = "Auth Adj", .UseVisualStyleBackColor = True}
+        Me.tpAuthAdj = New System.Windows.Forms.TabPage() With {.Name = "tpAuthAdj", .Text = "Auth Adj", .UseVisualStyleBackColor = True}
         Me.tc2.Controls.Add(Me.tpAuthAdj)
         Me.tpAuthAdj.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label32, Me.buttaa_Insert, Me.gxAuthAdjustments, Me.buttaa_Update, Me.lblAuthAdj, Me.buttaa_Delete, Me.buttAuthAdj})
         '
         'tpCallLookup: a call found by its ID (built in gbCallID) or invoice number
         '
-        Me.tpCallLookup = New System.Windows.Forms.TabPage() With {.Text = "Call Lookup", .UseVisualStyleBackColor = True}
-        Me.lblFindCall = New System.Windows.Forms.Label() With {.Text = "Call ID:", .Cursor = System.Windows.Forms.Cursors.Hand, .Location = New System.Drawing.Point(5, 6), .Size = New System.Drawing.Size(62, 18)}
-        Me.txtFindCallID = New System.Windows.Forms.TextBox() With {.Location = New System.Drawing.Point(70, 3), .Size = New System.Drawing.Size(125, 22)}
-        Me.Label33 = New System.Windows.Forms.Label() With {.Text = "Invoice #:", .Location = New System.Drawing.Point(5, 33), .Size = New System.Drawing.Size(62, 18)}
-        Me.txtFindInvoice = New System.Windows.Forms.TextBox() With {.Location = New System.Drawing.Point(70, 30), .Size = New System.Drawing.Size(125, 22)}
-        Me.Label41 = New System.Windows.Forms.Label() With {.Text = "Month:", .Location = New System.Drawing.Point(5, 60), .Size = New System.Drawing.Size(62, 18)}
-        Me.cmbFindMonth = New System.Windows.Forms.ComboBox() With {.Location = New System.Drawing.Point(70, 57), .Size = New System.Drawing.Size(60, 24), .DropDownWidth = 110}
+        Me.tpCallLookup = New System.Windows.Forms.TabPage() With {.Name = "tpCallLookup", .Text = "Call Lookup", .UseVisualStyleBackColor = True}
+        Me.lblFindCall = New System.Windows.Forms.Label() With {.Name = "lblFindCall", .Text = "Call ID:", .Cursor = System.Windows.Forms.Cursors.Hand, .Location = New System.Drawing.Point(5, 6), .Size = New System.Drawing.Size(62, 18)}
+        Me.txtFindCallID = New System.Windows.Forms.TextBox() With {.Name = "txtFindCallID", .Location = New System.Drawing.Point(70, 3), .Size = New System.Drawing.Size(125, 22)}
+        Me.Label33 = New System.Windows.Forms.Label() With {.Name = "Label33", .Text = "Invoice #:", .Location = New System.Drawing.Point(5, 33), .Size = New System.Drawing.Size(62, 18)}
+        Me.txtFindInvoice = New System.Windows.Forms.TextBox() With {.Name = "txtFindInvoice", .Location = New System.Drawing.Point(70, 30), .Size = New System.Drawing.Size(125, 22)}
+        Me.Label41 = New System.Windows.Forms.Label() With {.Name = "Label41", .Text = "Month:", .Location = New System.Drawing.Point(5, 60), .Size = New System.Drawing.Size(62, 18)}
+        Me.cmbFindMonth = New System.Windows.Forms.ComboBox() With {.Name = "cmbFindMonth", .Location = New System.Drawing.Point(70, 57), .Size = New System.Drawing.Size(125, 24)}
         Me.cmbFindMonth.Items.AddRange(New Object() {"1) January", "2) February", "3) March", "4) April", "5) May", "6) June", "7) July", "8) August", "9) September", "10) October", "11) November", "12) December"})
-        Me.buttFindIT = New System.Windows.Forms.Button() With {.Text = "Find", .Location = New System.Drawing.Point(135, 56), .Size = New System.Drawing.Size(60, 25)}
-        Me.gbCallID = New System.Windows.Forms.GroupBox() With {.Text = "Call ID", .Visible = False, .Location = New System.Drawing.Point(200, 0), .Size = New System.Drawing.Size(480, 100)}
-        Me.Label35 = New System.Windows.Forms.Label() With {.Text = "Location", .Location = New System.Drawing.Point(6, 18), .Size = New System.Drawing.Size(70, 16)}
-        Me.cmbLocInit = New System.Windows.Forms.ComboBox() With {.Location = New System.Drawing.Point(6, 36), .Size = New System.Drawing.Size(70, 24)}
-        Me.Label36 = New System.Windows.Forms.Label() With {.Text = "Year", .Location = New System.Drawing.Point(82, 18), .Size = New System.Drawing.Size(50, 16)}
-        Me.cmbYear = New System.Windows.Forms.ComboBox() With {.Location = New System.Drawing.Point(82, 36), .Size = New System.Drawing.Size(50, 24)}
-        Me.Label37 = New System.Windows.Forms.Label() With {.Text = "Month", .Location = New System.Drawing.Point(138, 18), .Size = New System.Drawing.Size(50, 16)}
-        Me.cmbMonth = New System.Windows.Forms.ComboBox() With {.Location = New System.Drawing.Point(138, 36), .Size = New System.Drawing.Size(50, 24)}
+        Me.buttFindIT = New System.Windows.Forms.Button() With {.Name = "buttFindIT", .Text = "Find", .Location = New System.Drawing.Point(70, 81), .Size = New System.Drawing.Size(125, 21)}
+        Me.gbCallID = New System.Windows.Forms.GroupBox() With {.Name = "gbCallID", .Text = "Call ID", .Visible = False, .Location = New System.Drawing.Point(200, 0), .Size = New System.Drawing.Size(480, 100)}
+        Me.Label35 = New System.Windows.Forms.Label() With {.Name = "Label35", .Text = "Location", .Location = New System.Drawing.Point(6, 18), .Size = New System.Drawing.Size(70, 16)}
+        Me.cmbLocInit = New System.Windows.Forms.ComboBox() With {.Name = "cmbLocInit", .Location = New System.Drawing.Point(6, 36), .Size = New System.Drawing.Size(70, 24)}
+        Me.Label36 = New System.Windows.Forms.Label() With {.Name = "Label36", .Text = "Year", .Location = New System.Drawing.Point(82, 18), .Size = New System.Drawing.Size(50, 16)}
+        Me.cmbYear = New System.Windows.Forms.ComboBox() With {.Name = "cmbYear", .Location = New System.Drawing.Point(82, 36), .Size = New System.Drawing.Size(50, 24)}
+        Me.Label37 = New System.Windows.Forms.Label() With {.Name = "Label37", .Text = "Month", .Location = New System.Drawing.Point(138, 18), .Size = New System.Drawing.Size(50, 16)}
+        Me.cmbMonth = New System.Windows.Forms.ComboBox() With {.Name = "cmbMonth", .Location = New System.Drawing.Point(138, 36), .Size = New System.Drawing.Size(50, 24)}
         Me.cmbMonth.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12"})
-        Me.Label38 = New System.Windows.Forms.Label() With {.Text = "Day", .Location = New System.Drawing.Point(194, 18), .Size = New System.Drawing.Size(50, 16)}
-        Me.cmbDay = New System.Windows.Forms.ComboBox() With {.Location = New System.Drawing.Point(194, 36), .Size = New System.Drawing.Size(50, 24)}
-        Me.Label39 = New System.Windows.Forms.Label() With {.Text = "Call #", .Location = New System.Drawing.Point(250, 18), .Size = New System.Drawing.Size(60, 16)}
-        Me.txtCallNum = New System.Windows.Forms.TextBox() With {.Location = New System.Drawing.Point(250, 36), .Size = New System.Drawing.Size(60, 22)}
-        Me.buttSetCallID = New System.Windows.Forms.Button() With {.Text = "Set", .Location = New System.Drawing.Point(320, 35), .Size = New System.Drawing.Size(60, 25)}
-        Me.buttXCallId = New System.Windows.Forms.Button() With {.Text = "X", .Location = New System.Drawing.Point(448, 10), .Size = New System.Drawing.Size(26, 22)}
+        Me.Label38 = New System.Windows.Forms.Label() With {.Name = "Label38", .Text = "Day", .Location = New System.Drawing.Point(194, 18), .Size = New System.Drawing.Size(50, 16)}
+        Me.cmbDay = New System.Windows.Forms.ComboBox() With {.Name = "cmbDay", .Location = New System.Drawing.Point(194, 36), .Size = New System.Drawing.Size(50, 24)}
+        Me.Label39 = New System.Windows.Forms.Label() With {.Name = "Label39", .Text = "Call #", .Location = New System.Drawing.Point(250, 18), .Size = New System.Drawing.Size(60, 16)}
+        Me.txtCallNum = New System.Windows.Forms.TextBox() With {.Name = "txtCallNum", .Location = New System.Drawing.Point(250, 36), .Size = New System.Drawing.Size(60, 22)}
+        Me.buttSetCallID = New System.Windows.Forms.Button() With {.Name = "buttSetCallID", .Text = "Set", .Location = New System.Drawing.Point(320, 35), .Size = New System.Drawing.Size(60, 25)}
+        Me.buttXCallId = New System.Windows.Forms.Button() With {.Name = "buttXCallId", .Text = "X", .Location = New System.Drawing.Point(448, 10), .Size = New System.Drawing.Size(26, 22)}
         Me.gbCallID.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label35, Me.cmbLocInit, Me.Label36, Me.cmbYear, Me.Label37, Me.cmbMonth, Me.Label38, Me.cmbDay, Me.Label39, Me.txtCallNum, Me.buttSetCallID, Me.buttXCallId})
-        Me.lvCallsFound = New System.Windows.Forms.ListView() With {.View = System.Windows.Forms.View.Details, .FullRowSelect = True, .Location = New System.Drawing.Point(200, 0), .Size = New System.Drawing.Size(480, 100)}
-        Me.chCall_IDNew = New System.Windows.Forms.ColumnHeader() With {.Text = "ID"}
-        Me.chCallID = New System.Windows.Forms.ColumnHeader() With {.Text = "Call ID", .Width = 90}
-        Me.chInvoiceNum = New System.Windows.Forms.ColumnHeader() With {.Text = "Invoice"}
-        Me.chCallStatus = New System.Windows.Forms.ColumnHeader() With {.Text = "Status"}
+        Me.lvCallsFound = New System.Windows.Forms.ListView() With {.Name = "lvCallsFound", .View = System.Windows.Forms.View.Details, .FullRowSelect = True, .Location = New System.Drawing.Point(200, 0), .Size = New System.Drawing.Size(480, 100)}
+        Me.chCall_IDNew = New System.Windows.Forms.ColumnHeader() With {.Name = "chCall_IDNew", .Text = "ID"}
+        Me.chCallID = New System.Windows.Forms.ColumnHeader() With {.Name = "chCallID", .Text = "Call ID", .Width = 90}
+        Me.chInvoiceNum = New System.Windows.Forms.ColumnHeader() With {.Name = "chInvoiceNum", .Text = "Invoice"}
+        Me.chCallStatus = New System.Windows.Forms.ColumnHeader() With {.Name = "chCallStatus", .Text = "Status"}
         Me.lvCallsFound.Columns.Add(Me.chCall_IDNew)
         Me.lvCallsFound.Columns.Add("Loc", 40)
         Me.lvCallsFound.Columns.Add(Me.chCallID)
@@ -2516,14 +2516,14 @@ Partial Public Class frm_Accounting
         '
         'tpSettings
         '
-        Me.tpSettings = New System.Windows.Forms.TabPage() With {.Text = "Settings", .UseVisualStyleBackColor = True}
-        Me.cbPickToLS = New System.Windows.Forms.CheckBox() With {.Text = "Treat Lock Pick jobs as Locksmith", .Location = New System.Drawing.Point(5, 5), .Size = New System.Drawing.Size(330, 22)}
-        Me.cbRCOOA = New System.Windows.Forms.CheckBox() With {.Text = "Do not clear OOA(out of area) for Account Calls", .Location = New System.Drawing.Point(5, 28), .Size = New System.Drawing.Size(330, 22)}
-        Me.cbInclude_Digital_Invoices = New System.Windows.Forms.CheckBox() With {.Text = "Include Digital Invoices", .Location = New System.Drawing.Point(5, 51), .Size = New System.Drawing.Size(330, 22)}
-        Me.cbGlobalPLT = New System.Windows.Forms.CheckBox() With {.Text = "Use Parts/Labor/Tax on all calls", .Location = New System.Drawing.Point(340, 5), .Size = New System.Drawing.Size(240, 22)}
-        Me.cbDeposits = New System.Windows.Forms.CheckBox() With {.Text = "Deposits", .Location = New System.Drawing.Point(340, 28), .Size = New System.Drawing.Size(240, 22)}
-        Me.buttResetCS = New System.Windows.Forms.Button() With {.Text = "Reset Column Order", .Location = New System.Drawing.Point(340, 52), .Size = New System.Drawing.Size(150, 25)}
-        Me.buttSaveSettings = New System.Windows.Forms.Button() With {.Text = "Save", .Location = New System.Drawing.Point(585, 52), .Size = New System.Drawing.Size(90, 25)}
+        Me.tpSettings = New System.Windows.Forms.TabPage() With {.Name = "tpSettings", .Text = "Settings", .UseVisualStyleBackColor = True}
+        Me.cbPickToLS = New System.Windows.Forms.CheckBox() With {.Name = "cbPickToLS", .Text = "Treat Lock Pick jobs as Locksmith", .Location = New System.Drawing.Point(5, 5), .Size = New System.Drawing.Size(330, 22)}
+        Me.cbRCOOA = New System.Windows.Forms.CheckBox() With {.Name = "cbRCOOA", .Text = "Do not clear OOA(out of area) for Account Calls", .Location = New System.Drawing.Point(5, 28), .Size = New System.Drawing.Size(330, 22)}
+        Me.cbInclude_Digital_Invoices = New System.Windows.Forms.CheckBox() With {.Name = "cbInclude_Digital_Invoices", .Text = "Include Digital Invoices", .Location = New System.Drawing.Point(5, 51), .Size = New System.Drawing.Size(330, 22)}
+        Me.cbGlobalPLT = New System.Windows.Forms.CheckBox() With {.Name = "cbGlobalPLT", .Text = "Use Parts/Labor/Tax on all calls", .Location = New System.Drawing.Point(340, 5), .Size = New System.Drawing.Size(240, 22)}
+        Me.cbDeposits = New System.Windows.Forms.CheckBox() With {.Name = "cbDeposits", .Text = "Deposits", .Location = New System.Drawing.Point(340, 28), .Size = New System.Drawing.Size(240, 22)}
+        Me.buttResetCS = New System.Windows.Forms.Button() With {.Name = "buttResetCS", .Text = "Reset Column Order", .Location = New System.Drawing.Point(340, 52), .Size = New System.Drawing.Size(150, 25)}
+        Me.buttSaveSettings = New System.Windows.Forms.Button() With {.Name = "buttSaveSettings", .Text = "Save", .Location = New System.Drawing.Point(585, 52), .Size = New System.Drawing.Size(90, 25)}
         Me.tpSettings.Controls.AddRange(New System.Windows.Forms.Control() {Me.cbPickToLS, Me.cbRCOOA, Me.cbInclude_Digital_Invoices, Me.cbGlobalPLT, Me.cbDeposits, Me.buttResetCS, Me.buttSaveSettings})
         Me.TabControl1.Controls.Add(Me.tpCallLookup)
         Me.TabControl1.Controls.Add(Me.tpSettings)
