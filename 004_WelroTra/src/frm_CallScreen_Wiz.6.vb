@@ -7,11 +7,11 @@ Partial Public Class frm_CallScreen_Wiz
 
     ''' <summary>
     ''' Account_Type of the accounts the account list leaves out. The code names only DORDAVIO and
-    ''' not its number; it is put past 003's Account_Types (1 to 4), so no account of a known type
-    ''' is left out.
+    ''' not its number; 255 is past every type Account__Detail knows (1 to 6), so no account of a
+    ''' known type is left out.
     ''' </summary>
     Private Enum eAcct As Byte
-        DORDAVIO = 5
+        DORDAVIO = 255
     End Enum
 
     ''' <summary>
@@ -155,14 +155,14 @@ Partial Public Class frm_CallScreen_Wiz
     ''' Send_Pulsar does.
     ''' </summary>
     Private Sub buttAddCall_Click(sender As Object, e As EventArgs) Handles buttAddCall.Click
-        Dim cForm As New frm_CallScreen_New(frm_CallScreen_New.CallTypes.Call_, Nothing, "", "", 157, "", "", "", "", "", False, "", False, 0)
+        Dim cForm As New frm_CallScreen_New(frm_CallScreen_New.CallTypes.Call_, Nothing, "", "", 157, "", "", "Standard", "", "", False, "", False, 0)
         cForm.Visible = True
         DoEvents()
         cForm.txtCusName.Text = txtCusName.Text
         cForm.txtAddress.Text = txtAddress.Text
         cForm.txtZipCode.Text = txtZipCode.Text
         cForm.txtCallBack.Text = txtCB.Text
-        cForm.txtArea.Text = Locs.Area(Selected_Area).Area_Name
+        cForm.txtArea.Text = txtArea.Text
         cForm.txtBusiness.Text = txtBusiness.Text
         cForm.txtExtra.Text = txtExtra.Text
         cForm.cmbAccount.Text = cmbAccount.Text
