@@ -211,7 +211,7 @@ Partial Public Class uc_Personnel
 
     'Used
     Public Sub Personnel_Action_Update_Center(ByVal iPer As Integer)
-        ' The person's new centre comes back through the sync (1020).
+        ' The centre is saved; the list and the button are free again.
         lvPersonnel.Enabled = True
         buttCenter.Enabled = True
     End Sub

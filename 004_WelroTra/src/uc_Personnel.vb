@@ -169,6 +169,10 @@ Partial Public Class uc_Personnel
         For Each c In {"Title", "Amount", "Labor Type", "Call Source", "TCs", "Services"}
             gxPayroll.RootTable.Columns.Add(c)
         Next
+        gxStored.RootTable = New Janus.Windows.GridEX.GridEXTable
+        For Each c In {"Name", "ID", "EID", "Locations Assigned", "Stored By", "Stored On", "PID", "Loc ID", "PUID"}
+            gxStored.RootTable.Columns.Add(c).Visible = Not {"PID", "Loc ID", "PUID"}.Contains(c)
+        Next
 
         ' The skill sets and the access v2 tabs hold their own controls.
         uc_SkillSets = New ucAssignments With {.Name = "ucSkillSets", .Dock = DockStyle.Fill}

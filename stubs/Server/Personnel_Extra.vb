@@ -75,18 +75,14 @@ Public Module Personnel_Extra
         Return "True"
     End Function
 
-    ''' <summary>5113: the centre kept on the person, announced as a change (1020).</summary>
+    ''' <summary>
+    ''' 5113: the centre of a person on the roster, kept in person_centers by Emp_ID (the person's
+    ''' record format, Compile_v5, does not carry it).
+    ''' </summary>
     Private Function Set_Center(r As Req) As String
-        Dim t = Store.T("personnel")
-        Dim p As Personnel.Personnel__Detail
-        SyncLock Lock
-            Dim rec = t.Find(Function(x) x.Num = r.L_(0))
-            If rec Is Nothing Then Return "False"
-            p = Person_Of(rec)
-            p.Dispatch_Center = r.S_(0)
-            t.Put(rec.Key, rec.Num, rec.Group, p.Compile_v5())
-        End SyncLock
-        SyncLog.Add(1020, p.Emp_ID, p.UID, p.Master_Location_New, p.ID)
+        Dim rec = Store.T("personnel").Find(Function(x) x.Num = r.L_(0))
+        If rec Is Nothing Then Return "False"
+        Store.T("person_centers").Put(rec.Num.ToString, rec.Num, rec.Group, r.S_(0))
         Return "True"
     End Function
 #End Region
