@@ -130,7 +130,7 @@ Public Module Personnel_Extra
             Dim rec = Store.T("master_accounts").Get(r.L_(0).ToString)
             If rec Is Nothing Then Return "False"
             Dim m As New Master_Account.Master_Account__Detail
-            m.DeCompile(rec.Data)
+            m.DeCompile(rec.Data & "")
             Select Case r.S_(1)
                 Case "200" : m.ScanPay__Status = CInt(Val(r.S_(0)))
                 Case "201" : m.ScanPay__Assignments = r.S_(0)
