@@ -1,0 +1,34 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports WelroTra
+Imports WelroTra.PRIRELOR
+Imports Xunit
+
+' The personnel screen's titles (the list it offers and the number a person is stored with) and
+' the admin Vehicles window's list of makes.
+Public Class Personnel_Tests
+
+    <Fact>
+    Public Sub Every_title_the_personnel_screen_offers_is_stored_with_its_own_number()
+        ' uc_Personnel fills its Title boxes with Personnel.Mgr.GetJob of every Job_Titles value and
+        ' stores the chosen one (and filters by it) with GetJob_Num of that text.
+        For Each t As Integer In [Enum].GetValues(GetType(Personnel.Mgr.Job_Titles))
+            Dim title = Personnel.Mgr.GetJob(t)
+            If title = "" Then Continue For
+            Assert.True(Personnel.Mgr.GetJob_Num(title) = t, title & " is stored as " & Personnel.Mgr.GetJob_Num(title) & ", not " & t)
+        Next
+        Assert.Equal(CByte(21), Personnel.Mgr.GetJob_Num("Locksmith"))
+    End Sub
+
+    <Fact>
+    Public Sub The_vehicles_window_lists_each_make_by_its_name()
+        MM.Mgr.LSMakes = New List(Of MM.Make__Detail) From {
+            New MM.Make__Detail With {.Name = "Ford", .MyID = 2},
+            New MM.Make__Detail With {.Name = "BMW", .MyID = 1}}
+        Using f As New frm_Veh__Roadside(True)
+            f.GetType().GetMethod("frm_Veh__Roadside_Load", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {f, EventArgs.Empty})
+            Dim lst = CType(f.GetType().GetField("_lstMakes", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), ListBox)
+            Assert.Equal({"BMW", "Ford"}, lst.Items.Cast(Of Object).Select(Function(x) lst.GetItemText(x)).ToArray)
+        End Using
+    End Sub
+End Class
