@@ -419,7 +419,8 @@ Namespace PRIRELOR.Digital
                                 If Not IsNothing(l) Then
                                     d.Loc_Name = l.Loc_Name
                                 End If
-                                add_Digital_Account(d)
+                                ' RSO.Setup and Check_Loaded both ask when the toasters are on; an account held already is not added again.
+                                If IsNothing(get_Digital_Account(d.Account_UID)) Then add_Digital_Account(d)
                             End While
                             ' Is_Loaded is only set when at least one account exists, so an empty
                             ' reply lets Check_Loaded ask again.
@@ -442,7 +443,7 @@ Namespace PRIRELOR.Digital
 
         Private Shared Sub Setup__Fetch_Accounts()
             ' Both requests are answered under header 6500, and Connection__Response appends the
-            ' accounts from each.
+            ' accounts from each that it does not hold yet.
             If Is_Loaded Then Exit Sub
             Send_Data__Phaseout(6500, 0, Sections.Location_Settings, My_ID, {"500"}, Locations_Allowed.ToArray, Nothing)
             Send_Data__Phaseout(6500, 0, Sections.Location_Settings, My_ID, {"501"}, Locations_Allowed.ToArray, Nothing)
