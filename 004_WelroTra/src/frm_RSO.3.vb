@@ -168,6 +168,7 @@ Partial Public Class frm_RSO
 
 
     Private Sub rbAlert_1_CheckedChanged(sender As Object, e As EventArgs) Handles rbAlert_1.CheckedChanged
+        Store_Alert(sender)
     End Sub
 
     Private Sub gxEntries_MouseUp(sender As Object, e As MouseEventArgs) Handles gxEntries.MouseUp
