@@ -6,7 +6,8 @@ Imports Xunit
 ' The digital monitor (frm_RSO) and the location's digital account settings against the stand-in
 ' server, through TPop's own engine and record classes: the Entries, History and Log Viewer lists
 ' of the kept club offers, an account changed from the monitor, an account added and removed, the
-' accounts reply read once however often it is asked for, and the seeded technician's sign-in.
+' accounts reply read once however often it is asked for, and a message to the technician that he
+' reads signed in as tom.
 Partial Public Class ServerTests
 
     Private Shared ReadOnly Mary_Offer As Guid = Guid.Parse("8c0d5e22-1f3a-4b7c-8d90-1e2f3a4b5c01")
@@ -113,10 +114,23 @@ Partial Public Class ServerTests
     End Sub
 
     <Fact>
-    Public Sub The_Seeded_Technician_Signs_In_As_Tom()
+    Public Sub A_Message_To_The_Tech_Reaches_Him_Signed_In_As_Tom()
+        Signed_In()
+        Dim c = New_Call("Chat Caller")
+        ' The board's "ETA Request" (Call_List.menu__Start_Chat) to Tom Tech on the call.
+        Dim m As New Chat.Msg__Detail With {.Created_On = Date.UtcNow, .Msg_Body = "Customer on the line, need an ETA plz", .Call1_UID = c.Call_UID, .Created_By__Name = "Site"}
+        Dim p As New Chat.Participant__Detail With {.ID = 1002, .Type_Of = Chat.Participant__Detail.Participant_Types.User, .Loc_ID = 1}
+        Active(20001, {m.Compile, p.Compile, "ADMIN", "TECH1", "Chat Caller at 2 Elm St"}, {c.Call_ID, 1}, {c.Call_UID})
+
         Dim r = F.Sign_In("tom", "tech")
         Assert.True(r.Result = 1, "sign-in failed: " & r.Message)
-        Assert.Equal("TECH1", CStr(Server_Fixture.Syncer_Field("Per_ID")))
+        Dim tom = (CStr(Server_Fixture.Syncer_Field("syCode")), CLng(Server_Fixture.Syncer_Field("Emp_ID")))
+        Assert.Equal(1002L, tom.Item2)
+        ' What his Syncer does on 2400: fetch the room (20010) and open it.
+        Dim open = Updates(tom, 0).Last(Function(u) u.Data_Header = 2400 AndAlso u.Target_ID = 1002)
+        Dim got As New Chat.Msg__Detail
+        got.DeCompile(Active(20010, l:={CLng(open.Data_Target)}))
+        Assert.Equal("Customer on the line, need an ETA plz", got.Msg_Body)
         Signed_In()
     End Sub
 End Class
