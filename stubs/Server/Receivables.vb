@@ -115,7 +115,9 @@ Public Module Receivables
         Store.T("receivables").Put(p.Call_UID.ToString, p.Call_ID, p.Loc_ID, p.Compile())
         Log.Write("receivable " & p.Call_ID & " paid " & amt.ToString(CultureInfo.InvariantCulture) & " by import (" & chk & ")")
         If p.Total_Collected = p.Collected_Account Then Return "Updated: Paid Full"
-        Return If(p.Total_Collected > p.Collected_Account, "Updated: Over Paid ", "Updated: Under Paid ") & p.Total_Collected.ToString("c") & " / " & p.Collected_Account.ToString("c")
+        ' The amounts as the importer shows its own (dollars), whatever this server's culture.
+        Dim usd = CultureInfo.GetCultureInfo("en-US")
+        Return If(p.Total_Collected > p.Collected_Account, "Updated: Over Paid ", "Updated: Under Paid ") & p.Total_Collected.ToString("c", usd) & " / " & p.Collected_Account.ToString("c", usd)
     End Function
 
     ''' <summary>6510: the importer's payments of a job found by the report server: s1 = its payments, g1 = Call_UID; "True" once kept.</summary>

@@ -73,7 +73,7 @@ Partial Public Class ServerTests
         Signed_In()
         Closed_Job("AR32", "Importer Fleet", "PO3277", New Calls.Call_Close__Packet With {.Invoice_Number = 5003, .Collected_Account = 95})
         Dim row = {Today_From, "Importer Fleet", "PO3277", "40.00", "CK55", Date_TS.get_SDT(Now), "0"}
-        Assert.Equal("Updated: Under Paid " & 40D.ToString("c") & " / " & 95D.ToString("c"), Accounting(6500, row, {1}))
+        Assert.Equal("Updated: Under Paid $40.00 / $95.00", Accounting(6500, row, {1}))
         Assert.Equal("Not Updated:  Already Assigned", Accounting(6500, row, {1}))
         ' The account manager's pull (6000) shows the payment.
         Dim p As New Acc_Rec.Pull_Detail
