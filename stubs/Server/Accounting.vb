@@ -5,8 +5,9 @@
 ' packet follows the change (process flag, tech, location, amounts), so the tallies of Board.vb and
 ' the call's full record (155) show it, and it is announced as 6000 (the payroll screens re-tally).
 ' The techs' deposits and expenses are kept in `deposits` (Deposit__Detail), the billing accounts
-' in `billing_accounts` (Billing_Account__Detail, group = the billing centre) and the billing notes
-' in `billing_notes` (Billing_Notes__Detail).
+' in `billing_accounts` (Billing_Account__Detail, group = the billing centre), the billing profiles
+' in `billing_profiles` (Profile__Detail, group = the billing centre) and the billing notes in
+' `billing_notes` (Billing_Notes__Detail).
 Imports System.Globalization
 Imports WelroTra
 Imports WelroTra.PRIRELOR
