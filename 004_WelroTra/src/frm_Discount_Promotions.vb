@@ -10,7 +10,10 @@ Public Class frm_Discount_Promotions
     ''' Slot 0 is never used; every loop starts at 1, so an upper bound of 0 means an empty list.
     ''' </summary>
     Dim Discounts_Promotion() As strucDiscount_Promotions = New strucDiscount_Promotions(0) {}
+    ''' <summary>The Discounts tab's records the list was made from.</summary>
+    Dim Loaded As New List(Of IDSS.Discounts.Discount__Detail)
     Private Sub Load__Discounts_Promotions()
+        Load_Thread()
         ' This runs on a background thread, so the grid refresh is marshalled to the UI thread
         ' through Invoke.
         Invoke(New MethodInvoker(AddressOf Refresh_List))
@@ -150,13 +153,74 @@ Public Class frm_Discount_Promotions
         r.Cells("Service").Value = sService
         r.EndEdit()
     End Sub
+    ''' <summary>
+    ''' The signed-in user's master account's discounts (13200), the records its Discounts tab
+    ''' keeps, each with its first coupon code (13310).
+    ''' </summary>
     Private Sub Load_Thread()
-
-
+        Load_Finished(IDSS.WCF_Engine.Send_Data__Direct(13200, 0, IDSS.WCF_Engine.Sections.Location_Settings, Nothing, {My_Settings.MeMe.MA_ID}))
     End Sub
 
     Private Sub Load_Finished(s As String)
+        Dim lst As New List(Of strucDiscount_Promotions) From {New strucDiscount_Promotions}
+        Loaded.Clear()
+        Do Until String.IsNullOrEmpty(s)
+            Dim d As New IDSS.Discounts.Discount__Detail
+            d.DeCompile(s)
+            Loaded.Add(d)
+            Dim oDP As New strucDiscount_Promotions With {.AutoNum = d.AutoNum, .Title = d.Title, .Description = d.Customer_Lineitem & "", .Services = "", .Location_Restriction = ""}
+            If d.Discount_Type = IDSS.Discounts.Discount__Detail.Discount_Types.Percent Then oDP.Adjust_Percent = Val(d.Discount_Amt) Else oDP.Adjust_Amount = Val(d.Discount_Amt)
+            Dim c As New IDSS.Discounts.Coupon_Code__Detail
+            Dim codes = IDSS.WCF_Engine.Send_Data__Direct(13310, 0, IDSS.WCF_Engine.Sections.Location_Settings, Nothing, {0, d.AutoNum})
+            If codes <> "" Then c.DeCompile(codes)
+            oDP.Code_ID = c.Coupon_Code & ""
+            ' The tab keeps service UIDs and Loc_IDs ("id*"); this screen shows service short titles
+            ' ("Res.LS" as "Res LS") and location ID_Strings.
+            Dim services As New List(Of IDSS.Services.Service__Detail)
+            IDSS.Services.Mgr.get_Service_List(services)
+            For Each sv In services
+                If (d.Target_Services & "").Contains(sv.UID.ToString & "*") Then oDP.Services &= sv.Short_Title.Replace(".", " ") & "oo45Pf"
+            Next
+            For Each l In IDSS.Location.Locations.Loc_List
+                If (d.Target_Locations & "").Contains(l.Loc_ID & "*") Then oDP.Location_Restriction &= l.ID_String & "oo45Pf"
+            Next
+            lst.Add(oDP)
+        Loop
+        Discounts_Promotion = lst.ToArray
+    End Sub
 
+    ''' <summary>
+    ''' The screen's entry as the Discounts tab's record: the loaded one of that number with the
+    ''' screen's values, or a new active one of the user's master account.
+    ''' </summary>
+    Private Function To_Discount(oDP As strucDiscount_Promotions) As IDSS.Discounts.Discount__Detail
+        Dim d = Loaded.Find(Function(x) x.AutoNum = oDP.AutoNum AndAlso oDP.AutoNum <> 0)
+        If IsNothing(d) Then d = New IDSS.Discounts.Discount__Detail With {.MA_ID = My_Settings.MeMe.MA_ID, .Active = True, .isForever = True, .DT_Start = Now, .DT_Expire = Now}
+        d.Title = oDP.Title
+        d.Customer_Lineitem = oDP.Description
+        d.Discount_Type = If(oDP.Adjust_Percent > 0, IDSS.Discounts.Discount__Detail.Discount_Types.Percent, IDSS.Discounts.Discount__Detail.Discount_Types.Dollar)
+        d.Discount_Amt = If(oDP.Adjust_Percent > 0, oDP.Adjust_Percent, oDP.Adjust_Amount).ToString
+        Dim services As New List(Of IDSS.Services.Service__Detail)
+        IDSS.Services.Mgr.get_Service_List(services)
+        d.Target_Services = ""
+        For Each sv In services
+            If oDP.Services.Contains(sv.Short_Title.Replace(".", " ") & "oo45Pf") Then d.Target_Services &= sv.UID.ToString & "*"
+        Next
+        d.Target_Locations = ""
+        For Each l In IDSS.Location.Locations.Loc_List
+            If oDP.Location_Restriction.Contains(l.ID_String & "oo45Pf") Then d.Target_Locations &= l.Loc_ID & "*"
+        Next
+        Return d
+    End Function
+
+    ''' <summary>A code typed for a discount is added as its coupon code (13300) unless it has it already.</summary>
+    Private Sub Save_Code(oDP As strucDiscount_Promotions, discount_ID As Long)
+        If oDP.Code_ID = "" Then Exit Sub
+        For i = 1 To Discounts_Promotion.GetUpperBound(0)
+            If Discounts_Promotion(i).AutoNum = discount_ID AndAlso Discounts_Promotion(i).Code_ID = oDP.Code_ID Then Exit Sub
+        Next
+        Dim c As New IDSS.Discounts.Coupon_Code__Detail With {.Coupon_Code = oDP.Code_ID, .Coupon_Uses = -1, .Discount_ID = discount_ID}
+        If IDSS.WCF_Engine.Send_Data__Direct(13300, 0, IDSS.WCF_Engine.Sections.Location_Settings, {c.Compile}, {0, My_Settings.MeMe.MA_ID}) = "DUP" Then MessageBox.Show("That discount code is already used")
     End Sub
 
     Private Sub txtAmount_TextChanged(sender As Object, e As EventArgs) Handles txtAmount.TextChanged
@@ -179,12 +243,28 @@ Public Class frm_Discount_Promotions
     End Sub
 
     Private Sub buttInsert_Click(sender As Object, e As EventArgs) Handles buttInsert.Click
-
+        Dim oDP = Get_Screen(0)
+        Dim num = sLong(IDSS.WCF_Engine.Send_Data__Direct(13210, 0, IDSS.WCF_Engine.Sections.Location_Settings, {To_Discount(oDP).Compile}))
+        If num <= 0 Then
+            MessageBox.Show("Failed to add this promotion")
+            Exit Sub
+        End If
+        Save_Code(oDP, num)
+        Selected_ID = num
+        Load_Thread()
+        Refresh_List()
     End Sub
 
     Private Sub buttUpdate_Click(sender As Object, e As EventArgs) Handles buttUpdate.Click
-
-
+        If Selected_ID = 0 Then Exit Sub
+        Dim oDP = Get_Screen(Selected_ID)
+        If Not sBool(IDSS.WCF_Engine.Send_Data__Direct(13220, 0, IDSS.WCF_Engine.Sections.Location_Settings, {To_Discount(oDP).Compile})) Then
+            MessageBox.Show("Failed to update this promotion")
+            Exit Sub
+        End If
+        Save_Code(oDP, Selected_ID)
+        Load_Thread()
+        Refresh_List()
     End Sub
     ''' <summary>
     ''' Only one of amount and percent is set; an empty box leaves both at 0.
@@ -258,9 +338,9 @@ Public Class frm_Discount_Promotions
             For Each row In gxService.GetRows
                 row.BeginEdit()
                 If .Services.Contains(row.Cells("Service").Text & "oo45Pf") Then
-                    row.Cells.Row.CheckState = 0
+                    row.Cells.Row.CheckState = RowCheckState.Checked
                 Else
-                    row.Cells.Row.CheckState = 1
+                    row.Cells.Row.CheckState = RowCheckState.Unchecked
                 End If
                 row.EndEdit()
 
@@ -268,9 +348,9 @@ Public Class frm_Discount_Promotions
             For Each row In gxLoc.GetRows
                 row.BeginEdit()
                 If .Location_Restriction.Contains(row.Cells("ID").Text & "oo45Pf") Then
-                    row.Cells.Row.CheckState = 0
+                    row.Cells.Row.CheckState = RowCheckState.Checked
                 Else
-                    row.Cells.Row.CheckState = 1
+                    row.Cells.Row.CheckState = RowCheckState.Unchecked
                 End If
                 row.EndEdit()
 
