@@ -451,6 +451,10 @@ Partial Public Class frm_LocationN
     End Sub
 
     Private Sub ser_Enable(enable As Boolean)
+        ' The buttons that work on the selected time code (Selected_Detail).
+        ser_buttApplyTitles.Enabled = enable
+        ser_buttAddToAll.Enabled = enable
+        ser_buttCopyEntry.Enabled = enable
     End Sub
 
 
