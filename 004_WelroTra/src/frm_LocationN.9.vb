@@ -453,7 +453,13 @@ jane.roe@mail.example"
         tThread.Start()
     End Sub
     Private Sub ZipCodes__Thread()
-
+        Try
+            Dim data As String = System.Text.Encoding.UTF8.GetString(ws_torbeRia.ZipCodes__Load("YOUR_SERVICE_KEY", Selected_Location.Loc_ID))
+            Invoke(New ZipCodes__Finished__Del(AddressOf ZipCodes__Finished), data)
+        Catch ex As Exception
+            Loggingx.Logger.Record(ex, "ZipCodes__Thread", FILE_TAG, True)
+            Invoke(New MethodInvoker(AddressOf ZipCodes__Error))
+        End Try
     End Sub
     Private Sub ZipCodes__Finished(ByVal data As String)
         gxZips.ClearItems()
@@ -502,8 +508,7 @@ jane.roe@mail.example"
 
 
     Private Function ZipCodes__Insert(ByRef o As ZipCodes) As Boolean
-
-
+        Return ws_torbeRia.ZipCodes__Insert("YOUR_SERVICE_KEY", System.Text.Encoding.UTF8.GetBytes(o.Compile))
     End Function
 
 #Region "Grid View"
@@ -522,10 +527,34 @@ jane.roe@mail.example"
 
 #Region "Adding Editing Info"
     Private Sub buttZipUpdate_Click(sender As Object, e As EventArgs) Handles buttZipUpdate.Click
+        If IsNothing(Selected_Location) OrElse gxZips.SelectedItems.Count = 0 Then Exit Sub
 
-
+        ' The selected zipcode takes the boxes' population and notes.
+        Dim oZip As New ZipCodes
+        oZip.Zipcode = gxZips.SelectedItems(0).GetRow.Cells("Zipcode").Text
+        oZip.Total_Pop = sLong(txtZipPop.Text.Replace(",", "").Trim)
+        oZip.Notes = txtZipNotes.Text.Trim
+        oZip.Location = Selected_Location.Loc_ID
+        If ws_torbeRia.ZipCodes__Update("YOUR_SERVICE_KEY", System.Text.Encoding.UTF8.GetBytes(oZip.Compile)) Then
+            With gxZips.SelectedItems(0).GetRow
+                .BeginEdit()
+                .Cells("Population").Value = oZip.Total_Pop
+                .Cells("Notes").Value = oZip.Notes
+                .EndEdit()
+            End With
+        Else
+            MessageBox.Show("Could not update zipcode")
+        End If
     End Sub
     Private Sub buttZipDelete_Click(sender As Object, e As EventArgs) Handles buttZipDelete.Click
+        If gxZips.SelectedItems.Count = 0 Then Exit Sub
+        Dim row = gxZips.SelectedItems(0).GetRow
+        If ws_torbeRia.ZipCodes__Delete("YOUR_SERVICE_KEY", row.Cells("Zipcode").Text) > 0 Then
+            row.Delete()
+            lblZipCount.Text = gxZips.RowCount & " Zipcodes"
+        Else
+            MessageBox.Show("Could not delete zipcode")
+        End If
     End Sub
     Private Sub buttZipCreate_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles buttZipCreate.LinkClicked
         buttZipSave.Visible = True

@@ -1,8 +1,11 @@
 ' Stand-in server (TPopServer): the rest of the master account screen's saves (its settings as
 ' frm_Master_Account sends them, location groups, delete, the web-access password), its vehicles,
 ' the location and master account overrides (uc_Overridesv3) and the SVP rules (frm_SVP2). Each is
-' kept where the boot and the sync fetches read it, in the client's record format.
+' kept where the boot and the sync fetches read it, in the client's record format. Also the zip
+' codes a location owns, which the client asks its torbeRia web service for (Zip_Codes_Service).
 Imports System.Reflection
+Imports System.ServiceModel
+Imports System.Text
 Imports WelroTra.PRIRELOR
 
 Public Module Location_More
@@ -165,3 +168,75 @@ Public Module Location_More
     End Function
 #End Region
 End Module
+
+''' <summary>
+''' The zip codes a location owns (frm_LocationN's Owned Zipcodes tab), through the client's
+''' torbeRia Service1 web service (torbeRia_p/Service1.asmx, SOAP document/literal): each kept in
+''' the zip_codes table as frm_LocationN.ZipCodes.Compile (key = the zip code, group = its
+''' location); bData is that record in UTF-8.
+''' </summary>
+<ServiceContract(Namespace:="http://wser.telsania.com/pulsar/actions/")>
+Public Interface IZip_Codes
+    <OperationContract(Action:="http://wser.telsania.com/pulsar/actions/ZipCodes__Load")>
+    Function ZipCodes__Load(sCode As String, lID As Long) As Byte()
+    <OperationContract(Action:="http://wser.telsania.com/pulsar/actions/ZipCodes__Load_Single")>
+    Function ZipCodes__Load_Single(sCode As String, sZip As String) As Byte()
+    <OperationContract(Action:="http://wser.telsania.com/pulsar/actions/ZipCodes__Insert")>
+    Function ZipCodes__Insert(sCode As String, bData As Byte()) As Boolean
+    <OperationContract(Action:="http://wser.telsania.com/pulsar/actions/ZipCodes__Update")>
+    Function ZipCodes__Update(sCode As String, bData As Byte()) As Boolean
+    ' The client names this one's request in another namespace.
+    <OperationContract(Action:="http://wser.vendor.example/pulsar/actions/ZipCodes__Delete")>
+    Function ZipCodes__Delete(r As Zip_Delete_Request) As Zip_Delete_Response
+End Interface
+
+<MessageContract(WrapperName:="ZipCodes__Delete", WrapperNamespace:="http://wser.vendor.example/pulsar/actions/", IsWrapped:=True)>
+Public Class Zip_Delete_Request
+    <MessageBodyMember(Namespace:="http://wser.vendor.example/pulsar/actions/", Order:=0)> Public sCode As String
+    <MessageBodyMember(Namespace:="http://wser.vendor.example/pulsar/actions/", Order:=1)> Public ZipCode As String
+End Class
+
+<MessageContract(WrapperName:="ZipCodes__DeleteResponse", WrapperNamespace:="http://wser.vendor.example/pulsar/actions/", IsWrapped:=True)>
+Public Class Zip_Delete_Response
+    <MessageBodyMember(Namespace:="http://wser.vendor.example/pulsar/actions/")> Public ZipCodes__DeleteResult As Integer
+End Class
+
+<ServiceBehavior(InstanceContextMode:=InstanceContextMode.Single, ConcurrencyMode:=ConcurrencyMode.Multiple)>
+Public Class Zip_Codes_Service
+    Implements IZip_Codes
+
+    Private Shared Function Zip_Of(data As String) As WelroTra.frm_LocationN.ZipCodes
+        Dim z As New WelroTra.frm_LocationN.ZipCodes
+        z.DeCompile(data)
+        Return z
+    End Function
+
+    ''' <summary>The location's zip codes (lID = Loc_ID), back to back.</summary>
+    Public Function ZipCodes__Load(sCode As String, lID As Long) As Byte() Implements IZip_Codes.ZipCodes__Load
+        Return Encoding.UTF8.GetBytes(Paging.Concat(Store.T("zip_codes").All().Where(Function(x) x.Group = lID).OrderBy(Function(x) x.Key)))
+    End Function
+
+    Public Function ZipCodes__Load_Single(sCode As String, sZip As String) As Byte() Implements IZip_Codes.ZipCodes__Load_Single
+        Return Encoding.UTF8.GetBytes(Admin_Store.One("zip_codes", (sZip & "").Trim))
+    End Function
+
+    ''' <summary>A zip code another location (or this one) owns already is refused.</summary>
+    Public Function ZipCodes__Insert(sCode As String, bData As Byte()) As Boolean Implements IZip_Codes.ZipCodes__Insert
+        Dim z = Zip_Of(Encoding.UTF8.GetString(bData))
+        If String.IsNullOrEmpty(z.Zipcode) OrElse z.Location = 0 OrElse Store.T("zip_codes").Get(z.Zipcode) IsNot Nothing Then Return False
+        Store.T("zip_codes").Put(z.Zipcode, 0, z.Location, z.Compile())
+        Return True
+    End Function
+
+    Public Function ZipCodes__Update(sCode As String, bData As Byte()) As Boolean Implements IZip_Codes.ZipCodes__Update
+        Dim z = Zip_Of(Encoding.UTF8.GetString(bData))
+        If String.IsNullOrEmpty(z.Zipcode) OrElse Store.T("zip_codes").Get(z.Zipcode) Is Nothing Then Return False
+        Store.T("zip_codes").Put(z.Zipcode, 0, z.Location, z.Compile())
+        Return True
+    End Function
+
+    ''' <summary>1 when the zip code was removed, 0 when there was none.</summary>
+    Public Function ZipCodes__Delete(r As Zip_Delete_Request) As Zip_Delete_Response Implements IZip_Codes.ZipCodes__Delete
+        Return New Zip_Delete_Response With {.ZipCodes__DeleteResult = If(Store.T("zip_codes").Remove((r.ZipCode & "").Trim), 1, 0)}
+    End Function
+End Class

@@ -53,6 +53,7 @@ Public Module Program
         Host(New Primary_Service, bind, {(GetType(primary.clientI), Config.Value("Path_Primary", "pulsar/primary"))})
         Host(New Reporting_Service, bind, {(GetType(reporting.IService1), Config.Value("Path_Reporting", "pulsar/reporting"))})
         Host(New Other_Service, bind, {(GetType(IOther), Config.Value("Path_Other", "Other_p/other.asmx"))})
+        Host(New Zip_Codes_Service, bind, {(GetType(IZip_Codes), Config.Value("Path_TorbeRia", "torbeRia_p/Service1.asmx"))})
         Log.Write("TPopServer listening on " & baseAddress & " (data in " & data & ")")
     End Sub
 
