@@ -2,7 +2,7 @@
 ' frm_Master_Account sends them, location groups, delete, the web-access password), its vehicles,
 ' the location and master account overrides (uc_Overridesv3) and the SVP rules (frm_SVP2). Each is
 ' kept where the boot and the sync fetches read it, in the client's record format. Also the zip
-' codes a location owns, which the client asks its torbeRia web service for (Zip_Codes_Service).
+' codes a location owns, which the client asks its torbeRia web service for (TorbeRia_Service, with the payables of Payables.vb).
 Imports System.Reflection
 Imports System.ServiceModel
 Imports System.Text
@@ -201,8 +201,7 @@ Public Class Zip_Delete_Response
     <MessageBodyMember(Namespace:="http://wser.vendor.example/pulsar/actions/")> Public ZipCodes__DeleteResult As Integer
 End Class
 
-<ServiceBehavior(InstanceContextMode:=InstanceContextMode.Single, ConcurrencyMode:=ConcurrencyMode.Multiple)>
-Public Class Zip_Codes_Service
+Partial Public Class TorbeRia_Service
     Implements IZip_Codes
 
     Private Shared Function Zip_Of(data As String) As WelroTra.frm_LocationN.ZipCodes

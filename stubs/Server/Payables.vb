@@ -62,7 +62,7 @@ Public Interface ITorbeRia_Payables
 End Interface
 
 <ServiceBehavior(InstanceContextMode:=InstanceContextMode.Single, ConcurrencyMode:=ConcurrencyMode.Multiple)>
-Public Class TorbeRia_Payables_Service
+Partial Public Class TorbeRia_Service
     Implements ITorbeRia_Payables
 
     Public Function Accounts_Payable__GetData(sCode As String, dStart As Date, dEnd As Date, sLocs As String) As String Implements ITorbeRia_Payables.Accounts_Payable__GetData

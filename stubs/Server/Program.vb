@@ -53,7 +53,8 @@ Public Module Program
         Host(New Primary_Service, bind, {(GetType(primary.clientI), Config.Value("Path_Primary", "pulsar/primary"))})
         Host(New Reporting_Service, bind, {(GetType(reporting.IService1), Config.Value("Path_Reporting", "pulsar/reporting"))})
         Host(New Other_Service, bind, {(GetType(IOther), Config.Value("Path_Other", "Other_p/other.asmx"))})
-        Host(New TorbeRia_Payables_Service, bind, {(GetType(ITorbeRia_Payables), Config.Value("Path_TorbeRia", "torbeRia_p/Service1.asmx"))})
+        Host(New TorbeRia_Service, bind, {(GetType(ITorbeRia_Payables), Config.Value("Path_TorbeRia", "torbeRia_p/Service1.asmx")),
+                                          (GetType(IZip_Codes), Config.Value("Path_TorbeRia", "torbeRia_p/Service1.asmx"))})
         Host(New AlsaVan_Service, bind, {(GetType(IAlsaVan), Config.Value("Path_AlsaVan", "alsaVan_p/Service1.asmx")),
                                          (GetType(IAlsaVan_Services), Config.Value("Path_AlsaVan", "alsaVan_p/Service1.asmx"))})
         Host(New Reports_Service, bind, {(GetType(IReports), Config.Value("Path_Reports", "Reports_p/reports.asmx"))})
@@ -63,7 +64,6 @@ Public Module Program
         Host(New Email_Service, bind, {(GetType(IEmailport), Config.Value("Path_Emailport", "pulsar/emailport"))})
         Host(New Gps_Service, bind, {(GetType(ICynelix_Gps), Config.Value("Path_Cynelix_Gps", "cynelix/gps"))})
         Host(New Gps_V2_Service, bind, {(GetType(IGps), Config.Value("Path_Gps", "gps"))})
-        Host(New Zip_Codes_Service, bind, {(GetType(IZip_Codes), Config.Value("Path_TorbeRia", "torbeRia_p/Service1.asmx"))})
         Log.Write("TPopServer listening on " & baseAddress & " (data in " & data & ")")
     End Sub
 
