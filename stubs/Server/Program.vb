@@ -62,6 +62,7 @@ Public Module Program
         Host(New Email_Service, bind, {(GetType(IEmailport), Config.Value("Path_Emailport", "pulsar/emailport"))})
         Host(New Gps_Service, bind, {(GetType(ICynelix_Gps), Config.Value("Path_Cynelix_Gps", "cynelix/gps"))})
         Host(New Gps_V2_Service, bind, {(GetType(IGps), Config.Value("Path_Gps", "gps"))})
+        Host(New Lanmenix_Service, bind, {(GetType(ILanmenix), Config.Value("Path_Lanmenix", "lanmenix/outbound"))})
         Log.Write("TPopServer listening on " & baseAddress & " (data in " & data & ")")
     End Sub
 

@@ -5,7 +5,7 @@ Imports Xunit
 ' The other services TPop's configuration points at, as the stand-in hosts them, each through
 ' TPop's own proxy class and record classes: the report web services (Call Totals, Dispatch
 ' Ranking, the Call Error Report and its dispatcher errors, DID Totals); the motor clubs' outbound
-' services; the e-mail service; the GPS services.
+' services; the e-mail service; the GPS services; Lanmenix's outbound service.
 Partial Public Class ServerTests
 
     ''' <summary>A call taken now at Springfield by the administrator (202, as the call screen sends it), as the server keeps it.</summary>
@@ -116,5 +116,19 @@ Partial Public Class ServerTests
         newest.DeCompile__v2(Text.Encoding.UTF8.GetString(g.Collect_Points__v2("YOUR_GPS_API_KEY_V2", 77)))
         Assert.Equal(-89.65D, CDec(newest.Lon))
         Assert.Null(g.Collect_Points__v2("YOUR_GPS_API_KEY_V2", 78))
+    End Sub
+    <Fact>
+    Public Sub A_Lanmenix_Account_Is_Verified_With_The_Code_Texted_To_Its_Phone()
+        ' As frm_LanmenixSetup sends it (Lanmenix.setup_Location, Verify_Account).
+        Dim lx As New com.lanmenix.outbound.oboundiClient("BasicHttpsBinding_oboundi")
+        Dim made = JSUN.Parcer.Parce_This(lx.Submit_Request("LANMENIX_APP_ID_PLACEHOLDER", 300, {"", "2175550123", "Lock", "Smith", "1 Main St"}))
+        Dim id = made.Search__Return_Value("id")
+        Assert.NotEqual("", id)
+        Dim text = Directory.GetFiles(Path.Combine(F.Data, "sms")).Select(Function(x) File.ReadAllText(x)).Last(Function(x) x.StartsWith("To: 2175550123"))
+        Dim code = text.Substring(text.Length - 4)
+        Assert.Contains("Error", lx.Submit_Request("LANMENIX_APP_ID_PLACEHOLDER", 400, {id, If(code = "0000", "1111", "0000")}))
+        Dim ok = JSUN.Parcer.Parce_This(lx.Submit_Request("LANMENIX_APP_ID_PLACEHOLDER", 400, {id, code}))
+        Assert.Equal(id, ok.Search__Return_Value("id"))
+        Assert.NotEqual("", ok.Search__Return_Value("lanmenix_number"))
     End Sub
 End Class
