@@ -63,6 +63,8 @@ Public Module Program
         Host(New Gps_Service, bind, {(GetType(ICynelix_Gps), Config.Value("Path_Cynelix_Gps", "cynelix/gps"))})
         Host(New Gps_V2_Service, bind, {(GetType(IGps), Config.Value("Path_Gps", "gps"))})
         Host(New Lanmenix_Service, bind, {(GetType(ILanmenix), Config.Value("Path_Lanmenix", "lanmenix/outbound"))})
+        Host(New Mirror_Service, bind, {(GetType(IMirror), Config.Value("Path_Mirror", "pulsar/mirror"))})
+        Host(New Cynelix_Connect_Service, bind, {(GetType(ICynelix_Connect), Config.Value("Path_Cynelix_Connect", "cynelix/connect"))})
         Log.Write("TPopServer listening on " & baseAddress & " (data in " & data & ")")
     End Sub
 

@@ -5,7 +5,8 @@ Imports Xunit
 ' The other services TPop's configuration points at, as the stand-in hosts them, each through
 ' TPop's own proxy class and record classes: the report web services (Call Totals, Dispatch
 ' Ranking, the Call Error Report and its dispatcher errors, DID Totals); the motor clubs' outbound
-' services; the e-mail service; the GPS services; Lanmenix's outbound service.
+' services; the e-mail service; the GPS services; Lanmenix's outbound service; the mirror service;
+' the call-centre connect service.
 Partial Public Class ServerTests
 
     ''' <summary>A call taken now at Springfield by the administrator (202, as the call screen sends it), as the server keeps it.</summary>
@@ -130,5 +131,27 @@ Partial Public Class ServerTests
         Dim ok = JSUN.Parcer.Parce_This(lx.Submit_Request("LANMENIX_APP_ID_PLACEHOLDER", 400, {id, code}))
         Assert.Equal(id, ok.Search__Return_Value("id"))
         Assert.NotEqual("", ok.Search__Return_Value("lanmenix_number"))
+    End Sub
+    <Fact>
+    Public Sub The_Mirror_Manager_Needs_The_Key_And_Checks_A_Master_Account()
+        ' As frm_Admin_Controls sends it: the key check (100), then a master account's integrity check (1000).
+        Dim mirror As New com.pulsar.mirror.Service1Client("BasicHttpsBinding_IService11")
+        Assert.NotEqual("_/", mirror.Exec("not-the-key", 100, Nothing, Nothing, Nothing))
+        Assert.Equal("_/", mirror.Exec("TPOP-MIRROR", 100, Nothing, Nothing, Nothing))
+        Assert.Matches("^Master account 1: [1-9]\d* locations, [1-9]\d* people, \d+ accounts, \d+ open calls; \d+ problems", mirror.Exec("TPOP-MIRROR", 1000, {1L}, Nothing, {"False"}))
+    End Sub
+
+    <Fact>
+    Public Sub A_Callers_Account_Is_The_Club_Of_Their_Last_Call()
+        Signed_In()
+        Dim c As New Call_old__Detail With {.Call_UID = Guid.NewGuid, .Cus_Name = "Club Caller", .Task = "Lockout", .RCName = "Torsarix", .Phone_CallBack = "2175550999",
+                                             .Address = "4 Pine St", .Loc_ID = 1, .Loc = "Springfield"}
+        c.StatusDate.Dispatched = Now
+        Dim td As New cls_TripleDes(Server_Fixture.TPop_Setting("TripleDES_Key"))
+        Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(202, td.Encrypt_B64(c.Compile_4()), "", 0, 0, 1, 0, WCF_Engine.Sections.Active_Jobs))
+        ' As Call_Center.Lookup.get_Account asks (2000, the ten-digit number).
+        Dim connect As New com.cynelix.connect.Service1Client("BasicHttpsBinding_IService15")
+        Assert.Equal("Torsarix", connect.Send_Data("TCODE", 2000, {"2175550999"}))
+        Assert.Equal("", connect.Send_Data("TCODE", 2000, {"2175550000"}))
     End Sub
 End Class
