@@ -5,7 +5,8 @@
 ' (accept, reject, call request, ETA change, GOA, cancel, status) is kept against the offer the
 ' server keeps for that club (Digital.vb's digital_offers table: Club_Answer and Club_Events), and
 ' answered as the club would: an accept is refused when the offer is gone or already answered, and
-' a later event is taken only for a job the club saw accepted.
+' a later event is taken only for a job the club saw accepted. What a club answers afterwards (an
+' accept confirmed, a GOA approved or declined) goes out in the sync log, as the clubs' feeds do.
 Imports System.ServiceModel
 Imports Newtonsoft.Json
 
@@ -28,14 +29,20 @@ Public Module Club_Outbound
     ''' any other event only once it was accepted. Each event is added to the offer's Club_Events.
     ''' </summary>
     Public Function Receive(club As String, action As String, detail As String, ParamArray texts() As String) As Boolean
+        Return Receive(club, action, detail, Nothing, texts)
+    End Function
+
+    ''' <summary>Receive, the offer found (Nothing when none) given back in x.</summary>
+    Public Function Receive(club As String, action As String, detail As String, ByRef x As Record, ParamArray texts() As String) As Boolean
         Dim ok As Boolean
+        Dim o As Dictionary(Of String, String)
         SyncLock Lock
-            Dim x = Find(texts)
+            x = Find(texts)
             If x Is Nothing Then
                 Log.Write(club & " " & action & " refused: no such job (" & String.Join(", ", texts) & ")")
                 Return False
             End If
-            Dim o = JsonConvert.DeserializeObject(Of Dictionary(Of String, String))(x.Data)
+            o = JsonConvert.DeserializeObject(Of Dictionary(Of String, String))(x.Data)
             Dim answer = If(o.ContainsKey("Club_Answer"), o("Club_Answer"), "")
             Select Case action
                 Case "accept", "reject"
@@ -51,6 +58,9 @@ Public Module Club_Outbound
             Store.T("digital_offers").Put(x.Key, x.Num, x.Group, JsonConvert.SerializeObject(o))
             Log.Write(club & " " & action & " of offer " & x.Key & ": " & If(ok, "taken", "refused (" & If(answer = "", "not accepted", answer) & ")") & " " & detail)
         End SyncLock
+        ' The club's answer to an accept or reject, as the call screen hears it (5010 "job*PO*callback*", 5012).
+        If ok AndAlso action = "accept" Then SyncLog.Add(5010, 0, Guid.Parse(x.Key), x.Group, o("JobID") & "*" & o("PO") & "**")
+        If ok AndAlso action = "reject" Then SyncLog.Add(5012, 0, Guid.Parse(x.Key), x.Group, o("JobID"))
         Return ok
     End Function
 
@@ -60,10 +70,25 @@ Public Module Club_Outbound
         Return If(m.Success, m.Groups(1).Value, "event")
     End Function
 
-    ''' <summary>A Torsarix event (ETA change, GOA, cancel): kept against the job its authorizationNumber (PO) names; a fault when the club does not take it.</summary>
+    ''' <summary>A JSON member of a Torsarix event body ("" when it has none).</summary>
+    Private Function Member(packet As String, name As String) As String
+        Dim m = Text.RegularExpressions.Regex.Match(If(packet, ""), """" & name & """\s*:\s*""([^""]*)""")
+        Return If(m.Success, m.Groups(1).Value, "")
+    End Function
+
+    ''' <summary>
+    ''' A Torsarix event (ETA change, GOA, cancel): kept against the job its authorizationNumber (PO)
+    ''' names; a fault when the club does not take it. A GOA request is answered as the club does,
+    ''' through the sync log (5006 "responseId*status*PO*": 0 approved for an accepted job, 2 not
+    ''' eligible), which the GOA window waits for.
+    ''' </summary>
     Public Sub Torsarix_Event(packet As String)
-        Dim m = Text.RegularExpressions.Regex.Match(If(packet, ""), """authorizationNumber""\s*:\s*""([^""]*)""")
-        If Not Receive("Torsarix", Event_Type(packet), packet.Replace(vbCr, "").Replace(vbLf, " ").Replace(vbTab, ""), If(m.Success, m.Groups(1).Value, "")) Then
+        Dim kind = Event_Type(packet), po = Member(packet, "authorizationNumber")
+        Dim x As Record = Nothing
+        Dim ok = Receive("Torsarix", kind, packet.Replace(vbCr, "").Replace(vbLf, " ").Replace(vbTab, ""), x, po)
+        If x IsNot Nothing AndAlso kind = "GOA_EVENT" Then
+            SyncLog.Add(5006, 0, Guid.Parse(x.Key), x.Group, Member(packet, "responseId") & "*" & If(ok, "0", "2") & "*" & po & "*")
+        ElseIf Not ok Then
             Throw New FaultException("Job not found or not assigned to this provider")
         End If
     End Sub
@@ -118,7 +143,11 @@ Public Class TowMagic_Service
         Select Case header
             Case 1 : ok = Club_Outbound.Receive("Tow Magic", "accept", "ETA " & at(1) & " " & at(6), at(0))
             Case 2 : ok = Club_Outbound.Receive("Tow Magic", "reject", at(1) & " " & at(2), at(0))
-            Case 3 : ok = Club_Outbound.Receive("Tow Magic", "GOA", at(3) & " " & at(0), at(2))
+            Case 3
+                ' The GOA window waits for the club's answer (5008, "Approved" or why not).
+                Dim x As Record = Nothing
+                ok = Club_Outbound.Receive("Tow Magic", "GOA", at(3) & " " & at(0), x, at(2))
+                If x IsNot Nothing Then SyncLog.Add(5008, 0, Guid.Parse(x.Key), x.Group, If(ok, "Approved", "Declined: job not accepted"))
             Case Else : ok = Club_Outbound.Receive("Tow Magic", "status " & header, String.Join(" ", v.Skip(1)), at(0))
         End Select
         Return ok.ToString
