@@ -9,6 +9,24 @@ Imports Xunit
 ' the call-centre connect service.
 Partial Public Class ServerTests
 
+    Private Shared Asmx_Domain As AppDomain
+    ''' <summary>
+    ''' One of TPop's web-service (ASMX) proxies, made in an AppDomain of its own: under Mono the first
+    ''' such client of a domain swaps the domain's configuration for the web one, which here is the
+    ''' test runner's and names no WCF endpoint, so the WCF clients made after it would find none.
+    ''' </summary>
+    Private Shared Function Asmx(Of T)() As T
+        If Asmx_Domain Is Nothing Then Asmx_Domain = AppDomain.CreateDomain("asmx", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        Return CType(Asmx_Domain.CreateInstanceAndUnwrap(GetType(T).Assembly.FullName, GetType(T).FullName), T)
+    End Function
+
+    ''' <summary>Location 1 as the report screens name it ("1&lt;name&lt;"; another test renames it).</summary>
+    Private Shared Function Location_1() As String
+        Dim loc As New Location.Location__Detail
+        loc.Decompile_v5(Settings(5020, l:={1}))
+        Return "1<" & loc.Loc_Name & "<"
+    End Function
+
     ''' <summary>A call taken now at Springfield by the administrator (202, as the call screen sends it), as the server keeps it.</summary>
     Private Function Taken(task As String, rc As String, seconds As Long, Optional referral As String = "") As Calls.Call__Detail
         Dim c As New Call_old__Detail With {.Call_UID = Guid.NewGuid, .Cus_Name = "Hosted " & task, .Task = task, .RCName = rc, .Address = "3 Oak St", .Loc_ID = 1,
@@ -24,10 +42,10 @@ Partial Public Class ServerTests
     <Fact>
     Public Sub Call_Totals_Count_Todays_Calls_Of_The_Location()
         Signed_In()
-        Dim before = New alsaVan_p.Service1().Report__Today("YOUR_SERVICE_KEY", Now, "1<Springfield<")
+        Dim before = Asmx(Of alsaVan_p.Service1)().Report__Today("YOUR_SERVICE_KEY", Now, Location_1())
         Taken("CDU", "", 40)
         Taken("Tire Change", "Torsarix", 70)
-        Dim reply = New alsaVan_p.Service1().Report__Today("YOUR_SERVICE_KEY", Now, "1<Springfield<")
+        Dim reply = Asmx(Of alsaVan_p.Service1)().Report__Today("YOUR_SERVICE_KEY", Now, Location_1())
         ' Today's six fields then last week's, as frm_Report__Today.Show_Report cuts them.
         Dim a = before.Split({"hg95ks"}, StringSplitOptions.None), b = reply.Split({"hg95ks"}, StringSplitOptions.None)
         Assert.Equal(13, b.Length)
@@ -42,7 +60,7 @@ Partial Public Class ServerTests
         Signed_In()
         Taken("Lockout", "", 45)
         Taken("Lockout", "", 150)
-        Dim reply = New Reports_p.reports().report__Dispatch_Ranking("YOUR_REPORT_KEY")
+        Dim reply = Asmx(Of Reports_p.reports)().report__Dispatch_Ranking("YOUR_REPORT_KEY")
         ' frm_Ranking.Pull_Report's layout: name, centre, then inform, EDUs, the four bands and the score.
         Dim rec = reply.Split({"juAfj4"}, StringSplitOptions.RemoveEmptyEntries).First(Function(x) x.StartsWith("Administrator" & "hg95ks"))
         Dim n = rec.Split({"hg95ks"}, StringSplitOptions.None)(2).Split("<"c).Select(Function(x) CLng(Val(x))).ToArray()
@@ -84,7 +102,7 @@ Partial Public Class ServerTests
     Public Sub The_Call_Error_Report_Counts_A_Dispatchers_Calls_And_Errors()
         Signed_In()
         Taken("Lockout", "", 30)
-        Dim av As New alsaVan_p.Service1()
+        Dim av = Asmx(Of alsaVan_p.Service1)()
         ' The call screen's "Dispatcher Error": callback and call taker (as the screen shows Dispatched_By).
         Assert.Equal("", av.per__Call_Mistakes_Add("2175550123<Administrator<", "And don't call me Surley", "", Now, "Wrong address"))
         Dim er As String = "", er2 As String = ""
@@ -100,7 +118,7 @@ Partial Public Class ServerTests
     Public Sub DID_Totals_Count_The_Calls_Of_A_Referral()
         Signed_In()
         Taken("Lockout", "", 30, "Yahoo.com")
-        Dim reply = New alsaVan_p.Service1().Report__SEM_Calls_Load("YOUR_SERVICE_PASSPHRASE", Today, Today.AddDays(1), "1<Springfield<")
+        Dim reply = Asmx(Of alsaVan_p.Service1)().Report__SEM_Calls_Load("YOUR_SERVICE_PASSPHRASE", Today, Today.AddDays(1), Location_1())
         ' frm_Report__SEM.Show_Report: a "Ǵ" chunk a DID, its code then ten fields.
         Dim yahoo = reply.Split("Ǵ"c).First(Function(x) x.StartsWith("1972<")).Split("<"c)
         Assert.Equal(12, yahoo.Length)
