@@ -152,6 +152,7 @@ Public Module Handlers
         Reports_3.Register(AddressOf Add)
         Personnel_Extra.Register(AddressOf Add)
         Location_More.Register(AddressOf Add)
+        Lanmenix_Outbound.Register(AddressOf Add)
     End Sub
 
     Private Function Off_Roster(x As Record) As Boolean
