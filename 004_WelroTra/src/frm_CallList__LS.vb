@@ -167,16 +167,28 @@ Public Class frm_CallList__LS
     End Sub
 
     Private Sub Refresh_Screen()
+        Refresh_Screen__CallList()
+        Refresh_Screen__Calendar()
     End Sub
 
     Private Sub Refresh_Screen__CallList()
+        gxCalls.ClearItems()
+        For i = 0 To IDSS.Calls.Mgr.Active_Call__List.Count - 1
+            If Refresh_Screen__Filter(i) Then Call__New(i)
+        Next
     End Sub
 
+    ''' <summary>The board's locksmith calls and the calls scheduled ahead; with Show Today only those scheduled for today.</summary>
     Private Function Refresh_Screen__Filter(ByVal i As Integer) As Boolean
+        Dim c = IDSS.Calls.Mgr.Active_Call__List(i)
+        If Not (Task_Is_Locksmith(c.Task) Or c.Scheduled_Date > c.StatusDate.Dispatched) Then Return False
+        Return Not cbcShowToday.Checked Or c.Scheduled_Date.Date = Today
     End Function
 
     Public Sub Call__New(ByVal i As Integer)
-
+        Dim oCall As New Call_old__Detail
+        oCall.DeCompile_3(IDSS.Calls.Mgr.Active_Call__List(i).Compile_5)
+        Update_Call(gxCalls.AddItem, oCall)
     End Sub
     Public Sub Call__Remove(ByVal CID As Long)
         Dim oRow As Janus.Windows.GridEX.GridEXRow
@@ -210,10 +222,21 @@ Public Class frm_CallList__LS
         Next
     End Sub
     Public Sub Call__Update(ByVal i As Integer)
-
+        For Each oRow As Janus.Windows.GridEX.GridEXRow In gxCalls.GetRows
+            Call__Update__Sub(oRow, i)
+        Next
     End Sub
     Public Sub Call__Update__Sub(ByRef oRow As Janus.Windows.GridEX.GridEXRow, ByVal i As Integer)
-
+        Dim c = IDSS.Calls.Mgr.Active_Call__List(i)
+        If oRow.Cells("Call_ID").Value = c.Call_ID Then
+            Dim oCall As New Call_old__Detail
+            oCall.DeCompile_3(c.Compile_5)
+            Update_Call(oRow, oCall)
+        Else
+            For Each oRow_SUB As Janus.Windows.GridEX.GridEXRow In oRow.GetChildRows
+                Call__Update__Sub(oRow_SUB, i)
+            Next
+        End If
     End Sub
     Private Sub Update_Call(ByRef oRow As Janus.Windows.GridEX.GridEXRow, ByRef oCall As Call_old__Detail)
 
@@ -261,8 +284,14 @@ Public Class frm_CallList__LS
 
     End Sub
 
+    ''' <summary>The selected locksmith's scheduled calls (all of them with none selected) as the schedule's appointments.</summary>
     Private Sub Refresh_Screen__Calendar()
-
+        schCalls.Appointments.Clear()
+        For Each c In IDSS.Calls.Mgr.Active_Call__List
+            If Not c.Scheduled_Date > c.StatusDate.Dispatched Then Continue For
+            If Selected_LS <> "" And c.Tech_Direct <> Selected_LS Then Continue For
+            schCalls.Appointments.Add(New Janus.Windows.Schedule.ScheduleAppointment(c.Scheduled_Date, c.Scheduled_Date.AddHours(1), c.Task & " " & c.Cus_Name & " " & c.Address))
+        Next
     End Sub
 
     Private Sub gxCalls_ColumnMoved(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.ColumnActionEventArgs) Handles gxCalls.ColumnMoved

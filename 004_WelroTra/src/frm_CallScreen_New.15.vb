@@ -443,6 +443,8 @@ Partial Public Class frm_CallScreen_New
                   MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then
             Exit Sub
         End If
+        Selected_Call.Status = Chosen_Status
+        Change_Call__Send()
 
         MsgBox("Status Changed", MsgBoxStyle.OkOnly, "Change Status")
 

@@ -469,7 +469,7 @@ Passed:
 
         IDSS.WCF_Engine.SendData(10000, IDSS.WCF_Engine.Sections.Active_Jobs,
                                  Screen_Detail.CallInfo.Loc_ID, My_ID, New String() {sAmount},
-                                 New Long() {Screen_Detail.CallInfo.Call_ID_Tracker, 6, Ma_ID},
+                                 New Long() {Screen_Detail.CallInfo.Call_ID, 6, Ma_ID},
                                  New Guid() {Screen_Detail.CallInfo.Call_UID})
         ' Only one referral change per screen; the button stays disabled after sending.
         buttChangeReferral.Enabled = False

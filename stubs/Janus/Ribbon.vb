@@ -111,6 +111,15 @@ Namespace Janus.Windows.Ribbon
 
         Public ReadOnly Property CheckBox As Global.Janus.Windows.EditControls.UICheckBox
 
+        Public Property Checked As Boolean
+            Get
+                Return CheckBox.Checked
+            End Get
+            Set(value As Boolean)
+                CheckBox.Checked = value
+            End Set
+        End Property
+
         ''' <summary>The command's own text; the box shows CheckBox.Text.</summary>
         Public Overrides Property Text As String = ""
 

@@ -1,7 +1,7 @@
 ' Stand-in replacement for the commercial Janus WinForms controls (Janus.Windows.Schedule), which can't be had here.
 ' Only the members the program uses: Calendar is a WinForms MonthCalendar whose selection drives a linked
-' Schedule; Schedule paints a column per date of its Dates over the hours of the day (the program puts no
-' appointments in it, so it holds none).
+' Schedule; Schedule paints a column per date of its Dates over the hours of the day, and its Appointments
+' as boxes in their date's column.
 
 Imports System.ComponentModel
 
@@ -92,6 +92,15 @@ Namespace Janus.Windows.Schedule
         End Function
     End Class
 
+    Public Class ScheduleAppointment
+        Public Sub New(startTime As Date, endTime As Date, text As String)
+            Me.StartTime = startTime : Me.EndTime = endTime : Me.Text = text
+        End Sub
+        Public Property StartTime As Date
+        Public Property EndTime As Date
+        Public Property Text As String
+    End Class
+
     Public Class Schedule
         Inherits Control
         Implements ISupportInitialize
@@ -107,9 +116,11 @@ Namespace Janus.Windows.Schedule
             DoubleBuffered = True
             BackColor = Color.White
             Dates = New DateCollection(Me)
+            AddHandler Appointments.CollectionChanged, Sub() Invalidate()
         End Sub
 
         Public ReadOnly Property Dates As DateCollection
+        Public ReadOnly Property Appointments As New ObjectModel.ObservableCollection(Of ScheduleAppointment)
         Public Property VisualStyleManager As Global.Janus.Windows.Common.VisualStyleManager
         Public Property Office2007ColorScheme As Office2007ColorScheme
         Public Property AllowEdit As Boolean = True
@@ -198,6 +209,15 @@ Namespace Janus.Windows.Schedule
                 slot += 1
                 y += SlotHeight
             End While
+            For Each a In Appointments
+                Dim i = Enumerable.Range(0, Dates.Count).Where(Function(k) Dates(k) = a.StartTime.Date).DefaultIfEmpty(-1).First()
+                If i < 0 Then Continue For
+                Dim top = HeaderHeight + CInt((a.StartTime.TimeOfDay.TotalMinutes / 30 - _scroll) * SlotHeight)
+                Dim box As New Rectangle(TimeWidth + i * colWidth + 2, top, colWidth - 4, Math.Max(SlotHeight, CInt((a.EndTime - a.StartTime).TotalMinutes / 30 * SlotHeight)))
+                g.FillRectangle(Brushes.LightSkyBlue, box)
+                g.DrawRectangle(Pens.SteelBlue, box)
+                TextRenderer.DrawText(g, a.Text, Font, box, ForeColor, TextFormatFlags.WordBreak)
+            Next
         End Sub
 
         Protected Overrides Sub OnResize(e As EventArgs)

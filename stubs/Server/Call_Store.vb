@@ -30,7 +30,7 @@ Public Module Call_Store
     End Function
 
     ''' <summary>A record read and written again by the client's own Call__Detail, so it holds all of Compile_5's fields.</summary>
-    Private Function Read(record As String) As Call__Detail
+    Friend Function Read(record As String) As Call__Detail
         Dim c As New Call__Detail
         Dim s = record
         c.DeCompile_5(s)
@@ -158,9 +158,14 @@ Public Module Call_Store
                 c.Cancelled = True
             Else
                 c.Status = CType(status, Call_Status)
+                ' A stamp not reached yet equals the last one reached (a new call's are all its dispatch
+                ' time), which the searches read as no time: a status also sets the stamps after it.
                 Select Case c.Status
                     Case Call_Status.Accepted : c.StatusGMTDate.JobAccepted = Date.UtcNow : c.StatusDate.JobAccepted = Now
+                        c.StatusGMTDate.Enroute = Date.UtcNow : c.StatusDate.Enroute = Now
+                        c.StatusGMTDate.Arrived = Date.UtcNow : c.StatusDate.Arrived = Now
                     Case Call_Status.Enroute : c.StatusGMTDate.Enroute = Date.UtcNow : c.StatusDate.Enroute = Now
+                        c.StatusGMTDate.Arrived = Date.UtcNow : c.StatusDate.Arrived = Now
                     Case Call_Status.On_Site : c.StatusGMTDate.Arrived = Date.UtcNow : c.StatusDate.Arrived = Now
                 End Select
                 If status = 0 Then

@@ -147,6 +147,7 @@ Public Module Handlers
         Reports_2.Register(AddressOf Add)
         Extra_2.Register(AddressOf Add)
         Receivables.Register(AddressOf Add)
+        Calls_More.Register(AddressOf Add)
     End Sub
 
     Private Function Off_Roster(x As Record) As Boolean

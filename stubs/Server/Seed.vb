@@ -75,6 +75,13 @@ Public Module Seed
                            Sessions.Put_Auth(a)
                        End If
                    End Sub)
+        Seed_Table(folder, "contacts", Function(v) New WelroTra.frm_Talvadex_List.C_Detail(),
+                   Sub(o, v) Store.T("contacts").Put(CStr(Store.T("contacts").Next_Num()), Store.T("contacts").Next_Num(), 0, CType(o, WelroTra.frm_Talvadex_List.C_Detail).Compile()))
+        Seed_Table(folder, "opening_techniques", Function(v) New Vehicles.OT__Detail(),
+                   Sub(o, v)
+                       Dim t = CType(o, Vehicles.OT__Detail)
+                       Store.T("opening_techniques").Put(t.ANum.ToString, t.ANum, t.Make, t.Compile())
+                   End Sub)
     End Sub
 
     Private Sub Seed_Table(folder As String, table As String, make As Func(Of Dictionary(Of String, String), Object),
