@@ -92,6 +92,7 @@ Partial Public Class frm_CallList_v6
 
                 .Cells(13).Value = x.Add_Cross
                 .Cells(14).Value = x.Business
+                .Cells(15).Value = x.Phone_CallBack
                 .Cells(16).Value = x.RCPO
 
                 ' The display name is looked up once and cached on the call. If the person is not

@@ -56,6 +56,8 @@ Partial Public Class frm_CallList_v6
                     backBrush = New LinearGradientBrush(e.CellBounds, tColor, e.CellStyle.BackColor, LinearGradientMode.Vertical)
                     e.Graphics.FillRectangle(backBrush, e.CellBounds)
                     backBrush.Dispose()
+                    ' The gradient stands also behind a selected row, so its text keeps the cell's own colour.
+                    e.CellStyle.SelectionForeColor = e.CellStyle.ForeColor
                     e.Paint(e.CellBounds, DataGridViewPaintParts.Border)
                     e.Paint(e.CellBounds, DataGridViewPaintParts.ContentForeground)
                     e.Handled = True
