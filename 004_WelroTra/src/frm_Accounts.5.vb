@@ -630,9 +630,9 @@ Found_State:
         Dim c As Integer
         Dim bAll_States As Boolean = True
 
-        ' This builds one character per state ID from 1 to 50: "1" for checked, "0" otherwise. If
-        ' state 5 alone is unchecked, the result is "1111011…1", 50 characters long.
-        For c = 1 To 50
+        ' This builds one character per state ID from 1 to 62 (Setup_Special__State): "1" for checked,
+        ' "0" otherwise. If state 5 alone is unchecked, the result is "1111011…1", 62 characters long.
+        For c = 1 To 62
 
           For Each rrx In rrs
             For Each rr In rrx.GetChildRows
