@@ -58,6 +58,8 @@ Partial Public Class frm_CallScreen_New
             New_Call_Info_v2 = Call_Detail
             Screen_Detail.CallInfo_New = Call_Detail
             Screen_Detail.CallInfo.DeCompile_3(Call_Detail.Compile_5)
+            ' Compile_5 has no invoice number (a stored call's full record has, DeCompile__Full).
+            Screen_Detail.CallInfo.InvoiceNum = Call_Detail.InvoiceNum
             Screen_Detail.New_Call_Info = Screen_Detail.CallInfo
         End If
         If Not IsNothing(Settings) Then Active_Settings.AddRange(Settings)

@@ -641,10 +641,12 @@ Partial Public Class frm_CallScreen_New
     End Sub
 
     ''' <summary>
-    ''' The times of the call's stages, in the centre's time (GMT shown local) and at the location.
+    ''' The times of the call's stages, in the centre's time (GMT shown local) and at the location,
+    ''' and the tech on the call.
     ''' </summary>
     Private Sub Setup__Times()
         With Screen_Detail.CallInfo
+            lblTech.Text = .Tech_Direct
             txtDT_Dispatch.Text = .StatusGMTDate.Dispatched.ToLocalTime.ToString
             txtDT_Accepted.Text = .StatusGMTDate.JobAccepted.ToLocalTime.ToString
             txtDT_Enroute.Text = .StatusGMTDate.Enroute.ToLocalTime.ToString

@@ -267,7 +267,10 @@ Partial Public Class frm_CallSearch_Cloud
         buttSaveOrder.Enabled = True
     End Sub
 
+    ''' <summary>The search range back to today, as the live mode sets it (refresh_Date_Selection).</summary>
     Private Sub Reset_Dates()
+        dtpStart.Value = New Date(Now.Year, Now.Month, Now.Day, 0, 0, 0, 0)
+        dtpEnd.Value = New Date(Now.Year, Now.Month, Now.Day, 23, 59, 59, 998)
     End Sub
 
     Private Sub Report_Mode__Refresh()
