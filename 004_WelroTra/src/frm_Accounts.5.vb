@@ -49,10 +49,10 @@ Partial Public Class frm_Accounts
           For Each r In rrs
             For Each rr In r.GetChildRows
               rr.BeginEdit()
-              ' Each state's ID is its 1-based position in InState, so ID 1 reads character 0.
-              ' Every ID in the grid must fall within the stored string's length.
-              rr.Cells("In State").Value = IIf(.InState.Substring(sInt(rr.Cells("ID").Text) - 1, 1) = "1", "Yes", "No")
-              rr.CheckState = IIf(.InState.Substring(sInt(rr.Cells("ID").Text) - 1, 1) = "1", RowCheckState.Checked, RowCheckState.Unchecked)
+              ' Each state's ID is its 1-based position in InState, so ID 1 reads character 0. A
+              ' string kept before the list reached 62 IDs reads "0" (not covered) past its end.
+              rr.Cells("In State").Value = IIf(.InState.PadRight(62, "0"c).Substring(sInt(rr.Cells("ID").Text) - 1, 1) = "1", "Yes", "No")
+              rr.CheckState = IIf(.InState.PadRight(62, "0"c).Substring(sInt(rr.Cells("ID").Text) - 1, 1) = "1", RowCheckState.Checked, RowCheckState.Unchecked)
               rr.EndEdit()
             Next
           Next
