@@ -609,7 +609,8 @@ Partial Public Class frm_CallScreen_New
             Screen_Detail.Call_Lat = .GPS_Lat
             ' GPS counts as stored only when both coordinates are nonzero.
             If .GPS_Lon <> 0 And .GPS_Lat <> 0 Then buttGetGPS.BackColor = Color.LightGreen : buttGetGPS.Text = "GPS Stored"
-            If Not IsNothing(Selected_Location) Then Other__Check_Task_Boxes(If(String.IsNullOrEmpty(.Task_ID), .Task, .Task_ID))
+            ' The location's services are listed first (a new call lists them at its area), so its task can be ticked.
+            If Not IsNothing(Selected_Location) Then Setup_Services() : Other__Check_Task_Boxes(If(String.IsNullOrEmpty(.Task_ID), .Task, .Task_ID))
             ' The key location comes from the markers in the notes, Interior before Trunk.
             If (.Extra_Notes & "").IndexOf("K/Interior") > -1 Then
                 lblKeyLocation.Text = "Interior"
