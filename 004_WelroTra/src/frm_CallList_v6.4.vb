@@ -290,6 +290,8 @@ Partial Public Class frm_CallList_v6
 
             c.Call_List_Row.Dispose()
             c.Call_List_Row = Nothing
+            ' Mono's grid leaves the rows below the removed one painted until the next layout.
+            gCalls.Invalidate()
         End If
     End Sub
     ''' <summary>
