@@ -49,10 +49,10 @@ Partial Public Class frm_Accounts
           For Each r In rrs
             For Each rr In r.GetChildRows
               rr.BeginEdit()
-              ' Each state's ID is its 1-based position in InState, so ID 1 reads character 0.
-              ' Every ID in the grid must fall within the stored string's length.
-              rr.Cells("In State").Value = IIf(.InState.Substring(sInt(rr.Cells("ID").Text) - 1, 1) = "1", "Yes", "No")
-              rr.CheckState = IIf(.InState.Substring(sInt(rr.Cells("ID").Text) - 1, 1) = "1", RowCheckState.Checked, RowCheckState.Unchecked)
+              ' Each state's ID is its 1-based position in InState, so ID 1 reads character 0. A
+              ' string kept before the list reached 62 IDs reads "0" (not covered) past its end.
+              rr.Cells("In State").Value = IIf(.InState.PadRight(62, "0"c).Substring(sInt(rr.Cells("ID").Text) - 1, 1) = "1", "Yes", "No")
+              rr.CheckState = IIf(.InState.PadRight(62, "0"c).Substring(sInt(rr.Cells("ID").Text) - 1, 1) = "1", RowCheckState.Checked, RowCheckState.Unchecked)
               rr.EndEdit()
             Next
           Next
@@ -630,9 +630,9 @@ Found_State:
         Dim c As Integer
         Dim bAll_States As Boolean = True
 
-        ' This builds one character per state ID from 1 to 50: "1" for checked, "0" otherwise. If
-        ' state 5 alone is unchecked, the result is "1111011…1", 50 characters long.
-        For c = 1 To 50
+        ' This builds one character per state ID from 1 to 62 (Setup_Special__State): "1" for checked,
+        ' "0" otherwise. If state 5 alone is unchecked, the result is "1111011…1", 62 characters long.
+        For c = 1 To 62
 
           For Each rrx In rrs
             For Each rr In rrx.GetChildRows

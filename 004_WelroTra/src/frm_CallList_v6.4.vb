@@ -92,6 +92,7 @@ Partial Public Class frm_CallList_v6
 
                 .Cells(13).Value = x.Add_Cross
                 .Cells(14).Value = x.Business
+                .Cells(15).Value = x.Phone_CallBack
                 .Cells(16).Value = x.RCPO
 
                 ' The display name is looked up once and cached on the call. If the person is not
@@ -289,6 +290,8 @@ Partial Public Class frm_CallList_v6
 
             c.Call_List_Row.Dispose()
             c.Call_List_Row = Nothing
+            ' Mono's grid leaves the rows below the removed one painted until the next layout.
+            gCalls.Invalidate()
         End If
     End Sub
     ''' <summary>

@@ -153,6 +153,7 @@ Public Module Handlers
         Personnel_Extra.Register(AddressOf Add)
         Location_More.Register(AddressOf Add)
         Lanmenix_Outbound.Register(AddressOf Add)
+        Calls_More.Register(AddressOf Add)
     End Sub
 
     Private Function Off_Roster(x As Record) As Boolean
