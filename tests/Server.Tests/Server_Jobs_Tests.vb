@@ -118,7 +118,7 @@ Partial Public Class ServerTests
         ' A new person (5111, as uc_Personnel's add: Compile_v5, "True", changes), copied from the admin.
         Dim p As New Personnel.Personnel__Detail
         p.Decompile_v5(WCF_Engine.Send_Data__Direct(110, 0, WCF_Engine.Sections.Personnel, {"ADMIN"}))
-        p.ID = "TECH7" : p.Display_Name = "Test Tech" : p.Emp_ID = 0 : p.UID = Guid.NewGuid : p.JobTitle = 20 : p.Login_Name = ""
+        p.ID = "TECH7" : p.Display_Name = "Test Tech" : p.Emp_ID = 0 : p.UID = Guid.NewGuid : p.JobTitle = 20
         Assert.Equal("True", WCF_Engine.Send_Data__Direct(5111, 1, WCF_Engine.Sections.Personnel, {p.Compile_v5, "True", "New Personnel"}))
         Assert.Equal("False", WCF_Engine.Send_Data__Direct(5111, 1, WCF_Engine.Sections.Personnel, {p.Compile_v5, "True", "New Personnel"}))
         Dim boot = Records(WCF_Engine.Send_Data__Direct(101, 0, WCF_Engine.Sections.Personnel, {from_Start, "ADMIN"}),
