@@ -30,9 +30,9 @@ Public Module Admin_Store
             Dim old = t.Get(p.ID)
             If old IsNot Nothing AndAlso r.S_(1).ToUpperInvariant = "TRUE" Then Return "False"
             If p.Emp_ID = 0 Then p.Emp_ID = If(old Is Nothing, t.Next_Num(1001), old.Num)
-            ' The user name is the one 7320 set (the screen sends back the one it last showed).
+            ' The user name is the one 7320 set (the screen sends back the one it last showed); none before.
             Dim a = Sessions.Auth_Of(p.ID)
-            If a IsNot Nothing Then p.Login_Name = a.Login_Name
+            p.Login_Name = If(a Is Nothing, "", a.Login_Name)
             t.Put(p.ID, p.Emp_ID, p.MA_ID, p.Compile_v5())
         End SyncLock
         Dim gone = p.Status = Sync.Sync_Status.Deleted OrElse p.Status = Sync.Sync_Status.Archived
