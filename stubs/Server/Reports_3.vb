@@ -27,6 +27,14 @@ Public Module Reports_3
         add("Reporting", 200, AddressOf Dispatcher_Totals)
         ' 8110 (Tax Breakdown v3): s = {locations "1<2<", from, to}, l1 = master account.
         add("Reporting", 8110, AddressOf Tax_Breakdown)
+        ' 2300 (Quote): s = {locations "1<2<", from, to}, l1 = master account.
+        add("Reporting", 2300, AddressOf Quotes)
+        ' 1200 (Tech Compare's breakdown, the locations grouped) and 1202 (one location a request):
+        ' s = {locations "1<2<" | one location ID, from, to, first hour, last hour, public only}, l1 = master account.
+        add("Reporting", 1200, AddressOf Tech_Breakdown)
+        add("Reporting", 1202, AddressOf Tech_Breakdown)
+        ' 3000 (Digital Invoice Detail, one day a request): s = {locations "1<2<", day start, day end}, l1 = master account.
+        add("Reporting", 3000, AddressOf Invoice_Detail)
         ' 10000 (Logger.Submit_Report, Send Error Log): s = {Log_Detail records, the sender's name}, l1 = Emp_ID.
         add("Reporting", 10000, AddressOf Keep_Logs)
         ' 9000 (frm_Log_Viewer): s = {from, to, database, search term, last 50 only}.
@@ -269,6 +277,115 @@ Public Module Reports_3
                 sb.Append(v).Append("S93#")
             Next
             sb.Append("Z391")
+        Next
+        Return sb.ToString
+    End Function
+#End Region
+
+#Region "Quotes, tech breakdown, invoice detail"
+    ''' <summary>
+    ''' 2300: the locations' quoted calls (status Quote) taken in the range, by the reason the call
+    ''' screen's quote buttons write into the call's notes ("(ETA-QUOTE)", "(NO TECH-QUOTE)",
+    ''' "(PRICE-QUOTE)", "(NO SERVICE-QUOTE)", "(NO COVERAGE-QUOTE)", any other: Other), core and
+    ''' locksmith apart: two counts a row, "&lt;" after each.
+    ''' </summary>
+    Private Function Quotes(r As Req) As String
+        Dim locs_ = Locs(r.S_(0))
+        Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
+        Dim quoted = Calls().Select(Function(x) x.Item1).Where(Function(c) locs_.Contains(c.Loc_ID) AndAlso c.Status = Call_Status.Quote _
+                                                                   AndAlso c.StatusDate.Dispatched >= a AndAlso c.StatusDate.Dispatched <= b).ToList()
+        Dim marks = {"(ETA-QUOTE)", "(NO TECH-QUOTE)", "(PRICE-QUOTE)", "(NO SERVICE-QUOTE)", "(NO COVERAGE-QUOTE)"}
+        Dim reason = Function(c As Call__Detail) Array.FindIndex(marks, Function(m) If(c.Extra_Notes, "").Contains(m))
+        Dim sb As New StringBuilder
+        For i = 0 To marks.Length
+            Dim k = If(i = marks.Length, -1, i)
+            For Each ls In {False, True}
+                Dim l_ = ls
+                sb.Append(quoted.Where(Function(c) reason(c) = k AndAlso Is_LS(c.Task) = l_).Count).Append("<")
+            Next
+        Next
+        Return sb.ToString
+    End Function
+
+    ''' <summary>The minutes between two status times of a call, when both are set and in order.</summary>
+    Private Function Span(f As Date, t As Date) As Double?
+        If f.Year <= 1980 OrElse t < f Then Return Nothing
+        Return (t - f).TotalMinutes
+    End Function
+
+    ''' <summary>
+    ''' 1200 / 1202: "techs&lt;" then a record a tech ("&lt;FK&gt;" after each, "&lt;" after each field):
+    ''' the tech, then average minutes and number of calls for accept, accept to enroute, trip,
+    ''' on site and call to arrival; the arrivals' share and count under 15, 15-30, 30-45, 45-60
+    ''' and over 60 minutes; the completed calls' average minutes to complete and count, with
+    ''' the same five shares; the cancelled calls' likewise (call to cancel).
+    ''' </summary>
+    Private Function Tech_Breakdown(r As Req) As String
+        Dim locs_ = Locs(r.S_(0))
+        Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
+        Dim h1 = If(r.S_(3) = "", -1, CInt(Val(r.S_(3)))), h2 = If(r.S_(4) = "", 24, CInt(Val(r.S_(4))))
+        If h2 <= 0 Then h2 = 24
+        Dim pub = r.S_(5).ToUpperInvariant = "TRUE"
+        Dim techs = Calls().Select(Function(x) x.Item1).Where(Function(c) locs_.Contains(c.Loc_ID) AndAlso Not String.IsNullOrEmpty(c.Tech_Direct) _
+                                                                  AndAlso c.StatusDate.Dispatched >= a AndAlso c.StatusDate.Dispatched <= b _
+                                                                  AndAlso (h1 < 0 OrElse (c.StatusDate.Dispatched.Hour >= h1 AndAlso c.StatusDate.Dispatched.Hour < h2)) _
+                                                                  AndAlso Not (pub AndAlso Not String.IsNullOrEmpty(c.RCName))) _
+                           .GroupBy(Function(c) c.Tech_Direct.ToUpperInvariant).OrderBy(Function(g) g.Key).ToList()
+        Dim sb As New StringBuilder
+        sb.Append(techs.Count).Append("<")
+        Dim avg = Sub(v As List(Of Double))
+                      sb.Append(If(v.Count = 0, "", Math.Round(v.Average()).ToString(Inv))).Append("<").Append(v.Count).Append("<")
+                  End Sub
+        Dim buckets = Sub(v As List(Of Double))
+                          For Each lim In {Tuple.Create(-1.0, 15.0), Tuple.Create(15.0, 30.0), Tuple.Create(30.0, 45.0), Tuple.Create(45.0, 60.0), Tuple.Create(60.0, Double.MaxValue)}
+                              Dim n = v.Where(Function(m) m >= lim.Item1 AndAlso m < lim.Item2).Count
+                              sb.Append(If(v.Count = 0, 0, Math.Round(n * 100.0 / v.Count, 1)).ToString(Inv)).Append("<").Append(n).Append("<")
+                          Next
+                      End Sub
+        For Each g In techs
+            Dim spans = Function(f As Func(Of Call__Detail, Date), t As Func(Of Call__Detail, Date), w As Func(Of Call__Detail, Boolean)) _
+                            g.Where(w).Select(Function(c) Span(f(c), t(c))).Where(Function(m) m.HasValue).Select(Function(m) m.Value).ToList()
+            Dim any = Function(c As Call__Detail) True
+            Dim done = Function(c As Call__Detail) c.Status = Call_Status.Completed
+            Dim gone = Function(c As Call__Detail) c.Cancelled OrElse c.Status = Call_Status.Canceled
+            sb.Append(g.Key).Append("<")
+            avg(spans(Function(c) c.StatusDate.Dispatched, Function(c) c.StatusDate.JobAccepted, any))
+            avg(spans(Function(c) c.StatusDate.JobAccepted, Function(c) c.StatusDate.Enroute, any))
+            avg(spans(Function(c) c.StatusDate.Enroute, Function(c) c.StatusDate.Arrived, any))
+            avg(spans(Function(c) c.StatusDate.Arrived, Function(c) c.StatusDate.CompleteJob, any))
+            Dim ata = spans(Function(c) c.StatusDate.Dispatched, Function(c) c.StatusDate.Arrived, any)
+            avg(ata) : buckets(ata)
+            Dim comp = spans(Function(c) c.StatusDate.Dispatched, Function(c) c.StatusDate.CompleteJob, done)
+            avg(comp) : buckets(comp)
+            Dim canc = spans(Function(c) c.StatusDate.Dispatched, Function(c) c.StatusDate.CompleteJob, gone)
+            avg(canc) : buckets(canc)
+            sb.Append("<FK>")
+        Next
+        Return sb.ToString
+    End Function
+
+    ''' <summary>
+    ''' 3000: a record an invoice (closed call with an invoice number) of the locations completed
+    ''' in the day: customer first and last name, account, tech, amount paid, service, completion
+    ''' (GMT), callback number, email, area, vehicle year, make and model, the call's UID and zip;
+    ''' "*Am#f" after each field, "z^9@f4" after each record.
+    ''' </summary>
+    Private Function Invoice_Detail(r As Req) As String
+        Const f As String = "*Am#f"
+        Dim locs_ = Locs(r.S_(0))
+        Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
+        Dim sb As New StringBuilder
+        For Each x In Calls().Where(Function(y) locs_.Contains(y.Item1.Loc_ID) AndAlso Invoice_Of(y) <> 0 _
+                                        AndAlso y.Item1.StatusDate.CompleteJob >= a AndAlso y.Item1.StatusDate.CompleteJob <= b).OrderBy(Function(y) Invoice_Of(y))
+            Dim c = x.Item1
+            Dim name = If(c.Cus_Name, "").Trim
+            Dim sp = name.LastIndexOf(" "c)
+            For Each v In {If(sp < 0, name, name.Substring(0, sp)), If(sp < 0, "", name.Substring(sp + 1)), c.RCName, c.Tech_Direct, D(Paid(x.Item2)), c.Task,
+                           Date_TS.get_SDT(c.StatusGMTDate.CompleteJob), c.Phone_CallBack, c.Email_Address, c.LocCity,
+                           If(c.Car_Year = 0, "", c.Car_Year.ToString), c.Car_Make, c.Car_Model, c.Call_UID.ToString, c.Customer_ZipCode}
+                sb.Append(v).Append(f)
+            Next
+            sb.Append("z^9@f4")
         Next
         Return sb.ToString
     End Function

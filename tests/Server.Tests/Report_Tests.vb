@@ -164,4 +164,44 @@ Partial Public Class ServerTests
         Assert.Equal("Zebra login failure", found.Single().Exception_Message)
         Assert.Equal("frm_Test (Administrator)", found.Single().File)
     End Sub
+    <Fact>
+    Public Sub Quote_Counts_A_Price_Quote()
+        Signed_In()
+        Dim f = Form("WelroTra.frm_Report__Quote")
+        Dim price = Function() As Integer
+                        Run(f, "Show_Report", Reporting(2300, {"1<", Day_From, Day_To}, {1}))
+                        Return CInt(Row(Member(f, "lvOutput"), "Price")(1))
+                    End Function
+        Dim before = price()
+        ' As the call screen's price-quote button sends it (230: the quoted call, its close packet).
+        Dim q As New Call_old__Detail With {.Call_UID = Guid.NewGuid, .Cus_Name = "Quote Caller", .Task = "Car Door Unlocking", .Address = "4 Ash St", .Loc_ID = 1,
+                                            .Loc = "Springfield", .Extra_Notes = " (PRICE-QUOTE)", .Status = Pulsar_Call_Screen.Call_Status.Quote}
+        q.StatusDate.Dispatched = Now
+        Dim td As New cls_TripleDes(Server_Fixture.TPop_Setting("TripleDES_Key"))
+        Dim cp As New Calls.Call_Close__Packet With {.Close_Status = 8, .Close_Reason = "PRICE-QUOTE", .MA_ID = 1}
+        Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(230, td.Encrypt_B64(q.Compile_4()), cp.Compile, 0, 0, 1, 0, WCF_Engine.Sections.Active_Jobs))
+        Assert.Equal(before + 1, price())
+    End Sub
+
+    <Fact>
+    Public Sub Digital_Invoice_Detail_Lists_A_Closed_Invoice()
+        Signed_In()
+        Worked_Call("2175550407", "Car Door Unlocking", "TECHD", "ADMIN", New Calls.Call_Close__Packet With {.Collected_Cash = 95, .Invoice_Number = 7007})
+        ' frm_Report__EI__Detail's record reader, on the day's reply.
+        Dim data = Reporting(3000, {"1<", Day_From, Day_To}, {1})
+        Dim t = GetType(Core).Assembly.GetType("WelroTra.frm_Report__EI__Detail+EI__Detail__Result_Detail", True)
+        Dim found As New List(Of Object)
+        Do While data <> ""
+            Dim rec = Activator.CreateInstance(t, True)
+            Dim args As Object() = {data}
+            t.GetMethod("Decopmile", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(rec, args)
+            data = CStr(args(0))
+            found.Add(rec)
+        Loop
+        Dim mine = found.Single(Function(x) CStr(Member(x, "Tech")) = "TECHD")
+        Assert.Equal("Report", CStr(Member(mine, "Cust_First_Name")))
+        Assert.Equal("Caller", CStr(Member(mine, "Cust_Last_Name")))
+        Assert.Equal(95D, CDec(Member(mine, "Total")))
+        Assert.Equal("2175550407", CStr(Member(mine, "Cust_Contact")))
+    End Sub
 End Class
