@@ -35,6 +35,13 @@ Public Module Reports_3
         add("Reporting", 1202, AddressOf Tech_Breakdown)
         ' 3000 (Digital Invoice Detail, one day a request): s = {locations "1<2<", day start, day end}, l1 = master account.
         add("Reporting", 3000, AddressOf Invoice_Detail)
+        ' 3200 (Tech Analyst's responsiveness): s = {day start, day end, pay-period mode}, l = locations.
+        add("Reporting", 3200, AddressOf Responsiveness)
+        ' 2402 (Account Compare): s = {locations "1<2<", from, to, "Daily" | "Weekly" | "Monthly", refresh, no cash}, l1 = master account.
+        add("Reporting", 2402, AddressOf Account_Compare)
+        ' 6502 / 6510 (DORDAVIO Report, one request a master account l1): see DORDAVIO.
+        add("Reporting", 6502, AddressOf DORDAVIO)
+        add("Reporting", 6510, AddressOf DORDAVIO)
         ' 10000 (Logger.Submit_Report, Send Error Log): s = {Log_Detail records, the sender's name}, l1 = Emp_ID.
         add("Reporting", 10000, AddressOf Keep_Logs)
         ' 9000 (frm_Log_Viewer): s = {from, to, database, search term, last 50 only}.
@@ -386,6 +393,115 @@ Public Module Reports_3
                 sb.Append(v).Append(f)
             Next
             sb.Append("z^9@f4")
+        Next
+        Return sb.ToString
+    End Function
+#End Region
+
+#Region "Tech responsiveness, account compare, DORDAVIO"
+    ''' <summary>
+    ''' 3200 (Tech Analyst): for each tech (by UID) of the locations' calls taken in the day, the
+    ''' calls, the seconds from the call to the tech's accept summed, and the calls and summed
+    ''' seconds of those over 120: "*" after each field, "^3M" after each record (the form divides).
+    ''' </summary>
+    Private Function Responsiveness(r As Req) As String
+        Dim locs_ As New HashSet(Of Long)(r.l)
+        Dim a = Stamps.Parse(r.S_(0)), b = Stamps.Parse(r.S_(1))
+        Dim people = Store.T("personnel").All().Select(Function(x)
+                                                           Dim p As New Personnel.Personnel__Detail
+                                                           p.Decompile_v5(x.Data & "")
+                                                           Return p
+                                                       End Function).ToList()
+        Dim sb As New StringBuilder
+        For Each g In Calls().Select(Function(x) x.Item1).Where(Function(c) locs_.Contains(c.Loc_ID) AndAlso Not String.IsNullOrEmpty(c.Tech_Direct) _
+                                                                    AndAlso c.StatusDate.Dispatched >= a AndAlso c.StatusDate.Dispatched <= b AndAlso c.StatusDate.JobAccepted >= c.StatusDate.Dispatched) _
+                             .GroupBy(Function(c) c.Tech_Direct.ToUpperInvariant).OrderBy(Function(x) x.Key)
+            Dim p = people.FirstOrDefault(Function(x) String.Equals(x.ID, g.Key, StringComparison.OrdinalIgnoreCase))
+            If p Is Nothing Then Continue For
+            Dim secs = g.Select(Function(c) CDec(Math.Round((c.StatusDate.JobAccepted - c.StatusDate.Dispatched).TotalSeconds))).ToList()
+            Dim slow = secs.Where(Function(x) x > 120).ToList()
+            sb.Append(p.UID.ToString).Append("*").Append(secs.Count).Append("*").Append(D(secs.Sum())).Append("*") _
+              .Append(slow.Count).Append("*").Append(D(slow.Sum())).Append("*").Append("^3M")
+        Next
+        Return sb.ToString
+    End Function
+
+    ''' <summary>
+    ''' 2402 (Account Compare): s = {locations, from, to, "Daily" | "Weekly" | "Monthly", refresh,
+    ''' leave out cash / card / check}. For each account (the call's RC name, "Public" for none) of
+    ''' the locations' calls taken in the range, "name&lt;" then a record a period with calls: its
+    ''' label, the battery, cancelled, CDU, completed, gas, GOA, jump start, locksmith, other
+    ''' (still worked), other service, pick, quoted and tire counts, the arrivals' count and
+    ''' minutes, the completions' count and minutes, and what was paid ("&lt;" after each); "D0h!"
+    ''' after each account, "T#7&amp;u", the periods' labels ("Ymcr" after each), "T#7&amp;u".
+    ''' </summary>
+    Private Function Account_Compare(r As Req) As String
+        Dim locs_ = Locs(r.S_(0))
+        Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
+        Dim noCash = r.S_(5).ToUpperInvariant = "TRUE"
+        Dim period = Function(d As Date) As Date
+                         Select Case r.S_(3)
+                             Case "Weekly" : Return d.Date.AddDays(-CInt(d.DayOfWeek))
+                             Case "Monthly" : Return New Date(d.Year, d.Month, 1)
+                             Case Else : Return d.Date
+                         End Select
+                     End Function
+        Dim calls_ = Calls().Where(Function(x) locs_.Contains(x.Item1.Loc_ID) AndAlso x.Item1.StatusDate.Dispatched >= a AndAlso x.Item1.StatusDate.Dispatched <= b).ToList()
+        Dim labels = calls_.Select(Function(x) period(x.Item1.StatusDate.Dispatched)).Distinct().OrderBy(Function(d) d).ToList()
+        Dim sb As New StringBuilder
+        For Each acc In calls_.GroupBy(Function(x) If(String.IsNullOrEmpty(x.Item1.RCName), "Public", x.Item1.RCName)).OrderBy(Function(g) g.Key)
+            sb.Append(acc.Key).Append("<")
+            For Each pg In acc.GroupBy(Function(x) period(x.Item1.StatusDate.Dispatched)).OrderBy(Function(g) g.Key)
+                Dim cs = pg.Select(Function(x) x.Item1).ToList()
+                Dim n = Function(w As Func(Of Call__Detail, Boolean)) cs.Where(w).Count.ToString(Inv)
+                Dim line_ = Function(k As String) n(Function(c) Line(c.Task) = k)
+                Dim gone = Function(c As Call__Detail) c.Cancelled OrElse c.Status = Call_Status.Canceled
+                Dim goa = Function(c As Call__Detail) c.Status = Call_Status.GOA OrElse c.Status = Call_Status.GOA_NO_Pay
+                Dim ata = cs.Select(Function(c) Span(c.StatusDate.Dispatched, c.StatusDate.Arrived)).Where(Function(m) m.HasValue AndAlso m.Value > 0).Select(Function(m) m.Value).ToList()
+                Dim atc = cs.Where(Function(c) c.Status = Call_Status.Completed).Select(Function(c) Span(c.StatusDate.Dispatched, c.StatusDate.CompleteJob)).Where(Function(m) m.HasValue).Select(Function(m) m.Value).ToList()
+                For Each v In {pg.Key.ToString("M/d/yyyy", Inv), line_("Batt"), n(gone), line_("CDU"), n(Function(c) c.Status = Call_Status.Completed), line_("Gas"), n(goa), line_("JS"), line_("LS"),
+                               n(Function(c) Not (gone(c) OrElse goa(c) OrElse c.Status = Call_Status.Completed OrElse c.Status = Call_Status.Quote OrElse c.Status = Call_Status.Void)),
+                               line_("Other"), line_("LP"), n(Function(c) c.Status = Call_Status.Quote), line_("Tire"),
+                               ata.Count.ToString(Inv), Math.Round(ata.Sum()).ToString(Inv), atc.Count.ToString(Inv), Math.Round(atc.Sum()).ToString(Inv),
+                               D(pg.Sum(Function(x) If(noCash, x.Item2.Collected_Account, Paid(x.Item2))))}
+                    sb.Append(v).Append("<")
+                Next
+            Next
+            sb.Append("D0h!")
+        Next
+        sb.Append("T#7&u")
+        For Each lbl As Date In labels : sb.Append(lbl.ToString("M/d/yyyy", Inv)).Append("Ymcr") : Next
+        Return sb.Append("T#7&u").ToString
+    End Function
+
+    ''' <summary>
+    ''' 6502 (DORDAVIO, one account, s = {from, account name or ""}) and 6510 (s = {from, "", names
+    ''' "A*,B*,", "1" account names | "2" call types}): for each location of the master account l1,
+    ''' its calls taken from the date on: name, calls, amount paid, tax, completed, cancelled, GOA and
+    ''' quoted; "Ma82s" after each field, Chr(253) "Z53s,*" after each record.
+    ''' </summary>
+    Private Function DORDAVIO(r As Req) As String
+        Dim a = Stamps.Parse(r.S_(0))
+        Dim names = r.S_(2).Split({"*,"}, StringSplitOptions.RemoveEmptyEntries)
+        Dim keep = Function(c As Call__Detail) As Boolean
+                       If r.Header = 6502 Then Return r.S_(1) = "" OrElse String.Equals(If(c.RCName, "").Trim, r.S_(1), StringComparison.OrdinalIgnoreCase)
+                       Return names.Contains(If(r.S_(3) = "2", c.Call_Type, c.RCName))
+                   End Function
+        Dim calls_ = Calls().Where(Function(x) x.Item1.StatusDate.Dispatched >= a AndAlso keep(x.Item1)).ToList()
+        Dim sb As New StringBuilder
+        For Each rec In Store.T("locations").All().Where(Function(x) x.Group = r.L_(0)).OrderBy(Function(x) x.Num)
+            Dim l As New Location.Location__Detail
+            l.Decompile_v5(rec.Data & "")
+            Dim cs = calls_.Where(Function(x) x.Item1.Loc_ID = rec.Num).ToList()
+            If cs.Count = 0 Then Continue For
+            For Each v In {l.Loc_Name, cs.Count.ToString(Inv), D(cs.Sum(Function(x) Paid(x.Item2))), D(cs.Sum(Function(x) x.Item2.Collected_Tax)),
+                           cs.Where(Function(x) x.Item1.Status = Call_Status.Completed).Count.ToString(Inv),
+                           cs.Where(Function(x) x.Item1.Cancelled OrElse x.Item1.Status = Call_Status.Canceled).Count.ToString(Inv),
+                           cs.Where(Function(x) x.Item1.Status = Call_Status.GOA OrElse x.Item1.Status = Call_Status.GOA_NO_Pay).Count.ToString(Inv),
+                           cs.Where(Function(x) x.Item1.Status = Call_Status.Quote).Count.ToString(Inv)}
+                sb.Append(v).Append("Ma82s")
+            Next
+            sb.Append(Chr(253)).Append("Z53s,*")
         Next
         Return sb.ToString
     End Function

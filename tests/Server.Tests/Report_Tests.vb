@@ -45,8 +45,12 @@ Partial Public Class ServerTests
         Return x.ToString("c")
     End Function
 
+    ''' <summary>A TPop form, made on the test's thread; the WinForms synchronisation context its making installs is taken off again, or the engine's later calls would wait on a thread that pumps no messages.</summary>
     Private Shared Function Form(name As String) As Object
-        Return Activator.CreateInstance(GetType(Core).Assembly.GetType(name, True))
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim f = Activator.CreateInstance(GetType(Core).Assembly.GetType(name, True))
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        Return f
     End Function
     Private Shared Function Member(o As Object, name As String) As Object
         Dim t = o.GetType()
@@ -56,18 +60,19 @@ Partial Public Class ServerTests
     Private Shared Sub Run(o As Object, name As String, ParamArray args() As Object)
         o.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(o, args)
     End Sub
-    ''' <summary>The texts of the list view's row whose first cell is the label.</summary>
-    Private Shared Function Row(lv As Object, label As String) As List(Of String)
+    ''' <summary>The texts of the list view's last (or first) row whose first cell is the label (a screen that adds its rows again shows the newest last).</summary>
+    Private Shared Function Row(lv As Object, label As String, Optional first As Boolean = False) As List(Of String)
+        Dim l As List(Of String) = Nothing
         For Each it In lv.Items
-            If CStr(it.Text) = label Then
-                Dim l As New List(Of String)
+            If CStr(it.Text) = label AndAlso Not (first AndAlso l IsNot Nothing) Then
+                l = New List(Of String)
                 For Each si In it.SubItems
                     l.Add(CStr(si.Text))
                 Next
-                Return l
             End If
         Next
-        Throw New Xunit.Sdk.XunitException("no row " & label)
+        If l Is Nothing Then Throw New Xunit.Sdk.XunitException("no row " & label)
+        Return l
     End Function
 
     <Fact>
@@ -77,12 +82,12 @@ Partial Public Class ServerTests
         Dim f = Form("WelroTra.PRIRELOR.Reports.frm_Marketing")
         ' Confirmed (the Pull button, "2"): the two closed calls.
         f.Setup_View(Reporting(1002, {"1<", "2", Day_From, Day_To, "2175550401*"}, {1}), Now)
-        Dim cdu = Row(Member(f, "lvOutput"), "CDU")
+        Dim cdu = Row(Member(f, "lvOutput"), "CDU", True)
         Assert.Equal({"CDU", "2", M(205.00D), M(102.50D), "100.00%", "100.00%", M(70.00D)}, cdu.ToArray())
         Assert.Equal(2, CInt(Member(f, "Complete_Count")))
         ' Projected ("0"): the open call as well.
         f.Setup_View(Reporting(1002, {"1<", "0", Day_From, Day_To, "2175550401*"}, {1}), Now)
-        Assert.Equal("3", Row(Member(f, "lvOutput"), "CDU")(1))
+        Assert.Equal("3", Row(Member(f, "lvOutput"), "CDU", True)(1))
     End Sub
 
     <Fact>
@@ -203,5 +208,27 @@ Partial Public Class ServerTests
         Assert.Equal("Caller", CStr(Member(mine, "Cust_Last_Name")))
         Assert.Equal(95D, CDec(Member(mine, "Total")))
         Assert.Equal("2175550407", CStr(Member(mine, "Cust_Contact")))
+    End Sub
+    <Fact>
+    Public Sub DORDAVIO_Totals_The_Accounts_Calls_By_Location()
+        Signed_In()
+        Dim c As New Call_old__Detail With {.Call_UID = Guid.NewGuid, .Cus_Name = "Club Caller", .Task = "Car Door Unlocking", .Address = "5 Elm St", .Loc_ID = 1,
+                                            .Loc = "Springfield", .RCName = "TESTCLUB"}
+        c.StatusDate.Dispatched = Now
+        Dim td As New cls_TripleDes(Server_Fixture.TPop_Setting("TripleDES_Key"))
+        Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(202, td.Encrypt_B64(c.Compile_4()), "", 0, 0, 1, 0, WCF_Engine.Sections.Active_Jobs))
+        Dim back As New Calls.Call__Detail
+        back.DeCompile_5(Active(260, g:={c.Call_UID}))
+        Dim cp As New Calls.Call_Close__Packet With {.Close_Status = 4, .Closed_By = "ADMIN", .MA_ID = 1, .Collected_Account = 65, .Collected_Tax = 5}
+        Assert.Equal("1", WCF_Engine.Send_Data__Direct__PHASOUT(5001, cp.Compile, back.Call_UID.ToString, back.Call_ID, 1, 1, 0, WCF_Engine.Sections.Active_Jobs))
+        ' The form's pull for the account (6502, master account 1) and its reading of the reply.
+        Dim f = Form("WelroTra.frm_Report__DORDAVIO")
+        Run(f, "Data_Arrived", Reporting(6502, {Day_From, "TESTCLUB"}, {1}))
+        Dim rd = CType(Member(f, "Pulled_Data"), IEnumerable).Cast(Of Object)().Single()
+        Assert.Equal("Springfield", CStr(Member(rd, "Loc_Name")))
+        Assert.Equal(1, CInt(Member(rd, "Count")))
+        Assert.Equal(65D, CDec(Member(rd, "Total")))
+        Assert.Equal(5D, CDec(Member(rd, "Taxes")))
+        Assert.Equal(1, CInt(Member(rd, "complete")))
     End Sub
 End Class
