@@ -42,6 +42,9 @@ Public Module Reports_3
         ' 6502 / 6510 (DORDAVIO Report, one request a master account l1): see DORDAVIO.
         add("Reporting", 6502, AddressOf DORDAVIO)
         add("Reporting", 6510, AddressOf DORDAVIO)
+        ' 2700 / 2710 (Sub Area by task or zip, by status): see Sub_Area_Volume.
+        add("Reporting", 2700, AddressOf Sub_Area_Volume)
+        add("Reporting", 2710, AddressOf Sub_Area_Volume)
         ' 10000 (Logger.Submit_Report, Send Error Log): s = {Log_Detail records, the sender's name}, l1 = Emp_ID.
         add("Reporting", 10000, AddressOf Keep_Logs)
         ' 9000 (frm_Log_Viewer): s = {from, to, database, search term, last 50 only}.
@@ -502,6 +505,50 @@ Public Module Reports_3
                 sb.Append(v).Append("Ma82s")
             Next
             sb.Append(Chr(253)).Append("Z53s,*")
+        Next
+        Return sb.ToString
+    End Function
+#End Region
+
+#Region "Sub area volume"
+    ''' <summary>A call's sub area (the call screen's Area, kept as LocCity), or with by-zip its customer's zip code.</summary>
+    Private Function Area_Of(c As Call__Detail, zip As Boolean) As String
+        Return If(If(zip, c.Customer_ZipCode, c.LocCity), "").Trim
+    End Function
+
+    ''' <summary>
+    ''' 2700 (Sub Area by task, s = {locations, from, to, statuses "n&lt;4&lt;5&lt;", "1" by sub area | "2"
+    ''' by zip}): for each area of the locations' calls taken in the range with one of the
+    ''' statuses, the calls required (status Call_Req) and the CDU, jump start, tire, locksmith, gas, pick and other counts and
+    ''' the amount paid ("&lt;" after each field, "*" after each record). 2710 (by status, s = {locations,
+    ''' from, to}): the completed, cancelled, GOA, GOA no pay, quoted and void counts and the amount
+    ''' paid, "Z94v" after each record.
+    ''' </summary>
+    Private Function Sub_Area_Volume(r As Req) As String
+        Dim locs_ = Locs(r.S_(0))
+        Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
+        Dim codes = r.S_(3).Split("<"c).Skip(1).Where(Function(x) x <> "").Select(Function(x) CInt(Val(x))).ToList()
+        Dim status = Function(c As Call__Detail) If(c.Cancelled, CInt(Call_Status.Canceled), CInt(c.Status))
+        Dim zip = r.S_(4) = "2"
+        Dim sb As New StringBuilder
+        For Each g In Calls().Where(Function(x) locs_.Contains(x.Item1.Loc_ID) AndAlso x.Item1.StatusDate.Dispatched >= a AndAlso x.Item1.StatusDate.Dispatched <= b _
+                                        AndAlso (r.Header = 2710 OrElse codes.Contains(status(x.Item1)))) _
+                             .GroupBy(Function(x) Area_Of(x.Item1, zip)).OrderBy(Function(x) x.Key)
+            Dim n = Function(w As Func(Of Call__Detail, Boolean)) g.Where(Function(x) w(x.Item1)).Count.ToString(Inv)
+            Dim fields As IEnumerable(Of String)
+            If r.Header = 2710 Then
+                fields = {n(Function(c) status(c) = Call_Status.Completed), n(Function(c) status(c) = Call_Status.Canceled), n(Function(c) status(c) = Call_Status.GOA),
+                          n(Function(c) status(c) = Call_Status.GOA_NO_Pay), n(Function(c) status(c) = Call_Status.Quote), n(Function(c) status(c) = Call_Status.Void)}
+            Else
+                fields = {n(Function(c) status(c) = Call_Status.Call_Req), n(Function(c) Line(c.Task) = "CDU"), n(Function(c) Line(c.Task) = "JS"), n(Function(c) Line(c.Task) = "Tire"),
+                          n(Function(c) Line(c.Task) = "LS"), n(Function(c) Line(c.Task) = "Gas"), n(Function(c) Line(c.Task) = "LP"),
+                          n(Function(c) Not {"CDU", "JS", "Tire", "LS", "Gas", "LP"}.Contains(Line(c.Task)))}
+            End If
+            sb.Append(g.Key).Append("<")
+            For Each v In fields.Concat({D(g.Sum(Function(x) Paid(x.Item2)))})
+                sb.Append(v).Append("<")
+            Next
+            sb.Append(If(r.Header = 2710, "Z94v", "*"))
         Next
         Return sb.ToString
     End Function

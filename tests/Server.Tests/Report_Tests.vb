@@ -231,4 +231,23 @@ Partial Public Class ServerTests
         Assert.Equal(5D, CDec(Member(rd, "Taxes")))
         Assert.Equal(1, CInt(Member(rd, "complete")))
     End Sub
+    <Fact>
+    Public Sub Sub_Area_By_Status_Counts_An_Areas_Calls()
+        Signed_In()
+        Dim c As New Call_old__Detail With {.Call_UID = Guid.NewGuid, .Cus_Name = "Area Caller", .Task = "Car Door Unlocking", .Address = "6 Elm St", .Loc_ID = 1,
+                                            .Loc = "Springfield", .LocCity = "Testville"}
+        c.StatusDate.Dispatched = Now
+        Dim td As New cls_TripleDes(Server_Fixture.TPop_Setting("TripleDES_Key"))
+        Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(202, td.Encrypt_B64(c.Compile_4()), "", 0, 0, 1, 0, WCF_Engine.Sections.Active_Jobs))
+        Dim back As New Calls.Call__Detail
+        back.DeCompile_5(Active(260, g:={c.Call_UID}))
+        Dim cp As New Calls.Call_Close__Packet With {.Close_Status = 4, .Closed_By = "ADMIN", .MA_ID = 1, .Collected_Cash = 40}
+        Assert.Equal("1", WCF_Engine.Send_Data__Direct__PHASOUT(5001, cp.Compile, back.Call_UID.ToString, back.Call_ID, 1, 1, 0, WCF_Engine.Sections.Active_Jobs))
+        ' frm_Report__Sub_Volume's "Report by Status" (2710) and its reading of the reply.
+        Dim f = Form("WelroTra.frm_Report__Sub_Volume")
+        Run(f, "Setup_Subs_2", Reporting(2710, {"1<", Day_From, Day_To}, {1}))
+        Dim area = CType(Member(f, "Subs"), Array).Cast(Of Object)().Single(Function(x) CStr(Member(x, "Area")) = "Testville")
+        Assert.Equal(1, CInt(Member(area, "Comp")))
+        Assert.Equal(40D, CDec(Member(area, "Collected")))
+    End Sub
 End Class
