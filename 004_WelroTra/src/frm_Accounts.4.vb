@@ -16,6 +16,8 @@ Partial Public Class frm_Accounts
                         Refresh_AccountList()
                         If Not IsNothing(Selected_Account) Then Show_Account()
                         lblActionB.Text = "Account added"
+                        ' In assign mode the location just added is marked and the next one is sent.
+                        If Assign_Mode Then New_Account.Loc_ID__OLD = Selected_Account.Loc_ID__Old : Assign_Account__Add__Next()
                     Else
                         lblActionB.Text = "Account creation Failed"
                     End If
@@ -35,6 +37,7 @@ Partial Public Class frm_Accounts
                             buttSaveChanges.Enabled = False
                             Me.Enabled = True
                         End If
+                        If Assign_Mode Then Assign_Account__Update__Next()
                     Else
                         ' A failed reply unlocks the form at once, without waiting for the other
                         ' outstanding replies or resetting Update_Count.

@@ -569,6 +569,21 @@ nextLine:
         buttUpdateAssigned.Enabled = True
     End Sub
     Private Sub Assign_Account__Update(ByVal oLoc As Single)
+        ' The account of this name at that location takes the selected account's settings, as
+        ' Assign_Account__Add copies them, and keeps its own IDs, location and type.
+        Dim oAcc As Accountsx.Account__Detail = Accounts.Get_Account(Acc.Fetch(oLoc, Selected_Account.Account_Name).Acc_ID)
+        Dim tAcc As New Accountsx.Account__Detail
+        tAcc.DeCompile_v5(Selected_Account.Compile_v5)
+        tAcc.UID = oAcc.UID
+        tAcc.Acc_ID = oAcc.Acc_ID
+        tAcc.Loc_ID = oAcc.Loc_ID
+        tAcc.Loc_ID__Old = oAcc.Loc_ID__Old
+        tAcc.Location = oAcc.Location
+        tAcc.Account_Type = oAcc.Account_Type
+        ' The 5061 reply marks this location's row "Updated" and goes on to the next.
+        New_Account.Loc_ID__OLD = oLoc
+
+        WCF_Engine.Send_Data__Phaseout(5061, tAcc.Loc_ID, WCF_Engine.Sections.Location_Settings, my_ID, {tAcc.Compile_v5, Accounts.Get_Changes(tAcc, oAcc)}, Nothing, Nothing)
     End Sub
 
     Private Sub gxStates_FormattingRow(sender As Object, e As Janus.Windows.GridEX.RowLoadEventArgs) Handles gxStates.FormattingRow
