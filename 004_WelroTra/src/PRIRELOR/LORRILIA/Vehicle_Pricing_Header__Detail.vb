@@ -4,7 +4,7 @@ Public Class Vehicle_Pricing_Header__Detail
     Public Group As String
     Public Price As String
     Public Quotable As Boolean
-    Public Message As String
+    Public Message As String = ""
     Public Messag_To_Customer As String
     'PRICING IF - CONSOLIDATED and other vehicles
     Public Price2 As String 'SECOND PRICE (OQ, DDE, dCi, ECUT)
