@@ -92,7 +92,7 @@ Public Module Admin_Store
         Return "True"
     End Function
 
-    Private Sub Keep_Account(a As Accountsx.Account__Detail)
+    Friend Sub Keep_Account(a As Accountsx.Account__Detail)
         Dim loc = Store.T("locations").Get(a.Loc_ID.ToString)
         Store.T("accounts").Put(a.UID.ToString, a.Acc_ID, If(loc Is Nothing, 0, loc.Group), a.Compile_v5())
     End Sub

@@ -55,6 +55,7 @@ Public Module Seed
                        Dim m = CType(o, MM.Model__Detail)
                        Store.T("models").Put(m.MyID.ToString, m.MyID, m.Make_ID, m.Compile())
                    End Sub)
+        Seed_Table(folder, "accounts", Function(v) New Accountsx.Account__Detail(), Sub(o, v) Admin_Store.Keep_Account(CType(o, Accountsx.Account__Detail)))
         Seed_Table(folder, "digital_accounts",
                    Function(v) New Digital.Account__Detail(),
                    Sub(o, v)
