@@ -67,14 +67,14 @@ Public Class frm_Request_GOA
     End Sub
     ''' <summary>
     ''' Raised off the UI thread, so replies are marshalled with Invoke. The Torsarix reply is
-    ''' matched on account tracking ID, the others on Call_UID.
+    ''' matched on the account tracking ID's dispatch id, the others on Call_UID.
     ''' </summary>
     Private Sub Connection__New_Data(e As New_Data__Details)
         If e.header = 5006 Then 'Torsarix
             Dim response As String = e.s1
             Dim Acct_ID As String = Peek(response, "*")
 
-            If Selected_Call.Account__Tracking_ID = Acct_ID Then
+            If Peek(Selected_Call.Account__Tracking_ID, "*") = Acct_ID Then
                 Me.Invoke(New PassStringDelegate(AddressOf GOA_Response__Torsarix), response)
             End If
         ElseIf e.header = 5007 Then 'Obnolio

@@ -79,15 +79,15 @@ Public Module Club_Outbound
     ''' <summary>
     ''' A Torsarix event (ETA change, GOA, cancel): kept against the job its authorizationNumber (PO)
     ''' names; a fault when the club does not take it. A GOA request is answered as the club does,
-    ''' through the sync log (5006 "responseId*status*PO*": 0 approved for an accepted job, 2 not
-    ''' eligible), which the GOA window waits for.
+    ''' through the sync log (5006 "dispatchId*status*PO*", the dispatch id being the responseId up to
+    ''' its first "*": 0 approved for an accepted job, 2 not eligible), which the GOA window waits for.
     ''' </summary>
     Public Sub Torsarix_Event(packet As String)
         Dim kind = Event_Type(packet), po = Member(packet, "authorizationNumber")
         Dim x As Record = Nothing
         Dim ok = Receive("Torsarix", kind, packet.Replace(vbCr, "").Replace(vbLf, " ").Replace(vbTab, ""), x, po)
         If x IsNot Nothing AndAlso kind = "GOA_EVENT" Then
-            SyncLog.Add(5006, 0, Guid.Parse(x.Key), x.Group, Member(packet, "responseId") & "*" & If(ok, "0", "2") & "*" & po & "*")
+            SyncLog.Add(5006, 0, Guid.Parse(x.Key), x.Group, Member(packet, "responseId").Split("*"c)(0) & "*" & If(ok, "0", "2") & "*" & po & "*")
         ElseIf Not ok Then
             Throw New FaultException("Job not found or not assigned to this provider")
         End If
