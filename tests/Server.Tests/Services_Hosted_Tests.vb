@@ -76,13 +76,14 @@ Partial Public Class ServerTests
         Dim tors As New com.digital.torsarix.outbound.IoboundClient("BasicHttpBinding_Iobound")
         Assert.True(tors.Submit_RET("TX1001", False, "880001", "5550001", "Administrator", "0", "30"))
         Assert.False(tors.Submit_RET("TX1001", False, "880001", "5550001", "Administrator", "0", "30"))
-        ' A GOA for the accepted job is approved; one for a job the club never sent is a fault.
-        tors.Submit_Action__GPS("""eventType"": ""GOA_EVENT"", ""authorizationNumber"": ""PO880001""", True, False)
+        ' A GOA for the accepted job (its responseId the call's tracking ID, dispatch*Option1*Option2) is
+        ' approved; one for a job the club never sent is a fault.
+        tors.Submit_Action__GPS("""eventType"": ""GOA_EVENT"", ""responseId"": ""880001*7701*1"", ""authorizationNumber"": ""PO880001""", True, False)
         Assert.Throws(Of ServiceModel.FaultException)(Sub() tors.Submit_Action__GPS("""eventType"": ""GOA_EVENT"", ""authorizationNumber"": ""PO000000""", True, False))
         ' The club's answers as the call screen and the GOA window hear them.
         Dim heard = Updates(me_, before)
         Assert.Contains(heard, Function(u) u.Data_Header = 5010 AndAlso u.Data_Target = "5550001*PO880001**")
-        Assert.Contains(heard, Function(u) u.Data_Header = 5006 AndAlso u.Data_Target = "*0*PO880001*")
+        Assert.Contains(heard, Function(u) u.Data_Header = 5006 AndAlso u.Data_Target = "880001*0*PO880001*")
         ' Tow Magic's reject of the other offer (job 5550002).
         Dim tm As New com.towmagic.outbound.Service1Client("BasicHttpsBinding_IService12")
         Assert.Equal("True", tm.send_Data("XCODE_PLACEHOLDER", 2, {"5550002", "NoUnitsAvailable", ""}))
