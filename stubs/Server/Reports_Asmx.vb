@@ -53,7 +53,7 @@ Public Interface IReports
 End Interface
 
 <ServiceBehavior(InstanceContextMode:=InstanceContextMode.Single, ConcurrencyMode:=ConcurrencyMode.Multiple)>
-Public Class Reports_Service
+Partial Public Class Reports_Service
     Implements IReports
 
     Public Function report__Dispatch_Ranking(sCode As String) As String Implements IReports.report__Dispatch_Ranking

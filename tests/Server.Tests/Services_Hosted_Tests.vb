@@ -4,7 +4,7 @@ Imports Xunit
 
 ' The other services TPop's configuration points at, as the stand-in hosts them, each through
 ' TPop's own proxy class and record classes: the report web services (Call Totals, Dispatch
-' Ranking, the Call Error Report and its dispatcher errors, DID Totals); the motor clubs' outbound
+' Ranking, the Call Error Report and its dispatcher errors, DID Totals, the parts reports); the motor clubs' outbound
 ' services; the e-mail service; the GPS services; Lanmenix's outbound service; the mirror service;
 ' the call-centre connect service.
 Partial Public Class ServerTests
@@ -178,5 +178,29 @@ Partial Public Class ServerTests
         Dim connect As New com.cynelix.connect.Service1Client("BasicHttpsBinding_IService15")
         Assert.Equal("Torsarix", connect.Send_Data("TCODE", 2000, {"2175550999"}))
         Assert.Equal("", connect.Send_Data("TCODE", 2000, {"2175550000"}))
+    End Sub
+
+    ''' <summary>The parts service's proxy at mod_Reports.ws_pParts' address (Path_Web of the Friend mod_Local), made in the ASMX domain.</summary>
+    Private Shared Function Parts() As Parts_p.parts
+        Asmx(Of Reports_p.reports)()
+        Dim web = CStr(GetType(WCF_Engine).Assembly.GetType("WelroTra.mod_Local").GetField("Path_Web").GetValue(Nothing))
+        Return CType(Asmx_Domain.CreateInstanceAndUnwrap(GetType(Parts_p.parts).Assembly.FullName, GetType(Parts_p.parts).FullName, False, Reflection.BindingFlags.Default,
+                                                         Nothing, {web & "Parts_p/parts.asmx"}, Nothing, Nothing), Parts_p.parts)
+    End Function
+
+    <Fact>
+    Public Sub Parts_Detail_Answers_A_Location_With_No_Parts_Kept()
+        Signed_In()
+        ' frm_Report__Part_Details.Report_Start: the catalogue, then the parts used; nothing keeps a part, so both lists are empty.
+        Assert.Equal("", Parts().Load("SERVICE_KEY_PLACEHOLDER", 1))
+        Assert.Equal("", Asmx(Of Reports_p.reports)().Stored__Parts("SERVICE_KEY_PLACEHOLDER", 1, Today, Now))
+    End Sub
+
+    <Fact>
+    Public Sub Parts_Invoiced_Answers_A_Technician_With_No_Parts_Kept()
+        Signed_In()
+        ' frm_Report__Parts_Invoiced: step 1 loads the catalogue, step 2 a technician's invoiced parts.
+        Assert.Equal("", Parts().Load("YOUR_SERVICE_KEY", 1))
+        Assert.Equal("", Asmx(Of Reports_p.reports)().Invoiced__Parts("YOUR_SERVICE_KEY", "TOM", Today, Now))
     End Sub
 End Class
