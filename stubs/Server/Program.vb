@@ -45,6 +45,8 @@ Public Module Program
         bind.ReaderQuotas.MaxDepth = 128
         bind.ReaderQuotas.MaxNameTableCharCount = Integer.MaxValue
 
+        ' Under Mono each hosted endpoint's receive loop holds a pool thread: enough threads from the start, or a request waits until its client gives up.
+        ThreadPool.SetMinThreads(Math.Max(64, Environment.ProcessorCount), 64)
         Dim baseAddress = Config.Base_Address
         Dim cloud As New Cloud_Service
         Host(cloud, bind, {(GetType(full.clientI), Config.Value("Path_Full", "pulsar/full")),
@@ -59,6 +61,7 @@ Public Module Program
                                          (GetType(IAlsaVan_Services), Config.Value("Path_AlsaVan", "alsaVan_p/Service1.asmx"))})
         Host(New Reports_Service, bind, {(GetType(IReports), Config.Value("Path_Reports", "Reports_p/reports.asmx")),
                                          (GetType(IReports_Parts), Config.Value("Path_Reports", "Reports_p/reports.asmx"))})
+        Host(New Parts_Service, bind, {(GetType(IParts), Config.Value("Path_Parts", "Parts_p/parts.asmx"))})
         Host(New Torsarix_Service, bind, {(GetType(WelroTra.com.digital.torsarix.outbound.Iobound), Config.Value("Path_Torsarix", "torsarix/outbound"))})
         Host(New TowMagic_Service, bind, {(GetType(WelroTra.com.towmagic.outbound.IService1), Config.Value("Path_TowMagic", "towmagic/outbound"))})
         Host(New Outbound2_Service, bind, {(GetType(IOutbound2), Config.Value("Path_Outbound2", "outbound2"))})
@@ -68,7 +71,6 @@ Public Module Program
         Host(New Lanmenix_Service, bind, {(GetType(ILanmenix), Config.Value("Path_Lanmenix", "lanmenix/outbound"))})
         Host(New Mirror_Service, bind, {(GetType(IMirror), Config.Value("Path_Mirror", "pulsar/mirror"))})
         Host(New Cynelix_Connect_Service, bind, {(GetType(ICynelix_Connect), Config.Value("Path_Cynelix_Connect", "cynelix/connect"))})
-        Host(New Parts_Service, bind, {(GetType(IParts), Config.Value("Path_Parts", "Parts_p/parts.asmx"))})
         Log.Write("TPopServer listening on " & baseAddress & " (data in " & data & ")")
     End Sub
 
