@@ -154,6 +154,7 @@ Public Module Handlers
         Location_More.Register(AddressOf Add)
         Lanmenix_Outbound.Register(AddressOf Add)
         Calls_More.Register(AddressOf Add)
+        Reports_4.Register(AddressOf Add)
     End Sub
 
     Private Function Off_Roster(x As Record) As Boolean

@@ -1,0 +1,72 @@
+' Stand-in server (TPopServer): the change logs of the Master Account window's Logs tab and a
+' person's Logs (uc_Logs), worked out from the kept people, accounts and locations: each record's
+' last change (its stamp) is one entry, as Logging.Location_Log__Detail records, the text
+' uc_Logs.Decompile_List parses. The store keeps only the last change of a record and no one who
+' made it, so Changed_By stays empty (uc_Logs shows "Unknown").
+Imports WelroTra.PRIRELOR
+
+Public Module Reports_4
+
+    Public Sub Register(add As Action(Of String, Integer, Func(Of Req, String)))
+        ' 10000: s = {from, to (GMT), accounts?, locations?}, l = the locations.
+        add("Location_Settings", 10000, AddressOf Location_Changes)
+        ' 10011: s = {from, to (GMT), personnel?, master account?}, l1 = the master account.
+        add("Location_Settings", 10011, AddressOf Personnel_Changes)
+        ' 10020: g1 = the person's UID.
+        add("Location_Settings", 10020, AddressOf Person_Changes)
+    End Sub
+
+    ''' <summary>The log record of a kept record's last change, under the location or master account.</summary>
+    Private Function Entry(rec As Record, header As Logging.Header_IDs, uid As Guid, under As Long, changed As String) As String
+        Return New Logging.Location_Log__Detail With {.AutoNum = rec.Num, .GMT_Stamp = Stamps.Parse(rec.Stamp).ToUniversalTime, .Header_ID = header,
+                                                      .Target_UID = uid, .Loc_MA__ID = under, .wasApproved = True, .Target_Title = "", .Data_Changed = changed}.Compile()
+    End Function
+
+    ''' <summary>Whether the record's last change falls in the request's GMT range s1 - s2.</summary>
+    Private Function In_Range(rec As Record, r As Req) As Boolean
+        Dim t = Stamps.Parse(rec.Stamp).ToUniversalTime.Ticks
+        Return t >= Stamps.Parse(r.S_(0)).Ticks AndAlso t <= Stamps.Parse(r.S_(1)).Ticks
+    End Function
+
+    Private Function Person_Entry(rec As Record) As String
+        Dim p As New Personnel.Personnel__Detail
+        p.Decompile_v5(String.Copy(rec.Data))
+        Dim gone = p.Status = Sync.Sync_Status.Deleted OrElse p.Status = Sync.Sync_Status.Archived
+        Return Entry(rec, If(gone, Logging.Header_IDs.Personnel_Deleted, Logging.Header_IDs.Personnel_Updated), p.UID, rec.Group, If(gone, "Deleted", "Saved") & " " & p.Display_Name)
+    End Function
+
+    Private Function Location_Changes(r As Req) As String
+        Dim sb As New Text.StringBuilder
+        If r.S_(2).ToUpperInvariant = "TRUE" Then
+            For Each rec In Store.T("accounts").All().Where(Function(x) In_Range(x, r))
+                Dim a As New Accountsx.Account__Detail
+                a.DeCompile_v5(String.Copy(rec.Data))
+                If Not r.l.Contains(a.Loc_ID) Then Continue For
+                Dim gone = a.Account_Notes = "DELETED"
+                sb.Append(Entry(rec, If(gone, Logging.Header_IDs.Account__Deleted, Logging.Header_IDs.Account__Update), a.UID, a.Loc_ID, If(gone, "Deleted", "Saved") & " " & a.Account_Name))
+            Next
+        End If
+        If r.S_(3).ToUpperInvariant = "TRUE" Then
+            For Each rec In Store.T("locations").All().Where(Function(x) In_Range(x, r) AndAlso r.l.Contains(x.Num))
+                Dim l As New Location.Location__Detail
+                l.Decompile_v5(String.Copy(rec.Data))
+                sb.Append(Entry(rec, Logging.Header_IDs.Location__Updated, Guid.Empty, l.Loc_ID, "Saved " & l.Loc_Name))
+            Next
+        End If
+        Return sb.ToString
+    End Function
+
+    ''' <summary>10011: the people of the master account (a master account change has no Header_IDs of its own).</summary>
+    Private Function Personnel_Changes(r As Req) As String
+        If r.S_(2).ToUpperInvariant <> "TRUE" Then Return ""
+        Return String.Concat(Store.T("personnel").All().Where(Function(x) x.Group = r.L_(0) AndAlso In_Range(x, r)).Select(AddressOf Person_Entry))
+    End Function
+
+    Private Function Person_Changes(r As Req) As String
+        Return String.Concat(Store.T("personnel").All().Where(Function(x)
+                                                                   Dim p As New Personnel.Personnel__Detail
+                                                                   p.Decompile_v5(String.Copy(x.Data))
+                                                                   Return p.UID = r.G_(0)
+                                                               End Function).Select(AddressOf Person_Entry))
+    End Function
+End Module

@@ -1,0 +1,32 @@
+Imports WelroTra
+Imports WelroTra.PRIRELOR
+Imports Xunit
+
+' The jobs of the reports and logs area that the first runs did not reach, against the stand-in
+' server: each screen's request as it sends it, and the reply read by the screen's own code.
+Partial Public Class ServerTests
+
+    <Fact>
+    Public Sub Master_Account_Logs_List_Todays_Person_And_Location_Saves()
+        Signed_In()
+        Dim p As New Personnel.Personnel__Detail
+        p.Decompile_v5(WCF_Engine.Send_Data__Direct(110, 0, WCF_Engine.Sections.Personnel, {"ADMIN"}))
+        p.ID = "TECHLOG" : p.Display_Name = "Log Tech" : p.Emp_ID = 0 : p.UID = Guid.NewGuid
+        Assert.Equal("True", WCF_Engine.Send_Data__Direct(5111, 1, WCF_Engine.Sections.Personnel, {p.Compile_v5, "True", "New Personnel"}))
+        Dim loc As New Location.Location__Detail
+        loc.Decompile_v5(Settings(5020, l:={1}))
+        Assert.Equal("True", Settings(5001, {loc.Compile_v5, ""}, g:={Guid.NewGuid}))
+
+        ' uc_Logs' refresh: today as GMT, personnel (10011, by master account) and locations (10000, by location).
+        Dim f = Form("WelroTra.uc_Logs")
+        Run(f, "uc_Logs_Load", Nothing, EventArgs.Empty)
+        Dim s = Date_TS.SDT(Today.ToUniversalTime), en = Date_TS.SDT(Today.AddDays(1).AddMilliseconds(-1).ToUniversalTime)
+        Run(f, "Decompile_List", Settings(10011, {s, en, "True", "False"}, {p.MA_ID}))
+        Run(f, "Decompile_List", Settings(10000, {s, en, "False", "True"}, {1}))
+        Dim logs = CType(Member(f, "Log_List"), List(Of Logging.Location_Log__Detail))
+        Assert.Contains(logs, Function(x) x.Section = "Personnel Update" AndAlso x.Target_UID = p.UID)
+        Assert.Contains(logs, Function(x) x.Section = "Location Update" AndAlso x.Loc_MA__ID = 1)
+        ' Yesterday holds none of them.
+        Assert.Equal("", Settings(10000, {Date_TS.SDT(Today.AddDays(-1).ToUniversalTime), Date_TS.SDT(Today.AddMilliseconds(-1).ToUniversalTime), "False", "True"}, {1}))
+    End Sub
+End Class
