@@ -2,8 +2,14 @@
 ' person's Logs (uc_Logs), worked out from the kept people, accounts and locations: each record's
 ' last change (its stamp) is one entry, as Logging.Location_Log__Detail records, the text
 ' uc_Logs.Decompile_List parses. The store keeps only the last change of a record and no one who
-' made it, so Changed_By stays empty (uc_Logs shows "Unknown").
+' made it, so Changed_By stays empty (uc_Logs shows "Unknown"). And the reports web service's
+' report__Location__Totals (the Administrator tab's Location Totals, frm_Report__Location__Totals),
+' from the kept calls.
+Imports System.ServiceModel
+Imports System.Text
 Imports WelroTra.PRIRELOR
+Imports WelroTra.PRIRELOR.Calls
+Imports Pulsar_Call_Screen
 
 Public Module Reports_4
 
@@ -69,4 +75,43 @@ Public Module Reports_4
                                                                    Return p.UID = r.G_(0)
                                                                End Function).Select(AddressOf Person_Entry))
     End Function
+
+    ''' <summary>
+    ''' report__Location__Totals: one record a location named in "count&lt;name&lt;", its calls taken
+    ''' (dispatched) from dStart to dEnd: name, public calls (no motor club), account calls, account
+    ''' calls completed, account quotes, public completed, public quotes, each ended by "hg95ks";
+    ''' "juAfj4" after each record.
+    ''' </summary>
+    Friend Function Location_Totals(dStart As Date, dEnd As Date, sLoc As String) As String
+        Dim ids = AlsaVan_Asmx.Loc_IDs_Named(sLoc)
+        Dim calls = Reports.All_Calls().Where(Function(c) ids.Contains(c.Loc_ID) AndAlso c.StatusDate.Dispatched >= dStart AndAlso c.StatusDate.Dispatched <= dEnd).ToList()
+        Dim sb As New StringBuilder
+        For Each name In sLoc.Split("<"c).Skip(1).Where(Function(x) x.Trim <> "")
+            Dim here = AlsaVan_Asmx.Loc_IDs_Named("1<" & name & "<")
+            Dim mine = calls.Where(Function(c) here.Contains(c.Loc_ID)).ToList()
+            Dim pub = mine.Where(Function(c) String.IsNullOrEmpty(c.RCName)).ToList(), acc = mine.Where(Function(c) Not String.IsNullOrEmpty(c.RCName)).ToList()
+            sb.Append(name).Append("hg95ks")
+            For Each v In {pub.Count, acc.Count, acc.Where(Function(c) c.Status = Call_Status.Completed).Count, acc.Where(Function(c) c.Status = Call_Status.Quote).Count,
+                           pub.Where(Function(c) c.Status = Call_Status.Completed).Count, pub.Where(Function(c) c.Status = Call_Status.Quote).Count}
+                sb.Append(v).Append("hg95ks")
+            Next
+            sb.Append("juAfj4")
+        Next
+        Return sb.ToString
+    End Function
 End Module
+
+''' <summary>The Reports_p proxy's report__Location__Totals (hosted beside IReports at Reports_p/reports.asmx; its namespace and action as Reports_p/reports.8.vb names them).</summary>
+<ServiceContract(Namespace:="http://wser.telsania.com/pulsar/actions/")>
+Public Interface IReports_Totals
+    <OperationContract(Action:="http://wser.telsania.com/pulsar/actions/report__Location__Totals")>
+    Function report__Location__Totals(sCode As String, dStart As Date, dEnd As Date, sLoc As String) As String
+End Interface
+
+Partial Public Class Reports_Service
+    Implements IReports_Totals
+
+    Public Function report__Location__Totals(sCode As String, dStart As Date, dEnd As Date, sLoc As String) As String Implements IReports_Totals.report__Location__Totals
+        Return Reports_4.Location_Totals(dStart, dEnd, sLoc)
+    End Function
+End Class

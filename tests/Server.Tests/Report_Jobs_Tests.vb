@@ -29,4 +29,21 @@ Partial Public Class ServerTests
         ' Yesterday holds none of them.
         Assert.Equal("", Settings(10000, {Date_TS.SDT(Today.AddDays(-1).ToUniversalTime), Date_TS.SDT(Today.AddMilliseconds(-1).ToUniversalTime), "False", "True"}, {1}))
     End Sub
+
+    <Fact>
+    Public Sub Location_Totals_Count_The_Locations_Public_And_Account_Calls()
+        Signed_In()
+        Dim f = Form("WelroTra.frm_Report__Location__Totals")
+        Dim name = Location_1().Split("<"c)(1)
+        ' Total, public, account (frm_Report__Location__Totals.Show_Report's columns 1, 2 and 8).
+        Dim counts = Function() As Integer()
+                         Run(f, "Show_Report", Asmx(Of Reports_p.reports)().report__Location__Totals("YOUR_REPORTS_SERVICE_KEY", Today, Today.AddDays(1).AddSeconds(-1), Location_1()))
+                         Dim r = Row(Member(f, "lvOutput"), name)
+                         Return {CInt(r(1)), CInt(r(2)), CInt(r(8))}
+                     End Function
+        Dim before = counts()
+        Taken("Lockout", "", 40)
+        Taken("Tire Change", "Torsarix", 70)
+        Assert.Equal({before(0) + 2, before(1) + 1, before(2) + 1}, counts())
+    End Sub
 End Class
