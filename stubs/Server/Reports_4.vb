@@ -3,8 +3,8 @@
 ' last change (its stamp) is one entry, as Logging.Location_Log__Detail records, the text
 ' uc_Logs.Decompile_List parses. The store keeps only the last change of a record and no one who
 ' made it, so Changed_By stays empty (uc_Logs shows "Unknown"). And the reports web service's
-' report__Location__Totals (the Administrator tab's Location Totals, frm_Report__Location__Totals),
-' from the kept calls.
+' report__Location__Totals and Locations_by_Dispatch_Center (the Administrator tab's Location Totals
+' and Dispatch Center Totals), from the kept calls.
 Imports System.ServiceModel
 Imports System.Text
 Imports WelroTra.PRIRELOR
@@ -99,13 +99,43 @@ Public Module Reports_4
         Next
         Return sb.ToString
     End Function
+
+    ''' <summary>
+    ''' Locations_by_Dispatch_Center (Dispatch Center Totals, frm_Report__Dispatch_Center): for each
+    ''' location named in "0&lt;count&lt;name&lt;", its calls taken from gmt_start to gmt_end, then, for each
+    ''' centre of "C1*C2*", those its dispatchers took (a dispatcher's centre as 5113 kept it, else
+    ''' the person's record): name "X*.}" total "X*.}" then centre "X*.}" count "X*.}"; "EPa75" after each.
+    ''' </summary>
+    Friend Function Center_Totals(locs As String, centers As String, gmt_start As Date, gmt_end As Date) As String
+        Dim center_Of As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+        For Each rec In Store.T("personnel").All()
+            Dim p As New Personnel.Personnel__Detail
+            p.Decompile_v5(rec.Data & "")
+            Dim kept = Store.T("person_centers").Get(rec.Num.ToString)
+            If Not String.IsNullOrEmpty(p.ID) Then center_Of(p.ID) = If(kept Is Nothing, If(p.Dispatch_Center, ""), kept.Data)
+        Next
+        Dim calls = Reports.All_Calls().Where(Function(c) c.StatusDate.Dispatched >= gmt_start AndAlso c.StatusDate.Dispatched <= gmt_end).ToList()
+        Dim sb As New StringBuilder
+        For Each name In locs.Split("<"c).Skip(2).Where(Function(x) x.Trim <> "")
+            Dim here = AlsaVan_Asmx.Loc_IDs_Named("1<" & name & "<")
+            Dim mine = calls.Where(Function(c) here.Contains(c.Loc_ID)).ToList()
+            sb.Append(name).Append("X*.}").Append(mine.Count).Append("X*.}")
+            For Each center In centers.Split("*"c).Where(Function(x) x <> "")
+                sb.Append(center).Append("X*.}").Append(mine.Where(Function(c) center_Of.ContainsKey(If(c.Dispatched_By, "")) AndAlso String.Equals(center_Of(c.Dispatched_By), center, StringComparison.OrdinalIgnoreCase)).Count).Append("X*.}")
+            Next
+            sb.Append("EPa75")
+        Next
+        Return sb.ToString
+    End Function
 End Module
 
-''' <summary>The Reports_p proxy's report__Location__Totals (hosted beside IReports at Reports_p/reports.asmx; its namespace and action as Reports_p/reports.8.vb names them).</summary>
+''' <summary>The Reports_p proxy's report__Location__Totals and Locations_by_Dispatch_Center (hosted beside IReports at Reports_p/reports.asmx; its namespace and action as Reports_p/reports.8.vb names them).</summary>
 <ServiceContract(Namespace:="http://wser.telsania.com/pulsar/actions/")>
 Public Interface IReports_Totals
     <OperationContract(Action:="http://wser.telsania.com/pulsar/actions/report__Location__Totals")>
     Function report__Location__Totals(sCode As String, dStart As Date, dEnd As Date, sLoc As String) As String
+    <OperationContract(Action:="http://wser.telsania.com/pulsar/actions/Locations_by_Dispatch_Center")>
+    Function Locations_by_Dispatch_Center(sCode As String, locs As String, centers As String, gmt_start As Date, gmt_end As Date) As Byte()
 End Interface
 
 Partial Public Class Reports_Service
@@ -113,5 +143,8 @@ Partial Public Class Reports_Service
 
     Public Function report__Location__Totals(sCode As String, dStart As Date, dEnd As Date, sLoc As String) As String Implements IReports_Totals.report__Location__Totals
         Return Reports_4.Location_Totals(dStart, dEnd, sLoc)
+    End Function
+    Public Function Locations_by_Dispatch_Center(sCode As String, locs As String, centers As String, gmt_start As Date, gmt_end As Date) As Byte() Implements IReports_Totals.Locations_by_Dispatch_Center
+        Return Encoding.UTF8.GetBytes(Reports_4.Center_Totals(locs, centers, gmt_start, gmt_end))
     End Function
 End Class

@@ -46,4 +46,19 @@ Partial Public Class ServerTests
         Taken("Tire Change", "Torsarix", 70)
         Assert.Equal({before(0) + 2, before(1) + 1, before(2) + 1}, counts())
     End Sub
+
+    <Fact>
+    Public Sub Dispatch_Center_Totals_Count_The_Locations_Calls_By_Their_Dispatchers_Centre()
+        Signed_In()
+        Assert.Equal("True", WCF_Engine.Send_Data__Direct(5113, 0, WCF_Engine.Sections.Personnel, {"North Center"}, {1001}))
+        ' As frm_Report__Dispatch_Center.Pull_Report__Thread sends it: "0<count<name<", the centres, the day.
+        Dim pull = Function() As String
+                       Return Text.Encoding.UTF8.GetString(Asmx(Of Reports_p.reports)().Locations_by_Dispatch_Center("YOUR_ACCESS_CODE", "0<" & Location_1(), "North Center*South Center*", Today, Today.AddDays(1).AddSeconds(-1)))
+                   End Function
+        Dim before = pull().Split({"X*.}"}, StringSplitOptions.None)
+        Taken("Lockout", "", 40)
+        Dim after = pull().Split({"X*.}"}, StringSplitOptions.None)
+        ' Location, total, then each centre and its count.
+        Assert.Equal({after(0), CStr(CInt(before(1)) + 1), "North Center", CStr(CInt(before(3)) + 1), "South Center", before(5)}, after.Take(6).ToArray())
+    End Sub
 End Class
