@@ -60,9 +60,9 @@ Public Module Program
         Host(New AlsaVan_Service, bind, {(GetType(IAlsaVan), Config.Value("Path_AlsaVan", "alsaVan_p/Service1.asmx")),
                                          (GetType(IAlsaVan_Services), Config.Value("Path_AlsaVan", "alsaVan_p/Service1.asmx"))})
         Host(New Reports_Service, bind, {(GetType(IReports), Config.Value("Path_Reports", "Reports_p/reports.asmx")),
-                                         (GetType(IReports_Parts), Config.Value("Path_Reports", "Reports_p/reports.asmx"))})
-        Host(New Parts_Service, bind, {(GetType(IParts), Config.Value("Path_Parts", "Parts_p/parts.asmx"))})
+                                         (GetType(IReports_Parts), Config.Value("Path_Reports", "Reports_p/reports.asmx")),
                                          (GetType(IReports_Totals), Config.Value("Path_Reports", "Reports_p/reports.asmx"))})
+        Host(New Parts_Service, bind, {(GetType(IParts), Config.Value("Path_Parts", "Parts_p/parts.asmx"))})
         Host(New Torsarix_Service, bind, {(GetType(WelroTra.com.digital.torsarix.outbound.Iobound), Config.Value("Path_Torsarix", "torsarix/outbound"))})
         Host(New TowMagic_Service, bind, {(GetType(WelroTra.com.towmagic.outbound.IService1), Config.Value("Path_TowMagic", "towmagic/outbound"))})
         Host(New Outbound2_Service, bind, {(GetType(IOutbound2), Config.Value("Path_Outbound2", "outbound2"))})
