@@ -71,7 +71,7 @@ Public Module Reports
     End Function
 
     ''' <summary>The "1<2<" location list of the report fields.</summary>
-    Private Function Loc_List(s As String) As HashSet(Of Long)
+    Friend Function Loc_List(s As String) As HashSet(Of Long)
         Return New HashSet(Of Long)(s.Split("<"c).Where(Function(x) x.Trim <> "").Select(Function(x) CLng(Val(x))))
     End Function
 

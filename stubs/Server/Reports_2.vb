@@ -64,10 +64,6 @@ Public Module Reports_2
         Return list
     End Function
 
-    Private Function Locs(s As String) As HashSet(Of Long)
-        Return New HashSet(Of Long)(s.Split("<"c).Where(Function(x) x.Trim <> "").Select(Function(x) CLng(Val(x))))
-    End Function
-
     Private Function Is_Void(c As Call__Detail) As Boolean
         Return c.Cancelled OrElse c.Status = Call_Status.Canceled
     End Function
@@ -150,7 +146,7 @@ Public Module Reports_2
         Dim a = Date_TS.set_SDT(r.S_(1)).Date, b = a.AddDays(7)
         Dim p = {r.S_(2), r.S_(4), r.S_(5), r.S_(6), r.S_(7)}
         Dim sb As New StringBuilder(a.ToString("M/d/yyyy", Inv) & f)
-        For Each g In By_Tech(Locs(r.S_(0)), r.S_(3).ToUpperInvariant = "TRUE")
+        For Each g In By_Tech(Reports.Loc_List(r.S_(0)), r.S_(3).ToUpperInvariant = "TRUE")
             Dim days = Worked(g.Select(Function(x) x.Key).ToList(), a, b, p)
             Dim t = Tallies(g, a, b)
             sb.Append(g.First.Key.Tech_Direct).Append(f).Append(t(0)).Append(f).Append(t(1)).Append(f)
@@ -171,7 +167,7 @@ Public Module Reports_2
         Dim a = Date_TS.set_SDT(r.S_(1)), b = Date_TS.set_SDT(r.S_(2))
         Dim p = {r.S_(3), r.S_(5), r.S_(6), r.S_(4), r.S_(7)}
         Dim sb As New StringBuilder(r.S_(1) & f)
-        For Each g In By_Tech(Locs(r.S_(0)), r.S_(8).ToUpperInvariant = "TRUE")
+        For Each g In By_Tech(Reports.Loc_List(r.S_(0)), r.S_(8).ToUpperInvariant = "TRUE")
             Dim mins = Worked(g.Select(Function(x) x.Key).ToList(), a, b, p).Values.Sum(Function(v) v.Item1)
             Dim t = Tallies(g, a, b)
             sb.Append(g.First.Key.Tech_Direct).Append(f).Append(t(0)).Append(f).Append(t(1)).Append(f) _

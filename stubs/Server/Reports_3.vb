@@ -53,17 +53,7 @@ Public Module Reports_3
 
     ''' <summary>The kept calls, open and closed, each with its close packet (empty for an open call).</summary>
     Private Function Calls() As List(Of Tuple(Of Call__Detail, Call_Close__Packet))
-        Dim list As New List(Of Tuple(Of Call__Detail, Call_Close__Packet))
-        For Each rec In Store.T("calls").All().Concat(Store.T("closed_calls").All())
-            Dim c As New Call__Detail
-            c.DeCompile_5(String.Copy(rec.Data & ""))
-            list.Add(Tuple.Create(c, Packet_Of(c)))
-        Next
-        Return list
-    End Function
-
-    Private Function Locs(s As String) As HashSet(Of Long)
-        Return New HashSet(Of Long)(s.Split("<"c).Where(Function(x) x.Trim <> "").Select(Function(x) CLng(Val(x))))
+        Return Reports.All_Calls().Select(Function(c) Tuple.Create(c, Packet_Of(c))).ToList()
     End Function
 
     Private Function D(x As Decimal) As String
@@ -107,7 +97,7 @@ Public Module Reports_3
     ''' the surcharges, EDU's amount and batteries: "&lt;" after each field, in Setup_View's order.
     ''' </summary>
     Private Function Marketing(r As Req) As String
-        Dim locs_ = Locs(r.S_(0))
+        Dim locs_ = Reports.Loc_List(r.S_(0))
         Dim confirmed = r.S_(1) = "2"
         Dim a = Stamps.Parse(r.S_(2)), b = Stamps.Parse(r.S_(3))
         Dim phones = r.S_(4).Split({"*"c}, StringSplitOptions.RemoveEmptyEntries)
@@ -275,7 +265,7 @@ Public Module Reports_3
     ''' "Z391" after each record.
     ''' </summary>
     Private Function Tax_Breakdown(r As Req) As String
-        Dim locs_ = Locs(r.S_(0))
+        Dim locs_ = Reports.Loc_List(r.S_(0))
         Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
         Dim sb As New StringBuilder
         For Each g In Calls().Where(Function(x) locs_.Contains(x.Item1.Loc_ID) AndAlso x.Item1.Status = Call_Status.Completed _
@@ -300,7 +290,7 @@ Public Module Reports_3
     ''' locksmith apart: two counts a row, "&lt;" after each.
     ''' </summary>
     Private Function Quotes(r As Req) As String
-        Dim locs_ = Locs(r.S_(0))
+        Dim locs_ = Reports.Loc_List(r.S_(0))
         Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
         Dim quoted = Calls().Select(Function(x) x.Item1).Where(Function(c) locs_.Contains(c.Loc_ID) AndAlso c.Status = Call_Status.Quote _
                                                                    AndAlso c.StatusDate.Dispatched >= a AndAlso c.StatusDate.Dispatched <= b).ToList()
@@ -331,7 +321,7 @@ Public Module Reports_3
     ''' the same five shares; the cancelled calls' likewise (call to cancel).
     ''' </summary>
     Private Function Tech_Breakdown(r As Req) As String
-        Dim locs_ = Locs(r.S_(0))
+        Dim locs_ = Reports.Loc_List(r.S_(0))
         Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
         Dim h1 = If(r.S_(3) = "", -1, CInt(Val(r.S_(3)))), h2 = If(r.S_(4) = "", 24, CInt(Val(r.S_(4))))
         If h2 <= 0 Then h2 = 24
@@ -382,7 +372,7 @@ Public Module Reports_3
     ''' </summary>
     Private Function Invoice_Detail(r As Req) As String
         Const f As String = "*Am#f"
-        Dim locs_ = Locs(r.S_(0))
+        Dim locs_ = Reports.Loc_List(r.S_(0))
         Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
         Dim sb As New StringBuilder
         For Each x In Calls().Where(Function(y) locs_.Contains(y.Item1.Loc_ID) AndAlso Invoice_Of(y) <> 0 _
@@ -439,7 +429,7 @@ Public Module Reports_3
     ''' after each account, "T#7&amp;u", the periods' labels ("Ymcr" after each), "T#7&amp;u".
     ''' </summary>
     Private Function Account_Compare(r As Req) As String
-        Dim locs_ = Locs(r.S_(0))
+        Dim locs_ = Reports.Loc_List(r.S_(0))
         Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
         Dim noCash = r.S_(5).ToUpperInvariant = "TRUE"
         Dim period = Function(d As Date) As Date
@@ -525,7 +515,7 @@ Public Module Reports_3
     ''' paid, "Z94v" after each record.
     ''' </summary>
     Private Function Sub_Area_Volume(r As Req) As String
-        Dim locs_ = Locs(r.S_(0))
+        Dim locs_ = Reports.Loc_List(r.S_(0))
         Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
         Dim codes = r.S_(3).Split("<"c).Skip(1).Where(Function(x) x <> "").Select(Function(x) CInt(Val(x))).ToList()
         Dim status = Function(c As Call__Detail) If(c.Cancelled, CInt(Call_Status.Canceled), CInt(c.Status))
