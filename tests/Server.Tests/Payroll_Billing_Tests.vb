@@ -133,10 +133,7 @@ Partial Public Class ServerTests
 
     <Fact>
     Public Sub A_Payable_Is_Saved_Changed_Listed_And_Deleted_Through_The_TorbeRia_Service()
-        ' Under Mono a SoapHttpClientProtocol swaps the process's configuration system (the WCF
-        ' endpoints read after it are gone), so the proxy runs in a domain of its own.
-        Dim d = AppDomain.CreateDomain("torbeRia", Nothing, AppDomain.CurrentDomain.SetupInformation)
-        Dim ws = CType(d.CreateInstanceAndUnwrap(GetType(TorbeRia_Client).Assembly.FullName, GetType(TorbeRia_Client).FullName), TorbeRia_Client).Service
+        Dim ws As New torbeRia_p.Service1
         Dim rec = Function(id As Long, owed As String, paid As String) id & "Ǵ" & Now.Date & "Ǵ" & owed & "Ǵ" & paid & "ǴParts Supply CoǴINV-9ǴǴLockout toolsǴ1Ǵǵ"
         Assert.Equal(0L, ws.Accounts_Payable__Insert("k", rec(0, "250", "").Replace("Ǵ1Ǵǵ", "Ǵ0Ǵǵ")))
         Dim uid = ws.Accounts_Payable__Insert("k", rec(0, "250", ""))
@@ -148,12 +145,5 @@ Partial Public Class ServerTests
         Assert.Equal("", ws.Accounts_Payable__GetData("k", Now.Date.AddDays(-1), Now.Date.AddDays(1), "1<2<"))
         Assert.True(ws.Accounts_Payable__Delete("k", uid))
         Assert.DoesNotContain(uid & "Ǵ", ws.Accounts_Payable__GetData("k", Now.Date.AddDays(-1), Now.Date.AddDays(1), "1<1<"))
-        AppDomain.Unload(d)
     End Sub
-End Class
-
-''' <summary>TPop's torbeRia proxy, made in the domain this object lives in.</summary>
-Public Class TorbeRia_Client
-    Inherits MarshalByRefObject
-    Public ReadOnly Service As New torbeRia_p.Service1
 End Class

@@ -37,7 +37,7 @@ Partial Public Class ServerTests
         Dim name = Location_1().Split("<"c)(1)
         ' Total, public, account (frm_Report__Location__Totals.Show_Report's columns 1, 2 and 8).
         Dim counts = Function() As Integer()
-                         Run(f, "Show_Report", Asmx(Of Reports_p.reports)().report__Location__Totals("YOUR_REPORTS_SERVICE_KEY", Today, Today.AddDays(1).AddSeconds(-1), Location_1()))
+                         Run(f, "Show_Report", New Reports_p.reports().report__Location__Totals("YOUR_REPORTS_SERVICE_KEY", Today, Today.AddDays(1).AddSeconds(-1), Location_1()))
                          Dim r = Row(Member(f, "lvOutput"), name)
                          Return {CInt(r(1)), CInt(r(2)), CInt(r(8))}
                      End Function
@@ -53,7 +53,7 @@ Partial Public Class ServerTests
         Assert.Equal("True", WCF_Engine.Send_Data__Direct(5113, 0, WCF_Engine.Sections.Personnel, {"North Center"}, {1001}))
         ' As frm_Report__Dispatch_Center.Pull_Report__Thread sends it: "0<count<name<", the centres, the day.
         Dim pull = Function() As String
-                       Return Text.Encoding.UTF8.GetString(Asmx(Of Reports_p.reports)().Locations_by_Dispatch_Center("YOUR_ACCESS_CODE", "0<" & Location_1(), "North Center*South Center*", Today, Today.AddDays(1).AddSeconds(-1)))
+                       Return Text.Encoding.UTF8.GetString(New Reports_p.reports().Locations_by_Dispatch_Center("YOUR_ACCESS_CODE", "0<" & Location_1(), "North Center*South Center*", Today, Today.AddDays(1).AddSeconds(-1)))
                    End Function
         Dim before = pull().Split({"X*.}"}, StringSplitOptions.None)
         Taken("Lockout", "", 40)

@@ -9,17 +9,6 @@ Imports Xunit
 ' the call-centre connect service.
 Partial Public Class ServerTests
 
-    Private Shared Asmx_Domain As AppDomain
-    ''' <summary>
-    ''' One of TPop's web-service (ASMX) proxies, made in an AppDomain of its own: under Mono the first
-    ''' such client of a domain swaps the domain's configuration for the web one, which here is the
-    ''' test runner's and names no WCF endpoint, so the WCF clients made after it would find none.
-    ''' </summary>
-    Private Shared Function Asmx(Of T)() As T
-        If Asmx_Domain Is Nothing Then Asmx_Domain = AppDomain.CreateDomain("asmx", Nothing, AppDomain.CurrentDomain.SetupInformation)
-        Return CType(Asmx_Domain.CreateInstanceAndUnwrap(GetType(T).Assembly.FullName, GetType(T).FullName), T)
-    End Function
-
     ''' <summary>Location 1 as the report screens name it ("1&lt;name&lt;"; another test renames it).</summary>
     Private Shared Function Location_1() As String
         Dim loc As New Location.Location__Detail
@@ -42,10 +31,10 @@ Partial Public Class ServerTests
     <Fact>
     Public Sub Call_Totals_Count_Todays_Calls_Of_The_Location()
         Signed_In()
-        Dim before = Asmx(Of alsaVan_p.Service1)().Report__Today("YOUR_SERVICE_KEY", Now, Location_1())
+        Dim before = New alsaVan_p.Service1().Report__Today("YOUR_SERVICE_KEY", Now, Location_1())
         Taken("CDU", "", 40)
         Taken("Tire Change", "Torsarix", 70)
-        Dim reply = Asmx(Of alsaVan_p.Service1)().Report__Today("YOUR_SERVICE_KEY", Now, Location_1())
+        Dim reply = New alsaVan_p.Service1().Report__Today("YOUR_SERVICE_KEY", Now, Location_1())
         ' Today's six fields then last week's, as frm_Report__Today.Show_Report cuts them.
         Dim a = before.Split({"hg95ks"}, StringSplitOptions.None), b = reply.Split({"hg95ks"}, StringSplitOptions.None)
         Assert.Equal(13, b.Length)
@@ -60,7 +49,7 @@ Partial Public Class ServerTests
         Signed_In()
         Taken("Lockout", "", 45)
         Taken("Lockout", "", 150)
-        Dim reply = Asmx(Of Reports_p.reports)().report__Dispatch_Ranking("YOUR_REPORT_KEY")
+        Dim reply = New Reports_p.reports().report__Dispatch_Ranking("YOUR_REPORT_KEY")
         ' frm_Ranking.Pull_Report's layout: name, centre, then inform, EDUs, the four bands and the score.
         Dim rec = reply.Split({"juAfj4"}, StringSplitOptions.RemoveEmptyEntries).First(Function(x) x.StartsWith("Administrator" & "hg95ks"))
         Dim n = rec.Split({"hg95ks"}, StringSplitOptions.None)(2).Split("<"c).Select(Function(x) CLng(Val(x))).ToArray()
@@ -103,7 +92,7 @@ Partial Public Class ServerTests
     Public Sub The_Call_Error_Report_Counts_A_Dispatchers_Calls_And_Errors()
         Signed_In()
         Taken("Lockout", "", 30)
-        Dim av = Asmx(Of alsaVan_p.Service1)()
+        Dim av = New alsaVan_p.Service1()
         ' The call screen's "Dispatcher Error": callback and call taker (as the screen shows Dispatched_By).
         Assert.Equal("", av.per__Call_Mistakes_Add("2175550123<Administrator<", "And don't call me Surley", "", Now, "Wrong address"))
         Dim er As String = "", er2 As String = ""
@@ -119,7 +108,7 @@ Partial Public Class ServerTests
     Public Sub DID_Totals_Count_The_Calls_Of_A_Referral()
         Signed_In()
         Taken("Lockout", "", 30, "Yahoo.com")
-        Dim reply = Asmx(Of alsaVan_p.Service1)().Report__SEM_Calls_Load("YOUR_SERVICE_PASSPHRASE", Today, Today.AddDays(1), Location_1())
+        Dim reply = New alsaVan_p.Service1().Report__SEM_Calls_Load("YOUR_SERVICE_PASSPHRASE", Today, Today.AddDays(1), Location_1())
         ' frm_Report__SEM.Show_Report: a "Ǵ" chunk a DID, its code then ten fields.
         Dim yahoo = reply.Split("Ǵ"c).First(Function(x) x.StartsWith("1972<")).Split("<"c)
         Assert.Equal(12, yahoo.Length)
@@ -180,12 +169,9 @@ Partial Public Class ServerTests
         Assert.Equal("", connect.Send_Data("TCODE", 2000, {"2175550000"}))
     End Sub
 
-    ''' <summary>The parts service's proxy at mod_Reports.ws_pParts' address (Path_Web of the Friend mod_Local), made in the ASMX domain.</summary>
+    ''' <summary>The parts service's proxy at mod_Reports.ws_pParts' address (Path_Web of the Friend mod_Local).</summary>
     Private Shared Function Parts() As Parts_p.parts
-        Asmx(Of Reports_p.reports)()
-        Dim web = CStr(GetType(WCF_Engine).Assembly.GetType("WelroTra.mod_Local").GetField("Path_Web").GetValue(Nothing))
-        Return CType(Asmx_Domain.CreateInstanceAndUnwrap(GetType(Parts_p.parts).Assembly.FullName, GetType(Parts_p.parts).FullName, False, Reflection.BindingFlags.Default,
-                                                         Nothing, {web & "Parts_p/parts.asmx"}, Nothing, Nothing), Parts_p.parts)
+        Return New Parts_p.parts(CStr(GetType(WCF_Engine).Assembly.GetType("WelroTra.mod_Local").GetField("Path_Web").GetValue(Nothing)) & "Parts_p/parts.asmx")
     End Function
 
     <Fact>
@@ -193,7 +179,7 @@ Partial Public Class ServerTests
         Signed_In()
         ' frm_Report__Part_Details.Report_Start: the catalogue, then the parts used; nothing keeps a part, so both lists are empty.
         Assert.Equal("", Parts().Load("SERVICE_KEY_PLACEHOLDER", 1))
-        Assert.Equal("", Asmx(Of Reports_p.reports)().Stored__Parts("SERVICE_KEY_PLACEHOLDER", 1, Today, Now))
+        Assert.Equal("", New Reports_p.reports().Stored__Parts("SERVICE_KEY_PLACEHOLDER", 1, Today, Now))
     End Sub
 
     <Fact>
@@ -201,6 +187,6 @@ Partial Public Class ServerTests
         Signed_In()
         ' frm_Report__Parts_Invoiced: step 1 loads the catalogue, step 2 a technician's invoiced parts.
         Assert.Equal("", Parts().Load("YOUR_SERVICE_KEY", 1))
-        Assert.Equal("", Asmx(Of Reports_p.reports)().Invoiced__Parts("YOUR_SERVICE_KEY", "TOM", Today, Now))
+        Assert.Equal("", New Reports_p.reports().Invoiced__Parts("YOUR_SERVICE_KEY", "TOM", Today, Now))
     End Sub
 End Class
