@@ -138,6 +138,62 @@ Public Module AlsaVan_Asmx
         Next
         Return sb.ToString
     End Function
+
+    ''' <summary>
+    ''' Report__Parts_Per_Tech_Load (frm_Report__Parts_Control, "Locksmith Parts"): the tech's ID and
+    ''' "~", then a row a job of the tech's calls completed between the dates (the call's Tech_Direct),
+    ''' eleven fields each ended by "~" as frm_Report__Parts_Child.Get_It reads them: the call's ID,
+    ''' the completion date, the invoice, cash, check, card, account, labor charged, tax, parts
+    ''' charged, and the parts' breakdown (empty: a close packet keeps only the parts' amounts).
+    ''' </summary>
+    Public Function Parts_Per_Tech_Load(tech_ID As String, sDate As Date, eDate As Date) As String
+        Dim inv = Globalization.CultureInfo.InvariantCulture
+        Dim sb As New StringBuilder(tech_ID & "~")
+        For Each c In Reports.All_Calls().Where(Function(x) String.Equals(x.Tech_Direct, tech_ID, StringComparison.OrdinalIgnoreCase) AndAlso x.Status = Call_Status.Completed _
+                                                    AndAlso x.StatusDate.CompleteJob >= sDate AndAlso x.StatusDate.CompleteJob <= eDate).OrderBy(Function(x) x.StatusDate.CompleteJob)
+            Dim cp = Packet_Of(c)
+            For Each v In {c.Call_ID.ToString, c.StatusDate.CompleteJob.ToShortDateString, If(cp.Invoice_Number <> 0, cp.Invoice_Number, c.InvoiceNum).ToString,
+                           cp.Collected_Cash.ToString(inv), cp.Collected_Check.ToString(inv), cp.Collected_CC.ToString(inv), cp.Collected_Account.ToString(inv),
+                           (cp.Charged_Labor + cp.Charged_Labor_NonTax).ToString(inv), cp.Collected_Tax.ToString(inv), (cp.Charged_Parts + cp.Charged_Parts_NonTax).ToString(inv), ""}
+                sb.Append(v).Append("~")
+            Next
+        Next
+        Return sb.ToString
+    End Function
+
+    ''' <summary>
+    ''' Report__Pulsar_Billing (frm_Report__Accounts_Billing): the closed calls of the named locations
+    ''' billed to the account (its name the call's RCName, as Receivables.Billed finds them) in the
+    ''' range, not yet marked done (iWhich 1) or marked done by Report__Pulsar_Billing_Done (2). One
+    ''' "oo45Pf" record for the account: its name, then a row a job, each field ended by "hg95ks": the
+    ''' call's ID, the customer, the invoice, the PO, the amount billed to the account, the payments
+    ''' kept against it and, for 2, the date it was marked done.
+    ''' </summary>
+    Public Function Pulsar_Billing(sDate As Date, eDate As Date, sLocs As String, sAccount As String, iWhich As Integer) As String
+        Dim inv = Globalization.CultureInfo.InvariantCulture
+        Dim rows As New StringBuilder
+        For Each x In Receivables.Billed(Loc_IDs_Named(sLocs).ToArray, 0, sDate, eDate).Where(Function(t) String.Equals(If(t.Item1.RCName, "").Trim, If(sAccount, "").Trim, StringComparison.OrdinalIgnoreCase)).OrderBy(Function(t) t.Item3)
+            Dim done = Store.T("billing_done").Get(x.Item1.Call_ID.ToString)
+            If (done IsNot Nothing) <> (iWhich = 2) Then Continue For
+            For Each v In {x.Item1.Call_ID.ToString, x.Item1.Cus_Name, If(x.Item2.Invoice_Number <> 0, x.Item2.Invoice_Number, x.Item1.InvoiceNum).ToString, x.Item1.RCPO,
+                           x.Item2.Collected_Account.ToString(inv), Receivables.Paid(x.Item1.Call_UID).ToString(inv)}
+                rows.Append(v).Append("hg95ks")
+            Next
+            If iWhich = 2 Then rows.Append(Stamps.Parse(done.Data).ToShortDateString).Append("hg95ks")
+        Next
+        If rows.Length = 0 Then Return ""
+        Return sAccount & "hg95ks" & rows.ToString & "oo45Pf"
+    End Function
+
+    ''' <summary>Report__Pulsar_Billing_Done ("Mark as Done"): sBox = "count&lt;ID&lt;ID&lt;", the calls' IDs, each kept in billing_done with the time; False when it names none.</summary>
+    Public Function Pulsar_Billing_Done(sBox As String) As Boolean
+        Dim ids = If(sBox, "").Split("<"c).Skip(1).Where(Function(x) x.Trim <> "").ToList()
+        For Each id In ids
+            Store.T("billing_done").Put(id.Trim, CLng(Val(id)), 0, Now.ToString(Stamps.Format))
+        Next
+        Log.Write("billing marked done: " & String.Join(", ", ids))
+        Return ids.Count > 0
+    End Function
 End Module
 
 ''' <summary>The alsaVan_p proxy's web methods that the program's jobs call (namespace and actions as its SoapDocumentMethod attributes name them).</summary>
@@ -151,6 +207,10 @@ Public Interface IAlsaVan
     Function disp__Error_Report_Count_Totals(ByRef Er As String, dateS As Date, dateE As Date, sCode As String, Per_List As String) As String
     <OperationContract(Action:="http://wser.telsania.com/pserv/Report__SEM_Calls_Load")>
     Function Report__SEM_Calls_Load(sCode As String, sDate As Date, eDate As Date, sLocs As String) As String
+    <OperationContract(Action:="http://wser.telsania.com/pserv/Report__Pulsar_Billing")>
+    Function Report__Pulsar_Billing(sCode As String, sDate As Date, eDate As Date, sLocs As String, sAccount As String, iWhich As Integer) As String
+    <OperationContract(Action:="http://wser.telsania.com/pserv/Report__Pulsar_Billing_Done")>
+    Function Report__Pulsar_Billing_Done(sCode As String, sBox As String) As Boolean
 End Interface
 
 ''' <summary>The alsaVan_p web methods under the proxy's other namespace (the same address).</summary>
@@ -158,6 +218,8 @@ End Interface
 Public Interface IAlsaVan_Services
     <OperationContract(Action:="http://services.example/pserv/per__Call_Mistakes_Add")>
     Function per__Call_Mistakes_Add(sBox As String, sCode As String, ss As String, dDate As Date, Notes As String) As String
+    <OperationContract(Action:="http://services.example/pserv/Report__Parts_Per_Tech_Load")>
+    Function Report__Parts_Per_Tech_Load(ByRef Er As String, Tech_ID As String, sCode As String, sDate As Date, eDate As Date) As String
 End Interface
 
 <ServiceBehavior(InstanceContextMode:=InstanceContextMode.Single, ConcurrencyMode:=ConcurrencyMode.Multiple)>
@@ -180,5 +242,15 @@ Public Class AlsaVan_Service
     End Function
     Public Function per__Call_Mistakes_Add(sBox As String, sCode As String, ss As String, dDate As Date, Notes As String) As String Implements IAlsaVan_Services.per__Call_Mistakes_Add
         Return AlsaVan_Asmx.Call_Mistakes_Add(sBox, ss, dDate, Notes)
+    End Function
+    Public Function Report__Parts_Per_Tech_Load(ByRef Er As String, Tech_ID As String, sCode As String, sDate As Date, eDate As Date) As String Implements IAlsaVan_Services.Report__Parts_Per_Tech_Load
+        Er = ""
+        Return AlsaVan_Asmx.Parts_Per_Tech_Load(Tech_ID, sDate, eDate)
+    End Function
+    Public Function Report__Pulsar_Billing(sCode As String, sDate As Date, eDate As Date, sLocs As String, sAccount As String, iWhich As Integer) As String Implements IAlsaVan.Report__Pulsar_Billing
+        Return AlsaVan_Asmx.Pulsar_Billing(sDate, eDate, sLocs, sAccount, iWhich)
+    End Function
+    Public Function Report__Pulsar_Billing_Done(sCode As String, sBox As String) As Boolean Implements IAlsaVan.Report__Pulsar_Billing_Done
+        Return AlsaVan_Asmx.Pulsar_Billing_Done(sBox)
     End Function
 End Class
