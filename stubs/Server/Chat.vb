@@ -52,9 +52,8 @@ Public Module Chat
         add("Active_Jobs", 20040, AddressOf Leave_Room)
         ' 105 (on 1025/1026): the app status of the person s1, a Per_Status__Detail record.
         add("Personnel", 105, Function(r) Admin_Store.One("per_status", r.S_(0)))
-        ' 20100 report fields, 20200 / 20210 report designs of the master account l1 (ucReport_Designer,
-        ' uc_Published_Reports): JSON lists of what the report_fields / report_designs tables hold.
-        add("Location_Settings", 20100, Function(r) Json_List(Store.T("report_fields").All()))
+        ' 20200 / 20210 report designs of the master account l1 (ucReport_Designer, uc_Published_Reports):
+        ' JSON lists of what the report_designs table holds (Report_Designs keeps them).
         add("Location_Settings", 20200, Function(r) Json_List(Store.T("report_designs").All().Where(Function(x) x.Group = r.L_(0))))
         add("Location_Settings", 20210, Function(r) Json_List(Store.T("report_designs").All().Where(Function(x) x.Group = r.L_(0))))
     End Sub

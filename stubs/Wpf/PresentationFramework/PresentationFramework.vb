@@ -1,7 +1,7 @@
 ' Stand-in for WPF's PresentationFramework at run time: WPF doesn't exist under Mono, so the Bing map control (its
 ' Map, MapLayer and Pushpin are WPF controls), TPop's MapUserControl and the map drawing helpers would stop at their
-' first WPF type. Only the types and members that run there, with the names and signatures of the real ones; they hold
-' values and draw nothing.
+' first WPF type, and the report designer at its message box. Only the types and members that run there, with the
+' names and signatures of the real ones; they hold values and draw nothing (the message box is WinForms').
 Imports System.Windows.Media
 
 Namespace System.Windows
@@ -35,6 +35,34 @@ Namespace System.Windows
         Center
         Right
         Stretch
+    End Enum
+
+    ''' <summary>WPF's message box (the report designer's), shown as the WinForms one; the button and result numbers are the same.</summary>
+    Public NotInheritable Class MessageBox
+        Public Shared Function Show(messageBoxText As String) As MessageBoxResult
+            Return Show(messageBoxText, "", MessageBoxButton.OK)
+        End Function
+        Public Shared Function Show(messageBoxText As String, caption As String) As MessageBoxResult
+            Return Show(messageBoxText, caption, MessageBoxButton.OK)
+        End Function
+        Public Shared Function Show(messageBoxText As String, caption As String, button As MessageBoxButton) As MessageBoxResult
+            Return CType(Forms.MessageBox.Show(messageBoxText, caption, CType(button, Forms.MessageBoxButtons)), MessageBoxResult)
+        End Function
+    End Class
+
+    Public Enum MessageBoxButton
+        OK = 0
+        OKCancel = 1
+        YesNoCancel = 3
+        YesNo = 4
+    End Enum
+
+    Public Enum MessageBoxResult
+        None = 0
+        OK = 1
+        Cancel = 2
+        Yes = 6
+        No = 7
     End Enum
 
 End Namespace

@@ -130,7 +130,7 @@ Public Class ucReport_Designer
 
 
                 'Send to server
-                WCF_Engine.SendData(20200, WCF_Engine.Sections.Location_Settings, 0, myID, Nothing, Nothing, Nothing)
+                WCF_Engine.SendData(20200, WCF_Engine.Sections.Location_Settings, 0, myID, Nothing, {Selected_MA.AutoNum}, Nothing)
 
             Case 20100
 
