@@ -30,6 +30,12 @@ Public Module Search
         ' 8090 (full matches) / 8092 (partial): l = Call_IDs: those calls, DeCompile__Payroll records.
         add("Reporting", 8090, AddressOf By_IDs)
         add("Reporting", 8092, AddressOf By_IDs)
+        ' 10000 (RServer, Reports.Service.Mgr: the cloud search's Historical Search): s = {criteria,
+        ' date mode, MA_ID, from, to, ...}, l = Loc_IDs, g1 = the search: "1*" while more follow, else
+        ' "0*", and up to 50 DeCompile__Payroll records of the calls meeting every criterion; 10100 (g1)
+        ' the next 50.
+        add("RServer", 10000, AddressOf Historical)
+        add("RServer", 10100, AddressOf Historical_Next)
     End Sub
 
     Private Class Found
@@ -111,6 +117,25 @@ Public Module Search
     Private Function By_IDs(r As Req) As String
         Dim ids As New HashSet(Of Long)(r.l)
         Return String.Concat(All_Calls().Where(Function(f) ids.Contains(f.C.Call_ID)).OrderBy(Function(f) f.C.Call_ID).Select(AddressOf Payroll))
+    End Function
+
+    Private ReadOnly Pending As New Concurrent.ConcurrentDictionary(Of Guid, List(Of Found))
+
+    Private Function Historical(r As Req) As String
+        Dim mode = CInt(Val(r.S_(1)))
+        Dim terms = r.S_(0).Split({"*zc4"}, StringSplitOptions.RemoveEmptyEntries) _
+                           .Select(Function(t) t.Split({":"c}, 2)).Where(Function(t) t.Length = 2).ToList()
+        Pending(r.G_(0)) = In_Range(r, mode, r.S_(3), r.S_(4), CLng(Val(r.S_(2)))).Where(Function(f) terms.All(Function(t) Meets(f.C, t(0), t(1), mode))).ToList()
+        Return Historical_Next(r)
+    End Function
+
+    Private Function Historical_Next(r As Req) As String
+        Dim hits As List(Of Found) = Nothing
+        If Not Pending.TryGetValue(r.G_(0), hits) Then Return "0*"
+        Dim page = hits.Take(Batch).ToList()
+        hits.RemoveRange(0, page.Count)
+        If hits.Count = 0 Then Pending.TryRemove(r.G_(0), hits)
+        Return If(hits.Count > 0, "1", "0") & "*" & String.Concat(page.Select(AddressOf Payroll))
     End Function
 
     Private Function Has(field As String, v As String) As Boolean

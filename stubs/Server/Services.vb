@@ -15,7 +15,9 @@ Public Module Service_Core
     Public Function Run(section As String, token As Guid, x As Object, ByRef login_Failed As Boolean) As String
         Dim r = Req.From(section, token, x)
         If section = "RServer" Then
-            If r.eCode <> Config.Value("RServer_Code") Then login_Failed = True : Return ""
+            ' The engine's RServer requests carry RServer_Code; Reports.Service.Mgr's the sign-in's Reporting code and token.
+            r.Session = Sessions.Check("Reporting", r.eCode, token)
+            If r.eCode <> Config.Value("RServer_Code") AndAlso r.Session Is Nothing Then login_Failed = True : Return ""
         Else
             r.Session = Sessions.Check(section, r.eCode, token)
             If r.Session Is Nothing Then
@@ -235,7 +237,7 @@ Public Class Primary_Service
     End Function
 End Class
 
-''' <summary>The report server (section RServer, Reports.Service.Mgr): its code is the RServer_Code setting.</summary>
+''' <summary>The report server (section RServer, Reports.Service.Mgr): its code is the RServer_Code setting or the sign-in's Reporting code.</summary>
 <ServiceBehavior(InstanceContextMode:=InstanceContextMode.Single, ConcurrencyMode:=ConcurrencyMode.Multiple)>
 Public Class Reporting_Service
     Implements reporting.IService1
