@@ -1,8 +1,9 @@
 ' Stand-in server (TPopServer): the call searches. The keyword search (160, frm_Call_Search_v6) and
 ' the cloud search's pulls (frm_CallSearch_Cloud: 8050/8060 by date, 8070/8080 the Call_IDs that
 ' meet its criteria, 8090/8092 those calls; its Historical Search, RServer 10000/10100) look
-' through the calls Call_Store keeps, active and closed, each read in the full layout Call_Store.Full_Call gives (155), and answer in the layouts
-' the screens decompile: DeCompile__Full (160) and DeCompile__Payroll (the cloud search).
+' through the calls Call_Store keeps, active and closed, each read in the full layout
+' Call_Store.Full_Call gives (155), and answer in the layouts the screens decompile:
+' DeCompile__Full (160) and DeCompile__Payroll (the cloud search).
 Imports WelroTra
 Imports WelroTra.PRIRELOR
 Imports WelroTra.PRIRELOR.Calls
