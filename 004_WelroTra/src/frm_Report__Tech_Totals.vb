@@ -268,6 +268,8 @@ Public Class frm_Report__Tech_Totals
     End Sub
 
     Private Sub frm_Accounting_Payment_7__New_Input(xCall As IDSS.Calls.Call__Detail, cp As IDSS.Calls.Call_Close__Packet)
+        ' A job put in for the shown tech is pulled again with the sheet.
+        If xCall.Tech_Direct = Tech Then buttPullReport_Click(buttPullReport, EventArgs.Empty)
     End Sub
 
 #Region "Pull Report"

@@ -7,7 +7,8 @@
 ' The techs' deposits and expenses are kept in `deposits` (Deposit__Detail), the billing accounts
 ' in `billing_accounts` (Billing_Account__Detail, group = the billing centre), the billing profiles
 ' in `billing_profiles` (Profile__Detail, group = the billing centre) and the billing notes in
-' `billing_notes` (Billing_Notes__Detail).
+' `billing_notes` (Billing_Notes__Detail). A job put in by hand (8202) is kept as a closed call; a
+' tech's drop sheet (Active_Jobs 7002) lists his closed jobs with their payments.
 Imports System.Globalization
 Imports WelroTra
 Imports WelroTra.PRIRELOR
@@ -30,6 +31,12 @@ Public Module Accountings
         For Each h In {5102, 5103, 5104, 5105, 5106, 5110}
             add("Accounting", h, AddressOf Save_Job)
         Next
+        ' 8202 (a job put in by hand, frm_Accounting_payment_7 / frm_Digital_Accounting__Edit_Item):
+        ' s1 = its call's Compile_5 then its close packet; kept as a closed call with a number of its own.
+        add("Accounting", 8202, AddressOf New_Job)
+        ' Active_Jobs 7002 (frm_Report__Tech_Totals, the tech's drop sheet): s = {Per_ID, from, to},
+        ' LID = the location: the tech's jobs completed in the range, Pull_Detail records.
+        add("Active_Jobs", 7002, AddressOf Drop_Sheet)
         ' Deposits and expenses: 7000 a tech's (s = {Per_ID, from, to}) and 7090 those of the techs
         ' in s1 ("12,15,"), by pay period; 7010 / 7017 a new one (s1, l1 = MA_ID; answers its
         ' number), 7020 a delete, 7030 its comments, 7040 its amount, 7060 its date (s2 = "1" the
@@ -151,6 +158,42 @@ Public Module Accountings
         SyncLog.Add(6000, 0, j.Call_UID, j.Loc_ID, dates)
         If old.Loc_ID <> j.Loc_ID Then SyncLog.Add(6000, 0, j.Call_UID, old.Loc_ID, dates)
         Return "True"
+    End Function
+
+    ''' <summary>8202: the call and its packet become a closed call (announced 6000 as a changed job is); "True".</summary>
+    Private Function New_Job(r As Req) As String
+        Dim s = r.S_(0)
+        Dim c As New Call__Detail
+        c.DeCompile_5(s)
+        Dim cp As New Call_Close__Packet
+        cp.DeCompile(s)
+        c.Close_Information = cp.Compile()
+        If c.Loc_ID = 0 Then c.Loc_ID = r.LID
+        SyncLock Lock
+            c.Call_ID = Call_Store.Next_Call_ID()
+            Store.T("closed_calls").Put(c.Call_UID.ToString, c.Call_ID, c.Loc_ID, c.Compile_5())
+        End SyncLock
+        Dim pp = Date_TS.get_SDT(cp.Custome_PayPeroid) & "*"
+        SyncLog.Add(6000, 0, c.Call_UID, c.Loc_ID, pp & pp)
+        Return "True"
+    End Function
+
+    ''' <summary>
+    ''' 7002: the jobs of tech s1 completed from s2 to s3 at location LID, each as frm_Report__Tech_Totals.Pull_Detail
+    ''' reads it ("JA3*3A" after each field, "$%A22f" ends it): UID, task, completed, customer, invoice, cash, check,
+    ''' card, account amount, account name, call number.
+    ''' </summary>
+    Private Function Drop_Sheet(r As Req) As String
+        Dim a = Date_TS.set_SDT(r.S_(1)), b = Date_TS.set_SDT(r.S_(2))
+        Dim n = Function(v As Decimal) v.ToString(CultureInfo.InvariantCulture)
+        Dim sb As New Text.StringBuilder
+        For Each j In Store.T("closed_calls").All().Select(AddressOf Job_Of) _
+                          .Where(Function(x) String.Equals(x.TechID, r.S_(0), StringComparison.OrdinalIgnoreCase) AndAlso (r.LID = 0 OrElse x.Loc_ID = r.LID) AndAlso
+                                             x.GMT_Completed.ToLocalTime >= a AndAlso x.GMT_Completed.ToLocalTime <= b).OrderBy(Function(x) x.GMT_Completed)
+            sb.Append(String.Join("JA3*3A", {j.Call_UID.ToString, j.Task, Date_TS.get_SDT(j.GMT_Completed.ToLocalTime), j.CustomerName, j.InvoiceNum.ToString,
+                                              n(j.Payment_Cash), n(j.Payment_Check), n(j.Payment_CC), n(j.Payment_Account), j.Account, j.Index.ToString})).Append("JA3*3A$%A22f")
+        Next
+        Return sb.ToString
     End Function
 
     ''' <summary>

@@ -74,7 +74,7 @@ Partial Public Class WCF_Engine
         Get_sg_List = 7340                  ' Location_Settings
         Get_sS_List = 7350                  ' Location_Settings
         Load = 12310                        ' Location_Settings, as Headers.Get_Location_Profile
-        Accounting_NewCall_v3 = 8203        ' Accounting
+        Accounting_NewCall_v3 = 8202        ' Accounting: frm_Accounting_payment_7 answers it as 8202
     End Enum
 
     ''' <summary>Inventory orders (Accounting).</summary>
