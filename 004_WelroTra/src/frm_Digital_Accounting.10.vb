@@ -1138,6 +1138,7 @@ Partial Public Class frm_Digital_Accounting
         Pay_Breakdown.Show_Jobs(Jobs)
         Pay_Breakdown__Active = True
         PayBreakdownToolStripMenuItem1.Text = "Pay Breakdown"
+        PayBreakdownToolStripMenuItem1.Enabled = True
     End Sub
     Private Sub PayBreakdownToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles PayBreakdownToolStripMenuItem1.Click
         If Not Pay_Breakdown__Active OrElse IsNothing(Pay_Breakdown) OrElse Pay_Breakdown.IsDisposed Then Exit Sub
