@@ -155,6 +155,7 @@ Public Module Handlers
         Lanmenix_Outbound.Register(AddressOf Add)
         Calls_More.Register(AddressOf Add)
         Reports_4.Register(AddressOf Add)
+        Nastf_Forms.Register(AddressOf Add)
     End Sub
 
     Private Function Off_Roster(x As Record) As Boolean
