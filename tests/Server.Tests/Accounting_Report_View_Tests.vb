@@ -1,0 +1,58 @@
+Imports WelroTra
+Imports WelroTra.PRIRELOR
+Imports Xunit
+
+' The payroll screens' report views against the stand-in server: the Tech Sheet (a tech's drop
+' sheet and its Input New Call), the Pay Breakdown of digital accounting and the Tech Detail
+' (TB) report's viewer, each fed by the request its screen sends and read by the screen's own code.
+Partial Public Class ServerTests
+
+    <Fact>
+    Public Sub A_Job_Put_In_From_The_Tech_Sheet_Is_On_The_Techs_Drop_Sheet()
+        Signed_In()
+        ' As frm_Accounting_payment_7.Send_NewCall_v3 sends it (the header its reply handler takes): the call's Compile_5, then its close packet.
+        Dim c As New Calls.Call__Detail With {.Call_UID = Guid.NewGuid, .Call_ID = Misc.Get_Special_ID, .Cus_Name = "Walk In", .Task = "CDU", .Tech_Direct = "SHEET37", .Loc_ID = 1, .Call_Type = "Input"}
+        c.StatusDate.CompleteJob = Now : c.StatusGMTDate.CompleteJob = Date.UtcNow
+        Dim cp As New Calls.Call_Close__Packet With {.Collected_Cash = 60, .Charged_Labor = 60, .Invoice_Number = 5003, .Close_Status = 4, .MA_ID = 1, .Custome_PayPeroid = Today}
+        Assert.Equal("True", WCF_Engine.Send_Data__Direct(WCF_Engine.Commands.Accounting_NewCall_v3, 1, WCF_Engine.Sections.Accounting, {c.Compile_5 & cp.Compile}))
+        ' frm_Report__Tech_Totals.Report_Start's pull of today, shown by its Show_Report.
+        Dim f = Activator.CreateInstance(GetType(Core).Assembly.GetType("WelroTra.frm_Report__Tech_Totals", True), New Object() {True})
+        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
+        Run(f, "Show_Report", WCF_Engine.Send_Data__Direct(7002, 1, WCF_Engine.Sections.Active_Jobs, {"SHEET37", Date_TS.SDT(Today), Date_TS.SDT(Today.AddDays(1).AddMilliseconds(-2))}, {1}))
+        Dim r = Row(Member(f, "lvBreakdown"), "Invoice")
+        Assert.Equal({"CDU", "Walk In", "5003", M(60)}, {r(1), r(3), r(4), r(5)})
+    End Sub
+
+    <Fact>
+    Public Sub The_Pay_Breakdown_Shows_A_Kept_Jobs_Labor_And_Pay_By_Group()
+        Signed_In()
+        Dim c = Closed_Job("PB37", "", "", New Calls.Call_Close__Packet With {.Collected_Cash = 85, .Charged_Labor = 85, .Invoice_Number = 5001})
+        Dim pull = Function()
+                       Dim j As New Accounting.ACall__Detail
+                       j.DeCompile_v2(Accounting(5021, {Today_From, Today_To, "PB37", "1"}, {1}), True)
+                       Return j
+                   End Function
+        ' The job editor's labor breakdown, saved as frm_Digital_Accounting saves a changed job (5102).
+        Dim w = pull()
+        w.LB_Service_Labor.Invoiced = 85 : w.LB_Service_Labor.Paid = 30
+        Assert.Equal("True", Accounting(5102, {w.Compile_v2}, g:={c.Call_UID}))
+        Dim f = Form("WelroTra.frm_PayBreakdown")
+        Run(f, "frm_PayBreakdown_Load", Nothing, EventArgs.Empty)
+        Run(f, "Show_Jobs", New List(Of Accounting.ACall__Detail) From {pull()})
+        Dim rows = Member(f, "gx").GetRows()
+        Assert.Equal(1, rows.Length)
+        Assert.Equal({"Service Labor", M(85), M(30), "35%"}, {"Field", "Labor", "Paid", "Percent"}.Select(Function(k) CStr(rows(0).Cells(k).Value)).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub The_Tech_Detail_Viewer_Shows_The_Techs_Closed_Calls()
+        Signed_In()
+        Three_Calls("2175550137", "TD37", "ADMIN")
+        ' As frm_Digital_Accounting's TB - All Calls sends it: the tech's locations, the range and no deposits, all calls.
+        Dim data = Reporting(7000, {"1<", Today_From & "*" & Today_To & "*False*", "False", "TB"}, {1})
+        Dim f = Activator.CreateInstance(GetType(frm_Reports_Chart), CByte(0), frm_Reports_Chart.tReports.Tech_Detail2, data)
+        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
+        ' Cash & check, cash, check, credit, account, collected, parts, labor, tax, surcharge, pay, completed.
+        Assert.Equal({M(85), M(85), M(0), M(120), M(0), M(205), M(0), M(195), M(10), "", M(70), "2"}, Row(Member(f, "lvOutput"), "TD37").Skip(1).Take(12).ToArray())
+    End Sub
+End Class
