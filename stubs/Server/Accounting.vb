@@ -8,7 +8,8 @@
 ' in `billing_accounts` (Billing_Account__Detail, group = the billing centre), the billing profiles
 ' in `billing_profiles` (Profile__Detail, group = the billing centre) and the billing notes in
 ' `billing_notes` (Billing_Notes__Detail). A job put in by hand (8202) is kept as a closed call; a
-' tech's drop sheet (Active_Jobs 7002) lists his closed jobs with their payments.
+' tech's drop sheet (Active_Jobs 7002) lists his closed jobs with their payments; its changes (7024)
+' are kept as the payroll screens' changes are.
 Imports System.Globalization
 Imports WelroTra
 Imports WelroTra.PRIRELOR
@@ -37,6 +38,8 @@ Public Module Accountings
         ' Active_Jobs 7002 (frm_Report__Tech_Totals, the tech's drop sheet): s = {Per_ID, from, to},
         ' LID = the location: the tech's jobs completed in the range, Pull_Detail records.
         add("Active_Jobs", 7002, AddressOf Drop_Sheet)
+        ' Active_Jobs 7024 (its right-click changes): s = {field 1-8, the new value, what changed}, g1 = the job.
+        add("Active_Jobs", 7024, AddressOf Drop_Sheet_Change)
         ' Deposits and expenses: 7000 a tech's (s = {Per_ID, from, to}) and 7090 those of the techs
         ' in s1 ("12,15,"), by pay period; 7010 / 7017 a new one (s1, l1 = MA_ID; answers its
         ' number), 7020 a delete, 7030 its comments, 7040 its amount, 7060 its date (s2 = "1" the
@@ -194,6 +197,29 @@ Public Module Accountings
                                               n(j.Payment_Cash), n(j.Payment_Check), n(j.Payment_CC), n(j.Payment_Account), j.Account, j.Index.ToString})).Append("JA3*3A$%A22f")
         Next
         Return sb.ToString
+    End Function
+
+    ''' <summary>
+    ''' 7024: the job's customer (1), invoice (2), cash (3), check (4), card (5), account amount (6),
+    ''' task (7) or account (8) changed, and the job kept as a changed job is (5102); "True".
+    ''' </summary>
+    Private Function Drop_Sheet_Change(r As Req) As String
+        Dim rec = Store.T("closed_calls").Get(r.G_(0).ToString)
+        If rec Is Nothing Then Return "False"
+        Dim j = Job_Of(rec)
+        Dim v = r.S_(1), d = Currency.Cleand(v)
+        Select Case r.S_(0)
+            Case "1" : j.CustomerName = v
+            Case "2" : j.InvoiceNum = CLng(d)
+            Case "3" : j.Payment_Cash = d
+            Case "4" : j.Payment_Check = d
+            Case "5" : j.Payment_CC = d
+            Case "6" : j.Payment_Account = d
+            Case "7" : j.Task = v
+            Case "8" : j.Account = v
+            Case Else : Return "False"
+        End Select
+        Return Save_Job(New Req With {.Section = r.Section, .Header = 5102, .s = {j.Compile_v2()}, .g = {j.Call_UID}, .Session = r.Session})
     End Function
 
     ''' <summary>

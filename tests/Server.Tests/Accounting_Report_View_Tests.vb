@@ -18,9 +18,15 @@ Partial Public Class ServerTests
         ' frm_Report__Tech_Totals.Report_Start's pull of today, shown by its Show_Report.
         Dim f = Activator.CreateInstance(GetType(Core).Assembly.GetType("WelroTra.frm_Report__Tech_Totals", True), New Object() {True})
         Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
-        Run(f, "Show_Report", WCF_Engine.Send_Data__Direct(7002, 1, WCF_Engine.Sections.Active_Jobs, {"SHEET37", Date_TS.SDT(Today), Date_TS.SDT(Today.AddDays(1).AddMilliseconds(-2))}, {1}))
-        Dim r = Row(Member(f, "lvBreakdown"), "Invoice")
-        Assert.Equal({"CDU", "Walk In", "5003", M(60)}, {r(1), r(3), r(4), r(5)})
+        Dim sheet = Function()
+                        Run(f, "Show_Report", WCF_Engine.Send_Data__Direct(7002, 1, WCF_Engine.Sections.Active_Jobs, {"SHEET37", Date_TS.SDT(Today), Date_TS.SDT(Today.AddDays(1).AddMilliseconds(-2))}, {1}))
+                        Dim r = Row(Member(f, "lvBreakdown"), "Invoice")
+                        Return {r(1), r(3), r(4), r(5)}
+                    End Function
+        Assert.Equal({"CDU", "Walk In", "5003", M(60)}, sheet())
+        ' Its right-click Change Cash (7024) is on the sheet pulled again.
+        Assert.Equal("True", WCF_Engine.Send_Data__Direct(7024, 1, WCF_Engine.Sections.Active_Jobs, {"3", "65", "Cash Amount: $60.00 to $65.00"}, {1, 0}, {c.Call_UID}))
+        Assert.Equal({"CDU", "Walk In", "5003", M(65)}, sheet())
     End Sub
 
     <Fact>
