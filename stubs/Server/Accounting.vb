@@ -61,6 +61,8 @@ Public Module Accountings
         add("Accounting", 11500, AddressOf Card_Payments)
         ' Reporting 7000 (Tech Detail): s = {"12<15<", "from*to*deposits*", confirmed only}, l1 = MA_ID.
         add("Reporting", 7000, AddressOf Tech_Detail)
+        ' RServer 7000: the same from frm_Accounting_v7's TB with Shift held ("OLD"), without l1.
+        add("RServer", 7000, AddressOf Tech_Detail)
         ' Mass billing: 9000 the billing accounts of centre l1, 9080 a new one (s1, l1 = the centre),
         ' 9040 a change (s1), 9050 a delete (s1 = its ID); Advanced 9500 the notes, 9510 a new note
         ' (s1; answers its number); Location_Settings 15000 the add-on (PADD) hosts.
