@@ -156,6 +156,7 @@ Public Module Handlers
         Calls_More.Register(AddressOf Add)
         Reports_4.Register(AddressOf Add)
         Report_Designs.Register(AddressOf Add)
+        Nastf_Forms.Register(AddressOf Add)
     End Sub
 
     Private Function Off_Roster(x As Record) As Boolean
