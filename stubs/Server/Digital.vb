@@ -6,7 +6,8 @@
 ' Target_UID the offer, Location_ID its location) and lasts the offer's response window, after which
 ' it is offered again. The digital monitor and the board's toasters ask for the offer's fields
 ' (Active_Jobs 6500), fetch it (6510: its call, announced 5002 to the others) and report what the
-' dispatcher answered the club (6530).
+' dispatcher answered the club (6530). PADD, the monitor working offers by itself, fetches an offer by
+' 6512 as a dispatcher does by 6510, and sends each step it takes (4200), kept in padd_steps.
 Imports Newtonsoft.Json
 Imports WelroTra
 Imports WelroTra.PRIRELOR
@@ -25,6 +26,11 @@ Public Module Digitals
         add("Active_Jobs", 6500, AddressOf Offer_Fields)
         ' 6510 (s1 = who fetches, g1 = the offer): its call (Call_old__Detail.Compile_3), or who fetched it first.
         add("Active_Jobs", 6510, AddressOf Fetch)
+        ' 6512 (PADD's fetch: s = {who, the offer's title}, l = {location, MA, PADD id}, g1 = the offer): as 6510.
+        add("Active_Jobs", 6512, AddressOf Fetch)
+        ' 4200 (PADD.Logs.Record: s = {title, section, detail, stage, local and UTC stamps}, l = {PADD id, MA, location},
+        ' g1 = the call): a PADD step, kept as sent. No screen waits for the answer (page 0).
+        add("Active_Jobs", 4200, AddressOf PADD_Step)
         ' 6530 (xPacket.Digital__Status: s = {the response or "-1", the ETA or reason}, g1 = the offer): what was answered.
         add("Active_Jobs", WCF_Engine.xPacket.Digital__Status, AddressOf Status)
         ' The club's rounds: every 5 seconds the offers whose round is over are offered again.
@@ -123,6 +129,16 @@ Public Module Digitals
             Put(x.Key, x.Group, o)
         End SyncLock
         Log.Write("digital offer " & r.G_(0).ToString & " answered: " & r.S_(0) & " " & r.S_(1))
+        Return "True"
+    End Function
+
+    Private Function PADD_Step(r As Req) As String
+        SyncLock Lock
+            Dim n = Store.T("padd_steps").Next_Num()
+            Store.T("padd_steps").Put(n.ToString, n, r.L_(0), JsonConvert.SerializeObject(New With {.Title = r.S_(0), .Section = r.S_(1), .Detail = r.S_(2), .Stage = r.S_(3),
+                                      .DT = r.S_(4), .UTC = r.S_(5), .MA_ID = r.L_(1), .Loc_ID = r.L_(2), .Call_UID = r.G_(0), .By = r.PID}))
+        End SyncLock
+        Log.Write("PADD " & r.L_(0) & " " & r.S_(1) & ": " & r.S_(2) & " (" & r.S_(0) & ")")
         Return "True"
     End Function
 
