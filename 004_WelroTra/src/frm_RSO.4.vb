@@ -729,10 +729,11 @@ Partial Public Class frm_RSO
         c.RCName = dig.Account
         Dim MA_ID As Int64 = L.MA_ID
 
-        Dim frm1 As New frm_CallScreen_New(frm_CallScreen_New.CallTypes.Digital, c, "", "", 157, "", dig.JobID, "Standard", "", dig.Account, False, "", False, MA_ID)
+        Dim frm1 As New frm_CallScreen_New(frm_CallScreen_New.CallTypes.Digital, c, "", "", 157, "", dig.JobID, "Standard", "", dig.Account, False, "", isPADD, MA_ID)
         frm1.DInterface = New Digital.NewCall_Interface(frm1)
         With frm1.DInterface
             .Account = dig.Account
+            .Digital__Title = dig.Customer_Name_and_Address
             .Selected_Digital_Account = acc
             .Digital__JID = dig.JobID
             .Digital__Time_Adj = dig.Time_Adj
