@@ -20,10 +20,9 @@ Partial Public Class ServerTests
         Assert.Equal("Bob Beacon", c.Cus_Name)
         Assert.Equal("PO880002", c.RCPO)
 
-        ' The step PADD logs as it opens the call screen (frm_RSO.Open_Fetched): kept for History → PADD
-        ' Logs and queued for the server; the engine's requester thread, not started here, would send it.
+        ' The step PADD logs as it opens the call screen (frm_RSO.Open_Fetched), queued for the server:
+        ' the engine's requester thread, not started here, would send it.
         PADD.Logs.Record("Bob Beacon, 300 Elm St, Springfield", "RSO", "Opened for PADD", padd_ID, 1, 1, 1, Bob_Offer)
-        Assert.Contains(PADD.Logs.Process_Log, Function(x) x.PADDID = padd_ID AndAlso x.Detail = "Opened for PADD")
         Dim queue = CType(GetType(WCF_Engine.Requester__Thread).GetField("Request_List", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(WCF_Engine.Req), Queue(Of WCF_Engine.Request_Details))
         Dim r = queue.Last(Function(x) x.header = 4200)
         Assert.Equal("True", WCF_Engine.Send_Data__Direct(r.header, r.Loc_ID, r.Section, r.s, r.l, r.g))
