@@ -749,6 +749,18 @@ Public Class frmReport_Edit
     End Sub
 
     Private Sub gxSources_MouseUp(sender As Object, e As MouseEventArgs) Handles gxSources.MouseUp
+        ' Each item's text is the source title that the two menu handlers look up.
+        Menu__Data_Table_Includes = New ContextMenu
+        Dim mi_Add As MenuItem = Menu__Data_Table_Includes.MenuItems.Add("Add")
+        Dim mi_Remove As MenuItem = Menu__Data_Table_Includes.MenuItems.Add("Remove")
+        For Each Src As Source__Detail In Fields.Source_List
+            If Selected_Design.Report.Selected_Sources__Titles.Contains(Src.Title) Then
+                mi_Remove.MenuItems.Add(Src.Title, AddressOf menu__Data_Table_Includes__Remove_Source)
+            Else
+                mi_Add.MenuItems.Add(Src.Title, AddressOf menu__Data_Table_Includes__New_Source)
+            End If
+        Next
+        Menu__Data_Table_Includes.Show(sender, e.Location)
     End Sub
     Private Sub gxSources_FormattingRow(sender As Object, e As Janus.Windows.GridEX.RowLoadEventArgs) Handles gxSources.FormattingRow
 
