@@ -52,7 +52,7 @@ Partial Public Class ServerTests
         ' the design the server gives back holds both tables.
         Dim rq = WCF_Engine.Req
         Dim queued = rq.GetType().GetField("Request_List", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(rq)
-        Dim save As WCF_Engine.Request_Details = queued.Dequeue()
+        Dim save = CType(queued.ToArray(), WCF_Engine.Request_Details()).Single(Function(x) x.Page_ID = CLng(Member(f, "myID")))
         Assert.Equal(20410, save.header)
         Assert.True(CBool(rq.GetType().GetMethod("Send_This", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rq, {save})))
         Assert.Equal("Saved", Member(f, "SaveToolStripMenuItem").Text)
