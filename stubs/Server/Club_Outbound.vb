@@ -71,7 +71,7 @@ Public Module Club_Outbound
     End Function
 
     ''' <summary>A JSON member of a Torsarix event body ("" when it has none).</summary>
-    Private Function Member(packet As String, name As String) As String
+    Friend Function Member(packet As String, name As String) As String
         Dim m = Text.RegularExpressions.Regex.Match(If(packet, ""), """" & name & """\s*:\s*""([^""]*)""")
         Return If(m.Success, m.Groups(1).Value, "")
     End Function
@@ -165,15 +165,24 @@ End Interface
 Public Class Outbound2_Service
     Implements IOutbound2
 
-    ''' <summary>SELVATIA.send_*: 12200 the dispatch response (accept or reject), 12100 the channel (ETA change, GOA, cancel, service requests), 12300 a dispatch status; data(0) the packet. "True" or "False".</summary>
+    ''' <summary>
+    ''' SELVATIA.send_*: 12200 the dispatch response (accept or reject), 12100 the channel (named by its MessageType:
+    ''' ExtendETA, GOANeeded, ProviderCancel; service requests), 12300 a dispatch status; data(0) the packet. "True" or
+    ''' "False". A GOA is answered as the club does, through the sync log (5007 on the offer, which is the call's UID:
+    ''' "Approved" for an accepted job, else why not), which the GOA window waits for.
+    ''' </summary>
     Public Function send_Packet_v2(sKey As String, targetID As Integer, data() As String) As String Implements IOutbound2.send_Packet_v2
         Dim packet = If(data IsNot Nothing AndAlso data.Length > 0, data(0), "")
         Dim action As String
         Select Case targetID
             Case 12200 : action = If(packet.ToUpperInvariant.Contains("REJECT") OrElse packet.ToUpperInvariant.Contains("DECLINE"), "reject", "accept")
-            Case 12100 : action = "channel"
+            Case 12100 : action = Club_Outbound.Member(packet, "MessageType")
+                If action = "" Then action = "channel"
             Case Else : action = "packet " & targetID
         End Select
-        Return Club_Outbound.Receive("SELVATIA", action, packet.Replace(vbCr, "").Replace(vbLf, " "), packet).ToString
+        Dim x As Record = Nothing
+        Dim ok = Club_Outbound.Receive("SELVATIA", action, packet.Replace(vbCr, "").Replace(vbLf, " "), x, packet)
+        If x IsNot Nothing AndAlso action = "GOANeeded" Then SyncLog.Add(5007, 0, Guid.Parse(x.Key), x.Group, If(ok, "Approved", "Declined: job not accepted"))
+        Return ok.ToString
     End Function
 End Class

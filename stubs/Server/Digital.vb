@@ -123,6 +123,8 @@ Public Module Digitals
             Dim x = Store.T("digital_offers").Get(r.G_(0).ToString)
             If x Is Nothing Then Return ""
             Dim o = Read(x)
+            ' The SELVATIA call screen's poll after its accept sends no s: it asks, and changes nothing.
+            If r.S_(0) = "" Then Return o("Response")
             o("Response") = r.S_(0)
             o("Response_Notes") = r.S_(1)
             o("Responded_At") = Now.ToUniversalTime.ToString(Stamps.Format)

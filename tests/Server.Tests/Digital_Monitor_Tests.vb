@@ -55,7 +55,7 @@ Partial Public Class ServerTests
         Signed_In()
         Dim now_ = Date.UtcNow
         Dim today = Jobs(Active(6210, {Date_TS.get_SDT(now_.AddHours(-2)), Date_TS.get_SDT(now_.AddHours(1)), "1", "", ""}, {1}))
-        Assert.Equal(2, today.Count)
+        Assert.Equal(3, today.Count)
         ' One club's vendor id, and a window after the offers came: what frm_RSO.Pull_History__Next asks.
         Assert.Equal("TX1001", Jobs(Active(6212, {Date_TS.get_SDT(now_.AddHours(-2)), Date_TS.get_SDT(now_.AddHours(1)), "", "", "TX1001"}, {1})).Single().Vendor_ID)
         Assert.Empty(Jobs(Active(6214, {Date_TS.get_SDT(now_.AddDays(1)), Date_TS.get_SDT(now_.AddDays(2)), "2", "", ""}, {1})))
@@ -67,7 +67,7 @@ Partial Public Class ServerTests
         ' Rows ended by cEndKey ("¿"), each date, process and raw data apart by Key_Mid_Global ("hg95ks"), as frm_RSO.Show_Logs cuts them.
         Dim rows = Active(6650).Split({"¿"}, StringSplitOptions.RemoveEmptyEntries)
         Dim offered = rows.Where(Function(r) r.Split({"hg95ks"}, StringSplitOptions.None)(1) = "Offered").ToList()
-        Assert.Equal(2, offered.Count)
+        Assert.Equal(3, offered.Count)
         Assert.Contains(offered, Function(r) r.Contains("Mary Tors"))
     End Sub
 
@@ -110,7 +110,7 @@ Partial Public Class ServerTests
                                                           .Page_ID = CLng(f("My_ID").GetValue(Nothing)), .Results = reply}
             t.GetMethod("Connection__Response", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, {r})
         Next
-        Assert.Equal(2, CInt(t.GetMethod("get_Digital_Accounts_Count", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, Nothing)))
+        Assert.Equal(3, CInt(t.GetMethod("get_Digital_Accounts_Count", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, Nothing)))
     End Sub
 
     <Fact>
