@@ -33,7 +33,8 @@ Public Module Digital_Monitor
         Return If(o.ContainsKey(name), o(name), "")
     End Function
 
-    ''' <summary>An offer as the monitor lists it; the response as Job_Detail counts it (-1 failed, 1 accepted, 2 declined, 3 phone call).</summary>
+    ''' <summary>An offer as the monitor lists it; the response as Job_Detail counts it (-1 failed, 1 accepted, 2 declined, 3 phone call),
+    ''' and the club's answer kept by Club_Outbound (4 approved, 5 rejected, 0 none).</summary>
     Private Function Job_Of(x As Record) As Digital.Job_Detail
         Dim o = Read(x)
         Dim resp = Field(o, "Response")
@@ -41,7 +42,8 @@ Public Module Digital_Monitor
             .Digital_UID = Guid.Parse(x.Key), .Club_Name = o("Account"), .Handled = If(o("Fetched_By") = "", 0, 1), .Handled_By_Name = o("Fetched_By"),
             .Source_Type = o("Source_Type"), .Vendor_ID = o("Vendor_ID"), .PO = o("PO"), .GMT_Stamp = Stamps.Parse(Field(o, "Offered")), .Vis_ID = o("JobID"),
             .Responded_Type = If(resp = "-1", -1, Array.IndexOf({"Accept", "Reject", "Call_Req"}, resp) + 1),
-            .Responded_On = Stamps.Parse(Field(o, "Responded_At")), .Responded_With = Field(o, "Response_Notes"), .Loc_ID = x.Group}
+            .Responded_On = Stamps.Parse(Field(o, "Responded_At")), .Responded_With = Field(o, "Response_Notes"), .Loc_ID = x.Group,
+            .Club_Response = If(Field(o, "Club_Answer") = "", 0, If(Field(o, "Club_Answer") = "accepted", 4, 5))}
     End Function
 
     Private Function Jobs(r As Req, match As Func(Of Digital.Job_Detail, Boolean)) As String

@@ -6,7 +6,7 @@ Imports Xunit
 ' A SELVATIA club's offer (the seeded Road America one) against the stand-in server, through TPop's own
 ' SELVATIA packets over the outbound channel: the offer's fields as the digital monitor reads them, its
 ' accept (12200) confirmed by the club (5010), and the GOA asked for the accepted job (12100 GOANeeded)
-' approved (5007), as the GOA window waits for it.
+' approved (5007), as the GOA window waits for it; the monitor's Entries show the club's answer.
 Partial Public Class ServerTests
 
     Private Shared ReadOnly Sam_Offer As Guid = Guid.Parse("8c0d5e22-1f3a-4b7c-8d90-1e2f3a4b5c03")
@@ -32,5 +32,7 @@ Partial Public Class ServerTests
         Dim heard = Updates(me_, before)
         Assert.Contains(heard, Function(u) u.Data_Header = 5010 AndAlso u.Data_Target = "7730003*PO990003**")
         Assert.Contains(heard, Function(u) u.Data_Header = 5007 AndAlso u.Target_UID = Sam_Offer AndAlso u.Data_Target = "Approved")
+        ' The monitor's Entries show the club's answer to the accept.
+        Assert.Equal("Approved", Jobs(Active(6200, {""}, {1})).Single(Function(x) x.Digital_UID = Sam_Offer).get_Club_Response)
     End Sub
 End Class
