@@ -7,9 +7,9 @@
 ' The techs' deposits and expenses are kept in `deposits` (Deposit__Detail), the billing accounts
 ' in `billing_accounts` (Billing_Account__Detail, group = the billing centre), the billing profiles
 ' in `billing_profiles` (Profile__Detail, group = the billing centre) and the billing notes in
-' `billing_notes` (Billing_Notes__Detail). A job put in by hand (8202) is kept as a closed call; a
-' tech's drop sheet (Active_Jobs 7002) lists his closed jobs with their payments; its changes (7024)
-' are kept as the payroll screens' changes are.
+' `billing_notes` (Billing_Notes__Detail). A job put in by hand (8202) is kept as a closed call
+' (fetched by 5010); a tech's drop sheet (Active_Jobs 7002) lists his closed jobs with their
+' payments; its changes (7024) are kept as the payroll screens' changes are.
 Imports System.Globalization
 Imports WelroTra
 Imports WelroTra.PRIRELOR
@@ -35,6 +35,9 @@ Public Module Accountings
         ' 8202 (a job put in by hand, frm_Accounting_payment_7 / frm_Digital_Accounting__Edit_Item):
         ' s1 = its call's Compile_5 then its close packet; kept as a closed call with a number of its own.
         add("Accounting", 8202, AddressOf New_Job)
+        ' 5010 (frm_Digital_Accounting's fetch of the job its Input New Call added): s1 = its pay period's
+        ' table, l1 = MA_ID, g1 = Call_UID; the job as an ACall__Detail.Compile_v2 record, "X" when there is none.
+        add("Accounting", 5010, AddressOf One_Job)
         ' Active_Jobs 7002 (frm_Report__Tech_Totals, the tech's drop sheet): s = {Per_ID, from, to},
         ' LID = the location: the tech's jobs completed in the range, Pull_Detail records.
         add("Active_Jobs", 7002, AddressOf Drop_Sheet)
@@ -181,6 +184,12 @@ Public Module Accountings
         Dim pp = Date_TS.get_SDT(cp.Custome_PayPeroid) & "*"
         SyncLog.Add(6000, 0, c.Call_UID, c.Loc_ID, pp & pp)
         Return "True"
+    End Function
+
+    ''' <summary>5010: the job g1 (a closed call) as the payroll screens read it; "X" when there is none.</summary>
+    Private Function One_Job(r As Req) As String
+        Dim rec = Store.T("closed_calls").Get(r.G_(0).ToString)
+        Return If(rec Is Nothing, "X", Job_Of(rec).Compile_v2())
     End Function
 
     ''' <summary>
