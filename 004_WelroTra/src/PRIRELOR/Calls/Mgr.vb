@@ -265,6 +265,7 @@ Namespace PRIRELOR.Calls
             On_Board(Sub()
                          If IsNothing(c.Call_List_Row) Then
                              Call_Board.Refresh_List__Insert(c)
+                             If Core.Navitagor__Live Then Core.Navitagor_Window.New_Call__Insert(c)
                          Else
                              Call_Board.Refresh_Calls__Values__Set(c)
                          End If
