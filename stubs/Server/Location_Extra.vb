@@ -54,6 +54,8 @@ Public Module Location_Extra
         add("Location_Settings", 60009, AddressOf Add_Skill)
         add("Location_Settings", 60010, AddressOf Delete_Skill)
         add("Location_Settings", 60011, AddressOf Change_Skill)
+        ' A new skill group (ucAssignments "Create New Group"): 60006, kept where the boot's 7340 comes from.
+        add("Location_Settings", 60006, AddressOf Add_Group)
         ' Advanced settings (frm_Admin_Settings): 4000 "guid*value!" each; 4010 one set (s1, g1).
         add("Advanced", 4000, AddressOf Advanced_Settings)
         add("Advanced", 4010, AddressOf Set_Advanced)
@@ -401,6 +403,18 @@ Public Module Location_Extra
             Dim s As New Personnel.SkillSets.Master_list__Detail With {.AutoNum = t.Next_Num(1), .Title = r.S_(0).Trim, .Category = r.S_(1).Trim}
             t.Put(s.AutoNum.ToString, s.AutoNum, 0, s.Compile())
             Return s.AutoNum.ToString
+        End SyncLock
+    End Function
+
+    ''' <summary>60006: s = {master account, title}, l = the skills picked. Answers the new number.</summary>
+    Private Function Add_Group(r As Req) As String
+        If r.S_(1).Trim = "" Then Return ""
+        Dim t = Store.T("skill_groups")
+        SyncLock Lock
+            Dim g As New Personnel.SkillSets.Groups__Detail With {.AutoNum = t.Next_Num(1), .Ma_Id = CLng(Val(r.S_(0))), .Title = r.S_(1).Trim,
+                .Skill_Sets = "*" & String.Join("*", r.l) & "*", .GMT_Stamp = Date.UtcNow}
+            t.Put(g.AutoNum.ToString, g.AutoNum, g.Ma_Id, g.Compile())
+            Return g.AutoNum.ToString
         End SyncLock
     End Function
 
