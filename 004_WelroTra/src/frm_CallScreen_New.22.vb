@@ -153,8 +153,8 @@ Partial Public Class frm_CallScreen_New
                 If Selected_Location.Setting_Read(IDSS.Location.Loc_Settings.NewPricing_Active) Then
                     If oChecked Then
                         ' Only the prompt matters here. The service stays checked whichever value
-                        ' comes back.
-                        Call lvServices_ItemCheck__Check(ID)
+                        ' comes back. A hunt check (ID 0) checks the first selected service, the scheduler's task.
+                        Call lvServices_ItemCheck__Check(If(oHunt_Checked, iSchedule_Service, ID))
                         Select Case sTitle
                             Case "Car Door Unlocking"
                                 If My_Note <> "" Then

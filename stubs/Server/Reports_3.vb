@@ -2,8 +2,8 @@
 ' hub (frm_Marketing, frm_Report__Commissions_Control, frm_Report__PaySummary_Control,
 ' frm_Report__Dispatch_Totals, frm_Report__Tax) and the Log Viewer (frm_Log_Viewer), worked out
 ' from the calls the server keeps (Call_Store's calls and closed_calls, a closed call's close
-' packet in its Close_Information) and from the error logs TPop sends (Reporting 10000, kept in
-' the logs table), in the text each screen's own code parses.
+' packet in its Close_Information) and from the error logs TPop sends (Reporting 10000 and a
+' screen's Active_Jobs 97030, kept in the logs table), in the text each screen's own code parses.
 Imports System.Globalization
 Imports System.Text
 Imports WelroTra.PRIRELOR
@@ -47,6 +47,8 @@ Public Module Reports_3
         add("Reporting", 2710, AddressOf Sub_Area_Volume)
         ' 10000 (Logger.Submit_Report, Send Error Log): s = {Log_Detail records, the sender's name}, l1 = Emp_ID.
         add("Reporting", 10000, AddressOf Keep_Logs)
+        ' 97030 (Logger.Record_transmit, a screen's caught error): s = {a Log_Detail record, the sender's name, its stack trace}, l1 = Emp_ID.
+        add("Active_Jobs", 97030, AddressOf Keep_Logs)
         ' 9000 (frm_Log_Viewer): s = {from, to, database, search term, last 50 only}.
         add("Reporting", 9000, AddressOf Pull_Logs)
     End Sub
@@ -545,13 +547,14 @@ Public Module Reports_3
 #End Region
 
 #Region "Logs"
-    ''' <summary>10000: each Log_Detail record sent is kept in the logs table, under its time and the sender.</summary>
+    ''' <summary>10000 / 97030: each Log_Detail record sent is kept in the logs table, under its time and the sender (97030's trace with it).</summary>
     Private Function Keep_Logs(r As Req) As String
         Dim rest = r.S_(0)
         Do While rest <> ""
             Dim x As New Loggingx.Log_Detail
             x.DeCompile_NOLIMIT(rest)
             x.File = If(x.File, "") & If(r.S_(1) = "", "", " (" & r.S_(1) & ")")
+            x.STrace &= r.S_(2)
             Store.T("logs").Put(Stamps.Next_Stamp(), r.L_(0), r.L_(0), x.Compile())
         Loop
         Return "True"
