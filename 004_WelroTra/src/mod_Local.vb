@@ -61,10 +61,10 @@ Module mod_Local
     End Property
 
     ''' <summary>
-    ''' Base address of the files the program downloads (templates, interop libraries): the
-    ''' stand-in server on this machine, like the TPop_* service addresses.
+    ''' Base address of the files the program downloads (templates, interop libraries) and of the
+    ''' parts services: the folder above the configured reports service (TPop_Reports_p_reports).
     ''' </summary>
-    Public Path_Web As String = "http://localhost:8731/"
+    Public Path_Web As String = New Uri(New Uri(My.Settings.TPop_Reports_p_reports), "../").ToString
 
     ''' <summary>
     ''' Default report range: the last seven days, today included.
