@@ -135,6 +135,7 @@ Public Module Admin
             l.State_Initial = r.S_(0)
             l.Loc_Name = r.S_(1)
             l.Status = "Active"
+            l.TimeZone = "America/Chicago"                                ' the seed's location's zone (an ID of Mono's zone list)
             l.Settings = New String("0"c, 123)                            ' every flag off, as the seed's locations
             For i = 1 To 10
                 l.Discount(i) = New Location.Locations.Discount__Detail   ' no discounts yet (Compile_v5 writes all ten)

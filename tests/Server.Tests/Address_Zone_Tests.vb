@@ -26,4 +26,19 @@ Partial Public Class ServerTests
         CType(tpop.GetType("WelroTra.My.MySettings").GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)("TPop_Reports_p_reports") = "http://localhost:8841/Reports_p/reports.asmx"
         AppDomain.CurrentDomain.SetData("Path_Web", tpop.GetType("WelroTra.mod_Local").GetField("Path_Web").GetValue(Nothing))
     End Sub
+
+    <Fact>
+    Public Sub The_Seed_And_A_New_Location_Have_A_Zone_Of_The_Zone_List()
+        Signed_In()
+        ' frm_Master_Account's new location (Advanced 1002: s = {state, name}, l = {master account}).
+        Dim r As New WCF_Engine.Request_Details With {.header = 1002, .Section = WCF_Engine.Sections.Advanced, .s = {"IL", "Decatur"}, .l = {1}}
+        GetType(WCF_Engine.Requester__Thread).GetMethod("Send_This__Advanced", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(WCF_Engine.Req, {r, False, True})
+        Dim made As New Location.Location__Detail
+        made.Decompile_v5(r.Results)
+        Dim seed As New Location.Location__Detail
+        seed.Decompile_v5(Settings(5020, l:={1}))
+        ' frm_LocationN lists GetSystemTimeZones' IDs and converts with FindSystemTimeZoneById.
+        Assert.Contains(seed.TimeZone, TimeZoneInfo.GetSystemTimeZones.Select(Function(z) z.Id))
+        Assert.Equal(seed.TimeZone, made.TimeZone)
+    End Sub
 End Class
