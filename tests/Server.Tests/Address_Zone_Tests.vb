@@ -1,0 +1,44 @@
+Imports System.Configuration
+Imports System.Reflection
+Imports WelroTra
+Imports WelroTra.PRIRELOR
+Imports Xunit
+
+' The parts services' address (mod_Local.Path_Web) taken from TPop's configured reports address,
+' and the time zone of the seed's location and of a new one, which the Locations screen converts with.
+Partial Public Class ServerTests
+
+    <Fact>
+    Public Sub Path_Web_Moves_With_The_Configured_Port()
+        ' In a domain of its own, where TPop's modules start afresh.
+        Dim d = AppDomain.CreateDomain("port", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        Try
+            d.DoCallBack(AddressOf Keep_Path_Web)
+            Assert.Equal("http://localhost:8841/", d.GetData("Path_Web"))
+        Finally
+            AppDomain.Unload(d)
+        End Try
+    End Sub
+
+    Private Shared Sub Keep_Path_Web()
+        Dim tpop = GetType(WCF_Engine).Assembly
+        ' TPop.exe.config's reports address with the stand-in on port 8841.
+        CType(tpop.GetType("WelroTra.My.MySettings").GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)("TPop_Reports_p_reports") = "http://localhost:8841/Reports_p/reports.asmx"
+        AppDomain.CurrentDomain.SetData("Path_Web", tpop.GetType("WelroTra.mod_Local").GetField("Path_Web").GetValue(Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub The_Seed_And_A_New_Location_Have_A_Zone_Of_The_Zone_List()
+        Signed_In()
+        ' frm_Master_Account's new location (Advanced 1002: s = {state, name}, l = {master account}).
+        Dim r As New WCF_Engine.Request_Details With {.header = 1002, .Section = WCF_Engine.Sections.Advanced, .s = {"IL", "Decatur"}, .l = {1}}
+        GetType(WCF_Engine.Requester__Thread).GetMethod("Send_This__Advanced", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(WCF_Engine.Req, {r, False, True})
+        Dim made As New Location.Location__Detail
+        made.Decompile_v5(r.Results)
+        Dim seed As New Location.Location__Detail
+        seed.Decompile_v5(Settings(5020, l:={1}))
+        ' frm_LocationN lists GetSystemTimeZones' IDs and converts with FindSystemTimeZoneById.
+        Assert.Contains(seed.TimeZone, TimeZoneInfo.GetSystemTimeZones.Select(Function(z) z.Id))
+        Assert.Equal(seed.TimeZone, made.TimeZone)
+    End Sub
+End Class
