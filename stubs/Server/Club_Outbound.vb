@@ -166,7 +166,7 @@ Public Class Outbound2_Service
     Implements IOutbound2
 
     ''' <summary>
-    ''' SELVATIA.send_*: 12200 the dispatch response (accept or reject), 12100 the channel (named by its MessageType:
+    ''' SELVATIA.send_*: 12200 the dispatch response (accept, reject or call request), 12100 the channel (named by its MessageType:
     ''' ExtendETA, GOANeeded, ProviderCancel; service requests), 12300 a dispatch status; data(0) the packet. "True" or
     ''' "False". A GOA is answered as the club does, through the sync log (5007 on the offer, which is the call's UID:
     ''' "Approved" for an accepted job, else why not), which the GOA window waits for.
@@ -175,7 +175,8 @@ Public Class Outbound2_Service
         Dim packet = If(data IsNot Nothing AndAlso data.Length > 0, data(0), "")
         Dim action As String
         Select Case targetID
-            Case 12200 : action = If(packet.ToUpperInvariant.Contains("REJECT") OrElse packet.ToUpperInvariant.Contains("DECLINE"), "reject", "accept")
+            Case 12200 : action = If(packet.Contains("PhoneCallRequested"), "call request",
+                                     If(packet.ToUpperInvariant.Contains("REJECT") OrElse packet.ToUpperInvariant.Contains("DECLINE"), "reject", "accept"))
             Case 12100 : action = Club_Outbound.Member(packet, "MessageType")
                 If action = "" Then action = "channel"
             Case Else : action = "packet " & targetID

@@ -1,5 +1,6 @@
 ' Stand-in server (TPopServer): the personnel screen's storage tab (people put in storage are
-' listed and restored) and its Set Center, the access profiles screen (frm_AccessProfiles: new, changed and deleted
+' listed and restored), its Set Center and its Skill Sets tab (a person's skills and groups given
+' and taken), the access profiles screen (frm_AccessProfiles: new, changed and deleted
 ' profiles, kept where the 7210 profile load reads them) and the master account's ScanPay tab
 ' (uc_ScanPay: its accounts, assignments and status kept on the master account, its keys in a
 ' table of their own). Records in the client's own formats, replies as the screens' reply
@@ -16,6 +17,12 @@ Public Module Personnel_Extra
         add("Personnel", 7370, AddressOf Unstore)
         ' 5113 (Set Center): the person l1 (Emp_ID) given the dispatch centre s1 ("" removes it).
         add("Personnel", 5113, AddressOf Set_Center)
+        ' A person's skills (ucAssignments): 60040 one given, 60050 one taken; 60070 / 60080 the same
+        ' for his skill groups (s1 = his Per_ID, l1 = the skill or group).
+        add("Personnel", 60040, Function(r) Assign(r, False, True))
+        add("Personnel", 60050, Function(r) Assign(r, False, False))
+        add("Personnel", 60070, Function(r) Assign(r, True, True))
+        add("Personnel", 60080, Function(r) Assign(r, True, False))
         ' Access profiles (frm_AccessProfiles): 7220 a new one (answers its number), 7230 its title
         ' and description changed, 7240 its levels changed, 7250 deleted (s1 = its number).
         add("Location_Settings", 7220, AddressOf New_Profile)
@@ -85,17 +92,40 @@ Public Module Personnel_Extra
         Store.T("person_centers").Put(rec.Num.ToString, rec.Num, rec.Group, r.S_(0))
         Return "True"
     End Function
+
+    ''' <summary>
+    ''' 60040-60080: the skill or group l1 added to or taken from the person's stored list ("*a*b*",
+    ''' as Personnel__Detail.SkillSets__Assigned_Skills__Add / __Remove keep it); announced as 1022
+    ''' (skills) or 1024 (groups), Target_ID +l1 given or -l1 taken, Data_Target = Per_ID.
+    ''' </summary>
+    Private Function Assign(r As Req, group As Boolean, give As Boolean) As String
+        Dim t = Store.T("personnel")
+        Dim n = r.L_(0)
+        Dim p As Personnel.Personnel__Detail
+        SyncLock Lock
+            Dim rec = t.Get(r.S_(0))
+            If rec Is Nothing Then Return "False"
+            p = Person_Of(rec)
+            Dim l = If(group, p.SkillSets__Assigned_Groups, p.SkillSets__Assigned_Skills) & ""
+            If give AndAlso Not l.Contains("*" & n & "*") Then l = If(l = "", "*", l) & n & "*"
+            If Not give Then l = l.Replace("*" & n & "*", "*")
+            If group Then p.SkillSets__Assigned_Groups = l Else p.SkillSets__Assigned_Skills = l
+            t.Put(rec.Key, rec.Num, rec.Group, p.Compile_v5())
+        End SyncLock
+        SyncLog.Add(If(group, 1024, 1022), If(give, n, -n), p.UID, p.Master_Location_New, p.ID)
+        Return "True"
+    End Function
 #End Region
 
 #Region "Access profiles"
-    ''' <summary>7220: s1 = Access_Profile__Detail.Compile; kept with the next number, which it answers.</summary>
+    ''' <summary>7220: s1 = Access_Profile__Detail.Compile; kept with the next number from 2 (the assign menus pass over 1), which it answers.</summary>
     Private Function New_Profile(r As Req) As String
         Dim a As New Access.Access_Profile__Detail
         a.DeCompile(r.S_(0))
         If (a.Title & "").Trim = "" Then Return "0"
         Dim t = Store.T("access_profiles")
         SyncLock Lock
-            a.AutoNum = CInt(t.Next_Num(1))
+            a.AutoNum = CInt(t.Next_Num(2))
             t.Put(a.AutoNum.ToString, a.AutoNum, a.MA_ID, a.Compile())
         End SyncLock
         Return a.AutoNum.ToString
