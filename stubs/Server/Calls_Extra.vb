@@ -5,7 +5,8 @@
 ' announced (1040, 1041) for the server-mode client that mails the techs; a message to a location
 ' (2310) is kept in location_messages, whose messages the Syncer fetches by number (3800) when a
 ' 2310 / 2320 entry points at one. A location's e-commerce settings (ecomm_settings,
-' Ecomm.EComm_Settings records by Loc_ID) are given to the quoter and the location screen.
+' Ecomm.EComm_Settings records by Loc_ID) are given to the quoter and the location screen, and the
+' e-commerce lookups (ecomm_lookups) to the location's e-commerce report.
 Imports WelroTra.PRIRELOR
 Imports WelroTra.PRIRELOR.Calls
 Imports WelroTra.PRIRELOR.Ecomm
@@ -42,6 +43,10 @@ Public Module Calls_Extra
         add("Location_Settings", 3300, Function(r) EComm_Of(r.L_(0)))
         add("Location_Settings", 3310, AddressOf Save_EComm)
         add("Location_Settings", 3320, AddressOf Remove_Parts)
+        ' 2900 (the location's e-commerce Report, Pull: s = {locations "1<", from, to}, l1 = master account) and 2910 (the
+        ' same with a fourth field, 3, that the screen gives no meaning): the lookups kept for the locations in the range.
+        add("Reporting", 2900, AddressOf Lookups)
+        add("Reporting", 2910, AddressOf Lookups)
     End Sub
 
     ''' <summary>One Event_Log__Detail record: GMT stamp, tech, action, person, message.</summary>
@@ -117,6 +122,23 @@ Public Module Calls_Extra
         Dim rec = Store.T("ecomm_settings").Get(loc_ID.ToString)
         If rec IsNot Nothing Then Return rec.Data
         Return New EComm_Settings With {.Loc_ID = loc_ID, .Exception_Profile__Title = "", .Exception_Profile__ID = "", .ASAP_Price_Bump = "", .ASAP_Service_Bumps = ""}.Compile()
+    End Function
+
+    ''' <summary>
+    ''' The e-commerce lookups kept in ecomm_lookups (LookupRequests.Lookup__Requests__Detail.Compile
+    ''' records by AutoNum, group = location) of the listed locations, stamped (GMT) within the range.
+    ''' The e-commerce portal files them, and it is not here: the table holds what was put in it.
+    ''' </summary>
+    Private Function Lookups(r As Req) As String
+        Dim locs = Reports.Loc_List(r.S_(0))
+        Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
+        Dim sb As New Text.StringBuilder
+        For Each x In Store.T("ecomm_lookups").All().Where(Function(y) locs.Contains(y.Group)).OrderBy(Function(y) y.Num)
+            Dim d As New LookupRequests.Lookup__Requests__Detail
+            d.DeCompile(String.Copy(x.Data))
+            If d.GMT_Stamp.ToLocalTime >= a AndAlso d.GMT_Stamp.ToLocalTime <= b Then sb.Append(x.Data)
+        Next
+        Return sb.ToString()
     End Function
 
     ''' <summary>3310: s1 = EComm_Settings.Compile; part values without an AutoNum get one. Answers the kept record.</summary>

@@ -140,6 +140,7 @@ Public Module Handlers
         Digitals.Register(AddressOf Add)
         Saves.Register(AddressOf Add)
         Complaints.Register(AddressOf Add)
+        Email_Store.Register(AddressOf Add)
         Calls_Extra.Register(AddressOf Add)
         Board_Extra.Register(AddressOf Add)
         Location_Extra.Register(AddressOf Add)

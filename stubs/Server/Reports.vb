@@ -174,20 +174,22 @@ Public Module Reports
     End Function
 
     ''' <summary>
-    ''' One Call_Type__Totals block of Call Stats: per kind the calls, and for CDU, gas, jump start,
+    ''' One Call_Type__Totals block of Call Stats: per kind the calls that are not quotes (the screen
+    ''' adds the quotes to the kinds' total itself), and for CDU, gas, jump start,
     ''' pick, tire and battery the cancelled/GOA and completed ones; the outcomes (cancelled,
     ''' completed, GOA, quoted, and those of locksmith calls), the calls that asked a tech's ETA,
     ''' tows and vehicle inspections; each value followed by "&lt;", in Unload_Data_Currentx's order.
     ''' </summary>
     Private Function Stats_Block(calls As List(Of Call__Detail)) As String
         Dim n = Function(f As Func(Of Call__Detail, Boolean)) calls.Where(f).Count
+        Dim t = Function(f As Func(Of Call__Detail, Boolean)) calls.Where(Function(c) c.Status <> Call_Status.Quote AndAlso f(c)).Count
         Dim kindIs = Function(k As String) Function(c As Call__Detail) Stats_Kind(c.Task) = k
         Dim cancelGOA = Function(c As Call__Detail) c.Cancelled OrElse c.Status = Call_Status.Canceled OrElse c.Status = Call_Status.GOA OrElse c.Status = Call_Status.GOA_NO_Pay
         Dim done = Function(c As Call__Detail) c.Status = Call_Status.Completed
         Dim v As New List(Of Integer)
         For Each k In {"CDU", "EDU", "Gas", "JS", "LS", "MedDuty", "Other", "Pick", "Tire"}
             Dim kk = k
-            v.Add(n(Function(c) Stats_Kind(c.Task) = kk))
+            v.Add(t(Function(c) Stats_Kind(c.Task) = kk))
             Select Case k
                 Case "CDU", "Gas", "JS", "Pick", "Tire"
                     v.Add(n(Function(c) Stats_Kind(c.Task) = kk AndAlso cancelGOA(c)))
@@ -195,7 +197,7 @@ Public Module Reports
                 Case "LS"
                     For Each sub_ In {"AUTO.LS", "BUS.LS", "RES.LS"}
                         Dim ss = sub_
-                        v.Add(n(Function(c) If(c.Task, "").ToUpperInvariant.Contains(ss)))
+                        v.Add(t(Function(c) If(c.Task, "").ToUpperInvariant.Contains(ss)))
                     Next
             End Select
         Next
@@ -203,8 +205,8 @@ Public Module Reports
         v.AddRange({n(Function(c) c.Cancelled OrElse c.Status = Call_Status.Canceled), n(done), n(Function(c) c.Status = Call_Status.GOA OrElse c.Status = Call_Status.GOA_NO_Pay),
                     n(Function(c) c.Status = Call_Status.Quote), n(Function(c) ls(c) AndAlso c.Status = Call_Status.Quote), n(Function(c) ls(c) AndAlso done(c)),
                     n(Function(c) ls(c) AndAlso (c.Cancelled OrElse c.Status = Call_Status.Canceled)), n(Function(c) ls(c) AndAlso (c.Status = Call_Status.GOA OrElse c.Status = Call_Status.GOA_NO_Pay)),
-                    n(Function(c) c.ETA_Req_Count > 0), n(Function(c) Stats_Kind(c.Task) = "Tow"), n(Function(c) If(c.Task, "").ToUpperInvariant.Contains("INSPECT")),
-                    n(Function(c) Stats_Kind(c.Task) = "Battery"), n(Function(c) Stats_Kind(c.Task) = "Battery" AndAlso cancelGOA(c)), n(Function(c) Stats_Kind(c.Task) = "Battery" AndAlso done(c))})
+                    n(Function(c) c.ETA_Req_Count > 0), t(Function(c) Stats_Kind(c.Task) = "Tow"), t(Function(c) If(c.Task, "").ToUpperInvariant.Contains("INSPECT")),
+                    t(Function(c) Stats_Kind(c.Task) = "Battery"), n(Function(c) Stats_Kind(c.Task) = "Battery" AndAlso cancelGOA(c)), n(Function(c) Stats_Kind(c.Task) = "Battery" AndAlso done(c))})
         Return String.Concat(v.Select(Function(x) x & "<"))
     End Function
 

@@ -307,9 +307,9 @@ Public Module Reports_3
         Return sb.ToString
     End Function
 
-    ''' <summary>The minutes between two status times of a call, when both are set and in order.</summary>
+    ''' <summary>The minutes between two status times of a call, when both are set and the second is later (a stamp not reached equals the one before, as Tech Compare's 1220 reads it).</summary>
     Private Function Span(f As Date, t As Date) As Double?
-        If f.Year <= 1980 OrElse t < f Then Return Nothing
+        If f.Year <= 1980 OrElse t <= f Then Return Nothing
         Return (t - f).TotalMinutes
     End Function
 
