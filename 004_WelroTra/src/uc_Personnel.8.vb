@@ -47,7 +47,7 @@ Partial Public Class uc_Personnel
                 Exit Sub
             End Try
 
-            Selected_Head_Image = name_img.Substring(name_img.LastIndexOf("\") + 1).Trim
+            Selected_Head_Image = IO.Path.GetFileName(name_img).Trim
             Selected_Head_Image__Last = Selected_Head_Image
 
             LoadImageFromUrl(pbHead, "https://images.example/img-open/" & Selected_Head_Image)
@@ -153,7 +153,7 @@ Partial Public Class uc_Personnel
                 Exit Sub
             End Try
 
-            Selected_Veh_Image = name_img.Substring(name_img.LastIndexOf("\") + 1).Trim
+            Selected_Veh_Image = IO.Path.GetFileName(name_img).Trim
             Selected_Veh_Image__Last = Selected_Veh_Image
 
             LoadImageFromUrl(pbVeh, "https://images.example/img-open/" & Selected_Veh_Image)

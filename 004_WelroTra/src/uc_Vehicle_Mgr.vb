@@ -402,10 +402,10 @@ Public Class uc_Vehicle_Mgr
                     Exit Sub
                 End Try
 
-                ' Only the file name after the last backslash is kept, so "C:\tmp\a1.png" gives
+                ' Only the file name is kept, so "C:\tmp\a1.png" gives
                 ' "a1.png", the name appended to the image URL. Setting __Last too stops a later
                 ' Refresh_Images from fetching it again.
-                Me.Selected_Vehicle_Image = s.Substring(s.LastIndexOf("\") + 1).Trim
+                Me.Selected_Vehicle_Image = IO.Path.GetFileName(s).Trim
                 Me.Selected_Vehicle_Image__Last = Me.Selected_Vehicle_Image
 
                 ' This download runs on the UI thread, unlike the one in Refresh_Images.
