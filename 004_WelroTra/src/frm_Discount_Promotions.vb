@@ -251,8 +251,9 @@ Public Class frm_Discount_Promotions
         End If
         Save_Code(oDP, num)
         Selected_ID = num
-        Load_Thread()
-        Refresh_List()
+        ' Reloaded on a thread of its own, as on opening: the save's sync waits on this screen's thread.
+        Dim t As New Threading.Thread(AddressOf Load__Discounts_Promotions)
+        t.Start()
     End Sub
 
     Private Sub buttUpdate_Click(sender As Object, e As EventArgs) Handles buttUpdate.Click
@@ -263,8 +264,8 @@ Public Class frm_Discount_Promotions
             Exit Sub
         End If
         Save_Code(oDP, Selected_ID)
-        Load_Thread()
-        Refresh_List()
+        Dim t As New Threading.Thread(AddressOf Load__Discounts_Promotions)
+        t.Start()
     End Sub
     ''' <summary>
     ''' Only one of amount and percent is set; an empty box leaves both at 0.
