@@ -439,6 +439,23 @@ Partial Public Class uc_Personnel
     End Function
 
     ''' <summary>
+    ''' Exports the shown person's payroll boxes, each beside its label: the nine time-code groups
+    ''' (TC1 to TC5 each), then the single boxes, in Payroll_Boxes' order.
+    ''' </summary>
+    Private Sub buttExportPayroll_Click(sender As Object, e As EventArgs) Handles buttExportPayroll.Click
+        Dim Heads() As Label = {Label19, Label36, Label30, Label42, Label60, Label67, Label73, Label138, Label145,
+                                Label43, Label46, Label45, Label47, Label44, Label51, Label53, Label52, Label48, Label49, Label86}
+        Dim Boxes() As TextBox = Payroll_Boxes()
+        Dim lv As New ListView
+        lv.Columns.Add("Pay")
+        lv.Columns.Add("Amount")
+        For i As Integer = 0 To Boxes.Length - 1
+            lv.Items.Add(If(i < 45, Heads(i \ 5).Text.Replace("&&", "&") & " TC" & (i Mod 5 + 1), Heads(i - 36).Text)).SubItems.Add(Boxes(i).Text)
+        Next
+        IDSS.Export_PHASEOUT.v2(lv, "Payroll", txtName.Text, "")
+    End Sub
+
+    ''' <summary>
     ''' The record as the screen shows it: a copy of Selected_Per (or a new record) with the screen's
     ''' values written over it.
     ''' </summary>
