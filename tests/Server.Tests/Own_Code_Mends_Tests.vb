@@ -1,0 +1,84 @@
+Imports System.Drawing
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports WelroTra
+Imports WelroTra.PRIRELOR
+Imports Xunit
+
+' The program's folders on this machine (a crop saved and read back by the image code), the
+' Personnel screen's Export Payroll, and the board's Discounts screen listing what it saves.
+Partial Public Class ServerTests
+
+    Private Shared Function Field(o As Object, name As String) As Object
+        Return o.GetType().GetField("_" & name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
+    End Function
+    Private Shared Sub Click(o As Object, name As String)
+        o.GetType().GetMethod(name & "_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(o, {o, EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub A_Cropped_Photo_Is_Stored_In_The_Data_Folder_At_Its_Size()
+        Paths.Setup()
+        ' The vehicle photo's crop: Resize_Img to the portrait frame, then Save_This into Paths.Data.
+        Dim m = Function(n As String) GetType(Image_Storage).GetMethod(n, BindingFlags.Static Or BindingFlags.NonPublic)
+        Dim f = CStr(m("Save_This").Invoke(Nothing, {m("Resize_Img").Invoke(Nothing, {New Bitmap(600, 400), True})}))
+        Assert.Contains(f, Directory.GetFiles(Paths.Data))
+        Using img = Image.FromFile(f)
+            Assert.Equal(New Size(153, 243), img.Size)
+        End Using
+        File.Delete(f)
+    End Sub
+
+    <Fact>
+    Public Sub Export_Payroll_Writes_The_Shown_Persons_Boxes_With_Their_Labels()
+        Paths.Setup()
+        ' With Settings' CSV export ticked, the file is a CSV in Paths.Export.
+        Dim ms = GetType(Paths).Assembly.GetType("WelroTra.mod_Local").GetField("My_Settings").GetValue(Nothing)
+        ms.GetType().GetField("Excel_SVC_Export").SetValue(ms, True)
+        Using u As New uc_Personnel
+            CType(Field(u, "txtName"), TextBox).Text = "Carla Diaz"
+            CType(Field(u, "txtCoreTC1"), TextBox).Text = "45%"
+            CType(Field(u, "txtPickTC2"), TextBox).Text = "30"
+            CType(Field(u, "txtGOA"), TextBox).Text = "20"
+            Dim before = Directory.GetFiles(Paths.Export, "Payroll_*.csv")
+            Try
+                Click(u, "buttExportPayroll")
+            Catch ex As TargetInvocationException When TypeOf ex.InnerException Is System.ComponentModel.Win32Exception
+                ' Opening the written CSV needs a program registered for .csv (README).
+            End Try
+            Dim csv = File.ReadAllLines(Directory.GetFiles(Paths.Export, "Payroll_*.csv").Except(before).Single)
+            Assert.Equal("Carla Diaz", csv(0))
+            Assert.Contains("Core TC1,45%,", csv)
+            Assert.Contains("Lock Pick & Trunk TC2,30,", csv)
+            Assert.Contains("GOA,20,", csv)
+        End Using
+        ms.GetType().GetField("Excel_SVC_Export").SetValue(ms, False)
+    End Sub
+
+    <Fact>
+    Public Sub Promotions_Saved_On_The_Discounts_Screen_Are_Listed_At_Once()
+        Signed_In()
+        Dim ctx = Threading.SynchronizationContext.Current
+        Using f As New frm_Discount_Promotions
+            f.Show()
+            Dim gx = CType(Field(f, "gxDP"), Janus.Windows.GridEX.GridEX)
+            Dim listed = Function(text As String)
+                             Dim until = Now.AddSeconds(20)
+                             Do Until Now > until OrElse gx.GetRows.Any(Function(r) r.Cells("Title").Text & " " & r.Cells("Adjusted Amount").Text = text)
+                                 Application.DoEvents()
+                             Loop
+                             Return Now <= until
+                         End Function
+            For Each p In {({"Winter", "10%"}), ({"Spring", "5"})}
+                CType(Field(f, "txtTitle"), TextBox).Text = p(0)
+                CType(Field(f, "txtAmount"), TextBox).Text = p(1)
+                Click(f, "buttInsert")
+                Assert.True(listed(p(0) & " " & p(1)), p(0) & " is not listed after its save")
+            Next
+            CType(Field(f, "txtAmount"), TextBox).Text = "7"
+            Click(f, "buttUpdate")
+            Assert.True(listed("Spring 7"), "Spring is not listed at 7 after its update")
+        End Using
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+    End Sub
+End Class
