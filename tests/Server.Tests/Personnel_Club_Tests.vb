@@ -72,7 +72,9 @@ Partial Public Class ServerTests
         o.GetType().GetField("itype").SetValue(o, Digital.NewCall_Interface.Response_Action.Call_Req)
         t.GetMethod("Process__ISC__Thread", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ni, {o})
 
-        ' The club answers no accept (5010, "Accepted by Club") and the monitor's Entries keep its answer.
+        ' The club files a call request (whether or not another test accepted the offer first), answers no
+        ' accept (5010, "Accepted by Club") and the monitor's Entries keep its answer.
+        Assert.Contains("SELVATIA call request of offer " & Sam_Offer.ToString, F.Log_Text())
         Assert.DoesNotContain(Updates(me_, before), Function(u) u.Data_Header = 5010)
         Assert.Equal(was, answer())
     End Sub
