@@ -54,14 +54,14 @@ Partial Public Class frm_CallList_v6
         Next
 
         ' Location filter: one row per location this user may see, grouped by state; columns 4
-        ' and 5 generate a test locksmith / roadside call.
+        ' and 5 generate a test roadside / locksmith call.
         gxLocs.RootTable = New GridEXTable
         gxLocs.RootTable.Columns.Add("Vis", ColumnType.CheckBox)
         gxLocs.RootTable.Columns.Add("Location")
         gxLocs.RootTable.Columns.Add("State")
         gxLocs.RootTable.Columns.Add("ID").Visible = False
-        gxLocs.RootTable.Columns.Add("LS Test").ButtonStyle = ColumnButtonStyle.ButtonCell
         gxLocs.RootTable.Columns.Add("Test").ButtonStyle = ColumnButtonStyle.ButtonCell
+        gxLocs.RootTable.Columns.Add("LS Test").ButtonStyle = ColumnButtonStyle.ButtonCell
         gxLocs.RootTable.Groups.Add(New GridEXGroup(gxLocs.RootTable.Columns("State")))
         cmbTech_Location.Items.Clear()
         For Each l In IDSS.Location.Locations.Loc_List()
@@ -72,8 +72,8 @@ Partial Public Class frm_CallList_v6
             r.Cells("Location").Value = l.Loc_Name__Full
             r.Cells("State").Value = l.State_Initial
             r.Cells("ID").Value = l.Loc_ID
-            r.Cells("LS Test").Value = "LS"
             r.Cells("Test").Value = "Call"
+            r.Cells("LS Test").Value = "LS"
             r.EndEdit()
             cmbTech_Location.Items.Add(l.Loc_Name__Full)
         Next

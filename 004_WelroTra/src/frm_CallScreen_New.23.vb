@@ -740,6 +740,11 @@ Passed:
         If s = "" Or IsNothing(Selected_Call) Then Exit Sub
         Selected_Call.InvoiceNum = sLong(s)
         lblInvoiceNumber.Text = Selected_Call.InvoiceNum
+        ' Compile_5 carries no invoice number: the close packet's is the one stored and shown.
+        Dim cp As New Calls.Call_Close__Packet
+        cp.DeCompile(Selected_Call.Close_Information)
+        cp.Invoice_Number = Selected_Call.InvoiceNum
+        Selected_Call.Close_Information = cp.Compile
         Change_Call__Send()
     End Sub
 

@@ -200,9 +200,9 @@ Partial Public Class frm_CallScreen_New
                             tpAutoLS.ImageIndex = 1
                         ElseIf Selected_Location.Setting_Read_int(WelroTra.PRIRELOR.Location.Loc_Settings.LS_Quote_Used) = 2 Then
                             tpAutoLS.ImageIndex = 1
-                            tcView.TabPages("tpLSPricingV2").ImageIndex = 1
+                            If Not IsNothing(tcView.TabPages("tpLSPricingV2")) Then tcView.TabPages("tpLSPricingV2").ImageIndex = 1
                         ElseIf Selected_Location.Setting_Read_int(WelroTra.PRIRELOR.Location.Loc_Settings.LS_Quote_Used) = 0 Then
-                            tcView.TabPages("tpLSPricingV2").ImageIndex = 1
+                            If Not IsNothing(tcView.TabPages("tpLSPricingV2")) Then tcView.TabPages("tpLSPricingV2").ImageIndex = 1
                         End If
                     Else
                         tpAutoLS.ImageIndex = -1

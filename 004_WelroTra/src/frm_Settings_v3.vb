@@ -402,7 +402,8 @@ Public Class frm_Settings_v3
         ' button text.
         PRIRELOR.WCF_Engine.Send_Data__Phaseout(3400, My_Settings.Compile, "", 0, 0, 0, 0, PRIRELOR.WCF_Engine.Sections.Personnel, 0)
 
-        PRIRELOR.Calls.Mgr.Call_Board.gCalls.BackgroundColor = Color.FromArgb(My_Settings.CallList_Color)
+        ' An unpicked colour is 0, fully transparent: the board then keeps its own colour.
+        If My_Settings.CallList_Color <> 0 Then PRIRELOR.Calls.Mgr.Call_Board.gCalls.BackgroundColor = Color.FromArgb(My_Settings.CallList_Color)
         ' Writes the My.Settings values set above to local storage. My_Settings travels to the
         ' server through Compile.
         My.Settings.Save()

@@ -91,10 +91,13 @@ Public Module Call_Store
         SyncLock Lock
             Dim old = Find(n.Call_UID, n.Call_ID)
             ' A closed call's change (a PO, member, tech or status set from its view) stays on the
-            ' closed record with its close packet and goes to no board.
+            ' closed record with its close packet and goes to no board. The view holds no packet
+            ' (155 sends none): of one sent (Change Invoice) only the invoice number is taken.
             Dim closed = If(old Is Nothing, Find(n.Call_UID, n.Call_ID, "closed_calls"), Nothing)
             If closed IsNot Nothing Then
-                If String.IsNullOrEmpty(n.Close_Information) Then n.Close_Information = Read(closed.Data).Close_Information
+                Dim cp = Packet_Of(Read(closed.Data))
+                If Not String.IsNullOrEmpty(n.Close_Information) Then cp.Invoice_Number = Packet_Of(n).Invoice_Number
+                n.Close_Information = cp.Compile()
                 Store.T("closed_calls").Put(closed.Key, closed.Num, n.Loc_ID, n.Compile_5())
                 Return "True"
             End If

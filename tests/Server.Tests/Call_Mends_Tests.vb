@@ -1,0 +1,36 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports WelroTra
+Imports WelroTra.PRIRELOR
+Imports Xunit
+
+' Issue 40: a closed call's invoice number changed from its view is the one stored and shown on reopening.
+Partial Public Class ServerTests
+
+    <Fact>
+    Public Sub A_Closed_Calls_New_Invoice_Number_Is_Stored_With_Its_Close_Packet()
+        Signed_In()
+        Dim c = Closed_Call("Invoice Caller")
+        ' The view's Invoice Number button, answered "501" in its InputBox.
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim box = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) TypeOf x IsNot frm_CallScreen_New)
+                               If box Is Nothing Then Return
+                               t.Stop()
+                               box.Controls.OfType(Of TextBox).Single().Text = "501"
+                               box.AcceptButton.PerformClick()
+                           End Sub
+        Using f As New frm_CallScreen_New(c, frm_CallScreen_New.CallTypes.Archived)
+            t.Start()
+            f.GetType().GetMethod("buttChangeInvoice_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {Nothing, EventArgs.Empty})
+        End Using
+        ' The change (210) queued for the engine's thread (which only the program's start runs), sent as that thread sends it.
+        Dim rq = WCF_Engine.Req
+        Dim queued = CType(rq.GetType().GetField("Request_List", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(rq), Queue(Of WCF_Engine.Request_Details))
+        Assert.True(CBool(rq.GetType().GetMethod("Send_This", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rq, {queued.Last(Function(x) x.header = 210)})))
+        Dim back = Opened(c.Call_UID)
+        Assert.Equal(501L, back.InvoiceNum)
+        ' The rest of the close packet stays as the close left it.
+        Assert.Equal("ADMIN", back.Disp_Closed)
+    End Sub
+End Class

@@ -1,0 +1,99 @@
+Imports System.Drawing
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports WelroTra
+Imports WelroTra.PRIRELOR
+Imports Xunit
+
+' Issue 40: the board's colour after a Settings save, the location panel's test-call buttons and
+' a locksmith call's refresh on the call screen.
+Public Class Call_Mends_Tests
+    Public Sub New()
+        Signed_In()
+    End Sub
+
+    Private Shared Function My_Settings() As Object
+        Return Asm.GetType("WelroTra.mod_Local", True).GetField("My_Settings").GetValue(Nothing)
+    End Function
+
+    ''' <summary>A1-repaint: a user who never picked a Call List colour (0) saves Settings; the board keeps its own, opaque colour.</summary>
+    <Fact>
+    Public Sub A_Settings_Save_With_No_Colour_Picked_Keeps_The_Boards_Colour()
+        Dim board = Calls.Mgr.Call_Board
+        Calls.Mgr.Call_Board = New frm_CallList_v6
+        My_Settings().CallList_Color = 0
+        Dim grid = Ctl(Of DataGridView)(Calls.Mgr.Call_Board, "gCalls")
+        Dim was = grid.BackgroundColor
+        Dim f As New frm_Settings_v3
+        Try
+            f.Show()
+            Ctl(Of Button)(f, "buttSave").PerformClick()
+            Assert.Equal(3400, Sent().Last().header)
+            Assert.Equal(was, grid.BackgroundColor)
+        Finally
+            f.Dispose()
+            Calls.Mgr.Call_Board.Dispose()
+            Calls.Mgr.Call_Board = board
+        End Try
+    End Sub
+
+    ''' <summary>A2-gen: the location panel's "LS" button makes a locksmith test call (job stage 1; a roadside one is stage 9).</summary>
+    <Fact>
+    Public Sub The_Location_Panels_LS_Button_Makes_A_Locksmith_Test_Call()
+        Dim n As Integer = 0
+        Dim loc = CType(Fill(New Location.Location__Detail, n), Location.Location__Detail)
+        ' The generator's own test location: its address is made up, not fetched (98000).
+        loc.Loc_ID = 201002101605558713 : loc.Settings = ""
+        ' A locksmith test call is a random task, CDU among them, which is priced by the location's CDU service.
+        Dim cdu As New mod_Location.TC_Service__Detail
+        For d = 0 To 6 : cdu.Days(d) = True : Next
+        loc.Services.Add(New Location.Service_Header__Detail With {.Short_Title = "CDU", .Detail_List = {cdu}.ToList()})
+        My_Settings().MeMe.Master_Location_New = loc.Loc_ID
+        Dim unload = Location_Loaded(loc)
+        ' The boot's Map_Manager.Setup: no zone maps yet.
+        If Mapping.Map_Manager.Map_List_v2 Is Nothing Then Mapping.Map_Manager.Map_List_v2 = New List(Of Mapping.Zone_Map__Detail)
+        Dim board As New frm_CallList_v6
+        Try
+            board.Handle.ToInt64()
+            board.GetType().GetMethod("Setup_Screen", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(board, Nothing)
+            Dim gx = Ctl(Of Janus.Windows.GridEX.GridEX)(board, "gxLocs")
+            Dim row = gx.GetRows().SelectMany(Function(r) r.GetChildRows()).Single()
+            Dim ls = gx.RootTable.Columns.Cast(Of Janus.Windows.GridEX.GridEXColumn).Single(Function(x) CStr(row.Cells(x.Key).Value) = "LS")
+            Assert.True(gx.MoveTo(row))
+            gx.Col = ls.Index
+            Sent()
+            Dim click = CType(gx.GetType().GetField("ColumnButtonClickEvent", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(gx), [Delegate])
+            click.DynamicInvoke(gx, New Janus.Windows.GridEX.ColumnActionEventArgs(ls))
+
+            Dim made As WCF_Engine.Request_Details = Nothing
+            For i = 1 To 100
+                made = Sent().FirstOrDefault(Function(x) x.header = 202)
+                If made IsNot Nothing Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Dim c As New Calls.Call__Detail
+            c.DeCompile_5(New cls_TripleDes(CStr(Settings()("TripleDES_Key"))).Decrypt_B64(made.s(0)))
+            Assert.Equal(1, CInt(c.Job_Stage))
+        Finally
+            board.Dispose()
+            unload()
+        End Try
+    End Sub
+
+    ''' <summary>B1-LS: a change on an Auto Lockout call at a location quoting on the V2 tab (LS_Quote_Used 0), which this screen lacks, refreshes to its price with no error report.</summary>
+    <Fact>
+    Public Sub An_Auto_Lockout_Call_Refreshes_To_Its_Price_Without_An_Error()
+        Dim n As Integer = 0
+        Dim loc = CType(Fill(New Location.Location__Detail, n), Location.Location__Detail)
+        loc.Loc_ID = 9040 : loc.ID_Num = 940 : loc.Auth_Adj = "" : loc.Settings = ""
+        Dim c As New Calls.Call__Detail With {.Call_UID = Guid.NewGuid, .Call_ID = 940001, .Loc_ID = 9040, .Task = "Auto.LS", .Price_Quoted = 85D}
+        Using f As New frm_CallScreen_New(c, frm_CallScreen_New.CallTypes.Existing_Call__Active_Form)
+            f.GetType().GetField("Selected_Location", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, loc)
+            CType(f.GetType().GetField("Services_Checked", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), Boolean())(frm_CallScreen_New.Services.LS_Auto) = True
+            Sent()
+            f.GetType().GetMethod("Refresh__Screen", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, Nothing)
+            Assert.DoesNotContain(Sent(), Function(x) x.header = 97030)
+            Assert.Equal(New Currency(85D).Display, Ctl(Of Label)(f, "lblPriceQ").Text)
+        End Using
+    End Sub
+End Class
