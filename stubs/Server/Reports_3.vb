@@ -309,8 +309,8 @@ Public Module Reports_3
         Return sb.ToString
     End Function
 
-    ''' <summary>The minutes between two status times of a call, when both are set and the second is later (a stamp not reached equals the one before, as Tech Compare's 1220 reads it).</summary>
-    Private Function Span(f As Date, t As Date) As Double?
+    ''' <summary>The minutes between two status times of a call, when both are set and the second is later (a stamp not reached equals the one before, as Tech Compare's 1220 reads it); Tech Compare's Standard pull (Reports) takes the same rule.</summary>
+    Friend Function Span(f As Date, t As Date) As Double?
         If f.Year <= 1980 OrElse t <= f Then Return Nothing
         Return (t - f).TotalMinutes
     End Function
@@ -452,7 +452,7 @@ Public Module Reports_3
                 Dim line_ = Function(k As String) n(Function(c) Line(c.Task) = k)
                 Dim gone = Function(c As Call__Detail) c.Cancelled OrElse c.Status = Call_Status.Canceled
                 Dim goa = Function(c As Call__Detail) c.Status = Call_Status.GOA OrElse c.Status = Call_Status.GOA_NO_Pay
-                Dim ata = cs.Select(Function(c) Span(c.StatusDate.Dispatched, c.StatusDate.Arrived)).Where(Function(m) m.HasValue AndAlso m.Value > 0).Select(Function(m) m.Value).ToList()
+                Dim ata = cs.Select(Function(c) Span(c.StatusDate.Dispatched, c.StatusDate.Arrived)).Where(Function(m) m.HasValue).Select(Function(m) m.Value).ToList()
                 Dim atc = cs.Where(Function(c) c.Status = Call_Status.Completed).Select(Function(c) Span(c.StatusDate.Dispatched, c.StatusDate.CompleteJob)).Where(Function(m) m.HasValue).Select(Function(m) m.Value).ToList()
                 For Each v In {pg.Key.ToString("M/d/yyyy", Inv), line_("Batt"), n(gone), line_("CDU"), n(Function(c) c.Status = Call_Status.Completed), line_("Gas"), n(goa), line_("JS"), line_("LS"),
                                n(Function(c) Not (gone(c) OrElse goa(c) OrElse c.Status = Call_Status.Completed OrElse c.Status = Call_Status.Quote OrElse c.Status = Call_Status.Void)),
