@@ -29,8 +29,14 @@ for t in tests/*/*.??proj; do
   dll=$(dirname "$t")/bin/Debug/$name.dll
   runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe 2>/dev/null)
   if [ ! -f "$dll" ] || [ -z "$runner" ]; then echo "$name: not built"; fail=1; continue; fi
-  out=$(mono "$runner" "$dll" -noshadow 2>&1); echo "$out" | tail -30
+  out=$(timeout -k 10 1200 mono "$runner" "$dll" -noshadow -verbose 2>&1); echo "$out" | grep -vE "\[(STARTING|FINISHED)\]" | tail -30
   tot=$(echo "$out" | grep -oE "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" | tail -1)
+  # Mono's Timer-Scheduler thread can spin through the test domain's unload, so that the runner never prints its
+  # summary (it is then stopped above): once every test has finished, the summary is counted from the test lines.
+  if [ -z "$tot" ] && echo "$out" | grep -qE "^ +Finished: +$name\$"; then
+    tot="Total: $(echo "$out" | grep -c "\[STARTING\]"), Errors: 0, Failed: $(echo "$out" | grep -c "\[FAIL\]"), Skipped: $(echo "$out" | grep -c "\[SKIP\]")"
+    echo "$name: $tot (no summary from the runner)"
+  fi
   if [ -z "$tot" ]; then failed=$((failed+1)); fail=1; continue; fi
   n=$(echo "$tot" | sed -E 's/Total: ([0-9]+), Errors: ([0-9]+), Failed: ([0-9]+), Skipped: ([0-9]+)/\1 \2 \3 \4/')
   set -- $n
