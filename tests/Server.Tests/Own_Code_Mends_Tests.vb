@@ -61,6 +61,9 @@ Partial Public Class ServerTests
         Dim ctx = Threading.SynchronizationContext.Current
         Using f As New frm_Discount_Promotions
             f.Show()
+            ' The form's WinForms context is taken off the test's thread, as the other screen tests do:
+            ' under Mono an engine call made with it can wait out its timeout on a slow machine.
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
             Dim gx = CType(Field(f, "gxDP"), Janus.Windows.GridEX.GridEX)
             Dim listed = Function(text As String)
                              Dim until = Now.AddSeconds(20)
