@@ -20,10 +20,13 @@ Partial Public Class ServerTests
                                box.Controls.OfType(Of TextBox).Single().Text = "501"
                                box.AcceptButton.PerformClick()
                            End Sub
+        Dim ctx = Threading.SynchronizationContext.Current
         Using f As New frm_CallScreen_New(c, frm_CallScreen_New.CallTypes.Archived)
             t.Start()
             f.GetType().GetMethod("buttChangeInvoice_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {Nothing, EventArgs.Empty})
         End Using
+        ' The screen's WinForms context off the test's thread: under Mono an engine call made with it can wait out its timeout.
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
         ' The change (210) queued for the engine's thread (which only the program's start runs), sent as that thread sends it.
         Dim rq = WCF_Engine.Req
         Dim queued = CType(rq.GetType().GetField("Request_List", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(rq), Queue(Of WCF_Engine.Request_Details))

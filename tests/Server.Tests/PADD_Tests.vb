@@ -26,6 +26,7 @@ Partial Public Class ServerTests
         Dim queue = CType(GetType(WCF_Engine.Requester__Thread).GetField("Request_List", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(WCF_Engine.Req), Queue(Of WCF_Engine.Request_Details))
         Dim r = queue.Last(Function(x) x.header = 4200)
         Assert.Equal("True", WCF_Engine.Send_Data__Direct(r.header, r.Loc_ID, r.Section, r.s, r.l, r.g))
-        Assert.Contains("PADD " & padd_ID & " RSO: Opened for PADD (Bob Beacon", F.Log_Text())
+        Dim logged = "PADD " & padd_ID & " RSO: Opened for PADD (Bob Beacon"
+        Assert.Contains(logged, F.Log_Text(logged))
     End Sub
 End Class

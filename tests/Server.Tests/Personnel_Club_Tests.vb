@@ -74,7 +74,8 @@ Partial Public Class ServerTests
 
         ' The club files a call request (whether or not another test accepted the offer first), answers no
         ' accept (5010, "Accepted by Club") and the monitor's Entries keep its answer.
-        Assert.Contains("SELVATIA call request of offer " & Sam_Offer.ToString, F.Log_Text())
+        Dim logged = "SELVATIA call request of offer " & Sam_Offer.ToString
+        Assert.Contains(logged, F.Log_Text(logged))
         Assert.DoesNotContain(Updates(me_, before), Function(u) u.Data_Header = 5010)
         Assert.Equal(was, answer())
     End Sub

@@ -133,10 +133,15 @@ Public Class Server_Fixture
         Throw New InvalidOperationException("no BasicHttpBinding_clientI2 endpoint in TPop's configuration")
     End Function
 
-    Public Function Log_Text() As String
-        SyncLock Output
-            Return Output.ToString()
-        End SyncLock
+    ''' <summary>The server's output so far; given a text, once that text is in it or ten seconds have passed (the output is read on a thread of its own).</summary>
+    Public Function Log_Text(Optional awaited As String = "") As String
+        Dim until = Now.AddSeconds(10)
+        Do
+            SyncLock Output
+                If Output.ToString().Contains(awaited) OrElse Now > until Then Return Output.ToString()
+            End SyncLock
+            Thread.Sleep(100)
+        Loop
     End Function
 
     ''' <summary>The engine's sign-in (Requester__Thread.Login, which the sign-in screen calls): the Login_Result it raises.</summary>
