@@ -29,10 +29,12 @@ for t in tests/*/*.??proj; do
   dll=$(dirname "$t")/bin/Debug/$name.dll
   runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe 2>/dev/null)
   if [ ! -f "$dll" ] || [ -z "$runner" ]; then echo "$name: not built"; fail=1; continue; fi
-  out=$(timeout -k 10 1200 mono "$runner" "$dll" -noshadow -verbose 2>&1)
   # Under a plain xvfb-run the display can refuse Mono's second connection while it resets (.ci/run passes -noreset):
   # such a run is made once more.
-  if echo "$out" | grep -q "Could not open display"; then out=$(timeout -k 10 1200 mono "$runner" "$dll" -noshadow -verbose 2>&1); fi
+  for try in 1 2; do
+    out=$(timeout -k 10 1200 mono "$runner" "$dll" -noshadow -verbose 2>&1)
+    echo "$out" | grep -q "Could not open display" || break
+  done
   echo "$out" | grep -vE "\[(STARTING|FINISHED)\]" | tail -30
   tot=$(echo "$out" | grep -oE "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+, Skipped: [0-9]+" | tail -1)
   # Mono's Timer-Scheduler thread can spin through the test domain's unload, so that the runner never prints its

@@ -21,9 +21,10 @@ Public Class Paths
         Try
             ' Each folder takes this machine's separator, so it is a real folder also for code that
             ' reads "\" as part of a name (Bitmap.Save and Image.FromFile under Mono).
-            App_Data_Local = (Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\PRIRELOR\Pulsar\").Replace("\"c, Path.DirectorySeparatorChar)
-            Paths.Install = My.Application.Info.DirectoryPath & Path.DirectorySeparatorChar
-            Install__Data = Paths.Install & "data" & Path.DirectorySeparatorChar
+            Dim Here = Function(f As String) f.Replace("\"c, Path.DirectorySeparatorChar)
+            App_Data_Local = Here(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\PRIRELOR\Pulsar\")
+            Paths.Install = Here(My.Application.Info.DirectoryPath & "\")
+            Install__Data = Here(Paths.Install & "data\")
             ' This sits outside the inner Try, so a failure here skips every later assignment and
             ' leaves those paths at their initial values.
             If Directory.Exists(Install__Data) = False Then Directory.CreateDirectory(Install__Data)
@@ -34,8 +35,8 @@ Public Class Paths
                 Images = Paths.Install.Replace(Debug_Path, Required_Files) & "images\"
                 Audio = Paths.Install.Replace(Debug_Path, Required_Files) & "Audio\"
             Else
-                Images = Paths.Install & "images" & Path.DirectorySeparatorChar
-                Audio = Paths.Install & "Audio" & Path.DirectorySeparatorChar
+                Images = Here(Paths.Install & "images\")
+                Audio = Here(Paths.Install & "Audio\")
             End If
             ' Must follow the Images assignment above.
             WelroTra.PRIRELOR.Mapping.Pulsar_Drawing.Image_Folder = Images
@@ -43,13 +44,13 @@ Public Class Paths
             Dim m As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments
             ' With no usable Documents folder the tree goes under "C:", giving "C:\Pulsar\".
             If m = "" Or (m & "").Length < 5 Then m = "C:"
-            Paths.Root = (m & "\Pulsar\").Replace("\"c, Path.DirectorySeparatorChar)
-            Paths.Mapping = (m & "\Pulsar\Maps\").Replace("\"c, Path.DirectorySeparatorChar)
-            Paths.Data = (m & "\Pulsar\Data\").Replace("\"c, Path.DirectorySeparatorChar)
-            Paths.Data_Parts = (m & "\Pulsar\Data\Parts\").Replace("\"c, Path.DirectorySeparatorChar)
-            Paths.Logs = (m & "\Pulsar\Logs\").Replace("\"c, Path.DirectorySeparatorChar)
-            Images_Temp = (m & "\Pulsar\Data\Temp_Images\").Replace("\"c, Path.DirectorySeparatorChar)
-            Paths.Export = (m & "\Pulsar\Export\").Replace("\"c, Path.DirectorySeparatorChar)
+            Paths.Root = Here(m & "\Pulsar\")
+            Paths.Mapping = Here(m & "\Pulsar\Maps\")
+            Paths.Data = Here(m & "\Pulsar\Data\")
+            Paths.Data_Parts = Here(m & "\Pulsar\Data\Parts\")
+            Paths.Logs = Here(m & "\Pulsar\Logs\")
+            Images_Temp = Here(m & "\Pulsar\Data\Temp_Images\")
+            Paths.Export = Here(m & "\Pulsar\Export\")
             ' User shares the Data folder.
             Paths.User = Paths.Data
 
