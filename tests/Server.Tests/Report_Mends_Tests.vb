@@ -10,12 +10,10 @@ Partial Public Class ServerTests
     Public Sub Call_Stats_Counts_A_Quote_Only_As_A_Quote()
         Signed_In()
         Dim f = Form("WelroTra.frm_Report__CallStats")
+        ' The data grid's columns, as the screen's Load sets them up.
+        Run(f, "Setup_Data_GX")
         Dim pull = Function() As Integer()
-                       Try
-                           Run(f, "Connection_Response_Action", New WCF_Engine.Request_Details With {.header = 2210, .Results = Reporting(2210, {"1<", Day_From, Day_To, "Daily"}, {1})})
-                       Catch ex As Reflection.TargetInvocationException When TypeOf ex.InnerException Is TypeLoadException
-                           ' The charts drawn after the list use WPF brushes, which have no stand-in here.
-                       End Try
+                       Run(f, "Connection_Response_Action", New WCF_Engine.Request_Details With {.header = 2210, .Results = Reporting(2210, {"1<", Day_From, Day_To, "Daily"}, {1})})
                        Dim lv = Member(f, "lvReply")
                        Return {CInt(Row(lv, "CDU", True)(1)), CInt(Row(lv, "Total", True)(1)), CInt(Row(lv, "Quotes", True)(1))}
                    End Function

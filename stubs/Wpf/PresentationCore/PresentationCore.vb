@@ -1,6 +1,6 @@
 ' Stand-in for WPF's PresentationCore at run time: WPF doesn't exist under Mono, so the program's WPF parts (the Bing
-' map in its ElementHost, the map drawing helpers) would stop at their first WPF type. Only the types and members that
-' run there, with the names and signatures of the real ones; they hold values and draw nothing.
+' map in its ElementHost, the map drawing helpers, Call Stats' chart lines) would stop at their first WPF type. Only the
+' types and members that run there, with the names and signatures of the real ones; they hold values and draw nothing.
 
 Namespace System.Windows
 
@@ -18,6 +18,12 @@ Namespace System.Windows
         Public Event MouseDown As Input.MouseButtonEventHandler
         Public Event MouseUp As Input.MouseButtonEventHandler
     End Class
+
+    Public Enum Visibility
+        Visible
+        Hidden
+        Collapsed
+    End Enum
 
     Public Enum TextAlignment
         Left
@@ -163,6 +169,14 @@ Namespace System.Windows.Media
 
         Public ReadOnly Property StartColor As Color
         Public ReadOnly Property EndColor As Color
+    End Class
+
+    Public NotInheritable Class Brushes
+        Public Shared ReadOnly Property Transparent As SolidColorBrush
+            Get
+                Return New SolidColorBrush(Color.FromArgb(0, 255, 255, 255))
+            End Get
+        End Property
     End Class
 
     Public MustInherit Class ImageSource

@@ -1,7 +1,8 @@
 ' Stand-in for WPF's PresentationFramework at run time: WPF doesn't exist under Mono, so the Bing map control (its
 ' Map, MapLayer and Pushpin are WPF controls), TPop's MapUserControl and the map drawing helpers would stop at their
-' first WPF type, and the report designer at its message box. Only the types and members that run there, with the
-' names and signatures of the real ones; they hold values and draw nothing (the message box is WinForms').
+' first WPF type, and the report designer and the group editor at their message boxes. Only the types and members that
+' run there, with the names and signatures of the real ones; they hold values and draw nothing (the message box is
+' WinForms').
 Imports System.Windows.Media
 
 Namespace System.Windows
@@ -14,6 +15,18 @@ Namespace System.Windows
         Public Property Width As Double = Double.NaN
         Public Property Height As Double = Double.NaN
         Public Property Margin As Thickness
+
+        ' The laid-out size: nothing lays an element out here, so it is the size it was given, else 0.
+        Public ReadOnly Property ActualWidth As Double
+            Get
+                Return If(Double.IsNaN(Width), 0, Width)
+            End Get
+        End Property
+        Public ReadOnly Property ActualHeight As Double
+            Get
+                Return If(Double.IsNaN(Height), 0, Height)
+            End Get
+        End Property
     End Class
 
     Public Structure Thickness
@@ -22,6 +35,13 @@ Namespace System.Windows
             Top = uniformLength
             Right = uniformLength
             Bottom = uniformLength
+        End Sub
+
+        Public Sub New(left As Double, top As Double, right As Double, bottom As Double)
+            Me.Left = left
+            Me.Top = top
+            Me.Right = right
+            Me.Bottom = bottom
         End Sub
 
         Public Property Left As Double
@@ -37,7 +57,7 @@ Namespace System.Windows
         Stretch
     End Enum
 
-    ''' <summary>WPF's message box (the report designer's), shown as the WinForms one; the button and result numbers are the same.</summary>
+    ''' <summary>WPF's message box (the report designer's and the group editor's), shown as the WinForms one; the button and result numbers are the same.</summary>
     Public NotInheritable Class MessageBox
         Public Shared Function Show(messageBoxText As String) As MessageBoxResult
             Return Show(messageBoxText, "", MessageBoxButton.OK)
@@ -48,6 +68,9 @@ Namespace System.Windows
         Public Shared Function Show(messageBoxText As String, caption As String, button As MessageBoxButton) As MessageBoxResult
             Return CType(Forms.MessageBox.Show(messageBoxText, caption, CType(button, Forms.MessageBoxButtons)), MessageBoxResult)
         End Function
+        Public Shared Function Show(messageBoxText As String, caption As String, button As MessageBoxButton, icon As MessageBoxImage) As MessageBoxResult
+            Return CType(Forms.MessageBox.Show(messageBoxText, caption, CType(button, Forms.MessageBoxButtons), CType(icon, Forms.MessageBoxIcon)), MessageBoxResult)
+        End Function
     End Class
 
     Public Enum MessageBoxButton
@@ -55,6 +78,19 @@ Namespace System.Windows
         OKCancel = 1
         YesNoCancel = 3
         YesNo = 4
+    End Enum
+
+    ' The same numbers as WinForms' MessageBoxIcon.
+    Public Enum MessageBoxImage
+        None = 0
+        Hand = 16
+        [Stop] = 16
+        [Error] = 16
+        Question = 32
+        Exclamation = 48
+        Warning = 48
+        Asterisk = 64
+        Information = 64
     End Enum
 
     Public Enum MessageBoxResult
