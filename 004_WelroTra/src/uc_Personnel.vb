@@ -379,8 +379,8 @@ Partial Public Class uc_Personnel
                 Used(i).Checked = .OutBound_Used(i)
                 Types(i).Checked = .OutBound_Type(i) <> 0
             Next
-            cbAlert_Pulsar.Checked = .Alert_Emergency
-            cbAlert_Outage.Checked = .Alert_Updates
+            cbAlert_Pulsar.Checked = .Alert_Updates
+            cbAlert_Outage.Checked = .Alert_Emergency
             cbBlockTech.Checked = .Block_CDU
             cbBlockLP.Checked = .Block_LP
             cbBlockLS.Checked = .Block_LS
@@ -504,8 +504,8 @@ Partial Public Class uc_Personnel
                 .OutBound_Used(i) = Used(i).Checked
                 .OutBound_Type(i) = If(Types(i).Checked, 1, 0)
             Next
-            .Alert_Emergency = cbAlert_Pulsar.Checked
-            .Alert_Updates = cbAlert_Outage.Checked
+            .Alert_Updates = cbAlert_Pulsar.Checked
+            .Alert_Emergency = cbAlert_Outage.Checked
             .Block_CDU = cbBlockTech.Checked
             .Block_LP = cbBlockLP.Checked
             .Block_LS = cbBlockLS.Checked
