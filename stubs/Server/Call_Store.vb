@@ -22,6 +22,12 @@ Public Module Call_Store
     ''' </summary>
     Private ReadOnly Not_In_Compile_4 As New HashSet(Of Integer) From {79, 80, 81, 87, 90, 91, 92}
     Private Const Compile_4_Fields As Integer = 94
+    ''' <summary>
+    ''' The same for a copy read from 155 (Full_Call): Compile_5's positions up to Attached_Forms,
+    ''' bar Account__Extra, where 155 puts the invoice number.
+    ''' </summary>
+    Private ReadOnly Not_In_Full As New HashSet(Of Integer) From {78}
+    Private Const Full_Fields As Integer = 80
 
     Private ReadOnly Lock As New Object
 
@@ -91,18 +97,20 @@ Public Module Call_Store
         SyncLock Lock
             Dim old = Find(n.Call_UID, n.Call_ID)
             ' A closed call's change (a PO, member, tech or status set from its view) stays on the
-            ' closed record with its close packet and goes to no board. The view holds no packet
-            ' (155 sends none): of one sent (Change Invoice) only the invoice number is taken.
+            ' closed record with its close packet and goes to no board. The view holds only 155's
+            ' fields, the stored record keeps the rest, and no packet (155 sends none): of one sent
+            ' (Change Invoice) only the invoice number is taken.
             Dim closed = If(old Is Nothing, Find(n.Call_UID, n.Call_ID, "closed_calls"), Nothing)
             If closed IsNot Nothing Then
                 Dim cp = Packet_Of(Read(closed.Data))
                 If Not String.IsNullOrEmpty(n.Close_Information) Then cp.Invoice_Number = Packet_Of(n).Invoice_Number
+                n = Read(Merge(closed.Data, incoming, Full_Fields, Not_In_Full))
                 n.Close_Information = cp.Compile()
                 Store.T("closed_calls").Put(closed.Key, closed.Num, n.Loc_ID, n.Compile_5())
                 Return "True"
             End If
             If old IsNot Nothing AndAlso compile_4 Then
-                c = Read(Merge(old.Data, incoming))
+                c = Read(Merge(old.Data, incoming, Compile_4_Fields, Not_In_Compile_4))
             Else
                 c = n
             End If
@@ -118,12 +126,12 @@ Public Module Call_Store
         Return "True"
     End Function
 
-    ''' <summary>The stored record's fields where the Compile_4 record has none (see Not_In_Compile_4).</summary>
-    Private Function Merge(stored As String, compile_4 As String) As String
+    ''' <summary>The stored record's fields where the changed record has none (see Not_In_Compile_4, Not_In_Full).</summary>
+    Private Function Merge(stored As String, changed As String, count As Integer, not_In As HashSet(Of Integer)) As String
         Dim a = Fields(stored)
-        Dim b = Fields(compile_4)
-        For i = 0 To Math.Min(b.Count, Compile_4_Fields) - 1
-            If Not_In_Compile_4.Contains(i) Then Continue For
+        Dim b = Fields(changed)
+        For i = 0 To Math.Min(b.Count, count) - 1
+            If not_In.Contains(i) Then Continue For
             If i < a.Count Then a(i) = b(i) Else a.Add(b(i))
         Next
         Return String.Join(key_mid, a) & key_mid & key_znd
@@ -161,15 +169,16 @@ Public Module Call_Store
                 c.Cancelled = True
             Else
                 c.Status = CType(status, Call_Status)
+                Dim now_ = Local_Now(c)
                 ' A stamp not reached yet equals the last one reached (a new call's are all its dispatch
                 ' time), which the searches read as no time: a status also sets the stamps after it.
                 Select Case c.Status
-                    Case Call_Status.Accepted : c.StatusGMTDate.JobAccepted = Date.UtcNow : c.StatusDate.JobAccepted = Now
-                        c.StatusGMTDate.Enroute = Date.UtcNow : c.StatusDate.Enroute = Now
-                        c.StatusGMTDate.Arrived = Date.UtcNow : c.StatusDate.Arrived = Now
-                    Case Call_Status.Enroute : c.StatusGMTDate.Enroute = Date.UtcNow : c.StatusDate.Enroute = Now
-                        c.StatusGMTDate.Arrived = Date.UtcNow : c.StatusDate.Arrived = Now
-                    Case Call_Status.On_Site : c.StatusGMTDate.Arrived = Date.UtcNow : c.StatusDate.Arrived = Now
+                    Case Call_Status.Accepted : c.StatusGMTDate.JobAccepted = Date.UtcNow : c.StatusDate.JobAccepted = now_
+                        c.StatusGMTDate.Enroute = Date.UtcNow : c.StatusDate.Enroute = now_
+                        c.StatusGMTDate.Arrived = Date.UtcNow : c.StatusDate.Arrived = now_
+                    Case Call_Status.Enroute : c.StatusGMTDate.Enroute = Date.UtcNow : c.StatusDate.Enroute = now_
+                        c.StatusGMTDate.Arrived = Date.UtcNow : c.StatusDate.Arrived = now_
+                    Case Call_Status.On_Site : c.StatusGMTDate.Arrived = Date.UtcNow : c.StatusDate.Arrived = now_
                 End Select
                 If status = 0 Then
                     c.Tech_Direct = ""
@@ -183,6 +192,14 @@ Public Module Call_Store
         If Not Status_Headers.TryGetValue(status, h) Then h = 1031
         SyncLog.Add(h, c.Call_ID, c.Call_UID, c.Loc_ID, tech)
         Return "True"
+    End Function
+
+    ''' <summary>
+    ''' Now in the call's own time (the call screen's is its location's, Location__Detail.Get_Local_Now):
+    ''' its offset on the UTC clock; the server's clock for a call with no UTC dispatch stamp (1980).
+    ''' </summary>
+    Private Function Local_Now(c As Call__Detail) As Date
+        Return If(c.StatusGMTDate.Dispatched.Year > 1980, Date.UtcNow + (c.StatusDate.Dispatched - c.StatusGMTDate.Dispatched), Now)
     End Function
 
     ''' <summary>1500 (a new ETA): l = {ETA, account, Call_ID, minutes added}, g1 = Call_UID; announced as 1090 with the ETA.</summary>
@@ -217,7 +234,7 @@ Public Module Call_Store
             If old Is Nothing Then Return If(Find(uid, r.L_(0), "closed_calls") Is Nothing, "0", "3")
             c = Read(old.Data)
             c.Status = CType(cp.Close_Status, Call_Status)
-            c.StatusGMTDate.CompleteJob = Date.UtcNow : c.StatusDate.CompleteJob = Now
+            c.StatusGMTDate.CompleteJob = Date.UtcNow : c.StatusDate.CompleteJob = Local_Now(c)
             c.Close_Information = packet
             Store.T("closed_calls").Put(old.Key, c.Call_ID, c.Loc_ID, c.Compile_5())
             Store.T("calls").Remove(old.Key)
