@@ -83,6 +83,18 @@ Public Module Seed
                        Dim t = CType(o, Vehicles.OT__Detail)
                        Store.T("opening_techniques").Put(t.ANum.ToString, t.ANum, t.Make, t.Compile())
                    End Sub)
+        ' A closed call: a blank record as the client's reader leaves it (its "no date" stamps), the
+        ' "Close." lines its close packet.
+        Seed_Table(folder, "closed_calls", Function(v) Call_Store.Read(""),
+                   Sub(o, v)
+                       Dim c = CType(o, Calls.Call__Detail)
+                       Dim p As New Calls.Call_Close__Packet
+                       For Each kv In v.Where(Function(x) x.Key.StartsWith("Close."))
+                           Set_Member(p, kv.Key.Substring(6), kv.Value)
+                       Next
+                       c.Close_Information = p.Compile()
+                       Store.T("closed_calls").Put(c.Call_UID.ToString, c.Call_ID, c.Loc_ID, c.Compile_5())
+                   End Sub)
     End Sub
 
     Private Sub Seed_Table(folder As String, table As String, make As Func(Of Dictionary(Of String, String), Object),
@@ -94,7 +106,7 @@ Public Module Seed
             Dim o = make(v)
             Fill_Arrays(o)
             For Each kv In v
-                If kv.Key = "Password" Then Continue For
+                If kv.Key = "Password" OrElse kv.Key.StartsWith("Close.") Then Continue For
                 Set_Member(o, kv.Key, kv.Value)
             Next
             keep(o, v)

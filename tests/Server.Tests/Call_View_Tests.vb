@@ -69,8 +69,9 @@ Partial Public Class ServerTests
     Public Sub The_Test_Call_Generator_Gets_A_Kept_Customer_Of_The_Location()
         Signed_In()
         New_Call("Generator Caller")
-        ' CallGenerator: s = {business wanted, before}, l = {MA_ID, Loc_ID}; the reply as it parses it.
-        Dim data = Active(98000, {"False", Date_TS.get_SDT(Now.AddDays(1))}, {1, 1})
+        ' CallGenerator: s = {business wanted, before}, l = {MA_ID, Loc_ID}; the reply as it parses it. Asked
+        ' before the seed's past call (2025): this call, sent with no dispatch stamp, is kept as of 1980.
+        Dim data = Active(98000, {"False", Date_TS.get_SDT(#1/1/2000#)}, {1, 1})
         Dim obj = Newtonsoft.Json.Linq.JObject.Parse(data)
         Assert.Equal("2 Elm St", CStr(obj.Item("Customer_Add")))
         Dim lat = CDec(obj.Item("GPS_Lat"))
