@@ -196,10 +196,10 @@ Public Module Call_Store
 
     ''' <summary>
     ''' Now in the call's own time (the call screen's is its location's, Location__Detail.Get_Local_Now):
-    ''' its offset on the UTC clock; the server's clock for a call with no UTC dispatch stamp (1980).
+    ''' its offset on the UTC clock.
     ''' </summary>
     Private Function Local_Now(c As Call__Detail) As Date
-        Return If(c.StatusGMTDate.Dispatched.Year > 1980, Date.UtcNow + (c.StatusDate.Dispatched - c.StatusGMTDate.Dispatched), Now)
+        Return Date.UtcNow + (c.StatusDate.Dispatched - c.StatusGMTDate.Dispatched)
     End Function
 
     ''' <summary>1500 (a new ETA): l = {ETA, account, Call_ID, minutes added}, g1 = Call_UID; announced as 1090 with the ETA.</summary>

@@ -21,7 +21,7 @@ Partial Public Class ServerTests
         ' A car door unlocking closed as a price quote (230), as the call screen's quote button sends it.
         Dim q As New Call_old__Detail With {.Call_UID = Guid.NewGuid, .Cus_Name = "Stats Quote", .Task = "Car Door Unlocking", .Address = "7 Ash St", .Loc_ID = 1,
                                             .Loc = "Springfield", .Extra_Notes = " (PRICE-QUOTE)", .Status = Pulsar_Call_Screen.Call_Status.Quote}
-        q.StatusDate.Dispatched = Now
+        q.StatusDate.Dispatched = Now : q.StatusGMTDate.Dispatched = Date.UtcNow
         Dim td As New cls_TripleDes(Server_Fixture.TPop_Setting("TripleDES_Key"))
         Dim cp As New Calls.Call_Close__Packet With {.Close_Status = 8, .Close_Reason = "PRICE-QUOTE", .MA_ID = 1}
         Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(230, td.Encrypt_B64(q.Compile_4()), cp.Compile, 0, 0, 1, 0, WCF_Engine.Sections.Active_Jobs))

@@ -20,7 +20,7 @@ Partial Public Class ServerTests
     Private Function Worked_Call(phone As String, task As String, tech As String, dispatcher As String, Optional cp As Calls.Call_Close__Packet = Nothing) As Calls.Call__Detail
         Dim c As New Call_old__Detail With {.Call_UID = Guid.NewGuid, .Cus_Name = "Report Caller", .Phone_CallBack = phone, .Task = task, .Address = "3 Oak St",
                                             .Loc_ID = 1, .Loc = "Springfield", .Dispatched_By = dispatcher}
-        c.StatusDate.Dispatched = Now
+        c.StatusDate.Dispatched = Now : c.StatusGMTDate.Dispatched = Date.UtcNow
         Dim td As New cls_TripleDes(Server_Fixture.TPop_Setting("TripleDES_Key"))
         Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(202, td.Encrypt_B64(c.Compile_4()), "", 0, 0, 1, 0, WCF_Engine.Sections.Active_Jobs))
         Dim back As New Calls.Call__Detail
@@ -181,7 +181,7 @@ Partial Public Class ServerTests
         ' As the call screen's price-quote button sends it (230: the quoted call, its close packet).
         Dim q As New Call_old__Detail With {.Call_UID = Guid.NewGuid, .Cus_Name = "Quote Caller", .Task = "Car Door Unlocking", .Address = "4 Ash St", .Loc_ID = 1,
                                             .Loc = "Springfield", .Extra_Notes = " (PRICE-QUOTE)", .Status = Pulsar_Call_Screen.Call_Status.Quote}
-        q.StatusDate.Dispatched = Now
+        q.StatusDate.Dispatched = Now : q.StatusGMTDate.Dispatched = Date.UtcNow
         Dim td As New cls_TripleDes(Server_Fixture.TPop_Setting("TripleDES_Key"))
         Dim cp As New Calls.Call_Close__Packet With {.Close_Status = 8, .Close_Reason = "PRICE-QUOTE", .MA_ID = 1}
         Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(230, td.Encrypt_B64(q.Compile_4()), cp.Compile, 0, 0, 1, 0, WCF_Engine.Sections.Active_Jobs))
@@ -214,7 +214,7 @@ Partial Public Class ServerTests
         Signed_In()
         Dim c As New Call_old__Detail With {.Call_UID = Guid.NewGuid, .Cus_Name = "Club Caller", .Task = "Car Door Unlocking", .Address = "5 Elm St", .Loc_ID = 1,
                                             .Loc = "Springfield", .RCName = "TESTCLUB"}
-        c.StatusDate.Dispatched = Now
+        c.StatusDate.Dispatched = Now : c.StatusGMTDate.Dispatched = Date.UtcNow
         Dim td As New cls_TripleDes(Server_Fixture.TPop_Setting("TripleDES_Key"))
         Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(202, td.Encrypt_B64(c.Compile_4()), "", 0, 0, 1, 0, WCF_Engine.Sections.Active_Jobs))
         Dim back As New Calls.Call__Detail
@@ -236,7 +236,7 @@ Partial Public Class ServerTests
         Signed_In()
         Dim c As New Call_old__Detail With {.Call_UID = Guid.NewGuid, .Cus_Name = "Area Caller", .Task = "Car Door Unlocking", .Address = "6 Elm St", .Loc_ID = 1,
                                             .Loc = "Springfield", .LocCity = "Testville"}
-        c.StatusDate.Dispatched = Now
+        c.StatusDate.Dispatched = Now : c.StatusGMTDate.Dispatched = Date.UtcNow
         Dim td As New cls_TripleDes(Server_Fixture.TPop_Setting("TripleDES_Key"))
         Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(202, td.Encrypt_B64(c.Compile_4()), "", 0, 0, 1, 0, WCF_Engine.Sections.Active_Jobs))
         Dim back As New Calls.Call__Detail

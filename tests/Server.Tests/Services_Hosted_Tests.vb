@@ -20,7 +20,7 @@ Partial Public Class ServerTests
     Private Function Taken(task As String, rc As String, seconds As Long, Optional referral As String = "") As Calls.Call__Detail
         Dim c As New Call_old__Detail With {.Call_UID = Guid.NewGuid, .Cus_Name = "Hosted " & task, .Task = task, .RCName = rc, .Address = "3 Oak St", .Loc_ID = 1,
                                              .Loc = "Springfield", .Dispatched_By = "ADMIN", .Dispatched_By_Length = seconds, .ETA_Given = "30", .Referral = referral}
-        c.StatusDate.Dispatched = Now
+        c.StatusDate.Dispatched = Now : c.StatusGMTDate.Dispatched = Date.UtcNow
         Dim td As New cls_TripleDes(Server_Fixture.TPop_Setting("TripleDES_Key"))
         Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(202, td.Encrypt_B64(c.Compile_4()), "", 0, 0, 1, 0, WCF_Engine.Sections.Active_Jobs))
         Dim back As New Calls.Call__Detail
@@ -160,7 +160,7 @@ Partial Public Class ServerTests
         Signed_In()
         Dim c As New Call_old__Detail With {.Call_UID = Guid.NewGuid, .Cus_Name = "Club Caller", .Task = "Lockout", .RCName = "Torsarix", .Phone_CallBack = "2175550999",
                                              .Address = "4 Pine St", .Loc_ID = 1, .Loc = "Springfield"}
-        c.StatusDate.Dispatched = Now
+        c.StatusDate.Dispatched = Now : c.StatusGMTDate.Dispatched = Date.UtcNow
         Dim td As New cls_TripleDes(Server_Fixture.TPop_Setting("TripleDES_Key"))
         Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(202, td.Encrypt_B64(c.Compile_4()), "", 0, 0, 1, 0, WCF_Engine.Sections.Active_Jobs))
         ' As Call_Center.Lookup.get_Account asks (2000, the ten-digit number).
