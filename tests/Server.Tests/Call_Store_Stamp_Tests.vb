@@ -26,11 +26,6 @@ Partial Public Class ServerTests
         Return back
     End Function
 
-    Private Shared Sub Close(c As Calls.Call__Detail)
-        Dim cp As New Calls.Call_Close__Packet With {.Close_Status = 4, .Closed_By = "ADMIN", .Invoice_Number = 500, .MA_ID = 1}
-        Assert.Equal("1", WCF_Engine.Send_Data__Direct__PHASOUT(5001, cp.Compile, c.Call_UID.ToString, c.Call_ID, 1, 1, 0, WCF_Engine.Sections.Active_Jobs))
-    End Sub
-
     <Fact>
     Public Sub A_Calls_Status_And_Close_Stamps_Are_In_Its_Locations_Time()
         Signed_In()

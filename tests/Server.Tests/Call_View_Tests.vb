@@ -10,10 +10,14 @@ Partial Public Class ServerTests
     ''' <summary>A call taken and closed (5001), and its record as the call view opens it (155).</summary>
     Private Function Closed_Call(name As String) As Calls.Call__Detail
         Dim c = New_Call(name)
-        Dim cp As New Calls.Call_Close__Packet With {.Close_Status = 4, .Closed_By = "ADMIN", .Invoice_Number = 500, .MA_ID = 1}
-        Assert.Equal("1", WCF_Engine.Send_Data__Direct__PHASOUT(5001, cp.Compile, c.Call_UID.ToString, c.Call_ID, 1, 1, 0, WCF_Engine.Sections.Active_Jobs))
+        Close(c)
         Return Opened(c.Call_UID)
     End Function
+
+    Private Shared Sub Close(c As Calls.Call__Detail)
+        Dim cp As New Calls.Call_Close__Packet With {.Close_Status = 4, .Closed_By = "ADMIN", .Invoice_Number = 500, .MA_ID = 1}
+        Assert.Equal("1", WCF_Engine.Send_Data__Direct__PHASOUT(5001, cp.Compile, c.Call_UID.ToString, c.Call_ID, 1, 1, 0, WCF_Engine.Sections.Active_Jobs))
+    End Sub
 
     Private Shared Function Opened(uid As Guid) As Calls.Call__Detail
         Dim full As New Calls.Call__Detail
