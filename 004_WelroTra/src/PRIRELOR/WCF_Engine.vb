@@ -1905,7 +1905,14 @@ Public Class WCF_Engine
         End Sub
         Friend Function Send_Data_Direct(ByRef r As Request_Details) As String
 
-            Return Send_This__Return_Result(r)
+            ' Under Mono a reply can come back through the calling window's context, which waits here for it: the request is made without it.
+            Dim ctx As SynchronizationContext = SynchronizationContext.Current
+            SynchronizationContext.SetSynchronizationContext(Nothing)
+            Try
+                Return Send_This__Return_Result(r)
+            Finally
+                SynchronizationContext.SetSynchronizationContext(ctx)
+            End Try
 
         End Function
         Friend Sub Login(ByVal User As String,
