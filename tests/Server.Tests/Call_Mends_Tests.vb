@@ -29,8 +29,7 @@ Partial Public Class ServerTests
         Threading.SynchronizationContext.SetSynchronizationContext(ctx)
         ' The change (210) queued for the engine's thread (which only the program's start runs), sent as that thread sends it.
         Dim rq = WCF_Engine.Req
-        Dim queued = CType(rq.GetType().GetField("Request_List", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(rq), Queue(Of WCF_Engine.Request_Details))
-        Assert.True(CBool(rq.GetType().GetMethod("Send_This", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rq, {queued.Last(Function(x) x.header = 210)})))
+        Assert.True(CBool(rq.GetType().GetMethod("Send_This", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rq, {Queued().Last(Function(x) x.header = 210)})))
         Dim back = Opened(c.Call_UID)
         Assert.Equal(501L, back.InvoiceNum)
         ' The rest of the close packet stays as the close left it.

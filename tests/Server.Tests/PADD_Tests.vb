@@ -23,8 +23,7 @@ Partial Public Class ServerTests
         ' The step PADD logs as it opens the call screen (frm_RSO.Open_Fetched), queued for the server:
         ' the engine's requester thread, not started here, would send it.
         PADD.Logs.Record("Bob Beacon, 300 Elm St, Springfield", "RSO", "Opened for PADD", padd_ID, 1, 1, 1, Bob_Offer)
-        Dim queue = CType(GetType(WCF_Engine.Requester__Thread).GetField("Request_List", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(WCF_Engine.Req), Queue(Of WCF_Engine.Request_Details))
-        Dim r = queue.Last(Function(x) x.header = 4200)
+        Dim r = Queued().Last(Function(x) x.header = 4200)
         Assert.Equal("True", WCF_Engine.Send_Data__Direct(r.header, r.Loc_ID, r.Section, r.s, r.l, r.g))
         Dim logged = "PADD " & padd_ID & " RSO: Opened for PADD (Bob Beacon"
         Assert.Contains(logged, F.Log_Text(logged))

@@ -30,8 +30,7 @@ Partial Public Class ServerTests
             Click(u, "buttUpdate")
             Run(u, "Cleanup")
         End Using
-        Dim queue = CType(GetType(WCF_Engine.Requester__Thread).GetField("Request_List", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(WCF_Engine.Req), Queue(Of WCF_Engine.Request_Details))
-        Dim r = queue.Last(Function(x) x.header = 5111)
+        Dim r = Queued().Last(Function(x) x.header = 5111)
         Assert.Equal("True", WCF_Engine.Send_Data__Direct(r.header, r.Loc_ID, r.Section, r.s, r.l, r.g))
 
         Dim kept As New Personnel.Personnel__Detail

@@ -51,8 +51,7 @@ Partial Public Class ServerTests
         ' start runs): sent here as that thread sends it; the window's reply handler shows "Saved" and
         ' the design the server gives back holds both tables.
         Dim rq = WCF_Engine.Req
-        Dim queued = rq.GetType().GetField("Request_List", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(rq)
-        Dim save = CType(queued.ToArray(), WCF_Engine.Request_Details()).Single(Function(x) x.Page_ID = CLng(Member(f, "myID")))
+        Dim save = Queued().ToArray().Single(Function(x) x.Page_ID = CLng(Member(f, "myID")))
         Assert.Equal(20410, save.header)
         Assert.True(CBool(rq.GetType().GetMethod("Send_This", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rq, {save})))
         Assert.Equal("Saved", Member(f, "SaveToolStripMenuItem").Text)

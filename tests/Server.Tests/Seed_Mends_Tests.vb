@@ -26,8 +26,7 @@ Partial Public Class ServerTests
         Dim msg = "Seed mends error " & Guid.NewGuid.ToString("N")
         Loggingx.Logger.Record_transmit(New Exception(msg), "Refresh__Screen", "frm_CallScreen_New", "")
         ' Queued for the engine's requester thread (not started here), sent as it would send it.
-        Dim queue = CType(GetType(WCF_Engine.Requester__Thread).GetField("Request_List", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(WCF_Engine.Req), Queue(Of WCF_Engine.Request_Details))
-        Dim r = queue.Last(Function(x) x.header = 97030)
+        Dim r = Queued().Last(Function(x) x.header = 97030)
         Assert.Equal("True", WCF_Engine.Send_Data__Direct(r.header, r.Loc_ID, r.Section, r.s, r.l, r.g))
         Assert.Contains(msg, WCF_Engine.Send_Data__Direct(9000, 0, WCF_Engine.Sections.Reporting, {"", "", "", "", "True"}))
     End Sub

@@ -15,13 +15,12 @@ Partial Public Class ServerTests
         Loc_List().Add(loc)
         ' The board's Map_Manager.Setup: no zone maps yet.
         If Mapping.Map_Manager.Map_List_v2 Is Nothing Then Mapping.Map_Manager.Map_List_v2 = New List(Of Mapping.Zone_Map__Detail)
-        Dim rq = WCF_Engine.Req
-        Dim queued = CType(rq.GetType().GetField("Request_List", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(rq), Queue(Of WCF_Engine.Request_Details))
+        Dim requests = Queued()
         Dim td As New cls_TripleDes(Server_Fixture.TPop_Setting("TripleDES_Key"))
         ' The new calls (202) queued for the engine's thread (which only the program's start runs), taken under its lock.
         Dim sent = Function()
-                       SyncLock queued
-                           Return queued.Where(Function(x) x.header = 202).ToList()
+                       SyncLock requests
+                           Return requests.Where(Function(x) x.header = 202).ToList()
                        End SyncLock
                    End Function
         Dim made As New List(Of Calls.Call__Detail)

@@ -35,6 +35,11 @@ Partial Public Class ServerTests
     Private Shared Function Active(header As Integer, Optional s() As String = Nothing, Optional l() As Long = Nothing, Optional g() As Guid = Nothing) As String
         Return WCF_Engine.Send_Data__Direct(header, 0, WCF_Engine.Sections.Active_Jobs, s, l, g)
     End Function
+
+    ''' <summary>The requests queued for the engine's requester thread, which only the program's start runs.</summary>
+    Private Shared Function Queued() As Queue(Of WCF_Engine.Request_Details)
+        Return CType(GetType(WCF_Engine.Requester__Thread).GetField("Request_List", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(WCF_Engine.Req), Queue(Of WCF_Engine.Request_Details))
+    End Function
     Private Shared Function Settings(header As Integer, Optional s() As String = Nothing, Optional l() As Long = Nothing, Optional g() As Guid = Nothing) As String
         Return WCF_Engine.Send_Data__Direct(header, 1, WCF_Engine.Sections.Location_Settings, s, l, g)
     End Function

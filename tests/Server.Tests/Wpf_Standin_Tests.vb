@@ -24,8 +24,7 @@ Partial Public Class ServerTests
         Click(f, "buttPullReport")
         ' The pull (2210) queued for the engine's thread (which only the program's start runs), sent as that thread sends it.
         Dim rq = WCF_Engine.Req
-        Dim queued = CType(rq.GetType().GetField("Request_List", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(rq), Queue(Of WCF_Engine.Request_Details))
-        Assert.True(CBool(rq.GetType().GetMethod("Send_This", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rq, {queued.Last(Function(x) x.Page_ID = CLng(Member(f, "my_page_id")))})))
+        Assert.True(CBool(rq.GetType().GetMethod("Send_This", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rq, {Queued().Last(Function(x) x.Page_ID = CLng(Member(f, "my_page_id")))})))
         Assert.Equal("Pull Report", CStr(Member(f, "buttPullReport").Text))
         Assert.Equal("Complete", CStr(Member(f, "lblCA_S1").Text))
         Assert.NotEmpty(Member(f, "lvQB").Items)
