@@ -101,7 +101,6 @@ Partial Public Class frm_LocationN
         ucEComm = New uc_EComm_Settings
         tpEComm.Controls.Add(ucEComm)
         ucEComm.Dock = DockStyle.Fill
-        ucEComm.Setup_Screen()
         LocOverrides_Holidays = New uc_Overridesv3(True, False)
         tpOverrides_Holidays.Controls.Add(LocOverrides_Holidays)
         LocOverrides_Holidays.Dock = DockStyle.Fill
