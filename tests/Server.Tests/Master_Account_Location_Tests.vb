@@ -1,9 +1,11 @@
+Imports System.Reflection
+Imports System.Windows.Forms
 Imports WelroTra
 Imports WelroTra.PRIRELOR
 Imports Xunit
 
 ' The master account screen's saves, its vehicles, a location's overrides and SVP rules, and the
-' pricing profiles a master account lists, through TPop's own record classes against the stand-in
+' pricing profiles a master account lists (and Location Settings' Ecommerce tab), through TPop's own record classes against the stand-in
 ' server, as the screens send them.
 Partial Public Class ServerTests
 
@@ -85,5 +87,29 @@ Partial Public Class ServerTests
         pp.Decompile(Settings(12000, l:={id}))
         Assert.Equal(id, pp.ID)
         Assert.Equal("Springfield Web Exceptions", pp.Title)
+    End Sub
+
+    <Fact>
+    Public Sub Location_Settings_Ecommerce_Tab_Hears_Each_Reply_Once()
+        Signed_In()
+        Dim loc = Location_Record()
+        Loc_List().Add(loc)
+        ' Opened as Locations opens it, the location picked, then Pricing & Service and its Ecommerce tab entered.
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim f As New frm_LocationN
+        f.Show()
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        CType(Field(f, "cmbLocations"), ComboBox).Text = loc.Loc_Name__Full
+        Loc_List().Remove(loc)
+        ' The e-commerce control joins the engine's Response on its tab's first view, and leaves it when the window closes.
+        CType(Field(f, "tcLocation"), TabControl).SelectedTab = CType(Field(f, "tpPricing"), TabPage)
+        CType(Field(f, "pricing_tc"), TabControl).SelectedTab = CType(Field(f, "tpEComm"), TabPage)
+        Dim listening = Function()
+                            Dim d = CType(GetType(WCF_Engine.Requester__Thread).GetField("ResponseEvent", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(WCF_Engine.Req), [Delegate])
+                            Return If(d Is Nothing, 0, d.GetInvocationList.Count(Function(h) TypeOf h.Target Is uc_EComm_Settings))
+                        End Function
+        Assert.Equal(1, listening())
+        f.Close()
+        Assert.Equal(0, listening())
     End Sub
 End Class
