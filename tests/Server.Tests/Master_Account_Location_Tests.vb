@@ -4,9 +4,9 @@ Imports WelroTra
 Imports WelroTra.PRIRELOR
 Imports Xunit
 
-' The master account screen's saves, its vehicles, a location's overrides and SVP rules, and the
-' pricing profiles a master account lists (and Location Settings' Ecommerce tab), through TPop's own record classes against the stand-in
-' server, as the screens send them.
+' The master account screen's saves, its vehicles, a location's overrides and SVP rules, the
+' pricing profiles a master account lists and Location Settings' Ecommerce tab, through TPop's own
+' record classes against the stand-in server, as the screens send them.
 Partial Public Class ServerTests
 
     Private Shared Function MA_Of(ma As Long) As Master_Account.Master_Account__Detail
