@@ -28,8 +28,7 @@ Partial Public Class ServerTests
         ' The screen's WinForms context off the test's thread: under Mono an engine call made with it can wait out its timeout.
         Threading.SynchronizationContext.SetSynchronizationContext(ctx)
         ' The change (210) queued for the engine's thread (which only the program's start runs), sent as that thread sends it.
-        Dim rq = WCF_Engine.Req
-        Assert.True(CBool(rq.GetType().GetMethod("Send_This", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rq, {Queued().Last(Function(x) x.header = 210)})))
+        Assert.True(Send_Queued(Queued().Last(Function(x) x.header = 210)))
         Dim back = Opened(c.Call_UID)
         Assert.Equal(501L, back.InvoiceNum)
         ' The rest of the close packet stays as the close left it.

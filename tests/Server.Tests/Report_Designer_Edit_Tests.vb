@@ -50,10 +50,9 @@ Partial Public Class ServerTests
         ' The edit is saved at once (20410), queued for the engine's thread (which only the program's
         ' start runs): sent here as that thread sends it; the window's reply handler shows "Saved" and
         ' the design the server gives back holds both tables.
-        Dim rq = WCF_Engine.Req
         Dim save = Queued().ToArray().Single(Function(x) x.Page_ID = CLng(Member(f, "myID")))
         Assert.Equal(20410, save.header)
-        Assert.True(CBool(rq.GetType().GetMethod("Send_This", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rq, {save})))
+        Assert.True(Send_Queued(save))
         Assert.Equal("Saved", Member(f, "SaveToolStripMenuItem").Text)
         Assert.Equal({"Call Storage", "Location"}, JsonConvert.DeserializeObject(Of Report__Detail)(Settings(20310, l:={id})).Selected_Sources__Titles.ToArray())
         f.Close()

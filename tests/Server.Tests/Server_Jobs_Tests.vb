@@ -40,6 +40,11 @@ Partial Public Class ServerTests
     Private Shared Function Queued() As Queue(Of WCF_Engine.Request_Details)
         Return CType(GetType(WCF_Engine.Requester__Thread).GetField("Request_List", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(WCF_Engine.Req), Queue(Of WCF_Engine.Request_Details))
     End Function
+
+    ''' <summary>A queued request sent as the requester thread sends it (Send_This), with its reply handed to the Response handlers.</summary>
+    Private Shared Function Send_Queued(r As WCF_Engine.Request_Details) As Boolean
+        Return CBool(GetType(WCF_Engine.Requester__Thread).GetMethod("Send_This", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(WCF_Engine.Req, {r}))
+    End Function
     Private Shared Function Settings(header As Integer, Optional s() As String = Nothing, Optional l() As Long = Nothing, Optional g() As Guid = Nothing) As String
         Return WCF_Engine.Send_Data__Direct(header, 1, WCF_Engine.Sections.Location_Settings, s, l, g)
     End Function

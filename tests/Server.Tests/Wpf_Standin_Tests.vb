@@ -23,8 +23,7 @@ Partial Public Class ServerTests
         Loc_List().Remove(loc)
         Click(f, "buttPullReport")
         ' The pull (2210) queued for the engine's thread (which only the program's start runs), sent as that thread sends it.
-        Dim rq = WCF_Engine.Req
-        Assert.True(CBool(rq.GetType().GetMethod("Send_This", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rq, {Queued().Last(Function(x) x.Page_ID = CLng(Member(f, "my_page_id")))})))
+        Assert.True(Send_Queued(Queued().Last(Function(x) x.Page_ID = CLng(Member(f, "my_page_id")))))
         Assert.Equal("Pull Report", CStr(Member(f, "buttPullReport").Text))
         Assert.Equal("Complete", CStr(Member(f, "lblCA_S1").Text))
         Assert.NotEmpty(Member(f, "lvQB").Items)
