@@ -59,6 +59,9 @@ Public Class frm_Update
             Rename(Auto_Updater.File_Name & "_", Auto_Updater.File_Name)
         Catch
             MsgBox("The Downloaded Update was not found.  Please run the updater again.", MsgBoxStyle.Exclamation, "Update Failed")
+            Auto_Updater.Update_Failed = True
+            Me.Close()
+            Exit Sub
         End Try
 
         lblCap.Text = "Update Complete"
