@@ -1057,7 +1057,7 @@ Namespace Per
             Special_Account = 15
             Assistant_Supervisor = 29
             Supervisor = 31
-            Dispatch_Manager = 32
+            Dispatch_Manager = 33
             Admin = 99
             Administrator = 100
             Owner = 90
