@@ -134,19 +134,21 @@ Partial Public Class frm_CallScreen_New
         Selected_Location = 1
         If Selected_Location = 0 Then Exit Sub
         Selected_Area = 0
-        ' Finds the area that matches both the location ID and the clicked name. Index 0 also
-        ' means not found, so a match at index 0 counts as none.
+        Dim Area_Found As Boolean = False
+        ' Finds the area that matches both the location ID and the clicked name. Area_Found
+        ' records the match, so a match at index 0 also counts.
         For X = 0 To Locs.Area.Count - 1
             With Locs.Area(X)
                 If .Location_Num = Locs.Location(Selected_Location).ID_Num And Locs.Area(X).Area_Name = lvAreas.SelectedItems(0).Text Then
                     Selected_Area = X
+                    Area_Found = True
                     Exit For
                 End If
             End With
         Next
 
         'If nothing was selected... then we won't go any further.
-        If Selected_Area = 0 Then Exit Sub
+        If Not Area_Found Then Exit Sub
 
         'Update things in our Call Info side of things.
         Area_Selected(False)
@@ -214,7 +216,9 @@ Partial Public Class frm_CallScreen_New
 
 
         'Set our ContextMenu.
+        Dim Old_Menu As System.Windows.Forms.ContextMenu = lvAreas.ContextMenu
         lvAreas.ContextMenu = Add_MainMenu
+        If Old_Menu IsNot Nothing Then Old_Menu.Dispose()
 
     End Sub
 
@@ -466,7 +470,10 @@ ContinueHere:
         Next
         Temp = Temp & "(Loc_ID = " & Locs.Location(X).ID_Num & ")"
 
-        If dAdj = 0 Then Exit Sub
+        If dAdj = 0 Then
+            If Fax_List Is Nothing Then ReDim Fax_List(0)
+            GoTo Pull_Finished
+        End If
         If dAdj > 1000 Then dAdj = 1000
         ' The window is in minutes. It is capped at 1000, shifted by our zone in minutes, then
         ' negated. For example, 30 minutes with Time_Zone 2 gives 30 + 120 = 150, which is sent as
@@ -497,6 +504,7 @@ ContinueHere:
             MsgBox("You do not have access to faxes.", MsgBoxStyle.OkOnly, "NO Access")
         End Try
 
+Pull_Finished:
         Try
             ' Invoke throws if the form was disposed while the pull ran. That exception is
             ' swallowed here.
