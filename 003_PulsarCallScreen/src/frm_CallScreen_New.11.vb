@@ -97,6 +97,14 @@ Partial Public Class frm_CallScreen_New
     Private Sub buttAreaLookup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttAreaLookup.Click
         Web_Lookup(txtAddress.Text.Trim)
     End Sub
+    Private Function Encode_Lookup_Text(s As String) As String
+        ' Each street part is escaped; the "+%26+" joiner between streets is kept as is.
+        Dim Parts As String() = s.Split(New String() {"+%26+"}, StringSplitOptions.None)
+        For I As Integer = 0 To Parts.Length - 1
+            Parts(I) = Uri.EscapeDataString(Parts(I))
+        Next
+        Return String.Join("+%26+", Parts)
+    End Function
     Private Sub Navigate_To_This(s As String)
         WebBrowser1.Navigate(s)
     End Sub
@@ -149,10 +157,10 @@ Partial Public Class frm_CallScreen_New
         ' into "+". For example, "12 Main St" in "Springfield" with state "IL" gives
         ' q=12+Main+St,Springfield,IL.
         If My.Computer.Keyboard.ShiftKeyDown = True Then
-            Finished_Address = "http://maps.google.com/maps?mrt=loc&q=" & Address.Replace(" ", "+") & "," & txtArea.Text.Replace(" ", "+") & State & ZipCode & CtyAppend
+            Finished_Address = "http://maps.google.com/maps?mrt=loc&q=" & Encode_Lookup_Text(Address).Replace("%20", "+") & "," & Uri.EscapeDataString(txtArea.Text).Replace("%20", "+") & State & ZipCode & CtyAppend
         Else
             ' The locid parameter is included only while Disable__Map_Zones is False.
-            Finished_Address = "http://mapping.example/apps/mapthis2/mapthis.aspx?" & IIf(My.Settings.Disable__Map_Zones = False, "locid=" & Locs.Location(Selected_Location).ID_String & "&", "") & "st=" & Address & "," & txtArea.Text & State & ZipCode & CtyAppend & "&zl=" & My.Settings.Stored_Map_ZoomLevel & "&cc=" & Country
+            Finished_Address = "http://mapping.example/apps/mapthis2/mapthis.aspx?" & IIf(My.Settings.Disable__Map_Zones = False, "locid=" & Locs.Location(Selected_Location).ID_String & "&", "") & "st=" & Encode_Lookup_Text(Address) & "," & Uri.EscapeDataString(txtArea.Text) & State & ZipCode & CtyAppend & "&zl=" & My.Settings.Stored_Map_ZoomLevel & "&cc=" & Country
 
         End If
 
