@@ -171,12 +171,14 @@ Dont_Show_Loc:
         Dim Reason As String = InputBox("Please enter the area's name that we do not cover and any additional information you have." & vbCrLf & "Leave blank to cancel", "Not Serviceable", txtArea.Text)
         If Reason.Trim = "" Then Exit Sub
         If MsgBox("Close call as a No Coverage quote, Are you sure?", MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Question, "Close Quote") <> MsgBoxResult.Yes Then Exit Sub
-        ' Any exception from closing is discarded and the form stays open.
+        ' Any exception from closing is shown to the operator and the form stays open.
         Try
             If Other__Close_Quoted(5, Reason) = True Then 'Closed Call
                 Me.Close()
             End If
-        Catch : End Try
+        Catch ex As Exception
+            MsgBox(ex.Message, , "Close Quote")
+        End Try
     End Sub
 
     Private Sub buttLive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttLive.Click
@@ -284,7 +286,6 @@ Dont_Show_Loc:
     End Sub
 
     Private Sub Show__Service_Note_NoCover(Optional ByVal sMsg As String = "We do not provide that service at this time.")
-        MsgBox(sMsg)
         MsgBox(sMsg)
         ' New text is put in front of the existing info with no separator.
         txtImportantInfo.Text = sMsg & txtImportantInfo.Text
@@ -611,7 +612,7 @@ Dont_Show_Loc:
         If LS_Tax = 0 Then
             Tax_String = ""
         Else
-            Tax_String = "+ " & String.Format("{0:c}", LS_Tax) & CStr(LS_Tax) & "tax"
+            Tax_String = "+ " & String.Format("{0:c}", LS_Tax) & " tax"
         End If
         If rbLS_Res_Q2_Yes.Checked = True Then 'rekey
             ' The "w/keys" wording is used only when Q2 is Yes. Q2 No or no answer both produce
