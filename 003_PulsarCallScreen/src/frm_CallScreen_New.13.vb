@@ -131,8 +131,9 @@ Partial Public Class frm_CallScreen_New
                 ' This keeps everything up to and including the "M", e.g. "<date> 10:15:00 AM"
                 ' from "<date> 10:15:00 AM: Arrived". With Time_Zone = -2 the line becomes "<date>
                 ' 8:15:00 AM: Arrived".
-                dDate = sData(i).Substring(0, sData(i).IndexOf("M:") + 1)
-                sData(i) = dDate.AddHours(My_Settings.Time_Zone) & sData(i).Substring(sData(i).IndexOf("M:") + 1)
+                If Date.TryParse(sData(i).Substring(0, sData(i).IndexOf("M:") + 1), dDate) Then
+                    sData(i) = dDate.AddHours(My_Settings.Time_Zone) & sData(i).Substring(sData(i).IndexOf("M:") + 1)
+                End If
             End If
             data &= sData(i) & vbCrLf
         Next
@@ -558,6 +559,7 @@ Partial Public Class frm_CallScreen_New
                 txtMeetAt.Visible = True
             End If
             frm.Close()
+            frm.Dispose()
 
 
         ElseIf cmbVehLoc.Text = "House" Then
