@@ -452,11 +452,16 @@ Partial Public Class frm_CallScreen_New
 
                 'Figure out which Alph family is this so you can manage it.
 
-                Dim AlphI As Integer = Asc(Personnel(Disp_Search).Per_Name.ToUpper.Chars(0)) - 64
+                Dim AlphI As Integer = 0
+                If Personnel(Disp_Search).Per_Name <> "" Then AlphI = Asc(Personnel(Disp_Search).Per_Name.ToUpper.Chars(0)) - 64
 
                 MenuItem_Main = New MenuItem(Personnel(Disp_Search).Per_Name, AddressOf Transfer_Call_Disp)
                 MenuItem_Main.Name = Personnel(Disp_Search).ID
-                Dispatchers(AlphI).MenuItems.Add(MenuItem_Main)
+                If AlphI >= 1 AndAlso AlphI <= 26 Then
+                    Dispatchers(AlphI).MenuItems.Add(MenuItem_Main)
+                Else
+                    Transfer_Call.MenuItems.Add(MenuItem_Main)
+                End If
 
 
                 ' These roles are listed twice under Transfer Call, once under their letter and
@@ -606,8 +611,10 @@ Partial Public Class frm_CallScreen_New
         'Request 20 Auto Q
         'STATUS 21 is called required and automatically gets turned back to Active on Complete
 
-        Chosen_Status = Val(InputBox("Enter the status number that you want to change this call to." & vbCrLf &
+        Dim Entered_Status As Double = Val(InputBox("Enter the status number that you want to change this call to." & vbCrLf &
                                     "*Leave Blank to cancel change*", "New Status"))
+        If Entered_Status < 0 OrElse Entered_Status >= 255.5 Then Exit Sub
+        Chosen_Status = Entered_Status
 
         ' Only statuses 4 to 12 and 40 are accepted. A blank entry, 0, or anything else cancels
         ' silently. Status 12 and status 40 are accepted although the list shown does not include
