@@ -194,6 +194,8 @@ Partial Public Class frm_CallScreen_New
           s = My.WebServices.Pulsar_Call_Screen_com_torbeRia_Service1.CallQuote__Add_New__Floater("YOUR_SERVICE_KEY", Encoding.UTF8.GetBytes(CallInfo_Compile_2(mCall2)))
         Case Server_IP.WinHost_B
           s = My.WebServices.Pulsar_Call_Screen_com_torbeRia_B_Service1.CallQuote__Add_New__Floater("YOUR_SERVICE_KEY", Encoding.UTF8.GetBytes(CallInfo_Compile_2(mCall2)))
+        Case Else
+          s = "You can not close a quoted call using backup site connection"
       End Select
       s = s
     Catch ex As Exception
@@ -241,7 +243,7 @@ Partial Public Class frm_CallScreen_New
     If InStr(cmbModel.Text, "--") = 0 Then
       mInst.Car_Model = cmbModel.Text.Trim
     Else
-      mInst.Car_Model = cmbModel.Text.Substring(0, InStr(cmbModel.Text, "--") - 2).Trim
+      mInst.Car_Model = cmbModel.Text.Substring(0, InStr(cmbModel.Text, "--") - 1).Trim
     End If
     mInst.Car_Year = Val(txtCarYear.Text)
     mInst.Cus_Name = txtCusName.Text.Trim
@@ -298,7 +300,7 @@ Partial Public Class frm_CallScreen_New
       For I = 0 To lvDiscounts.Items.Count - 1
         If lvDiscounts.Items(I).Checked = True Then
           mInst.Discount = I
-          If InStr(lvDiscounts.Items(I).Text.ToUpper, "EDU") > 0 Then
+          If InStr(lvDiscounts.Items(I).Text.ToUpper, "EDU") > 0 AndAlso Not (Current_Task & "").StartsWith("EDU.") Then
             Current_Task = "EDU." & Current_Task
           End If
           Exit For
@@ -417,8 +419,10 @@ Partial Public Class frm_CallScreen_New
       Else
         If Digital_Fax Then If txtPO.Text <> "" Then buttFetchDigitalPO.Visible = False : Exit Sub
       End If
-    Catch
-
+    Catch ex As Exception
+      MessageBox.Show("Could not connect to the Pulsar server, please try again." & vbNewLine & ex.Message, "PO", MessageBoxButtons.OK)
+      buttFetchDigitalPO.Enabled = True
+      Exit Sub
     End Try
     MessageBox.Show("Your PO has not arrived yet, Please wait..", "PO", MessageBoxButtons.OK)
     buttFetchDigitalPO.Enabled = True
