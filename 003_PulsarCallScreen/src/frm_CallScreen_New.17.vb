@@ -317,7 +317,7 @@ Partial Public Class frm_CallScreen_New
         ' Those same users get the popup only while an override message is set and not expired.
         ' Everyone else gets Show__Popup on every area selection.
         If My_Settings.MeMe.Dispatch_Center = "Signal Communications" = True Or My_Settings.MeMe.JobTitle = Job_Titles.Administrator Then
-            If Now.ToUniversalTime < override__Expire AndAlso override__Message <> "" Then
+            If Now < override__Expire AndAlso override__Message <> "" Then
                 Call Show__Popup("", False)
             End If
         Else
