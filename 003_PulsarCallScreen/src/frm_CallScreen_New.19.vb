@@ -194,19 +194,41 @@ Partial Public Class frm_CallScreen_New
     Private Sub Discount_Lookup__Thread()
 
         Dim Thread_Msg As String = ""
+        Dim Lookup_Failed As Boolean = False
 
         Try
             ' Dashes, brackets and spaces are removed before the lookup. "AB-12 (3)" is sent as
-            ' "AB123". Any exception leaves the message empty, which shows "No Discount Found".
+            ' "AB123". Any exception is reported to the operator as a failed lookup.
             Dim neString As String = Encoding.UTF8.GetString(My.WebServices.Pulsar_Call_Screen_com_torbeRia_Service1.Discount_Promotions__Lookup_v2("YOUR_SERVICE_KEY", txtDiscountCode.Text.Trim.Replace("-", "").Replace("(", "").Replace(")", "").Replace(" ", "")))
             Thread_Msg = neString
         Catch ex As Exception
-
+            Lookup_Failed = True
+            Thread_Msg = ex.Message
         End Try
 
         ' Invoke runs the result on the UI thread. It runs after the Try, so the lookup button is
-        ' re-enabled even when the call fails.
-        Me.Invoke(New Goodies.PassStringDelegate(AddressOf Discount_Lookup__Finished), Thread_Msg)
+        ' re-enabled even when the call fails. A closed form is skipped.
+        Try
+            If Me.IsDisposed = False Then
+                If Lookup_Failed = True Then
+                    Me.Invoke(New Goodies.PassStringDelegate(AddressOf Discount_Lookup__Failed), Thread_Msg)
+                Else
+                    Me.Invoke(New Goodies.PassStringDelegate(AddressOf Discount_Lookup__Finished), Thread_Msg)
+                End If
+            End If
+        Catch ex As ObjectDisposedException
+        Catch ex As InvalidOperationException
+        End Try
+
+    End Sub
+
+    Private Sub Discount_Lookup__Failed(s As String)
+
+        txtDiscountInfo.Text = "Discount lookup failed: " & s
+        Discount__Viewing = Nothing
+        buttApplyDiscount.Enabled = False
+        buttCheckDiscount.Enabled = True
+        buttCheckDiscount.Text = "Lookup Discount"
 
     End Sub
 
@@ -587,6 +609,8 @@ Go_Ahead:
     Private Sub buttEventLog_Click(sender As Object, e As EventArgs) Handles buttEventLog.Click
 
         'This is used to gather the event log for a first call taker that is selected on the ETA Tab.
+
+        If gxETACalls.SelectedItems.Count = 0 Then Exit Sub
 
         Screen_Detail.CallInfo.Call_ID_Tracker = sLong(gxETACalls.SelectedItems(0).GetRow.Cells("TID").Text)
         Refresh_EventLog()
