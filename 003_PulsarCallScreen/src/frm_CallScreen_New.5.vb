@@ -155,8 +155,8 @@ Partial Public Class frm_CallScreen_New
         ' Task_Disable is read inverted: True means the zone check passed, and False blocks adding
         ' the call.
         If Task_Disable = False Then EnabledXX = False
-        ' Overrides count only until override__Expire, compared in UTC.
-        If Now.ToUniversalTime < override__Expire Then
+        ' Overrides count only until override__Expire, held in this computer's time, so compared with Now.
+        If Now < override__Expire Then
             If override__Shutdown = True Then EnabledXX = False
         End If
         buttAddCall.Enabled = EnabledXX
@@ -272,7 +272,7 @@ Partial Public Class frm_CallScreen_New
         If Price_Total <> 0 Then Price_Total += Refresh__Screen_Price_SVP()
 
         'Overrides
-        If Now.ToUniversalTime < override__Expire Then
+        If Now < override__Expire Then
             If override__Price_Addition <> 0 Then
                 Price_Total += override__Price_Addition
                 Detailed_Quote = Detailed_Quote & "Override Addition: +" & override__Price_Addition & vbCrLf
@@ -347,9 +347,10 @@ Partial Public Class frm_CallScreen_New
                     Detailed_Quote = Detailed_Quote & "Manual Adjust: " & Val(cmbAdjPrice.Text) & vbCrLf
                 End If
 
-                If Now.ToUniversalTime < override__Expire Then
+                If Now < override__Expire Then
                     If override__NewPrice <> 0 Then
                         Price_Total = override__NewPrice
+                        Quoted_Amount = override__NewPrice
                         ' This replaces the breakdown built so far rather than appending to it.
                         Detailed_Quote = "Override Price: " & override__NewPrice & vbCrLf
                     End If
@@ -429,6 +430,7 @@ Partial Public Class frm_CallScreen_New
             sEDU_ETA = Locs.Location(Selected_Location).Services(Highest_Service_ID).Details(HighestTC_ID).ETA_EDU
             sAcc_EDU = Locs.Location(Selected_Location).Services(Highest_Service_ID).Details(HighestTC_ID).ETA_Acc
         End If
+        p_TC = CByte(Locs.Location(Selected_Location).Services(Highest_Service_ID).Details(HighestTC_ID).Time_Code_ID)
         Detailed_Quote = Detailed_Quote & "TC: " & p_TC & vbCrLf
         Dim oAddHolder As Double = 0
         For i As Integer = 1 To Services_Checked.GetUpperBound(0)
@@ -523,9 +525,9 @@ Partial Public Class frm_CallScreen_New
             Task_Disable = True
             Dim Zone_Time As Date
             With Active_Zones(Selected_Zone)
-                ' Zone windows are tested against the local clock shifted by TimeAdj hours with no
-                ' further offset, unlike the price lookups.
-                Zone_Time = Now.AddHours(Locs.Location(Selected_Location).TimeAdj)
+                ' Zone windows are tested against the location's time, as the screen shows it:
+                ' the clock less Time_Zone, shifted by TimeAdj hours.
+                Zone_Time = Now.AddHours(My_Settings.Time_Zone * -1).AddHours(Locs.Location(Selected_Location).TimeAdj)
 
                 ' Equal start and end means no window is set for this rule.
                 If .NoLS_Start <> .NoLS_End Then
