@@ -321,9 +321,9 @@ Partial Public Class frm_CallScreen_New
                     If SVP(SVP_Cnt).Model <> "" Then
                         'Look for the end of the model (remember to strip off the comments).  If applicatble, add the comments to a list.
                         If InStr(Me.cmbModel.Text, "--") > 0 Then
-                            ' Cuts the model at "--" so trailing comments are ignored. The -2 also
+                            ' Cuts the model at "--" so trailing comments are ignored. Trim also
                             ' drops the space before it, so "Civic -- note" gives "Civic".
-                            If SVP(SVP_Cnt).Model.ToUpper <> Mid(Me.cmbModel.Text, 1, InStr(Me.cmbModel.Text, "--") - 2).Trim.ToUpper Then GoTo NextSVP
+                            If SVP(SVP_Cnt).Model.ToUpper <> Mid(Me.cmbModel.Text, 1, InStr(Me.cmbModel.Text, "--") - 1).Trim.ToUpper Then GoTo NextSVP
                         Else
                             If SVP(SVP_Cnt).Model.ToUpper <> Me.cmbModel.Text.Trim.ToUpper Then GoTo NextSVP
                         End If
@@ -538,6 +538,7 @@ NextCount:
             Next Cnt
             Me.lvAreas.EndUpdate()
         Catch ex As Exception
+            Me.lvAreas.EndUpdate()
             MsgBox(Cnt)
             Local_Report_Error(ex, "Call Screen", "Refresh Sub Areas at ?")
         End Try
