@@ -128,14 +128,14 @@ Public Structure strucAccounts
         Terms = Cut(s, Key_Mid)
         Resale_Number = Cut(s, Key_Mid)
         IsRC = sBool(Cut(s, Key_Mid))
-        Charge_Air = Val(Cut(s, Key_Mid))
-        Charge_CDU = Val(Cut(s, Key_Mid))
-        Charge_JS = Val(Cut(s, Key_Mid))
-        Charge_Tire = Val(Cut(s, Key_Mid))
-        Charge_LockPick = Val(Cut(s, Key_Mid))
-        Charge_Gas = Val(Cut(s, Key_Mid))
-        Charge_GOA = Val(Cut(s, Key_Mid))
-        Charge_MDuty = Val(Cut(s, Key_Mid))
+        Charge_Air = ParseCharge(Cut(s, Key_Mid))
+        Charge_CDU = ParseCharge(Cut(s, Key_Mid))
+        Charge_JS = ParseCharge(Cut(s, Key_Mid))
+        Charge_Tire = ParseCharge(Cut(s, Key_Mid))
+        Charge_LockPick = ParseCharge(Cut(s, Key_Mid))
+        Charge_Gas = ParseCharge(Cut(s, Key_Mid))
+        Charge_GOA = ParseCharge(Cut(s, Key_Mid))
+        Charge_MDuty = ParseCharge(Cut(s, Key_Mid))
         Charge_Discount = Cut(s, Key_Mid)
         Accept_LS = sBool(Cut(s, Key_Mid))
         Accept_Pick = sBool(Cut(s, Key_Mid))
@@ -165,6 +165,11 @@ Public Structure strucAccounts
         Alert_Everyone = sBool(Cut(s, Key_Mid))
         Auth_Adj = Cut(s, Key_Mid)
     End Sub
+    Private Shared Function ParseCharge(ByVal sText As String) As Double
+        Dim d As Double
+        If Double.TryParse(sText, System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.CurrentCulture, d) Then Return d
+        Return Val(sText)
+    End Function
     ''' <summary>
     ''' As this is a Structure, each copy holds its own Stored_Details, and setting these properties
     ''' on a copy leaves the original unchanged. The three-letter keys must stay unique and
@@ -221,6 +226,7 @@ Public Structure strucAccounts
     Private Sub Set_Value(ByVal sKey As String, ByVal sValue As String)
         If Stored_Details Is Nothing Then Stored_Details = ""
         ' The separators are stripped from the value so it cannot split or merge entries.
+        If sValue Is Nothing Then sValue = ""
         sValue = sValue.Replace(":+:", "").Replace("k?v+", "")
         Dim sRest As String
         Dim sLine As String
