@@ -714,7 +714,7 @@ Public Structure Call_old__Detail
         Elm = j.Search("vehicle")
         Me.Car_Make = Elm.Search__Return_Value("make")
         Me.Car_Model = Elm.Search__Return_Value("model")
-        Me.Car_Year = Elm.Search__Return_Value("year")
+        Me.Car_Year = sInt(Elm.Search__Return_Value("year") & "")
         Me.Car_Color = Elm.Search__Return_Value("color")
         stype = Elm.Search__Return_Value("license")
         ' The literal "null", in any case, is ignored.
@@ -793,7 +793,7 @@ Public Structure Call_old__Detail
                             Me.Task = "Gas"
                         ElseIf stype = "Fuel" Then
                             Me.Task = "Gas"
-                            If Not String.IsNullOrEmpty(dobj.VehicleInfo.FuelType) Then Me.Extra_Notes &= " Fuel: " & dobj.VehicleInfo.FuelType
+                            If dobj.ContainsKey("VehicleInfo") AndAlso dobj("VehicleInfo").ContainsKey("FuelType") AndAlso Not String.IsNullOrEmpty(dobj("VehicleInfo")("FuelType") & "") Then Me.Extra_Notes &= " Fuel: " & dobj("VehicleInfo")("FuelType")
                         ElseIf stype = "Jump Start" Then
                             Me.Task = "JS"
                         ElseIf stype = "Tow" Then
