@@ -2,6 +2,7 @@ Public Class frm_Verify
 
     Private Section_List As New List(Of String)
     Private CC_Charges As ucCC_Lookup = Nothing
+    Private CC_Section As String = Nothing
     Private Swoop_Settings As ucSwoopAPSettings = Nothing
 
     Private Selected_MA As PRIRELOR.Master_Account.Master_Account__Detail
@@ -100,8 +101,9 @@ Public Class frm_Verify
 
         If gxSection.SelectedItems(0).GetRow.Cells("Section").Value = "Square" Then
 
-            ' The panel is built and set up only once. Later selections just show it again with
-            ' the arguments from its first Setup.
+            ' The panel is rebuilt when it was set up for the other card section. Otherwise later
+            ' selections just show it again with the arguments from its first Setup.
+            If CC_Section <> "Square" Then Release_CC_Charges()
             If IsNothing(CC_Charges) Then
 
                 Me.Text = "Square"
@@ -112,6 +114,7 @@ Public Class frm_Verify
                 CC_Charges.Dock = DockStyle.Fill
 
                 CC_Charges.Setup(Selected_MA, "Square", Selected_PP, Selected_Tech_ID, False, WorkingJobs)
+                CC_Section = "Square"
 
                 ' Handlers are attached only when the panel is created, so each event is passed on
                 ' once.
@@ -125,6 +128,7 @@ Public Class frm_Verify
 
         ElseIf gxSection.SelectedItems(0).GetRow.Cells("Section").Value = "ScanPay" Then
 
+            If CC_Section <> "ScanPay" Then Release_CC_Charges()
             If IsNothing(CC_Charges) Then
 
                 Me.Text = "ScanPay"
@@ -135,6 +139,7 @@ Public Class frm_Verify
                 CC_Charges.Dock = DockStyle.Fill
 
                 CC_Charges.Setup(Selected_MA, "ScanPay", Selected_PP, Selected_Tech_ID, True, WorkingJobs)
+                CC_Section = "ScanPay"
 
                 AddHandler CC_Charges.Push_To_Pending, AddressOf CC_Charges__Push_To_Pending
                 AddHandler CC_Charges.Highlight_Job, AddressOf CC_Charges__Highlight_Job
@@ -181,6 +186,17 @@ Public Class frm_Verify
     Public Event Highlight_Job(ByVal Call_UID As System.Guid)
     Private Sub CC_Charges__Highlight_Job(Call_UID As Guid)
         RaiseEvent Highlight_Job(Call_UID)
+    End Sub
+
+    Private Sub Release_CC_Charges()
+        If IsNothing(CC_Charges) Then Exit Sub
+        RemoveHandler CC_Charges.Push_To_Pending, AddressOf CC_Charges__Push_To_Pending
+        RemoveHandler CC_Charges.Highlight_Job, AddressOf CC_Charges__Highlight_Job
+        CC_Charges.Cleanup()
+        pMain.Controls.Remove(CC_Charges)
+        CC_Charges.Dispose()
+        CC_Charges = Nothing
+        CC_Section = Nothing
     End Sub
 
     Private Sub frm_Verify_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
