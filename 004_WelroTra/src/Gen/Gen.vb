@@ -53,6 +53,7 @@ Public Module Gen
             sw.Write(Data) 'write the file
             sw.Close() 'close the system
         Catch
+            Throw
         End Try
     End Sub
     Public Sub Output_This(ByRef Data As String, ByVal Path As String)
@@ -61,10 +62,11 @@ Public Module Gen
             Dim File As New FileStream(Path, FileMode.Create)
             Dim bw As New BinaryWriter(File) 'create a binary writer for the file
             ' BinaryWriter writes a length prefix before the UTF-8 text, so this file is not plain
-            ' text. Use Output_This_Text for that. Errors are ignored in both.
+            ' text. Use Output_This_Text for that. Errors are passed to the caller in both.
             bw.Write(Data) 'write the file
             bw.Close() 'close the system
         Catch
+            Throw
         End Try
     End Sub
     Public Function Get_Ex(ByVal Ex As Exception, ByVal Title As String) As String
@@ -228,10 +230,10 @@ Public Module Gen
         Dim mailToURI As String = EmailAddress
         ' The prefix check ignores case. False is returned only when Process.Start throws.
         If LCase(Left(mailToURI, 7)) <> "mailto:" Then mailToURI = "mailto:" & mailToURI
-        If Subject <> "" Then mailToURI += "?subject=" + Subject
+        If Subject <> "" Then mailToURI += "?subject=" + Uri.EscapeDataString(Subject)
         If Body <> "" Then
             mailToURI += IIf(Subject = "", "?", "&")
-            mailToURI += "body=" + Body
+            mailToURI += "body=" + Uri.EscapeDataString(Body)
         End If
         Try
             Process.Start(mailToURI)
@@ -422,7 +424,8 @@ Public Module Gen
             If c = " " Then Exit For
         Next
 
-        If Val(t.Trim) > 0 Then Return CLng(t.Trim) Else Return 0
+        Dim n As Long
+        If Long.TryParse(t.Trim, n) AndAlso n > 0 Then Return n Else Return 0
     End Function
     <System.Runtime.CompilerServices.Extension()>
     Public Function sBool(ByVal s As String) As Boolean
@@ -441,7 +444,7 @@ Public Module Gen
         ElseIf d.Hour = 12 Then
             Return d.Hour & ":" & Format(d.Minute, "00") & " PM"
         Else
-            Return d.Hour & ":" & Format(d.Minute, "00") & " AM"
+            Return If(d.Hour = 0, 12, d.Hour) & ":" & Format(d.Minute, "00") & " AM"
         End If
     End Function
     Public Function Convert__Sec_to_Min(ByVal iSec As Int32) As String
