@@ -332,7 +332,7 @@ Public Class AutoV2Price
                         ' The "%" was stripped from sValue above, and sPR puts it back.
                         RetVal.Breakdown &= String.Format("{0}{1}{2} Markup: ", sDl, sValue, sPR) & value & Environment.NewLine
                     Case "COGS Adjustment"
-                        RetVal.Breakdown &= String.Format("{0}{1}{2} COGS Adj: ", sDl, Me.COGS_Adjustment, sPR) & value & Environment.NewLine
+                        RetVal.Breakdown &= String.Format("{0}{1}{2} COGS Adj: ", sDl, sValue, sPR) & value & Environment.NewLine
                     Case Else
                         RetVal.Breakdown &= sKey & ": " & value & Environment.NewLine
                 End Select
@@ -458,7 +458,9 @@ Public Class ImgCache
 
                         ' Load the image from the byte array
                         Using ms As New MemoryStream(imageBytes)
-                            LoadedImage = Image.FromStream(ms)
+                            Using img As Image = Image.FromStream(ms)
+                                LoadedImage = New Bitmap(img)
+                            End Using
 
                             ' Save the image to the cache directory
                             LoadedImage.Save(FilePath)
@@ -491,6 +493,7 @@ Public Class ImgCache
 
     Public Sub Load(ByVal sKey As String)
         Try
+            Dim previousImage As Image = LoadedImage
             LoadedImage = Nothing
             Imageloaded = False
             ' Load from WCF, save to disk, and assign to _loadedImage
@@ -509,7 +512,10 @@ Public Class ImgCache
             Dim FilePath As String = GetCacheFilePath(ImagesDir, sKey)
             If File.Exists(FilePath) Then
                 ' Load the image from the local cache
-                LoadedImage = Image.FromFile(FilePath)
+                Using img As Image = Image.FromFile(FilePath)
+                    LoadedImage = New Bitmap(img)
+                End Using
+                If previousImage IsNot Nothing AndAlso Not KeyTypeDict.ContainsValue(TryCast(previousImage, Bitmap)) Then previousImage.Dispose()
                 Imageloaded = True
             Else
                 AttachHandlerIfNeeded()
@@ -564,6 +570,7 @@ Public Class ImgCache
     Private Sub Connection__Response__Action(r As WCF_Engine.Request_Details)
         If r Is Nothing Then Return
 
+        Dim success As Boolean = True
         Try
             Select Case r.Header
                 Case 61020
@@ -583,18 +590,22 @@ Public Class ImgCache
                     Dim bytes As Byte() = Convert.FromBase64String(r.Results)
                     Try
                         Using ms As New MemoryStream(bytes)
-                            SaveImage(r.s(0), Image.FromStream(ms))
+                            Using img As Image = Image.FromStream(ms)
+                                SaveImage(r.s(0), New Bitmap(img))
+                            End Using
                         End Using
+                        Imageloaded = True
                     Catch ex As Exception
+                        success = False
                         Loggingx.Logger.Record(ex, "Error processing image", FILE_TAG, True)
                     End Try
-                    Imageloaded = True
             End Select
         Catch ex As Exception
+            success = False
             Loggingx.Logger.Record(ex, "Response", FILE_TAG, True)
         Finally
-            ' This is raised on every outcome, including errors, and Success is always True.
-            RaiseEvent TaskCompleted(Me, New TaskCompletedEventArgs(True))
+            ' This is raised on every outcome, including errors, and Success reports whether it succeeded.
+            RaiseEvent TaskCompleted(Me, New TaskCompletedEventArgs(success))
         End Try
     End Sub
     Public Sub AttachHandlerIfNeeded()
