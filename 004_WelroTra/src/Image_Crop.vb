@@ -143,6 +143,7 @@ Public Class Image_Crop
     g.FillRectangle(shading, selection.Left + selection.Width, 0, Me.Width, Me.Height)
     g.FillRectangle(shading, selection.Left, 0, selection.Width, selection.Top)
     g.FillRectangle(shading, selection.Left, selection.Height + selection.Top, selection.Width, Me.Height)
+    shading.Dispose()
   End Sub
   Private Sub buttZoomIn_Click(sender As Object, e As EventArgs) Handles buttZoomIn.Click
     ' A tenth of a step, which is 1% of the target size.
@@ -176,14 +177,17 @@ Public Class Image_Crop
     graph.Dispose()
     ' An unzoomed frame is already the target size; otherwise it is scaled back to it. Repeated
     ' 0.1 steps may leave r_ratio slightly off 0, which only causes a same-size resize.
+    Dim old_image = target_image
     If t.has_zoomed() Then
       Dim new_new_bmp = Resize_Img(new_bmp, True)
+      new_bmp.Dispose()
       target_image = new_new_bmp
     Else
       target_image = new_bmp
     End If
     DialogResult = Windows.Forms.DialogResult.OK
     Me.BackgroundImage = Nothing
+    old_image.Dispose()
   End Sub
   Private Function Resize_Img(ByRef bm As Bitmap, port As Boolean) As Bitmap
     'resize back to original size
