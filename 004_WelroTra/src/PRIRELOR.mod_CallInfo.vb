@@ -154,7 +154,7 @@ Module mod_CallInfo
                     sMsg = sMsg.Substring(0, sMsg.IndexOf("changed the call.") + "changed the call.".Length).Trim
                 ElseIf sMsg.Contains("notes:") = True Then
                     sLMsg = sMsg.Substring(sMsg.IndexOf("notes:") + 6).Trim
-                    sMsg = sMsg.Substring(0, sMsg.IndexOf("notes:") + 5).Trim
+                    sMsg = sMsg.Substring(0, sMsg.IndexOf("notes:") + 6).Trim
                 Else
                     sLMsg = ""
                 End If
