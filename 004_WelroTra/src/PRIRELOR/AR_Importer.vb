@@ -44,7 +44,7 @@ Public Class AR_Importer
                 ' service date, 12 amount, 13 customer. Fields are split on every comma, so a
                 ' comma inside a field shifts all later columns.
                 Cut(line, ",")
-                al.City = Cut(line, ",")
+                al.City = Cut(line, ",").Trim
                 al.Paid_date = sDate(Cut(line, ",").Trim)
                 al.Check_Num = Cut(line, ",").Trim
                 Cut(line, ",")
@@ -65,6 +65,7 @@ Public Class AR_Importer
         Dim iaf As New frm_Accounting_Manager__Importer
         iaf.Visible = True
         iaf.Import_Torsarix(all, Loc_List, account_name, Loc_Names, SelectedMA)
+        Return True
     End Function
     Friend Shared Function Sybevia_Swoop_type1(Loc_List As List(Of Long), account_name As String, Loc_Names As String, SelectedMA As WelroTra.PRIRELOR.Master_Account.Master_Account__Detail, CheckNum As String) As Boolean
         ' Parse errors here are shown to the user instead of propagating.
@@ -101,6 +102,7 @@ Public Class AR_Importer
             Dim iaf As New frm_Accounting_Manager__Importer
             iaf.Visible = True
             iaf.Import_Torsarix(all, Loc_List, account_name, Loc_Names, SelectedMA)
+            Return True
         Catch ex As Exception
             MessageBox.Show("Failed to import: " & ex.Message)
         End Try
