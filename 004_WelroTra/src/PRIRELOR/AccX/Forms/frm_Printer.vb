@@ -34,6 +34,7 @@ Public Class frm_Printer
 
     Private Sub wb_DocumentCompleted(sender As Object, e As WebBrowserDocumentCompletedEventArgs) Handles wb.DocumentCompleted
         If Auto_Print = True Then
+            Auto_Print = False
             Dim th As New System.Threading.Thread(AddressOf Me.Delay__Start)
             th.Start()
 
@@ -42,7 +43,12 @@ Public Class frm_Printer
 
     Private Sub Delay__Start()
         System.Threading.Thread.Sleep(1000)
-        Me.Invoke(New MethodInvoker(AddressOf Delay__End))
+        If Me.IsDisposed OrElse Not Me.IsHandleCreated Then Return
+        Try
+            Me.Invoke(New MethodInvoker(AddressOf Delay__End))
+        Catch ex As ObjectDisposedException
+        Catch ex As InvalidOperationException
+        End Try
     End Sub
 
     Private Sub Delay__End()
