@@ -116,8 +116,8 @@ Public Class Sybevia_Sync
         Call Settings.DeCompile(tmp)
 
         ' The credentials are picked before Multi_Loc_Active is reloaded below, so this branch
-        ' follows the mode of the previous Start, not the current settings.
-        If Multi_Loc_Active Then
+        ' reads the mode from the current settings directly.
+        If Settings.Multi_Loc_Enabled Then
             login_user = Last_Login
             login_pw = Last_PW
         Else
@@ -164,11 +164,15 @@ Public Class Sybevia_Sync
         target_PO = po
         target_ID = UID
         target_Loc_ID = Loc_ID
-        ' In multi-location mode, every Loc_ID passed in needs an entry in Multi_Loc_List, because
-        ' the lookup returns Nothing for an unknown one. Signing in again is skipped when
+        ' In multi-location mode, a Loc_ID with no entry in Multi_Loc_List is reported through
+        ' Failed_To_Locate. Signing in again is skipped when
         ' consecutive POs use the same account.
         If Multi_Loc_Active Then
             Dim remote As User_PW__Detail = get_Multi_Loc_Item(target_Loc_ID)
+            If IsNothing(remote) Then
+                RaiseEvent Failed_To_Locate(target_ID)
+                Exit Sub
+            End If
             If Last_Login <> remote.User Or Last_PW <> remote.PW Then
                 login_required = True
                 login_user = remote.User
@@ -268,6 +272,7 @@ l0:
                         wv.Refresh()
                         DoEvents()
                         Process_Step()
+                        Exit Sub
                     End If
                     Await wv.ExecuteScriptAsync(click_Login)
                     iStage = 1
@@ -325,18 +330,20 @@ l0:
                     r.Status = "No records found"
                     r.PO = target_PO
                     RaiseEvent Status_Update(r)
+                    Exit Sub
                 ElseIf Not HTML_Page.Contains("ctl00xmainBodyPlaceholderxsearchDetailsGrid_r_0") Then
-                    Dim po_Error As String = Await wv.ExecuteScriptAsync("document.getElementById('ctl00_mainBodyPlaceholder_lblPoError').value;")
-                    ' "null" means no error label was found, so the search is run again at stage
-                    ' 5.
-                    If po_Error = "null" Then
+                    Dim po_Error As String = Await wv.ExecuteScriptAsync("document.getElementById('ctl00_mainBodyPlaceholder_lblPoError').innerText;")
+                    ' "null" means no error label was found, and an empty label holds no error, so
+                    ' the search is run again at stage 5.
+                    If po_Error = "null" Or po_Error.Replace("""", "").Trim = "" Then
                         Goto_Page("https://www.agerosupport.com/Authenticated/Townet/SubmitInvoice.aspx")
                         Goto_Page("https://www.agerosupport.com/Authenticated/Townet/FindInvoice.aspx")
                         iStage = 5
+                        Exit Sub
                     Else
                         Dim r As New Sybevia_AR__Detail
                         r.Call_UID = target_ID
-                        r.Status = po_Error
+                        r.Status = po_Error.Replace("""", "")
                         r.PO = target_PO
                         RaiseEvent Status_Update(r)
                         Exit Sub
@@ -347,6 +354,7 @@ l0:
                 Dim row_Html As String = Await wv.ExecuteScriptAsync("document.getElementById('ctl00xmainBodyPlaceholderxsearchDetailsGrid_r_0').innerHTML;")
                 If row_Html = "null" Then
                     System.Threading.Thread.Sleep(1000)
+                    iStage = 6
                     Process_Step()
                 Else
                     decompile_Result_New(row_Html)
@@ -720,12 +728,13 @@ l1:
     End Sub
 
     ''' <summary>
-    ''' target_Loc_ID is not set here, so the sub-area tax lookup in stage 20 uses the location from
-    ''' the most recent Check.
+    ''' target_Loc_ID is set from the call, so the sub-area tax lookup in stage 20 uses the call's
+    ''' own location.
     ''' </summary>
     Friend Sub Submit_This(ByVal x As Pull_Detail)
         iStage = 20
         target_ID = x.Call_UID
+        target_Loc_ID = x.Loc_ID
         target_PO = x.Account_PO
         target_Amt = x.Collected_Account
         target_Inv_Num = x.Invoice_Number
