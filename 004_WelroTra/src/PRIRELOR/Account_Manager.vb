@@ -102,6 +102,8 @@ Public Class Account_Manager
             End If
         Next
 
+        If iType = 1 Then Exit Sub
+
         Dim o As New strucAccounts
         o.DeCompile(Data)
         Me.Account_List.Add(o)
