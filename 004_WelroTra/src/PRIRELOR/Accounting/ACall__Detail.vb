@@ -789,7 +789,7 @@ Public Class ACall__Detail
             End If
 
             'need this because it could be the aa doesn't exist any longer, in which case don't process it, and aa set will be nothing, do nothing, 
-            If IsNothing(Ai.Auth_Set) Then Return v__RV
+            If IsNothing(Ai.Auth_Set) Then Continue For
 
             If Ai.Auth_Set.ReRunNumbersOnChange Then
                 updated_amt = AA__Add_Item__Amount(Ai.Auth_Set, Cleand(Ai.Auth_Set.Amount))
