@@ -173,6 +173,7 @@ Public Class Payroll_Pro_Item__Detail
         If All_Services Then Return "All Services"
         ' "A!*B!*" becomes "A, B, ", and cutting the last two characters leaves "A, B".
         Dim x = Me.Services.Replace("!*", ", ")
+        If x.Length < 2 Then Return ""
         Return x.Substring(0, x.Length - 2).Trim
     End Function
 
@@ -180,6 +181,7 @@ Public Class Payroll_Pro_Item__Detail
         If All_TCs Then Return "All TCs"
         ' "5*12*" becomes "5, 12, ", which trims to "5, 12".
         Dim x = TCs.Replace("*", ", ")
+        If x.Length < 2 Then Return ""
         Return x.Substring(0, x.Length - 2).Trim
     End Function
 
