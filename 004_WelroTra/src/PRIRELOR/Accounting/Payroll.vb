@@ -386,7 +386,7 @@ OOA:
                         .HolHaz = 0
                         .HolHaz_Paid = 0
                         'Pay Call
-                        .Labor = Get_BasePay_Amount(xTech.Payroll.GOA, .Payment)
+                        .Labor_Paid = Get_BasePay_Amount(xTech.Payroll.GOA, .Payment)
                     ElseIf .Status = 4 Then
                         'Only When Completed
                     End If
@@ -904,7 +904,7 @@ Core:
             ' Exits only when location, tax area and tax detail are all missing. A supplied t is
             ' used as is.
             If IsNothing(l) AndAlso String.IsNullOrEmpty(w.Tax_Area) AndAlso IsNothing(t) Then Exit Sub
-            If IsNothing(t) Then
+            If IsNothing(t) AndAlso Not IsNothing(l) Then
                 t = l.Tax_Areas__Get(w.Tax_Area__to_String)
             End If
             If IsNothing(t) Then Exit Sub
