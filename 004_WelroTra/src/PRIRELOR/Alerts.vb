@@ -55,9 +55,9 @@ Public Class Alerts
             For Each ac As Call__Detail In acs
                 If ac.is_Scheduled Then Continue For
                 If ac.Sleeper_Schedule_Active Then Continue For
-                ' A location matches when its ID followed by "*" appears anywhere in
+                ' A location matches when its ID followed by "*" appears as a whole entry in
                 ' Alerts_locations; an empty setting means every location.
-                If Not all_locs Then If Not My_Settings.Alerts_locations.Contains(ac.Loc_ID.ToString & "*") Then Continue For
+                If Not all_locs Then If Not ("*" & My_Settings.Alerts_locations).Contains("*" & ac.Loc_ID.ToString & "*") Then Continue For
                 If String.IsNullOrEmpty(ac.Tech_Direct) Then
                     ' no tech
                     If ac.is_Locksmith Then
@@ -189,6 +189,7 @@ CONTINUE_CALL_LOOP:
                 End If
                 System.Threading.Thread.Sleep(5000)
             Catch ex As Exception
+                System.Threading.Thread.Sleep(5000)
             End Try
         End While
         Alarm_Running = False
