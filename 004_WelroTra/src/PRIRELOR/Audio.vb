@@ -124,7 +124,7 @@ Public Class Audio
     Friend Shared Sub Play_Alert()
         If Not Audio_Active Then Exit Sub
         Try
-            Alert_player.Play()
+            If Not Alert_player Is Nothing Then Alert_player.Play()
         Catch ex As Exception
             Logger.Record(ex, "Play_Alert", FILE_TAG, True)
         End Try
