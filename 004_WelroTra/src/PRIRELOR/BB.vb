@@ -49,10 +49,13 @@ Public Class BB
     End Class
     Public Shared Location_BB__Loaded As Boolean = False
     Public Shared BB_List As New List(Of BB__Detail)
+    Private Shared ReadOnly BB_Lock As New Object
     Friend Shared Function Get_BB(loc_id As Long) As BB__Detail
-        For Each B As BB__Detail In BB_List
-            If B.Loc_ID = loc_id Then Return B
-        Next
+        SyncLock BB_Lock
+            For Each B As BB__Detail In BB_List
+                If B.Loc_ID = loc_id Then Return B
+            Next
+        End SyncLock
         Return Nothing
     End Function
     ''' <summary>
@@ -72,7 +75,9 @@ Public Class BB
     ''' The list is empty until the thread reloads it, so Get_BB returns Nothing meanwhile.
     ''' </summary>
     Friend Shared Sub Sync__Start(ReSync As Boolean, Ignore_Load As Boolean)
-        BB_List.Clear()
+        SyncLock BB_Lock
+            BB_List.Clear()
+        End SyncLock
         Dim T As New Threading.Thread(AddressOf Sync__Thread)
         T.Start(New Sync.Sync_Header(ReSync, Ignore_Load))
     End Sub
@@ -139,9 +144,11 @@ Public Class BB
                 ' Cache layout: sync stamp, "*", then compiled records back to back, as
                 ' Sync__Load_Data expects.
                 SW.WriteLine(sLast & "*")
-                For Each BB As BB__Detail In BB_List
-                    SW.Write(BB.Compile)
-                Next
+                SyncLock BB_Lock
+                    For Each BB As BB__Detail In BB_List
+                        SW.Write(BB.Compile)
+                    Next
+                End SyncLock
                 SW.Close()
             End Using
         Catch ex As Exception
@@ -158,7 +165,9 @@ Public Class BB
         While Data.Contains(BB__Detail.key_end)
             Dim LL As New BB__Detail
             LL.DeCompile(Data)
-            BB_List.Add(LL)
+            SyncLock BB_Lock
+                BB_List.Add(LL)
+            End SyncLock
         End While
         Return Last
     End Function
@@ -183,14 +192,16 @@ Public Class BB
             BB.DeCompile(data)
             ' A newer record replaces the board for the same location. The GoTo leaves the For
             ' Each right after Remove, before the changed list is enumerated again.
-            For Each B As BB__Detail In BB_List
-                If B.Loc_ID = BB.Loc_ID Then
-                    BB_List.Remove(B)
-                    GoTo ADD_NEW
-                End If
-            Next
+            SyncLock BB_Lock
+                For Each B As BB__Detail In BB_List
+                    If B.Loc_ID = BB.Loc_ID Then
+                        BB_List.Remove(B)
+                        GoTo ADD_NEW
+                    End If
+                Next
 ADD_NEW:
-            BB_List.Add(BB)
+                BB_List.Add(BB)
+            End SyncLock
             B_id += 1
         End While
         ' Fewer records than the header announced marks the last page; otherwise the caller asks
