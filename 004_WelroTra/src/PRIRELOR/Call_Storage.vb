@@ -33,6 +33,7 @@ Namespace PRIRELOR
                     T = New Pull_Range__Detail
                     T.Start_Date = Temp_Date
                     T.End_Date = Temp_Date.AddDays(Days_Per_Pull - 1)
+                    T.End_Date = New Date(T.End_Date.Year, T.End_Date.Month, T.End_Date.Day, 23, 59, 59, 999 - 1)
                     T.Target_Table = DB_Shift.Target_Table(T.End_Date)
                     lst.Enqueue(T)
                 Else
@@ -93,6 +94,7 @@ Namespace PRIRELOR
                         T = New Pull_Range__Detail
                         T.Start_Date = Temp_Date
                         T.End_Date = Temp_Date.AddDays(Days_Per_Pull - 1)
+                        T.End_Date = New Date(T.End_Date.Year, T.End_Date.Month, T.End_Date.Day, 23, 59, 59, 999 - 1)
                         T.Target_Table = DB_Shift.Target_Table(T.End_Date)
                         T.Target_Location = Loc_ID
                         lst.Enqueue(T)
@@ -155,6 +157,7 @@ Namespace PRIRELOR
                     T = New Pull_Range__Detail
                     T.Start_Date = Temp_Date
                     T.End_Date = Temp_Date.AddDays(Days_Per_Pull - 1)
+                    T.End_Date = New Date(T.End_Date.Year, T.End_Date.Month, T.End_Date.Day, 23, 59, 59, 999 - 1)
                     T.Target_Table = DB_Shift.Target_Table(T.End_Date)
                     lst.Enqueue(T)
                 Else
