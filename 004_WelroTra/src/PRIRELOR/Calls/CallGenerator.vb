@@ -237,6 +237,7 @@ Namespace PRIRELOR.Calls
         End Sub
 
         Private Shared Function get_CustomerName() As String
+            SyncLock Last_Customer_IDs
             Next_ID += 1
             Dim sMes = Next_ID & "-" & Now.Hour.ToString("00") & Now.Minute.ToString("00") & Now.Second.ToString("00") & Now.Millisecond.ToString("000")
             While Last_Customer_IDs.Contains(sMes)
@@ -245,6 +246,7 @@ Namespace PRIRELOR.Calls
             Last_Customer_IDs.Add(sMes)
 
             Return "Test Customer " & sMes
+            End SyncLock
         End Function
 
     End Class
