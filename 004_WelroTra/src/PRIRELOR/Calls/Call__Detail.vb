@@ -155,7 +155,7 @@ Public Class Call__Detail
     End Function
     Friend Function remove_Live_ID(Live_ID As Extern.Party_ID) As Boolean
         If String.IsNullOrEmpty(Live_IDs) Then Return True
-        If Live_IDs.Contains("*" & Live_ID & "*") Then Live_IDs = Live_IDs.Replace("*" & Live_ID & "*", "") & "*"
+        If Live_IDs.Contains("*" & Live_ID & "*") Then Live_IDs = Live_IDs.Replace("*" & Live_ID & "*", "*")
         Return True
     End Function
     Public Function is_Lanmenix_Direct() As Boolean
@@ -215,9 +215,9 @@ Public Class Call__Detail
     Public Function is_Locksmith() As Boolean
         If Not Is_LS_Set Then
             If String.IsNullOrEmpty(Task_ID) Then
-                Is_LS = Task_Is_Locksmith(Task_ID)
-            Else
                 Is_LS = Task_Is_Locksmith(Task)
+            Else
+                Is_LS = Task_Is_Locksmith(Task_ID)
             End If
             Is_LS_Set = True
         End If
@@ -1862,11 +1862,11 @@ Public Class Call__Detail
     End Function
 
     Public Function AddSidePaddingToImage(originalImage As Image, padding As Integer) As Image
-        Dim paddedImage As New Bitmap(originalImage.Width + 2, originalImage.Height)
+        Dim paddedImage As New Bitmap(originalImage.Width + 2 * padding, originalImage.Height)
 
         Using g As Graphics = Graphics.FromImage(paddedImage)
             g.Clear(Color.Transparent)
-            g.DrawImage(originalImage, 0, 0)
+            g.DrawImage(originalImage, padding, 0)
         End Using
 
         Return paddedImage
@@ -1955,7 +1955,7 @@ Public Class Call__Detail
                 ElseIf Active_Flags.Contains(",4,") Then
                     set_Flag(id, 4)
                     'Replacing the job
-                    WCF_Engine.SendData(11100, WCF_Engine.Sections.Active_Jobs, 0, Core.My_Connection_ID,
+                    WCF_Engine.SendData(11110, WCF_Engine.Sections.Active_Jobs, 0, Core.My_Connection_ID,
                         New String() {id, "4"},
                         {Core.My_Connection_ID, Me.Loc_ID}, {Me.Call_UID}) 'log to event log
 
