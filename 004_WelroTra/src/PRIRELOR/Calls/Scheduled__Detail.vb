@@ -191,7 +191,9 @@ Namespace PRIRELOR.Calls.Stages
         End Function
 
         Friend Shared Sub Sync__Start(ReSync As Boolean, ignore_Load As Boolean)
-            Stage_List.Clear()
+            SyncLock Stage_List
+                Stage_List.Clear()
+            End SyncLock
             Dim t As New Threading.Thread(AddressOf Sync__Thread)
             t.Start(New Sync.Sync_Header(ReSync, ignore_Load))
         End Sub
@@ -199,14 +201,18 @@ Namespace PRIRELOR.Calls.Stages
             Dim s As String = ""
             s = WCF_Engine.Send_Data__Direct(4100, 0, WCF_Engine.Sections.Location_Settings, Nothing, Nothing, Nothing)
             If String.IsNullOrEmpty(s) Then Exit Sub
-            Stage_List = JsonConvert.DeserializeObject(Of List(Of Stages__Detail))(s)
-            For Each stage In Stage_List
+            Dim new_List As List(Of Stages__Detail) = JsonConvert.DeserializeObject(Of List(Of Stages__Detail))(s)
+            For Each stage In new_List
                 Dim iRoof As Decimal = Nothing
                 For Each s1 In stage.Steps
                     If iRoof < s1.Order_Num Then iRoof = s1.Order_Num
                 Next
                 stage.Steps__Roof = iRoof
             Next
+            SyncLock Stage_List
+                Stage_List.Clear()
+                Stage_List.AddRange(new_List)
+            End SyncLock
         End Sub
 
         Friend Shared Function get_Job_Description(task_ID As String, job_Stage As Integer) As String
