@@ -193,17 +193,20 @@ Namespace PRIRELOR
         Friend Shared Sub Scan_For_WWW(ByRef sMsg As String)
             'Look for any WWW and convert it into a Hyperlink
             Dim sWord As String
+            Dim sWords() As String = sMsg.Split(" ")
 
-            For Each sWord In sMsg.Split(" ")
+            For i As Integer = 0 To sWords.Length - 1
+                sWord = sWords(i)
                 If sWord.Trim <> "" Then
                     Dim sEncoded As String = System.Net.WebUtility.HtmlEncode(sWord.Trim)
                     If sWord.Length > 7 AndAlso sWord.ToUpper.Substring(0, 7) = "HTTP://" Then
-                        sMsg = sMsg.Replace(sWord.Trim, "<a href=" & Chr(34) & sEncoded & Chr(34) & " target=" & Chr(34) & "_blank" & Chr(34) & "> " & sEncoded & "</a>")
+                        sWords(i) = sWord.Replace(sWord.Trim, "<a href=" & Chr(34) & sEncoded & Chr(34) & " target=" & Chr(34) & "_blank" & Chr(34) & "> " & sEncoded & "</a>")
                     ElseIf sWord.Length > 4 AndAlso sWord.ToUpper.Substring(0, 4) = "WWW." Then
-                        sMsg = sMsg.Replace(sWord.Trim, "<a href=" & Chr(34) & "http://" & sEncoded & Chr(34) & " target=" & Chr(34) & "_blank" & Chr(34) & "> " & sEncoded & "</a>")
+                        sWords(i) = sWord.Replace(sWord.Trim, "<a href=" & Chr(34) & "http://" & sEncoded & Chr(34) & " target=" & Chr(34) & "_blank" & Chr(34) & "> " & sEncoded & "</a>")
                     End If
                 End If
             Next
+            sMsg = String.Join(" ", sWords)
 
         End Sub
 
