@@ -19,7 +19,7 @@ Public Class EI_Blob__Detail
     End Enum
 
     Public Function getAccess() As String
-        If Access_Level = 0 Then Return "Customer Visible" Else Return "All Visible"
+        If Access_Level = 0 Then Return "Customer Visible" Else Return "Agents Only"
     End Function
 
     Public Function GetPicType() As String
