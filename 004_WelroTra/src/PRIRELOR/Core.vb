@@ -158,6 +158,7 @@ Public Class Core
             Return GPS_Con
         Catch ex As Exception
             Logger.Record(ex, "GPS Connection", FILE_TAG, True)
+            GPS_Con = Nothing
         End Try
         Return Nothing
     End Function
