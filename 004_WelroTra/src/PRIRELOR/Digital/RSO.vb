@@ -290,7 +290,7 @@ Namespace PRIRELOR.Digital
                 ' Digital_Locations lists ids, each followed by "*". For example, "12*34*" admits
                 ' the location whose ID_String is "34". When my_centers is empty this test is
                 ' always False.
-                If my_centers.Contains(l.ID_String & "*") Then
+                If ("*" & my_centers).Contains("*" & l.ID_String & "*") Then
                     If Not Locations_Allowed.Contains(l.Loc_ID) Then Locations_Allowed.Add(l.Loc_ID)
                     If Not Locations_Allowed.Contains(l.MA_ID) Then Locations_Allowed.Add(l.MA_ID)
                 End If
