@@ -554,6 +554,7 @@ Class SELVATIA
 
         If Not String.IsNullOrEmpty(Club_Loc_ID) Then rtrn &= "," & Chr(34) & "LocationID" & Chr(34) & ": " & Chr(34) & Club_Loc_ID & Chr(34)
 
+        Reason = JSON.XML_or_JSON(Reason)
         ' This brace opens the nested Message object. It is closed below, and the Return closes
         ' the outer object.
         rtrn &= ",""Message"":  { "
