@@ -49,6 +49,7 @@ Public Class Inv_Mgr
 
     Private Sub ftest__Close(sender As Object, e As EventArgs)
         get_Value
+        ftest.Visible = False
     End Sub
 
     ''' <summary>
@@ -71,11 +72,11 @@ Public Class Inv_Mgr
     End Function
 
     Private Sub Process_Check_Screen
-        Clipboard.SetText(HTML_Page)
-
-        ' Current_Screen is only ever set to Login here and never back to Unknown.
+        ' Current_Screen is set to Login when the login form is present, otherwise back to Unknown.
         If HTML_Page.Contains("<input name="" username""") Then
             Current_Screen = Screen_List.Login
+        Else
+            Current_Screen = Screen_List.Unknown
         End If
     End Sub
 
@@ -95,7 +96,7 @@ Public Class Inv_Mgr
 }"
         Dim result = Await wv.ExecuteScriptAsync(script)
 
-        Dim script2 As String = "document.GetElementsByTagName('input').outerHTML;"
+        Dim script2 As String = "Array.from(document.getElementsByTagName('input')).map(function(i) { return i.outerHTML; }).join('');"
 
         Dim result_all As String = Await wv.ExecuteScriptAsync(script2)
 
@@ -124,7 +125,7 @@ Set_Again:
         ' seconds per try and stops after the sixth try (wait > 5), leaving HTML_Page unchanged.
         Select Case x
             Case "null"
-                System.Threading.Thread.Sleep(2000)
+                Await System.Threading.Tasks.Task.Delay(2000)
                 If wait > 5 Then Exit Sub
                 GoTo Set_Again
             Case Else
