@@ -90,6 +90,7 @@ Friend Class Active
 
         Catch ex As Exception
 
+            Loggingx.Logger.Record(ex, "Sybevia__Post", FILE_TAG, True)
             Return ""
 
         End Try
