@@ -14,9 +14,9 @@ Public Class Toaster
     Public Shared Sub Setup()
         screenWidth = Screen.PrimaryScreen.Bounds.Width
         screenHeight = Screen.PrimaryScreen.Bounds.Height
-        ' CInt rounds to nearest: 1080 / 132 = 8.18 gives 8, and 1920 / 371 - 1 = 4.18 gives 4.
-        stackCount = CInt(screenHeight / Popup_Height)
-        colCount = CInt(screenWidth / Popup_Width - 1)
+        ' Integer division truncates: 1080 \ 132 gives 8, and 1920 \ 371 - 1 gives 4.
+        stackCount = screenHeight \ Popup_Height
+        colCount = screenWidth \ Popup_Width - 1
         ' Bounds are inclusive, so those 4 and 8 give a 5 by 9 grid.
         Slot_Used = New Boolean(colCount, stackCount) {}
         For Row As Integer = 0 To stackCount
