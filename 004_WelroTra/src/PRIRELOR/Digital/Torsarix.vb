@@ -2,7 +2,8 @@ Namespace PRIRELOR.Digital
 ''' <summary>
 ''' Builds the Torsarix event bodies as JSON member lists with no enclosing braces, so the caller
 ''' must wrap them. Values go in as-is, so po, reasonCode, reasonDescription, sender_Name and the
-''' IDs must not contain double quotes.
+''' IDs must not contain double quotes, except reasonDescription and sender_Name in the GOA
+''' request, which are escaped.
 ''' </summary>
 Public Class Torsarix
 
@@ -54,6 +55,7 @@ Public Class Torsarix
             ' One client serves every account in the loop. The endpoint name must match a
             ' configured WCF endpoint, or the whole run fails and is logged once.
             Dim outboundClient As New com.digital.torsarix.outbound.IoboundClient("BasicHttpBinding_Iobound")
+            Try
 
             Dim acts As List(Of Account__Detail) = RSO.get_Digital_Accounts__Torsarix()
             For Each act In acts
@@ -69,6 +71,13 @@ Public Class Torsarix
                 End Try
 
             Next
+            Finally
+                If outboundClient.State = System.ServiceModel.CommunicationState.Faulted Then
+                    outboundClient.Abort()
+                Else
+                    outboundClient.Close()
+                End If
+            End Try
 
         Catch ex As Exception
             Loggingx.Logger.Record(ex, "Main Thread", FILE_TAG, True)
@@ -117,7 +126,7 @@ Public Class Torsarix
 					""reasonCode"": """ & reasonCode & """,
                     ""customerContacted"": """ & IIf(customerContacted, "T", "F") & """,
                     ""towRequired"": """ & IIf(towRequired, "T", "F") & """,
-                    ""contactName"": """ & sender_Name & """"
+                    ""contactName"": """ & Json_Text(sender_Name) & """"
         Else
 
 
@@ -132,18 +141,39 @@ Public Class Torsarix
 					""reasonCode"": """ & reasonCode & """,
                     ""customerContacted"": """ & IIf(customerContacted, "T", "F") & """,
                     ""towRequired"": """ & IIf(towRequired, "T", "F") & """,
-                    ""contactName"": """ & sender_Name & """"
+                    ""contactName"": """ & Json_Text(sender_Name) & """"
 
         End If
 
         ' additionalInfo comes last and only when non-empty, so the leading comma follows
         ' contactName.
         If Not String.IsNullOrEmpty(reasonDescription) Then
-            sReturn = sReturn & ",""additionalInfo"": """ & reasonDescription & """"
+            sReturn = sReturn & ",""additionalInfo"": """ & Json_Text(reasonDescription) & """"
         End If
 
         Return sReturn
 
+    End Function
+
+    Private Shared Function Json_Text(s As String) As String
+        If s Is Nothing Then Return s
+        Dim sb As New System.Text.StringBuilder(s.Length)
+        For Each c As Char In s
+            Select Case c
+                Case """"c : sb.Append("\""")
+                Case "\"c : sb.Append("\\")
+                Case ChrW(13) : sb.Append("\r")
+                Case ChrW(10) : sb.Append("\n")
+                Case ChrW(9) : sb.Append("\t")
+                Case Else
+                    If AscW(c) < 32 Then
+                        sb.Append("\u" & AscW(c).ToString("x4"))
+                    Else
+                        sb.Append(c)
+                    End If
+            End Select
+        Next
+        Return sb.ToString()
     End Function
 
     Friend Shared Function get_ETA_Request(po As String,
