@@ -27,8 +27,10 @@ Public Class Actions
     ''' is tried again on the next send.
     ''' </summary>
     Private Shared Sub Check_Connection()
-        If Not is_Setup Then
+        If Not is_Setup OrElse TM_Connection.State = System.ServiceModel.CommunicationState.Faulted Then
             Try
+                is_Setup = False
+                If TM_Connection IsNot Nothing Then TM_Connection.Abort()
                 TM_Connection = New Service1Client("BasicHttpsBinding_IService12")
                 TM_Connection.Open()
 
