@@ -102,7 +102,7 @@ Public Class Discount__Detail
         If String.IsNullOrEmpty(Target_Locations) Then Return "All MA Locations"
         Dim final = ""
         For Each loc As IDSS.Location.Location__Detail In locList
-            If Target_Locations.Contains(loc.Loc_ID & "*") Then
+            If ("*" & Target_Locations).Contains("*" & loc.Loc_ID & "*") Then
                 final = final & loc.Loc_Name__Full & ","
             End If
         Next
