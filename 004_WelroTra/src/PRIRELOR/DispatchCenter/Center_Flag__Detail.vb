@@ -43,14 +43,14 @@ Public Class Center_Flag__Detail
     Public Function access_Get_Friendly(i As Access_Sections) As String
         access_Get_Friendly = ""
         ' A section past the end of Access reads as not granted instead of throwing.
-        If i >= Access.Length Then
+        If Access Is Nothing OrElse i >= Access.Length Then
             Exit Function
         End If
         access_Get_Friendly = IIf(sBool(Access(i)), "Granted", "")
     End Function
     Public Function access_Get(i As Access_Sections) As Boolean
         access_Get = False
-        If i >= Access.Length Then
+        If Access Is Nothing OrElse i >= Access.Length Then
             Exit Function
         End If
         access_Get = sBool(Access(i))
