@@ -110,7 +110,7 @@ Public Class Dispatch_Centers
         Dim sFull As String = "TRUE"
         Dim sData As String = ""
         Dim Faults As Integer = 0
-        Main_List.Clear()
+        Main_List = New List(Of Dispatch_Center__Detail)
         Do 'Process Batches until we get something back that says "stop"
             If WCF_Engine.Shut_Down Then Return 'with Engine.Start...we want to check everytime for shutdown
             ' The first request is sent with "TRUE" and later ones with "FALSE". Each carries the
@@ -132,9 +132,11 @@ Public Class Dispatch_Centers
         Loop
         ' This point is also reached after giving up on faults, so Loaded becomes True with a
         ' possibly partial list. A shutdown return leaves it False.
-        Main_List.Sort(Function(x, y)
+        Dim sorted As New List(Of Dispatch_Center__Detail)(Main_List)
+        sorted.Sort(Function(x, y)
                            Return x.Center_Name.CompareTo(y.Center_Name)
                        End Function)
+        Main_List = sorted
         Dispatch_Centers__Loaded = True
     End Sub
     ''' <summary>
@@ -149,12 +151,14 @@ Public Class Dispatch_Centers
         If String.IsNullOrEmpty(data) Then Return True
         Dim dd As Dispatch_Center__Detail
         Dim BatchCount As Integer = 0
+        Dim nl As New List(Of Dispatch_Center__Detail)(Main_List)
         While Not String.IsNullOrEmpty(data)
             dd = New Dispatch_Center__Detail
             dd.Decompile(data)
             BatchCount += 1
-            Main_List.Add(dd)
+            nl.Add(dd)
         End While
+        Main_List = nl
         If BatchCount < TotalBatches Then Return True
         Return False
     End Function
