@@ -117,7 +117,7 @@ Public Class Pricing__Strategy_Selector
         'container for selected pricing infomation
 
         'Return a null/default class if rrequirements are not met
-        If r.Selected_Vehicle Is Nothing And Prods Is Nothing Then
+        If r.Selected_Vehicle Is Nothing Then
             outgoing.isSuccess = False
             outgoing.isquotable = False
             outgoing.OpMessage = "Vehicle Not selected"
@@ -245,9 +245,9 @@ Public Class Pricing__Strategy_Selector
 
         Dim tempprod As New ProductMain__Details
         If Not SPG Is Nothing Then
-            Dim tempprods As New List(Of ProductMain__Details)
+            Dim tempprods As List(Of ProductMain__Details) = Prods
             Dim Wildcard As Boolean = False
-            If Not String.IsNullOrWhiteSpace(SPG.ID_Key) Then
+            If Not String.IsNullOrWhiteSpace(SPG.ID_Key) AndAlso Selected_Price_group IsNot Nothing Then
                 Dim PatterString = SPG.ID_Key
                 ' % in the stored key becomes * for the VB Like operator, e.g. "AB%" matches
                 ' "AB123". Once wildcard mode is on, ?, # and [ ] in the key also act as Like
