@@ -180,10 +180,10 @@ Partial Public Class frm_Pricing_Profile_EComm
                     add_Hy = True
                 Else
                     If add_Hy = True Then
-                        last_Year = x
                         add_Hy = False
-                        retS = retS.Trim & "-"
+                        retS = retS.Trim & "-" & last_Year & " "
                     End If
+                    last_Year = x
                     retS &= x & " "
                 End If
 
@@ -428,7 +428,7 @@ Partial Public Class frm_Pricing_Profile_EComm
 
         Next
 
-        Clipboard.SetText(T)
+        If T <> "" Then Clipboard.SetText(T)
     End Sub
 
     Private Sub Year_Range(ByVal s As String, ByRef ys As String, ByRef ye As String)
@@ -455,7 +455,7 @@ Partial Public Class frm_Pricing_Profile_EComm
         Dim T As String = Clipboard.GetText.Trim
         If String.IsNullOrEmpty(T) Then Return
 
-        ' Rows are added to the grid only; Selected_SVP.Groups is not changed here.
+        ' Rows are added to the grid and, when a header is selected, to Selected_SVP.Groups.
         Do Until T = ""
             Dim TL As String = Cut(T, vbCrLf)
             With gxVehicles.AddItem
@@ -472,8 +472,19 @@ Partial Public Class frm_Pricing_Profile_EComm
 
                 .Cells("Year Range").Value = Collect_Year_Range(ys, ye)
                 .EndEdit()
+
+                If Not IsNothing(Selected_SVP) Then
+                    Dim vg As New Vehicle_Pricing___Detail
+                    vg.Make_Name = .Cells("Make").Value
+                    vg.Make_ID = sInt(.Cells("Make_ID").Value)
+                    vg.Model_Name = .Cells("Model").Value
+                    vg.Model_ID = sInt(.Cells("Model_ID").Value)
+                    vg.Year_Range = .Cells("Year Range").Value
+                    Selected_SVP.Groups.Add(vg)
+                End If
             End With
         Loop
+        Changes_Made()
 
     End Sub
 
@@ -492,7 +503,7 @@ Partial Public Class frm_Pricing_Profile_EComm
 
 
                 For Each vpg As Vehicle_Pricing___Detail In svp.Groups
-                    If vpg.Make_ID = m.Make_ID AndAlso vpg.Model_ID = m.MyID Then
+                    If vpg.Make_ID = m.Make_ID AndAlso (vpg.Model_ID = m.MyID OrElse vpg.Model_ID = 0) Then
                         Return True
                     End If
                 Next
