@@ -7,7 +7,10 @@ Partial Public Class frm_Pricing_Profile_EComm
     Inherits System.Windows.Forms.Form
 
 #Region "Analysis"
+    Private Analysis_Both__Running As Boolean = False
     Private Sub Refresh_Analysis()
+        Analysis_Both__Running = True
+        Me.MenuStrip2.Enabled = False
         gxAna.ClearItems()
         gxAna_Dups.ClearItems()
         ' Both scans run off the UI thread, and every grid update goes back through Me.Invoke. The
@@ -17,8 +20,8 @@ Partial Public Class frm_Pricing_Profile_EComm
     End Sub
 
     Private Sub Refresh_Analysis_Both__Thread()
-        ' The duplicate scan runs before the unassigned scan. Each scan's Finished step sets
-        ' MenuStrip2.Enabled back to True.
+        ' The duplicate scan runs before the unassigned scan. The unassigned scan's Finished step
+        ' sets MenuStrip2.Enabled back to True.
         Refresh_Analysis_Dup__Thread()
         Refresh_Analysis__Thread()
     End Sub
@@ -30,13 +33,18 @@ Partial Public Class frm_Pricing_Profile_EComm
             Next
             Me.Invoke(New MethodInvoker(AddressOf Refresh_Analysis__Dup_Finished))
         Catch ex As Exception
-
+            If Not Me.IsDisposed AndAlso Me.IsHandleCreated Then
+                Me.Invoke(New MethodInvoker(Sub()
+                                                Refresh_Analysis__Dup_Finished()
+                                                MessageBox.Show(Me, ex.Message, "Issues", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                            End Sub))
+            End If
         End Try
     End Sub
 
     ''' <summary>
-    ''' Any exception ends the scan silently. The Finished step is then skipped, so MenuStrip2 stays
-    ''' disabled if it was turned off before the scan.
+    ''' Any exception ends the scan and is shown to the user. The Finished step still runs, so
+    ''' MenuStrip2 is enabled again.
     ''' </summary>
     Private Sub Refresh_Analysis__Thread()
         Try
@@ -48,18 +56,24 @@ Partial Public Class frm_Pricing_Profile_EComm
             Next
             Me.Invoke(New MethodInvoker(AddressOf Refresh_Analysis__Finished))
         Catch ex As Exception
-
+            If Not Me.IsDisposed AndAlso Me.IsHandleCreated Then
+                Me.Invoke(New MethodInvoker(Sub()
+                                                Refresh_Analysis__Finished()
+                                                MessageBox.Show(Me, ex.Message, "Not Assigned", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                            End Sub))
+            End If
         End Try
     End Sub
 
     Private Sub Refresh_Analysis__Finished()
+        Analysis_Both__Running = False
         gxAna.AutoSizeColumns()
         Me.MenuStrip2.Enabled = True
         gxAna.CollapseGroups()
     End Sub
     Private Sub Refresh_Analysis__Dup_Finished()
         gxAna_Dups.AutoSizeColumns()
-        Me.MenuStrip2.Enabled = True
+        If Not Analysis_Both__Running Then Me.MenuStrip2.Enabled = True
         ' The tab caption shows how many issue rows the grid now holds.
         Dim i As Integer = gxAna_Dups.GetRows.Length
         If i = 0 Then
@@ -153,7 +167,7 @@ Partial Public Class frm_Pricing_Profile_EComm
 
                     m.MenuItems.Add("Change Year Range to " & Collect_Year_Range(x.Year_Start, y.Year_Start - 1), AddressOf menu__Update_Dup).Tag = x.Compile
                 ElseIf x.Year_Start > y.Year_Start Then
-                    If y.Year_End = 0 Then
+                    If y.Year_End = 0 OrElse (x.Year_End <> 0 AndAlso x.Year_End <= y.Year_End) Then
 
                     Else
 
@@ -233,8 +247,8 @@ Partial Public Class frm_Pricing_Profile_EComm
                 ' change can affect other issue rows, so the whole duplicate scan is started
                 ' again.
                 If Not Selected_Issues__Is_Multi Then
-                    Refresh_Analysis__Dup_Finished()
                     If Not IsNothing(selected_Dup_Row) Then selected_Dup_Row.Delete()
+                    Refresh_Analysis__Dup_Finished()
                 End If
                 ' The detail panes are reloaded only when the edited group is the one currently
                 ' shown.
@@ -254,7 +268,7 @@ Partial Public Class frm_Pricing_Profile_EComm
     End Sub
     Private Sub Refresh_Selected_Entry()
         Clear_Screen()
-        Select_Group(cmbGroups.Text)
+        Select_Group(cmbGroups.SelectedValue)
     End Sub
     Private Sub menu__Remove_Dup(sender As Object, e As EventArgs)
         If gxAna_Dups.SelectedItems.Count = 0 Then Exit Sub
@@ -276,8 +290,8 @@ Partial Public Class frm_Pricing_Profile_EComm
                 ' the changed collection.
                 SVP.Groups.Remove(vp)
                 If Not Selected_Issues__Is_Multi Then
-                    Refresh_Analysis__Dup_Finished()
                     If Not IsNothing(selected_Dup_Row) Then selected_Dup_Row.Delete()
+                    Refresh_Analysis__Dup_Finished()
                 End If
                 If SVP.Group = cmbGroups.Text Then
                     Refresh_Selected_Entry()
