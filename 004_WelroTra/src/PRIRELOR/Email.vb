@@ -300,7 +300,7 @@ Public Class Email
                     sData &= " Quoted: No Charge" & vbCrLf & vbCrLf
                 ElseIf .RCName.Trim = "" Then
                     sData &= " Quoted: " & String.Format("{0:c}", .Price_Quoted) & vbCrLf & vbCrLf
-                ElseIf .Extra_Notes.ToUpper.IndexOf("MUST COLLECT PAYMENT FROM CUSTOMER") > -1 Then
+                ElseIf (.Extra_Notes & "").ToUpper.IndexOf("MUST COLLECT PAYMENT FROM CUSTOMER") > -1 Then
                     sData &= " Quoted: " & String.Format("{0:c}", .Price_Quoted) & vbCrLf & vbCrLf
                 Else
                     sData &= vbCrLf
