@@ -67,7 +67,7 @@ Namespace PRIRELOR.Encryption
             Randomize()
             Dim s As String = ""
             For i As Integer = 1 To iLength
-                s &= Chr(CInt(Rnd() * 24 + 65))
+                s &= Chr(CInt(Int(Rnd() * 26)) + 65)
             Next
             Return s
         End Function
