@@ -161,15 +161,15 @@ Public Class Event_Log__Detail
         sLMsg = sOrgMsg
         Select Case iAction
 
-            ' sMsg still holds the raw destination here, and it is appended to the sentence.
+            ' The raw destination is appended to the sentence.
             Case Calls.Mgr.Tech_Actions.CC_Link__Sent__Email
                 sAction = "PrePay Link Email"
-                sMsg = sPer & " has sent a PrePay Link to the customer via Email to " & sMsg
+                sMsg = sPer & " has sent a PrePay Link to the customer via Email to " & sOrgMsg
                 sLMsg = ""
 
             Case Calls.Mgr.Tech_Actions.CC_Link__Sent__SMS
                 sAction = "PrePay Link SMS"
-                sMsg = sPer & " has sent a PrePay Link to the customer via SMS to " & sMsg
+                sMsg = sPer & " has sent a PrePay Link to the customer via SMS to " & sOrgMsg
                 sLMsg = ""
 
             Case Calls.Mgr.Tech_Actions.AP_Pro__Changed
@@ -361,6 +361,7 @@ Public Class Event_Log__Detail
             ' gives "Bob notes" and "x".
             Case Calls.Mgr.Tech_Actions.Old_Eventlog
                 sAction = "Event"
+                sMsg = sOrgMsg
                 If sMsg.Contains("noted:") Then
                     sLMsg = sMsg.Substring(sMsg.IndexOf("noted:") + 6).Trim
                     sMsg = sMsg.Substring(0, sMsg.IndexOf("noted:") + 6).Trim
@@ -372,7 +373,7 @@ Public Class Event_Log__Detail
                     sMsg = sMsg.Substring(0, sMsg.IndexOf("changed the call.") + "changed the call.".Length).Trim
                 ElseIf sMsg.Contains("notes:") Then
                     sLMsg = sMsg.Substring(sMsg.IndexOf("notes:") + 6).Trim
-                    sMsg = sMsg.Substring(0, sMsg.IndexOf("notes:") + 5).Trim
+                    sMsg = sMsg.Substring(0, sMsg.IndexOf("notes:") + 6).Trim
                 Else
                     sLMsg = ""
                 End If
@@ -385,7 +386,7 @@ Public Class Event_Log__Detail
             ' The raw text moves to sLMsg, and sMsg becomes a generic sentence.
             Case Calls.Mgr.Tech_Actions.Accounts_Receivable
                 sAction = "Accounts Receivable"
-                sLMsg = sMsg
+                sLMsg = sOrgMsg
                 sMsg = sPer & " has updated this call"
 
             Case Calls.Mgr.Tech_Actions.Automated_Resend__LS_Reminder
@@ -402,11 +403,11 @@ Public Class Event_Log__Detail
                 sAction = "GOA Response"
                 sLMsg = ""
                 ' Here the raw reply is embedded in sMsg.
-                sMsg = sPer & " responded with: " & sMsg
+                sMsg = sPer & " responded with: " & sOrgMsg
 
             Case 322
                 sAction = "Obnolio Message"
-                sLMsg = sMsg
+                sLMsg = sOrgMsg
                 sMsg = sPer & " has sent Obnolio a message"
 
             ' sMsg is left as stored.
