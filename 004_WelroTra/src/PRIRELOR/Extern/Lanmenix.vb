@@ -36,7 +36,7 @@ Namespace PRIRELOR.Extern
             Const ENDING_MID As String = "*"
             Dim sLocData = c.Account__Tracking_ID
 
-            Cut(sLocData, ENDING_MID)
+            sLocData = Cut(sLocData, ENDING_MID)
             Dim MA_ID As Long = MA_Mgr.getMA_ID__By_Loc_ID(c.Loc_ID)
             If MA_ID <> 0 Then
 
