@@ -155,8 +155,8 @@ Public Class Device__Detail
         Dim lon1__DoubleRadians As Double = Lon * 0.017453293
         Dim lon2__DoubleRadians As Double = lon2 * 0.017453293
 
-        Return Math.Acos(Math.Sin(lat1__DoubleRadians) * Math.Sin(lat2__DoubleRadians) + _
-            Math.Cos(lat1__DoubleRadians) * Math.Cos(lat2__DoubleRadians) * (Math.Cos(lon2__DoubleRadians - lon1__DoubleRadians))) * 6371000.0 * 0.0006214
+        Return Math.Acos(Math.Min(1.0, Math.Sin(lat1__DoubleRadians) * Math.Sin(lat2__DoubleRadians) + _
+            Math.Cos(lat1__DoubleRadians) * Math.Cos(lat2__DoubleRadians) * (Math.Cos(lon2__DoubleRadians - lon1__DoubleRadians)))) * 6371000.0 * 0.0006214
 
 
     End Function
