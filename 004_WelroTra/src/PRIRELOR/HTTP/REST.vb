@@ -30,14 +30,17 @@ Public Class REST
 
         jsonResponse = ""
 
-        ' Opening and writing the request stream sits outside the Try, so a failure to connect
-        ' here is thrown to the caller rather than logged.
-        Dim postStream As Stream = req.GetRequestStream()
-        postStream.Write(postBytes, 0, postBytes.Length)
-        postStream.Close()
-        postStream.Dispose()
-
+        ' Opening and writing the request stream sits inside the Try, so a failure to connect
+        ' here is logged and 0 is returned.
         Try
+            Dim postStream As Stream = req.GetRequestStream()
+            Try
+                postStream.Write(postBytes, 0, postBytes.Length)
+            Finally
+                postStream.Close()
+                postStream.Dispose()
+            End Try
+
             Dim response As HttpWebResponse = req.GetResponse()
 
             ret = response.StatusCode
@@ -271,8 +274,8 @@ Public Class REST
     End Class
 
     Friend Shared Function graphql_Build(query As String) As String
-        ' Double quotes are escaped so the query fits inside a single JSON string value.
-        Return "{""query"":""" & query.Replace("""", "\""").Replace(vbLf, "\r").Replace(vbCr, "\n") & """}"
+        ' Backslashes and double quotes are escaped so the query fits inside a single JSON string value.
+        Return "{""query"":""" & query.Replace("\", "\\").Replace("""", "\""").Replace(vbLf, "\n").Replace(vbCr, "\r") & """}"
     End Function
 
     ''' <summary>
