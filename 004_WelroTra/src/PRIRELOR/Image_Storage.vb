@@ -38,7 +38,9 @@ Public Class Image_Storage
             ' Each pass halves both sides, so the estimate drops to about a quarter. Example:
             ' 2000x1500 gives 900006; one pass gives 1000x750 at 225006 and the loop stops.
             While size >= 600000
-                bmImage = Shrink_This(bmImage)
+                Dim bmPrevious = bmImage
+                bmImage = Shrink_This(bmPrevious)
+                bmPrevious.Dispose()
                 size = get_Size(bmImage)
                 loops += 1
                 ' After eleven passes this exception is caught below and the function returns
@@ -57,9 +59,12 @@ Public Class Image_Storage
             ipreview.pbImage.BackgroundImage = Image.FromFile(sFullPath)
             ipreview.Width = bmImage.Width
             ipreview.Height = bmImage.Height + 81
+            bmImage.Dispose()
 
 
-            If ipreview.ShowDialog() <> DialogResult.OK Then
+            Dim previewResult = ipreview.ShowDialog()
+            ipreview.pbImage.BackgroundImage.Dispose()
+            If previewResult <> DialogResult.OK Then
                 My.Application.DoEvents()
                 Try
                     ' Delete failures are ignored, so a temporary file may remain in
@@ -96,6 +101,7 @@ Public Class Image_Storage
         ' Drawing one pixel past the target keeps the right and bottom edges covered by the
         ' source.
         g.DrawImage(bm_source, 0, 0, bm_new.Width + 1, bm_new.Height + 1)
+        g.Dispose()
 
         Return bm_new
     End Function
@@ -108,7 +114,9 @@ Public Class Image_Storage
 
 
     Public Shared Function ResizeImage(ByVal SourceImage As System.Drawing.Image, ByVal TargetWidth As Integer, ByVal TargetHeight As Integer) As Bitmap
-        Return ResizeImage(New System.Drawing.Bitmap(SourceImage), TargetWidth, TargetHeight)
+        Using bmCopy As New System.Drawing.Bitmap(SourceImage)
+            Return ResizeImage(bmCopy, TargetWidth, TargetHeight)
+        End Using
     End Function
 
     ''' <summary>
@@ -140,7 +148,7 @@ Public Class Image_Storage
             NewY = CInt(Math.Floor((bmDest.Height - NewHeight) / 2))
         End If
 
-        Using GraphicsImage As Object = Graphics.FromImage(bmDest)
+        Using GraphicsImage As Graphics = Graphics.FromImage(bmDest)
             With GraphicsImage
                 .CompositingQuality = Drawing2D.CompositingQuality.HighQuality
                 .InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
