@@ -17,8 +17,12 @@ Public Class Tools
             Try
                 Dim webReq As HttpWebRequest = WebRequest.Create(url)
                 Dim webResp As HttpWebResponse = webReq.GetResponse
-                Dim img As Image = Image.FromStream(webResp.GetResponseStream)
-                webResp.Close()
+                Dim ms As New IO.MemoryStream()
+                Using webResp
+                    webResp.GetResponseStream.CopyTo(ms)
+                End Using
+                ms.Position = 0
+                Dim img As Image = Image.FromStream(ms)
                 ' The image is shown first and rotated afterwards; pb.Image and img are the same
                 ' object.
                 pb.Image = img
