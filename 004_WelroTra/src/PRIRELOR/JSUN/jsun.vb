@@ -142,7 +142,7 @@ Namespace PRIRELOR.JSUN
             Next
             Return ""
         End Function
-        Public Function Search__Return_Value(ByVal searchKey As String, Optional ByVal default_value As String = "") As String
+        Public Function Search__Return_Value(ByVal searchKey As String, ByVal default_value As String) As String
             If Key.ToUpper = searchKey.ToUpper Then Return Me.Value
             Dim j As jsun = Nothing
             For Each item In Children
