@@ -73,7 +73,7 @@ Partial Public Class frm_Pricing_Profile
     End Sub
 
     Private Sub gxVehicles_RowDoubleClick(ByVal sender As System.Object, ByVal e As Janus.Windows.GridEX.RowActionEventArgs) Handles gxVehicles.RowDoubleClick
-        If gxVehicles.SelectedItems.Count = 0 Then
+        If gxVehicles.SelectedItems.Count = 0 OrElse IsNothing(Selected_Row) Then
         Else
 
             Dim x_current As Janus.Windows.GridEX.GridEXRow = gxVehicles.SelectedItems(0).GetRow
@@ -86,6 +86,7 @@ Partial Public Class frm_Pricing_Profile
                 End If
             Next
             x_current.Delete()
+            Changes_Made()
 
         End If
     End Sub
@@ -416,6 +417,7 @@ Partial Public Class frm_Pricing_Profile
             Selected_Row.Delete()
             ' Selected_Row is cleared only when no groups remain.
             If gxVehicleGroups.RowCount = 0 Then Selected_Row = Nothing
+            Changes_Made()
         End If
     End Sub
 
@@ -444,7 +446,7 @@ Partial Public Class frm_Pricing_Profile
 
     Private Sub buttShowExample_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttShowExample.Click
         ' %1 and %2 in the message are replaced by Price and Price2.
-        MessageBox.Show("Based on the information you have given me, " & txtMessage.Text.Replace("%1", Currency.Empty_Or_Money(CDec(txtPrice.Text))).Replace("%2", Currency.Empty_Or_Money(CDec(txtPrice2.Text))) & "  This price may change if additional parts or service are required.")
+        MessageBox.Show("Based on the information you have given me, " & txtMessage.Text.Replace("%1", Currency.Empty_Or_Money(CDec(Currency.Cleand(txtPrice.Text)))).Replace("%2", Currency.Empty_Or_Money(CDec(Currency.Cleand(txtPrice2.Text)))) & "  This price may change if additional parts or service are required.")
     End Sub
 
     Private Sub cbOverride_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbOverride.CheckedChanged
@@ -483,7 +485,7 @@ Partial Public Class frm_Pricing_Profile
 
 
         For Each group_row In gxVehicleGroups.GetRows
-            a_string = a_string & """" & group_row.Cells("Group").Text & """" & vbNewLine
+            a_string = a_string & """" & group_row.Cells("Group").Text.Replace("""", """""") & """" & vbNewLine
 
             ' A zero price is written as an empty cell.
             a_string = a_string & """" & IIf(Currency.Cleand(group_row.Cells("Price").Text) = 0, "", Currency.Cleand(group_row.Cells("Price").Text).ToString("c") & "") & ""","                        'Price
@@ -492,12 +494,12 @@ Partial Public Class frm_Pricing_Profile
             a_string = a_string & """" & IIf(sBool(group_row.Cells("Override").Text), "New Price", "Price Increase") & ""","                              'Override
             ' Here the placeholders get the formatted amount even when it is zero. This differs
             ' from the price cells above, which are left empty.
-            a_string = a_string & """" & group_row.Cells("Message").Text.Replace("%1", Currency.Cleand(group_row.Cells("Price").Text).ToString("c")).Replace("%2", Currency.Cleand(group_row.Cells("Price2").Text).ToString("c")) & """" & vbNewLine                     'Message
+            a_string = a_string & """" & group_row.Cells("Message").Text.Replace("%1", Currency.Cleand(group_row.Cells("Price").Text).ToString("c")).Replace("%2", Currency.Cleand(group_row.Cells("Price2").Text).ToString("c")).Replace("""", """""") & """" & vbNewLine                     'Message
 
             For Each veh_row In group_row.GetChildRows
                 a_string = a_string & """""," 'Group
-                a_string = a_string & """" & veh_row.Cells("Make").Text & ""","
-                a_string = a_string & """" & veh_row.Cells("Model").Text & ""","
+                a_string = a_string & """" & veh_row.Cells("Make").Text.Replace("""", """""") & ""","
+                a_string = a_string & """" & veh_row.Cells("Model").Text.Replace("""", """""") & ""","
                 a_string = a_string & """" & veh_row.Cells("Year Range").Text & """" & vbNewLine
             Next
             a_string = a_string & """""" & vbNewLine
