@@ -1387,7 +1387,7 @@ Partial Class frm_Pricing_Profile
         Me.Controls.Add(Me.UiTab1)
         Me.Controls.Add(Me.MenuStrip1)
         Me.Controls.Add(Me.SplitContainer4)
-        Me.MainMenuStrip = Me.MenuStrip2
+        Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = FILE_TAG
         Me.Text = "Pricing Profile"
         Me.MenuStrip1.ResumeLayout(False)
