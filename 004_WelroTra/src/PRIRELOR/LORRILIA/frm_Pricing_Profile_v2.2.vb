@@ -94,9 +94,9 @@ Partial Public Class frm_Pricing_Profile_v2
         ' A master profile cannot be set to sync with a master.
         If Selected_PP.ID = 2 Or Selected_PP.ID = MASTER_EXCEPTION_PROFILE_ID Then
             MasterPricingProfileToolStripMenuItem.Enabled = False
-            MasterExceptionsProfileToolStripMenuItem.Enabled = False
+            MasterExceptionsProfileToolStripMenuItem1.Enabled = False
             MasterPricingProfileToolStripMenuItem.Checked = False
-            MasterExceptionsProfileToolStripMenuItem.Checked = False
+            MasterExceptionsProfileToolStripMenuItem1.Checked = False
         End If
 
         Dim Misc = Selected_PP.Misc
@@ -338,6 +338,8 @@ ReStart2:
             ' No 12320 request is sent on this path, so no reply arrives and the next queued child
             ' profile is never requested.
             Loggingx.Logger.Record(ex, "Child_Profiles__Update_Profile", FILE_TAG, True)
+            lblUpdate_Child.Text = "Failed to update profile"
+            buttStartUpdate.Enabled = True
         End Try
     End Sub
     Private Function collect_Price(ByRef svp As Vehicle_Pricing_Header__Detail, id As String) As Part_Price__Detail
@@ -534,7 +536,6 @@ ReStart2:
                                        my_page_id,
                                        {Selected_PP.Compile_v2(Nothing), CStr(AccessChange)},
                                        Nothing, Nothing)
-        Temp_Storage.update_Profile(Selected_PP)
         ' Stays disabled until the save reply arrives; the 12102 and 12105 reply handler restores
         ' the button text.
         buttSaveChanges.Enabled = False
