@@ -137,10 +137,10 @@ Partial Public Class frm_Pricing_Profile_v2
                     doubling = True
                 Else
                     If doubling Then
-                        ysx1 = year
                         doubling = False
-                        x = x.Trim & "-"
+                        x = x.Trim & "-" & ysx1 & " "
                     End If
+                    ysx1 = year
                     x &= year & " "
                 End If
             End If
@@ -435,10 +435,9 @@ Partial Public Class frm_Pricing_Profile_v2
         For Each svp In Selected_PP.SVP__List
             If svp.Groups.Count > 0 Then
                 For Each g In svp.Groups
-                    ' A model counts as assigned only through an exact make and model ID match. A
-                    ' group set to "All Models" (Model_ID 0) does not mark that make's models as
-                    ' assigned.
-                    If g.Make_ID = m.Make_ID AndAlso g.Model_ID = m.MyID Then
+                    ' A model counts as assigned through a make match with either its own model ID
+                    ' or a group set to "All Models" (Model_ID 0) for that make.
+                    If g.Make_ID = m.Make_ID AndAlso (g.Model_ID = m.MyID OrElse g.Model_ID = 0) Then
                         Return True
                     End If
                 Next
@@ -523,7 +522,7 @@ Partial Public Class frm_Pricing_Profile_v2
 
                 Next
                 If String.IsNullOrEmpty(Years_Dup) Then
-                    Exit For
+                    output = ""
                 Else
                     Years_Dup = R.Group & " (" & Collect_Year_Range(R.Year_Start, IIf(R.Year_End = 99999, 0, R.Year_End)) & ")" & Years_Dup
                     ' This runs on a worker thread, so the grid row is added through Invoke on the
@@ -559,7 +558,12 @@ Partial Public Class frm_Pricing_Profile_v2
             Next
             Me.Invoke(New MethodInvoker(AddressOf Refresh_Analysis__Dup_Finished))
         Catch ex As Exception
-
+            If Me.IsHandleCreated AndAlso Not Me.IsDisposed Then
+                Me.BeginInvoke(New MethodInvoker(Sub()
+                                                     Refresh_Analysis__Dup_Finished()
+                                                     MessageBox.Show(ex.Message)
+                                                 End Sub))
+            End If
         End Try
     End Sub
     Private Sub Refresh_Analysis__Thread()
@@ -572,7 +576,12 @@ Partial Public Class frm_Pricing_Profile_v2
             Me.Invoke(New MethodInvoker(AddressOf Refresh_Analysis__Finished))
 
         Catch ex As Exception
-
+            If Me.IsHandleCreated AndAlso Not Me.IsDisposed Then
+                Me.BeginInvoke(New MethodInvoker(Sub()
+                                                     Refresh_Analysis__Finished()
+                                                     MessageBox.Show(ex.Message)
+                                                 End Sub))
+            End If
         End Try
     End Sub
     Private Sub Refresh_Analysis__Finished()
