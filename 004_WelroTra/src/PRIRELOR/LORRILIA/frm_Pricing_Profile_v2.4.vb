@@ -62,7 +62,7 @@ Partial Public Class frm_Pricing_Profile_v2
                 ' offer no trim.
                 If entry.Year_Start < ME__Target.Year_Start Then
                     M1.MenuItems.Add("Change Year Range to " & Collect_Year_Range(entry.Year_Start, ME__Target.Year_Start - 1), AddressOf menu__Update_Dup).Tag = entry.Compile
-                ElseIf entry.Year_Start > ME__Target.Year_Start AndAlso ME__Target.Year_End <> 0 Then
+                ElseIf entry.Year_Start > ME__Target.Year_Start AndAlso ME__Target.Year_End <> 0 AndAlso (entry.Year_End = 0 OrElse ME__Target.Year_End < entry.Year_End) Then
                     M1.MenuItems.Add("Change Year Range to " & Collect_Year_Range(ME__Target.Year_End + 1, entry.Year_End), AddressOf menu__Update_Dup).Tag = entry.Compile
                 End If
                 ' Counts ordered pairs of different groups, whether or not a trim option was
@@ -159,7 +159,7 @@ Partial Public Class frm_Pricing_Profile_v2
 
     Private Sub Refresh_Selected_Entry()
         Clear_Screen()
-        Select_Group(Me.cmbGroups.Text)
+        Select_Group(CType(Me.cmbGroups.SelectedValue, String))
     End Sub
     Private Sub menu__Remove_Dup(ByVal sender As Object, ByVal e As EventArgs)
         If gxAna_Dups.SelectedItems.Count = 0 Then Exit Sub
