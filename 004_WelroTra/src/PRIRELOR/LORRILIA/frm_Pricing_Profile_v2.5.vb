@@ -17,13 +17,14 @@ Partial Public Class frm_Pricing_Profile_v2
         If gxPrices.SelectedItems.Count = 0 Then Return
         Dim row As GridEXRow = gxPrices.SelectedItems(0).GetRow
         Dim key = CStr(row.Cells("Usage Key").Value)
-        ' The grid row is deleted only when its Usage Key matches an entry in the selected group's
-        ' price list.
+        ' The grid row and its entry are deleted only when its Usage Key matches an entry in the
+        ' selected group's price list.
         For Each y In Selected_SVP.Price_List
             If y.ID_Key = key Then
                 Selected_PPItem = Nothing
                 Selected_PPRow = Nothing
                 row.Delete()
+                Selected_SVP.Price_List.Remove(y)
                 txtMarkup.Text = ""
                 txtLabor.Text = ""
                 txtCoG.Text = ""
@@ -44,6 +45,7 @@ Partial Public Class frm_Pricing_Profile_v2
     ''' %2 taken the new key is %3. When all nine are taken, nothing is added.
     ''' </summary>
     Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
+        If IsNothing(Selected_SVP) Then Return
         Dim iCount = 0
         Do
             iCount += 1
@@ -341,6 +343,7 @@ jmp:
 
     Private Sub Refresh_Filter__Finished()
         gxVS.AutoSizeColumns()
+        If Search_Terms Is Nothing OrElse Search_Terms <> Search_Terms_New Then Refresh_Filter()
     End Sub
 
     ''' <summary>
@@ -410,9 +413,11 @@ jmp_skip:
                     Next
                 End If
             Next
+        Catch ex As InvalidOperationException
+            Search_Terms = Nothing
         Catch ex As Exception
         End Try
-        ' Exceptions are swallowed. Search_Live is cleared after the Try so the next text change
+        ' Other exceptions are swallowed. Search_Live is cleared after the Try so the next text change
         ' can start a new worker.
         Search_Live = False
         Invoke(New MethodInvoker(AddressOf Refresh_Filter__Finished))
