@@ -202,9 +202,9 @@ Partial Public Class frm_Pricing_Profile_v3
         ' for IDs 2 and MASTER_EXCEPTION_PROFILE_ID.
         If Me.Selected_PP.ID = 2 Or Me.Selected_PP.ID = MASTER_EXCEPTION_PROFILE_ID Then
             Me.MasterPricingProfileToolStripMenuItem.Enabled = False
-            Me.MasterExceptionsProfileToolStripMenuItem.Enabled = False
+            Me.MasterExceptionsProfileToolStripMenuItem1.Enabled = False
             Me.MasterPricingProfileToolStripMenuItem.Checked = False
-            Me.MasterExceptionsProfileToolStripMenuItem.Checked = False
+            Me.MasterExceptionsProfileToolStripMenuItem1.Checked = False
         End If
 
         Dim Misc_Hash As String = Me.Selected_PP.Misc
