@@ -456,6 +456,7 @@ Public Class Locations
 ' GoTo restarts the For Each after each Remove, because removing from a List during enumeration
 ' throws. Every entry with this Loc_ID is removed, so the newly decoded record replaces all older
 ' copies.
+                SyncLock Loc_List()
 PP:
                 For Each xi In Loc_List()
                     If xi.Loc_ID = x.Loc_ID Then
@@ -465,6 +466,7 @@ PP:
                     End If
                 Next
                 Loc_List.Add(x)
+                End SyncLock
                 i += 1
 
             Loop
@@ -481,7 +483,9 @@ PP:
     End Function
 
     Private Shared Sub Sync__DL__Finished(sFile As String, sFolder As String, sLast As String, Changes_Made As Boolean)
-        Loc_List.Sort(New Comparison(Of Location__Detail)(Function(x As Location__Detail, y As Location__Detail) x.Loc_Name__Full.CompareTo(y.Loc_Name__Full)))
+        SyncLock Loc_List()
+            Loc_List.Sort(New Comparison(Of Location__Detail)(Function(x As Location__Detail, y As Location__Detail) x.Loc_Name__Full.CompareTo(y.Loc_Name__Full)))
+        End SyncLock
         Dim z As strucLocation
         Dim id As Integer = 1
         ' Location and Live_BB get Count + 1 slots. Index 0 is a blank placeholder and entries run
@@ -563,6 +567,7 @@ PP:
                     db.Decompile_v5(s)
 ' Same restart as in Sync__Thread__Process, so a later cached record replaces any earlier one with
 ' the same Loc_ID.
+                    SyncLock Loc_List()
 PP:
                     For Each kx In Loc_List()
                         If kx.Loc_ID = db.Loc_ID Then
@@ -571,6 +576,7 @@ PP:
                         End If
                     Next
                     Loc_List.Add(db)
+                    End SyncLock
                 Loop
             Loop
             sr.Close()
