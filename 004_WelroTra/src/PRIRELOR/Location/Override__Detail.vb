@@ -401,12 +401,12 @@ Public Class Override__Detail
 
     ''' <summary>
     ''' Adds ETA_Amount to each run of digits, e.g. "30 min" with amount 15 becomes "45 min". For
-    ''' Each walks the text as it was on entry, while each Replace acts on every match of that digit
-    ''' text in the current string.
+    ''' Each walks the text as it was on entry and builds the result one run of digits at a time.
     ''' </summary>
     Friend Sub increase_ETA(ByRef text As String)
         Dim s As String = text.Trim
         Dim num As String = ""
+        Dim r As String = ""
         Dim value As Integer
         For Each c As Char In s
             If Char.IsDigit(c) Then
@@ -414,10 +414,11 @@ Public Class Override__Detail
             Else
                 If Not String.IsNullOrEmpty(num) Then
                     value = sInt(num) + sInt(Me.ETA_Amount)
-                    s = s.Replace(num, value)
+                    r &= value.ToString
                     num = ""
                     value = 0
                 End If
+                r &= c
             End If
         Next
 
@@ -425,10 +426,10 @@ Public Class Override__Detail
         ' above, so it is handled here.
         If Not String.IsNullOrEmpty(num) Then
             value = sInt(num) + sInt(Me.ETA_Amount)
-            s = s.Replace(num, value.ToString)
+            r &= value.ToString
         End If
 
-        text = s
+        text = r
     End Sub
     ''' <summary>
     ''' Replaces each run of digits with the ETA_Amount text, e.g. "30 min" with "60" becomes "60
@@ -438,22 +439,24 @@ Public Class Override__Detail
         Dim s As String = text.Trim
         Dim num As String = ""
         Dim value As String = Me.ETA_Amount
+        Dim r As String = ""
         For Each c As Char In s
             If Char.IsDigit(c) Then
                 num &= c
             Else
                 If Not String.IsNullOrEmpty(num) Then
-                    s = s.Replace(num, value)
+                    r &= value
                     num = ""
                 End If
+                r &= c
             End If
         Next
 
         If Not String.IsNullOrEmpty(num) Then
-            s = s.Replace(num, value)
+            r &= value
         End If
 
-        text = s
+        text = r
     End Sub
 
 
