@@ -9,8 +9,9 @@ Public Class Locksmith_Pricing
     ''' fails for any reason.
     ''' </summary>
     Friend Shared Function Lookup(pricing_code As Long, make_id As Integer, model_id As Integer, car_year As Integer) As String
+        Dim iling As com.lorrilia.pricelookup.Service1Client = Nothing
         Try
-            Dim iling As New com.lorrilia.pricelookup.Service1Client
+            iling = New com.lorrilia.pricelookup.Service1Client
             Dim b As Byte() = iling.Price_This(pricing_code, make_id, model_id, car_year)
             Dim s As String = Encoding.UTF8.GetString(b)
 
@@ -21,9 +22,11 @@ Public Class Locksmith_Pricing
                 sPrice = s
             End If
 
+            iling.Close()
             Return sPrice
 
         Catch
+            If iling IsNot Nothing Then iling.Abort()
             Return ""
         End Try
 
