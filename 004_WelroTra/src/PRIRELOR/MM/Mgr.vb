@@ -481,12 +481,14 @@ Public Class Mgr
 
     Private Shared Function Sync__Process__Makes(ByVal data As String, ByRef MList As List(Of Make__Detail)) As Boolean
         Try
-            MList.Clear()
+            Dim Parsed As New List(Of Make__Detail)
             Do While Not String.IsNullOrEmpty(data)
                 Dim aMake As New Make__Detail
                 aMake.Decompile(data)
-                MList.Add(aMake)
+                Parsed.Add(aMake)
             Loop
+            MList.Clear()
+            MList.AddRange(Parsed)
             Return True
         Catch ex As Exception
             Logger.Record(ex, "MMa Sync", FILE_TAG, True)
@@ -496,12 +498,14 @@ Public Class Mgr
 
     Private Shared Function Sync__Process__Models(ByVal data As String, ByRef MList As List(Of Model__Detail)) As Boolean
         Try
-            MList.Clear()
+            Dim Parsed As New List(Of Model__Detail)
             Do While Not String.IsNullOrEmpty(data)
                 Dim aModel As New Model__Detail
                 aModel.Decompile(data)
-                MList.Add(aModel)
+                Parsed.Add(aModel)
             Loop
+            MList.Clear()
+            MList.AddRange(Parsed)
             Return True
         Catch ex As Exception
             Logger.Record(ex, "MMo Sync", FILE_TAG, True)
