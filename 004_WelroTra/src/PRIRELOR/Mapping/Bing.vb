@@ -101,7 +101,7 @@ Public Class Bing
     ""origins"": [{
         ""latitude"": " & p2.Lat & ",
         ""longitude"": " & p2.Lon & "
-    },{""latitude"": " & p1.Lat & ",
+    }],""destinations"": [{""latitude"": " & p1.Lat & ",
         ""longitude"": " & p1.Lon & "}],
     ""travelMode"": ""driving""
     ,""distanceUnit"":""mi""
@@ -191,7 +191,7 @@ Public Class Bing
     ""origins"": [{
         ""latitude"": " & p2.Lat & ",
         ""longitude"": " & p2.Lon & "
-    },{""latitude"": " & p1.Lat & ",
+    }],""destinations"": [{""latitude"": " & p1.Lat & ",
         ""longitude"": " & p1.Lon & "}],
     ""travelMode"": ""driving""
     ,""distanceUnit"":""mi""
