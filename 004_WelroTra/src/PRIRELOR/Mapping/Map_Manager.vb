@@ -317,7 +317,7 @@ Public Class Map_Manager
 	Friend Shared Sub Update_Map(ByVal location_ID As Long, ByVal map_file As Zone_Map__Detail)
 		If location_ID = 0 Then Exit Sub
 		Dim Map As Zone_Map__Detail = Get_Detailv2(location_ID)
-		If Not IsNothing(Map) Then Map.Last_Changed = Now
+		If Not IsNothing(Map) Then map_file.Last_Changed = Now
 		If IsNothing(Map) Then
 			Map_List_v2.Add(map_file)
 		Else
@@ -355,7 +355,6 @@ Public Class Map_Manager
 				Map.Loc_Stamp = ""
 				Map.Expire_Stamp = Now.AddHours(8)
 				Map.Loc_ID = location_ID
-				Map.Expire_Stamp = Now
 				Map.Data = map_data
 				Map.Set_Values()
 				Map_List.Add(Map)
