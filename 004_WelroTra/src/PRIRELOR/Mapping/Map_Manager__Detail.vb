@@ -35,8 +35,8 @@ Public Class Map_Manager__Detail
         Dim s As String = ""
         ' The header zone's Locs carries the centre as "lat,lon*zoom!", e.g. "40.5,-74.2*12!".
         ' Set_Values reads it back in this same order.
-        s += Center_Point.Lat.ToString & ","
-        s += Center_Point.Lon.ToString & "*"
+        s += Center_Point.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+        s += Center_Point.Lon.ToString(System.Globalization.CultureInfo.InvariantCulture) & "*"
         s += Center_ZL.ToString & "!"
         Zone_Header.Locs = s
 
@@ -66,7 +66,7 @@ Public Class Map_Manager__Detail
         Try
             ' The header is reset even when Data is empty, but in that case Zones keeps its
             ' previous contents.
-            Zone_Header = New Zone__Detail
+            Zone_Header = New Zone__Detail With {.ID = "HEADER"}
             If Data = "" Then Exit Sub
             Zones = New List(Of Zone__Detail)
             Dim tmp_s As String = Data
@@ -80,8 +80,8 @@ Public Class Map_Manager__Detail
 
                     Dim s As String = Zone_Header.Locs
                     Center_Point = New PointD
-                    Center_Point.Lat = sDecimal(Cut(s, ","))
-                    Center_Point.Lon = sDecimal(Cut(s, "*"))
+                    Decimal.TryParse(Cut(s, ","), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, Center_Point.Lat)
+                    Decimal.TryParse(Cut(s, "*"), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, Center_Point.Lon)
                     Center_ZL = sInt(Cut(s, "!"))
                 Else
                     Zones.Add(tmp_Z)
