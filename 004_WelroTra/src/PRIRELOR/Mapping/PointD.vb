@@ -16,8 +16,8 @@ Public Class PointD
     ''' </summary>
     Function Compile() As String
         Dim s As String = ""
-        s &= x.ToString() & key_mid
-        s &= y.ToString() & key_mid
+        s &= x.ToString(System.Globalization.CultureInfo.InvariantCulture) & key_mid
+        s &= y.ToString(System.Globalization.CultureInfo.InvariantCulture) & key_mid
         s &= key_end
 
         Return s
@@ -28,8 +28,8 @@ Public Class PointD
     ''' </summary>
     Sub DeCompile(ByRef sBlock As String)
         Dim block As String = Cut(sBlock, key_end)
-        x = sDecimal(Cut(block, key_mid))
-        y = sDecimal(Cut(block, key_mid))
+        Decimal.TryParse(Cut(block, key_mid), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, x)
+        Decimal.TryParse(Cut(block, key_mid), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, y)
     End Sub
 
     Property Lat() As Decimal
@@ -89,7 +89,7 @@ Public Class Poly__Detail
         Dim s As String = ""
         Dim pl As String = ""
         For Each l As PointD In Poly_Point_List
-            pl &= l.x & "," & l.y & "*"
+            pl &= l.x.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & l.y.ToString(System.Globalization.CultureInfo.InvariantCulture) & "*"
         Next
         '
         s &= ID.ToString & key_mid
@@ -111,8 +111,8 @@ Public Class Poly__Detail
         ' Each pass must shorten vb through Cut, or the loop never ends.
         While Not String.IsNullOrEmpty(vb)
             Dim u As New PointD
-            u.x = sDecimal(Cut(vb, ","))
-            u.y = sDecimal(Cut(vb, "*"))
+            Decimal.TryParse(Cut(vb, ","), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, u.x)
+            Decimal.TryParse(Cut(vb, "*"), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, u.y)
             Poly_Point_List.Add(u)
         End While
     End Sub
@@ -247,9 +247,9 @@ Public Class Zone_Map__Detail
     Friend Function get_Closest__Center(ByVal loc As Microsoft.Maps.MapControl.WPF.Location) As PointD
         '....Find the closest zone center
         Dim u As PointD = Nothing
-        Dim my_closest As Integer
+        Dim my_closest As Decimal
 
-        Dim my_dist As Integer = 999999
+        Dim my_dist As Decimal = 999999
         Dim a As PointD
         For Each a In Center_of_Zone
             my_closest = geo.Distance(a.x, a.y, CDec(loc.Latitude), CDec(loc.Longitude))
