@@ -117,9 +117,11 @@ Public Class Pulsar_Drawing
 
         ' Every element of one job carries Call_UID in Tag and uses the same handler. Clicking the
         ' sign, status, tech name or age therefore opens the same job.
-        img_sign.Tag = job.Call_UID
+        If Not IsNothing(img_sign) Then
+            img_sign.Tag = job.Call_UID
 
-        AddHandler img_sign.MouseDown, AddressOf Img_Click__Open_Job
+            AddHandler img_sign.MouseDown, AddressOf Img_Click__Open_Job
+        End If
 
         ' sText is reused: first for the status label, later for the age or schedule text.
         Dim sText As String = ""
