@@ -15,7 +15,7 @@ Public Class geo
 
             ' Network and parse failures give an empty list. Nothing comes back when the service
             ' reports zero results, because Get_Points returns Nothing then.
-            Dim xmlResponse As XmlDocument = GetXmlResponse("http://dev.virtualearth.net/REST/v1/Locations/" & addressQuery & "?o=xml&key=" & Map_Key)
+            Dim xmlResponse As XmlDocument = GetXmlResponse("http://dev.virtualearth.net/REST/v1/Locations/" & Uri.EscapeDataString(addressQuery) & "?o=xml&key=" & Map_Key)
             If IsNothing(xmlResponse) Then
                 Return New List(Of Map_Result__Detail)
             Else
@@ -132,6 +132,7 @@ Public Class geo
 
             Dim j As Integer = 0
             For j = 0 To locations.Count - 1
+                location = New Map_Result__Detail
                 ' Selects the GeocodePoint whose UsageType is Display. If a Location has none,
                 ' points(0) fails and the whole call returns an empty list.
                 Dim points As XmlNodeList = locations(j).SelectNodes(".//rest:GeocodePoint/rest:UsageType[.='Display']/parent::node()", xmlnsManager)
