@@ -51,6 +51,7 @@ Public Class MA_Mgr
             'Begin With Standard Sync
             Dim sR$ = WCF_Engine.Send_Data__Direct__PHASOUT(WCF_Engine.Commands.Get_MA_List, "", "", 0, 0, 0, 0, WCF_Engine.Sections.Location_Settings)
             ' Each sync replaces the list wholesale instead of merging into it.
+            SyncLock Master_Accounts
             Master_Accounts.Clear()
             Do Until String.IsNullOrEmpty(sR)
                 Dim M As New Master_Account__Detail
@@ -59,6 +60,7 @@ Public Class MA_Mgr
             Loop
             ' Keeps the list in title order, so Get_MA returns the first match alphabetically.
             Master_Accounts.Sort(Function(xx As Master_Account__Detail, y As Master_Account__Detail) xx.Title.CompareTo(y.Title))
+            End SyncLock
             Loggingx.Logger.Record(Master_Accounts.Count.ToString & " Master Accounts Loaded", "Conn Response", FILE_TAG, True, "")
 
             ' These boots run only after the accounts are in place. If any of them throws, the
@@ -95,7 +97,9 @@ Public Class MA_Mgr
 
         Dim l = Location.Locations.Get_Location(locid)
         If IsNothing(l) Then Return 0
-        Return Get_MA__By_MA_ID(l.MA_ID).AutoNum
+        Dim m = Get_MA__By_MA_ID(l.MA_ID)
+        If IsNothing(m) Then Return 0
+        Return m.AutoNum
 
     End Function
 
