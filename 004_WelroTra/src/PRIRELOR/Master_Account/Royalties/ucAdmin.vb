@@ -72,11 +72,13 @@ Public Class ucAdmin
             grx.Cells("Posted On").Value = rr.GMT_Stamp.ToLocalTime
 
             Dim ls As String = rr.Locations
+            Dim loc_names As New Dictionary(Of String, String)
             For Each loc As PRIRELOR.Location.Location__Detail In PRIRELOR.Location.Locations.Loc_List
                 ' Each location ID is replaced in place by its full name, and the rest of the
                 ' string is kept.
-                ls = ls.Replace(loc.Loc_ID.ToString, loc.Loc_Name__Full)
+                If Not loc_names.ContainsKey(loc.Loc_ID.ToString) Then loc_names(loc.Loc_ID.ToString) = loc.Loc_Name__Full
             Next
+            ls = System.Text.RegularExpressions.Regex.Replace(ls, "\d+", Function(m As System.Text.RegularExpressions.Match) If(loc_names.ContainsKey(m.Value), loc_names(m.Value), m.Value))
 
             ' The last character is dropped. An empty string is skipped so Substring never gets a
             ' negative length.
@@ -159,6 +161,7 @@ Public Class ucAdmin
             End Select
         Catch ex As Exception
             Loggingx.Logger.Record(ex, "Data Arrived", FILE_TAG, False)
+            If r.header = 320 Then gxPosted.Enabled = True
         End Try
     End Sub
     Private Sub Update_Record(ByVal aid As Long, ByVal New_Status As Integer)
@@ -192,6 +195,7 @@ Public Class ucAdmin
         Open_Report(Nothing, Nothing)
     End Sub
     Private Sub gxPosted_MouseUp(sender As Object, e As MouseEventArgs) Handles gxPosted.MouseUp
+        If e.Button <> MouseButtons.Right Then Exit Sub
         If gxPosted.SelectedItems.Count = 0 Then Exit Sub
         Dim my_cm As New ContextMenu
         Dim my_row As Janus.Windows.GridEX.GridEXRow = gxPosted.SelectedItems(0).GetRow
