@@ -150,6 +150,7 @@ Public Class uc_Royalty
                 ' This re-enables the refresh button that Refresh_Reports disabled.
                 Case RLoader_Comm_Headers.Get_Posted_Reports : Show_Posted(r.Results) : buttRefresh.Enabled = True
                 Case RLoader_Comm_Headers.Open_Specific_Sales_Report
+                    gxPosted.Enabled = True
                     If String.IsNullOrEmpty(r.Results) Then Throw New Exception("Report Failed")
                     Dim RR As New Royalty_Report__Detail : RR.DeCompile(r.Results.ToString)
                     Dim F As New frm_Royalty_Sheet(RR) : F.Visible = True : F.BringToFront()
@@ -194,9 +195,13 @@ Public Class uc_Royalty
             ' column caption says.
             gr.Cells("Posted On").Value = RR.GMT_Stamp.ToLocalTime
             Dim RawLocList As String = RR.Locations
-            For Each ld As Location__Detail In Locations.Loc_List
-                RawLocList = RawLocList.Replace(ld.Loc_ID.ToString, ld.Loc_Name__Full)
+            Dim LocParts() As String = RawLocList.Split(","c)
+            For i As Integer = 0 To LocParts.Length - 1
+                For Each ld As Location__Detail In Locations.Loc_List
+                    If LocParts(i) = ld.Loc_ID.ToString Then LocParts(i) = ld.Loc_Name__Full : Exit For
+                Next
             Next
+            RawLocList = String.Join(",", LocParts)
             ' Loc_List is built with a trailing comma, so the last character is dropped: "12,15,"
             ' gives "12,15" with IDs replaced by names.
             If RawLocList.Length > 0 Then RawLocList = RawLocList.Substring(0, RawLocList.Length - 1)
@@ -342,6 +347,7 @@ In_Location:
     End Sub
 
     Private Sub gxPosted_MouseUp(sender As Object, e As MouseEventArgs) Handles gxPosted.MouseUp
+        If e.Button <> MouseButtons.Right Then Exit Sub
         If gxPosted.SelectedItems.Count = 0 Then Exit Sub
         Dim aid As Long = gxPosted.SelectedItems(0).GetRow.Cells("AutoNum").Value
         Dim cmenu As New ContextMenu
