@@ -115,7 +115,7 @@ Public Class Misc
         End If
     End Function
     Friend Shared Function Split__Ignore_Zero(data As String, v As String) As Long()
-        Dim sDATA() As String = v.Split(New Char() {"*"c})
+        Dim sDATA() As String = data.Split(New Char() {"*"c})
         Dim l As New List(Of Long)
         Dim sl As Long
         For Each s As String In sDATA
