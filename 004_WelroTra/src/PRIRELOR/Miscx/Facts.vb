@@ -202,7 +202,7 @@ Namespace PRIRELOR.Miscx
 			"The lint in the bottom of your pocket has a name, gnurr",
 			"If you open your eyes in a pitch-black room, the color you’ll see is called 'eigengrau'",
 			"A Harry Potter book filled with typos sold for $90,000",
-			"Did you know Pulsar spelled backwards is Raslup"}
+			"Pulsar spelled backwards is Raslup"}
 
 		Public Shared Function getTotal() As Integer
 			Return factList.Length
