@@ -32,6 +32,7 @@ Public Class Actions
             Loggingx.Logger.Record(ex, "send_Packet", FILE_TAG, True)
             ' Dropping the client makes the next call build and open a new one.
             Connection_Is_Setup = False
+            If Connection IsNot Nothing Then Connection.Abort()
             Connection = Nothing
             Return False
         End Try
@@ -43,6 +44,7 @@ Public Class Actions
         Catch ex As Exception
             Loggingx.Logger.Record(ex, "send_Packet_v2", FILE_TAG, True)
             Connection_Is_Setup = False
+            If Connection IsNot Nothing Then Connection.Abort()
             Connection = Nothing
             Return False
         End Try
@@ -57,6 +59,7 @@ Public Class Actions
         Catch ex As Exception
             Loggingx.Logger.Record(ex, "send_Packet_v2", FILE_TAG, True)
             Connection_Is_Setup = False
+            If Connection IsNot Nothing Then Connection.Abort()
             Connection = Nothing
             Return False
         End Try
@@ -69,6 +72,7 @@ Public Class Actions
         Catch ex As Exception
             Loggingx.Logger.Record(ex, "send_Packet", FILE_TAG, True)
             Connection_Is_Setup = False
+            If Connection IsNot Nothing Then Connection.Abort()
             Connection = Nothing
             Return False
         End Try
