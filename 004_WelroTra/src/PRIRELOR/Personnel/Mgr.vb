@@ -737,7 +737,9 @@ Public Class Mgr
         Personnel_Loaded = False
         Personnel_Status_Loaded = False
 
-        Per_List.Clear()
+        SyncLock PerLock
+            Per_List.Clear()
+        End SyncLock
 
         Dim t As New Thread(AddressOf Sync__Thread)
         t.Start(New Sync.Sync_Header(ReSync, Ignore_Load))
@@ -832,7 +834,9 @@ Public Class Mgr
                 xx.Name_First = "Lanmenix"
                 xx.Opt_AccReports = True
                 xx.Opt_Operations = False
-                Per_List.Add(xx)
+                SyncLock PerLock
+                    Per_List.Add(xx)
+                End SyncLock
 
             End If
 
@@ -880,6 +884,7 @@ Public Class Mgr
             Changes_Made = True
 
             Dim x As Integer = 0
+            SyncLock PerLock
             Do Until String.IsNullOrEmpty(data)
                 Dim a As New Personnel__Detail
                 a.Decompile_v5(data)
@@ -911,6 +916,7 @@ Public Class Mgr
 
                 x += 1
             Loop
+            End SyncLock
 
             RaiseEvent PB_Tick(x, FILE_TAG)
 
@@ -930,7 +936,9 @@ Public Class Mgr
     Private Shared Sub Sync__DL__Finished(sFile As String, sFolder As String, sLast As String, Changes_Made As Boolean)
 
         ' Sorting first puts both Personnel_OLD_LIST and the cache file in name order.
-        Per_List.Sort(Function(x, y) x.Get_Name.CompareTo(y.Get_Name))
+        SyncLock PerLock
+            Per_List.Sort(Function(x, y) x.Get_Name.CompareTo(y.Get_Name))
+        End SyncLock
 
         'Copy to OLD list
         Try
@@ -1038,7 +1046,9 @@ Public Class Mgr
 
                         ' Runs on the sync thread after Sync__Start emptied Per_List and before
                         ' any server page is applied.
-                        Per_List.Add(asset)
+                        SyncLock PerLock
+                            Per_List.Add(asset)
+                        End SyncLock
                     Loop
                 Loop
 
