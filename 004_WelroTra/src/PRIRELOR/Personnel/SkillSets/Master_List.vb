@@ -36,8 +36,10 @@ Public Class Mgr_Skill_Sets
             j = System.IO.File.ReadAllText(save_path)
 
             sf = Newtonsoft.Json.JsonConvert.DeserializeObject(Of Save_File_Data__Skill_Groups)(j)
-            Groups.Clear()
-            Groups.AddRange(sf.Groups.ToArray)
+            SyncLock Groups
+                Groups.Clear()
+                Groups.AddRange(sf.Groups.ToArray)
+            End SyncLock
         Else
             sf = New Save_File_Data__Skill_Groups
             sf.DT_Stamp = #1/1/1980#
@@ -51,6 +53,8 @@ Public Class Mgr_Skill_Sets
         If String.IsNullOrEmpty(sr) = False Then
 
             sf.Groups.Clear()
+            SyncLock Groups
+            Groups.Clear()
             Do Until String.IsNullOrEmpty(sr)
                 G = New Groups__Detail
                 G.DeCompile(sr)
@@ -61,6 +65,7 @@ Public Class Mgr_Skill_Sets
                 End If
                 Groups.Add(G)
             Loop
+            End SyncLock
 
 
             j = JsonConvert.SerializeObject(sf)
@@ -77,8 +82,10 @@ Public Class Mgr_Skill_Sets
             j = System.IO.File.ReadAllText(save_path)
 
             sf = Newtonsoft.Json.JsonConvert.DeserializeObject(Of Save_File_Data__Skill_Sets)(j)
-            Skill_Sets.Clear()
-            Skill_Sets.AddRange(sf.Skills.ToArray)
+            SyncLock Skill_Sets
+                Skill_Sets.Clear()
+                Skill_Sets.AddRange(sf.Skills.ToArray)
+            End SyncLock
         Else
             sf = New Save_File_Data__Skill_Sets
             sf.DT_Stamp = Date_TS.get_SDT(#1/1/1980#)
@@ -91,6 +98,7 @@ Public Class Mgr_Skill_Sets
             ' The reply starts with the new stamp, up to the first "*", followed by the records.
             sf.DT_Stamp = Cut(sr, "*")
             sf.Skills.Clear()
+            SyncLock Skill_Sets
             Skill_Sets.Clear()
             Do Until String.IsNullOrEmpty(sr)
                 S = New Master_list__Detail
@@ -98,6 +106,7 @@ Public Class Mgr_Skill_Sets
                 sf.Skills.Add(S)
                 Skill_Sets.Add(S)
             Loop
+            End SyncLock
 
 
             j = JsonConvert.SerializeObject(sf)
@@ -135,7 +144,7 @@ Public Class Mgr_Skill_Sets
     ''' Both the account and the asterisk-delimited group list must match.
     ''' </summary>
     Friend Shared Function getGroups(skillSets__Assigned_Groups As String, MA_ID As Long) As List(Of Groups__Detail)
-        SyncLock Skill_Sets
+        SyncLock Groups
             Dim x As New List(Of Groups__Detail)
             For Each s In Groups
                 If s.Ma_Id = MA_ID AndAlso skillSets__Assigned_Groups.Contains("*" & s.AutoNum & "*") Then
@@ -147,7 +156,7 @@ Public Class Mgr_Skill_Sets
     End Function
     Friend Shared Function getGroups(MA_ID As Long) As List(Of Groups__Detail)
 
-        SyncLock Skill_Sets
+        SyncLock Groups
             Dim gs As New List(Of Groups__Detail)
             For Each g In Groups
                 If g.Ma_Id = MA_ID Then gs.Add(g)
