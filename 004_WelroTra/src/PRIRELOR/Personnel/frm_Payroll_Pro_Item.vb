@@ -71,10 +71,10 @@ Public Class frm_Payroll_Pro_Item
             Exit Sub
         End If
 
-        If Edit_Mode Then
-            ' Only a changed title is checked, so an item keeping its own title is not rejected as
-            ' a duplicate. Contains compares case-sensitively.
-            If Me.TargetItem.Title <> Uc_Payroll_v21.Selected_Item.Title Then
+        If True Then
+            ' In edit mode only a changed title is checked, so an item keeping its own title is not rejected as
+            ' a duplicate. New and cloned items are always checked. Contains compares case-sensitively.
+            If Not Edit_Mode OrElse Me.TargetItem.Title <> Uc_Payroll_v21.Selected_Item.Title Then
                 If Me.Used_Title_List.Contains(Uc_Payroll_v21.Selected_Item.Title) Then
                     MessageBox.Show("Title " & Uc_Payroll_v21.Selected_Item.Title & " already used.", "Payroll Pro Item")
                     Exit Sub
