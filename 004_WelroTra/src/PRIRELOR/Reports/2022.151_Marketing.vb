@@ -920,7 +920,11 @@ Public Class frm_Marketing
         End If
         ' Formats with two decimals and a trailing "%". For example, 12 of 200 calls gives
         ' "6.00%".
-        daily_report__Add__Inc(o, idx, Format(CDU_Count / Grand_Total_Count * 100, "0.00") & "%")
+        If CDU_Count = 0 AndAlso Grand_Total_Count = 0 Then
+            daily_report__Add__Inc(o, idx, "0.00%")
+        Else
+            daily_report__Add__Inc(o, idx, Format(CDU_Count / Grand_Total_Count * 100, "0.00") & "%")
+        End If
 
         If CDU_Invoiced = 0 AndAlso Grand_Total_Invoiced = 0 Then
             daily_report__Add__Inc(o, idx, "0.00%")
@@ -1213,7 +1217,7 @@ Public Class frm_Marketing
         daily_report__Add__Inc(o, idx, String.Format("{0:c}", DeadCalls_Gross + GOA_Gross))
         daily_report__Add__Inc(o, idx, Format(Cancel_Count, "###,###,##0"))
         daily_report__Add__Inc(o, idx, Frendly_DivideP(Cancel_Count, Complete_Count + GOA_Count + DeadCalls_Count + Cancel_Count))
-        daily_report__Add__Inc(o, idx, Format(Void_Count, "###,###,##0"))
+        daily_report__Add__Inc(o, idx, Format(Quote_Count, "###,###,##0"))
         daily_report__Add__Inc(o, idx, Cost_of_Goods.ToString("c"))
         daily_report__Add__Inc(o, idx, Auth_Adj.ToString("c"))
         daily_report__Add__Inc(o, idx, Total_Taxed.ToString("c"))
@@ -1267,7 +1271,11 @@ Public Class frm_Marketing
                 Else
                     .SubItems.Add((CDU_Invoiced / CDU_Count).ToString("c"))
                 End If
-                .SubItems.Add(Format(CDU_Count / Grand_Total_Count * 100, "0.00") & "%")
+                If CDU_Count = 0 AndAlso Grand_Total_Count = 0 Then
+                    .SubItems.Add("0.00%")
+                Else
+                    .SubItems.Add(Format(CDU_Count / Grand_Total_Count * 100, "0.00") & "%")
+                End If
 
                 If CDU_Invoiced = 0 AndAlso Grand_Total_Invoiced = 0 Then
                     .SubItems.Add("0.00%")
@@ -1782,7 +1790,7 @@ Public Class frm_Marketing
             '~~~~~~~~~~~~~~~~~~~~~~~~~~
             o = New System.Windows.Forms.ListViewItem("Quotes")
             With o
-                .SubItems.Add(Format(Void_Count, "###,###,##0"))
+                .SubItems.Add(Format(Quote_Count, "###,###,##0"))
 
             End With
             .Items.Add(o)
@@ -2096,7 +2104,7 @@ Skipping:
     ''' <summary>
     ''' Drops replies that were sent for any other page id. Invoke runs the handler on the form's UI
     ''' thread, which it needs because the handler touches controls. Any exception from Invoke or
-    ''' from the handler is caught and dropped here.
+    ''' from the handler is caught here, logged, and the pending pulls are ended.
     ''' </summary>
     Private Sub Connection__Response(r As WCF_Engine.Request_Details)
         If r.Page_ID <> my_page_id Then
@@ -2105,8 +2113,20 @@ Skipping:
         Try
             Me.Invoke(New WCF_Engine.Delegate__Response(AddressOf Connection__Response__Action), New Object() {r})
         Catch ex As Exception
-
+            WelroTra.PRIRELOR.Loggingx.Logger.Record(ex, "Report Response", FILE_TAG, False)
+            Try
+                Me.BeginInvoke(New MethodInvoker(AddressOf Connection__Response__Failed))
+            Catch
+            End Try
         End Try
+    End Sub
+
+    Private Sub Connection__Response__Failed()
+        Daily_Queue.Clear()
+        MAs_To_Go.Clear()
+        pb.Visible = False
+        Report_Running(True)
+        MsgBox("The report could not be shown.", , "Pull Report")
     End Sub
 
     Private Sub Connection__Response__Action(r As WCF_Engine.Request_Details)
@@ -2157,6 +2177,7 @@ Skipping:
     Private Sub Start_Report(Optional oReport As Integer = 2, Optional runEcomm As Boolean = False)
         If My.Computer.Keyboard.ShiftKeyDown AndAlso My_Settings.is_Admin Then
             isMA_Pull = True
+            MAs_To_Go.Clear()
             For Each i In WelroTra.PRIRELOR.Master_Account.MA_Mgr.get_MA_ID_List
                 MAs_To_Go.Enqueue(i)
             Next
