@@ -113,8 +113,9 @@ Namespace PRIRELOR.Reports.Designer
         End Function
 
         Friend Function check_Condition() As Boolean
-            ' Reads Target_Field.DB_Result, so Target_Field must be set. Only Contains,
-            ' Does_Not_Contain and Number__Equals are handled; every other type returns False.
+            ' Reads Target_Field.DB_Result, so Target_Field must be set. Contains,
+            ' Does_Not_Contain and Number__Equals are handled here; every other type is passed
+            ' to check_Condition(v) with the field's result.
             Select Case Me.Formula_Type
                 Case Formula_Types.String__Contains
                     If Me.Check__Case_Sensitive Then
@@ -138,6 +139,8 @@ Namespace PRIRELOR.Reports.Designer
                 Case Formula_Types.Number__Equals
                     If sDecimal(Target_Field.DB_Result) = sDecimal(Target_Value) Then Return True
 
+                Case Else
+                    Return check_Condition(Target_Field.DB_Result)
             End Select
             Return False
         End Function
