@@ -19,6 +19,7 @@ Namespace PRIRELOR.Reports.Designer
         Private cacheList As New Dictionary(Of String, String)
 
         Friend Sub Setup(MA_ID As Long)
+            cacheList.Clear()
             ' Target_DB is the name of a connection string entry in the config file.
             SQLConnection = New SqlConnection(ConfigurationManager.ConnectionStrings(Target_DB).ConnectionString())
             SQLConnection.Open()
@@ -59,9 +60,10 @@ Namespace PRIRELOR.Reports.Designer
         End Function
 
         Friend Function getResult(fieldName As String, fieldValue As String) As String
-            ' Results are kept for the life of this object, keyed by fieldValue.
-            If cacheList.ContainsKey(fieldValue) Then
-                Return cacheList(fieldValue)
+            ' Results are kept until the next Setup, keyed by fieldName and fieldValue.
+            Dim cacheKey As String = fieldName & ChrW(0) & fieldValue
+            If cacheList.ContainsKey(cacheKey) Then
+                Return cacheList(cacheKey)
             Else
                 Dim objCommand As New SqlCommand(String.Format("SELECT TOP 1 {0} FROM {1} WHERE {2}=@TARGET",
                                                                 fieldName,
@@ -72,7 +74,7 @@ Namespace PRIRELOR.Reports.Designer
                 ' & "" turns a DBNull or a no-row Nothing into "", so a missing match is cached as
                 ' an empty string.
                 Dim result As String = objCommand.ExecuteScalar() & ""
-                cacheList.Add(fieldValue, result)
+                cacheList.Add(cacheKey, result)
                 Return result
             End If
         End Function
