@@ -18,13 +18,13 @@ Namespace PRIRELOR.Reports.Designer
             Next
             ' Any failure is logged and returns Nothing, the same as an unknown title.
             Try
-                Dim SQLConnection As New SqlConnection(ConfigurationManager.ConnectionStrings("pulsar").ConnectionString())
+                Using SQLConnection As New SqlConnection(ConfigurationManager.ConnectionStrings("pulsar").ConnectionString())
                 SQLConnection.Open()
 
                 Dim objCommand As New SqlCommand("SELECT * FROM [dbo].[Report_Designer__Sources] WHERE [DB_Source]=@DB_Source", SQLConnection)
                 objCommand.Parameters.AddWithValue("@DB_Source", title)
 
-                Dim objReader As SqlDataReader = objCommand.ExecuteReader()
+                Using objReader As SqlDataReader = objCommand.ExecuteReader()
 
                 ' Only the first matching row is used.
                 If (objReader.Read()) Then
@@ -41,8 +41,10 @@ Namespace PRIRELOR.Reports.Designer
                     Return row
                 End If
                 objReader.Close()
+                End Using
 
                 SQLConnection.Close()
+                End Using
             Catch ex As Exception
                 Logging.Report_Error(ex, "getDB", FILE_TAG)
             End Try
