@@ -108,7 +108,7 @@ Namespace PRIRELOR.Reports.Designer
             Dim output As New List(Of Field__Detail)
             Dim row As Field__Detail
             For Each row In Field_List
-                If (row.Data_Type = "DateTime" Or row.Data_Type = "char" Or row.Data_Type = "varchar") Then
+                If (row.Data_Type = "char" Or row.Data_Type = "varchar") Then
                     output.Add(row)
                 End If
             Next
