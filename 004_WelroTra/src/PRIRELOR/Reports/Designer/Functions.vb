@@ -195,9 +195,9 @@ Public Class Functions
                     Else
                         If nextOperator = "+" Then
                             nextValue = nextValue
-                            ' Math.Round without digits rounds to a whole number, and rounds half
-                            ' to even, so 2.5 gives 2.
-                            currentValue = Math.Round(currentValue + nextValue)
+                            ' Math.Round with two digits rounds half to even, so 2.125 gives
+                            ' 2.12.
+                            currentValue = Math.Round(currentValue + nextValue, 2)
                         ElseIf nextOperator = "/" Then
                             nextValue = nextValue
                             If IsNumeric(currentValue) And IsNumeric(nextValue) Then
@@ -302,7 +302,7 @@ Public Class Functions
     End Function
 
     ''' <summary>
-    ''' Adds the group property's own value for each matching row, so that value must convert to
+    ''' Adds the columnValue property's value for each matching row, so that value must convert to
     ''' Integer.
     ''' </summary>
     Public Shared Function getDBaseSumObject(ByVal groupby As String, ByVal groupedByindex As String, ByVal dblist As List(Of DB_Columns), ByVal columnValue As String) As Integer
@@ -313,7 +313,7 @@ Public Class Functions
             Dim a As Object = GetPropertyValue(row, groupby)
             If a IsNot Nothing Then
                 If a.ToString = groupedByindex Then
-                    i += a
+                    i += GetPropertyValue(row, columnValue)
 
                 End If
             End If
