@@ -107,7 +107,7 @@ Public Class Mod__Detail
 
             Select Case True
                 Case Action_Target_Column_ID = Guid.Empty
-                    Return True
+                    Return "Missing Target Column"
 
                 Case IsNothing(Action_Target_Column)
                     Return "Missing Target Column"
@@ -252,7 +252,7 @@ Public Class Mod__Detail
                 Return String.Format("{0}", Action_Target_Field.Field_Title)
 
             Case Else
-                Return Example_Value.ToString
+                Return String.Format("{0}", Example_Value)
 
         End Select
     End Function
