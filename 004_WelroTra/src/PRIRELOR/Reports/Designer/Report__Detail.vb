@@ -312,9 +312,9 @@ start_Again:
         'now start popping fields into our source.
         For Each column In Me.Columns
             Select Case column.column_type
-                ' Unlike buildSources_and_Fields, regular columns do not add their own field here;
-                ' only the group-by column does.
-                Case Column_Types.Group_By
+                ' As in buildSources_and_Fields, regular and group-by columns add their own field
+                ' here.
+                Case Column_Types.Regular_Column, Column_Types.Group_By
                     For Each source In Sources
                         If source.DB_Source = column.Field.DB_Source Then
                             If IsNothing(source.getField_By_Title(column.Field.Field_Title)) Then
