@@ -162,8 +162,8 @@ Namespace PRIRELOR.Reports.Designer
 
 
             For Each Mod_Rule In Me.Mod_Rules
-                ' Any exception in a rule is swallowed. The running value keeps whatever it held
-                ' before the failed assignment, and the loop carries on with the next rule.
+                ' Any exception in a rule is passed on to the caller, so no partial result is
+                ' returned. In example mode the rule is skipped instead.
                 Try
                     Select Case Mod_Rule.Action
                         Case Mod__Detail.Mod_Actions.Counter
@@ -267,10 +267,11 @@ Namespace PRIRELOR.Reports.Designer
                         Case Mod__Detail.Mod_Actions.Divide_From__My__Column
 
                             workValue = Currency.Cleand(example_Results)
-                            ' If the target column is Nothing, workvalue2 keeps whatever the last
-                            ' rule left in it.
+                            ' If the target column is Nothing, the rule cannot be applied.
                             If Not IsNothing(Mod_Rule.Action_Target_Column) Then
                                 workvalue2 = Currency.Cleand(Mod_Rule.Action_Target_Column.DB_Result)
+                            Else
+                                Throw New InvalidOperationException("Target column is not linked.")
                             End If
 
                             If workValue = 0 Then
@@ -284,6 +285,8 @@ Namespace PRIRELOR.Reports.Designer
                             workValue = Currency.Cleand(example_Results)
                             If Not IsNothing(Mod_Rule.Action_Target_Column) Then
                                 workvalue2 = Currency.Cleand(Mod_Rule.Action_Target_Column.DB_Result)
+                            Else
+                                Throw New InvalidOperationException("Target column is not linked.")
                             End If
 
                             If workvalue2 = 0 Then
@@ -321,7 +324,8 @@ Namespace PRIRELOR.Reports.Designer
                     End Select
 
                 Catch ex As Exception
-
+                    ' The designer's example preview keeps the value as it was.
+                    If Not testExample Then Throw
                 End Try
 
                 ' Checked after the rule runs, so the matching rule is included.
