@@ -210,9 +210,10 @@ Public Class WCF_Temp
 
             Dim db_L As DB_Source__Detail
             Do While rdr.Read
-                ' Fills the fields and adds the row to jResult. The statements below repeat both
-                ' steps for the same row.
+                ' Fills the fields and adds the row to jResult, then moves on to the next row. The
+                ' statements below are not reached.
                 runGroup_By__Fill(rdr, AllFields, db_Source, dbs, jResult, GroupBy_Column, r)
+                Continue Do
 
                 For Each f As Field__Detail In AllFields
                     f.DB_Result = ""
