@@ -467,28 +467,28 @@ Public Class frmReport_Edit
 
 
         Dim Col_Info As frmCustomFunctions = New frmCustomFunctions(Col, Fields, Selected_Design.Report, False)
+        AddHandler Col_Info.Link_Updated, AddressOf Links_Updated
         If Col_Info.ShowDialog() <> DialogResult.Cancel Then
-            AddHandler Col_Info.Link_Updated, AddressOf Links_Updated
 
             Selected_Design.Report.Columns.Add(Col)
             Refresh_Column_List()
             Refresh_Preview()
             Change_Made()
-            Col_Info.Dispose()
         End If
+        Col_Info.Dispose()
     End Sub
     Private Sub menu__Add_Calculation_Column(sender As Object, e As EventArgs)
         Dim Col As Column__Detail = New Column__Detail(Report_Designer_and_Related_Classes.Column_Types.Calculation)
 
         Dim Col_Info As frmCustomFunctions = New frmCustomFunctions(Col, Fields, Selected_Design.Report, False)
+        AddHandler Col_Info.Link_Updated, AddressOf Links_Updated
         If Col_Info.ShowDialog <> DialogResult.Cancel Then
-            AddHandler Col_Info.Link_Updated, AddressOf Links_Updated
             Selected_Design.Report.Columns.Add(Col)
             Refresh_Column_List()
             Refresh_Preview()
             Change_Made()
-            Col_Info.Dispose()
         End If
+        Col_Info.Dispose()
     End Sub
     ''' <summary>
     ''' Needs at least one selected source. With none, indexing (0) throws
@@ -534,16 +534,16 @@ Public Class frmReport_Edit
         Col.ID = Guid.NewGuid
 
         Dim Col_Info As frmCustomFunctions = New frmCustomFunctions(Col, Fields, Selected_Design.Report, False)
+        AddHandler Col_Info.Link_Updated, AddressOf Links_Updated
 
         If Col_Info.ShowDialog <> DialogResult.Cancel Then
-            AddHandler Col_Info.Link_Updated, AddressOf Links_Updated
 
             Selected_Design.Report.Columns.Add(Col)
             Refresh_Column_List()
             Refresh_Preview()
             Change_Made()
-            Col_Info.Dispose()
         End If
+        Col_Info.Dispose()
     End Sub
     ''' <summary>
     ''' Rebuilds Selected_Sources from the report's titles after the column editor changes links, in
@@ -829,7 +829,7 @@ Public Class frmReport_Edit
         If Not Selected_Design.Report.hasSource(L.Target_Field.DB_Source, L.ID) Then
             Dim temp As Source__Detail = Fields.getSource(L.Target_Field.DB_Source)
             Selected_Sources.Remove(temp)
-            Selected_Design.Report.Selected_Sources__Titles.Remove(temp.Title)
+            Selected_Design.Report.Selected_Sources__Titles.Remove(If(IsNothing(temp), L.Target_Field.DB_Source, temp.Title))
             Refresh_Sources()
         End If
 
@@ -855,7 +855,6 @@ Public Class frmReport_Edit
             L.Target_Field = Temp.Target_Field
             L.Source_Field = Temp.Source_Field
             L.ExampleDefault = Temp.ExampleDefault
-            Link_Editor.Dispose()
 
             ' The old target table is dropped only if the target changed and no other link still
             ' uses it. The new target is then added if it is missing.
@@ -878,6 +877,7 @@ Public Class frmReport_Edit
 
             Change_Made()
         End If
+        Link_Editor.Dispose()
     End Sub
 
     Private Sub menu__Add_Link()
@@ -889,7 +889,6 @@ Public Class frmReport_Edit
         If Link_Editor.ShowDialog() <> DialogResult.Cancel Then
             Dim Temp As Link__Detail = Link_Editor.getLink
             Selected_Design.Report.Links.Add(Temp)
-            Link_Editor.Dispose()
             If Not Selected_Design.Report.Selected_Sources__Titles.Contains(Temp.Target_Field.DB_Source) Then
                 Dim t As Source__Detail = Fields.getSource(Temp.Target_Field.DB_Source)
                 If Not IsNothing(t) Then
@@ -903,6 +902,7 @@ Public Class frmReport_Edit
 
             Change_Made()
         End If
+        Link_Editor.Dispose()
     End Sub
     Private Sub ExportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExportToolStripMenuItem.Click
         ' Exports only the Report object, the same JSON that saving sends. Title and description
