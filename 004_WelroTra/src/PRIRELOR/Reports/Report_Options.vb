@@ -47,7 +47,7 @@ Public Class Settings_Mgr
     ''' </summary>
     Friend Shared Sub Pay_Peroid__Set_Default(ByRef cmbPP As ComboBox)
         If cmbPP.Tag = 1 Then
-            cmbPP.Text = MonthName(Now.Month)
+            cmbPP.Text = System.Globalization.CultureInfo.InvariantCulture.DateTimeFormat.GetMonthName(Now.Month)
         End If
     End Sub
 
@@ -180,9 +180,9 @@ Public Class Settings_Mgr
         If Not cmbPP.Text = "" Then
             Dim ndx As Byte
             ' After a loop with no match ndx is 13, which the check below skips. The items are
-            ' English while MonthName follows the current culture.
+            ' English, so the month names are taken from the invariant culture.
             For ndx = 1 To 12
-                If cmbPP.Text.IndexOf(MonthName(ndx)) > -1 Then Exit For
+                If cmbPP.Text.IndexOf(System.Globalization.CultureInfo.InvariantCulture.DateTimeFormat.GetMonthName(ndx)) > -1 Then Exit For
             Next
             If ndx <= 12 Then
                 'Find what year we are using... 
@@ -218,7 +218,7 @@ Public Class Settings_Mgr
         If Not cmbPP.Text = "" Then
             Dim ndx As Byte
             For ndx = 1 To 12
-                If cmbPP.Text.IndexOf(MonthName(ndx)) > -1 Then Exit For
+                If cmbPP.Text.IndexOf(System.Globalization.CultureInfo.InvariantCulture.DateTimeFormat.GetMonthName(ndx)) > -1 Then Exit For
             Next
             If ndx <= 12 Then
                 'Find what year we are using... 
