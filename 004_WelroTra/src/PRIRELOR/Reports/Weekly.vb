@@ -39,7 +39,7 @@ Public Class Weekly
         Do While d.Year = iYear
             ' The week holding the current moment is placed between two separator items with value
             ' 0. The return stays 0 when iYear does not contain today.
-            If d <= Now AndAlso d.AddDays(6) >= Now Then
+            If d <= Now AndAlso d.AddDays(7) > Now Then
                 cmb.Items.Add(New Weekly_Item("------------------------------------------", 0))
                 Dim w As Weekly_Item = Week_Year_v2(d, iYear)
                 i_Current_Week_Number = CInt(w.Value)
