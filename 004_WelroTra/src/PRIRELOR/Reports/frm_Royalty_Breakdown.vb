@@ -115,6 +115,7 @@ Public Class frm_Royalty_Breakdown
         If Not rf.is_Loc_Checked Then Exit Sub
         ' Disabling the button keeps a second pull from starting while replies are still counted.
         buttPullReport.Enabled = False
+        Dim sButtonText As String = buttPullReport.Text
         DirectCast(sender, Button).Text = "Please Wait.."
         ' The repaint and DoEvents let the disabled "Please Wait.." button show before the account
         ' loop runs.
@@ -186,6 +187,8 @@ Cont:
         Catch ex As Exception
             ' Errors are logged without a message to the user.
             Logger.Record(ex, "Pull Report", FILE_TAG, False)
+            buttPullReport.Enabled = True
+            buttPullReport.Text = sButtonText
         End Try
       
     End Sub
@@ -470,7 +473,7 @@ Cont:
         ' Index 1 is the Results tab, the second page added to TabControl1.
         Me.TabControl1.SelectTab(1)
 
-        ' The button is re-enabled only here, after all replies of a pull have arrived.
+        ' The button is re-enabled here, after all replies of a pull have arrived.
         buttPullReport.Enabled = True
         buttPullReport.Text = "Pull Confirmed"
         Play_Sound(1)
