@@ -46,7 +46,8 @@ Namespace PRIRELOR.SMS
                 If (targetNumber.Length = 10) Then targetNumber = "1" & targetNumber
                 If (targetNumber.Length < 10) Then Return False
 
-                If (Not Connection_Is_Setup) Then
+                If (Not Connection_Is_Setup) OrElse Connection.State = System.ServiceModel.CommunicationState.Faulted Then
+                    If Connection IsNot Nothing Then Connection.Abort()
                     Connection = New com.pulsar.connect.Service1Client
                     Connection.Open()
                     ' Set only after Open succeeds, so a failed Open is retried on the next call.
