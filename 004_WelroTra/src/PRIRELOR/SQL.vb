@@ -82,7 +82,7 @@ Public Class SQL
         End Function
 
         Public Function toDisplay() As String
-            Return DT.ToShortDateString() & " " & DT.ToString("h:mm:ss") & "." & Precision.ToString() & DT.ToString(" tt")
+            Return DT.ToShortDateString() & " " & DT.ToString("h:mm:ss") & "." & Precision.ToString("0000000") & DT.ToString(" tt")
         End Function
 
         Public Function toSQL() As String
