@@ -41,9 +41,11 @@ Public Class SVP
     ''' Returns the first rule with that ID, or Nothing when none matches.
     ''' </summary>
     Friend Shared Function Get_SVP(lid As Long) As SVP__Detail
-        For Each v In SVP_List
-            If v.SVP_ID = lid Then Return v
-        Next
+        SyncLock SVP_List
+            For Each v In SVP_List
+                If v.SVP_ID = lid Then Return v
+            Next
+        End SyncLock
         Return Nothing
     End Function
 
@@ -68,6 +70,7 @@ Public Class SVP
         ' with that copy, but only when the install copy exists.
         If Not IO.File.Exists(fFile) Then
             If IO.File.Exists(Paths.Install__Data & "dsvp3.dat") Then
+                If Not IO.Directory.Exists(fFolder) Then IO.Directory.CreateDirectory(fFolder)
                 IO.File.Copy(Paths.Install__Data & "dsvp3.dat", fFile)
             End If
         Else
@@ -78,7 +81,10 @@ Public Class SVP
                 End If
             End If
         End If
-        If IO.File.Exists(fFile) Then sNext = Sync__Load_Data(fFile)
+        If IO.File.Exists(fFile) Then
+            Dim sLoaded As String = Sync__Load_Data(fFile)
+            If Not String.IsNullOrEmpty(sLoaded) Then sNext = sLoaded
+        End If
 
         Dim sResponse As String = ""
         ' Only the first request sends TRUE. Each later page request sends FALSE.
@@ -107,7 +113,7 @@ Resend_Sync:
             End If
         End If
 
-        ' True ends the sync. False, including after an exception, requests the next page.
+        ' True ends the sync, including after an exception. False requests the next page.
         If Sync__Thread__Process(sResponse, sNext, Changes_Made, Last_Good_Date) Then GoTo Finished
         ReSend$ = "FALSE"
         GoTo Resend_Sync
@@ -151,16 +157,18 @@ Finished:
 
                 ' A record replaces any rule with the same ID. Notes of "DELETED" removes it and
                 ' adds nothing.
-                For Each v In SVP_List
-                    If d.SVP_ID = v.SVP_ID Then
-                        SVP_List.Remove(v)
-                        Exit For
-                    End If
-                Next
+                SyncLock SVP_List
+                    For Each v In SVP_List
+                        If d.SVP_ID = v.SVP_ID Then
+                            SVP_List.Remove(v)
+                            Exit For
+                        End If
+                    Next
 
-                If d.Notes <> "DELETED" Then
-                    SVP_List.Add(d)
-                End If
+                    If d.Notes <> "DELETED" Then
+                        SVP_List.Add(d)
+                    End If
+                End SyncLock
 
                 cCount = cCount + 1
             Loop
@@ -170,6 +178,8 @@ Finished:
             If cCount < Count Then Return True
         Catch ex As Exception
             Record(ex, NameOf(Sync__Thread__Process), FILE_TAG, True)
+            Changes_Made = False
+            Return True
         End Try
 
         Return False
