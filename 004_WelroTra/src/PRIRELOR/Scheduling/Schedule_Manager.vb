@@ -44,9 +44,10 @@ Public Class Schedule_Manager
 
     Private Shared Sub Connection__Response(r As Request_Details)
         Dim GUID_DT_Out As Guid
+        Dim sLoc As Schedule__Detail = Nothing
 
-        ' Any exception while handling a response is dropped, and records already added stay in
-        ' place.
+        ' An exception while handling a shift page clears that schedule's shifts so they are
+        ' asked for again.
         Try
             If r.Page_ID <> My_Page_ID Then Exit Sub
 
@@ -56,15 +57,17 @@ Public Class Schedule_Manager
                     Dim sql As String = r.Results
                     Dim cnt As Integer = 0
                     ' A reply for a schedule not in the list is dropped.
-                    Dim sLoc = Get_Schedule(r.g(0))
+                    sLoc = Get_Schedule(r.g(0))
                     If IsNothing(sLoc) Then Exit Sub
-                    While Not String.IsNullOrEmpty(sql)
-                        Dim ns As New Shifts.Shift__Detail
-                        ns.DeCompile(sql)
-                        cnt += 1
-                        GUID_DT_Out = ns.id
-                        sLoc.Shifts_List.Add(ns)
-                    End While
+                    SyncLock Schedules
+                        While Not String.IsNullOrEmpty(sql)
+                            Dim ns As New Shifts.Shift__Detail
+                            ns.DeCompile(sql)
+                            cnt += 1
+                            GUID_DT_Out = ns.id
+                            sLoc.Shifts_List.Add(ns)
+                        End While
+                    End SyncLock
                     ' Shifts come 50 to a page. A full page asks for the next one, passing the
                     ' last shift's id as the start point. A short page, even an empty one, ends
                     ' loading and sorts.
@@ -78,20 +81,28 @@ Public Class Schedule_Manager
                 Case 3160
                     ' Full replacement: schedules missing from the reply disappear, and the old
                     ' objects are discarded.
-                    Schedules.Clear()
-                    Dim sql As String = r.Results
-                    While Not String.IsNullOrEmpty(sql)
-                        Dim ns As New Schedule__Detail
-                        ns.DeCompile(sql)
-                        Schedules.Add(ns)
-                    End While
+                    SyncLock Schedules
+                        Schedules.Clear()
+                        Dim sql As String = r.Results
+                        While Not String.IsNullOrEmpty(sql)
+                            Dim ns As New Schedule__Detail
+                            ns.DeCompile(sql)
+                            Schedules.Add(ns)
+                        End While
+                    End SyncLock
 
                 Case Else
                     Exit Sub
             End Select
 
         Catch ex As Exception
-
+            System.Diagnostics.Debug.WriteLine(ex.ToString)
+            If sLoc IsNot Nothing Then
+                SyncLock Schedules
+                    sLoc.Shifts_List.Clear()
+                End SyncLock
+                sLoc.is_Updating = False
+            End If
         End Try
     End Sub
 
@@ -111,8 +122,8 @@ Public Class Schedule_Manager
             For Each x In Schedules
                 If x.Activated AndAlso x.MA_ID = MA_ID Then
                     ' An empty Target_Locations means every location. Otherwise the id is matched
-                    ' as a substring of that text.
-                    If String.IsNullOrEmpty(x.Target_Locations) OrElse x.Target_Locations.Contains(locid.ToString) Then
+                    ' against each number in that text.
+                    If String.IsNullOrEmpty(x.Target_Locations) OrElse Targets_Location(x.Target_Locations, locid) Then
                         ret.Add(x)
                     End If
                 End If
@@ -139,7 +150,7 @@ Public Class Schedule_Manager
         SyncLock Schedules
             For Each s In Schedules
                 If s.Activated AndAlso s.MA_ID = MA_ID Then
-                    If String.IsNullOrEmpty(s.Target_Locations) OrElse s.Target_Locations.Contains(locid.ToString) Then
+                    If String.IsNullOrEmpty(s.Target_Locations) OrElse Targets_Location(s.Target_Locations, locid) Then
                         Select Case s.Repeat_Mode
                             Case Schedule__Detail.Repeat_Modes.No_Repat
                                 If DT_Local >= s.DT_Start AndAlso DT_Local <= s.DT_End Then
@@ -260,5 +271,9 @@ Public Class Schedule_Manager
         End SyncLock
     End Function
 End Class
+
+    Private Shared Function Targets_Location(targets As String, locid As Long) As Boolean
+        Return Array.IndexOf(System.Text.RegularExpressions.Regex.Split(targets, "\D+"), locid.ToString) >= 0
+    End Function
 End Class
 End Namespace
