@@ -194,10 +194,10 @@ Partial Public Class Scheduling
 
                                     If latest.Sch_End_DoW = CType(dtClock.DayOfWeek, Integer) Then 'and it's in the same day
                                         'day is filled
-                                        dtClock = New Date(dtClock.Year, dtClock.Month, dtClock.Day, latest.Sch_End_Time.Hours, latest.Sch_End_Time.Minutes, latest.Sch_End_Time.Seconds + 1, 0)
+                                        dtClock = New Date(dtClock.Year, dtClock.Month, dtClock.Day, latest.Sch_End_Time.Hours, latest.Sch_End_Time.Minutes, latest.Sch_End_Time.Seconds, 0).AddSeconds(1)
                                     Else
                                         'day is filled
-                                        dtClock = New Date(dtClock.Year, dtClock.Month, dtClock.Day, latest.Sch_End_Time.Hours, latest.Sch_End_Time.Minutes, latest.Sch_End_Time.Seconds + 1, 0)
+                                        dtClock = New Date(dtClock.Year, dtClock.Month, dtClock.Day, latest.Sch_End_Time.Hours, latest.Sch_End_Time.Minutes, latest.Sch_End_Time.Seconds, 0).AddSeconds(1)
                                         ' The shift ends the following day, so the clock moves
                                         ' past midnight.
                                         dtClock = dtClock.AddDays(1)
@@ -235,7 +235,7 @@ Partial Public Class Scheduling
                     ' After the week's last shift, the rest of its end day is off.
                     If dtClock.DayOfWeek = latest.Sch_End_DoW Then
                         'day is filled
-                        dtClock = New Date(dtClock.Year, dtClock.Month, dtClock.Day, latest.Sch_End_Time.Hours, latest.Sch_End_Time.Minutes, latest.Sch_End_Time.Seconds + 1, 0)
+                        dtClock = New Date(dtClock.Year, dtClock.Month, dtClock.Day, latest.Sch_End_Time.Hours, latest.Sch_End_Time.Minutes, latest.Sch_End_Time.Seconds, 0).AddSeconds(1)
                         db.Shifts.Add(New Shift_Breakdown__Date_Range(dtClock, New Date(dtClock.Year, dtClock.Month, dtClock.Day, 23, 59, 59, 998)))
                         dtClock = New Date(dtClock.Year, dtClock.Month, dtClock.Day, 0, 0, 1, 0)
                         dtClock = dtClock.AddDays(1)
