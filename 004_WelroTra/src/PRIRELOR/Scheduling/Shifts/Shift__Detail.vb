@@ -119,7 +119,7 @@ Partial Public Class Shifts
 
             If d.DayOfWeek = Sch_Start_DoW Then
                 Startd = New Date(d.Year, d.Month, d.Day, Sch_Start_Time.Hours, Sch_Start_Time.Minutes, Sch_Start_Time.Seconds, 0)
-            ElseIf d.DayOfWeek - 1 = Sch_Start_DoW Then
+            ElseIf (d.DayOfWeek + 6) Mod 7 = Sch_Start_DoW Then
                 Startd = New Date(d.Year, d.Month, d.Day, Sch_Start_Time.Hours, Sch_Start_Time.Minutes, Sch_Start_Time.Seconds, 0)
                 Startd = Startd.AddDays(-1)
             Else
@@ -128,7 +128,7 @@ Partial Public Class Shifts
 
             If d.DayOfWeek = Sch_End_DoW Then
                 Endd = New Date(d.Year, d.Month, d.Day, Sch_End_Time.Hours, Sch_End_Time.Minutes, Sch_End_Time.Seconds, 998)
-            ElseIf d.DayOfWeek + 1 = Sch_End_DoW Then
+            ElseIf (d.DayOfWeek + 1) Mod 7 = Sch_End_DoW Then
                 Endd = New Date(d.Year, d.Month, d.Day, Sch_End_Time.Hours, Sch_End_Time.Minutes, Sch_End_Time.Seconds, 998)
                 Endd = Endd.AddDays(1)
             Else
