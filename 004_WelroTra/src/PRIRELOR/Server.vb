@@ -974,7 +974,7 @@ dc:
                     If si.Target_ID > 0 Then
                         Calls.Mgr.Report_To_old__Close(si.Target_ID)
                     End If
-                    If c.is_Lanmenix_Direct Then
+                    If Not IsNothing(c) AndAlso c.is_Lanmenix_Direct Then
                     End If
                 Case 1040
                     Dim l = Locations.Get_Location(si.Location_ID)
@@ -1029,6 +1029,7 @@ dc:
                     Dim l = Locations.Get_Location(si.Location_ID)
                     If IsNothing(l) Then Exit Sub
                     Dim c = Calls.Mgr.Get__Call(si.Target_ID)
+                    If IsNothing(c) Then Exit Sub
                     Dim p = Personnel.Mgr.Get_Per(Peek(si.Data_Target, "(}F0"))
                     If IsNothing(p) Then Exit Sub
                     If c.is_Swoop AndAlso Not String.IsNullOrEmpty(c.Account__Tracking_ID) Then
