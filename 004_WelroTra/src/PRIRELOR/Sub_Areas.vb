@@ -142,7 +142,9 @@ Partial Public Class Sub_Areas
             For Each Z As Area__Detail In SubArea_List
                 If Z.UID = x.UID Then
                     '4.23
+                    Dim Old_Loc_ID As Long = Z.Loc_ID
                     Z.DeCompile(x.Compile)
+                    If Z.Loc_ID <> Old_Loc_ID Then Z.Location = Nothing
                     Exit Sub
                 End If
             Next
@@ -181,7 +183,9 @@ Partial Public Class Sub_Areas
         ' Lookups see an empty list and Loaded is False until Sync__DL__Finished runs on the
         ' worker thread.
         Sub_Areas__Loaded = False
-        SubArea_List.Clear()
+        SyncLock SubArea_List
+            SubArea_List.Clear()
+        End SyncLock
 
         Dim Y As New Threading.Thread(AddressOf Sync__Thread)
         Y.Start(New Sync.Sync_Header(ReSync, Ignore_Load))
@@ -213,6 +217,7 @@ Partial Public Class Sub_Areas
             '4.23 added a change counter
             Dim Changes_Made As Boolean = False
             Dim Last_Good_Date As Date = Date_TS.set_SDT(SFL)
+            Dim Dup_Checked__Now As Boolean = False
 
             '4.23 - detect and repair Duplicates first
             '5.3
@@ -222,6 +227,7 @@ Partial Public Class Sub_Areas
                 Settingsx.Sub_Areas.Dup_Checked = True
                 Settingsx.Mgr.Save()
                 Changes_Made = True
+                Dup_Checked__Now = True
             End If
 
             Do
@@ -251,6 +257,11 @@ Partial Public Class Sub_Areas
                     Mode = "FALSE"
                 End If
             Loop
+            ' The Dup flags found on this load were not saved, so they are checked again next time.
+            If Dup_Checked__Now AndAlso Not Changes_Made Then
+                Settingsx.Sub_Areas.Dup_Checked = False
+                Settingsx.Mgr.Save()
+            End If
 
             Sync__DL__Finished(U, Paths.User, SFL, Changes_Made)
 
@@ -301,6 +312,7 @@ Partial Public Class Sub_Areas
                 Else
 
                     '4.23 - check for duplicates and to see if update or insert
+                    SyncLock SubArea_List
                     For Each Z As Area__Detail In SubArea_List
                         If F.UID = Z.UID Then
                             '4.23
@@ -322,6 +334,7 @@ Partial Public Class Sub_Areas
                     ' A record named DELETED only removes the older copy with the same UID and is
                     ' never re-added.
                     If F.Area_Name <> "DELETED" Then SubArea_List.Add(F)
+                    End SyncLock
                     Ct += 1
 
                 End If
@@ -335,6 +348,8 @@ Partial Public Class Sub_Areas
 
         Catch ex As Exception
             Logger.Record(ex, "Sync__Thread__Process", FILE_TAG, True)
+            Changes_Made = False
+            Return True
         End Try
 
         Return False
