@@ -53,7 +53,9 @@ Public Class Sub_Area_Mgr
         SyncLock SubArea_List
             For Each o In SubArea_List
                 If o.UID = x.UID Then
+                    Dim Old_Loc_ID As Long = o.Loc_ID
                     o.DeCompile(x.Compile)
+                    If o.Loc_ID <> Old_Loc_ID Then o.Location = Nothing
                     Return
                 End If
             Next
@@ -107,7 +109,9 @@ Public Class Sub_Area_Mgr
     Friend Shared Sub Sync__Start(ByVal ReSync As Boolean, ByVal Ignore_Load As Boolean)
 
         Sub_Areas__Loaded = False
-        SubArea_List.Clear()
+        SyncLock SubArea_List
+            SubArea_List.Clear()
+        End SyncLock
 
         ' Start thread
         Dim newThread As New Threading.Thread(AddressOf Sync__Thread)
@@ -148,6 +152,7 @@ Public Class Sub_Area_Mgr
             Dim t As Integer = 0
             Dim Changes_Made As Boolean = False
             Dim LastGoodDate As Date = Date_TS.set_SDT(Last_Synced)
+            Dim Dup_Checked__Now As Boolean = False
             ' On the first run with Dup_Checked False, Sync__Load_Data has just run Check_Dup on
             ' every loaded area. Forcing Changes_Made makes sure the file is rewritten with those
             ' Dup flags.
@@ -156,6 +161,7 @@ Public Class Sub_Area_Mgr
                 Settingsx.Mgr.Save()
 
                 Changes_Made = True
+                Dup_Checked__Now = True
             End If
             Do
                 If Shut_Down Then Return
@@ -180,6 +186,11 @@ Public Class Sub_Area_Mgr
                     sFirst = "FALSE"
                 End If
             Loop
+            ' The Dup flags found on this load were not saved, so they are checked again next time.
+            If Dup_Checked__Now AndAlso Not Changes_Made Then
+                Settingsx.Sub_Areas.Dup_Checked = False
+                Settingsx.Mgr.Save()
+            End If
 
             Sync__DL__Finished(FROM_FILE, Paths.User, Last_Synced, Changes_Made)
 
@@ -242,6 +253,7 @@ Public Class Sub_Area_Mgr
                     ' Exit For is required here. Removing from the list and then continuing the
                     ' For Each would throw. List entries after the matched UID are therefore never
                     ' checked for Dup.
+                    SyncLock SubArea_List
                     For Each s In SubArea_List
                         If o.UID = s.UID Then
                             SubArea_List.Remove(s)
@@ -261,6 +273,7 @@ Public Class Sub_Area_Mgr
 
                         SubArea_List.Add(o)
                     End If
+                    End SyncLock
 
                     ' N/A REALLY
                     ' We can send a blank  to End . So it is suppose to hit the datastamp='1/1/1800' WHICH WILL BE THE FIRST RECORD
@@ -277,6 +290,8 @@ Public Class Sub_Area_Mgr
 
         Catch ex As Exception
             Logger.Record(ex, "Sync__Thread__Process", FILE_TAG, True)
+            Changes_Made = False
+            Return True
         End Try
 
         Return False
