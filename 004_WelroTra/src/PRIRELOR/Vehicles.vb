@@ -120,18 +120,21 @@ Public Class Vehicles
 
                 Dim request As System.Net.HttpWebRequest = System.Net.WebRequest.Create(url)
                 Dim response As System.Net.HttpWebResponse = request.GetResponse()
-                Dim img As Image = Image.FromStream(response.GetResponseStream())
-                response.Close()
+                Try
+                    Dim img As Image = Image.FromStream(response.GetResponseStream())
 
-                img.Save(Paths.Images_Temp & Me.local_Image_Name)
-                img.Dispose()
+                    img.Save(Paths.Images_Temp & Me.local_Image_Name)
+                    img.Dispose()
+                Finally
+                    response.Close()
+                End Try
 
                 If IsNothing(Me.local_Frm) Then Exit Sub
                 Me.local_Frm.Invoke(New MethodInvoker(AddressOf Download_Image__Finished))
                 Exit Sub
 
             Catch ex As Exception
-
+                Logger.Record(ex, "Download_Image__Thread", FILE_TAG, True)
             End Try
         End Sub
         Private Sub Download_Image__Finished()
