@@ -666,7 +666,7 @@ Public Class WCF_Engine
                 If IsNothing(Connection_Cloud_1_C) Then
                     Try
                         Connection_Cloud_1_C = New com.pulsar.fullc.clientIClient("BasicHttpBinding_clientI8")
-                        If Connection_Path = 0 Then Connection_Path = 2
+                        If Connection_Path = 0 Then Connection_Path = 3
 
                     Catch ex As Exception
 
@@ -708,10 +708,10 @@ Public Class WCF_Engine
                 Dim sReturn As String = ""
                 If Connection_Active = 1 Then
 
-                    Connection_Sync_1.Check_Updates_v2(syCode, Sync__Auto, Emp_ID)
+                    sReturn = Connection_Sync_1.Check_Updates_v2(syCode, Sync__Auto, Emp_ID)
 
                 ElseIf Connection_Active = 2 Then
-                    Connection_Sync_2.Check_Updates_v2(syCode, Sync__Auto, Emp_ID)
+                    sReturn = Connection_Sync_2.Check_Updates_v2(syCode, Sync__Auto, Emp_ID)
 
                 End If
                 If sReturn = "OUTOFSYNC" Then
@@ -1174,13 +1174,13 @@ Public Class WCF_Engine
                     If Not IsNothing(Connection_Cloud_1_B) Then
                         Connection_Path = 2
 
-                        If Try_Again Then Return Sync__Send(False, section, header, s, l, g)
+                        If Try_Again Then Return Sync__Send(False, section, header, s, l, g, Include_pKey, lid)
 
                     End If
                 ElseIf Not IsNothing(Connection_Cloud_1_A) Then
 
                     Connection_Path = 1
-                    If Try_Again Then Return Sync__Send(False, section, header, s, l, g)
+                    If Try_Again Then Return Sync__Send(False, section, header, s, l, g, Include_pKey, lid)
 
                 End If
 
@@ -1274,7 +1274,7 @@ Public Class WCF_Engine
                         If si.Target_ID = Core.My_Connection_ID Then Return True
 
                         Dim s As String = Sync__Send(True, Sections.Location_Settings, 5310, , {si.Location_ID})
-                        If IsNothing(s) Then Return True
+                        If String.IsNullOrEmpty(s) Then Return True
                         If s = "-1" Then Return True
 
                         Dim toMA As Master_Account.Master_Account__Detail = Master_Account.MA_Mgr.Get_MA__By_MA_ID(si.Location_ID)
@@ -1939,17 +1939,32 @@ Public Class WCF_Engine
             wcf_Connection.Start()
 
         End Sub
+        Private Function Request_Count() As Integer
+            SyncLock Request_List
+                Return Request_List.Count
+            End SyncLock
+        End Function
+        Private Function Request_Peek() As Request_Details
+            SyncLock Request_List
+                Return Request_List.Peek
+            End SyncLock
+        End Function
+        Private Function Request_Dequeue() As Request_Details
+            SyncLock Request_List
+                Return Request_List.Dequeue
+            End SyncLock
+        End Function
         Friend Sub Thread()
 
             Do Until Kill_It
                 System.Threading.Thread.Sleep(500)
-                If Request_List.Count = 0 Then Continue Do
+                If Request_Count() = 0 Then Continue Do
                 Dim iFail As Integer = 0
-                Do Until Request_List.Count = 0
+                Do Until Request_Count() = 0
 
-                    If Send_This(Request_List.Peek) Then
+                    If Send_This(Request_Peek()) Then
 
-                        Request_List.Dequeue()
+                        Request_Dequeue()
                         iFail = 0
 
                     Else
@@ -1957,8 +1972,8 @@ Public Class WCF_Engine
                         iFail += 1
                         If iFail > 3 Then
 
-                            Update_Log("Failed send: " & Request_List.Peek.header, "Main Thread")
-                            Dim r As Request_Details = Request_List.Dequeue
+                            Update_Log("Failed send: " & Request_Peek().header, "Main Thread")
+                            Dim r As Request_Details = Request_Dequeue()
 
                             r.Results = ""
 
@@ -2159,7 +2174,7 @@ Public Class WCF_Engine
 
                 Update_Log(ex.Message, "(TO)Send_This__Personnel: " & r.header)
                 If try_Again Then
-                    If Flip_Connection_Path() Then Send_This__Personnel(r, Raise_Result, False)
+                    If Flip_Connection_Path() Then Return Send_This__Personnel(r, Raise_Result, False)
 
                 End If
 
@@ -2299,7 +2314,7 @@ Public Class WCF_Engine
 
                 Update_Log(ex.Message, "(TO)Send_This__Accounting: " & r.header)
                 If try_Again Then
-                    If Flip_Connection_Path() Then Send_This__Accounting(r, Raise_Result, False)
+                    If Flip_Connection_Path() Then Return Send_This__Accounting(r, Raise_Result, False)
 
                 End If
 
@@ -2315,7 +2330,7 @@ Public Class WCF_Engine
 
                 If Connection_Path = 1 Then
 
-                    If IsNothing(Connection_Cloud_2) Then Return False
+                    If IsNothing(Connection_Cloud_1b) Then Return False
 
                     Connection_Path = 2
                     Update_Log("Flipped to Path 2", "Flip_Connection_Path")
@@ -2468,7 +2483,7 @@ Public Class WCF_Engine
 
                 Update_Log(ex.Message, "(TO)Send_This__Active: " & r.header)
                 If try_Again Then
-                    If Flip_Connection_Path() Then Send_This__Active(r, Raise_Result, False)
+                    If Flip_Connection_Path() Then Return Send_This__Active(r, Raise_Result, False)
                 End If
 
             Catch ex As Exception
@@ -2607,7 +2622,7 @@ Public Class WCF_Engine
 
                 Update_Log(ex.Message, "(TO)Send_This__Reporting: " & r.header)
                 If try_Again Then
-                    If Flip_Connection_Path() Then Send_This__Reporting(r, Raise_Result, False)
+                    If Flip_Connection_Path() Then Return Send_This__Reporting(r, Raise_Result, False)
 
                 End If
 
@@ -2734,7 +2749,7 @@ Public Class WCF_Engine
 
                 Update_Log(ex.Message, "(TO)Send_This__Advanced: " & r.header)
                 If try_Again Then
-                    If Flip_Connection_Path() Then Send_This__Advanced(r, Raise_Result, False)
+                    If Flip_Connection_Path() Then Return Send_This__Advanced(r, Raise_Result, False)
 
                 End If
 
@@ -2787,7 +2802,7 @@ Public Class WCF_Engine
             Catch ex As TimeoutException
 
                 Update_Log(ex.Message, "(TO)Send_This__RServer: " & r.header)
-                If try_Again Then Send_This__RServer(r, Raise_Result, False)
+                If try_Again Then Return Send_This__RServer(r, Raise_Result, False)
 
             Catch ex As Exception
                 Update_Log(ex.Message, "Send_This__RServer: " & r.header)
@@ -2924,7 +2939,7 @@ Public Class WCF_Engine
 
                 Update_Log(ex.Message, "(TO)Send_This__Settings: " & r.header)
                 If try_Again Then
-                    If Flip_Connection_Path() Then Send_This__Settings(r, Raise_Result, False)
+                    If Flip_Connection_Path() Then Return Send_This__Settings(r, Raise_Result, False)
 
                 End If
 
@@ -3171,12 +3186,14 @@ Public Class WCF_Engine
                 ElseIf Connection_Active = 2 Then
 
                     'SYNC-IN UI
+                    Release_Client(Connection_Cloud_2)
                     Connection_Cloud_2 = New com.calvoza.full.clientIClient("BasicHttpBinding_clientI1")
                     Results = Connection_Cloud_2.Connect()
 
                 End If
 
                 Try
+                    Release_Client(Me.Connection)
                     Me.Connection = New com.pulsar.primary.clientIClient
 
                 Catch IOex As Exception
@@ -3189,7 +3206,7 @@ Public Class WCF_Engine
 
                     Catch IOex2 As Exception
 
-                        Update_Log("Connect Failed On v5 second attempt: " & IOex.Message, "Login")
+                        Update_Log("Connect Failed On v5 second attempt: " & IOex2.Message, "Login")
 
                     End Try
                 End Try
@@ -3214,6 +3231,14 @@ Public Class WCF_Engine
             End Try
 
 
+        End Sub
+        Private Shared Sub Release_Client(ByVal c As ICommunicationObject)
+            If IsNothing(c) Then Exit Sub
+            Try
+                c.Close()
+            Catch ex As Exception
+                c.Abort()
+            End Try
         End Sub
         Private Function Connection__RServer__Attempt() As Boolean
 
@@ -3241,6 +3266,7 @@ Public Class WCF_Engine
             If Not Force_Path_B Then
 
                 Try
+                    Release_Client(Connection_Cloud_1)
                     Connection_Cloud_1 = New com.pulsar.full.clientIClient("BasicHttpBinding_clientI2")
                     Results = Connection_Cloud_1.Connect()
                     If Not String.IsNullOrEmpty(Results) Then Connection_Path = 1
@@ -3252,12 +3278,14 @@ Public Class WCF_Engine
                 End Try
 
             Else
+                Release_Client(Connection_Cloud_1)
                 Connection_Cloud_1 = Nothing
             End If
 
 
             Try
                 If TEST_MODE AndAlso TEST_MODE_PATH = 3 Then
+                    Release_Client(Connection_Cloud_1c)
                     Connection_Cloud_1c = New com.pulsar.fullc.clientIClient("BasicHttpBinding_clientI8")
                     If Connection_Path = 0 Then
                         Results = Connection_Cloud_1c.Connect()
@@ -3265,6 +3293,7 @@ Public Class WCF_Engine
 
                     End If
                 Else
+                    Release_Client(Connection_Cloud_1b)
                     Connection_Cloud_1b = New com.pulsar.fullb.clientIClient("BasicHttpBinding_clientI4")
                     If Connection_Path = 0 Then
                         Results = Connection_Cloud_1b.Connect()
