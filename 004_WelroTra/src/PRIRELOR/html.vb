@@ -24,6 +24,7 @@ Public Class html
 
         Dim myWebRequest As HttpWebRequest = WebRequest.Create(tsite)
         myWebRequest.Method = method
+        myWebRequest.ContentType = content_Type
         Dim i As Integer
         For i = 0 To headers.GetUpperBound(0)
             ' Accept, Content-Length and Host are restricted headers on HttpWebRequest.
@@ -44,8 +45,8 @@ Public Class html
         If Not IsNothing(sdata) Then
             myWebRequest.ContentLength = sdata.Length
 
-            Using stOut As StreamWriter = New StreamWriter(myWebRequest.GetRequestStream())
-                stOut.Write(System.Text.Encoding.UTF8.GetString(sdata))
+            Using stOut As Stream = myWebRequest.GetRequestStream()
+                stOut.Write(sdata, 0, sdata.Length)
             End Using
         End If
 
@@ -58,6 +59,7 @@ Public Class html
         Catch ex As System.Net.WebException
             ' Actually, we can simply retrieve the content from the response
             Dim LoadResponse As HttpWebResponse = CType(ex.Response, HttpWebResponse)
+            If LoadResponse Is Nothing Then Throw
             Using reader As New StreamReader(LoadResponse.GetResponseStream)
                 s_Response_Data = reader.ReadToEnd
                 If Not quiet_prompts Then MessageBox.Show(s_Response_Data)
@@ -372,8 +374,9 @@ Public Class html
 
 
         Try
-            Dim response As HttpWebResponse = DirectCast(request.GetResponse(), HttpWebResponse)
-            Return response.StatusCode
+            Using response As HttpWebResponse = DirectCast(request.GetResponse(), HttpWebResponse)
+                Return response.StatusCode
+            End Using
 
         Catch wex As WebException
             Loggingx.Logger.Record(wex, "Post", FILE_TAG, target_url & vbCrLf & body, True)
