@@ -194,13 +194,13 @@ Public Class cls_Excel__GridX
                 ' In headers-only mode each top row is written as its group caption and child
                 ' count, with no column header line.
                 For Each o As GridEXRow In gx.GetRows
-                    s += o.GroupCaption + "," + CStr(o.Children) + vbCrLf
+                    s += Get_Cell(o.GroupCaption) + "," + CStr(o.Children) + vbCrLf
                 Next
 
             Else
 
                 'Do we have grouped headers etc
-                If (gx.GetRows(0).ChildrenLoaded) Then
+                If (gx.GetRows().Length > 0 AndAlso gx.GetRows(0).ChildrenLoaded) Then
                     ' These two extra headers line up with the group caption and child count. Each
                     ' child row below is shifted by two empty fields (",,") to match them.
                     s += "Group,"
@@ -217,7 +217,7 @@ Public Class cls_Excel__GridX
 
                     If o.ChildrenLoaded Then
 
-                        s += o.GroupCaption + "," + CStr(o.Children) + vbCrLf
+                        s += Get_Cell(o.GroupCaption) + "," + CStr(o.Children) + vbCrLf
 
                         For Each p As GridEXRow In o.GetChildRows()
 
@@ -450,8 +450,8 @@ Public Class cls_Excel__GridX
                 'Is Group By
                 If (o.Children > 0) Then
 
-                    oCells(iIncrement + 1 + bStartCell, 1) = o.GroupCaption
-                    oCells(iIncrement + 1 + bStartCell, 2) = o.Children
+                    oCells(iIncrement, 1) = o.GroupCaption
+                    oCells(iIncrement, 2) = o.Children
                     If (oHeader_Only) Then
                         iIncrement += 1
                     Else
@@ -467,9 +467,9 @@ Public Class cls_Excel__GridX
                                     If col.Position = y AndAlso col.Visible Then
 
                                         If c.Cells(col.Key).Text.IndexOf("=") = 0 Then
-                                            oCells(iIncrement + 1 + bStartCell, x + 1) = " " + c.Cells(col.Key).Text
+                                            oCells(iIncrement, x + 1) = " " + c.Cells(col.Key).Text
                                         Else
-                                            oCells(iIncrement + 1 + bStartCell, x + 1) = c.Cells(col.Key).Text
+                                            oCells(iIncrement, x + 1) = c.Cells(col.Key).Text
                                         End If
                                         x += 1
 
@@ -520,8 +520,8 @@ Public Class cls_Excel__GridX
     End Function
 
     ''' <summary>
-    ''' Column names go in row bStartCell, from column 2 onward. Data row r goes two rows lower than
-    ''' r plus bStartCell, from column 2 onward.
+    ''' Column names go in row bStartCell, from column 2 onward. Data row r goes in row r plus
+    ''' bStartCell, from column 2 onward.
     ''' </summary>
     Private Shared Function DumpData(ByRef o As cls_Excel.strucExport, ByRef oCells As Microsoft.Office.Interop.Excel.Range, Optional bStartCell As Byte = 2) As Boolean
 
@@ -535,9 +535,9 @@ Public Class cls_Excel__GridX
             For r As Integer = 1 To o.Loc.GetUpperBound(1)
                 For c As Integer = 1 To o.Loc.GetUpperBound(0)
                     If o.Loc(c, r).IndexOf("=") = 0 Then
-                        oCells(r + 1 + bStartCell, c + 1) = " " + o.Loc(c, r)
+                        oCells(r + bStartCell, c + 1) = " " + o.Loc(c, r)
                     Else
-                        oCells(r + 1 + bStartCell, c + 1) = o.Loc(c, r)
+                        oCells(r + bStartCell, c + 1) = o.Loc(c, r)
                     End If
                 Next
             Next
@@ -572,8 +572,12 @@ Public Class cls_ListView_Sorter
             ' so "12%" sorts after "9%". Zero, negative or text values fall back to a
             ' case-insensitive text compare, so "0" against "5" compares as text.
             If (Val(CType(x, ListViewItem).SubItems(iTarget).Text.Replace("%", "")) > 0) And (Val(CType(y, ListViewItem).SubItems(iTarget).Text.Replace("%", "")) > 0) Then
-                xx = CType(CType(x, ListViewItem).SubItems(iTarget).Text.Replace("%", ""), Double)
-                yy = CType(CType(y, ListViewItem).SubItems(iTarget).Text.Replace("%", ""), Double)
+                Dim dx, dy As Double
+                ' A value such as "1,234" converts in full; one with a unit or text suffix keeps its leading number.
+                If Not Double.TryParse(CType(x, ListViewItem).SubItems(iTarget).Text.Replace("%", ""), dx) Then dx = Val(CType(x, ListViewItem).SubItems(iTarget).Text.Replace("%", ""))
+                If Not Double.TryParse(CType(y, ListViewItem).SubItems(iTarget).Text.Replace("%", ""), dy) Then dy = Val(CType(y, ListViewItem).SubItems(iTarget).Text.Replace("%", ""))
+                xx = dx
+                yy = dy
             Else
                 xx = CType(x, ListViewItem).SubItems(iTarget).Text.ToUpper
                 yy = CType(y, ListViewItem).SubItems(iTarget).Text.ToUpper
