@@ -85,12 +85,12 @@ Public Class clsFormPrint
         ' bitmap is full form size, so any area outside the client rectangle stays blank.
         Dim lRet As Boolean = BitBlt(hdcSrc, 0, 0, FormToPrint.ClientRectangle.Width, FormToPrint.ClientRectangle.Height, hdcDest, 0, 0, &HCC0020)
 
-        ' The clone keeps the image usable after dstBmap is disposed below.
-        Print_Image = dstBmap.Clone
-
         ' Each device context must be released before its Graphics is disposed.
         dstPicctr.ReleaseHdc(hdcDest)
         dstGrfx.ReleaseHdc(hdcSrc)
+
+        ' The clone keeps the image usable after dstBmap is disposed below.
+        Print_Image = dstBmap.Clone
         dstPicctr.Dispose()
         dstGrfx.Dispose()
         dstBmap.Dispose()
