@@ -37,7 +37,11 @@ Public Class cls_Charts
             StartDeg -= degrees(i)
             ' If the percentages total more than 100, every remaining slice starts at 0 degrees.
             If StartDeg < 0 Then StartDeg = 0
+            oBrush.Dispose()
         Next
+        F.Dispose()
+        oPen.Dispose()
+        g.Dispose()
     End Sub
     ''' <summary>
     ''' Bubble sort, descending by percent, from index 1. Names and colours move with their percent
