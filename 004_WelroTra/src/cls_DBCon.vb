@@ -56,6 +56,7 @@ Public Class cls_DBCon
             SQL_Con.Close()
         Catch Ex As Exception
             ' Reader is not set on this path, so it keeps whatever it held before.
+            SQL_Con.Close()
             Return "P: " & Ex.Message
         End Try
 
@@ -72,6 +73,7 @@ Public Class cls_DBCon
                 ' When only the secondary fails, the primary rows are still exposed through
                 ' Reader.
                 Reader = SQL_DS.CreateDataReader()
+                SQL_Con.Dispose()
                 Return "S: " & Ex.Message
             End Try
         End If
