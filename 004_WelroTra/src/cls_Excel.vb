@@ -205,9 +205,9 @@ Public Class cls_Excel
         For i = 1 To o.Loc.GetUpperBound(1)
             For j = 1 To o.Loc.GetUpperBound(0)
                 If o.Loc(j, i).IndexOf("=") = 0 Then
-                    oCells(i + 1 + bStartCell, j + 1) = " " & o.Loc(j, i)
+                    oCells(i + bStartCell, j + 1) = " " & o.Loc(j, i)
                 Else
-                    oCells(i + 1 + bStartCell, j + 1) = o.Loc(j, i)
+                    oCells(i + bStartCell, j + 1) = o.Loc(j, i)
                 End If
             Next j
         Next i
