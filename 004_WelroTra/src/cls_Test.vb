@@ -35,6 +35,8 @@ Public Class cls_Test
 
     Friend Shared Function Event_Log__By_Tech_ID__E2E(ByVal Cri As String) As String
 
+        Dim sscConnection As SqlConnection = Nothing
+
         Try
 
             Dim oDetails As New frm_Report__Tech_E2E.Start_Details
@@ -63,7 +65,7 @@ Public Class cls_Test
             Dim Count_Dud As Integer = -1
             Dim oEvent_Log As strucEvent_Log
 
-            Dim sscConnection As New SqlConnection
+            sscConnection = New SqlConnection
             sscConnection.ConnectionString = cString
             sscConnection.Open()
 
@@ -198,7 +200,7 @@ Public Class cls_Test
                             ' A stretch that ended after a single event had no interval summed, so
                             ' Pulsar_Interaction_Mins is added for it instead.
                             If Is_First_Event_After_Gap Then
-                                Work_Time_Sum_Secs += oDetails.Pulsar_Interaction_Mins
+                                Work_Time_Sum_Secs += oDetails.Pulsar_Interaction_Mins * 60
                             End If
                             If Previous_DT_Stamp.Day <> oEvent_Log.DT_Stamp.Day Then
 
@@ -214,7 +216,7 @@ Public Class cls_Test
 
 
                             If Is_First_Event_After_Gap Then
-                                Work_Time_Sum_Secs += oDetails.Pulsar_Interaction_Mins
+                                Work_Time_Sum_Secs += oDetails.Pulsar_Interaction_Mins * 60
                             End If
                             If Previous_DT_Stamp.Day <> oEvent_Log.DT_Stamp.Day Then
 
@@ -272,6 +274,10 @@ Investigate_Next_Event:
 
             Catch ex As Exception
                 PRIRELOR.Wrong_Code.Report_Error(ex, "Event_Log__By_Tech_ID__E2E")
+                sscReader.Close()
+                sscConnection.Dispose()
+                sscConnection = Nothing
+                Return Nothing
             End Try
 
             sscReader.Close()
@@ -306,6 +312,7 @@ Investigate_Next_Event:
             Return sLista & WT_New_Day
         Catch ex As Exception
             PRIRELOR.Wrong_Code.Report_Error(ex.Message, "Event_Log__By_Tech_ID__E2E")
+            If sscConnection IsNot Nothing Then sscConnection.Dispose()
             Return Nothing
         End Try
 
