@@ -77,19 +77,26 @@ Public Class cls_TripleDes
 		' create the necessary streams
 		Dim memStream As System.IO.MemoryStream = New System.IO.MemoryStream
 		Dim cryptStream As CryptoStream = New CryptoStream(memStream, CryptoTransform, System.Security.Cryptography.CryptoStreamMode.Write)
-
+		Dim result() As Byte
+		Try
 		' transform the bytes as requested
 		cryptStream.Write(input, 0, input.Length)
 		cryptStream.FlushFinalBlock()
 
 		' Read the memory stream and convert it back into byte array
 		memStream.Position = 0
-		Dim result(CInt(memStream.Length - 1)) As Byte
+		ReDim result(CInt(memStream.Length - 1))
 		memStream.Read(result, 0, CInt(result.Length))
 
-		' close and release the streams
-		memStream.Close()
-		cryptStream.Close()
+		Finally
+			' close and release the streams
+			Try
+				cryptStream.Close()
+			Finally
+				memStream.Close()
+				CryptoTransform.Dispose()
+			End Try
+		End Try
 
 		' hand back the encrypted buffer
 		Return result
