@@ -33,17 +33,13 @@ Partial Public Class cls_WelroTra
 
 	Public Sub New(ByVal Client_IP As String, ByVal Client_Port As Integer, Optional ByVal End_Key As String = ">")
 		Try
-			' Val reads leading digits, so a value starting with a number is parsed as an address
-			' and anything else is resolved by DNS, taking the first address. Any failure is
-			' swallowed and leaves Client_IP unset.
-			If Val(Client_IP) > 0 Then
-				'It has numbers
-				Me.Client_IP = IPAddress.Parse(Client_IP.Trim)
-			Else
+			' A value that parses as an address is used as is, and anything else is resolved by
+			' DNS, taking the first address. Any failure is passed on to the caller.
+			If Not IPAddress.TryParse(Client_IP.Trim, Me.Client_IP) Then
 				Me.Client_IP = Dns.GetHostEntry(Client_IP.Trim).AddressList(0)
 			End If
 		Catch
-
+			Throw
 		End Try
 		Me.Client_Port = Client_Port
 		Storage = ""
@@ -87,13 +83,13 @@ Partial Public Class cls_WelroTra
 		' Slot 0 is a placeholder and queued messages live at 1 and up, so an upper bound of 0
 		' means the queue is empty.
 		If Out_Q.GetUpperBound(0) > 0 Then
-			For II = 1 To Out_Q.GetUpperBound(0)
-				If Out_Q(II).Header > 0 Then
-					Send_Data(Out_Q(II).Data)
+			Dim Pending As strucOut_Q() = Out_Q
+			ReDim Out_Q(0)
+			For II = 1 To Pending.GetUpperBound(0)
+				If Pending(II).Header > 0 Then
+					Send_Data(Pending(II).Data)
 				End If
 			Next
-
-			ReDim Out_Q(0)
 		End If
 	End Sub
 
@@ -108,7 +104,7 @@ Public Sub Send_Data(ByVal Data As String)
 
 
 		If ELog_Active Then
-			ELog_Note("TCP Out", "Send Data, Event " & Data.Substring(0, 5))
+			ELog_Note("TCP Out", "Send Data, Event " & Left(Data, 5))
 		End If
 
         Try
@@ -122,7 +118,7 @@ Public Sub Send_Data(ByVal Data As String)
 					ELog_Note("TCP Out", "Send Failed, Data Queued")
 				End If
 
-				Header = sLong(Data.Substring(0, 5))
+				Header = sLong(Left(Data, 5))
 				' A message whose first five characters match a queued header is not queued again;
 				' the first copy stays.
 				For II = 1 To Out_Q.GetUpperBound(0)
@@ -133,7 +129,7 @@ Public Sub Send_Data(ByVal Data As String)
 
 				If II > Out_Q.GetUpperBound(0) Then
 					ReDim Preserve Out_Q(II)
-					Out_Q(II).Header = Val(Data.Substring(0, 5))
+					Out_Q(II).Header = Val(Left(Data, 5))
 					Out_Q(II).Data = Data
 				End If
 
