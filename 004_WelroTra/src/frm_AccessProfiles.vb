@@ -121,6 +121,7 @@ Public Class frm_AccessProfiles
 
         Selected_AP = AP
         Refresh_Selected()
+        buttDelete.Text = "Delete"
 
 
         Dim c_Menu As New ContextMenu
@@ -252,6 +253,7 @@ Public Class frm_AccessProfiles
     End Sub
 
     Private Sub buttEdit_Click(sender As Object, e As EventArgs) Handles buttEdit.Click
+        If IsNothing(Selected_AP) = True Then Exit Sub
         isNew = False
         Highlight_Clear()
 
@@ -483,6 +485,7 @@ Public Class frm_AccessProfiles
                     isChangeMode = False
                     ' r.s(0) holds the deleted profile's ID as text, as sent by buttDelete_Click.
                     IDSS.Access.Mgr_Access.deleteProfile(mod_General.sInt(r.s(0)))
+                    Selected_AP = Nothing
                     Refresh_Selected()
                     Enable_Boxes(False)
                     Refresh_Screen()
@@ -505,6 +508,7 @@ Public Class frm_AccessProfiles
         Else
             buttDelete.Enabled = False
             IDSS.WCF_Engine.SendData(7250, IDSS.WCF_Engine.Sections.Location_Settings, 0, my_id, {CStr(Selected_AP.AutoNum)}, Nothing, Nothing)
+            buttDelete.Text = "Delete"
 
         End If
     End Sub
