@@ -315,6 +315,7 @@ Partial Public Class frm_Accounting
             If Working_Detail(iIndex).Changed = True Then
                 Dim ThreadAction As Thread
                 ThreadAction = New Thread(AddressOf Save_Changes__Thread)
+                Save_Changes__Active = True
                 ThreadAction.Start()
                 Exit For
             End If
@@ -323,29 +324,31 @@ Partial Public Class frm_Accounting
 
     Private Sub Save_Changes__Thread()
         Dim chkUpdated As Boolean
+        ' The thread works on the array as it was when it started.
+        Dim Save_Detail As strucCallDetail() = Working_Detail
 
         Save_Changes__Active = True
 
-        For iIndex As Integer = 1 To Working_Detail.GetUpperBound(0)
-            If Working_Detail(iIndex).Changed = True Then
+        For iIndex As Integer = 1 To Save_Detail.GetUpperBound(0)
+            If Save_Detail(iIndex).Changed = True Then
 
                 Try
                     chkUpdated = False
+                    Dim sSent As String = Save_Detail(iIndex).Compile
                     ' Only 0 and 1 pick an endpoint; any other value sends nothing.
                     Select Case IP_Active_Now
                         Case 0
-                            chkUpdated = My.WebServices.WelroTra_torbeRia_p_Service1.Accounting_Payroll__Update_Call__v2("YOUR_SERVICE_KEY", System.Text.Encoding.UTF8.GetBytes(Working_Detail(iIndex).Compile), My_Settings.My_ID)
+                            chkUpdated = My.WebServices.WelroTra_torbeRia_p_Service1.Accounting_Payroll__Update_Call__v2("YOUR_SERVICE_KEY", System.Text.Encoding.UTF8.GetBytes(sSent), My_Settings.My_ID)
                         Case 1
-                            chkUpdated = My.WebServices.WelroTra_torbeRia_b_Service1.Accounting_Payroll__Update_Call__v2("YOUR_SERVICE_KEY", System.Text.Encoding.UTF8.GetBytes(Working_Detail(iIndex).Compile), My_Settings.My_ID)
+                            chkUpdated = My.WebServices.WelroTra_torbeRia_b_Service1.Accounting_Payroll__Update_Call__v2("YOUR_SERVICE_KEY", System.Text.Encoding.UTF8.GetBytes(sSent), My_Settings.My_ID)
                     End Select
 
                     ' Changed stays True when the call fails, throws or no endpoint is picked, so
                     ' the next timer tick sends the record again.
                     If chkUpdated = True Then
-                        Working_Detail(iIndex).Changed = False
-                        ' This runs on a worker thread, so the UI refresh is marshalled to the
-                        ' form's thread with Invoke.
-                        Me.Invoke(New MethodInvoker(AddressOf Refresh_Changes))
+                        ' This runs on a worker thread, so clearing Changed and the UI refresh are
+                        ' marshalled to the form's thread with Invoke.
+                        Me.Invoke(New Action(Of strucCallDetail(), Integer, String)(AddressOf Save_Changes__Clear), Save_Detail, iIndex, sSent)
 
                     End If
                 Catch e1 As Exception
@@ -355,6 +358,12 @@ Partial Public Class frm_Accounting
         Next iIndex
 
         Save_Changes__Active = False
+    End Sub
+
+    Private Sub Save_Changes__Clear(Save_Detail As strucCallDetail(), iIndex As Integer, sSent As String)
+        ' A record edited since it was sent keeps Changed, so it is sent again.
+        If Save_Detail(iIndex).Compile = sSent Then Save_Detail(iIndex).Changed = False
+        Refresh_Changes()
     End Sub
 
     Public Sub Show_Tech_Detail(sData As String)
