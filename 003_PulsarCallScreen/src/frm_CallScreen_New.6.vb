@@ -8,8 +8,9 @@ Partial Public Class frm_CallScreen_New
     ''' </summary>
     Private Sub Refresh__Screen_ETA(ByVal sPublic_ETA As String, ByVal sEDU_ETA As String, ByVal sACC_ETA As String)
 
-        ' The override is compared against UTC time and applies only while it has text.
-        If Now.ToUniversalTime < override__Expire AndAlso override__ETA <> "" Then
+        ' The override's expiry is held in this computer's time, so it is compared with Now, and
+        ' applies only while it has text.
+        If Now < override__Expire AndAlso override__ETA <> "" Then
             txtETA.Text = override__ETA
             Exit Sub
         End If
