@@ -400,10 +400,9 @@ Partial Public Class frm_CallScreen_New
                 Next
                 sLSText = .LS_Board
 
-                ' override__Expire is compared with UTC time, but the bulletin dates use local
-                ' Now, so the expiry must be stored in UTC. The message box pops up on every call
-                ' while the override is active.
-                If Now.ToUniversalTime < override__Expire AndAlso override__Message <> "" Then
+                ' override__Expire is held in this computer's time, so it is compared with Now.
+                ' The message box pops up on every call while the override is active.
+                If Now < override__Expire AndAlso override__Message <> "" Then
                     sRegText = override__Message & vbNewLine & vbNewLine & sRegText
                     sLSText = override__Message & vbNewLine & vbNewLine & sLSText
                     MessageBox.Show(override__Message, "Override Message", MessageBoxButtons.OK)
