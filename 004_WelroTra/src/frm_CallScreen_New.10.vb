@@ -319,7 +319,9 @@ Partial Public Class frm_CallScreen_New
 
         g.MenuItems.Add(mFL)
 
+        Dim Old_Menu As ContextMenu = Me.lvAreas.ContextMenu
         Me.lvAreas.ContextMenu = g
+        If Old_Menu IsNot Nothing Then Old_Menu.Dispose()
 
 
 
@@ -554,7 +556,8 @@ Area_Over:
         sAcc &= "(Loc_ID = " & Locs.Location(it).ID_Num & ")"
 
 
-        ' A length of 0 skips the fetch, and fax__Fax_Pull__Finished is not invoked.
+        ' A length of 0 skips the fetch; fax__Fax_Pull__Finished still runs, to refill the list
+        ' and turn the refresh button back on.
         If Not iMin = 0 Then
             ' The window is capped at 1000 minutes, shifted by the time-zone offset and then
             ' negated. For example, 30 minutes with Time_Zone -5 gives 30 - 300 = -270, then 270.
@@ -588,15 +591,15 @@ Area_Over:
                 ' Any failure in the fetch, not only a refused login, shows the no-access message.
                 pMsgbox("You do not have access to faxes.", MsgBoxStyle.OkOnly, "NO Access")
             End Try
-
-            Try
-                ' Invoke moves completion onto the UI thread. Its exception is swallowed, for
-                ' instance when the form is already gone.
-                Me.Invoke(New MethodInvoker(AddressOf fax__Fax_Pull__Finished))
-            Catch ex As Exception
-
-            End Try
         End If
+
+        Try
+            ' Invoke moves completion onto the UI thread. Its exception is swallowed, for
+            ' instance when the form is already gone.
+            Me.Invoke(New MethodInvoker(AddressOf fax__Fax_Pull__Finished))
+        Catch ex As Exception
+
+        End Try
     End Sub
 
     Private Sub txtCallID_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCallID.Leave
