@@ -466,7 +466,8 @@ Partial Public Class frm_CallScreen_New
                 Try
                     If Other__Close_Quoted(5, B, "") Then Me.Close()
                     Exit Sub
-                Catch
+                Catch ex As Exception
+                    pMsgbox(ex.Message, MsgBoxStyle.OkOnly, "Close Quote")
                     Exit Sub
                 End Try
                 Exit Sub
@@ -568,7 +569,6 @@ Partial Public Class frm_CallScreen_New
     End Sub
     Private Sub Show__Service_Note_NoCover(Optional sMsg As String = "We do not provide that service at this time.")
         If Is_PAD_D Then Exit Sub
-        pMsgbox(sMsg, MsgBoxStyle.OkOnly, "")
         pMsgbox(sMsg, MsgBoxStyle.OkOnly, "")
         ' The message is prepended so the newest warning appears first, and Service_Disbled is set
         ' before Refresh__AddEnable reads it.
