@@ -806,6 +806,7 @@ Partial Public Class frm_CallScreen_New
                 txtMeetAt.Visible = True
             End If
             frm.Close()
+            frm.Dispose()
 
 
         ElseIf cmbVehLoc.Text = "House" Then
