@@ -502,8 +502,9 @@ Partial Public Class frm_CallScreen_New
         While Tow <> ""
 
             ' Each value is taken from the label's length onward, so the label is expected at the
-            ' start of the trimmed line, even though IndexOf finds it anywhere.
-            sLine = CutIt(Tow, vbNewLine).Trim
+            ' start of the trimmed line, even though IndexOf finds it anywhere. One space is put
+            ' back after trimming so a label whose value is empty still matches.
+            sLine = CutIt(Tow, vbNewLine).Trim & " "
 
             If iLine = 0 And sLine.IndexOf("Job: ") > -1 Then
                 iLine += 1
