@@ -429,8 +429,10 @@ Partial Public Class frm_CallScreen_New
         'Request 20 Auto Q
         'STATUS 21 is called required and automatically gets turned back to Active on Complete
 
-        Chosen_Status = Val(InputBox("Enter the status number that you want to change this call to." & vbCrLf &
+        Dim Entered_Status As Double = Val(InputBox("Enter the status number that you want to change this call to." & vbCrLf &
                                     "*Leave Blank to cancel change*", "New Status"))
+        If Entered_Status < 0 OrElse Entered_Status >= 255.5 Then Exit Sub
+        Chosen_Status = Entered_Status
 
         ' Only statuses 4 to 12 and 40 are accepted. A blank entry, 0, or anything else cancels
         ' silently. Status 12 and status 40 are accepted although the list shown does not include
