@@ -199,7 +199,7 @@ Partial Public Class frm_CallScreen_New
         If InStr(cmbModel.Text, "--") = 0 Then
             xDet.Car_Model = cmbModel.Text.Trim()
         Else
-            xDet.Car_Model = (cmbModel.Text.Substring(0, InStr(cmbModel.Text, "--") - 2)).Trim()
+            xDet.Car_Model = (cmbModel.Text.Substring(0, InStr(cmbModel.Text, "--") - 1)).Trim()
         End If
         xDet.Car_Year = Val(txtCarYear.Text)
         xDet.Cus_Name = txtCusName.Text.Trim
