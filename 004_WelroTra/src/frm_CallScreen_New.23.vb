@@ -296,6 +296,7 @@ Partial Public Class frm_CallScreen_New
     Private Sub buttEventLog_Click(sender As Object, e As EventArgs) Handles buttEventLog.Click
         ' Points the event log at the selected ETA call's TID before refreshing it and switching
         ' to the log tab.
+        If gxETACalls.SelectedItems.Count = 0 Then Exit Sub
         Screen_Detail.CallInfo.Call_ID_Tracker = sLong(gxETACalls.SelectedItems(0).GetRow.Cells("TID").Text)
         Refresh_EventLog(False)
 
