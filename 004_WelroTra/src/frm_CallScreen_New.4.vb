@@ -425,9 +425,8 @@ Partial Public Class frm_CallScreen_New
         If Not Screen_Detail.Current_Task = "" And Not Selected_Zone_ID_OLD <= 0 And Not Selected_Zone_ID_OLD = -1 Then
             Task_Disable = True 'reset the form if they uncheck locksmith
             With Active_Zones(Selected_Zone_ID_OLD)
-                ' Zone windows are checked against the current time shifted by the location's
-                ' TimeAdj hours.
-                Dim iTime As Date = Now.AddHours(Selected_Location.TimeAdj)
+                ' Zone windows are checked against the location's own time.
+                Dim iTime As Date = Selected_Location.Get_Local_Now()
                 ' Unlike time codes, a window with equal start and end is treated as no window and
                 ' skipped.
                 If .NoLS_Start <> .NoLS_End Then
