@@ -419,8 +419,8 @@ Partial Public Class frm_CallScreen_New
 
                             ' An empty Make or Model matches any vehicle. When the model text has
                             ' "--", only the part before it is compared: for "Civic -- Sedan",
-                            ' InStr gives 7, so Mid takes 5 characters, giving "Civic".
-                            If svpItem.Model = "" OrElse If(InStr(cmbModel.Text, "--") > 0, svpItem.Model.ToUpper = Mid(cmbModel.Text, 1, InStr(cmbModel.Text, "--") - 2).Trim.ToUpper, svpItem.Model.ToUpper = cmbModel.Text.Trim.ToUpper) Then
+                            ' InStr gives 7, so Mid takes 6 characters, trimmed to "Civic".
+                            If svpItem.Model = "" OrElse If(InStr(cmbModel.Text, "--") > 0, svpItem.Model.ToUpper = Mid(cmbModel.Text, 1, InStr(cmbModel.Text, "--") - 1).Trim.ToUpper, svpItem.Model.ToUpper = cmbModel.Text.Trim.ToUpper) Then
 
                                 'Same Year
                                 '------------------------------------------------------------------
