@@ -146,6 +146,7 @@ Partial Public Class frm_CallScreen_New
             lvAreas.EndUpdate()
 
         Catch ex As Exception
+            lvAreas.EndUpdate()
             Local_Report_Error(ex, "Call Screen", "Refresh Sub Areas at ?", False)
         End Try
     End Sub
