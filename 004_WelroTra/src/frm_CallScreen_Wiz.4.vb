@@ -121,9 +121,9 @@ Partial Public Class frm_CallScreen_Wiz
 
                         If SVP_OLD(i).Model <> "" Then
                             If InStr(cmbCarModel.Text, "--") > 0 Then
-                                ' Takes the text before " --". For "Civic -- Honda", "--" is at 7,
-                                ' so Mid(…, 1, 5) gives "Civic".
-                                If SVP_OLD(i).Model.ToUpper = Mid(cmbCarModel.Text, 1, InStr(cmbCarModel.Text, "--") - 2).Trim.ToUpper Then
+                                ' Takes the text before "--". For "Civic -- Honda", "--" is at 7,
+                                ' so Mid(…, 1, 6) trimmed gives "Civic".
+                                If SVP_OLD(i).Model.ToUpper = Mid(cmbCarModel.Text, 1, InStr(cmbCarModel.Text, "--") - 1).Trim.ToUpper Then
                                     ' Model Matches
                                 Else
                                     Continue For    ' look at the next SVP
