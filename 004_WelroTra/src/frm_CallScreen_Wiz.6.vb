@@ -121,6 +121,7 @@ Partial Public Class frm_CallScreen_Wiz
             txtMeetAt.Visible = True
         End If
         frm.Close()
+        frm.Dispose()
     End Sub
 
     ''' <summary>
