@@ -21,6 +21,15 @@ Public Class Personnel_Tests
     End Sub
 
     <Fact>
+    Public Sub A_dispatch_manager_is_known_by_the_call_screen_as_the_personnel_screen_stores_him()
+        ' The personnel screen stores the title with Personnel.Mgr's number; the call screen's
+        ' transfer menu picks dispatch managers by Per.mod_Per.Job_Titles.Dispatch_Manager.
+        Dim dm = Pulsar_Call_Screen.Per.mod_Per.Job_Titles.Dispatch_Manager
+        Assert.Equal(CInt(Personnel.Mgr.Job_Titles.Dispatch_Manager), CInt(dm))
+        Assert.Equal("Dispatch Manager", Pulsar_Call_Screen.Per.mod_Per.GetJob(dm))
+    End Sub
+
+    <Fact>
     Public Sub The_vehicles_window_lists_each_make_by_its_name()
         MM.Mgr.LSMakes = New List(Of MM.Make__Detail) From {
             New MM.Make__Detail With {.Name = "Ford", .MyID = 2},
