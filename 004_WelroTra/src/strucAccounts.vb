@@ -214,14 +214,14 @@ Public Class strucAccounts
         IsRC = sBool(Cut(sTemp, "hg95ks"))
         ' Val reads only the leading number and returns 0 for an empty or non-numeric field, so a
         ' bad charge becomes 0 without an error.
-        Charge_Air = Val(Cut(sTemp, "hg95ks"))
-        Charge_CDU = Val(Cut(sTemp, "hg95ks"))
-        Charge_JS = Val(Cut(sTemp, "hg95ks"))
-        Charge_Tire = Val(Cut(sTemp, "hg95ks"))
-        Charge_LockPick = Val(Cut(sTemp, "hg95ks"))
-        Charge_Gas = Val(Cut(sTemp, "hg95ks"))
-        Charge_GOA = Val(Cut(sTemp, "hg95ks"))
-        Charge_Battery = Val(Cut(sTemp, "hg95ks"))
+        Charge_Air = ParseCharge(Cut(sTemp, "hg95ks"))
+        Charge_CDU = ParseCharge(Cut(sTemp, "hg95ks"))
+        Charge_JS = ParseCharge(Cut(sTemp, "hg95ks"))
+        Charge_Tire = ParseCharge(Cut(sTemp, "hg95ks"))
+        Charge_LockPick = ParseCharge(Cut(sTemp, "hg95ks"))
+        Charge_Gas = ParseCharge(Cut(sTemp, "hg95ks"))
+        Charge_GOA = ParseCharge(Cut(sTemp, "hg95ks"))
+        Charge_Battery = ParseCharge(Cut(sTemp, "hg95ks"))
         Charge_Discount = Cut(sTemp, "hg95ks")
         Accept_LS = sBool(Cut(sTemp, "hg95ks"))
         Accept_Pick = sBool(Cut(sTemp, "hg95ks"))
@@ -251,6 +251,11 @@ Public Class strucAccounts
         Alert_Everyone = sBool(Cut(sTemp, "hg95ks"))
         Auth_Adj = Cut(sTemp, "hg95ks")
     End Sub
+    Private Shared Function ParseCharge(ByVal sText As String) As Double
+        Dim d As Double
+        If Double.TryParse(sText, System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.CurrentCulture, d) Then Return d
+        Return Val(sText)
+    End Function
     Public Sub DeCompile_v5(ByRef sBlock As String)
         Dim sTemp As String = Cut(sBlock, "juAfj4")
         'This format is used for the DCR DataSync
@@ -274,14 +279,14 @@ Public Class strucAccounts
         Terms = Cut(sTemp, "hg95ks")
         Resale_Number = Cut(sTemp, "hg95ks")
         IsRC = sBool(Cut(sTemp, "hg95ks"))
-        Charge_Air = Val(Cut(sTemp, "hg95ks"))
-        Charge_CDU = Val(Cut(sTemp, "hg95ks"))
-        Charge_JS = Val(Cut(sTemp, "hg95ks"))
-        Charge_Tire = Val(Cut(sTemp, "hg95ks"))
-        Charge_LockPick = Val(Cut(sTemp, "hg95ks"))
-        Charge_Gas = Val(Cut(sTemp, "hg95ks"))
-        Charge_GOA = Val(Cut(sTemp, "hg95ks"))
-        Charge_Battery = Val(Cut(sTemp, "hg95ks"))
+        Charge_Air = ParseCharge(Cut(sTemp, "hg95ks"))
+        Charge_CDU = ParseCharge(Cut(sTemp, "hg95ks"))
+        Charge_JS = ParseCharge(Cut(sTemp, "hg95ks"))
+        Charge_Tire = ParseCharge(Cut(sTemp, "hg95ks"))
+        Charge_LockPick = ParseCharge(Cut(sTemp, "hg95ks"))
+        Charge_Gas = ParseCharge(Cut(sTemp, "hg95ks"))
+        Charge_GOA = ParseCharge(Cut(sTemp, "hg95ks"))
+        Charge_Battery = ParseCharge(Cut(sTemp, "hg95ks"))
         Charge_Discount = Cut(sTemp, "hg95ks")
         Accept_LS = sBool(Cut(sTemp, "hg95ks"))
         Accept_Pick = sBool(Cut(sTemp, "hg95ks"))
@@ -371,6 +376,7 @@ Public Class strucAccounts
     ''' </summary>
     Private Sub Set_Value(sKey As String, sValue As String)
         If Stored_Details Is Nothing Then Stored_Details = ""
+        If sValue Is Nothing Then sValue = ""
         sValue = sValue.Replace(":+:", "").Replace("k?v+", "")
         ' Matching uses Contains on KEY:+:, so the first entry holding that text is the one
         ' replaced.
