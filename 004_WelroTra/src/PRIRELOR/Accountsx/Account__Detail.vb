@@ -128,6 +128,11 @@ Public Class Account__Detail
     Public Function Compile_v5() As String
         Return "" & Account_Name & Key_Mid & Account_Type & Key_Mid & Business & Key_Mid & Address & Key_Mid & Cross_Street & Key_Mid & Location & Key_Mid & Area & Key_Mid & Loc_ID__Old & Key_Mid & Business_CB & Key_Mid & Init & Key_Mid & COD & Key_Mid & Date_TS.get_SDT(Date_Signed) & Key_Mid & Terms & Key_Mid & Resale_Number & Key_Mid & IsRC & Key_Mid & Charge_Air & Key_Mid & Charge_CDU & Key_Mid & Charge_JS & Key_Mid & Charge_Tire & Key_Mid & Charge_LockPick & Key_Mid & Charge_Gas & Key_Mid & Charge_GOA & Key_Mid & Charge_Battery & Key_Mid & Charge_Discount & Key_Mid & Accept_LS & Key_Mid & Accept_Pick & Key_Mid & Charge_Going_Rate & Key_Mid & Send_Price & Key_Mid & Requirements & Key_Mid & Gas_Delivery & Key_Mid & Gas_Collect & Key_Mid & ETA_TC1 & Key_Mid & ETA_TC2 & Key_Mid & ETA_TC3 & Key_Mid & ETA_TC4 & Key_Mid & ETA_TC5 & Key_Mid & Account_Active & Key_Mid & Account_Category & Key_Mid & Account_SignedUp & Key_Mid & Account_AutoFill & Key_Mid & Msg_To_Tech & Key_Mid & Account_Field_Disable & Key_Mid & Account_Notes & Key_Mid & Account_Pricing & Key_Mid & Acc_ID & Key_Mid & Stored_Details & Key_Mid & Complete_Restriction & Key_Mid & Alert_Everyone & Key_Mid & Auth_Adj & Key_Mid & Loc_ID.ToString & Key_Mid & UID.ToString & Key_Mid & Locs_Vis & Key_Mid & Sites__Included.ToString & Key_Mid & Sites__Dispatch_Allowed.ToString & Key_Mid & Group_UID.ToString & Key_Mid & Billing__Email_Address & Key_Mid & Loc_GPS_Lat & Key_Mid & Loc_GPS_Lon & Key_Mid & Loc_Zipcode & Key_Mid & Non_Billable_Account & Key_Mid & Loc_State_Province & Key_Mid & EcommDiscount & Key_Mid & EcommDiscount_Hidden & Key_Mid & EcommDiscount_Reason & Key_Mid & Shopper_Calls & Key_Mid & Req_Images & Key_Mid & Key_Znd
     End Function
+    Private Shared Function ParseCharge(ByVal sText As String) As Double
+        Dim d As Double
+        If Double.TryParse(sText, System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.CurrentCulture, d) Then Return d
+        Return Val(sText)
+    End Function
     Public Sub DeCompile_v5(ByRef sBlock As String)
         ' Only the text up to Key_Znd is read as this record. Fields are then taken off sTmp in
         ' exactly the order Compile_v5 writes them.
@@ -149,14 +154,14 @@ Public Class Account__Detail
         Terms = Cut(sTmp, Key_Mid)
         Resale_Number = Cut(sTmp, Key_Mid)
         IsRC = sBool(Cut(sTmp, Key_Mid))
-        Charge_Air = Val(Cut(sTmp, Key_Mid))
-        Charge_CDU = Val(Cut(sTmp, Key_Mid))
-        Charge_JS = Val(Cut(sTmp, Key_Mid))
-        Charge_Tire = Val(Cut(sTmp, Key_Mid))
-        Charge_LockPick = Val(Cut(sTmp, Key_Mid))
-        Charge_Gas = Val(Cut(sTmp, Key_Mid))
-        Charge_GOA = Val(Cut(sTmp, Key_Mid))
-        Charge_Battery = Val(Cut(sTmp, Key_Mid))
+        Charge_Air = ParseCharge(Cut(sTmp, Key_Mid))
+        Charge_CDU = ParseCharge(Cut(sTmp, Key_Mid))
+        Charge_JS = ParseCharge(Cut(sTmp, Key_Mid))
+        Charge_Tire = ParseCharge(Cut(sTmp, Key_Mid))
+        Charge_LockPick = ParseCharge(Cut(sTmp, Key_Mid))
+        Charge_Gas = ParseCharge(Cut(sTmp, Key_Mid))
+        Charge_GOA = ParseCharge(Cut(sTmp, Key_Mid))
+        Charge_Battery = ParseCharge(Cut(sTmp, Key_Mid))
         Charge_Discount = Cut(sTmp, Key_Mid)
         Accept_LS = sBool(Cut(sTmp, Key_Mid))
         Accept_Pick = sBool(Cut(sTmp, Key_Mid))
@@ -415,6 +420,7 @@ Public Class Account__Detail
         If Stored_Details Is Nothing Then Stored_Details = ""
         ' Both separators are removed from the value so it cannot split or fake a pair. Each pair
         ' is laid out as KEY:+:valuek?v+, e.g. "POP:+:2k?v+".
+        If sValue Is Nothing Then sValue = ""
         sValue = sValue.Replace(":+:", "").Replace("k?v+", "")
         ' Keys are matched by substring, so no key may end with another key's text; a key "NA"
         ' would match inside "CNA:+:".
