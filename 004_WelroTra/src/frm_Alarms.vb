@@ -35,7 +35,7 @@ Public Class frm_Alarms
         lay.Controls.Add(clbLocs) : lay.SetColumnSpan(clbLocs, 2)
         For Each L As PRIRELOR.Location.Location__Detail In PRIRELOR.Location.Locations.Loc_List
             Alarm_Locs.Add(L.Loc_ID)
-            clbLocs.Items.Add(L.Loc_Name__Full, Not String.IsNullOrEmpty(My_Settings.Alerts_locations) AndAlso My_Settings.Alerts_locations.Contains(L.Loc_ID.ToString & "*"))
+            clbLocs.Items.Add(L.Loc_Name__Full, Not String.IsNullOrEmpty(My_Settings.Alerts_locations) AndAlso ("*" & My_Settings.Alerts_locations).Contains("*" & L.Loc_ID.ToString & "*"))
         Next
         lay.Controls.Add(buttSave)
         Controls.Add(lay)
