@@ -76,4 +76,49 @@ Public Class TaxTests
         Assert.Equal(Tax_Types.Tax_Only_Parts, loc.get_Tax("LS.Lockout", 5))
         Assert.Equal(Tax_Types.Tax_Only_Parts, loc.get_Tax("Tow", 2))
     End Sub
+
+    ''' <summary>
+    ''' The digital accounting pull re-figures a call's authorized adjustments: an item whose
+    ''' adjustment is no longer on the board is passed over, and the items after it are still
+    ''' re-run and written back to Auth_Adj.
+    ''' </summary>
+    <Fact>
+    Public Sub An_adjustment_no_longer_listed_does_not_stop_the_others_being_refigured()
+        Dim gone As New Auth_Adjustment_Item__Detail With {.Title = "Old Fee", .Amount = 5D, .Adjusted_Type = 1}
+        Dim fee As New Auth_Adjustment_Item__Detail With {.Title = "Fee", .Amount = 0D, .Adjusted_Type = 1}
+        Dim w As New ACall__Detail With {.Auth_Adj = gone.Compile() & fee.Compile()}
+        Dim board As New List(Of Auth_Adjustment__Detail) From {
+            New Auth_Adjustment__Detail With {.Title = "Fee", .Amount = "10", .Affect_Gross = True, .ReRunNumbersOnChange = True,
+                                               .Based_On = Auth_Adjustment__Detail.Based_On__Types.Whole_Amt}}
+        GetType(ACall__Detail).GetMethod("reapply_Auth_Adj_Payments", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(w, New Object() {board})
+        Dim items = w.get_Auth_List()
+        Assert.Equal(5D, items.Single(Function(i) i.Title = "Old Fee").Amount)
+        Assert.Equal(10D, items.Single(Function(i) i.Title = "Fee").Amount)
+    End Sub
+
+    ''' <summary>
+    ''' Calculate_Pay with "parts and labor taxed" on: a gone-on-arrival call (status 6) pays the
+    ''' tech's GOA rate as Labor_Paid, counted in the gross pay, and leaves the invoiced labor as it
+    ''' was.
+    ''' </summary>
+    <Fact>
+    Public Sub A_gone_on_arrival_call_pays_the_GOA_rate_and_keeps_its_invoiced_labor()
+        Dim perList = CType(GetType(Personnel.Mgr).GetField("Per_List", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing), List(Of Personnel.Personnel__Detail))
+        Dim tech As New Personnel.Personnel__Detail With {.ID = "GOA54"}
+        tech.Payroll.GOA = "15"
+        Dim before = Settings()("Acc__Parts_Labor_Tax")
+        perList.Add(tech)
+        Settings()("Acc__Parts_Labor_Tax") = True
+        Try
+            Dim w As New ACall__Detail With {.TechID = "GOA54", .Task = "CDU", .Account = "", .Auth_Adj = "", .Status = 6,
+                                             .Labor = 80D, .Payment_Cash = 80D}
+            Friend_Call(P, "Calculate_Pay", w, False, False, False)
+            Assert.Equal(80D, w.Labor)
+            Assert.Equal(15D, w.Labor_Paid)
+            Assert.Equal(15D, w.Pay)
+        Finally
+            Settings()("Acc__Parts_Labor_Tax") = before
+            perList.Remove(tech)
+        End Try
+    End Sub
 End Class
