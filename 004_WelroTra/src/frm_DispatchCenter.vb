@@ -228,8 +228,8 @@ Public Class frm_DispatchCenter
             '2nd Check the Digital Location Boxes
             For Each dLI In Me.digital_lvLocs.Items
                 ' Stored lists are IDs each followed by "*", e.g. "012.0*015.0*".
-                If sLocations_Not_Used.IndexOf(dLI.SubItems(1).Text & "*") > -1 Then
-                    sLocations_Not_Used = sLocations_Not_Used.Replace(dLI.SubItems(1).Text & "*", "")
+                If ("*" & sLocations_Not_Used).IndexOf("*" & dLI.SubItems(1).Text & "*") > -1 Then
+                    sLocations_Not_Used = ("*" & sLocations_Not_Used).Replace("*" & dLI.SubItems(1).Text & "*", "*").Substring(1)
 
 
                     dLI.Checked = True
@@ -255,8 +255,8 @@ Public Class frm_DispatchCenter
             ' already cleared them.
             If locs_Locations_Not_Used <> "" Then
                 For Each dLI In locs_lvList.Items
-                    If locs_Locations_Not_Used.IndexOf(dLI.SubItems(1).Text & "*") > -1 Then
-                        locs_Locations_Not_Used = locs_Locations_Not_Used.Replace(dLI.SubItems(1).Text & "*", "")
+                    If ("*" & locs_Locations_Not_Used).IndexOf("*" & dLI.SubItems(1).Text & "*") > -1 Then
+                        locs_Locations_Not_Used = ("*" & locs_Locations_Not_Used).Replace("*" & dLI.SubItems(1).Text & "*", "*").Substring(1)
                         dLI.Checked = True
                     Else
                         dLI.Checked = False
