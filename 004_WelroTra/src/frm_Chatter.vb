@@ -274,15 +274,17 @@ Public Class frm_Chatter
     Private Sub Scan_For_WWW(ByRef sMsg As String)
 
         Dim Words() As String = sMsg.Split(" ")
-        For Each W As String In Words
+        For i As Integer = 0 To Words.Length - 1
+            Dim W As String = Words(i)
             If W.Trim = "" Then Continue For
 
             If W.Length > 7 AndAlso W.ToUpper.Substring(0, 7) = "HTTP://" Then
-                sMsg = (sMsg.Replace(W.Trim, "<a href=""" & W.Trim & """ target=""_blank""> " & W.Trim & "</a>"))
+                Words(i) = (W.Replace(W.Trim, "<a href=""" & W.Trim & """ target=""_blank""> " & W.Trim & "</a>"))
             ElseIf W.Length > 4 AndAlso W.ToUpper.Substring(0, 4) = "WWW." Then
-                sMsg = (sMsg.Replace(W.Trim, "<a href=""http://" & W.Trim & """ target=""_blank""> " & W.Trim & "</a>"))
+                Words(i) = (W.Replace(W.Trim, "<a href=""http://" & W.Trim & """ target=""_blank""> " & W.Trim & "</a>"))
             End If
         Next
+        sMsg = String.Join(" ", Words)
     End Sub
 
     Private Sub Send_Message__Thread(ByVal sMsg As String)
