@@ -27,4 +27,16 @@ Partial Public Class ServerTests
         Assert.Equal(1, rows.Length)
         Assert.Equal({"6001", "Walk In Smith", "CDU", "75", "75", "3"}, {"Invoice #", "Customer Name", "Task", "Cash", "Labor", "TC"}.Select(Function(k) CStr(rows(0).Cells(k).Value)).ToArray())
     End Sub
+
+    ''' <summary>Issue 54: Digital Accounting pulls 4 days a piece; a piece that crosses a table boundary is split, and the second table's piece still reaches the end of the last day.</summary>
+    <Fact>
+    Public Sub A_Pull_Piece_Split_Across_Two_Tables_Reaches_The_End_Of_Its_Last_Day_In_Both()
+        Dim a = Calls.DB_Shift.get_A_Oldest()
+        Dim q As New Queue(Of Call_Storage.Pull_Range__Detail)
+        Call_Storage.Build_Pull_Range_No_Time(a.AddDays(-2), a.AddDays(5), q, 4)
+        Dim split = q.Take(2).ToList()
+        Assert.NotEqual(split(0).Target_Table, split(1).Target_Table)
+        Assert.Equal(a.AddDays(1).Date, split(1).End_Date.Date)
+        Assert.Equal(split(0).End_Date, split(1).End_Date)
+    End Sub
 End Class

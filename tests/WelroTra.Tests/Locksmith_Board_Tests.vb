@@ -37,4 +37,11 @@ Public Class Locksmith_Board_Tests
             Mgr.Remove__Entry(cdu.Call_UID)
         End Try
     End Sub
+
+    ''' <summary>Issue 54: a call with an empty Task_ID and a locksmith task is a locksmith call (its board colours and auto-close follow is_Locksmith).</summary>
+    <Fact>
+    Public Sub A_locksmith_call_with_no_task_id_is_a_locksmith_call()
+        Dim c As New Call__Detail With {.Task = "Auto.LS"}
+        Assert.True(c.is_Locksmith())
+    End Sub
 End Class
