@@ -361,7 +361,7 @@ Public Class uc_Discounts
                 For Each l In Selected_MA.get_Locations
                     ' Target_Locations is a list of Loc_ID values, each ending in "*", such as
                     ' "12*7*".
-                    If .Target_Locations.Contains(l.Loc_ID & "*") Then
+                    If ("*" & .Target_Locations).Contains("*" & l.Loc_ID & "*") Then
                         Targeted_Locations.Add(l)
                     End If
                 Next
