@@ -182,7 +182,7 @@ Public Class frm_Discount_Promotions
                 If (d.Target_Services & "").Contains(sv.UID.ToString & "*") Then oDP.Services &= sv.Short_Title.Replace(".", " ") & "oo45Pf"
             Next
             For Each l In IDSS.Location.Locations.Loc_List
-                If (d.Target_Locations & "").Contains(l.Loc_ID & "*") Then oDP.Location_Restriction &= l.ID_String & "oo45Pf"
+                If ("*" & d.Target_Locations).Contains("*" & l.Loc_ID & "*") Then oDP.Location_Restriction &= l.ID_String & "oo45Pf"
             Next
             lst.Add(oDP)
         Loop
