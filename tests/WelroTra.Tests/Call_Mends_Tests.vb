@@ -95,4 +95,12 @@ Public Class Call_Mends_Tests
             Assert.Equal(New Currency(85D).Display, Ctl(Of Label)(f, "lblPriceQ").Text)
         End Using
     End Sub
+
+    ''' <summary>Issue 54: the call screen's history builds each entry's description twice (Update_Descriptions); a PrePay link sent by email reads once, with the address it went to.</summary>
+    <Fact>
+    Public Sub A_PrePay_Link_Entry_In_The_Call_History_Reads_Once()
+        Dim el As New EventLog.Event_Log__Detail With {.iAction = Calls.Mgr.Tech_Actions.CC_Link__Sent__Email, .sPer = "Ann", .sMsg = "cus@example.com", .sOrgMsg = "cus@example.com"}
+        el.Update_Descriptions()
+        Assert.Equal("Ann has sent a PrePay Link to the customer via Email to cus@example.com", el.sMsg)
+    End Sub
 End Class
