@@ -1536,7 +1536,7 @@ Partial Class frm_Pricing_Profile_v3
 		Me.Controls.Add(Me.MenuStrip1)
 		Me.Controls.Add(Me.SplitContainer4)
 		Me.Controls.Add(Me.pGlobalMods)
-		Me.MainMenuStrip = Me.MenuStrip2
+		Me.MainMenuStrip = Me.MenuStrip1
 		Me.Name = "frm_Pricing_Profile_v3"
 		Me.Text = "Pricing Profile"
 		Me.MenuStrip1.ResumeLayout(False)
