@@ -205,7 +205,7 @@ Public Class Zone__Detail
         '*********************
         Me._Title_Data = ""
         For Each Pt As PointD In Title_Point_List
-            _Title_Data &= CStr(Pt.x) & "," & CStr(Pt.y) & "*"
+            _Title_Data &= Pt.x.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Pt.y.ToString(System.Globalization.CultureInfo.InvariantCulture) & "*"
 
         Next
 
@@ -355,14 +355,14 @@ Public Class Zone__Detail
             '*********************
             _Locs = ""
             For Each Pt As PointD In Poly_Point_List
-                _Locs &= CStr(Pt.x) & "," & CStr(Pt.y) & "*"
+                _Locs &= Pt.x.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Pt.y.ToString(System.Globalization.CultureInfo.InvariantCulture) & "*"
 
             Next
         End If
         '*********************
         Me._Title_Data = ""
         For Each Pt As PointD In Title_Point_List
-            _Title_Data &= CStr(Pt.x) & "," & CStr(Pt.y) & "*"
+            _Title_Data &= Pt.x.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Pt.y.ToString(System.Globalization.CultureInfo.InvariantCulture) & "*"
 
         Next
         '*********************
@@ -426,8 +426,8 @@ Public Class Zone__Detail
         Dim pLocs As New List(Of PointD)
         Do Until LocTemp = ""
             Dim cPoint As New PointD(0, 0)
-            cPoint.x = sDecimal(Cut(LocTemp, ","))
-            cPoint.y = sDecimal(Cut(LocTemp, "*"))
+            Decimal.TryParse(Cut(LocTemp, ","), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, cPoint.x)
+            Decimal.TryParse(Cut(LocTemp, "*"), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, cPoint.y)
             pLocs.Add(cPoint)
         Loop
 
@@ -446,8 +446,8 @@ Public Class Zone__Detail
         Dim pLocs As New List(Of PointD)
         Do Until TitleTEMP = ""
             Dim cPoint As New PointD(0, 0)
-            cPoint.x = sDecimal(Cut(TitleTEMP, ","))
-            cPoint.y = sDecimal(Cut(TitleTEMP, "*"))
+            Decimal.TryParse(Cut(TitleTEMP, ","), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, cPoint.x)
+            Decimal.TryParse(Cut(TitleTEMP, "*"), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, cPoint.y)
             pLocs.Add(cPoint)
         Loop
 
@@ -456,16 +456,14 @@ Public Class Zone__Detail
     End Function
 
     ''' <summary>
-    ''' Distances are rounded to whole units by CInt, so two points under half a unit away tie and
-    ''' the first one in the list wins. Returns Nothing when the list is empty or every point is
-    ''' 999999 or more away.
+    ''' Returns Nothing when the list is empty or every point is 999999 or more away.
     ''' </summary>
     Friend Function get_Closest__Title(loc As Map.Location) As PointD
         Dim Shortest_PointD As PointD = Nothing
-        Dim Shortest_Dis As Integer = 999999
+        Dim Shortest_Dis As Decimal = 999999
 
         For Each pt In Title_Point_List
-            Dim Temp_Dis As Integer = CInt(geo.Distance(pt.x, pt.y, CDec(loc.Latitude), CDec(loc.Longitude)))
+            Dim Temp_Dis As Decimal = geo.Distance(pt.x, pt.y, CDec(loc.Latitude), CDec(loc.Longitude))
             If Temp_Dis < Shortest_Dis Then
                 Shortest_PointD = pt
                 Shortest_Dis = Temp_Dis
