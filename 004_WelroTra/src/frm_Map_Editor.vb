@@ -483,7 +483,7 @@ Public Class frm_Map_Editor
         If IsNothing(Selected_Zone) Then Return False
 
         Dim Closest As New PointD
-        Dim distance As Integer = 999999
+        Dim distance As Decimal = 999999
         Dim d As Decimal
         For Each z As Zone__Detail In Selected_Map.Zones
             ' The selected zone's own vertices are skipped, so a pin never snaps onto its own
@@ -1040,8 +1040,8 @@ Get_ID:
     End Sub
     Private Function get_Closest__PushPin(loc As Microsoft.Maps.MapControl.WPF.Location) As Pushpin
         Dim r As Pushpin = Nothing
-        Dim d As Integer = 999999
-        Dim dd As Integer
+        Dim d As Decimal = 999999
+        Dim dd As Decimal
         For Each c As Pushpin In pinLayer.Children
             dd = geo.Distance(c.Location.Latitude, c.Location.Longitude, loc.Latitude, loc.Longitude)
 
