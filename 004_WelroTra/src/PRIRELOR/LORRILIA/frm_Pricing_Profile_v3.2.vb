@@ -232,6 +232,8 @@ Remove_Vehicle_Loop:
             ' If anything above throws, no request is sent, so no reply arrives to move on to the
             ' next child profile.
             Logger.Record(ex, "Child_Profiles__Update_Profile", FILE_TAG, True)
+            lblUpdate_Child.Text = "Failed to update profile"
+            buttStartUpdate.Enabled = True
         End Try
 
     End Sub
@@ -435,10 +437,9 @@ Remove_Vehicle_Loop:
 
             buttSaveChanges.Text = "Saving Changes, Please Wait.."
             WCF_Engine.Send_Data__Phaseout(WCF_Engine.Headers.Save_LORRILIA_Pricing_Profile, 0, WCF_Engine.Sections.Location_Settings, my_page_id, {Selected_PP.Compile_v2(Selected_Price_Group), CStr(changed__access)}, Nothing, Nothing)
-            ' Local storage is updated before the server replies. The button stays disabled until
-            ' the reply arrives.
+            ' The profile's group list is updated before the server replies; the kept copy only
+            ' on a successful reply. The button stays disabled until the reply arrives.
             Temp_Storage.update_Profile2(Selected_PP.Pricing__List, Selected_Price_Group)
-            Temp_Storage.update_Profile(Selected_PP)
             buttSaveChanges.Enabled = False
 
         End If
