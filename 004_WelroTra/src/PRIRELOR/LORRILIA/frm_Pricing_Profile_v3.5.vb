@@ -116,10 +116,10 @@ Partial Public Class frm_Pricing_Profile_v3
                     doubling = True
                 Else
                     If doubling Then
-                        ysx1 = year
                         doubling = False
-                        x = x.Trim & "-"
+                        x = x.Trim & "-" & ysx1 & " "
                     End If
+                    ysx1 = year
                     x &= year & " "
                 End If
             End If
@@ -397,10 +397,9 @@ Partial Public Class frm_Pricing_Profile_v3
         For Each svp In Selected_PP.SVP__List
             If svp.Groups.Count > 0 Then
                 For Each g In svp.Groups
-                    ' A model counts as assigned only through an exact make and model ID match. A
-                    ' group set to "All Models" (Model_ID 0) does not mark that make's models as
-                    ' assigned.
-                    If g.Make_ID = m.Make_ID AndAlso g.Model_ID = m.MyID Then
+                    ' A model counts as assigned through a make match with either its own model ID
+                    ' or a group set to "All Models" (Model_ID 0) for that make.
+                    If g.Make_ID = m.Make_ID AndAlso (g.Model_ID = m.MyID OrElse g.Model_ID = 0) Then
                         Return True
                     End If
                 Next
@@ -484,7 +483,7 @@ Partial Public Class frm_Pricing_Profile_v3
 
                 Next
                 If String.IsNullOrEmpty(Years_Dup) Then
-                    Exit For
+                    output = ""
                 Else
                     Years_Dup = R.Group & " (" & Collect_Year_Range(R.Year_Start, IIf(R.Year_End = 99999, 0, R.Year_End)) & ")" & Years_Dup
                     ' This runs on a worker thread, so the grid row is added through Invoke on the
@@ -522,7 +521,12 @@ Partial Public Class frm_Pricing_Profile_v3
             Next
             Me.Invoke(New MethodInvoker(AddressOf Refresh_Analysis__Dup_Finished))
         Catch ex As Exception
-
+            If Me.IsHandleCreated AndAlso Not Me.IsDisposed Then
+                Me.BeginInvoke(New MethodInvoker(Sub()
+                                                     Refresh_Analysis__Dup_Finished()
+                                                     MessageBox.Show(ex.Message)
+                                                 End Sub))
+            End If
         End Try
     End Sub
 
@@ -536,7 +540,12 @@ Partial Public Class frm_Pricing_Profile_v3
             Me.Invoke(New MethodInvoker(AddressOf Refresh_Analysis__Finished))
 
         Catch ex As Exception
-
+            If Me.IsHandleCreated AndAlso Not Me.IsDisposed Then
+                Me.BeginInvoke(New MethodInvoker(Sub()
+                                                     Refresh_Analysis__Finished()
+                                                     MessageBox.Show(ex.Message)
+                                                 End Sub))
+            End If
         End Try
     End Sub
 
@@ -636,7 +645,7 @@ Partial Public Class frm_Pricing_Profile_v3
                 ' offer no trim.
                 If entry.Year_Start < ME__Target.Year_Start Then
                     M1.MenuItems.Add("Change Year Range to " & Collect_Year_Range(entry.Year_Start, ME__Target.Year_Start - 1), AddressOf menu__Update_Dup).Tag = entry.Compile
-                ElseIf entry.Year_Start > ME__Target.Year_Start AndAlso ME__Target.Year_End <> 0 Then
+                ElseIf entry.Year_Start > ME__Target.Year_Start AndAlso ME__Target.Year_End <> 0 AndAlso (entry.Year_End = 0 OrElse ME__Target.Year_End < entry.Year_End) Then
                     M1.MenuItems.Add("Change Year Range to " & Collect_Year_Range(ME__Target.Year_End + 1, entry.Year_End), AddressOf menu__Update_Dup).Tag = entry.Compile
                 End If
                 ' Counts ordered pairs of different groups, whether or not a trim option was
@@ -734,7 +743,7 @@ Partial Public Class frm_Pricing_Profile_v3
 
     Private Sub Refresh_Selected_Entry()
         Clear_Screen()
-        Select_Group(Me.cmbGroups.Text)
+        Select_Group(CType(Me.cmbGroups.SelectedValue, String))
     End Sub
 
     Private Sub menu__Remove_Dup(ByVal sender As Object, ByVal e As EventArgs)
@@ -1083,6 +1092,7 @@ jmp:
 
     Private Sub Refresh_Filter__Finished()
         gxVS.AutoSizeColumns()
+        If Search_Terms Is Nothing OrElse Search_Terms <> Search_Terms_New Then Refresh_Filter()
     End Sub
 
     ''' <summary>
@@ -1152,9 +1162,11 @@ jmp_skip:
                     Next
                 End If
             Next
+        Catch ex As InvalidOperationException
+            Search_Terms = Nothing
         Catch ex As Exception
         End Try
-        ' Exceptions are swallowed. Search_Live is cleared after the Try so the next text change
+        ' Other exceptions are swallowed. Search_Live is cleared after the Try so the next text change
         ' can start a new worker.
         Search_Live = False
         Invoke(New MethodInvoker(AddressOf Refresh_Filter__Finished))
