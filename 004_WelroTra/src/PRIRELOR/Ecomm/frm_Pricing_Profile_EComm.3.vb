@@ -121,11 +121,11 @@ Partial Public Class frm_Pricing_Profile_EComm
         If Selected_PP.ID = 2 Or Selected_PP.ID = MASTER_EXCEPTION_PROFILE_ID Then
 
             MasterPricingProfileToolStripMenuItem.Enabled = False
-            MasterExceptionsProfileToolStripMenuItem.Enabled = False
+            MasterExceptionsProfileToolStripMenuItem1.Enabled = False
 
 
             MasterPricingProfileToolStripMenuItem.Checked = False
-            MasterExceptionsProfileToolStripMenuItem.Checked = False
+            MasterExceptionsProfileToolStripMenuItem1.Checked = False
         End If
 
         Dim Misc = Selected_PP.Misc
@@ -353,6 +353,8 @@ Top2:
 
         Catch ex As Exception
             Loggingx.Logger.Record(ex, "Child_Profiles__Update_Profile", FILE_TAG, True)
+            lblUpdate_Child.Text = "Failed to update profile"
+            buttStartUpdate.Enabled = True
         End Try
     End Sub
     ''' <summary>
@@ -537,7 +539,6 @@ Top2:
 
         'will respond in Response event
 
-        Temp_Storage.update_Profile(Selected_PP)
         ' The 12102/12105 reply restores the button text.
         buttSaveChanges.Enabled = False
 
