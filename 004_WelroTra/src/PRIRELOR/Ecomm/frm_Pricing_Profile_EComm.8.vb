@@ -524,9 +524,11 @@ jmp_skip:
                     Next
                 End If
             Next
+        Catch ex As InvalidOperationException
+            Search_Terms = Nothing
         Catch ex As Exception
         End Try
-        ' Exceptions are swallowed. Search_Live is cleared after the Try so the next text change
+        ' Other exceptions are swallowed. Search_Live is cleared after the Try so the next text change
         ' can start a new worker.
         Search_Live = False
         Invoke(New MethodInvoker(AddressOf Refresh_Filter__Finished))
@@ -598,6 +600,7 @@ jmp_skip:
 
     Private Sub Refresh_Filter__Finished()
         gxVS.AutoSizeColumns()
+        If Search_Terms Is Nothing OrElse Search_Terms <> Search_Terms_New Then Refresh_Filter()
     End Sub
 
 End Class
