@@ -1697,7 +1697,7 @@ Partial Class frm_Pricing_Profile_EComm
         Me.Controls.Add(Me.MenuStrip1)
         Me.Controls.Add(Me.SplitContainer4)
         Me.Controls.Add(Me.pGlobalMods)
-        Me.MainMenuStrip = Me.MenuStrip2
+        Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "frm_Pricing_Profile_EComm"
         Me.Text = "Ecom Exceptions Profile"
         Me.MenuStrip1.ResumeLayout(False)
