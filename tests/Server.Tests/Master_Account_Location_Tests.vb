@@ -76,6 +76,15 @@ Partial Public Class ServerTests
     End Sub
 
     <Fact>
+    Public Sub A_Bump_Override_Raises_Each_Number_Of_An_ETA_Range_Once()
+        ' The call screen's Check_Override bumps the quoted ETA text by the override's amount.
+        Dim o As New Location.Override__Detail With {.ETA_Amount = "15"}
+        Dim args As Object() = {"30-45 min"}
+        GetType(Location.Override__Detail).GetMethod("increase_ETA", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(o, args)
+        Assert.Equal("45-60 min", CStr(args(0)))
+    End Sub
+
+    <Fact>
     Public Sub A_Listed_Pricing_Profile_Still_Opens()
         Signed_In()
         ' uc_EComm_Settings' new exception profile (12010), then the lists (12200) and Edit (12000).

@@ -211,6 +211,26 @@ Partial Public Class ServerTests
     End Sub
 
     <Fact>
+    Public Sub The_Boards_Master_Profile_Offers_No_Exceptions_Sync()
+        Signed_In()
+        ' The board's 12500 reply opens the v3 profile editor on the master profile (ID 2).
+        Dim pp As New LORRILIA.Pricing_Profile__Detail
+        pp.Decompile(Settings(12500, {"10", "12"}, {1}))
+        ' The boot's make and model sync (MM.Mgr), here with no makes or models yet.
+        If MM.Mgr.LSMakes Is Nothing Then MM.Mgr.LSMakes = New List(Of MM.Make__Detail)
+        If MM.Mgr.LSModels Is Nothing Then MM.Mgr.LSModels = New List(Of MM.Model__Detail)
+        Dim f As New LORRILIA.frm_Pricing_Profile_v3(pp, True)
+        Try
+            f.Show()
+            Dim item = CType(Field(f, "MasterExceptionsProfileToolStripMenuItem1"), System.Windows.Forms.ToolStripMenuItem)
+            Assert.False(item.Enabled)
+            Assert.False(item.Checked)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Location_Gather_Gives_An_Administrator_Every_Location()
         Signed_In()
         Assert.Equal("1*", Settings(WCF_Engine.Messaging.Codes.Location_Gather, {"ADMIN", "100"}))
