@@ -349,17 +349,16 @@ Partial Public Class frm_Pricing_Profile
                     End If
                 Next
 
-                ' Only the first entry is compared with the rest. The loop ends after it in every
-                ' case.
+                ' The first entry that overlaps another gives the model's one row.
                 If String.IsNullOrEmpty(Detials) Then
-                    Exit For
+                    ss = ""
                 Else
                     Detials = e.Group & " (" & Collect_Year_Range(e.Year_Start, e.Year_End) & ")" & Detials
                     ' Grid rows are added through Invoke because this code runs on a worker
                     ' thread.
                     Me.Invoke(New Refresh_Analysis_Dups__InsertD(AddressOf Refresh_Analysis__Dup_Insert), m.Make_Title, m.Name, Detials, ss)
+                    Exit Sub
                 End If
-                Exit Sub
             Next
 
         End If
@@ -384,6 +383,12 @@ Partial Public Class frm_Pricing_Profile
             ' handler turned them off.
             Invoke(New MethodInvoker(AddressOf Refresh_Analysis__Dup_Finished))
         Catch ex As Exception
+            If Me.IsHandleCreated AndAlso Not Me.IsDisposed Then
+                Me.BeginInvoke(New MethodInvoker(Sub()
+                                                     Refresh_Analysis__Dup_Finished()
+                                                     MessageBox.Show(ex.Message)
+                                                 End Sub))
+            End If
         End Try
     End Sub
 
@@ -400,6 +405,12 @@ Partial Public Class frm_Pricing_Profile
             Next
             Me.Invoke(New MethodInvoker(AddressOf Refresh_Analysis__Finished))
         Catch ex As Exception
+            If Me.IsHandleCreated AndAlso Not Me.IsDisposed Then
+                Me.BeginInvoke(New MethodInvoker(Sub()
+                                                     Refresh_Analysis__Finished()
+                                                     MessageBox.Show(ex.Message)
+                                                 End Sub))
+            End If
         End Try
 
     End Sub
