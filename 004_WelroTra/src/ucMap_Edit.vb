@@ -178,7 +178,7 @@ Public Class ucMap_Edit
         Try
 
             Dim requestUrl As String = "http://dev.virtualearth.net/REST/v1/Locations" & "?countryRegion=" & country & "&adminDistrict=" & state
-            requestUrl &= "&addressLine=" & addressQuery
+            requestUrl &= "&addressLine=" & Uri.EscapeDataString(addressQuery & "")
             requestUrl &= "&o=xml&key=YOUR_BING_MAPS_KEY"
             Dim xmlDoc As XmlDocument = GetXmlResponse(requestUrl)
             Dim rPoints As List(Of Map_Result__Detail) = Get_Points(xmlDoc)
@@ -199,13 +199,13 @@ Public Class ucMap_Edit
                 requestUrl = "http://dev.virtualearth.net/REST/v1/Locations" & "?countryRegion=CA&adminDistrict=" & state
                 requestUrl &= "&locality=" & city
                 If Not String.IsNullOrEmpty(zipcode) Then requestUrl &= "&postalCode=" & zipcode
-                If Not String.IsNullOrEmpty(addressQuery) Then requestUrl &= "&addressLine=" & addressQuery
+                If Not String.IsNullOrEmpty(addressQuery) Then requestUrl &= "&addressLine=" & Uri.EscapeDataString(addressQuery & "")
                 requestUrl &= "&o=xml&key=YOUR_BING_MAPS_KEY"
             Else
                 ' For other countries the fields go in the path in a fixed order:
                 ' /Locations/{country}/{state}/{zipcode}/{city}/{address}. An empty field leaves
                 ' an empty segment.
-                requestUrl = "http://dev.virtualearth.net/REST/v1/Locations/" & country & "/" & state & "/" & zipcode & "/" & city & "/" & addressQuery & "?o=xml&key=YOUR_BING_MAPS_KEY"
+                requestUrl = "http://dev.virtualearth.net/REST/v1/Locations/" & country & "/" & state & "/" & zipcode & "/" & city & "/" & Uri.EscapeDataString(addressQuery & "") & "?o=xml&key=YOUR_BING_MAPS_KEY"
             End If
 
             Dim xmlDoc As XmlDocument = GetXmlResponse(requestUrl)
