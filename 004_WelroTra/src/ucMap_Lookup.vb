@@ -373,7 +373,7 @@ Public Class ucMap_Lookup
         Try
 
             Dim requestUrl As String = "http://dev.virtualearth.net/REST/v1/Locations?countryRegion=" + country + "&adminDistrict=" + state
-            requestUrl = requestUrl + "&addressLine=" + addressQuery
+            requestUrl = requestUrl + "&addressLine=" + Uri.EscapeDataString(addressQuery & "")
             requestUrl += "&o=xml&key=YOUR_BING_MAPS_KEY"
 
             Dim xmlDoc As XmlDocument = GetXmlResponse(requestUrl)
@@ -399,12 +399,12 @@ Public Class ucMap_Lookup
                     requestUrl += "&postalCode=" + zipcode
                 End If
                 If Not String.IsNullOrEmpty(addressQuery) Then
-                    requestUrl += "&addressLine=" + addressQuery
+                    requestUrl += "&addressLine=" + Uri.EscapeDataString(addressQuery & "")
                 End If
                 requestUrl += "&o=xml&key=YOUR_BING_MAPS_KEY"
 
             Else
-                requestUrl = "http://dev.virtualearth.net/REST/v1/Locations/" + country + "/" + state + "/" + zipcode + "/" + city + "/" + addressQuery + "?o=xml&key=YOUR_BING_MAPS_KEY"
+                requestUrl = "http://dev.virtualearth.net/REST/v1/Locations/" + country + "/" + state + "/" + zipcode + "/" + city + "/" + Uri.EscapeDataString(addressQuery & "") + "?o=xml&key=YOUR_BING_MAPS_KEY"
             End If
             Dim xmlDoc As XmlDocument = GetXmlResponse(requestUrl)
 
