@@ -189,6 +189,29 @@ Partial Public Class ServerTests
     End Sub
 
     <Fact>
+    Public Sub Marketing_Quotes_Row_Counts_The_Quoted_Calls()
+        Signed_In()
+        ' A price quote taken on the phone number (230, as the call screen sends it), then the Marketing pull of that number.
+        Dim q As New Call_old__Detail With {.Call_UID = Guid.NewGuid, .Cus_Name = "Quote Caller", .Phone_CallBack = "2175550461", .Task = "Car Door Unlocking", .Address = "4 Ash St",
+                                            .Loc_ID = 1, .Loc = "Springfield", .Extra_Notes = " (PRICE-QUOTE)", .Status = Pulsar_Call_Screen.Call_Status.Quote}
+        q.StatusDate.Dispatched = Now : q.StatusGMTDate.Dispatched = Date.UtcNow
+        Dim td As New cls_TripleDes(Server_Fixture.TPop_Setting("TripleDES_Key"))
+        Dim cp As New Calls.Call_Close__Packet With {.Close_Status = 8, .Close_Reason = "PRICE-QUOTE", .MA_ID = 1}
+        Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(230, td.Encrypt_B64(q.Compile_4()), cp.Compile, 0, 0, 1, 0, WCF_Engine.Sections.Active_Jobs))
+        Dim f = Form("WelroTra.PRIRELOR.Reports.frm_Marketing")
+        f.Setup_View(Reporting(1002, {"1<", "0", Day_From, Day_To, "2175550461*"}, {1}), Now)
+        Assert.Equal("1", Row(Member(f, "lvOutput"), "Quotes")(1))
+    End Sub
+
+    <Fact>
+    Public Sub Marketing_Shows_Zero_Percent_For_A_Period_Without_Calls()
+        Signed_In()
+        Dim f = Form("WelroTra.PRIRELOR.Reports.frm_Marketing")
+        f.Setup_View(Reporting(1002, {"1<", "2", Day_From, Day_To, "2175550462*"}, {1}), Now)
+        Assert.Equal("0.00%", Row(Member(f, "lvOutput"), "CDU", True)(4))
+    End Sub
+
+    <Fact>
     Public Sub Digital_Invoice_Detail_Lists_A_Closed_Invoice()
         Signed_In()
         Worked_Call("2175550407", "Car Door Unlocking", "TECHD", "ADMIN", New Calls.Call_Close__Packet With {.Collected_Cash = 95, .Invoice_Number = 7007})
