@@ -267,7 +267,7 @@ Partial Public Class frm_Accounting
         Dim tmpMONTH As Byte
 
         For tmpMONTH = 1 To 12
-            If cmbPP.Text.IndexOf(MonthName(tmpMONTH)) > -1 Then
+            If cmbPP.Text.IndexOf(System.Globalization.CultureInfo.InvariantCulture.DateTimeFormat.GetMonthName(tmpMONTH)) > -1 Then
                 Exit For
             End If
         Next
