@@ -22,9 +22,8 @@ Partial Public Class frm_Accounting_Manager
         If cmbPP.Text = "" Then Exit Sub
         Dim i As Byte
         For i = 1 To 12
-            ' MonthName returns the name in the current culture, so the combo text must use the
-            ' same language.
-            If cmbPP.Text.IndexOf(MonthName(i, False)) > -1 Then Exit For
+            ' The items are English, so the month names are taken from the invariant culture.
+            If cmbPP.Text.IndexOf(System.Globalization.CultureInfo.InvariantCulture.DateTimeFormat.GetMonthName(i)) > -1 Then Exit For
         Next
         ' The loop leaves i at 13 when no month name matched.
         If i > 12 Then Exit Sub
