@@ -163,9 +163,9 @@ Partial Public Class frm_Digital_Accounting
             ' picks this month's first half, otherwise last month's second half. For example, the
             ' 20th of March gives "March - 1st Half" and the 10th gives "February - 2nd Half".
             If Now.Day > 15 Then
-                cmbPP.Text = MonthName(Now.Month, False) & " - 1st Half"
+                cmbPP.Text = System.Globalization.CultureInfo.InvariantCulture.DateTimeFormat.GetMonthName(Now.Month) & " - 1st Half"
             Else
-                cmbPP.Text = MonthName(Now.AddMonths(-1).Month, False) & " - 2nd Half"
+                cmbPP.Text = System.Globalization.CultureInfo.InvariantCulture.DateTimeFormat.GetMonthName(Now.AddMonths(-1).Month) & " - 2nd Half"
             End If
         Else  'Use last saved date values
             ' The saved range is stored as "from,to".
