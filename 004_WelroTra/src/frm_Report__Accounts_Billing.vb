@@ -24,8 +24,8 @@ Public Class frm_Report__Accounts_Billing
         Dim iMonth As Byte
         For iMonth = 1 To 12
             ' "Pay Period" names no month, so the loop ends with iMonth at 13 and the dates are
-            ' left unchanged. The match assumes MonthName returns the same names as the item text.
-            If cmbPP.Text.IndexOf(MonthName(iMonth)) > -1 Then Exit For
+            ' left unchanged. The items are English, so the month names come from the invariant culture.
+            If cmbPP.Text.IndexOf(System.Globalization.CultureInfo.InvariantCulture.DateTimeFormat.GetMonthName(iMonth)) > -1 Then Exit For
         Next
         If iMonth > 12 Then Exit Sub
         Dim dTemp As Date = Now
