@@ -19,7 +19,7 @@ Public Class frm_Report__Date_Selector
             ' Matches by the current culture's month name; if none is found the loop leaves x at
             ' 13 and the dates stay unchanged, as for the "Pay Period" item.
             For x = 1 To 12
-                If Me.cmbPP.Text.IndexOf(MonthName(x, False)) > -1 Then
+                If Me.cmbPP.Text.IndexOf(System.Globalization.CultureInfo.InvariantCulture.DateTimeFormat.GetMonthName(x)) > -1 Then
                     Exit For
                 End If
             Next x
