@@ -59,7 +59,7 @@ Public Class frm_Report__Dispatch_Center
         ' "Pay Period" matches no month name, so the loop runs out with CurMonth at 13 and the
         ' next line exits.
         For CurMonth = 1 To 12
-            If Me.cmbPP.Text.IndexOf(MonthName(CurMonth, False)) > -1 Then
+            If Me.cmbPP.Text.IndexOf(System.Globalization.CultureInfo.InvariantCulture.DateTimeFormat.GetMonthName(CurMonth)) > -1 Then
                 Exit For
             End If
         Next
