@@ -60,7 +60,7 @@ Public Class frm_Report__Parts_Invoiced
         If cmbPP.Text = "" Then Exit Sub
         Dim iMonth As Byte
         For iMonth = 1 To 12
-            If cmbPP.Text.IndexOf(MonthName(iMonth)) > -1 Then Exit For
+            If cmbPP.Text.IndexOf(System.Globalization.CultureInfo.InvariantCulture.DateTimeFormat.GetMonthName(iMonth)) > -1 Then Exit For
         Next
         ' No month name matched, as with "Pay Period". The loop ends at 13 and the dates stay
         ' unchanged.
