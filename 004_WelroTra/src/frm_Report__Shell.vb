@@ -36,7 +36,7 @@ Public Class frm_Report__Shell
         Dim mon As Byte
 
         For mon = 1 To 12
-            If cmbPP.Text.IndexOf(MonthName(mon, False)) > -1 Then
+            If cmbPP.Text.IndexOf(System.Globalization.CultureInfo.InvariantCulture.DateTimeFormat.GetMonthName(mon)) > -1 Then
                 Exit For
             End If
         Next
