@@ -200,7 +200,7 @@ Namespace PRIRELOR.Reports.Designer
                     Return Nothing
                 End If
                 Dim Link_Editor As New frm_Link(Fields, Fields.getSource(groupCol.Field.DB_Source))
-                If Link_Editor.ShowDialog() = DialogResult.Cancel Then Return Nothing
+                If Link_Editor.ShowDialog() = DialogResult.Cancel Then Link_Editor.Dispose() : Return Nothing
                 Dim L As Link__Detail = Link_Editor.getLink
                 Link_Editor.Dispose()
                 Report.Links.Add(L)
