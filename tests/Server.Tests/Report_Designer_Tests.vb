@@ -55,4 +55,14 @@ Partial Public Class ServerTests
         Loop
         Assert.Contains(c.Call_ID, found)
     End Sub
+
+    <Fact>
+    Public Sub A_Sum_Column_Grouped_By_Tech_Adds_The_Column_Not_The_Tech()
+        ' The designer's Sum mode (Functions.getDBaseSumObject) of a report grouped by technician name.
+        Dim rows As New List(Of DB_Columns) From {
+            New DB_Columns With {.Tech_Assigned = "Sam", .Tech_Paid_Gross = "10"},
+            New DB_Columns With {.Tech_Assigned = "Sam", .Tech_Paid_Gross = "5"},
+            New DB_Columns With {.Tech_Assigned = "Ann", .Tech_Paid_Gross = "7"}}
+        Assert.Equal(15, Functions.getDBaseSumObject("Tech_Assigned", "Sam", rows, "Tech_Paid_Gross"))
+    End Sub
 End Class

@@ -103,4 +103,18 @@ Public Class Call_Mends_Tests
         el.Update_Descriptions()
         Assert.Equal("Ann has sent a PrePay Link to the customer via Email to cus@example.com", el.sMsg)
     End Sub
+
+    ''' <summary>The call screen's schedules (Schedule_Manager.get_Schedules) for location 1 leave out one kept for location 12 only.</summary>
+    <Fact>
+    Public Sub The_Call_Screen_Takes_No_Schedule_Kept_For_Another_Location()
+        Dim s As New Scheduling.Schedule__Detail With {.Schedule_ID = Guid.NewGuid, .MA_ID = 424242, .Title = "Nights", .Activated = True,
+                                                       .Target_Locations = "12*", .Repeat_Mode = Scheduling.Schedule__Detail.Repeat_Modes.Weekly}
+        Scheduling.Schedule_Manager.update_Schedule(s.Compile)
+        Try
+            Assert.Empty(Scheduling.Schedule_Manager.get_Schedules(1, 424242, Now))
+            Assert.Single(Scheduling.Schedule_Manager.get_Schedules(12, 424242, Now))
+        Finally
+            GetType(Scheduling.Schedule_Manager).GetMethod("delete_Schedule", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, {s.Schedule_ID})
+        End Try
+    End Sub
 End Class
