@@ -8,7 +8,8 @@ Public Class Lookup
     End Sub
 
     Public Shared Async Function get_Account(CallerID As String) As Task(Of String)
-        If Not Connection_Is_Setup Then
+        If Not Connection_Is_Setup OrElse Connection.State = System.ServiceModel.CommunicationState.Faulted Then
+            If Connection IsNot Nothing Then Connection.Abort()
             Connection = New com.cynelix.connect.Service1Client("BasicHttpsBinding_IService15")
             Connection.Open()
             Connection_Is_Setup = True
