@@ -45,7 +45,8 @@ Public Class Mgr
     Friend Shared Async Function Send_Data(ByVal Header As Integer, Optional ByVal s() As String = Nothing, Optional ByVal l() As Long = Nothing, Optional ByVal g() As Guid = Nothing) As Task(Of String)
 
 
-        If Not isSetup Then
+        If Not isSetup OrElse Connection.State = System.ServiceModel.CommunicationState.Faulted Then
+            If Connection IsNot Nothing Then Connection.Abort()
             Setup__Connection()
         End If
 
