@@ -54,18 +54,27 @@ Public Class cls_Downloader
     Private Sub myCallBackFunction(ByVal asyncResult As IAsyncResult)
         Dim MyAsyncReader As MyAsyncReaderClass = CType(asyncResult.AsyncState, MyAsyncReaderClass)
 
-        Dim iReadCount As Integer = MyAsyncReader.Reader.BaseStream.EndRead(asyncResult)
+        Dim iReadCount As Integer
+        Try
+            iReadCount = MyAsyncReader.Reader.BaseStream.EndRead(asyncResult)
+        Catch ex As Exception
+            MyAsyncReader.Writer.Close()
+            MyAsyncReader.Reader.Close()
+            MyAsyncReader.Writer = Nothing
+            MyAsyncReader.Reader = Nothing
+            Return
+        End Try
         MyAsyncReader.SavedBytes += iReadCount
 
-        ' For example, 2048 of 8192 bytes gives 25. A TotalBytes of zero makes CInt throw.
-        RaiseEvent PercentChange(CInt(MyAsyncReader.SavedBytes * 100 / MyAsyncReader.TotalBytes))
+        ' For example, 2048 of 8192 bytes gives 25. No percent is raised when the length is unknown or zero.
+        If MyAsyncReader.TotalBytes > 0 Then RaiseEvent PercentChange(CInt(MyAsyncReader.SavedBytes * 100 / MyAsyncReader.TotalBytes))
 
         ' Raw bytes go to the underlying stream, bypassing the StreamWriter's text encoding.
         MyAsyncReader.Writer.BaseStream.Write(MyAsyncReader.bBuffer, 0, iReadCount)
 
-        ' Reading stops once the byte count reaches the advertised length, and Download_Complete
-        ' fires only then.
-        If MyAsyncReader.SavedBytes < MyAsyncReader.TotalBytes Then
+        ' Reading stops at the advertised length or at the end of the stream, and Download_Complete
+        ' fires only when the whole file has arrived.
+        If iReadCount > 0 AndAlso (MyAsyncReader.TotalBytes < 0 OrElse MyAsyncReader.SavedBytes < MyAsyncReader.TotalBytes) Then
             MyAsyncReader.Reader.BaseStream.BeginRead(MyAsyncReader.bBuffer, 0, 4096, New AsyncCallback(AddressOf myCallBackFunction), MyAsyncReader)
         Else
             MyAsyncReader.Writer.Close()
@@ -73,7 +82,7 @@ Public Class cls_Downloader
             MyAsyncReader.Writer = Nothing
             MyAsyncReader.Reader = Nothing
 
-            RaiseEvent Download_Complete()
+            If MyAsyncReader.TotalBytes < 0 OrElse MyAsyncReader.SavedBytes >= MyAsyncReader.TotalBytes Then RaiseEvent Download_Complete()
         End If
     End Sub
 
