@@ -16,6 +16,8 @@ Public Class DownloaderTests
     Private ReadOnly oldDir As String = Environment.CurrentDirectory
     Private ReadOnly listener As New HttpListener
     Private ReadOnly served As New Dictionary(Of String, Byte())
+    ' Paths served chunked, with no Content-Length.
+    Private ReadOnly chunked As New HashSet(Of String)
     Private ReadOnly server As New Thread(AddressOf Serve) With {.IsBackground = True}
 
     Public Sub New()
@@ -48,7 +50,11 @@ Public Class DownloaderTests
             Try
                 Dim body As Byte() = Nothing
                 If served.TryGetValue(ctx.Request.Url.AbsolutePath, body) Then
-                    ctx.Response.ContentLength64 = body.Length
+                    If chunked.Contains(ctx.Request.Url.AbsolutePath) Then
+                        ctx.Response.SendChunked = True
+                    Else
+                        ctx.Response.ContentLength64 = body.Length
+                    End If
                     ctx.Response.OutputStream.Write(body, 0, body.Length)
                 Else
                     ctx.Response.StatusCode = 404
@@ -116,6 +122,32 @@ Public Class DownloaderTests
             Assert.True(percents.TrueForAll(Function(p) p >= 0 AndAlso p <= 100))
             If size > 4096 Then Assert.True(percents.Count > 1, "one step for a large file")
         End SyncLock
+    End Sub
+
+    ' Issue 54: a reply with no length (chunked) is read to its end, then completed once.
+    <Fact>
+    Public Sub Downloads_a_file_sent_without_a_length_in_full_with_one_completion()
+        Dim data(300000 - 1) As Byte
+        Dim rnd As New Random(7)
+        rnd.NextBytes(data)
+        served("/TPop.exe") = data
+        chunked.Add("/TPop.exe")
+
+        Dim completions As Integer = 0
+        Dim done As New ManualResetEvent(False)
+        Dim d As New cls_Downloader
+        AddHandler d.Download_Complete, Sub()
+                                            Interlocked.Increment(completions)
+                                            done.Set()
+                                        End Sub
+
+        d.FileName = "TPop.exe"
+        d.Start()
+
+        Assert.True(done.WaitOne(30000), "Download_Complete was not raised")
+        Thread.Sleep(300)
+        Assert.Equal(1, completions)
+        Assert.Equal(data, File.ReadAllBytes(Path.Combine(folder, "TPop.exe_")))
     End Sub
 
 End Class

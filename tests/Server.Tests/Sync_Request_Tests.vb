@@ -44,4 +44,26 @@ Partial Public Class ServerTests
             other.Wait()
         End Try
     End Sub
+
+    ' Issue 54: the Syncer's check after a finished sync (Sync__Check_Sync) reads the server's reply,
+    ' so a sync number the server's log never reached (OUTOFSYNC) sends it into a full sync again.
+    <Fact>
+    Public Sub A_Sync_Number_Past_The_Server_Log_Makes_The_Syncer_Rebuild()
+        Dim me_ = Signed_In()
+        Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Dim t = GetType(WCF_Engine.Syncer__Thread)
+        ' The clients as the Syncer's start makes them.
+        t.GetMethod("Check_Connection", flags).Invoke(WCF_Engine.Syncer, Nothing)
+        Dim auto = t.GetField("Sync__Auto", flags)
+        Dim check = t.GetMethod("Sync__Check_Sync", flags)
+        Dim old = auto.GetValue(WCF_Engine.Syncer)
+        Try
+            auto.SetValue(WCF_Engine.Syncer, Newest(me_))
+            Assert.True(CBool(check.Invoke(WCF_Engine.Syncer, Nothing)), "up to date, yet rebuilt")
+            auto.SetValue(WCF_Engine.Syncer, Newest(me_) + 1000)
+            Assert.False(CBool(check.Invoke(WCF_Engine.Syncer, Nothing)), "OUTOFSYNC, yet not rebuilt")
+        Finally
+            auto.SetValue(WCF_Engine.Syncer, old)
+        End Try
+    End Sub
 End Class
