@@ -473,30 +473,30 @@ Partial Public Class frm_Accounting
                     Dim ccd As Integer = 8
                     ' Cells holding "amount/paid" keep only the part after the slash, so "25/20"
                     ' becomes "20.00".
-                    If CurrentItem.SubItems(ccd).Text <> "" AndAlso CurrentItem.SubItems(ccd).Text.IndexOf("/") > -1 Then
+                    If CurrentItem.SubItems.Count > ccd AndAlso CurrentItem.SubItems(ccd).Text <> "" AndAlso CurrentItem.SubItems(ccd).Text.IndexOf("/") > -1 Then
                         CurrentItem.SubItems(ccd).Text = Format(Val(CurrentItem.SubItems(ccd).Text.Substring(CurrentItem.SubItems(ccd).Text.IndexOf("/") + 1)), "###0.00")
                     End If
                     ccd = 9
-                    If CurrentItem.SubItems(ccd).Text <> "" AndAlso CurrentItem.SubItems(ccd).Text.IndexOf("/") > -1 Then
+                    If CurrentItem.SubItems.Count > ccd AndAlso CurrentItem.SubItems(ccd).Text <> "" AndAlso CurrentItem.SubItems(ccd).Text.IndexOf("/") > -1 Then
                         CurrentItem.SubItems(ccd).Text = Format(Val(CurrentItem.SubItems(ccd).Text.Substring(CurrentItem.SubItems(ccd).Text.IndexOf("/") + 1)), "###0.00")
                     End If
                     ccd = 11
-                    If CurrentItem.SubItems(ccd).Text <> "" AndAlso CurrentItem.SubItems(ccd).Text.IndexOf("/") > -1 Then
+                    If CurrentItem.SubItems.Count > ccd AndAlso CurrentItem.SubItems(ccd).Text <> "" AndAlso CurrentItem.SubItems(ccd).Text.IndexOf("/") > -1 Then
                         CurrentItem.SubItems(ccd).Text = Format(Val(CurrentItem.SubItems(ccd).Text.Substring(CurrentItem.SubItems(ccd).Text.IndexOf("/") + 1)), "###0.00")
                     End If
                     ccd = 12
-                    If CurrentItem.SubItems(ccd).Text <> "" AndAlso CurrentItem.SubItems(ccd).Text.IndexOf("/") > -1 Then
+                    If CurrentItem.SubItems.Count > ccd AndAlso CurrentItem.SubItems(ccd).Text <> "" AndAlso CurrentItem.SubItems(ccd).Text.IndexOf("/") > -1 Then
                         CurrentItem.SubItems(ccd).Text = Format(Val(CurrentItem.SubItems(ccd).Text.Substring(CurrentItem.SubItems(ccd).Text.IndexOf("/") + 1)), "###0.00")
                     End If
                     ccd = 15
                     ' Only an entered 3 keeps the part before the slash in this column. A 2 or any
                     ' other value keeps the part after it.
                     If ExportChoice = 3 Then
-                        If CurrentItem.SubItems(ccd).Text <> "" AndAlso CurrentItem.SubItems(ccd).Text.IndexOf("/") > -1 Then
+                        If CurrentItem.SubItems.Count > ccd AndAlso CurrentItem.SubItems(ccd).Text <> "" AndAlso CurrentItem.SubItems(ccd).Text.IndexOf("/") > -1 Then
                             CurrentItem.SubItems(ccd).Text = Format(Val(CurrentItem.SubItems(ccd).Text.Substring(0, CurrentItem.SubItems(ccd).Text.IndexOf("/"))), "###0.00")
                         End If
                     Else
-                        If CurrentItem.SubItems(ccd).Text <> "" AndAlso CurrentItem.SubItems(ccd).Text.IndexOf("/") > -1 Then
+                        If CurrentItem.SubItems.Count > ccd AndAlso CurrentItem.SubItems(ccd).Text <> "" AndAlso CurrentItem.SubItems(ccd).Text.IndexOf("/") > -1 Then
                             CurrentItem.SubItems(ccd).Text = Format(Val(CurrentItem.SubItems(ccd).Text.Substring(CurrentItem.SubItems(ccd).Text.IndexOf("/") + 1)), "###0.00")
                         End If
                     End If
