@@ -248,16 +248,16 @@ Partial Public Class frm_Accounting
 
         Dim DepositID As Long = sLong(CutIt(Data, "<"))
 
-        ' The rows added here put the date in column 0 and the ID in the last column, unlike
-        ' Deposit_Expense__Insert.
-        Dim QQ As New ListViewItem(pDeposited.Date)
-        QQ.SubItems.Add(pPay_Period.Date)
-        QQ.SubItems.Add(String.Format("{0:c}", Amount))
-        QQ.SubItems.Add(comments)
-        QQ.SubItems.Add("")
-        QQ.SubItems.Add("")
-        QQ.SubItems.Add(DepositID)
-        Me.lvDeposits.Items.Add(QQ)
+        ' The row is built by Deposit_Expense__Insert so it uses the same column layout.
+        Dim o As New strucDeposits_Expenses
+        o.Auto_Num = DepositID
+        o.Action_Type = 1
+        o.DateTime_Entered = pDeposited
+        o.Pay_Period = pPay_Period
+        o.Amount_Cash = Amount
+        o.Entered_By = pEntered_By
+        o.Comments = comments
+        Deposit_Expense__Insert(o)
 
         Refresh_Totals()
 
@@ -316,7 +316,7 @@ Partial Public Class frm_Accounting
 
             For p As Integer = 0 To Me.lvDeposits.Items.Count - 1
                 ' Stops at the first matching row.
-                If CLng(Me.lvDeposits.Items(p).SubItems(0).Text) = lID Then
+                If sLong(Me.lvDeposits.Items(p).SubItems(0).Text) = lID Then
                     Me.lvDeposits.Items(p).Remove()
                     Me.Refresh_Totals()
                     Me.buttDeleteDeposit.Enabled = True
