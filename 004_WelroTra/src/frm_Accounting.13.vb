@@ -262,11 +262,11 @@ Partial Public Class frm_Accounting
         Refresh_Totals()
 
         ' New_Deposit_Error also re-enables the button, so it never stays disabled after a reply.
-        Me.buttNewDeposit.Enabled = True
+        Me.buttNewExpense.Enabled = True
     End Sub
 
     Public Sub New_Deposit_Error()
-        Me.buttNewDeposit.Enabled = True
+        Me.buttNewExpense.Enabled = True
     End Sub
 
 #End Region

@@ -490,6 +490,9 @@ Partial Public Class frm_Accounting
     Public Sub Changes_NotSaved()
         buttSaveSettings.Text = "Save"
         buttSaveSettings.Enabled = True
+
+        buttSaveChanges2.Text = "Save"
+        buttSaveChanges2.Enabled = True
     End Sub
 
     Private Sub buttNewExpense_Click(sender As Object, e As EventArgs) Handles buttNewExpense.Click
@@ -548,7 +551,7 @@ Partial Public Class frm_Accounting
 
             '' 083   First I need to send the Expense to the server.
             TCP_Con.Send_Data("08301" & Per_ID & "<" & Amount & "<" & [cDate] & "<" & dtpFrom.Value & "<" & Comments)
-            buttNewDeposit.Enabled = False
+            buttNewExpense.Enabled = False
 
         End If
 
