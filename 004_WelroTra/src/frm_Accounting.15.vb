@@ -38,14 +38,17 @@ Partial Public Class frm_Accounting
 
 #Region "Auth Adj Button Click Events"
     ''' <summary>
-    ''' Drops every saved adjustment whose title equals the menu text exactly. It then saves and
-    ''' reloads Auth_Adjustments from what remains, so the list mirrors the saved string.
+    ''' Drops every adjustment in Auth_Adjustments whose title equals the menu text exactly. It then
+    ''' reloads Auth_Adjustments from what remains and saves it, so the store mirrors the list.
     ''' </summary>
     Private Sub Remove_Auth_Adjustment(ByVal sender As MenuItem, ByVal e As System.EventArgs)
-        Dim sTemp As String = My.Settings.Auth_Adjustments
+        Dim sTemp As String = ""
         Dim sNewString As String = ""
         Dim t As IDSS.Auth_Adjustment
 
+        For Each t In Auth_Adjustments
+            sTemp &= t.Compile
+        Next
         Auth_Adjustments.Clear()
 
         While sTemp <> ""
@@ -59,8 +62,7 @@ Partial Public Class frm_Accounting
             End If
         End While
 
-        My.Settings.Auth_Adjustments = sNewString
-        My.Settings.Save()
+        aa__Save()
     End Sub
 
     Private Sub New_Auth_Adjustment(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -118,18 +120,16 @@ Partial Public Class frm_Accounting
 
                     If aa.Title = sAuthAdj Then
                         ' When several entries share the title, every one is dropped from the
-                        ' call. aaX keeps only the last of them, so only that one's Amount is
-                        ' refunded below.
+                        ' call, and each one's Amount is refunded.
                         aaX.Decompile(aa.Compile)
+                        'Refund 
+                        If aaX.Reduce_Labor Then
+                            Working_Detail(i).Labor += aaX.Amount
+                        End If
                     Else
                         sNew &= aa.Compile
                     End If
                 End While
-
-                'Refund 
-                If aaX.Reduce_Labor Then
-                    Working_Detail(i).Labor += aaX.Amount
-                End If
 
                 'Save Auth Adjs
                 Working_Detail(i).Auth_Adj = sNew
@@ -403,7 +403,10 @@ Partial Public Class frm_Accounting
                     sForm.Selected_Adj = aa
                     sForm.Show_Adj()
 
-                    If sForm.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Do
+                    If sForm.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
+                        sForm.Dispose()
+                        Exit Do
+                    End If
 
                     ' j starts at -1 and is raised before use, so every index from 0 to Count-1 is
                     ' checked. Skipping i lets an edit keep its own title.
@@ -420,6 +423,7 @@ Partial Public Class frm_Accounting
                         End If
                     Loop
 
+                    sForm.Dispose()
                     'Save Changes
                     aa__Save()
                     Exit Do
@@ -454,7 +458,10 @@ Partial Public Class frm_Accounting
         Dim sForm As New frm_Accounting__AuthAdj
         Dim aa As IDSS.Auth_Adjustment
 
-        If sForm.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
+        If sForm.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
+            sForm.Dispose()
+            Exit Sub
+        End If
 
         ' Titles must be unique. A clash cancels the insert before anything is saved.
         For Each aa In Auth_Adjustments
@@ -466,6 +473,7 @@ Partial Public Class frm_Accounting
         Next
 
         Auth_Adjustments.Add(sForm.Selected_Adj)
+        sForm.Dispose()
 
         'Save Changes
         aa__Save()
