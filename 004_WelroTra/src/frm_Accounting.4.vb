@@ -132,7 +132,9 @@ Partial Public Class frm_Accounting
                     Me.Invoke(New MethodInvoker(AddressOf Refresh_DetailList))
                 Catch ex As Exception
                     ' On failure, the dequeued entries are not re-queued, and the loop carries on.
-                    MessageBox.Show(Me, "Error Attempting to download auth adjustments", "Pull Calls", MessageBoxButtons.OK)
+                    If Me.IsHandleCreated AndAlso Not Me.IsDisposed Then
+                        Me.Invoke(New MethodInvoker(Sub() MessageBox.Show(Me, "Error Attempting to download auth adjustments", "Pull Calls", MessageBoxButtons.OK)))
+                    End If
 
                 End Try
             End If
