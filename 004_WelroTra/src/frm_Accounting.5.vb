@@ -22,6 +22,13 @@ Partial Public Class frm_Accounting
                 '----------------------------------------------------------
                 If MessageBox.Show("Pulling calls by Location is currently in Beta, USE AT YOUR OWN RISK." & vbNewLine & vbNewLine & "Press Yes to continue", "Pull by Location", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3) <> Windows.Forms.DialogResult.Yes Then Return
 
+                For j As Integer = 1 To Working_Detail.GetUpperBound(0)
+                    If Working_Detail(j).Changed Then
+                        MsgBox("You have Call information that has NOT been saved.  If you do not want to keep your changes press ""Cancel Changes Button"".", MsgBoxStyle.Critical, "Pulling Calls")
+                        Return
+                    End If
+                Next
+
                 Location__Mode = True
                 Location__Used = Locs.Location(i).Loc_Name
                 buttPullRange.Enabled = False
@@ -37,8 +44,8 @@ Partial Public Class frm_Accounting
                 buttReCal.Enabled = False
                 buttReCalLS.Enabled = False
 
-                ' This path starts the pull without the unsaved-changes check, the deposit and
-                ' adjustment loads and the progress-bar reset that the personnel path does first.
+                ' This path starts the pull without the deposit and adjustment loads and the
+                ' progress-bar reset that the personnel path does first.
                 Dim ThreadStart As New Threading.Thread(AddressOf Pull_Calls__Thread)
                 ThreadStart.Start()
 
@@ -193,7 +200,7 @@ Skip_Adj:
         Try
             sData = ws_torbeRia.Deposits_Expenses__Load("API_KEY_PLACEHOLDER", TechID, sDate_From, sDate_To)
         Catch ex As Exception
-
+            MessageBox.Show("Deposit/Expense Load Error: " & ex.Message, "Error")
         End Try
 
         ' lvDeposits is a form control, so the list is filled on the UI thread.
@@ -466,7 +473,7 @@ Skip_Adj:
                             bData = My.WebServices.WelroTra_torbeRia_b_Service1.Accounting_Payroll__Load_Calls__By_Loc("API_KEY_PLACEHOLDER", Location__Used, DT_Loop_Start, DT_Loop_End)
                         End If
 
-                    Case 2 : MessageBox.Show("You can not run this report using backup site connection", "Error")
+                    Case 2 : MessageBox.Show("You can not run this report using backup site connection", "Error") : Exit Do
                 End Select
 
                 sData = System.Text.Encoding.UTF8.GetString(bData)
@@ -557,7 +564,8 @@ Skip_Adj:
             Me.Invoke(New MethodInvoker(AddressOf Pull_Calls__Finished))
 
         Catch ex As Exception
-            MessageBox.Show(A & ": " & ex.Message, "Error")
+            MessageBox.Show(ex.Message, "Error")
+            If Not Me.IsDisposed Then Me.Invoke(New MethodInvoker(AddressOf Pull_Calls__Finished))
         End Try
 
     End Sub
