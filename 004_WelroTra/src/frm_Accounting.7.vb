@@ -104,9 +104,9 @@ Partial Public Class frm_Accounting
             End If
         Next i
 
-        ' Only listed gaps raise count. Duplicates are added to the message but do not by
-        ' themselves enable the button.
-        If count > 0 Then
+        ' Only listed gaps raise count. Duplicates raise Countdups, and either one enables the
+        ' button.
+        If count > 0 OrElse Countdups > 0 Then
             buttMissingInvoices.Text = "Missing Invoices" & vbNewLine & vbNewLine & strMsg
             buttMissingInvoices.Enabled = True
         Else
