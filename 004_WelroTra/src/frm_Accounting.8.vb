@@ -198,8 +198,8 @@ Partial Public Class frm_Accounting
         If iL > Locs.Location.GetUpperBound(0) Then
             Exit Sub
         End If
-        ' Replace drops every occurrence of the name with its "iA8," ending, not just the first.
-        Locs.Location(iL).Pay_Adjustments = Locs.Location(iL).Pay_Adjustments.Replace(sAdj, "")
+        ' Replace drops the name with its "iA8," ending only where it is a whole entry, not where it ends another name.
+        Locs.Location(iL).Pay_Adjustments = ("iA8," & Locs.Location(iL).Pay_Adjustments).Replace("iA8," & sAdj, "iA8,").Substring(4)
 
         TCP_Con.Send_Data("10103" & Locs.Location(iL).Loc_Name & "<" & Locs.Location(iL).Pay_Adjustments)
 
@@ -381,7 +381,7 @@ Partial Public Class frm_Accounting
                     ' Get_BasePay's second argument is True when it has none.
                     .BasePay = Get_BasePay(.Task, .Account.Trim = "", .TC, .Payment_Account + .Payment_Cash + .Payment_CC + .Payment_Check)
                 Else
-                    .BasePay = Get_BasePay(.Task, .Account.Trim = "", .TC, .Payment_Account + .Payment_Cash + .Payment_CC + .Payment_Check - .OOA - .HolHaz)
+                    .BasePay = Get_BasePay(.Task, .Account.Trim = "", .TC, .Payment_Account + .Payment_Cash + .Payment_CC + .Payment_Check - .OOA - .HolHaz - .Pay_Surcharge)
                 End If
             End If
             .Pay = Get_Gross(iWhich)
