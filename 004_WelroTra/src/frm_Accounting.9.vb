@@ -458,6 +458,7 @@ Partial Public Class frm_Accounting
                     lvCalls.SelectedItems(0).SubItems(25).Text = Amount
                 End With
 
+                Refresh_Totals()
                 Refresh_Changes()
                 Exit Sub
             End If
