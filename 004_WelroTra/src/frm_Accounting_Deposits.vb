@@ -83,18 +83,21 @@ Public Class frm_Accounting_Deposits
         ' YY ends at 13 when no month name matches.
         If YY > 12 Then Exit Sub
 
+        Dim PPYear As Integer = Now.Year
+        If YY > Now.Month Then PPYear -= 1
+
         ' "1st" means days 1-15, "2nd" means 16 to month end (February 2024: 16-29), otherwise the
         ' whole month.
         If cmbPP.Text.IndexOf("1st") > -1 Then
-            dtpFrom.Value = New Date(Now.Year, YY, 1)
-            dtpTo.Value = New Date(Now.Year, YY, 15)
+            dtpFrom.Value = New Date(PPYear, YY, 1)
+            dtpTo.Value = New Date(PPYear, YY, 15)
         Else
             If cmbPP.Text.IndexOf("2nd") > -1 Then
-                dtpFrom.Value = New Date(Now.Year, YY, 16)
-                dtpTo.Value = New Date(Now.Year, YY, Date.DaysInMonth(Now.Year, YY))
+                dtpFrom.Value = New Date(PPYear, YY, 16)
+                dtpTo.Value = New Date(PPYear, YY, Date.DaysInMonth(PPYear, YY))
             Else
-                dtpFrom.Value = New Date(Now.Year, YY, 1)
-                dtpTo.Value = New Date(Now.Year, YY, Date.DaysInMonth(Now.Year, YY))
+                dtpFrom.Value = New Date(PPYear, YY, 1)
+                dtpTo.Value = New Date(PPYear, YY, Date.DaysInMonth(PPYear, YY))
             End If
         End If
     End Sub
@@ -126,8 +129,9 @@ Public Class frm_Accounting_Deposits
 
         Dim Amount As Double
 
-        ' Val gives 0 for a cancelled or non-numeric entry, and 0 is still sent.
+        ' Val gives 0 for a cancelled or non-numeric entry, and nothing is sent then.
         Amount = Val(InputBox("Enter Amount"))
+        If Amount = 0 Then Exit Sub
 
         Dim str As String = cmbWho.Text.Trim
 
