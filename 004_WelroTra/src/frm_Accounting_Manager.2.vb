@@ -71,9 +71,9 @@ Partial Public Class frm_Accounting_Manager
         ' Only the From date is cut back to midnight, so the range begins at the start of that
         ' day. For example, 3/5 14:30 becomes 3/5 00:00.
         Dim D1 As Date = New Date(dtpFrom.Value.Year, dtpFrom.Value.Month, dtpFrom.Value.Day, 0, 0, 0, 0)
-        ' The To value keeps whatever time the picker holds. It is not pushed to the end of the
-        ' day, so jobs later that day may fall outside the range.
-        Dim D2 As Date = dtpTo.Value
+        ' The To value is pushed to the last moment of its day, so jobs later that day stay
+        ' inside the range.
+        Dim D2 As Date = New Date(dtpTo.Value.Year, dtpTo.Value.Month, dtpTo.Value.Day, 23, 59, 59, 999)
 
         ' The range is stored on the form before the request is sent, so it reflects what was
         ' asked for rather than any later change to the pickers.
