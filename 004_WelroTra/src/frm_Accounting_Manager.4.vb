@@ -444,20 +444,20 @@ Partial Public Class frm_Accounting_Manager
             Loggingx.Logger.Record("Date Range Mismatch", "Pull Calls", FILE_TAG, False, "")
             Exit Sub
         End If
-        buttSaveChanges.Visible = False
-        buttCancelChanges.Visible = False
-
         ' Saved before the location check below, so an exit there still keeps the selection.
         My.Settings.Acc_Rec_Last = Loc_List_Text
         My.Settings.Save()
-
-        lblIncoming.Text = "Please wait..."
-        lblIncoming.Refresh()
 
         If Pull_Locs.Length = 0 Then
             Loggingx.Logger.Record("No Locations Selected", "Pull Calls", FILE_TAG, False, "")
             Exit Sub
         End If
+
+        buttSaveChanges.Visible = False
+        buttCancelChanges.Visible = False
+
+        lblIncoming.Text = "Please wait..."
+        lblIncoming.Refresh()
 
         ' Stays disabled until the pull finishes, and Pull_Calls refuses to start while it is.
         buttPullRange.Enabled = False
