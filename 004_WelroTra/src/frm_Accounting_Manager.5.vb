@@ -417,8 +417,8 @@ Partial Public Class frm_Accounting_Manager
         Dim add_i As Integer
         For i = 0 To lvList.SelectedItems.Count - 1
             For add_i = 1 To Working_AccountDetail.GetUpperBound(0)
-                ' Rows are matched by comparing Index with the number in subitem 11.
-                If Working_AccountDetail(add_i).Index = CLng(lvList.SelectedItems(i).SubItems(11).Text) Then
+                ' Rows are matched by comparing Index with the number in subitem 12.
+                If Working_AccountDetail(add_i).Index = CLng(lvList.SelectedItems(i).SubItems(12).Text) Then
                     Working_AccountDetail(add_i).Changed = True
                     Working_AccountDetail(add_i).Disp_Date = d
                     ' The list shows month and a two-digit day, for example 3/07.
