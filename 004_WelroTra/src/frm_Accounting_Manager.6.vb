@@ -265,7 +265,7 @@ Partial Public Class frm_Accounting_Manager
         iContent(0) = oNew.Compile
         iContent(1) = oOld.Compile
 
-        PRIRELOR.WCF_Engine.SendData(6012, PRIRELOR.WCF_Engine.Sections.Accounting, Selected_Entry.Loc_ID, my_Page_ID, iContent, New Long() {Selected_MA.AutoNum}, New Guid() {oNew.Call_UID})
+        PRIRELOR.WCF_Engine.SendData(6012, PRIRELOR.WCF_Engine.Sections.Accounting, oOld.Loc_ID, my_Page_ID, iContent, New Long() {Selected_MA.AutoNum}, New Guid() {oNew.Call_UID})
 
     End Sub
 
