@@ -89,9 +89,9 @@ Partial Public Class frm_Accounting_Manager
                 If Selected_Entry.Account_Payments.IndexOf(lvPayments.SelectedItems(0).SubItems(3).Text) > -1 Then
                     Dim xChange As New IDSS.Acc_Rec.Pull_Detail()
                     xChange.DeCompile(Selected_Entry.Compile)
-                    ' Replace drops every occurrence of the text, so identical payment entries are
-                    ' removed together.
-                    xChange.Account_Payments = xChange.Account_Payments.Replace(lvPayments.SelectedItems(0).SubItems(3).Text, "")
+                    ' Only the first payment entry that starts with this text is removed; other
+                    ' entries, including identical ones, are kept.
+                    xChange.Account_Payments = Remove_Payment_Entry(xChange.Account_Payments, lvPayments.SelectedItems(0).SubItems(3).Text)
                     xChange.Update_Total_Collected()
 
                     Apply_Change(Selected_Entry, xChange)
@@ -100,6 +100,18 @@ Partial Public Class frm_Accounting_Manager
             End If
         End If
     End Sub
+
+    Private Function Remove_Payment_Entry(payments As String, payment As String) As String
+        Dim pos As Integer = 0
+        Do While pos < payments.Length
+            If String.CompareOrdinal(payments, pos, payment, 0, payment.Length) = 0 Then Return payments.Remove(pos, payment.Length)
+            For f As Integer = 1 To 3
+                pos = payments.IndexOf("<"c, pos) + 1
+                If pos = 0 Then Return payments
+            Next
+        Loop
+        Return payments
+    End Function
 
     Private Sub txtNotes_TextChanged(sender As Object, e As EventArgs) Handles txtNotes.TextChanged
         ' Only typing while the box has focus and the lock Tag is 0 counts as an edit. Text set
@@ -658,11 +670,10 @@ Partial Public Class frm_Accounting_Manager
                 Dim _Full_Count As Integer = Results_BadDebt(i).Total_Fully_Paid
                 ' This is the problem count relative to the fully paid count, not a share of all
                 ' invoices. For example, 3 problem and 12 fully paid shows 25.00%. With no fully
-                ' paid invoices the division gives Infinity, or NaN when the problem count is also
-                ' zero, and that text is shown.
+                ' paid invoices the column is left blank.
                 Dim _Partial_Percent As Single = _Prob_Count / _Full_Count
 
-                _lvi.SubItems.Add(Format((_Partial_Percent * 100), "0.00") & "%")
+                _lvi.SubItems.Add(If(_Full_Count = 0, "", Format((_Partial_Percent * 100), "0.00") & "%"))
                 _lvi.SubItems.Add(.Total_No_Paid)
                 _lvi.SubItems.Add(.Total_Partial_Paid)
 
@@ -676,8 +687,12 @@ Partial Public Class frm_Accounting_Manager
         IDSS.Export_PHASEOUT.v2(lvBadDebt, "AM Bad Debt", "", "")
     End Sub
 
+    Private _cmxExport As ContextMenu
+
     Private Sub buttExport_Excel_MouseDown(sender As Object, e As MouseEventArgs) Handles buttExport_Excel.MouseDown
+        If _cmxExport IsNot Nothing Then _cmxExport.Dispose()
         Dim _cmx As New ContextMenu
+        _cmxExport = _cmx
 
         _cmx.MenuItems.Add("Main List", Sub()
                                             Export__Main_List()
