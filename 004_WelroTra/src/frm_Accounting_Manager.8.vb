@@ -483,7 +483,7 @@ Partial Public Class frm_Accounting_Manager
             Spark_Floater.Label1.Text = "Ready"
             Spark_Total = 0
             ' The timer and sound player are created on the first session only. Later sessions
-            ' reuse the running timer.
+            ' restart the same timer.
             If IsNothing(Spark_Timer) = True Then
                 alert_player = New System.Media.SoundPlayer(My.Resources.digital_alert_1)
                 Spark_Timer = New System.Windows.Forms.Timer
@@ -491,6 +491,7 @@ Partial Public Class frm_Accounting_Manager
                 Spark_Timer.Interval = 1000
                 Spark_Timer.Start()
             End If
+            Spark_Timer.Start()
             ' Each session starts with no captured rows.
             Spark_Data.Clear()
 
@@ -520,11 +521,14 @@ Partial Public Class frm_Accounting_Manager
 
         Try
             If IsNothing(Spark_Floater) = False Then
+                RemoveHandler Spark_Floater.FormClosing, AddressOf frm_Importer_Floater__Form_Closing
                 Spark_Floater.Close()
             End If
         Catch ex As Exception
 
         End Try
+
+        Spark_Timer.Stop()
 
         ' With no captured rows, nothing is imported.
         If Spark_Data.Count = 0 Then
