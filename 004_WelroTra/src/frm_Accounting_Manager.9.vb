@@ -27,13 +27,16 @@ Partial Public Class frm_Accounting_Manager
         End If
     End Sub
 
+    Private gxAging_Menu As ContextMenu
     Private Sub gxAging_MouseUp(sender As Object, e As MouseEventArgs) Handles gxAging.MouseUp
         ' With no row selected there is no account to offer, so no menu is shown.
         If gxAging.SelectedItems.Count = 0 Then
             Return
         End If
         Dim cRow = gxAging.SelectedItems(0).GetRow
+        If gxAging_Menu IsNot Nothing Then gxAging_Menu.Dispose()
         Dim cMenu As New ContextMenu
+        gxAging_Menu = cMenu
         ' The first item only shows the account name and has no handler. "Show Me" below is
         ' disabled and acts as a label.
         cMenu.MenuItems.Add(cRow.Cells("Account").Value)
@@ -89,7 +92,7 @@ Partial Public Class frm_Accounting_Manager
                     dtpFrom.Value = jDate.AddDays(-89)
                 Case 4 '90 TO 120 DAYS
                     dtpTo.Value = t_TS.AddDays(-90)
-                    dtpFrom.Value = jDate.AddDays(-120)
+                    dtpFrom.Value = jDate.AddDays(-119)
                 Case 5 '120 TO PRIOR
                     dtpTo.Value = t_TS.AddDays(-120)
                     ' Starts on January 1 of the year of the date 120 days back and ends on that
