@@ -22,16 +22,21 @@ Public Class frm_Accounting_Manager__Importer
     End Sub
     Private Sub Connection__Response(r As WCF_Engine.Request_Details)
         If r.Page_ID = My_Page_ID Then
-            ' Replies are marshalled onto the UI thread. Any exception, including one from
-            ' processing, is dropped, and no further request follows it.
+            ' Replies are marshalled onto the UI thread. An exception from processing is shown
+            ' and ends the import; any other exception is dropped.
             Try : Me.Invoke(New WCF_Engine.Delegate__Response(AddressOf Connection__Response__Action), r) : Catch : End Try
         End If
     End Sub
     Private Sub Connection__Response__Action(r As WCF_Engine.Request_Details)
-        Select Case r.header
-            Case 6500 : Import__SELVATIA__Process(r)
-            Case 6510 : Import__SELVATIA__Process(r)
-        End Select
+        Try
+            Select Case r.header
+                Case 6500 : Import__SELVATIA__Process(r)
+                Case 6510 : Import__SELVATIA__Process(r)
+            End Select
+        Catch ex As Exception
+            Import__Finished()
+            MessageBox.Show(ex.Message, Text)
+        End Try
     End Sub
     Private Sub Setup_Screen()
         gx.RootTable = New GridEXTable
@@ -161,7 +166,7 @@ Public Class frm_Accounting_Manager__Importer
                 ' already recorded. Otherwise the earlier amounts are summed.
                 Do While Not String.IsNullOrEmpty(Results)
                     The_Old_Par = sDecimal(Cut(Results, "<")) : The_Old_Check = Cut(Results, "<") : Cut(Results, "<")
-                    If (The_Old_Check.ToUpper.Trim = Torsarix_Check.ToUpper.Trim Or sLong(The_Old_Check.ToUpper.Trim) = sLong(Torsarix_Check.ToUpper.Trim)) AndAlso The_Old_Par = PaidAmt Then
+                    If (The_Old_Check.ToUpper.Trim = Torsarix_Check.ToUpper.Trim Or (sLong(The_Old_Check.ToUpper.Trim) <> 0 AndAlso sLong(The_Old_Check.ToUpper.Trim) = sLong(Torsarix_Check.ToUpper.Trim))) AndAlso The_Old_Par = PaidAmt Then
                         Import__Update_Result("Not Updated:  Already Assigned", r.s(1)) : Import__SELVATIA__Next() : Exit Sub
                     Else
                         Sum += The_Old_Par
