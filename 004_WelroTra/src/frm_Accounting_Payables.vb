@@ -32,7 +32,7 @@ Public Class frm_Accounting_Payables
     ''' True means the payment list is locked and double-click removal is refused.
     ''' pbEdit_Payments_Click toggles it and saves on the way back to True.
     ''' </summary>
-    Private oPayment_Edit As Boolean = False
+    Private oPayment_Edit As Boolean = True
 
 
 	Private Sub frm_Accounting_Payables_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -56,9 +56,9 @@ Public Class frm_Accounting_Payables
         Next I
 
         ' This is the first day of the previous month; AddMonths rolls the year back in January.
-        ' The text is built month first and later parsed back by bravebexStart_Click through an
-        ' implicit conversion that follows the current culture.
-        bravebexStart.Text = Now.AddMonths(-1).Month & "/1/" & Now.AddMonths(-1).Year
+        ' The text is built in the current culture and later parsed back by bravebexStart_Click
+        ' through an implicit conversion that follows the current culture.
+        bravebexStart.Text = New Date(Now.AddMonths(-1).Year, Now.AddMonths(-1).Month, 1).ToShortDateString()
         bravebexEnd.Text = (Now.Date)
 
         dtp_NewPayable.Value = Now
@@ -394,7 +394,7 @@ Public Class frm_Accounting_Payables
         Dim s As String = Payable(i).Amt_Paid_List
         Do Until s = ""
             Dim Item As New ListViewItem(CutIt(s, "<"))
-            Item.SubItems.Add(String.Format("{0:c}", Val(CutIt(s, "<"))))
+            Item.SubItems.Add(String.Format("{0:c}", Val(CutIt(s, "<").Replace("$", "").Replace(",", ""))))
             Item.SubItems.Add(CutIt(s, "<"))
             lvPayments.Items.Add(Item)
         Loop
@@ -491,7 +491,7 @@ Public Class frm_Accounting_Payables
 
         'add to list of payments in amt_paid_List
         s &= dtpPaidDate.Value.Date & "<"
-        s &= txtPaidAmt.Text & "<"
+        s &= txtPaidAmt.Text.Replace("$", "").Replace(",", "") & "<"
         s &= txtPaidNumber.Text & "<"
 
         p = New strucPayable
@@ -507,7 +507,7 @@ Public Class frm_Accounting_Payables
 
         Payable(Selected_Payable) = p
         v = New ListViewItem(dtpPaidDate.Value.Date)
-        v.SubItems.Add(String.Format("{0:c}", Val(txtPaidAmt.Text)))
+        v.SubItems.Add(String.Format("{0:c}", Val(txtPaidAmt.Text.Replace("$", "").Replace(",", ""))))
         v.SubItems.Add(txtPaidNumber.Text)
         lvPayments.Items.Add(v)
         ' The total is recomputed from the whole list rather than by adding the new amount.
