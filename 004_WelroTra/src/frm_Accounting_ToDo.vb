@@ -17,6 +17,7 @@ Public Class frm_Accounting_ToDo
         tsbuttRefresh.Enabled = False
 
         Try
+            ReDim ToDo_Emp(0)
             Dim NewList As String = ""
             For Each lItm As ListViewItem In lvPersonnelList.Items
                 ' Each ID is followed by a backtick, so the list ends with one; an empty view
@@ -67,6 +68,9 @@ Public Class frm_Accounting_ToDo
             With lItm
                 ' Every row is reset first, so a row that is no longer complete loses its green.
                 .BackColor = Color.WhiteSmoke
+                For iSub As Integer = 4 To 8
+                    .SubItems(iSub).Text = ""
+                Next
                 For icntr As Integer = 1 To ToDo_Emp.GetUpperBound(0)
                     ' IDs are matched case-insensitively and the first match wins.
                     If Personnel_OLD_LIST(Val(.SubItems(0).Text)).ID.ToUpper = ToDo_Emp(icntr).sTech.ToUpper Then
