@@ -113,6 +113,8 @@ Public Class frm_Accounting_ToDo_v7
             WCF_Engine.SendData(WCF_Engine.Accounting_Headers.ToDo_Data, WCF_Engine.Sections.Accounting, loc.Loc_ID, myID, _
                                              New String() {SDT(CDate(tslblStart.Text)), _
                                                            SDT(CDate(tslblEnd.Text))}, Nothing, Nothing)
+        Else
+            tsbuttRefresh.Enabled = True
         End If
     End Sub
 
