@@ -216,7 +216,7 @@ Public Class frm_Accounting__AuthAdj
         End If
     End Sub
 
-    Private Sub cbTask_LS_Auto_CheckedChanged(sender As Object, e As EventArgs) Handles cbTask_LS_Auto.CheckedChanged
+    Private Sub cbTask_LS_Auto_CheckedChanged(sender As Object, e As EventArgs) Handles cbTask_LS_Auto.CheckedChanged, cbTask_CDU.CheckedChanged, cbTask_Gas.CheckedChanged, cbTask_JS.CheckedChanged, cbTask_Tire.CheckedChanged, cbTask_LS_Bus.CheckedChanged, cbTask_LS_Res.CheckedChanged
         ' Unchecks All once any individual task is checked.
         If cbTask_All.Checked AndAlso (cbTask_CDU.Checked Or cbTask_Gas.Checked Or cbTask_JS.Checked Or cbTask_Tire.Checked Or cbTask_LS_Auto.Checked Or cbTask_LS_Bus.Checked Or cbTask_LS_Res.Checked) Then
             cbTask_All.Checked = False
