@@ -201,10 +201,8 @@ Public Class frm_Accounting__DI
     Private Sub Confirm_Matching__Thread()
         Dim iar As System.IAsyncResult
         Dim ib As Invoice_Builder
-        For Each r In gx.GetRows
-
-            If r.Cells("Status").Value = "Unconfirmed" Then
-                Dim lng As Long = r.Cells("AutoNum").Value
+        Dim autos As List(Of Long) = CType(Invoke(New Func(Of List(Of Long))(AddressOf Get_Unconfirmed_Autos)), List(Of Long))
+        For Each lng As Long In autos
                 ib = Get_IB(lng)
                 If Not IsNothing(ib) Then
                     Dim w = Get_Work_Order_new(ib.call_id_tracker)
@@ -229,7 +227,6 @@ Public Class frm_Accounting__DI
                         End If
                     End If
                 End If
-            End If
         Next
     End Sub
     ''' <summary>
@@ -267,6 +264,13 @@ Public Class frm_Accounting__DI
             End If
         Next
         Return Nothing
+    End Function
+    Private Function Get_Unconfirmed_Autos() As List(Of Long)
+        Dim autos As New List(Of Long)
+        For Each r In gx.GetRows
+            If r.Cells("Status").Value = "Unconfirmed" Then autos.Add(r.Cells("AutoNum").Value)
+        Next
+        Return autos
     End Function
     ''' <summary>
     ''' Returns the first job with this tracking ID. Returns Nothing when there is no match, when
