@@ -9,6 +9,8 @@ Public Class frm_Accounting__Pro__DI
         newParent = _parent
     End Sub
     Private Digital_Invoice_List As New List(Of PRIRELOR.EI.Invoice_Builder)
+    ' Set by Run_Comparison when the comparison stops on an error, otherwise Nothing.
+    Private Comparison_Error As Exception = Nothing
 
     Public Event Open_Invoice(tracking_id As Long)
 
@@ -153,6 +155,7 @@ Public Class frm_Accounting__Pro__DI
         ' * and make a comparison on how much was collected/quoted/billed/etc.
         ' ************************************************************************************************
 
+        Comparison_Error = Nothing
         Try
             ' Without a parent there are no jobs to compare against, so every Status stays empty.
             If Not IsNothing(newParent) Then
@@ -172,7 +175,7 @@ Public Class frm_Accounting__Pro__DI
             End If
             gx.AutoSizeColumns()
         Catch ex As Exception
-
+            Comparison_Error = ex
         End Try
     End Sub
 
@@ -214,7 +217,11 @@ Public Class frm_Accounting__Pro__DI
     End Sub
     Private Sub RefreshComparisonToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RefreshComparisonToolStripMenuItem.Click
         Run_Comparison()
-        MessageBox.Show("Refreshed")
+        If IsNothing(Comparison_Error) Then
+            MessageBox.Show("Refreshed")
+        Else
+            MessageBox.Show("Refresh failed: " & Comparison_Error.Message)
+        End If
     End Sub
 
     Private Sub ConfirmMatchingInvoicesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ConfirmMatchingInvoicesToolStripMenuItem.Click
@@ -228,12 +235,9 @@ Public Class frm_Accounting__Pro__DI
 
     Private Sub Confirm_Matching__Thread()
 
-        For Each row As Janus.Windows.GridEX.GridEXRow In gx.GetRows
-            ' Rows whose Status was never set by Run_Comparison are empty, so they are skipped as
-            ' well.
-            If row.Cells("Status").Value <> "Unconfirmed" Then Continue For
-
-            Dim ib_auto As Long = row.Cells("AutoNum").Value
+        ' The grid is read on the UI thread; this thread only works on the AutoNums it returns.
+        Dim ib_autos As List(Of Long) = CType(Me.Invoke(New Func(Of List(Of Long))(AddressOf Get_Unconfirmed_AutoNums)), List(Of Long))
+        For Each ib_auto As Long In ib_autos
             Dim ib As PRIRELOR.EI.Invoice_Builder = Get_IB(ib_auto)
             If IsNothing(ib) Then Continue For
 
@@ -261,6 +265,17 @@ Public Class frm_Accounting__Pro__DI
             Threading.Thread.Sleep(750)
         Next
     End Sub
+
+    Private Function Get_Unconfirmed_AutoNums() As List(Of Long)
+        Dim autos As New List(Of Long)
+        For Each row As Janus.Windows.GridEX.GridEXRow In gx.GetRows
+            ' Rows whose Status was never set by Run_Comparison are empty, so they are skipped as
+            ' well.
+            If row.Cells("Status").Value <> "Unconfirmed" Then Continue For
+            autos.Add(row.Cells("AutoNum").Value)
+        Next
+        Return autos
+    End Function
 
     Private Delegate Sub Confirm_Matching__Confirm_This_Delegate(ByVal index As Long)
     Private Sub Confirm_Matching__Confirm_This(ByVal index As Long)
