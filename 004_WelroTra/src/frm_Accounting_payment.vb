@@ -195,10 +195,10 @@ Public Class frm_Accounting_payment
                                 End If
                             Case 1
                                 If Val(txtParts.Text) > 0 Then txtTax.Text = Format(Val(txtParts.Text) * Sel_Tax, "#####0.00")
-                                If cbAlterTax.Checked Then tLabor = Val(txtCash.Text) + Val(txtCheck.Text) + Val(txtCreditCard.Text) + Val(txtAccount.Text) - Val(txtTax.Text) - Val(txtParts.Text)
+                                If cbAlterTax.Checked Then tLabor = Val(txtCash.Text) + Val(txtCheck.Text) + Val(txtCreditCard.Text) + Val(txtAccount.Text) - Val(txtTax.Text) - Val(txtParts.Text) - Val(txtHoliday.Text)
                             Case 3 'Total will be taxed
                                 txtTax.Text = Format(((Val(txtCash.Text) + Val(txtCheck.Text) + Val(txtCreditCard.Text) + Val(txtAccount.Text)) * Sel_Tax), "#####0.00")
-                                If cbAlterTax.Checked Then tLabor = Val(txtCash.Text) + Val(txtCheck.Text) + Val(txtCreditCard.Text) + Val(txtAccount.Text) - Val(txtTax.Text) - Val(txtParts.Text)
+                                If cbAlterTax.Checked Then tLabor = Val(txtCash.Text) + Val(txtCheck.Text) + Val(txtCreditCard.Text) + Val(txtAccount.Text) - Val(txtTax.Text) - Val(txtParts.Text) - Val(txtHoliday.Text)
                         End Select
                         txtLabor.Text = Format(tLabor, "###0.00")
                         Refresh_Tax()
