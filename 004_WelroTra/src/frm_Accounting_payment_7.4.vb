@@ -225,7 +225,7 @@ Partial Public Class frm_Accounting_payment_7 : Inherits System.Windows.Forms.Fo
     ''' Each location service becomes a menu item. A service already in the task shows "(Selected)"
     ''' and removes it when clicked. A clashing variant replaces the whole task. Anything else is
     ''' appended. Matching is by substring, so "CDU" also matches inside "EDU.CDU". That is why CDU
-    ''' and Pick count as selected only when the EDU form is absent.
+    ''' and Pick count as selected only when the EDU form (for Pick, also the LS form) is absent.
     ''' </summary>
     Private Sub buttTask_Selection_MouseUp(sender As Object, e As MouseEventArgs) Handles buttTask_Selection.MouseUp
 
@@ -244,9 +244,9 @@ Partial Public Class frm_Accounting_payment_7 : Inherits System.Windows.Forms.Fo
 
             ElseIf S.Short_Title = "Pick" Then
 
-                If txtTask.Text.Contains(S.Short_Title) AndAlso Not (txtTask.Text.Contains("EDU.Pick")) Then
+                If txtTask.Text.Contains(S.Short_Title) AndAlso Not (txtTask.Text.Contains("EDU.Pick")) AndAlso Not (txtTask.Text.Contains("LS.Pick")) Then
                     _Menu.MenuItems.Add(S.Short_Title & " (Selected)", AddressOf menuTask__Remove_Task).Tag = S.UID
-                ElseIf txtTask.Text.Contains("EDU.Pick") Then
+                ElseIf txtTask.Text.Contains("EDU.Pick") OrElse txtTask.Text.Contains("LS.Pick") Then
                     _Menu.MenuItems.Add(S.Short_Title, AddressOf menuTask__Replace_Task).Tag = S.UID
                 Else
                     _Menu.MenuItems.Add(S.Short_Title, AddressOf menuTask__Add_Task).Tag = S.UID
