@@ -170,9 +170,9 @@ Partial Public Class frm_Accounting_payment_7
         aCall.Task = aCall.Task.Replace("Cdu", "CDU")
         aCall.Task = aCall.Task.Replace("cdu", "CDU")
 
-        ' This also matches "TC" or "tc" inside longer words, not just as a whole word.
+        ' "TC" also matches inside longer words; "tc" matches only as a whole word.
         aCall.Task = aCall.Task.Replace("TC", "Tire")
-        aCall.Task = aCall.Task.Replace("tc", "Tire")
+        aCall.Task = System.Text.RegularExpressions.Regex.Replace(aCall.Task, "\btc\b", "Tire")
 
         aCall.Task = aCall.Task.Replace("js", "JS")
         aCall.Task = aCall.Task.Replace("Js", "JS")
@@ -187,7 +187,7 @@ Partial Public Class frm_Accounting_payment_7
         aCall.Task = aCall.Task.Replace("edu", "EDU")
 
         aCall.Task = aCall.Task.Replace("LP", "Pick")
-        aCall.Task = aCall.Task.Replace("lp", "Pick")
+        aCall.Task = System.Text.RegularExpressions.Regex.Replace(aCall.Task, "\blp\b", "Pick")
 
         ' This also rewrites "ls" inside longer words.
         aCall.Task = aCall.Task.Replace("ls", "LS")
