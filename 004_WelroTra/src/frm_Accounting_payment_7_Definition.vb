@@ -171,9 +171,8 @@ Partial Public Class frm_Accounting_payment_7
             Selected_Tax_Rate = CDec(CDbl(TA.Rate) * 0.01)
         End If
 
-        Dim iTax As Decimal = Figure_TaxV(Currency.Cleand(txtLabor.Text.Trim))
-        ' The text shows the currency-rounded value, for example 4.88, while Selected_Call.Tax
-        ' keeps the unrounded figure.
+        Dim iTax As Decimal = Math.Round(Figure_TaxV(Currency.Cleand(txtLabor.Text.Trim)), 2, MidpointRounding.AwayFromZero)
+        ' The text and Selected_Call.Tax both hold the currency-rounded value, for example 4.88.
         txtTax.Text = iTax.ToString("c")
         Selected_Call.Tax = iTax
         Refresh_Totals()
@@ -300,9 +299,12 @@ Partial Public Class frm_Accounting_payment_7
         Dim dTax As Decimal = Currency.Cleand(txtTax.Text)
 
         ' Labor becomes payments minus the tax already on screen minus every other charge. CStr
-        ' gives an unformatted number, and txtLabor is not focused here, so Selected_Call.Labor is
-        ' not changed by this.
+        ' gives an unformatted number, and txtLabor is not focused here, so its change handler
+        ' does not run; Selected_Call.Labor is set directly below.
         txtLabor.Text = CStr(Roll_Labor(dTax))
+        Selected_Call.Labor = Currency.Cleand(txtLabor.Text.Trim)
+
+        Refresh_Totals()
 
     End Sub
 
@@ -475,8 +477,13 @@ Partial Public Class frm_Accounting_payment_7
         End If
     End Sub
 
+    Private mnAuth_Add As ContextMenu
+
     Private Sub buttAdd_Auth_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles buttAdd_Auth.MouseUp
+        If Not IsNothing(mnAuth_Add) Then mnAuth_Add.Dispose()
+
         Dim mnFA As New ContextMenu
+        mnAuth_Add = mnFA
 
         For Each id As Accounting.Auth_Adjustment__Detail In Auth_Adjustments
             ' The menu text may carry a suffix, so the bare title goes in Tag.
@@ -597,6 +604,8 @@ Partial Public Class frm_Accounting_payment_7
         ' Unsubscribing stops the engine's Response event from holding and calling into this
         ' closed form.
         RemoveHandler WCF_Engine.Req.Response, AddressOf Connection__Response
+
+        If Not IsNothing(mnAuth_Add) Then mnAuth_Add.Dispose()
     End Sub
 
 #End Region
