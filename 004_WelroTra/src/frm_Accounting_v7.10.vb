@@ -425,6 +425,7 @@ Partial Public Class frm_Accounting_v7
 					xlv.SubItems.Add(IIf(.Pay <> 0, String.Format("{0:c}", .Pay), ""))
 					SubTotal_Pay += CDbl(.Pay)
 					xlv.SubItems.Add(.Tax_Area__to_String)
+					xlv.SubItems.Add("")
 					xlv.SubItems.Add(.Tech_Mileage)
 					SubTotal_Mileage += CDbl(.Tech_Mileage)
 					xlv.SubItems.Add(.Sub_Area)
@@ -473,6 +474,7 @@ Partial Public Class frm_Accounting_v7
 		xlv.SubItems.Add(String.Format("{0:c}", HolHaz_Paid_Total))
 		xlv.SubItems.Add("")
 		xlv.SubItems.Add(Subtotal_Parts_Paid.ToString("c"))
+		xlv.SubItems.Add("")
 		xlv.SubItems.Add(String.Format("{0:c}", Labor_Pay_Sub_Total))
 		xlv.SubItems.Add(String.Format("{0:c}", SubTotal_Pay))
 		lvTemp.Items.Add(xlv)
@@ -490,6 +492,7 @@ Partial Public Class frm_Accounting_v7
 		' Cost of goods and invoice labor take columns 10 and 11, in line with the job rows above.
 		xlv.SubItems.Add(String.Format("{0:c}", Invoice_CoGoods))
 		xlv.SubItems.Add(String.Format("{0:c}", Invoice_Labor_Total))
+		xlv.SubItems.Add("")
 		xlv.SubItems.Add("")
 		xlv.SubItems.Add("")
 		xlv.SubItems.Add(SubTotal_Mileage)
