@@ -308,7 +308,7 @@ Partial Public Class frm_Accounting_v7
         Dim Word_App As Object
         ' RowNumer is declared before DoItAgain, so it keeps its value across passes. Each new
         ' document continues from the call where the previous one stopped.
-        Dim RowNumer As Integer = 0
+        Dim RowNumer As Integer = -1
 
 DoItAgain:
         ' SheetNum resets on every pass and numbers the template slots from 1.
