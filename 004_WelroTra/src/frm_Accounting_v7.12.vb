@@ -307,7 +307,7 @@ Partial Public Class frm_Accounting_v7
         If MessageBox.Show("Are you sure you want to delete this Deposit?" & vbNewLine _
                            & vbNewLine & "Deposited On: " & lvDeposits.SelectedItems(0).SubItems(2).Text _
                            & vbNewLine & "Pay Period: " & lvDeposits.SelectedItems(0).SubItems(3).Text _
-                           & vbNewLine & "Amount: " & String.Format("{0:c}", Val(lvDeposits.SelectedItems(0).SubItems(4).Text.Replace("$", "").Replace(",", ""))) _
+                           & vbNewLine & "Amount: " & String.Format("{0:c}", Val(lvDeposits.SelectedItems(0).SubItems(4).Text.Replace("$", "").Replace(",", "").Replace("(", "-"))) _
                            & vbNewLine & "Entered By: " & lvDeposits.SelectedItems(0).SubItems(5).Text _
                            , "Delete Deposit", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
             ' This only sends the delete request. The row goes away only when Delete_Deposit is
