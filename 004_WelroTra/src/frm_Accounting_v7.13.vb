@@ -42,7 +42,9 @@ Partial Public Class frm_Accounting_v7
                 Dim List As String = ""
 
 
+                ' Numbered from 1, as Locs.Location holds Loc_List's entries from index 1.
                 For Each pLoc In IDSS.Location.Locations.Loc_List
+                    iLoc += 1
                     List &= iLoc & "   =   " & pLoc.Loc_Name & vbCrLf
                 Next
 
@@ -57,12 +59,18 @@ Partial Public Class frm_Accounting_v7
                 Exit Sub
             End If
 
-            ' The account submenus are built once per form, from the location of the call that
-            ' first opened this menu, and later right-clicks reuse them. Two copies exist because
+            For Each pLoc In IDSS.Location.Locations.Loc_List
+                iLoc += 1
+                If pLoc.Loc_Name = Loc.Loc_Name Then Exit For
+            Next
+
+            ' The account submenus are built from the location of the call, and later
+            ' right-clicks at the same location reuse them. Two copies exist because
             ' one MenuItem cannot sit in both the column menu and Change ?.
-            If IsNothing(mnuChange_Accounts) Then
+            If IsNothing(mnuChange_Accounts) OrElse Not Object.Equals(mnuChange_Accounts.Tag, Loc.Loc_ID) Then
                 mnuChange_Accounts = New MenuItem("Change Account")
                 mnuChange_Accounts2 = New MenuItem("Change Account")
+                mnuChange_Accounts.Tag = Loc.Loc_ID
                 mnuChange_Accounts.MenuItems.Add("", AddressOf ChangeAccount)
                 mnuChange_Accounts2.MenuItems.Add("", AddressOf ChangeAccount)
 
