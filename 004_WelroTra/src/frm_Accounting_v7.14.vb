@@ -46,6 +46,8 @@ jump_here:
             aa = New Accounting.Auth_Adjustment__Detail
             aa.Decompile_Call(s)
 
+            ' The titles only list the saved adjustments; a call's own menu (Change ? > Auth Adjustment)
+            ' assigns them.
             cm.MenuItems.Add(aa.Title & IIf(aa.Affect_Gross, " (Adj Labor)", ""))
 
             ' The Remove submenu item text is the bare title, which Remove_Auth_Adjustment matches
@@ -200,7 +202,6 @@ found_auth_adj:
             MessageBox.Show(w.CustomerName & " can not hold any more Auth Adjustments")
             Exit Sub
         End If
-        w.Auth_Adj &= aa.Compile_Call
         If aa.Reduce_Labor Then
             ' Percentage compared with Nothing means compared with zero, so a zero percentage
             ' keeps the entered Amount. For example, Percentage 0.1 on Labor_Total 200 sets Amount
@@ -219,6 +220,7 @@ found_auth_adj:
             End If
             w.Labor -= aa.Amount
         End If
+        w.Auth_Adj &= aa.Compile_Call
         Payroll.Refresh__Labor_Paid(w)
         w.Pay = Payroll.Get_Gross(w)
 
