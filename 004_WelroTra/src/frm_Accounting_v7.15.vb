@@ -193,6 +193,7 @@ Partial Public Class frm_Accounting_v7
                 Auto_Pull = True
             Case DialogResult.OK
             Case Else
+                sFrm.Dispose()
                 Exit Sub
         End Select
 
@@ -200,6 +201,7 @@ Partial Public Class frm_Accounting_v7
         Target_Location = Nothing
 
         Target_Tech = sFrm.Selected_Tech
+        sFrm.Dispose()
         buttLocation_Selection.Text = "Select Location"
         buttTech_Select.Text = Target_Tech.Get_Name
 
@@ -262,7 +264,7 @@ Partial Public Class frm_Accounting_v7
 
                     t &= pp.InvoiceNum & ","
                     t &= EI.Invoice_Number__Tech & ","
-                    t &= """" & pp.CustomerName & ""","
+                    t &= """" & pp.CustomerName.Replace("""", """""") & ""","
                     t &= IDSS.Currency.Empty_Or_Money(pp.Parts_Total) & ","
                     t &= IDSS.Currency.Empty_Or_Money(pp.Labor_Total) & ","
                     t &= IDSS.Currency.Empty_Or_Money(pp.Tax) & ","
@@ -286,12 +288,12 @@ Partial Public Class frm_Accounting_v7
                     End If
 
 
-                    t &= """" & Checks_CC_Text.Trim & ""","
+                    t &= """" & Checks_CC_Text.Trim.Replace("""", """""") & ""","
 
-                    t &= """" & (pp.Notes & " " & EI.Job_Notes).Trim & ""","
+                    t &= """" & (pp.Notes & " " & EI.Job_Notes).Trim.Replace("""", """""") & ""","
 
                     t &= """" & IDSS.Calls.details.Status(pp.Status) & ""","
-                    t &= """" & pp.Account & ""","
+                    t &= """" & pp.Account.Replace("""", """""") & ""","
                     t &= """" & pp.Task & ""","
                     t &= """" & EI.Veh_Mileage & ""","
                     t &= """" & EI.Veh_Vin & ""","
@@ -378,7 +380,7 @@ Partial Public Class frm_Accounting_v7
 
                     t &= EI.Invoice_Number__Loc & ","
                     t &= EI.Invoice_Number__Tech & ","
-                    t &= """" & pp.CustomerName & ""","
+                    t &= """" & pp.CustomerName.Replace("""", """""") & ""","
                     t &= """" & IDSS.Calls.details.Status(pp.Status) & ""","
                     t &= """" & EI.Status & ""","
                     t &= IDSS.Currency.Empty_Or_Money(pp.Parts_Total) & ","
@@ -409,10 +411,10 @@ Partial Public Class frm_Accounting_v7
                     End If
 
 
-                    t &= """" & Checks_CC_Text.Trim & ""","
+                    t &= """" & Checks_CC_Text.Trim.Replace("""", """""") & ""","
 
-                    t &= """" & (pp.Notes & " " & EI.Job_Notes).Trim & ""","
-                    t &= """" & pp.Account & ""","
+                    t &= """" & (pp.Notes & " " & EI.Job_Notes).Trim.Replace("""", """""") & ""","
+                    t &= """" & pp.Account.Replace("""", """""") & ""","
                     t &= """" & pp.Task & ""","
 
                     t &= """" & EI.Veh_Mileage & ""","
@@ -445,14 +447,15 @@ Partial Public Class frm_Accounting_v7
             Dim zGuid As Guid = mod_General.sGuid(Call_ID)
 
             ' An ID that does not parse comes back as Guid.Empty. That, and any failure in
-            ' Open_Call, is only logged as "Invalid ID"; the user sees no message.
+            ' Open_Call, is logged with its message and shown to the user.
             If zGuid = Guid.Empty Then
                 Throw New Exception("Invalid ID")
             End If
 
             IDSS.Calls.Storage.Open_Call(zGuid)
         Catch ex As Exception
-            IDSS.Loggingx.Logger.Record("Invalid ID", "Fetch Call", FILE_TAG, False, "")
+            IDSS.Loggingx.Logger.Record(ex.Message, "Fetch Call", FILE_TAG, False, "")
+            MessageBox.Show(ex.Message, "Fetch Call", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
         End Try
 
