@@ -405,6 +405,7 @@ Partial Public Class frm_Accounting_v7
             ' cursor 0.
             If is_Old_Table = True Then
                 WCF_Engine.SendData(110, WCF_Engine.Sections.Accounting, 0, My_Page_ID, New String() {r.s1}, New Long() {0, Selected_Location.MA_ID}, Nothing)
+                Exit Sub
             End If
 
 
@@ -483,7 +484,7 @@ Partial Public Class frm_Accounting_v7
             Target_Tech = Nothing
 
             buttPullRange.Enabled = False
-            lblWho.Text = dtpFrom.Value.Month & "/" & dtpFrom.Value.Day & " - " & dtpTo.Value.Month & "/" & dtpTo.Value.Day & " " & Locs.Location(ID).Loc_Name
+            lblWho.Text = dtpFrom.Value.Month & "/" & dtpFrom.Value.Day & " - " & dtpTo.Value.Month & "/" & dtpTo.Value.Day & " " & Target_Location.Loc_Name
 
             tc2.SelectTab(1)
 
