@@ -40,9 +40,9 @@ Partial Public Class frm_Accounting_v7
             rbUnReported.Left = 733
             buttConfirmAllPending.Visible = False
             StepToolStripMenuItem.Text = "Change to 4 Step Processing"
-            ' The menu item is hidden in three-step mode. The four-step branch does not set
+            ' The menu item is shown in three-step mode. The four-step branch does not set
             ' Visible, so the item keeps its current visibility.
-            StepToolStripMenuItem.Visible = False
+            StepToolStripMenuItem.Visible = True
 
 
         Else
