@@ -30,8 +30,8 @@ Partial Public Class frm_Accounting_v7
                 If String.IsNullOrEmpty(Results) Then
                     'No data was returned in this case we'll turn off the progress bar and finish up. 
                     Pull_Calls__Finished()
-                    ' Finished is called first because the Catch below only logs. Without it, the
-                    ' progress bar and the pull button would stay in the pulling state.
+                    ' Finished is called first so the progress bar and the pull button leave the
+                    ' pulling state; the Catch below finishes only a pull that is still active.
                     Throw New Exception("Connection Interrupted")
                 End If
 
@@ -242,6 +242,7 @@ Partial Public Class frm_Accounting_v7
 
         Catch ex As Exception
             IDSS.Loggingx.Logger.Record(ex, "Pull Calls Decompile", FILE_TAG, False)
+            If Pull_Active Then Pull_Calls__Finished()
         End Try
 
     End Sub
@@ -382,10 +383,10 @@ Partial Public Class frm_Accounting_v7
                 If Location__Mode Then 'FOR LOCATION MODE
 
                     Dim Phase_OutDate = Date_TS.set_SDT(r.s(0))
-                    ' The table is taken from the day just answered, before the date moves ahead,
+                    ' The table is taken from the next day, after the date moves ahead,
                     ' and it is sent with the next day's request.
-                    Current_Target_Table = Storage.get_Target_Table(Phase_OutDate)
                     Phase_OutDate = Phase_OutDate.AddDays(1)
+                    Current_Target_Table = Storage.get_Target_Table(Phase_OutDate)
 
                     If Phase_OutDate > Pull_Calls__DT_End Then
                         Pull_Calls__Finished()
@@ -426,6 +427,7 @@ Partial Public Class frm_Accounting_v7
 
         Catch ex As Exception
             IDSS.Loggingx.Logger.Record(ex, "Pull Calls Decompile", FILE_TAG, False)
+            If Pull_Active Then Pull_Calls__Finished()
         End Try
 
     End Sub
