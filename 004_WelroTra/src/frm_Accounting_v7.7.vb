@@ -289,9 +289,9 @@ Next_Song:
 NextFor:
         Next
 
-        ' Duplicates only reach the button text when at least one gap was found. With duplicates
-        ' alone the button reads "All Invoices Found".
-        If n_Missing_Invoices > 0 Then
+        ' Duplicates reach the button text as gaps do. With neither gaps nor duplicates the
+        ' button reads "All Invoices Found".
+        If n_Missing_Invoices > 0 OrElse iDulicatedInvoice > 0 Then
             buttMissingInvoices.Text = "Missing Invoices" & vbCrLf & vbCrLf & z
             buttMissingInvoices.Enabled = True
         Else
