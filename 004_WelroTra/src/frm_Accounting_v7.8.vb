@@ -49,7 +49,7 @@ Partial Public Class frm_Accounting_v7
                     IDSS.Accounting.Payroll.Refresh__Labor_Paid(_Job)
                     _Job.Pay = IDSS.Accounting.Payroll.Get_Gross(_Job)
                     it.SubItems(28).Text = surcharge
-                    it.SubItems(12).Text = surcharge & "/" & _Job.Labor_Paid
+                    it.SubItems(12).Text = _Job.Labor & "/" & _Job.Labor_Paid
                     it.SubItems(13).Text = _Job.Pay
                     it.SubItems(22).Text = Collect_PayPercent(_Job)
                     Change_Call(_Job, False)
