@@ -71,6 +71,8 @@ Partial Public Class frm_Accounting_v7
                             Else
                                 'user canceled. 
                             End If
+                            RemoveHandler Accounting_Data.New_Call, AddressOf Send_NewCall_v3
+                            Accounting_Data.Dispose()
                         Else
                             Continue_Confirm = True
                         End If
@@ -519,8 +521,9 @@ Partial Public Class frm_Accounting_v7
         If MsgBox("Are you sure you want to confirm all pending calls?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirm Pending") = MsgBoxResult.Yes Then
             'Moved every pending item to confirm.
             For Each w As ACall__Detail In Working_Jobs
-                ' Only flag 4 jobs are moved, to flag 2, which Saved_Workingdetails counts as
-                ' confirmed.
+                ' This is Confirm Reconcile, shown in four-step mode only: flag 4 (Reconcile, where
+                ' Confirm Pending puts pending calls in that mode) moves to flag 2, which
+                ' Saved_Workingdetails counts as confirmed.
                 If w.Process_Flag = 4 Then
                     w.Process_Flag = 2
                     Change_Range(w, False)
@@ -541,8 +544,8 @@ Partial Public Class frm_Accounting_v7
                     With w
                         ' no need for the list to calculte the tax off these items.  it is already formatted in the object.  
                         sOutput &= CStr(.Date_Dispatched.ToString() & ",")
-                        sOutput &= CStr(.Task & ",")
-                        sOutput &= CStr(.InvoiceNum & ",")
+                        sOutput &= CStr(Csv_Field(.Task) & ",")
+                        sOutput &= CStr(Csv_Field(CStr(.InvoiceNum)) & ",")
                         sOutput &= CStr(Currency.Empty_Or_Money(.Payment) & ",")
                         sOutput &= CStr(Currency.Empty_Or_Money(.Parts) & ",")
                         sOutput &= CStr(Currency.Empty_Or_Money(.Labor) & ",")
@@ -557,6 +560,11 @@ Partial Public Class frm_Accounting_v7
         Next
         cls_Excel__GridX.Export_This_CSV__v2(sOutput, "Tax")
     End Sub
+    Private Function Csv_Field(ByVal s As String) As String
+        If s Is Nothing Then Return ""
+        If s.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) < 0 Then Return s
+        Return """" & s.Replace("""", """""") & """"
+    End Function
 
 
 End Class
