@@ -102,13 +102,14 @@ DoNotClearOOAoutOfAreaForAccountCallsToolStripMenuItem.Checked, TreatLockPicksAs
                 f.ShowDialog()
                 Exit Sub
             End If
+            i += 1
         Next
     End Sub
 
 
     Public Sub ChangeCall_Save(ByRef cd As IDSS.Accounting.ACall__Detail)
 
-        If CDbl(cd.BasePay) = CDbl(cd.BasePay) Then
+        If CDbl(cd.BasePay) = CDbl(lvCalls.SelectedItems(0).SubItems(7).Text) Then
             cd.BasePay = 0.0
             Calculate_Tech_Pay(cd)
             lvCalls_ChangeSubItem(lvCalls.SelectedItems(0), cd)
