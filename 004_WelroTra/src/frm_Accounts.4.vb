@@ -247,7 +247,7 @@ Partial Public Class frm_Accounts
         Setup_Special__State(57, "Nova Scotia", "NS")
         Setup_Special__State(58, "Northwest Territories", "NT")
         Setup_Special__State(59, "Nunavut", "NU")
-        Setup_Special__State(60, "Quebec", "QU")
+        Setup_Special__State(60, "Quebec", "QC")
         Setup_Special__State(61, "Saskatchewan", "SK")
         Setup_Special__State(62, "Yukon", "YT")
 
