@@ -306,6 +306,7 @@ Found_State:
     txtCallback.Text = ""
 
     ' Charges reset to "0.00" and the discount to "0", not to empty text.
+    txtCharge_Air.Text = "0.00"
     txtCharge_CDU.Text = "0.00"
     txtCharge_JS.Text = "0.00"
     txtCharge_GOA.Text = "0.00"
@@ -401,6 +402,14 @@ Found_State:
 
         Else
 
+          ' The first visible location becomes the primary one. The ElseIf above guarantees the
+          ' list has at least one entry.
+          Dim loc_new As Location__Detail = Locations.Get_Location(Locs_Visible(0))
+
+          .Location = loc_new.Loc_Name
+          .Loc_ID__Old = loc_new.ID_Num
+          .Loc_ID = loc_new.Loc_ID
+
           'Put in the location they can see
           sLoc_Vis = ""
           For Each s As Long In Locs_Visible
@@ -410,14 +419,6 @@ Found_State:
           Next
 
           .Locs_Vis = sLoc_Vis
-
-          ' The first visible location becomes the primary one. The ElseIf above guarantees the
-          ' list has at least one entry.
-          Dim loc_new As Location__Detail = Locations.Get_Location(Locs_Visible(0))
-
-          .Location = loc_new.Loc_Name
-          .Loc_ID__Old = loc_new.ID_Num
-          .Loc_ID = loc_new.Loc_ID
         End If
       Else
 
