@@ -33,7 +33,7 @@ Partial Public Class frm_Accounts
     End Sub
 
     Private Sub chSignedUp_CheckedChanged(sender As Object, e As EventArgs) Handles chSignedUp.CheckedChanged
-        If chSignedUp.Checked Then Changes_Made()
+        If chSignedUp.Focused Then Changes_Made()
     End Sub
 
     Private Sub txtNotes_TextChanged(sender As Object, e As EventArgs) Handles txtNotes.TextChanged
@@ -45,7 +45,7 @@ Partial Public Class frm_Accounts
     End Sub
 
     Private Sub Update_Account()
-        If Selected_Account.UID = Guid.Empty Then Exit Sub
+        If IsNothing(Selected_Account) OrElse Selected_Account.UID = Guid.Empty Then Exit Sub
 
         Dim AName As String = Selected_Account.Account_Name
 
@@ -341,7 +341,7 @@ Partial Public Class frm_Accounts
             Exit Sub
 
         Dim newName As String = InputBox("Enter name of account", "Rename", "").Trim
-        If newName = "" Then _
+        If newName = "" OrElse InStr(newName, "<") > 0 OrElse InStr(Selected_Account.Account_Name, "<") > 0 Then _
             Exit Sub
         If MessageBox.Show("Are you sure you want to rename this account to " & newName & "?", "Rename account", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question) = DialogResult.Yes Then
 
@@ -619,9 +619,9 @@ nextLine:
     End Sub
 
     Private Sub txtAuth_Title1_TextChanged(sender As Object, e As EventArgs) Handles txtAuth_Title1.TextChanged,
-        txtAuth_Title2.TextAlignChanged,
+        txtAuth_Title2.TextChanged,
         txtAuth_Title3.TextChanged,
-        txtAuth_Title4.TextAlignChanged,
+        txtAuth_Title4.TextChanged,
         txtAuth_Amt1.TextChanged,
         txtAuth_Amt2.TextChanged,
         txtAuth_Amt3.TextChanged,
