@@ -119,6 +119,7 @@ Partial Public Class frm_Accounts
             Sites__List.Remove(Site)
             If Sites__List.Count = 0 Then
                 Send_Data__Phaseout(5075, Selected_Account.Loc_ID, Sections.Location_Settings, my_ID, {"False"}, {Selected_Account.Acc_ID}, {Selected_Account.UID})
+                Selected_Account.Sites__Included = False
             End If
             Me.Invoke(New MethodInvoker(AddressOf Sites__Refresh_List))
 
@@ -268,6 +269,7 @@ Partial Public Class frm_Accounts
         Dim mm = Currency.Cleand(txtEcommDiscount.Text)
         If mm = 0 Then
             lblECommDesc.Text = "No Ecomm Prices Changes"
+            refresh_EcommDiscount_Helper()
             Exit Sub
         Else
             If txtEcommDiscount.Text.Contains("%") = True Then 'we are talking percentage discount
@@ -450,7 +452,7 @@ Partial Public Class frm_Accounts
                 If Not Rab.Disabled Then Exit For
             Next
 
-            If IsNothing(Rab) Then Continue For
+            If IsNothing(Rab) OrElse Rab.Disabled Then Continue For
 
 
             LAL.Locs_Vis = ""
