@@ -20,9 +20,8 @@ Partial Public Class frm_Accounts
         If String.IsNullOrEmpty(new_ID) = False Then
             Selected_Master_Account.EComm__IDKey = new_ID
             Selected_Master_Account.Save_Settings_EComm()
+            MessageBox.Show("New ID has been set")
         End If
-
-        MessageBox.Show("New ID has been set")
 
 
     End Sub
