@@ -25,9 +25,15 @@ Public Class frm_Admin_Controls
         ' unaccepted key.
         If con.Exec(akey, 100, Nothing, Nothing, Nothing) <> "_/" Then
             MessageBox.Show("Invalid response")
+            IO.File.Delete(IDSS.Paths.App_Data_Local & "akey.dat")
+            con.Close()
             Me.Close()
             Exit Sub
         End If
+    End Sub
+
+    Private Sub Frm_Admin_Controls_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        If con IsNot Nothing Then con.Close()
     End Sub
 
     Private Sub ButtRunIntegCheck_Click(sender As Object, e As EventArgs) Handles buttRunIntegCheck.Click
@@ -76,6 +82,7 @@ Public Class frm_Admin_Controls
         Dim g As New com.cynelix.gps.GPS_FetchIClient
         MsgBox(g.Collect_Points("GPS_SERVICE_KEY_PLACEHOLDER", 10))
         g.Insert_Point(10, 30, -30, 1)
+        g.Close()
     End Sub
 
 
