@@ -89,6 +89,9 @@ Public Class frm_Assessment
         Refresh_Questions()
 
     End Sub
+    Private Sub frm_Assessment_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        RemoveHandler WCF_Engine.Req.Response, AddressOf Connection_Response
+    End Sub
     Private Sub Refresh_Questions()
         ' The grid is rebuilt from Questions each time.
         gx.ClearItems()
