@@ -139,6 +139,7 @@ Public Class frm_Assessment_Question
             If Me.pA.Controls.Contains(a.Controls.Item(y)) Then
                 Me.pA.Controls.Remove(a.Controls.Item(y))
             End If
+            a.Controls.Item(y).Dispose()
         Next
         a.Controls.Clear()
         Me.Answers.Remove(a)
