@@ -316,11 +316,11 @@ Public Class frm_Auth_Adjustment__Item
     End Sub
 
     ''' <summary>
-    ''' Checking LS Auto while All is on clears All, so the selection is saved per task rather than
+    ''' Checking any task box while All is on clears All, so the selection is saved per task rather than
     ''' as "2".
     ''' </summary>
-    Private Sub cbTask_LS_Auto_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbTask_LS_Auto.CheckedChanged
-        If ((cbTask_All.Checked) AndAlso (cbTask_CDU.Checked Or cbTask_Gas.Checked Or cbTask_JS.Checked Or cbTask_Tire.Checked Or cbTask_LS_Auto.Checked Or cbTask_LS_Bus.Checked Or cbTask_LS_Res.Checked)) Then
+    Private Sub cbTask_LS_Auto_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbTask_LS_Auto.CheckedChanged, cbTask_CDU.CheckedChanged, cbTask_Gas.CheckedChanged, cbTask_JS.CheckedChanged, cbTask_Tire.CheckedChanged, cbTask_LS_Bus.CheckedChanged, cbTask_LS_Res.CheckedChanged, cbTask_Battery.CheckedChanged
+        If ((cbTask_All.Checked) AndAlso (cbTask_CDU.Checked Or cbTask_Gas.Checked Or cbTask_JS.Checked Or cbTask_Tire.Checked Or cbTask_LS_Auto.Checked Or cbTask_LS_Bus.Checked Or cbTask_LS_Res.Checked Or cbTask_Battery.Checked)) Then
             cbTask_All.Checked = False
         End If
     End Sub
