@@ -127,8 +127,8 @@ Partial Public Class frm_BRAVEBEX__Call
                 txtLS_Percent.Text = .LS_Percent & "%"
             End If
             txtEventLog.Text = .Logged_Notes
-            txtCredit4Digit.Text = .CC_Approval
-            txtCreditApproval.Text = .CC_Last4Digits
+            txtCredit4Digit.Text = .CC_Last4Digits
+            txtCreditApproval.Text = .CC_Approval
             txtItemName.Text = .Item_Name
             txtBought.Text = .Item_Bought
             txtSold.Text = .Item_Sold
