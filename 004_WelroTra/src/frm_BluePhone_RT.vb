@@ -9,8 +9,9 @@ Public Class frm_BluePhone_RT
         ' Last 60 minutes by the server's UTC clock, newest first; NOLOCK may return uncommitted
         ' rows.
         Dim sSQL As String = "SELECT * FROM Phone_Realtime WITH (NOLOCK)  WHERE (UT_Stamp > DATEADD(Minute,-60,GETUTCDATE())) ORDER BY UT_Stamp DESC"
+        Dim con As SqlClient.SqlConnection = Nothing
         Try
-            Dim con As New SqlClient.SqlConnection("Data Source=203.0.113.10,1433;Network Library=DBMSSOCN;Initial Catalog=phonesystem;User ID=officeclient;Password=YOUR_PASSWORD;")
+            con = New SqlClient.SqlConnection("Data Source=203.0.113.10,1433;Network Library=DBMSSOCN;Initial Catalog=phonesystem;User ID=officeclient;Password=YOUR_PASSWORD;")
             con.Open()
             Dim lvi As ListViewItem
 
@@ -41,6 +42,8 @@ Public Class frm_BluePhone_RT
             con = Nothing
         Catch ex As Exception
 
+        Finally
+            If con IsNot Nothing Then con.Close()
         End Try
 
         sSQL = ""
