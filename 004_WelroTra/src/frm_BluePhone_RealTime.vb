@@ -20,8 +20,9 @@ Public Class frm_BluePhone_RealTime
                             " WHERE (UT_Stamp > DATEADD(Hour,-8,GETUTCDATE())) AND (Target_Station = @Station) AND " & _
                             "(Handled_By <> @HandledBy OR Handled_By IS NULL) ORDER BY UT_Stamp DESC"
         Dim tItem As ListViewItem
+        Dim tConnect As SqlConnection = Nothing
         Try
-            Dim tConnect = New SqlConnection("Data Source=192.168.16.23,1433;Network Library=DBMSSOCN;Initial Catalog=phonesystem;User ID=officeclient;Password=<password>;")
+            tConnect = New SqlConnection("Data Source=192.168.16.23,1433;Network Library=DBMSSOCN;Initial Catalog=phonesystem;User ID=officeclient;Password=<password>;")
             tConnect.Open()
             Dim tComm = New SqlCommand(tSQL, tConnect)
             tComm.Parameters.AddWithValue("@Station", CStr(My.Settings.BluePhone_ID))
@@ -57,6 +58,8 @@ Public Class frm_BluePhone_RealTime
             tConnect = Nothing
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Refresh2")
+        Finally
+            If tConnect IsNot Nothing Then tConnect.Close()
         End Try
 
         tSQL = "" : tSQL = Nothing
