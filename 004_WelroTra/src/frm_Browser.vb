@@ -73,6 +73,7 @@ Public Class frm_Browser
 
         ' This fires for every navigation, so printing depends only on the flag.
         If PrintNext = True Then
+            PrintNext = False
             Await wv.CoreWebView2.ExecuteScriptAsync("window.print();")
         End If
 
