@@ -295,7 +295,6 @@ Public Class frm_CallList__LS
     End Sub
 
     Private Sub gxCalls_ColumnMoved(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.ColumnActionEventArgs) Handles gxCalls.ColumnMoved
-        e.Column.Caption = e.Column.Width
     End Sub
 
     Private Sub gxCalls_FormattingRow(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.RowLoadEventArgs) Handles gxCalls.FormattingRow
@@ -380,7 +379,7 @@ Public Class frm_CallList__LS
     End Sub
 
     Private Sub schCalls_AppointmentChanging(ByVal sender As Object, ByVal e As Janus.Windows.Schedule.AppointmentChangeCancelEventArgs) Handles schCalls.AppointmentChanging
-        schCalls.Dates.Clear()
+
     End Sub
 
     Private Sub buttcFullWeek_Click(ByVal sender As System.Object, ByVal e As Janus.Windows.Ribbon.CommandEventArgs)
