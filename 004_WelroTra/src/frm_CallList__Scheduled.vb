@@ -102,7 +102,7 @@ Public Class frm_CallList__Scheduled
         Grid__List.Visible = True
         Pull_Calls()
         ' The picker defaults to today at 11:59 pm, and its display format is set after the value.
-        dtpSC_Date.Value = CDate(Now.Month & "/" & Now.Day & "/" & Now.Year & " 11:59 pm")
+        dtpSC_Date.Value = Now.Date.AddHours(23).AddMinutes(59)
         dtpSC_Date.CustomFormat = "dddd, MMMM dd, yyyy  hh:mm tt"
     End Sub
 
@@ -207,6 +207,12 @@ Public Class frm_CallList__Scheduled
         tcolumn.Name = "LSCallNotes"
         tcolumn.HeaderText = "Call Notes"
         tcolumn.Width = 250
+        tcolumn.CellTemplate = New DataGridViewTextBoxCell()
+        Grid__List.Columns.Add(tcolumn)
+        '============================================
+        tcolumn = New DataGridViewColumn()
+        tcolumn.Name = "LSCallID"
+        tcolumn.HeaderText = "Call ID"
         tcolumn.CellTemplate = New DataGridViewTextBoxCell()
         Grid__List.Columns.Add(tcolumn)
         '============================================
@@ -405,7 +411,7 @@ Public Class frm_CallList__Scheduled
                     Else
                         If My_Settings.Area_View = True Then
                             If Locs.Location(I).Loc_Initial <> "" Then
-                                .Cells(Grid_Column.Location).Value = Locs.Location(I).Loc_Name
+                                .Cells(Grid_Column.Location).Value = Locs.Location(I).Loc_Initial & " - " & Locs.Location(I).Loc_Name
                             Else
                                 .Cells(Grid_Column.Location).Value = Locs.Location(I).Loc_Name
                             End If
@@ -469,6 +475,7 @@ Public Class frm_CallList__Scheduled
         mClick.MenuItems.Add(sClick)
         mClick.MenuItems.Add("-")
         Select_Menus(mClick)
+        If Grid__List.ContextMenu IsNot Nothing Then Grid__List.ContextMenu.Dispose()
         Grid__List.ContextMenu = mClick
         ' pLoc comes from MouseDown in grid coordinates, which are relative to the grid that is
         ' passed to Show.
@@ -637,9 +644,11 @@ Public Class frm_CallList__Scheduled
     End Sub
     Private Sub menu_Add_Notes()
         Dim Success As Boolean = False
-        ' The reply is appended after a space to the notes in column 12. The prompt opens holding
-        ' the current notes.
-        Dim Temp As String = CType(Grid__List.Rows(ee.RowIndex).Cells(12).Value & " " & InputBox("Notes ", "Add Notes", CType(Grid__List.Rows(ee.RowIndex).Cells(12).Value, String)), String)
+        ' The reply is appended after a space to the notes in column 12. The prompt opens
+        ' empty, and an empty reply sends nothing.
+        Dim sAdd As String = InputBox("Notes ", "Add Notes")
+        If sAdd = "" Then Exit Sub
+        Dim Temp As String = CType(Grid__List.Rows(ee.RowIndex).Cells(12).Value & " " & sAdd, String)
         Select Case IP_Active_Now
             Case 0
                 Success = My.WebServices.WelroTra_sc_p_WebService1.SC__Update_Scheduled_Calls("YOUR_SERVICE_PASSWORD", selected_Call, Sched.Notes, Temp.Replace("<", ""))
@@ -688,6 +697,7 @@ Public Class frm_CallList__Scheduled
                 Case 2
                     Success = My.WebServices.WelroTra_evrivik_WebService1.SC__Update_Scheduled_Calls("YOUR_SERVICE_PASSWORD", selected_Call, Sched.Location, .Location)
             End Select
+            If Success = False Then .Location = CSng(T2)
 
             If Success = True Then
                 For X = 1 To Locs.Location.GetUpperBound(0)
@@ -866,17 +876,17 @@ Public Class frm_CallList__Scheduled
                 If Scheduled_Call(I).AutoID = selected_Call Then Exit For
             Next
             With Scheduled_Call(I)
-                .Locksmiths_Assigned &= s2 & "~"
-                sLS = .Locksmiths_Assigned
+                sLS = .Locksmiths_Assigned & s2 & "~"
                 Select Case IP_Active_Now
                     Case 0
-                        Success = My.WebServices.WelroTra_sc_p_WebService1.SC__Update_Scheduled_Calls("YOUR_SERVICE_PASSWORD", selected_Call, Sched.Assigned, .Locksmiths_Assigned)
+                        Success = My.WebServices.WelroTra_sc_p_WebService1.SC__Update_Scheduled_Calls("YOUR_SERVICE_PASSWORD", selected_Call, Sched.Assigned, sLS)
                     Case 1
-                        Success = My.WebServices.WelroTra_sc_b_WebService1.SC__Update_Scheduled_Calls("YOUR_SERVICE_PASSWORD", selected_Call, Sched.Assigned, .Locksmiths_Assigned)
+                        Success = My.WebServices.WelroTra_sc_b_WebService1.SC__Update_Scheduled_Calls("YOUR_SERVICE_PASSWORD", selected_Call, Sched.Assigned, sLS)
                     Case 2
-                        Success = My.WebServices.WelroTra_evrivik_WebService1.SC__Update_Scheduled_Calls("YOUR_SERVICE_PASSWORD", selected_Call, Sched.Assigned, .Locksmiths_Assigned)
+                        Success = My.WebServices.WelroTra_evrivik_WebService1.SC__Update_Scheduled_Calls("YOUR_SERVICE_PASSWORD", selected_Call, Sched.Assigned, sLS)
                 End Select
                 If Success = False Then Exit Sub
+                .Locksmiths_Assigned = sLS
                 Dim I3 As Integer
 
                 For I3 = 0 To Grid__List.Rows.Count
@@ -920,8 +930,8 @@ Public Class frm_CallList__Scheduled
     End Sub
     ''' <summary>
     ''' Rebuilds the list with every ID except the chosen one, so removing 12 from "12~7~12~" gives
-    ''' "7~". IDs not found in Personnel_OLD_LIST are also dropped from the stored list. The grid
-    ''' and the record are updated whatever the service returns.
+    ''' "7~". IDs not found in Personnel_OLD_LIST are also dropped from the stored list. When the
+    ''' service reports failure, the grid and the record are put back.
     ''' </summary>
     Private Sub menu_Locksmith_Assigned_Delete_1(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
@@ -936,6 +946,8 @@ Public Class frm_CallList__Scheduled
             Next
             With Scheduled_Call(I)
                 sLS = .Locksmiths_Assigned
+                Dim sOld As String = sLS
+                Dim Success As Boolean = False
                 .Locksmiths_Assigned = ""
                 Dim I3 As Integer
                 For I3 = 0 To Grid__List.Rows.Count - 1
@@ -945,6 +957,9 @@ Public Class frm_CallList__Scheduled
                     End If
                 Next
                 Dim sSelected As String = ""
+                Dim oldItems(Sel_Row.Items.Count - 1) As Object
+                Sel_Row.Items.CopyTo(oldItems, 0)
+                Dim oldValue As Object = Sel_Row.Value
                 Sel_Row.Value = ""
                 Sel_Row.Items.Clear()
                 I2 = 0
@@ -979,12 +994,19 @@ Public Class frm_CallList__Scheduled
                 Next
                 Select Case IP_Active_Now
                     Case 0
-                        My.WebServices.WelroTra_sc_p_WebService1.SC__Update_Scheduled_Calls("YOUR_SERVICE_PASSWORD", .AutoID, Sched.Assigned, .Locksmiths_Assigned)
+                        Success = My.WebServices.WelroTra_sc_p_WebService1.SC__Update_Scheduled_Calls("YOUR_SERVICE_PASSWORD", .AutoID, Sched.Assigned, .Locksmiths_Assigned)
                     Case 1
-                        My.WebServices.WelroTra_sc_b_WebService1.SC__Update_Scheduled_Calls("YOUR_SERVICE_PASSWORD", .AutoID, Sched.Assigned, .Locksmiths_Assigned)
+                        Success = My.WebServices.WelroTra_sc_b_WebService1.SC__Update_Scheduled_Calls("YOUR_SERVICE_PASSWORD", .AutoID, Sched.Assigned, .Locksmiths_Assigned)
                     Case 2
-                        My.WebServices.WelroTra_evrivik_WebService1.SC__Update_Scheduled_Calls("YOUR_SERVICE_PASSWORD", .AutoID, Sched.Assigned, .Locksmiths_Assigned)
+                        Success = My.WebServices.WelroTra_evrivik_WebService1.SC__Update_Scheduled_Calls("YOUR_SERVICE_PASSWORD", .AutoID, Sched.Assigned, .Locksmiths_Assigned)
                 End Select
+                If Success = False Then
+                    .Locksmiths_Assigned = sOld
+                    Sel_Row.Items.Clear()
+                    Sel_Row.Items.AddRange(oldItems)
+                    Sel_Row.Value = oldValue
+                    Exit Sub
+                End If
                 Sel_Row.Value = sSelected
                 SC__buttCancel.Focus()
             End With
