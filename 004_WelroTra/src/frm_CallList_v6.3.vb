@@ -9,6 +9,8 @@ Partial Public Class frm_CallList_v6
 
     Private Const Column_Count As Integer = 30 'Put in to call General Setting Table??
 
+    Private Filter_Font As Font
+
 
     Private Sub frm_CallList_v6_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -150,14 +152,17 @@ Partial Public Class frm_CallList_v6
 
         If Core_Settings.ScreenScalingSupport = False Then
             ' The filter check boxes are always 4 points above the selected size, so 9 gives 13.
-            cbCall_Required.Font = New Font(Me.Font.FontFamily, Core.Selected_Font_Size + 4)
-            cbCalls_CDU.Font = New Font(Me.Font.FontFamily, Core.Selected_Font_Size + 4)
-            cbCalls_LS.Font = New Font(Me.Font.FontFamily, Core.Selected_Font_Size + 4)
-            cbCalls_Sch.Font = New Font(Me.Font.FontFamily, Core.Selected_Font_Size + 4)
-            cbShopper_Filter.Font = New Font(Me.Font.FontFamily, Core.Selected_Font_Size + 4)
-            cbCalls_All.Font = New Font(Me.Font.FontFamily, Core.Selected_Font_Size + 4)
-            cbRCOnly.Font = New Font(Me.Font.FontFamily, Core.Selected_Font_Size + 4)
-            cbMyCalls.Font = New Font(Me.Font.FontFamily, Core.Selected_Font_Size + 4)
+            Dim Old_Font As Font = Filter_Font
+            Filter_Font = New Font(Me.Font.FontFamily, Core.Selected_Font_Size + 4)
+            cbCall_Required.Font = Filter_Font
+            cbCalls_CDU.Font = Filter_Font
+            cbCalls_LS.Font = Filter_Font
+            cbCalls_Sch.Font = Filter_Font
+            cbShopper_Filter.Font = Filter_Font
+            cbCalls_All.Font = Filter_Font
+            cbRCOnly.Font = Filter_Font
+            cbMyCalls.Font = Filter_Font
+            If Old_Font IsNot Nothing Then Old_Font.Dispose()
 
             ' Each width applies to one column index, not one header. Changing the column layout
             ' means changing all three size cases. Last Note stays 160 in every size.
