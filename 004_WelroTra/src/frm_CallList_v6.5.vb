@@ -65,9 +65,13 @@ Partial Public Class frm_CallList_v6
                     Dim C As Call__Detail = gCalls.Rows(e.RowIndex).Cells(27).Value
                     If C.hasFlags Then
                         If (e.State And DataGridViewElementStates.Selected) = DataGridViewElementStates.Selected Then
-                            e.Graphics.FillRectangle(New SolidBrush(IDSS.Calls.Mgr.Colors.Highlighted), e.CellBounds)
+                            Using selBrush As New SolidBrush(IDSS.Calls.Mgr.Colors.Highlighted)
+                                e.Graphics.FillRectangle(selBrush, e.CellBounds)
+                            End Using
                         Else
-                            e.Graphics.FillRectangle(New SolidBrush(e.CellStyle.BackColor), e.CellBounds)
+                            Using cellBrush As New SolidBrush(e.CellStyle.BackColor)
+                                e.Graphics.FillRectangle(cellBrush, e.CellBounds)
+                            End Using
                         End If
 
                         Dim Flags() As String = C.Active_Flags.Split(","c)
@@ -212,7 +216,7 @@ Partial Public Class frm_CallList_v6
     End Sub
     Private Sub gCalls__Apply_Sort(Optional ByVal Flip_Sort As Boolean = False)
         If Not gCalls.SortedColumn Is Nothing Then
-            If Flip_Sort Then gCalls.Sort(gCalls.SortedColumn, IIf(gCalls.SortOrder = System.Windows.Forms.SortOrder.Ascending, ComponentModel.ListSortDirection.Ascending, ComponentModel.ListSortDirection.Descending))
+            If Flip_Sort Then gCalls.Sort(gCalls.SortedColumn, IIf(gCalls.SortOrder = System.Windows.Forms.SortOrder.Ascending, ComponentModel.ListSortDirection.Descending, ComponentModel.ListSortDirection.Ascending))
             IF NOT Flip_Sort THEN gCalls.sort(gCalls.SortedColumn,IIF(gCalls.SortOrder = System.Windows.Forms.SortOrder.Ascending,ComponentModel.LISTsortDirection.Ascending,ComponentModel.LISTsortDirection.Descending))
         End If
     End Sub
