@@ -717,7 +717,6 @@ neggit:
         ' handler from saving a partial order while the indexes are being applied.
         Column_Load_In_Progress = True
         Dim tordr As String = Settingsx.Main_Call_List.gCalls__Col_Order
-        If String.IsNullOrEmpty(tordr) = True Then Exit Sub
         Dim tmprec As String
         Dim tPrim As Integer
         Dim tDisp As Integer
