@@ -470,6 +470,7 @@ Partial Public Class frm_CallScreen_New
 
         ' Column 3 holds the account's index into Acc.Accounts.
         Dim acct As strucAccounts = Acc.Accounts(Val(lvCommonLocList.SelectedItems(0).SubItems(3).Text))
+        Dim bArea_Found As Boolean = False
 
         ' The call-back number is filled only when empty, while the address is always overwritten.
         If Not acct.Business_CB = "" _
@@ -489,6 +490,7 @@ Partial Public Class frm_CallScreen_New
                         If a.Area_Name = acct.Area Then
                             Me.Selected_Sub_Area = a
                             Me.Selected_Location = l
+                            bArea_Found = True
 
                             txtArea.Text = acct.Area
                             txtBusiness.Text = acct.Business
@@ -518,9 +520,9 @@ Area_Over:
                 Me.txtCross2.Text = ""
             End If
         End If
-        ' This overwrites any location chosen above with the Loc_ID__OLD lookup, which may be
+        ' When no area matched above, the location comes from the Loc_ID__OLD lookup, which may be
         ' Nothing.
-        Me.Selected_Location = Locations.Get_Location(acct.Loc_ID__OLD)
+        If Not bArea_Found Then Me.Selected_Location = Locations.Get_Location(acct.Loc_ID__OLD)
 
 
         If Not IsNothing(Me.Selected_Location) Then
