@@ -11,6 +11,7 @@ Partial Public Class frm_CallScreen_New
         'Sanitize
         Dim previous_PO As String = ""
         Dim sanitized_Po As String = ""
+        Dim current_PO As String = ""
 
         '2- Add Faxes to ListView
         For x As Integer = 1 To Fax_List.GetUpperBound(0)
@@ -36,6 +37,7 @@ Partial Public Class frm_CallScreen_New
                 ' Both Confirmed_PO and Account_PO are normalised the same way and compared with
                 ' the same previous_PO. A match on either one turns the row yellow.
                 If previous_PO = sanitized_Po Then TMP_LVI.BackColor = Color.Yellow
+                current_PO = sanitized_Po
             End If
             sanitized_Po = Fax_List(x).Account_PO
             If Not sanitized_Po = "" Then
@@ -43,7 +45,10 @@ Partial Public Class frm_CallScreen_New
                 sanitized_Po = sanitized_Po.Replace("-", "")
                 sanitized_Po = sanitized_Po.Replace(" ", "").ToUpper
                 If previous_PO = sanitized_Po Then TMP_LVI.BackColor = Color.Yellow
+                current_PO = sanitized_Po
             End If
+            previous_PO = current_PO
+            current_PO = ""
 
             lvFaxes.Items.Add(TMP_LVI)
         Next
@@ -235,7 +240,6 @@ Partial Public Class frm_CallScreen_New
     End Sub
     Private Sub Web_Lookup__Thread(ByVal address As String)
         Navigate_To_This(address)
-        Web_Lookup__Finished()
         Me.Invoke(New MethodInvoker(AddressOf Web_Lookup__Finished))
     End Sub
     Private Sub Web_Lookup__Finished()
@@ -436,7 +440,7 @@ Partial Public Class frm_CallScreen_New
         cmbModel.Items.Clear()
         cmbModel.Items.AddRange(tmp_models)
 
-        If x Is Nothing Then cmbMake.Text = xText : Exit Sub
+        If x Is Nothing Then cmbModel.Text = xText : Exit Sub
         cmbMake.SelectedIndex = cmbMake.Items.IndexOf(x)
     End Sub
 
