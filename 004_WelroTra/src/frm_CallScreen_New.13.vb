@@ -136,8 +136,8 @@ Partial Public Class frm_CallScreen_New
         LS_ExrtaKeys = 0
 
         LS_Amt_PerKey = LS_Amt_Extra_Price
-        ' Val yields a Double that must fit a Byte, so the extra-key count has to be 0 to 255.
-        LS_Amt_Extra = CType(Val(txtLSExtraCount.Text), Byte)
+        ' Val yields a Double that is held to 0 to 255 so the extra-key count fits a Byte.
+        LS_Amt_Extra = CType(Math.Max(0, Math.Min(255, Val(txtLSExtraCount.Text))), Byte)
         ' Shows the area's default extra-key count, not the count typed in txtLSExtraCount.
         lblLSExtraCount.Text = CStr(LS_Amt_Extra_Def)
         lblLSExtraPer.Text = String.Format("{0:c}", LS_Amt_Extra_Price)
@@ -276,7 +276,7 @@ Partial Public Class frm_CallScreen_New
         If LS_Tax = 0 Then
             ls_TaxText = ""
         Else
-            ls_TaxText += "+ " & String.Format("{0:c}", LS_Tax) & LS_Tax & "tax"
+            ls_TaxText += "+ " & String.Format("{0:c}", LS_Tax) & "tax"
 
 
         End If
