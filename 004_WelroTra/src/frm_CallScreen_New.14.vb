@@ -189,6 +189,7 @@ Partial Public Class frm_CallScreen_New
 
             ' The menu opens at the mouse position, relative to the button that was pressed.
             cmContacts.Show(sender, e.Location)
+            BeginInvoke(New MethodInvoker(AddressOf cmContacts.Dispose))
         End If
     End Sub
     ''' <summary>
@@ -356,6 +357,7 @@ Partial Public Class frm_CallScreen_New
             If bFirst = True Then cmContacts.MenuItems.Add("-")
 
             cmContacts.Show(sender, e.Location)
+            BeginInvoke(New MethodInvoker(AddressOf cmContacts.Dispose))
         End If
     End Sub
     Private Sub txtCarYear_TextChanged(sender As Object, e As EventArgs) Handles txtCarYear.TextChanged
@@ -393,10 +395,11 @@ Partial Public Class frm_CallScreen_New
     Private Sub Lookup_PhoneNumber()
         Try
             Navigate_To_This("http://www.whitepages.com/5116/search/ReversePhone?phone=" + txtCallBack.Text)
-            ' The caption changes only if Navigate_To_This returns without throwing. Any exception
-            ' is dropped and the caption keeps its previous text.
+            ' The caption changes only if Navigate_To_This returns without throwing. On an exception
+            ' the caption keeps its previous text and a message is shown.
             tpBrowser.Text = "Web - Loading"
         Catch ex As Exception
+            MessageBox.Show("The phone lookup could not be opened: " & ex.Message, "Phone Lookup", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 
