@@ -11,14 +11,16 @@ Partial Public Class frm_CallScreen_New
 
     ''' <summary>
     ''' Fills the techinvoice.xls template from Screen_Detail.CallInfo and the current task, then
-    ''' shows it in a new Excel instance. Nothing is saved, and any error is dropped by the empty
-    ''' Catch.
+    ''' shows it in a new Excel instance. Nothing is saved. On any error the Excel instance is
+    ''' closed and the error message is shown.
     ''' </summary>
     Private Sub menu_Excel_Dump()
 
+        Dim xlApp As Excel.Application = Nothing
+
         Try
 
-            Dim xlApp As New Excel.Application
+            xlApp = New Excel.Application
 
             ' No separator is added, so IDSS.Paths.Install must end with one.
             Dim xlWb As Excel.Workbook = xlApp.Workbooks.Open(IDSS.Paths.Install & "docs\techinvoice.xls")
@@ -203,7 +205,15 @@ Partial Public Class frm_CallScreen_New
             End With
 
         Catch ex As Exception
-
+            If xlApp IsNot Nothing Then
+                Try
+                    xlApp.DisplayAlerts = False
+                    xlApp.Quit()
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(xlApp)
+                Catch
+                End Try
+            End If
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub

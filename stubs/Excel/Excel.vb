@@ -41,6 +41,15 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
 
+        ' Held only: the stand-in asks nothing when it closes.
+        Public Property DisplayAlerts As Boolean = True
+
+        ' Closing Excel drops its workbooks unsaved.
+        Public Sub Quit()
+            _workbooks.List.Clear()
+            ActiveWorkbook = Nothing
+        End Sub
+
         ' The charts of the active workbook.
         Public ReadOnly Property Charts As Charts
             Get
