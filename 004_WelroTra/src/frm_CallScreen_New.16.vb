@@ -65,11 +65,11 @@ Partial Public Class frm_CallScreen_New
                 If Not IsNothing(DInterface.Selected_Digital_Account) AndAlso DInterface.Selected_Digital_Account.is_TowMagic Then
                     Screen_Detail.New_Call_Info.Account__Tracking_ID = DInterface.Digital__Dispatch_ID & "*TM*"
                 ElseIf DInterface.Account = "Sybevia" Then
-                    Screen_Detail.New_Call_Info.Account__Tracking_ID = DInterface.Selected_Digital_Account.Option1 & "*" & DInterface.Digital__JID
+                    Screen_Detail.New_Call_Info.Account__Tracking_ID = DInterface.Selected_Digital_Account?.Option1 & "*" & DInterface.Digital__JID
                 ElseIf DInterface.isLanneRo Then
                     Screen_Detail.New_Call_Info.Account__Tracking_ID = DInterface.v5
                 Else
-                    Screen_Detail.New_Call_Info.Account__Tracking_ID = DInterface.Digital__Dispatch_ID & "*" & DInterface.Selected_Digital_Account.Option1 & "*" & DInterface.Selected_Digital_Account.Option2
+                    Screen_Detail.New_Call_Info.Account__Tracking_ID = DInterface.Digital__Dispatch_ID & "*" & DInterface.Selected_Digital_Account?.Option1 & "*" & DInterface.Selected_Digital_Account?.Option2
                 End If
             End If
 
