@@ -172,7 +172,7 @@ Partial Public Class frm_CallScreen_New
     Private Function Other__Get_Screen() As Call_old__Detail
         Dim xDet As New Call_old__Detail
 
-        If IsNothing(Selected_Account) = True And cmbAccount.Text <> "" Then
+        If IsNothing(Selected_Account) = True And cmbAccount.Text <> "" AndAlso Not IsNothing(Selected_Location) Then
             For Each rAcc In Accounts.Acc_List
                 If rAcc.is_In_Loc(Selected_Location.Loc_ID) = True Then
                     If rAcc.Account_Name = cmbAccount.Text Then
@@ -461,7 +461,7 @@ Partial Public Class frm_CallScreen_New
 
         'LOGGING
         If CallStart = "" Then CallStart = Now
-        If xDet.Dispatched_Center = "Signal Communications" Then
+        If My_Settings.MeMe.Dispatch_Center = "Signal Communications" Then
             xDet.Dispatched_By_Length = DateDiff(DateInterval.Second, Time_Tracker, Now)
         Else
             xDet.Dispatched_By_Length = DateDiff(DateInterval.Second, CDate(CallStart), Now)
