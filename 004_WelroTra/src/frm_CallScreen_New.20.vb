@@ -154,8 +154,8 @@ D1:
 		Digital_GPS.Lat = c.GPS_Lat
 		Digital_GPS.Lon = c.GPS_Lon
 
-		Screen_Detail.Call_Lon = Nothing
-		Screen_Detail.Call_Lat = Nothing
+		Screen_Detail.Call_Lon = c.GPS_Lon
+		Screen_Detail.Call_Lat = c.GPS_Lat
 
 		If (Screen_Detail.Call_Lon <> Nothing) And (Screen_Detail.Call_Lat <> Nothing) Then
 			buttGetGPS.BackColor = Color.LightGreen
@@ -221,7 +221,7 @@ D1:
             With Screen_Detail.CallInfo
                 Selected_Location = PRIRELOR.Location.Locations.Get_Location(.Loc)
                 ' A missing Loc_ID is taken from the location found by name.
-                If .Loc_ID = Nothing Then .Loc_ID = Selected_Location.Loc_ID
+                If .Loc_ID = Nothing AndAlso Not IsNothing(Selected_Location) Then .Loc_ID = Selected_Location.Loc_ID
 
                 If IsNothing(DInterface.Selected_Digital_Account) Then
                     DInterface.Selected_Digital_Account = Digital.RSO.get_Digital_Account__byName(.RCName, .Loc_ID)
@@ -327,7 +327,7 @@ D1:
                 cmbZone.Text = Selected_RSOZone
             End With
 
-            If Not IsNothing(DInterface) Then
+            If Not IsNothing(DInterface) AndAlso Not IsNothing(DInterface.Selected_Digital_Account) Then
                     If DInterface.Selected_Digital_Account.is_Swoop AndAlso Not String.IsNullOrEmpty(DInterface.v4) Then
                         txtExtra.Text = "Scheduled Swoop Job " & txtExtra.Text.Trim
                         ' Date.Parse uses the current culture, and a bad value throws into the
