@@ -418,8 +418,8 @@ Partial Public Class frm_CallScreen_New
         Me.tcView.SelectTab(Me.tpBrowser)
     End Sub
     Private Sub buttBusinessLookup_Click(sender As Object, e As EventArgs) Handles buttBusinessLookup.Click
-        ' Spaces become '+' for the map search query. This needs Selected_Sub_Area to be set.
-        System.Diagnostics.Process.Start("https://www.google.com/maps/search/" & Me.txtBusiness.Text.Replace(" ", "+") & "," & Me.txtAddress.Text.Replace(" ", "+") & "," & Me.txtArea.Text.Replace(" ", "+") & "," & Me.Selected_Sub_Area.State_Initial)
+        ' Spaces become '+' for the map search query. The state is added only when a sub-area is selected.
+        System.Diagnostics.Process.Start("https://www.google.com/maps/search/" & Me.txtBusiness.Text.Replace(" ", "+") & "," & Me.txtAddress.Text.Replace(" ", "+") & "," & Me.txtArea.Text.Replace(" ", "+") & If(IsNothing(Me.Selected_Sub_Area), "", "," & Me.Selected_Sub_Area.State_Initial))
 
 
     End Sub
