@@ -47,9 +47,9 @@ Partial Public Class frm_CallScreen_New
             ' Titles with no case, such as "Medium Duty Tire" or an empty title, leave this at the
             ' default Services value.
             Dim iSchedule_Service As Services = Nothing
-            ' Hidden on every pass, so the locksmith quote box shows only while the locksmith
-            ' conditions below still hold.
-            txtLSQuote.Visible = False
+            ' Hidden once no locksmith service is checked. The locksmith cases below show it when
+            ' their conditions hold.
+            If Not (Services_Checked(Services.LS_Auto) Or Services_Checked(Services.LS_Res) Or Services_Checked(Services.LS_Bus)) Then txtLSQuote.Visible = False
 
             ' Blanking the notes here suppresses the note prompts in both Select blocks. The
             ' Ultimate Lock prompt is not a location note and still shows.
