@@ -17,7 +17,9 @@ Partial Public Class frm_CallScreen_New
                 buttApplyDiscount.Enabled = Discount__Viewing.AutoNum > 0
 
             Catch ex As Exception
-
+                txtDiscountInfo.Text = "No Discount Found"
+                Discount__Viewing = New strucDiscount_Promotions
+                buttApplyDiscount.Enabled = False
 
             End Try
         Else
@@ -290,8 +292,8 @@ Partial Public Class frm_CallScreen_New
         If txtExtra.Text = "" Then txtExtra.Text &= gxETACalls.SelectedItems(0).GetRow.Cells("Task").Text
     End Sub
     Private Sub gxETACalls_SelectionChanged(sender As Object, e As EventArgs) Handles gxETACalls.SelectionChanged
-        buttFill.Enabled = True
-        buttEventLog.Enabled = True
+        buttFill.Enabled = gxETACalls.SelectedItems.Count > 0
+        buttEventLog.Enabled = gxETACalls.SelectedItems.Count > 0
     End Sub
     Private Sub buttEventLog_Click(sender As Object, e As EventArgs) Handles buttEventLog.Click
         ' Points the event log at the selected ETA call's TID before refreshing it and switching
@@ -304,6 +306,7 @@ Partial Public Class frm_CallScreen_New
         tcView.SelectedTab = tpEventlog
     End Sub
     Private Sub buttEventLog2_Click(sender As Object, e As EventArgs) Handles buttEventLog2.Click
+        If gxNav.SelectedItems.Count = 0 Then Exit Sub
         Screen_Detail.CallInfo.Call_ID_Tracker = sLong(gxNav.SelectedItems(0).GetRow.Cells("TID").Text)
 
         Refresh_EventLog(False)
@@ -356,7 +359,7 @@ Partial Public Class frm_CallScreen_New
                 End If
             Next
 
-            Exit Sub
+            Exit Try
 Passed:
 
             ' s_Model is reused to hold the price lookup result. A null or empty result means no
@@ -531,9 +534,9 @@ Passed:
     Private Sub Email_Customer__Thread()
         Try
 
-            Dim sCallBack = Get_Number()
+            Dim sCallBack As String = CStr(Me.Invoke(New Func(Of String)(AddressOf Get_Number)))
             If sCallBack.Length <> 10 Then Throw New Exception("Invalid CallBack")
-            Dim sMsg As String = txtEmailAddress.Text.Trim
+            Dim sMsg As String = CStr(Me.Invoke(New Func(Of String)(Function() txtEmailAddress.Text.Trim)))
 
             Dim MyWebService As New com.sms.Service1Client
             Dim nN = MyWebService.Send_Tracking_Email("YOUR_SERVICE_ACCESS_KEY", My_Settings.MeMe.ID, Selected_Location.Loc_ID, sCallBack, sMsg)
@@ -556,7 +559,7 @@ Passed:
     End Sub
     Private Sub Txt_Customer__Thread()
         Try
-            Dim sCallBack = Get_Number()
+            Dim sCallBack As String = CStr(Me.Invoke(New Func(Of String)(AddressOf Get_Number)))
             If sCallBack.Length <> 10 Then Throw New Exception("Invalid CallBack")
 
             Dim MyWebService As New com.sms.Service1Client
