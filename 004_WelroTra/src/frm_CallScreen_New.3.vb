@@ -455,11 +455,13 @@ Partial Public Class frm_CallScreen_New
     Private Function Check_Overridev3__KeyWord(txt As String, v As String) As Boolean
         If txt.Contains(v) = False Then Return False
         Dim x As Integer = txt.IndexOf(v)
-        If x <> 0 Then
-            If txt.Substring(x - 1, 1) <> " " Then Return False
-        End If
-        If x + v.Length = txt.Length Then Return True
-        If txt.Substring(x + v.Length, 1) = " " Then Return True
+        While x > -1
+            If x = 0 OrElse txt.Substring(x - 1, 1) = " " Then
+                If x + v.Length = txt.Length Then Return True
+                If txt.Substring(x + v.Length, 1) = " " Then Return True
+            End If
+            x = txt.IndexOf(v, x + 1)
+        End While
         Return False
     End Function
 
