@@ -111,7 +111,7 @@ Partial Public Class frm_CallScreen_New
                             sMsg = "Override has the following service(s) shutdown: " & o.Service_Accounts.Substring(0, o.Service_Accounts.Length - 1) & vbNewLine & vbNewLine & sMsg
                             ' The stored popup text is compared with the new message before
                             ' showing it, to avoid repeating the same popup on every refresh.
-                            If (overridev2__Popup = sMsg) = False Then
+                            If (overridev2__Popup = sMsg.Trim) = False Then
                                 overridev2__Popup = sMsg.Trim
                                 Show__Popup(overridev2__Popup, True)
                                 buttIsShutdown.Visible = True
@@ -358,33 +358,32 @@ Partial Public Class frm_CallScreen_New
     Sub Refresh__Screen_Price_Service__New_CheckAmt_v2(ByRef oAmt As Decimal)
         Dim iTC_Loop As Integer = 0
         Dim iMinutes As Integer = CInt(Selected_Location.TimeAdj - My_Settings.Time_Zone)
-        ' This returns before the selections are cleared, so an empty service list leaves the
+        ' The selections are cleared before this returns, so an empty service list leaves no
         ' earlier time code in place.
-        If Selected_Services.Count = 0 Then Exit Sub
         Selected_TC_Service = Nothing
         Selected_Header_Service = Nothing
+        If Selected_Services.Count = 0 Then Exit Sub
         For Each ss In Selected_Location.Services
             If Services_Checked(ss.ID) Then
                 For Each s In ss.Detail_List
-                    If (s.Time_End.Hour = s.Time_Start.Hour And s.Time_End.Minute = s.Time_Start.Minute) OrElse mod_General.Time_Within(NowTime, s.Time_Start, s.Time_End, iTC_Loop) Then
+                    If (s.Time_End.Hour = s.Time_Start.Hour And s.Time_End.Minute = s.Time_Start.Minute) OrElse mod_General.Time_Within(NowTime, s.Time_Start, s.Time_End, iMinutes) Then
                         ' Weekday counts from Sunday as 1, so Days(0) is Sunday and Days(6) is
                         ' Saturday.
                         If s.Days(Weekday(NowTime) - 1) Then
                             ' A locksmith service sets the base amount to 0 instead of raising it.
-                            If s.Charge_Full > oAmt Then
+                            ' The service that sets the amount also becomes the header; the first
+                            ' match is taken when no header is set yet.
+                            If s.Charge_Full > oAmt OrElse IsNothing(Selected_Header_Service) Then
                                 If ss.is_Locksmith Then
                                     oAmt = 0
                                 Else
                                     oAmt = s.Charge_Full
                                 End If
+                                Selected_Header_Service = ss
+                                lblTimeCode.Text = s.Title
+                                Selected_TC_Service = s
+                                p_TC = Selected_TC_Service.Time_Code_ID
                             End If
-                            ' Each checked service with a matching time code overwrites these. The
-                            ' last one in Selected_Location.Services order wins, whatever its
-                            ' price.
-                            Selected_Header_Service = ss
-                            lblTimeCode.Text = s.Title
-                            Selected_TC_Service = s
-                            p_TC = Selected_TC_Service.Time_Code_ID
                             ' This leaves only the inner loop, so each service uses its first
                             ' matching time code.
                             Exit For
@@ -404,7 +403,7 @@ Partial Public Class frm_CallScreen_New
         For Each ss In Selected_Location.Services
             If ss.ID = i Then
                 For Each s In ss.Detail_List
-                    If (s.Time_End.Hour = s.Time_Start.Hour And s.Time_End.Minute = s.Time_Start.Minute) OrElse mod_General.Time_Within(NowTime, s.Time_Start, s.Time_End, Selected_Location.TimeAdj - My_Settings.Time_Zone) Then
+                    If ((s.Time_End.Hour = s.Time_Start.Hour And s.Time_End.Minute = s.Time_Start.Minute) OrElse mod_General.Time_Within(NowTime, s.Time_Start, s.Time_End, Selected_Location.TimeAdj - My_Settings.Time_Zone)) AndAlso s.Days(Weekday(NowTime) - 1) Then
                         If s.Charge_Additional > 0 Then
                             Detailed_Quote &= ss.Short_Title & ": +" & s.Charge_Additional & " (" & s.Title & ")" & vbNewLine
                             Screen_Detail.Current_Task &= "." & ss.Short_Title
@@ -435,6 +434,7 @@ Partial Public Class frm_CallScreen_New
                         Refresh__AddEnable()
                         Dim f As New frm_Alert("We do not have anyone available to service that area at this time." & vbNewLine & vbNewLine & Active_Zones(Selected_Zone_ID_OLD).Message)
                         f.ShowDialog()
+                        f.Dispose()
                         Return False
                     End If
                 End If
@@ -444,6 +444,7 @@ Partial Public Class frm_CallScreen_New
                         Refresh__AddEnable()
                         Dim f As New frm_Alert("We do not have anyone available to service that area at this time." & vbNewLine & vbNewLine & Active_Zones(Selected_Zone_ID_OLD).Message)
                         f.ShowDialog()
+                        f.Dispose()
                         Return False
                     End If
                 End If
@@ -456,6 +457,7 @@ Partial Public Class frm_CallScreen_New
                         Refresh__AddEnable()
                         Dim f As New frm_Alert("We do not have anyone available to service that area at this time." & vbNewLine & vbNewLine & Active_Zones(Selected_Zone_ID_OLD).Message)
                         f.ShowDialog()
+                        f.Dispose()
                         Return False
                     Else
                         Return True
@@ -467,6 +469,7 @@ Partial Public Class frm_CallScreen_New
                     Refresh__AddEnable()
                     Dim f As New frm_Alert("We do not have anyone available to service that area at this time." & vbNewLine & vbNewLine & Active_Zones(Selected_Zone_ID_OLD).Message)
                     f.ShowDialog()
+                    f.Dispose()
                     Return False
                 End If
                 If .NoLocksmith And Task_Is_Locksmith(Screen_Detail.Current_Task) Then
@@ -474,6 +477,7 @@ Partial Public Class frm_CallScreen_New
                     Refresh__AddEnable()
                     Dim f As New frm_Alert("We do not have anyone available to service that area at this time." & vbNewLine & vbNewLine & Active_Zones(Selected_Zone_ID_OLD).Message)
                     f.ShowDialog()
+                    f.Dispose()
                     Return False
                 End If
             End With
