@@ -150,15 +150,15 @@ Partial Public Class frm_CallScreen_New
         End If
 
         Dim z As String = cmbModel.Text
-        Dim i As ucAutomotive.ComboBoxItem = cmbMake.SelectedItem
+        Dim i As ucAutomotive.ComboBoxItem = cmbModel.SelectedItem
         ' The list is rebuilt in sorted order after filling, so items can be added unsorted above.
         Dim it = cmbModel.Items.Cast(Of Object)().OrderBy(Function(item) item.ToString()).ToArray()
         cmbModel.Items.Clear()
         cmbModel.Items.AddRange(it)
         If i Is Nothing Then
-            cmbMake.Text = z
+            cmbModel.Text = z
         Else
-            cmbMake.SelectedIndex = cmbMake.Items.IndexOf(i)
+            cmbModel.SelectedIndex = cmbModel.Items.IndexOf(i)
         End If
 
     End Sub
