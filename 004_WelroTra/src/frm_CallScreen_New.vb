@@ -211,7 +211,7 @@ Partial Public Class frm_CallScreen_New
     End Sub
     Private Sub Connection__New_Data__Action(ByVal e As WelroTra.PRIRELOR.WCF_Engine.New_Data__Details)
         If Me.Is_PAD_D Then
-            PAD_D__Controller.add_Note("Connection__New_Data__Action", "Inbound: " & WelroTra.PRIRELOR.Sync.Header_Types.Digital__Accepted.ToString + " " & Me.Digital_Offer.ToString & " " & Me.DInterface.Account)
+            PAD_D__Controller.add_Note("Connection__New_Data__Action", "Inbound: " & e.header.ToString + " " & Me.Digital_Offer.ToString & " " & Me.DInterface.Account)
         End If
 
 
