@@ -53,8 +53,8 @@ Partial Public Class frm_CallScreen_Wiz
                 Exit Sub
             End If
 
-            ' The zoning flags are read only here; Refresh_Screen_Settings depends on them being
-            ' set first.
+            ' The zoning flags are read here and again in Switch_Lafayettes; Refresh_Screen_Settings
+            ' depends on them being set first.
             Loc_Requires_Zoning = Locs.Location(Selected_Location).Setting_Read(IDSS.Location.Loc_Settings.Zones_Required)
             Loc_Optional_Zoning = Locs.Location(Selected_Location).Setting_Read(IDSS.Location.Loc_Settings.Zones_Optional)
 
@@ -80,9 +80,10 @@ Partial Public Class frm_CallScreen_Wiz
         lblTitle.Refresh()
 
         Collect_TimeCode()
-        ' This only ever enables the free pet checkbox; a later location without the setting does
-        ' not disable it here.
-        If Locs.Location(Selected_Location).Setting_Read(IDSS.Location.Loc_Settings.Pricing__Free_Pet_Unlocking) Then cbDiscount_FreePet.Enabled = True
+        ' The free pet checkbox is enabled only for a location with the setting, and a tick left
+        ' from an earlier location is cleared.
+        cbDiscount_FreePet.Enabled = Locs.Location(Selected_Location).Setting_Read(IDSS.Location.Loc_Settings.Pricing__Free_Pet_Unlocking)
+        If Not cbDiscount_FreePet.Enabled Then cbDiscount_FreePet.Checked = False
 
         '########################################################################################################
         '### ACCOUNT NUMBER
@@ -383,8 +384,8 @@ Partial Public Class frm_CallScreen_Wiz
     Private Sub quote_cbCDU_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles quote_cbBat.CheckedChanged, quote_cbGas.CheckedChanged, quote_cbJump.CheckedChanged, quote_cbTire.CheckedChanged, quote_cbCDU.CheckedChanged, quote_cbLocksmith.CheckedChanged, quote_cbPick.CheckedChanged
 
         ' Location ID 1 with lock pick or locksmith ticked switches to location 1.1. Location 1.1
-        ' with any roadside service ticked switches back to 1. The zoning flags are not re-read on
-        ' this switch; they keep the values set in SubArea_Selected.
+        ' with any roadside service ticked switches back to 1. The zoning flags are re-read on
+        ' this switch for the new location.
         If Locs.Location(Selected_Location).ID_Num = 1 Then
             If quote_cbPick.Checked Or quote_cbLocksmith.Checked Then
                 Call Switch_Lafayettes()
@@ -473,6 +474,9 @@ Partial Public Class frm_CallScreen_Wiz
             Next
             Selected_Location = I
         End If
+
+        Loc_Requires_Zoning = Locs.Location(Selected_Location).Setting_Read(IDSS.Location.Loc_Settings.Zones_Required)
+        Loc_Optional_Zoning = Locs.Location(Selected_Location).Setting_Read(IDSS.Location.Loc_Settings.Zones_Optional)
 
         Refresh_Screen_Settings()
 
