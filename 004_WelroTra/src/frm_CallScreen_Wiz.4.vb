@@ -38,7 +38,7 @@ Partial Public Class frm_CallScreen_Wiz
         If cmbCarModel.Focused Then
             If txtCarYear.Text <> "" And cmbCarMake.Text <> "" And cmbCarModel.Text <> "" And cmbCarMake.Text <> "*ALL*" And cmbCarColor.Text <> "" Then quote_label3.Enabled = False
 
-            If InStr(cmbCarModel.Text, "-") <> 0 Then
+            If InStr(cmbCarModel.Text, "--") <> 0 Then
                 ' Model entries of the form "Model -- Make" carry the make after the double dash;
                 ' e.g. "Civic -- Honda" sets the make to "Honda".
                 cmbCarMake.Text = Trim(Mid(cmbCarModel.Text, InStr(cmbCarModel.Text, "--") + 2))
@@ -225,7 +225,7 @@ Partial Public Class frm_CallScreen_Wiz
         If Selected_Account <> 0 Then
             t_ETA = Selected_TC.ETA_RC
 
-            Select Case Selected_TimeCode
+            Select Case Selected_TimeCode + 1
                 Case 1 : If Acc.Accounts(Selected_Account).ETA_TC1 <> "" Then t_ETA = Acc.Accounts(Selected_Account).ETA_TC1
                 Case 2 : If Acc.Accounts(Selected_Account).ETA_TC2 <> "" Then t_ETA = Acc.Accounts(Selected_Account).ETA_TC2
                 Case 3 : If Acc.Accounts(Selected_Account).ETA_TC3 <> "" Then t_ETA = Acc.Accounts(Selected_Account).ETA_TC3
