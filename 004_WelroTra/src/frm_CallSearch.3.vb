@@ -258,6 +258,7 @@ Partial Public Class frm_CallSearch
             xRow.Cells("Account Mem").Value = tCall.RCMem
             xRow.Cells("Account PO").Value = tCall.RCPO
             xRow.Cells("Referral").Value = tCall.Referral
+            MyID += 1
             xRow.Cells("CallID").Value = MyID
             xRow.Cells("Billed").Value = Billing_Get_Type(tCall.Billed)
             xRow.Cells("Call Open").Value = tCall.Dispatched_By_Length
@@ -350,8 +351,8 @@ Partial Public Class frm_CallSearch
             Exit Sub
         End If
         Try
-            ' GetRows(0) throws on an empty grid. The empty catch below then ends the export with
-            ' no message. Only the CSV path offers headers only and opens the file afterwards.
+            ' GetRows(0) throws on an empty grid. The catch below then ends the export with
+            ' a message. Only the CSV path offers headers only and opens the file afterwards.
             If gxData.GetRows(0).ChildrenLoaded = True Then
                 If MessageBox.Show("Headers only?", "Export", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
                     outPut = cls_Excel__GridX.Export_This_CSV__v2(gxData, "CallSearch", , , True)
@@ -366,7 +367,7 @@ Partial Public Class frm_CallSearch
             ' Opens the exported file with its default program.
             If Not String.IsNullOrEmpty(outPut) Then Process.Start(outPut)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, FILE_TAG)
         End Try
 
     End Sub
