@@ -213,8 +213,8 @@ Partial Public Class frm_CallSearch
                 item.Checked = True
             Next
         Else
-            If Selected_Task.Length = 12 Then
-                For i = 0 To 12
+            If Selected_Task.Length = 16 Then
+                For i = 0 To 15
                     If Selected_Task.Substring(i, 1) = "1" Then
                         lvTask.Items(i).Checked = True
                     Else
@@ -428,9 +428,12 @@ Partial Public Class frm_CallSearch
             str = Locs.Location.GetUpperBound(0) & "<" & str
         Else
             Dim zz As IDSS.Location.Location__Detail = IDSS.Location.Locations.Get_Location__By_FullName(cmbLocation.Text)
-            ' If the combo text matches no location, nothing is sent. The grid has already been
-            ' cleared and the menu item disabled by this point.
-            If IsNothing(zz) Then Exit Sub
+            ' If the combo text matches no location, nothing is sent and the menu item is enabled
+            ' again. The grid has already been cleared by this point.
+            If IsNothing(zz) Then
+                tsPullRequest.Enabled = True
+                Exit Sub
+            End If
 
             str = 1 & "<" & zz.Loc_Name & "<"
         End If
