@@ -113,7 +113,7 @@ Partial Public Class frm_CallSearch
         ' previews.
         GridEXPrintDocument1.PrepareDocument()
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            PrintDialog1.ShowDialog()
+            If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then GridEXPrintDocument1.Print()
         ElseIf e.Button = Windows.Forms.MouseButtons.Right Then
             PrintPreviewDialog1.ShowDialog()
         End If
@@ -152,7 +152,7 @@ Partial Public Class frm_CallSearch
             For Each per As IDSS.Personnel.Personnel__Detail In IDSS.Personnel.Mgr.Personnel_List
                 ' The match includes the trailing "*", so location 1 does not match an entry
                 ' "12*". Hidden, inactive and ID-less staff are left out.
-                If per.ID <> "" AndAlso per.Location.Contains(loc.ID_String & "*") AndAlso per.Invisible = False AndAlso per.InActive = False Then
+                If per.ID <> "" AndAlso ("*" & per.Location).Contains("*" & loc.ID_String & "*") AndAlso per.Invisible = False AndAlso per.InActive = False Then
                     ' The listed titles are excluded. NEtCallCheck has no Continue For, so it
                     ' falls through and is listed, along with every unlisted title.
                     Select Case CType(per.JobTitle, IDSS.Personnel.Job_Titles)
@@ -565,7 +565,7 @@ Partial Public Class frm_CallSearch
             ' stay aligned with the written rows.
             If row.Call_ID <> 0 Then
                 i += 1
-                Output &= row.Cus_Name & ","
+                Output &= """" & Replace(row.Cus_Name & "", """", """""") & ""","
                 ' Seconds are forced to 00, so durations are whole minutes.
                 Output &= row.StatusGMTDate.Dispatched.ToLocalTime.ToString("MM/dd/yyyy HH:mm:00") & ","
                 Output &= row.StatusGMTDate.JobAccepted.ToLocalTime.ToString("MM/dd/yyyy HH:mm:00") & ","
