@@ -33,7 +33,7 @@ Partial Public Class frm_CallSearch
 
                         Dim oMenu As MenuItem = New MenuItem(loc.Loc_Name__Full)
                         mMenu.Add(oMenu)
-                        Dim oMenu2 As MenuItem = oMenu.MenuItems.Add(Person.Get_Name & " - " & Person.Job_Title__To_String, AddressOf menu__Dispatched_By)
+                        Dim oMenu2 As MenuItem = oMenu.MenuItems.Add(Person.Display_Name, AddressOf menu__Dispatched_By)
                         oMenu2.Tag = Person.ID
 NextPerson2:
                     End If
@@ -379,8 +379,10 @@ NextLine:
 
             ' Pulled_Calls is narrowed in place, so Reset and the account filters afterwards see
             ' only the matched calls, not the original pull.
-            Pulled_Calls.Clear()
-            Pulled_Calls.AddRange(scs)
+            Me.Invoke(New MethodInvoker(Sub()
+                                            Pulled_Calls.Clear()
+                                            Pulled_Calls.AddRange(scs)
+                                        End Sub))
         Catch ex As Exception
             MessageBox.Show("Error: " & ex.Message)
         End Try
@@ -403,9 +405,10 @@ NextLine:
             Dim Phones As New List(Of String)
 
 
+            file = file.Replace(vbCrLf, ",").Replace(vbLf, ",").Replace(vbCr, ",")
             Do Until String.IsNullOrEmpty(file)
-                ' Trim also removes a line break at either end of a field, but a line break
-                ' between two numbers with no comma leaves one field that fails the length check.
+                ' Trim also removes stray whitespace at either end of a field, and line breaks are
+                ' turned into commas before the loop, so each line end also ends a field.
                 Phone = Cut(file, ",").Replace("(", "").Replace(")", "").Replace("-", "").Replace(" ", "").Trim
                 If Phone.Length = 10 Then
                     For Each c As Char In Phone
@@ -439,8 +442,10 @@ NextLine:
                     Pulled_Calls.Count - scs.Count & " calls removed" & vbCrLf
 
 
-            Pulled_Calls.Clear()
-            Pulled_Calls.AddRange(scs)
+            Me.Invoke(New MethodInvoker(Sub()
+                                            Pulled_Calls.Clear()
+                                            Pulled_Calls.AddRange(scs)
+                                        End Sub))
         Catch ex As Exception
             MessageBox.Show("Error: " & ex.Message)
         End Try
