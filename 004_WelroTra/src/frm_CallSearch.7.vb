@@ -66,8 +66,6 @@ Partial Public Class frm_CallSearch
         ' Fields are positional: each value is followed by this delimiter, so adding, removing or
         ' reordering any append below shifts every later field the server reads.
         Dim sC As String = "*zc4"
-        lblSearch.Text = "Searching..."
-        buttSearch.Enabled = False
         'regular string items
         sSearchString = ""
         sSearchString &= txtCustomerName.Text.Trim & sC
@@ -185,6 +183,8 @@ Partial Public Class frm_CallSearch
                 tSearchInt = 1
         End Select
 
+        lblSearch.Text = "Searching..."
+        buttSearch.Enabled = False
         Total_Calls = 0
         Pulled_Calls.Clear()
         If (cbHoldValues.Checked = False) Then Stored_Calls.Clear()
