@@ -350,9 +350,11 @@ Partial Public Class frm_CallSearch
 
                     c = gxData.RootTable.Columns(name)
 
-                    c.Width = CInt(width)
-                    c.Position = position
-                    c.Visible = CBool(vis)
+                    If c IsNot Nothing Then
+                        c.Width = CInt(width)
+                        c.Position = position
+                        c.Visible = CBool(vis)
+                    End If
 
                     For Each r In gxColumns.GetRows()
                         If r.Cells("Column").Text = name Then
