@@ -143,7 +143,7 @@ Partial Public Class frm_CallSearch_Cloud
                         ' the inner one completed, so the outer call is removed.
                         If Pulled_Calls(iLoop2).Status = Call_Status.Completed AndAlso Pulled_Calls(iLoop1).Status <> Call_Status.Completed Then
 
-                            If showDupped Then Pulled_Calls(iLoop2).MeetAt = "Good " + Pulled_Calls(iLoop2).MeetAt
+                            If showDupped AndAlso Pulled_Calls(iLoop2).ETA_Updates = 0 Then Pulled_Calls(iLoop2).MeetAt = "Good " + Pulled_Calls(iLoop2).MeetAt
                             ' ETA_Updates serves as a match count. The kept call joins New_Batch
                             ' only on its first match, so it is listed once, followed by each
                             ' duplicate removed against it.
@@ -159,7 +159,7 @@ Partial Public Class frm_CallSearch_Cloud
                             Exit While
                         ElseIf Pulled_Calls(iLoop1).Status = Call_Status.Completed AndAlso Pulled_Calls(iLoop2).Status <> Call_Status.Completed Then
 
-                            If showDupped Then Pulled_Calls(iLoop1).MeetAt = "Good " + Pulled_Calls(iLoop1).MeetAt
+                            If showDupped AndAlso Pulled_Calls(iLoop1).ETA_Updates = 0 Then Pulled_Calls(iLoop1).MeetAt = "Good " + Pulled_Calls(iLoop1).MeetAt
                             If showDupped Then Pulled_Calls(iLoop1).ETA_Updates += 1
                             If showDupped Then If Pulled_Calls(iLoop1).ETA_Updates = 1 Then New_Batch.Add(Pulled_Calls(iLoop1))
                             If showDupped Then Pulled_Calls(iLoop2).MeetAt = "Dup " + Pulled_Calls(iLoop2).MeetAt
@@ -173,7 +173,7 @@ Partial Public Class frm_CallSearch_Cloud
 
                         ' Both calls are completed or both are open, so the outer call is kept and
                         ' the inner one removed.
-                        If showDupped Then Pulled_Calls(iLoop1).MeetAt = "Good " + Pulled_Calls(iLoop1).MeetAt
+                        If showDupped AndAlso Pulled_Calls(iLoop1).ETA_Updates = 0 Then Pulled_Calls(iLoop1).MeetAt = "Good " + Pulled_Calls(iLoop1).MeetAt
                         If showDupped Then Pulled_Calls(iLoop1).ETA_Updates += 1
                         If showDupped Then If Pulled_Calls(iLoop1).ETA_Updates = 1 Then New_Batch.Add(Pulled_Calls(iLoop1))
                         If showDupped Then Pulled_Calls(iLoop2).MeetAt = "Dup " + Pulled_Calls(iLoop2).MeetAt
