@@ -385,6 +385,7 @@ Partial Public Class frm_CallSearch_Cloud
             Dim Width As Integer = Cut(s, "oo45Pf")
 
             Dim c As GridEXColumn = gxData.RootTable.Columns.Item(sCut)
+            If IsNothing(c) Then Continue Do
 
             c.Width = Width
             c.Position = Order
