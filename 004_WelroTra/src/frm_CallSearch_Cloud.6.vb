@@ -126,7 +126,7 @@ Partial Public Class frm_CallSearch_Cloud
         ' previews.
         GridEXPrintDocument1.PrepareDocument()
         If e.Button = MouseButtons.Left Then
-            PrintDialog1.ShowDialog()
+            If PrintDialog1.ShowDialog() = DialogResult.OK Then GridEXPrintDocument1.Print()
         ElseIf e.Button = MouseButtons.Right Then
             PrintPreviewDialog1.ShowDialog()
         End If
@@ -506,6 +506,7 @@ Partial Public Class frm_CallSearch_Cloud
         cmbLocation.Text = Cut(sdata, "-Qg;")
         Cut(sdata, "-Qg;")
         Cut(sdata, "-Qg;")
+        Cut(sdata, "-Qg;")
 
         Selected_Locations.Clear()
         Dim tLoc As Location__Detail
@@ -571,7 +572,7 @@ Partial Public Class frm_CallSearch_Cloud
             ' Calls with Call_ID 0 are skipped before r is counted, so r matches the data rows
             ' actually written.
             If c.Call_ID = 0 Then Continue For
-            tData &= c.Cus_Name & ","
+            tData &= """" & Replace(c.Cus_Name & "", """", """""") & ""","
             ' Seconds are written as a literal 00, so the times fall on whole minutes.
             tData &= c.StatusGMTDate.Dispatched.ToLocalTime.ToString("MM/dd/yyyy HH:mm:00") & ","
             tData &= c.StatusGMTDate.JobAccepted.ToLocalTime.ToString("MM/dd/yyyy HH:mm:00") & ","
