@@ -39,7 +39,7 @@ Partial Public Class frm_CallSearch_Cloud
                 For Each mi In menu_parts
                     If mi.Text = node.Loc_Name__Full Then
                         ' The Tag carries the person's ID for menu__Dispatched_By to read.
-                        mi.MenuItems.Add(itm.Display_Name, AddressOf menu__Dispatched_By).Tag = itm.ID
+                        mi.MenuItems.Add(itm.Get_Name & " - " & itm.Job_Title__To_String, AddressOf menu__Dispatched_By).Tag = itm.ID
                         GoTo Skip
                     End If
                 Next
@@ -265,11 +265,12 @@ Skip:
             Dim id = sGuid(Input)
 
             ' An empty Guid counts as invalid. This exception, and any error thrown while opening
-            ' the call, is only logged under "Invalid ID" and nothing is shown to the user.
+            ' the call, is logged with its message and shown to the user.
             If id = Guid.Empty Then Throw New Exception("Invalid ID")
             IDSS.Calls.Storage.Open_Call(id)
         Catch ex As Exception
-            Logger.Record("Invalid ID", "Fetch Call", FILE_TAG, False, "")
+            Logger.Record(ex.Message, "Fetch Call", FILE_TAG, False, "")
+            MessageBox.Show("Error: " & ex.Message)
         End Try
     End Sub
 
@@ -380,10 +381,10 @@ Kept:
         Try
             IDSS.Core.Loading__PB__Update("Unpacking File..")
 
-            Dim sr As String = IO.File.ReadAllText(filename)
+            Dim sr As String = IO.File.ReadAllText(filename).Replace(vbCrLf, ",").Replace(vbCr, ",").Replace(vbLf, ",")
             While Not String.IsNullOrEmpty(sr)
-                ' The file is split on commas only. Trim removes whitespace around a field, such
-                ' as a line break next to the comma.
+                ' Line breaks are turned into commas, so the file is split on commas. Trim removes
+                ' whitespace around a field.
                 reply = Cut(sr, ",").Replace("(", "").Replace(")", "").Replace("-", "").Replace(" ", "").Trim
 
                 ' Only values with exactly 10 digits after stripping parentheses, dashes and
@@ -477,6 +478,7 @@ Kept:
 
             Refresh_Selected_Location_Dropdown()
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub ButtSection_Service_Click(sender As Object, e As EventArgs) Handles buttSection_Service.Click, buttSection_Vehicle.Click, buttSection_TimeRange.Click, buttSection_Customer.Click, buttSection_Everything.Click, buttSection_CallCenter.Click, buttSection_Account.Click, buttSection_Accounting.Click
@@ -497,6 +499,7 @@ Kept:
         buttSection_Customer.BackColor = System.Drawing.Color.White
         buttSection_Account.BackColor = System.Drawing.Color.White
         buttSection_CallCenter.BackColor = System.Drawing.Color.White
+        buttSection_Everything.BackColor = System.Drawing.Color.White
         ' The Accounting button is only reset while Accounting_Mode is on.
         If Accounting_Mode Then buttSection_Accounting.BackColor = System.Drawing.Color.White
 
@@ -517,6 +520,7 @@ Kept:
             buttSection_Customer.BackColor = System.Drawing.Color.White
             buttSection_Account.BackColor = System.Drawing.Color.White
             buttSection_CallCenter.BackColor = System.Drawing.Color.White
+            buttSection_Everything.BackColor = System.Drawing.Color.White
             If Accounting_Mode Then buttSection_Accounting.BackColor = System.Drawing.Color.White
 
             sender.BackColor = Color.LightYellow
@@ -537,6 +541,7 @@ Kept:
         gbSection_TimeRange.Visible = buttSection_TimeRange.BackColor = Color.AliceBlue Or buttSection_TimeRange.BackColor = Color.LightYellow
         gbSection_Vehicle.Visible = buttSection_Vehicle.BackColor = Color.AliceBlue Or buttSection_Vehicle.BackColor = Color.LightYellow
         gbSection_Accounting.Visible = buttSection_Accounting.BackColor = Color.AliceBlue Or buttSection_Accounting.BackColor = Color.LightYellow
+        gbSection_Everything.Visible = buttSection_Everything.BackColor = Color.AliceBlue Or buttSection_Everything.BackColor = Color.LightYellow
     End Sub
 
     Private Sub CmbAccounts_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbAccounts.SelectedIndexChanged, cmbBilling.SelectedIndexChanged, cmbCenter.SelectedIndexChanged, cmbReferrals.SelectedIndexChanged, cmbStatus.SelectedIndexChanged, cmbTimeEnd.SelectedIndexChanged, cmbTimeStart.SelectedIndexChanged
