@@ -242,7 +242,7 @@ Partial Public Class frm_CallSearch_Cloud
 
         'Accounting
         Dim Accounting As String = ""
-        If cbTimeRange.Checked Then
+        If cbConfirmed.Checked Then
             Accounting &= "Cnofirmed: " & cbConfirmed.Checked & ", "
         End If
 
@@ -546,8 +546,8 @@ Partial Public Class frm_CallSearch_Cloud
 
             ' Same month and day as today, in the year of the last vaulted date. E.g. today 14 Mar
             ' with vault year Y gives 14 Mar Y, 00:00 to 23:59:59.998.
-            dtpStart.Value = New Date(IDSS.Calls.Storage.getVaulted__Last_Date.Year, Now.Month, Now.Day, 0, 0, 0, 0)
-            dtpEnd.Value = New Date(IDSS.Calls.Storage.getVaulted__Last_Date.Year, Now.Month, Now.Day, 23, 59, 59, 998)
+            dtpStart.Value = New Date(IDSS.Calls.Storage.getVaulted__Last_Date.Year, Now.Month, Math.Min(Now.Day, Date.DaysInMonth(IDSS.Calls.Storage.getVaulted__Last_Date.Year, Now.Month)), 0, 0, 0, 0)
+            dtpEnd.Value = New Date(IDSS.Calls.Storage.getVaulted__Last_Date.Year, Now.Month, Math.Min(Now.Day, Date.DaysInMonth(IDSS.Calls.Storage.getVaulted__Last_Date.Year, Now.Month)), 23, 59, 59, 998)
 
             ' Lowered after Value is set. If Value is now above the max, DateTimePicker pulls it
             ' down to MaxDate.
