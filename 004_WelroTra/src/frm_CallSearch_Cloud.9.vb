@@ -314,6 +314,7 @@ Partial Public Class frm_CallSearch_Cloud
                 Calls_To_Pull_MA_ID = 0
 
                 MsgBox("must select a ma for a history search")
+                buttSearch.Enabled = True
                 Exit Sub
             Else
                 Calls_To_Pull_MA_ID = Selected_MA.AutoNum
