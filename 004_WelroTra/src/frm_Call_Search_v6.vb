@@ -22,6 +22,7 @@ Public Class frm_Call_Search_v6
     Private Selected_Location_ID_List As List(Of Long) = New List(Of Long)
     Private Search_Terms As String
     Private Searched_Calls As List(Of Call__Detail) = New List(Of Call__Detail)
+    Private Result_Menu As ContextMenu
 
     Public Sub New()
         InitializeComponent()
@@ -62,6 +63,8 @@ Public Class frm_Call_Search_v6
         ' receiving replies.
         RemoveHandler Req.Response, AddressOf Connection__Response
         Keyword_Search = Nothing
+        If Result_Menu IsNot Nothing Then Result_Menu.Dispose()
+        Result_Menu = Nothing
     End Sub
 
     Private Sub Connection__Response(r As WCF_Engine.Request_Details)
@@ -71,8 +74,8 @@ Public Class frm_Call_Search_v6
 
         Select Case r.header
             Case 160
-                ' Search results are decoded on the thread that raised the event. Only the grid
-                ' update is marshalled to the UI thread afterwards.
+                ' Search results are decoded on the thread that raised the event. The results list
+                ' and grid update are marshalled to the UI thread afterwards.
                 Decompile_Results(r.Results)
             Case Else
                 ' Invoke blocks the raising thread until the UI thread has handled the reply.
@@ -93,22 +96,25 @@ Public Class frm_Call_Search_v6
 
     Private Sub Decompile_Results(ByVal data As String)
         Try
-            Searched_Calls.Clear()
+            Dim Decoded_Calls As List(Of Call__Detail) = New List(Of Call__Detail)
 
             While Not String.IsNullOrEmpty(data)
                 Dim r = New Call__Detail
                 r.DeCompile__Full(data)
-                Searched_Calls.Add(r)
+                Decoded_Calls.Add(r)
             End While
 
+            ' The results list is read on the UI thread, so it is replaced there.
+            Invoke(New MethodInvoker(Sub() Searched_Calls = Decoded_Calls))
             ' The grid and label belong to the UI thread, so filling them is marshalled there.
             Invoke(New MethodInvoker(AddressOf Decompile_Finished))
         Catch ex As Exception
             Logger.Record(ex, "Decompile Results", FILE_TAG, True)
+            If IsHandleCreated AndAlso Not IsDisposed Then BeginInvoke(New MethodInvoker(Sub() buttSearch.Enabled = True))
         End Try
     End Sub
     Private Sub Decompile_Finished()
-        ' This is the only place the search button is re-enabled after Search__Start disables it.
+        ' Apart from the decode error path, this is where the search button is re-enabled after Search__Start disables it.
         buttSearch.Enabled = True
 
         gxData.ClearItems()
@@ -215,7 +221,6 @@ Public Class frm_Call_Search_v6
         If f.ShowDialog() = DialogResult.OK Then
             Selected_Location_ID_List.Clear()
             Selected_Location_ID_List.AddRange(f.Selected_Locations.ToArray())
-            f.Dispose()
 
             ' Selects the blank item added at load, so the combo box shows no single location
             ' while a custom set is active.
@@ -223,6 +228,7 @@ Public Class frm_Call_Search_v6
 
             Refresh_Locations()
         End If
+        f.Dispose()
     End Sub
     Private Sub Refresh_Locations()
         gxLocs.ClearItems()
@@ -562,6 +568,7 @@ Public Class frm_Call_Search_v6
 
         If cmdLocation.Text = "All Locations" Then
             Selected_Location_ID_List.Clear()
+            Refresh_Locations()
         Else
             Dim x As Location__Detail = Locations.Get_Location__By_FullName(cmdLocation.Text)
             If IsNothing(x) Then Exit Sub
@@ -581,7 +588,9 @@ Public Class frm_Call_Search_v6
             CallID = gxData.SelectedItems(0).GetRow.Cells("CallID").Value
             If CallID = Nothing Then Exit Sub
 
+            If Result_Menu IsNot Nothing Then Result_Menu.Dispose()
             Dim cMenu As ContextMenu = New ContextMenu
+            Result_Menu = cMenu
             'here add in contextmenuitem with 'Tag' = the callUID.  is used by the sub
 
             Dim oMenuItem As MenuItem
@@ -624,13 +633,14 @@ Public Class frm_Call_Search_v6
             If String.IsNullOrEmpty(CasID) Then Exit Sub
 
             Dim oGI = sGuid(CasID)
-            ' An unparseable ID comes back as Guid.Empty. The Throw goes to the Catch, which only
-            ' logs it.
+            ' An unparseable ID comes back as Guid.Empty. The Throw goes to the Catch, which logs it
+            ' and tells the user.
             If oGI = Nothing Then Throw New Exception("Invalid ID")
 
             Storage.Open_Call(oGI)
         Catch ex As Exception
-            Logger.Record("Invalid ID", "Fetch Call", FILE_TAG, False, "")
+            Logger.Record(ex, "Fetch Call", FILE_TAG, False)
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
