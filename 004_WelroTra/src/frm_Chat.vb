@@ -95,7 +95,7 @@ Public Class frm_Chat
     Private Function Post__Entry(ByRef o As Msg__Detail) As String
         Return "" _
         & "    <tr>" _
-        & "        <td class=""style1"" style=""border-style: none none groove none;font-size: x-small"">" & IIf(o.Created_On.ToLocalTime.Day <> Now.Day, Day_Pretty(o.Created_On.ToLocalTime.Day), o.Created_On.ToLocalTime.ToShortTimeString) & "</td>" _
+        & "        <td class=""style1"" style=""border-style: none none groove none;font-size: x-small"">" & IIf(o.Created_On.ToLocalTime.Date <> Now.Date, Day_Pretty(o.Created_On.ToLocalTime.Day), o.Created_On.ToLocalTime.ToShortTimeString) & "</td>" _
         & "        <td class=""style2"" style=""border-style: none none groove none;font-size: x-small"">" & System.Net.WebUtility.HtmlEncode(o.Created_By__Name) & "</td>" _
         & "  <td style=""border-style: none none groove none"">" & o.Msg_Body & "        </td>" _
         & "    </tr>"
