@@ -33,7 +33,7 @@ Public Class frm_Chatter
     Private Sub Chatter_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         My_Handle = My_Settings.MeMe.Call_Sign
         If My_Handle.Contains("(") Then
-            Cut(My_Handle, "(")
+            My_Handle = Cut(My_Handle, "(")
         End If
         My_Handle = My_Handle.Trim
 
@@ -200,7 +200,9 @@ Public Class frm_Chatter
 
     Private Sub Reconnect()
         Try
+            Dim Old_Connection As com.chatter.Service1Client = Connection
             Connection = New com.chatter.Service1Client
+            If Old_Connection IsNot Nothing Then Old_Connection.Abort()
         Catch ex As Exception
 
         End Try
@@ -299,7 +301,7 @@ Public Class frm_Chatter
             Dim bytes() As Byte = System.Text.Encoding.UTF8.GetBytes(sMsg)
             Connection.Post_Msg__v2(skey, bytes, My_Handle, Channels(Selected_Channel))
         Catch ex As Exception
-            Show_Error(ex)
+            Me.Invoke(New MethodInvoker(Sub() Show_Error(ex)))
             Reconnect()
         End Try
         Me.Invoke(New MethodInvoker(AddressOf Send_message__Finished))
@@ -310,6 +312,7 @@ Public Class frm_Chatter
         M.GMT_Stamp = Now.ToUniversalTime
         M.Posted_By = "Connect"
         M.The_Post = "Error, " & ex.Message
+        M.Channel = Channels(Selected_Channel)
 
         Messages.Add(M)
         Messages.Sort(Function(p1, p2) p2.GMT_Stamp.CompareTo(p1.GMT_Stamp))
