@@ -188,7 +188,7 @@ Public Class frm_CloseCall
             MsgBox("You must select a payment Type!  Cash, Check, Credit or Account Charge.", MsgBoxStyle.Information, "Close Call")
             Exit Sub
 
-        ElseIf Me.Selected_Location.Setting_Read(IDSS.Location.Loc_Settings.LS_Auth_Adj__Required) AndAlso gxAA.GetRows.Length > 0 Then
+        ElseIf Me.Selected_Location.Setting_Read(IDSS.Location.Loc_Settings.LS_Auth_Adj__Required) AndAlso Me.Auth_Required AndAlso gxAA.GetRows.Length > 0 Then
             For Each row In gxAA.GetRows
                 If row.Cells("Selected").Value = True Then GoTo AA_Selected
 
@@ -276,7 +276,7 @@ AA_Selected:
                 While tAuth_Adj <> ""
                     Dim tAA As New Auth_Adjustment__Detail()
                     tAA.Decompile_Call(tAuth_Adj)
-                    If row.Cells("Auth Adj").Text = tAA.Title Then
+                    If row.Cells("Auth Adj").Text = tAA.Title AndAlso Not Selected_Items.Contains(tAA.Title) Then
                         tAA.Amount = row.Cells("Amt").Text
                         sB = sB & tAA.Compile_Call
                         Selected_Items.Add(tAA.Title)
