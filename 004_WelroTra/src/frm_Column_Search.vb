@@ -12,6 +12,7 @@ Public Class frm_Column_Search
     Private Fields As IDSS.Reports.Designer.Field__Mgr
     Private Selected_Field As WelroTra.PRIRELOR.Reports.Designer.Field__Detail
     Private Selected_Source As WelroTra.PRIRELOR.Reports.Designer.Source__Detail
+    Private cm As ContextMenu
 
     Public Sub New(ByVal _Report As WelroTra.PRIRELOR.Reports.Designer.Report__Detail, ByVal _Fields As WelroTra.PRIRELOR.Reports.Designer.Field__Mgr, ByVal _defaultField As WelroTra.PRIRELOR.Reports.Designer.Field__Detail)
 
@@ -84,8 +85,10 @@ Public Class frm_Column_Search
         ' The menu is offered only when a row is selected, so menu__Select_Field can read
         ' SelectedItems(0).
         If gx.SelectedItems.Count = 0 Then Return
-        Dim cm As New ContextMenu
-        cm.MenuItems.Add("Select", New EventHandler(AddressOf menu__Select_Field))
+        If cm Is Nothing Then
+            cm = New ContextMenu
+            cm.MenuItems.Add("Select", New EventHandler(AddressOf menu__Select_Field))
+        End If
         cm.Show(CType(sender, Control), e.Location)
     End Sub
     Private Sub menu__Select_Field(sender As Object, e As EventArgs)
