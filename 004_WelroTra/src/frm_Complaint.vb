@@ -630,6 +630,8 @@ Public Class frm_Complaint
             Else
                 Dim l As Location__Detail = Locations.Get_Location__By_FullName(cmbLoc.Text)
                 If IsNothing(l) Then
+                    ToolStripButton2.Enabled = True
+                    Me.buttPullMonth.Enabled = True
                     Return
                 Else
                     sLocs = l.Loc_ID & "*"
@@ -780,14 +782,16 @@ Public Class frm_Complaint
         ' The addresses are comma separated. Entries rejected by Is_Email are skipped, and a
         ' failed send is ignored per address. The confirmation shows however many sends succeeded.
         Dim arr() As String = l.Complaint_EmailAddresses.Split(",")
+        Dim sent As Integer = 0
         For Each p In arr
             If Is_Email(p) = False Then Continue For
             Try
                 Email.Send_Email(p, "Pulsar: " & c.C_Type, s, "Dispatch", False)
+                sent += 1
             Catch
             End Try
         Next
-        MessageBox.Show("Complaint Emailed", "Resend Complaint")
+        MessageBox.Show("Complaint Emailed to " & sent & " address(es)", "Resend Complaint")
     End Sub
 
     Private Sub menu__Clipboard_Email(sender As Object, e As EventArgs)
@@ -820,9 +824,11 @@ Public Class frm_Complaint
         ' Setting the account text fires cmbMA_SelectedIndexChanged, which reloads the location
         ' list.
         Me.cmbMA.Text = ma.Title
+        Me.cmbLoc.Text = l.Loc_Name__Full
     End Sub
 
     Private Sub CompleteAllInvoicesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CompleteAllInvoicesToolStripMenuItem.Click
+        If IsNothing(Selected_MA) AndAlso cmbLoc.Text = "" Then Return
         ' The default button is Cancel, so pressing Enter does nothing. Only Yes proceeds.
         If MessageBox.Show("Are you sure you want to complete all active complaints?", "Complete all Complaints", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3) = DialogResult.Yes Then
             sLocs = getLocations()
