@@ -84,6 +84,9 @@ Public Class frm_Condition_Check
             ' Target Value
             txtTargetValue.Text = Selected_Condition.Target_Value
 
+            ' Case Sensitivity
+            cbCaseSensitive.Checked = Selected_Condition.Check__Case_Sensitive
+
             ' Selected Formula
             Refresh_Formula()
 
@@ -123,18 +126,22 @@ Public Class frm_Condition_Check
 
                 Else ' We didn't get the default Field to selected, prompt them to set the field
                     ' Opens the field picker as a modal dialog before this form is shown.
-                    ' Number__Equals is then set whatever type was picked, and Refresh_Formula is
-                    ' not called here.
+                    ' Number__Equals is then set unless a text field was picked, and Refresh_Formula
+                    ' is not called here.
                     buttGetField_Click(buttGetField, New System.EventArgs)
                     ' get the default Formula Type
-                    Selected_Condition.Formula_Type = IDSS.Reports.Designer.Condition__Detail.Formula_Types.Number__Equals
+                    If IsNothing(Selected_Condition.Target_Field) OrElse Not Selected_Condition.Target_Field.isString Then
+                        Selected_Condition.Formula_Type = IDSS.Reports.Designer.Condition__Detail.Formula_Types.Number__Equals
+                    End If
                 End If
 
             Else ' We Need to get the Selected_Field and Selected_Source
                 ' Prompt for the Selected Field
                 buttGetField_Click(buttGetField, New System.EventArgs)
                 ' get the default Formula Type
-                Selected_Condition.Formula_Type = IDSS.Reports.Designer.Condition__Detail.Formula_Types.Number__Equals
+                If IsNothing(Selected_Condition.Target_Field) OrElse Not Selected_Condition.Target_Field.isString Then
+                    Selected_Condition.Formula_Type = IDSS.Reports.Designer.Condition__Detail.Formula_Types.Number__Equals
+                End If
             End If
 
         End If
@@ -315,7 +322,19 @@ Public Class frm_Condition_Check
             txtSelected_Field.Text = Selected_Condition.Target_Field.Field_Title
             lblSource.Text = String.Format("[{0}]", Selected_Source.Title)
 
+            ' Keep the formula only when it matches the kind of the new field
+            Dim formulaName As String = Selected_Condition.Formula_Type.ToString
+            If Selected_Condition.Target_Field.isNumber AndAlso Not formulaName.StartsWith("Number__") Then
+                Selected_Condition.Formula_Type = IDSS.Reports.Designer.Condition__Detail.Formula_Types.Number__Equals
+            ElseIf Selected_Condition.Target_Field.isString AndAlso Not formulaName.StartsWith("String__") Then
+                Selected_Condition.Formula_Type = IDSS.Reports.Designer.Condition__Detail.Formula_Types.String__Equals
+            End If
+            Refresh_Formula()
+            Refresh_Example()
+
         End If
+
+        frm_GetField.Dispose()
 
     End Sub
 
