@@ -121,7 +121,7 @@ Public Class frm_Deposit_View
         If Not String.IsNullOrEmpty(Selected_Deposit.Confirmed_By) Then
             Me.buttConfirm.Enabled = False
             Me.buttConfirm.Text = "Confirmed"
-            Me.Label1.Text = "Deposit Amount"
+            If Not (Me.Selected_Deposit.Action_Type = Deposit__Detail.Action_Types.Expense Or Me.Selected_Deposit.Action_Type = Deposit__Detail.Action_Types.Expense_UnConfirmed) Then Me.Label1.Text = "Deposit Amount"
         End If
 
         ' This is removed in FormClosing. Keep the two calls paired so that a closed form no
@@ -175,6 +175,14 @@ Public Class frm_Deposit_View
                     Me.Selected_Deposit.Img_List &= r.g(0).ToString & "*"
 
                     Me.Refresh_Attached_Images()
+                    If sGuid(Me.Selected_Deposit.Img_ID) <> Guid.Empty Then
+                        Dim storedNumber As Integer = Me.gxImgs.RowCount + 1
+                        Dim workingRow = Me.gxImgs.AddItem
+                        workingRow.BeginEdit()
+                        workingRow.Cells("Attached Image").Value = "Image " & storedNumber.ToString
+                        workingRow.Cells("URL").Value = Me.sURL & Me.Selected_Deposit.Img_ID & "&cid=" & PRIRELOR.Image_Storage.ICode
+                        workingRow.EndEdit()
+                    End If
                     LoadImageFromUrl(pb, Me.sURL & r.g(0).ToString & "&cid=" & PRIRELOR.Image_Storage.ICode)
                 Else
                     MessageBox.Show("Failed to add Image", "Add Image")
@@ -234,10 +242,15 @@ Public Class frm_Deposit_View
             Try
                 'Get picture from web
                 Dim oHttpWebRequest As HttpWebRequest = WebRequest.Create(url)
-                Dim oHttpWebResponse As HttpWebResponse = oHttpWebRequest.GetResponse()
-                Dim objImage As System.Drawing.Image = System.Drawing.Image.FromStream(oHttpWebResponse.GetResponseStream())
-                oHttpWebResponse.Close()
+                Dim objImage As System.Drawing.Image
+                Using oHttpWebResponse As HttpWebResponse = oHttpWebRequest.GetResponse()
+                    Dim ms As New System.IO.MemoryStream()
+                    oHttpWebResponse.GetResponseStream().CopyTo(ms)
+                    ms.Position = 0
+                    objImage = System.Drawing.Image.FromStream(ms)
+                End Using
 
+                If Not IsNothing(pb.Image) Then pb.Image.Dispose()
                 pb.Image = objImage
 
                 'Rotate Image if someone took it wrong
@@ -412,6 +425,7 @@ Public Class frm_Deposit_View
     ''' until it is replaced.
     ''' </summary>
     Private Sub RotateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RotateToolStripMenuItem.Click
+        If IsNothing(pb.Image) Then Exit Sub
         'Temp store image         
         Dim temp As System.Drawing.Bitmap = New Bitmap(pb.Image)
         temp.RotateFlip(RotateFlipType.Rotate90FlipNone)
@@ -423,6 +437,7 @@ Public Class frm_Deposit_View
     End Sub
 
     Private Sub RotateRightToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RotateRightToolStripMenuItem.Click
+        If IsNothing(pb.Image) Then Exit Sub
         'Temp store image         
         Dim temp As System.Drawing.Bitmap = New Bitmap(pb.Image)
         temp.RotateFlip(RotateFlipType.Rotate270FlipNone)
