@@ -98,8 +98,8 @@ Partial Public Class frm_Digital_Accounting
     End Sub
     ''' <summary>
     ''' Column_Order is a comma-separated list of column indexes. The nth entry is moved to position
-    ''' n. For example, "3,0," puts column 3 first and column 0 second. The same indexes are applied
-    ''' to both the details grid and the totals grid.
+    ''' n. For example, "3,0," puts column 3 first and column 0 second. The indexes are the details
+    ''' grid's; the totals grid moves the column of the same key.
     ''' </summary>
     Private Sub ReOrder_Columns()
         Dim st = Settingsx.Accounting.Column_Order
@@ -107,7 +107,7 @@ Partial Public Class frm_Digital_Accounting
         While Not String.IsNullOrEmpty(st)
             Dim s_int = sInt(Cut(st, ","))
             gxDetails.RootTable.Columns(s_int).Position = c
-            gxDetails__Total.RootTable.Columns(s_int).Position = c
+            gxDetails__Total.RootTable.Columns(gxDetails.RootTable.Columns(s_int).Key).Position = c
             c += 1
         End While
     End Sub
@@ -248,11 +248,11 @@ Partial Public Class frm_Digital_Accounting
             End With
             With gxDetails.RootTable.Columns.Add("Pay%")
                 .Visible = Settingsx.Accounting.Column__PayPercent
-                .FormatString = "0%;-0%); "
+                .FormatString = "0%;-0%; "
             End With
             With gxDetails.RootTable.Columns.Add("Labor%")
                 .Visible = Settingsx.Accounting.Column__LaborPercent
-                .FormatString = "0%;-0%); "
+                .FormatString = "0%;-0%; "
             End With
             gxDetails.RootTable.Columns.Add("HolHaz").Visible = Settingsx.Accounting.Column__HolHaz
             gxDetails.RootTable.Columns.Add("OOA").Visible = Settingsx.Accounting.Column__OOA
@@ -295,11 +295,11 @@ Partial Public Class frm_Digital_Accounting
                 .FormatString = "$0.00;($0.00); "
             End With
             With gxDetails.RootTable.Columns.Add("Surcharge (Taxed)")
-                .Visible = Settingsx.Accounting.Column__Parts_Labor_Surcharge_Taxed
+                .Visible = Settingsx.Accounting.Column__Surcharge_Taxed
                 .FormatString = "$0.00;($0.00); "
             End With
             With gxDetails.RootTable.Columns.Add("Surcharge (Non-Taxed)")
-                .Visible = Settingsx.Accounting.Column__Parts_Labor_Surcharge_Non_Taxed
+                .Visible = Settingsx.Accounting.Column__Surcharge_Non_Taxed
                 .FormatString = "$0.00;($0.00); "
             End With
             With gxDetails.RootTable.Columns.Add("Parts/Labor/Surcharge (Taxed)")
@@ -442,9 +442,8 @@ Partial Public Class frm_Digital_Accounting
         s_out = s_out & Selected_Tech.ID & "A(2k" & 1
 
         Pull_DI_Active = True
-        ' Both tables start at 0. The 110 request also carries the selected master account.
+        ' The old table starts at 0. The new table (110) is requested once the old table finishes.
         WCF_Engine.SendData(101, WCF_Engine.Sections.Accounting, 0, My_Page_ID, {s_out}, {0}, Nothing)
-        WCF_Engine.SendData(110, WCF_Engine.Sections.Accounting, 0, My_Page_ID, {s_out}, {0, Selected_MA.AutoNum}, Nothing)
 
     End Sub
     ''' <summary>
