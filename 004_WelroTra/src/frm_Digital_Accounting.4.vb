@@ -203,6 +203,10 @@ Partial Public Class frm_Digital_Accounting
         ' nothing is requested.
         If Pull_Request.Count = 0 Then
             Loggingx.Logger.Record("Date Range Mismatch", "Pull Calls", FILE_TAG, False, "")
+            cmbTech.Enabled = True
+            gxTech_List.Enabled = True
+            gxLocs.Enabled = True
+            cmbMasterAccount.Enabled = True
             Exit Sub
         End If
 
@@ -248,6 +252,10 @@ Partial Public Class frm_Digital_Accounting
 
         If Pull_Request.Count = 0 Then
             Loggingx.Logger.Record("Date Range Mismatch", "Pull Calls", FILE_TAG, False, "")
+            cmbTech.Enabled = True
+            gxTech_List.Enabled = True
+            gxLocs.Enabled = True
+            cmbMasterAccount.Enabled = True
             Exit Sub
         End If
 
