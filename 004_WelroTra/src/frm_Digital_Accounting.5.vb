@@ -444,6 +444,8 @@ Partial Public Class frm_Digital_Accounting
                             formout.Selected_Call.Processed_By = My_Settings.ID
                             WCF_Engine.SendData(WCF_Msg_Types.Accounting__Save_Call, WCF_Engine.Sections.Accounting, oDCall.Loc_ID, My_Page_ID, {formout.Selected_Call.Compile_v2, oDCall.Source}, New Long() {1}, New Guid() {oDCall.Call_UID})
                         End If
+                        RemoveHandler formout.New_Input, AddressOf frm_Digital_Accounting__Edit_Item__New_Input
+                        formout.Dispose()
                     End If
                 End If
             Else
