@@ -35,7 +35,7 @@ Partial Public Class frm_Digital_Accounting
             Case "CoG" : iTarget = 9
             Case "Change Date" : iTarget = 10
             Case "Invoice #" : iTarget = 11
-            Case "Collected Cash" : iTarget = 2
+            Case "Collected Cash" : iTarget = 12
             Case "Collected Credit Card" : iTarget = 13
             Case "Billed" : iTarget = 14
             Case "Collected Check" : iTarget = 15
@@ -107,6 +107,7 @@ Partial Public Class frm_Digital_Accounting
 
                 End If 'End of valid MA Result
         End Select
+        F1.Dispose()
 
     End Sub
     '2 types of edits... One is all the generic edits... where you pull the item and edit the data as a call_item... When everything is done.. the system acts ond updates the call(this is the most common way) 
@@ -178,6 +179,7 @@ Partial Public Class frm_Digital_Accounting
                 WCF_Engine.SendData(5105, WCF_Engine.Sections.Accounting, menu__Selected_Jobs(0).Loc_ID, My_Page_ID, {newFrm.Selected_Call.Compile_v2(), menu__Selected_Jobs(0).Source}, {1L}, {menu__Selected_Jobs(0).Call_UID})
 
             End If
+            newFrm.Dispose()
 
         End If
 
@@ -461,7 +463,7 @@ Partial Public Class frm_Digital_Accounting
     End Sub
 
     Private Sub MainListToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MainListToolStripMenuItem.Click
-        Export_PHASEOUT.v2(Me.gxDetails, "AccPayroll Pro Main List: " & Me.Selected_Tech.Get_Name, Me.get_Selected_Range_Title, "", False, False, False, False)
+        Export_PHASEOUT.v2(Me.gxDetails, "AccPayroll Pro Main List: " & Me.get_Selected_Tech_Name, Me.get_Selected_Range_Title, "", False, False, False, False)
     End Sub
     Private Sub PullDigitalInvoicesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PullDigitalInvoicesToolStripMenuItem.Click
         If IsNothing(Selected_Tech) Then
@@ -472,13 +474,19 @@ Partial Public Class frm_Digital_Accounting
         Me.Pull_Digital_Invoices()
     End Sub
     Private Sub TotalsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TotalsToolStripMenuItem.Click
-        Export_PHASEOUT.v2(Me.gxDetails__Total, "AccPayroll Pro Main Totals: " & Me.Selected_Tech.Get_Name, Me.get_Selected_Range_Title, "", False, False, False, False)
+        Export_PHASEOUT.v2(Me.gxDetails__Total, "AccPayroll Pro Main Totals: " & Me.get_Selected_Tech_Name, Me.get_Selected_Range_Title, "", False, False, False, False)
     End Sub
     Private Sub BreakdownTotalsrightSideToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BreakdownTotalsrightSideToolStripMenuItem.Click
-        Export_PHASEOUT.v2(Me.gxSide_Totals, "AccPayroll Pro Main List: " & Me.Selected_Tech.Get_Name, Me.get_Selected_Range_Title, "", False, False, False, False)
+        Export_PHASEOUT.v2(Me.gxSide_Totals, "AccPayroll Pro Main List: " & Me.get_Selected_Tech_Name, Me.get_Selected_Range_Title, "", False, False, False, False)
     End Sub
     Private Function get_Selected_Range_Title() As String
-        Return Me.buttDate_Range.Text & " - " & Me.Selected_Tech.Get_Name
+        Return Me.buttDate_Range.Text & " - " & Me.get_Selected_Tech_Name
+    End Function
+    ''' <summary>
+    ''' A location pull clears Selected_Tech, so its lists are exported without a tech name.
+    ''' </summary>
+    Private Function get_Selected_Tech_Name() As String
+        Return If(IsNothing(Me.Selected_Tech), "", Me.Selected_Tech.Get_Name)
     End Function
     Private Sub paymentMI_Cash_Click(ByVal sender As Object, ByVal e As EventArgs) Handles paymentMI_Cash.Click, paymentMI_Check.Click, paymentMI_Credit.Click, paymentMI_Accounts.Click
         ' The right side is a comparison, so this flips Checked on whichever payment menu item
