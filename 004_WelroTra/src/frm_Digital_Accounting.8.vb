@@ -48,7 +48,7 @@ Partial Public Class frm_Digital_Accounting
                 ' sent as its text, "True" or "False".
                 Dim s_Params As String = IDSS.Date_TS.SDT(Selected_Date__Start) & "*" & IDSS.Date_TS.SDT(Selected_Date__End) & "*" & Include_Deposits & "*"
                 _Tag &= IIf(Confirmed_Only, "Confirmed Calls", "All Calls") & " "
-                _Tag &= " Range: " & Selected_Date__Start.ToShortDateString & " - " & oDefault_Date__End.ToString
+                _Tag &= " Range: " & Selected_Date__Start.ToShortDateString & " - " & Selected_Date__End.ToShortDateString
                 WCF_Engine.SendData(7000, WCF_Engine.Sections.Reporting, 0, My_Page_ID, {Location_List, s_Params, Confirmed_Only.ToString, _Tag}, {Selected_MA.AutoNum}, Nothing)
 
             End If
