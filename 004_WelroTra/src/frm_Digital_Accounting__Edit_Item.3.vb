@@ -303,6 +303,8 @@ Partial Public Class frm_Digital_Accounting__Edit_Item
                 lblTaxStyle.Text = "Total will be taxed if parts are included."
             Case 1
                 lblTaxStyle.Text = "Only parts will be taxed."
+            Case 2  '  nothing will happen
+                lblTaxStyle.Text = "Tax will not be calculated."
             Case 3  '  always on
                 lblTaxStyle.Text = "Total collected will be taxed."
             Case Else
