@@ -304,13 +304,10 @@ Partial Public Class frm_Digital_Accounting__Edit_Item
             Me.cmbTaxArea.DroppedDown = True
         Else
 
-            ' The rate is looked up only while none is held. Picking another tax area afterwards
-            ' does not change the rate used here; both Roll_Labor paths always reload it.
-            If Selected_Tax_Rate = 0 Then
-                Dim mTax_Area = Selected_Location.Tax_Areas__Get_From_Full(Me.cmbTaxArea.Text)
-                If IsNothing(mTax_Area) Then Exit Sub
-                Selected_Tax_Rate = Convert.ToDouble(mTax_Area.Rate) * 0.01
-            End If
+            ' The rate is reloaded from the selected tax area each time, as both Roll_Labor paths do.
+            Dim mTax_Area = Selected_Location.Tax_Areas__Get_From_Full(Me.cmbTaxArea.Text)
+            If IsNothing(mTax_Area) Then Exit Sub
+            Selected_Tax_Rate = Convert.ToDouble(mTax_Area.Rate) * 0.01
 
             Dim dTax As Decimal = Figure_TaxV(IDSS.Currency.Cleand(Me.txtLabor.Text.Trim))
             Me.txtTax.Text = dTax.ToString("c")
@@ -677,8 +674,12 @@ Partial Public Class frm_Digital_Accounting__Edit_Item
 
     End Sub
 
+    Private mAdd_Auth_Menu As ContextMenu
+
     Private Sub buttAdd_Auth_MouseUp(sender As Object, e As MouseEventArgs) Handles buttAdd_Auth.MouseUp
+        If Not IsNothing(mAdd_Auth_Menu) Then mAdd_Auth_Menu.Dispose()
         Dim mContextMenu As New ContextMenu
+        mAdd_Auth_Menu = mContextMenu
 
         For Each AA_ In Auth_Adjustments
             ' The label may carry " (Adj Labor)", but the Tag holds the bare title that get_AA
