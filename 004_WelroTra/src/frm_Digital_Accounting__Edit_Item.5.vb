@@ -359,8 +359,9 @@ Partial Public Class frm_Digital_Accounting__Edit_Item
                 Selected_Call.Task = txtTask.Text
                 ' Task_ID keeps each title wrapped in stars with shared separators, e.g.
                 ' "*LS*Pick*". Replacing "*Pick*" with "*" gives "*LS*", and collapsing "**"
-                ' tidies any doubled star left behind.
-                Selected_Call.Task_ID = Selected_Call.Task_ID.Replace("*" & task.Short_Title & "*", "*").Replace("**", "*")
+                ' tidies any doubled star left behind. A replaced LS entry holds one dotted token,
+                ' "*LS.Pick*", from which Pick leaves "*LS*" and LS leaves "*Pick*".
+                Selected_Call.Task_ID = Selected_Call.Task_ID.Replace("*" & task.Short_Title & "*", "*").Replace("*" & task.Short_Title & ".", "*").Replace("." & task.Short_Title & "*", "*").Replace("**", "*")
                 New_Task_Selected()
                 Return
             End If
