@@ -364,9 +364,12 @@ Public Class frm_Digital_Popup
         ' The location comes from the account's Loc_ID, not from the Loc_ID passed to Setup.
         Dim L As IDSS.Location.Location__Detail = IDSS.Location.Locations.Get_Location(Digital_Account.Loc_ID)
         c.Phone_CallID = Digital_Account.Vendor_ID
-        c.Loc = L.Loc_Name
+        Dim MA_ID As Int64
+        If L IsNot Nothing Then
+            c.Loc = L.Loc_Name
+            MA_ID = L.MA_ID
+        End If
         c.RCName = Digital_Account.Account
-        Dim MA_ID As Int64 = L.MA_ID
 
         If Source_Type = 200 Then
             Dim frm As New frm_CallScreen_New(frm_CallScreen_New.CallTypes.Digital, c, "", "", 157, "", v1, "Standard", "", Digital_Account.Account, True, "", False, MA_ID)
@@ -434,7 +437,7 @@ Public Class frm_Digital_Popup
             .Start()
         End With
 
-        If L.Setting_Read(IDSS.Location.Loc_Settings.Digital_Location_Lock) Then
+        If L IsNot Nothing AndAlso L.Setting_Read(IDSS.Location.Loc_Settings.Digital_Location_Lock) Then
             frm1.Location_Locked = True
         End If
 
