@@ -231,7 +231,7 @@ Public Class frm_Dispatchers
             lvTemp.Sorting = SortOrder.Ascending
             lvTemp.Sort()
             lvTemp.Sorting = SortOrder.None
-            If My_Settings.MeMe.JobTitle > 31 Then
+            If My_Settings.MeMe.JobTitle >= 31 Then
                 lvi = New ListViewItem("Totals - " & lvTemp.Items.Count & " Disp")
                 For M As Integer = 0 To 24
                     t_User_Frame = 0
@@ -309,6 +309,10 @@ Public Class frm_Dispatchers
                 If r_User_Name(iRecords) = "" Then
                     r_User_Name(iRecords) = t_User_Name(iRecords)
                     t_User_Center(iRecords) = "Other"
+                    If Array.IndexOf(r_User_Center, "Other") < 1 Then
+                        ReDim Preserve r_User_Center(r_User_Center.GetUpperBound(0) + 1)
+                        r_User_Center(r_User_Center.GetUpperBound(0)) = "Other"
+                    End If
                 End If
             End If
             For i = 0 To 23
@@ -701,6 +705,8 @@ Public Class frm_Dispatchers
             If iError <> "" Then MessageBox.Show(iError)
             Dispatch_Hourly_Reply(tResults)
         Catch ex As Exception
+            buttRefreshNew.Enabled = True
+            lblStatus.Text = ""
             MessageBox.Show(ex.Message, "Call Search")
         End Try
     End Sub
