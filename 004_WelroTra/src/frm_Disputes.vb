@@ -58,7 +58,7 @@ while_Next:
 
 
         Catch ex As Exception
-
+            MessageBox.Show("The dispute list could not be loaded completely." & ControlChars.NewLine & ex.Message, "Dispute", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         ' This is reached after any exception in the Try, so the button is always re-enabled.
