@@ -9,6 +9,8 @@ Public Class frm_EI_Agreement
 
     Private Possible_Services As New List(Of IDSS.Location.Service_Header__Detail)
 
+    Private Services_Menu As ContextMenu
+
     Public Sub New(agreement As IDSS.EI.Service_Agreements__Detail, MA As IDSS.Master_Account.Master_Account__Detail)
 
         ' This call is required by the designer.
@@ -30,6 +32,13 @@ Public Class frm_EI_Agreement
         txtAgreement.Text = Selected_Agreement.Agreement
 
         buttServices.Text = Selected_Agreement.getServices_Titles
+    End Sub
+
+    Private Sub frm_EI_Agreement_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        If Services_Menu IsNot Nothing Then
+            Services_Menu.Dispose()
+            Services_Menu = Nothing
+        End If
     End Sub
 
     Private Sub buttCancel_Click(sender As Object, e As EventArgs) Handles buttCancel.Click
@@ -60,7 +69,9 @@ Public Class frm_EI_Agreement
 
     Private Sub buttServices_MouseUp(sender As Object, e As MouseEventArgs) Handles buttServices.MouseUp
         'Take the list of master Service and allow the user to pick from all services
+        If Services_Menu IsNot Nothing Then Services_Menu.Dispose()
         Dim menu_Location As New ContextMenu
+        Services_Menu = menu_Location
 
         ' The menu is rebuilt on every mouse-up so the checkmarks match the current target list;
         ' checked items remove on click and unchecked ones add.
