@@ -29,9 +29,9 @@ Public Class frm_ETA_Update
         If RadioButton7.Checked = True Then delay_reason = RadioButton7.Text : delay_reason_id = 5
         If RadioButton8.Checked = True Then delay_reason = RadioButton8.Text : delay_reason_id = 4
 
-        ' Stays empty when no details are entered, so other workstations then get an empty reason
-        ' text.
-        If String.IsNullOrEmpty(txtAdditional.Text.Trim) = False Then delay_reason_extened = delay_reason & ": " & txtAdditional.Text.Trim
+        ' Holds the reason alone when no details are entered, so other workstations then get the
+        ' reason text without details.
+        If String.IsNullOrEmpty(txtAdditional.Text.Trim) = False Then delay_reason_extened = delay_reason & ": " & txtAdditional.Text.Trim Else delay_reason_extened = delay_reason
 
         ' SELVATIA providers get the new total ETA (current highest plus extension, e.g. 30 + 15 =
         ' 45), while other providers get only the added minutes (15).
@@ -114,7 +114,7 @@ Public Class frm_ETA_Update
         End If
 
 
-        buttSubmit.Text = "Submit: " & IIf(new_ETA_Extention > 0, "+", "-") & new_ETA_Extention.ToString & " mins for a new ETA of " & (new_ETA_Extention + highest_ETA).ToString
+        buttSubmit.Text = "Submit: " & IIf(new_ETA_Extention > 0, "+", "") & new_ETA_Extention.ToString & " mins for a new ETA of " & (new_ETA_Extention + highest_ETA).ToString
 
         buttSubmit.Enabled = True
 
