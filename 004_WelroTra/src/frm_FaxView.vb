@@ -96,11 +96,13 @@ Public Class frm_FaxView
         ' Each hourly window ends one second past the hour, e.g. 9:00 to 10:00:01, then 10:00 to
         ' 11:00:01, so neighbouring windows overlap by a second.
         Dim oEnd As Date = Me.oStart.AddHours(1).AddSeconds(1)
+        If oEnd > Me.oEnd Then oEnd = Me.oEnd
         Try
             Do 'go by the hour
                 Dim FaxLogs() As Dormetix.strucFax = svc.Grab_Faxes__Range("555", oStart, oEnd)
                 ' Element 0 of the returned array is never read.
                 For i As Integer = 1 To FaxLogs.GetUpperBound(0) 'go through these entriees
+                    If Fax_Listed(FaxLogs(i).Auto_ID, ArrSpot) Then Continue For
                     ArrSpot += 1 'increment array
                     ReDim Preserve Fax_List(ArrSpot) 'get room
                     Fax_List(ArrSpot).Fax_Img = ConvertByteArrayToImage(FaxLogs(i).bPic)
@@ -171,6 +173,13 @@ Public Class frm_FaxView
         Return Image.FromStream(New IO.MemoryStream(myByteArray, 0, myByteArray.Length), True)
     End Function
 
+    Private Function Fax_Listed(ByVal Auto_ID As Int64, ByVal Upto As Integer) As Boolean
+        For j As Integer = 1 To Upto
+            If Fax_List(j).Auto_ID = Auto_ID Then Return True
+        Next
+        Return False
+    End Function
+
     Private Sub frm_FaxView_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         dtpStart.Value = CDate(Date.Now.Month & "/" & Date.Now.Day & "/" & Date.Now.Year & " 12:00 am")
         dtpEnd.Value = CDate(Date.Now.Month & "/" & Date.Now.Day & "/" & Date.Now.Year & " 11:59 pm")
@@ -182,6 +191,7 @@ Public Class frm_FaxView
         Application.DoEvents()
         Me.Refresh()
         Application.DoEvents()
+        If pbFaxes.Image Is Nothing Then Exit Sub
         Print_Image = CType(pbFaxes.Image.Clone, Image) 'take snap shot of form to print, strips out dialogs
         PrintDialog1 = New PrintDialog
         PrintDialog1.Document = PrintDocument1
@@ -195,6 +205,7 @@ Public Class frm_FaxView
     End Sub
 
     Private Sub buttCopy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles buttCopy.Click
+        If pbFaxes.Image Is Nothing Then Exit Sub
         Clipboard.SetImage(pbFaxes.Image)
         MessageBox.Show("The picture is now on your clipboard, you can paste it down to anything.  (ie outlook, paint, word, etc..)", "Copy Picture", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
@@ -206,6 +217,7 @@ Public Class frm_FaxView
         FileBrowser.DefaultExt = "jpg"
         FileBrowser.Filter = "JPEG Images (*.jpg)|*.jpg||"
         If FileBrowser.ShowDialog = DialogResult.Cancel Then Exit Sub
+        If pbFaxes.Image Is Nothing Then Exit Sub
         pbFaxes.Image.Save(FileBrowser.FileName, ImageFormat.Jpeg)
         If MessageBox.Show("Picture Saved, Open containing folder?", "Save Picture", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub
         Process.Start("explorer.exe", "/n," & IO.Path.GetDirectoryName(FileBrowser.FileName))
