@@ -86,7 +86,7 @@ Public Class frm_GOA
             ' Entries with an empty Account get no row.
             If x.Account <> "" Then
                 lv = New ListViewItem
-                lv.Text = i
+                lv.Text = x.ID
                 lv.SubItems.Add(x.Account)
                 lv.SubItems.Add(x.Contact)
                 lvGOA.Items.Add(lv)
