@@ -64,6 +64,7 @@ Public Class frm_Import_Check
     End Sub
 
     Private Sub Frm_Import_Check_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ToolStripMenuItem1.Enabled = False
         gx.RootTable = New Janus.Windows.GridEX.GridEXTable
         For Each c In Column_List
             gx.RootTable.Columns.Add(c.Title)
@@ -171,6 +172,7 @@ Public Class frm_Import_Check
         ' The count is taken after duplicates were dropped, so it can be lower than the number of
         ' matching lines.
         ToolStripMenuItem1.Text = "Confirm " & data(0).Count & " Entries"
+        ToolStripMenuItem1.Enabled = True
 
         For Each i In data(0)
             Dim r As Janus.Windows.GridEX.GridEXRow = gx.AddItem
