@@ -117,6 +117,7 @@ Public Class frm_Importer
     End Sub
 
     Public Sub Show_Data(data As String)
+        Process_Type = WelroTra.PRIRELOR.Import.is_Tab_Or_Comma(data)
         Dim T As New Thread(AddressOf Thread_Refresh)
         T.Start(data)
     End Sub
@@ -179,6 +180,7 @@ Public Class frm_Importer
             Dim xV(N - 1) As String
             While Not String.IsNullOrEmpty(data)
                 x = Cut(data, vbCrLf) & delim
+                Array.Clear(xV, 0, xV.Length)
 
                 Dim i As Integer = 0
                 While Not String.IsNullOrEmpty(x)
