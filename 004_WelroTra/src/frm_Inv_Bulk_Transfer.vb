@@ -240,9 +240,9 @@ Public Class frm_Inv_Bulk_Transfer
         For Each p In Active_Parts
             If showAll = False AndAlso p.Part_Title.ToUpper.Contains(searchTerm) = False Then Continue For
 
-            ' A part belongs to a group when its Tracking_Groups text contains the group ID
-            ' followed by "*".
-            If addByGroup AndAlso p.Tracking_Groups.Contains(partGroup.ID & "*") = False Then Continue For
+            ' A part belongs to a group when its Tracking_Groups text, with a "*" put in front,
+            ' contains "*ID*", so group 2 does not match "12*".
+            If addByGroup AndAlso ("*" & p.Tracking_Groups).Contains("*" & partGroup.ID & "*") = False Then Continue For
 
             Dim stock As IDSS.Inventory.Stock_Item = v.get_Stock_Item(p.Part_Title)
 
@@ -446,7 +446,7 @@ Public Class frm_Inv_Bulk_Transfer
                     row.Delete()
                 ElseIf row.Cells("Qty").Value + Transfer_Amt * -1 < 0 Then
                     row.BeginEdit()
-                    row.Cells("Qty").Value = row.Cells("Qty").Value + Transfer_Amt
+                    row.Cells("Qty").Value = (row.Cells("Qty").Value + Transfer_Amt * -1) * -1
                     row.Cells("V1ID").Value = Selected_Vehicle_A.AutoNum
                     row.Cells("V2ID").Value = Selected_Vehicle_B.AutoNum
                     row.Cells("From").Value = Selected_Vehicle_A.Title
@@ -490,7 +490,7 @@ hasbeentransfered:
         Dim stock As IDSS.Inventory.Stock_Item
         stock = Selected_Vehicle_A.get_Stock_Item(Selected_Item.Part_Title)
         If IsNothing(stock) Then
-            Selected_Vehicle_A.create_Stock_Item(Selected_Item.Part_Title, Transfer_Amt, "")
+            Selected_Vehicle_A.create_Stock_Item(Selected_Item.Part_Title, Transfer_Amt * -1, "")
         ElseIf Transfer_Amt > 0 Then
             stock.Stock_Count -= Transfer_Amt
         Else
