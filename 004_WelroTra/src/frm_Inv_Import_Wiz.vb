@@ -17,7 +17,7 @@ Public Class frm_Inv_Import_Wiz
             Dim data = IO.File.ReadAllText(ofd.FileName)
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -34,7 +34,7 @@ Public Class frm_Inv_Import_Wiz
         Select Case iStep
             Case 1
                 lblStep.Text = ""
-                buttBack.Enabled = False
+                buttBack.Enabled = True
                 buttNext.Enabled = False
         End Select
     End Sub
@@ -48,6 +48,8 @@ Public Class frm_Inv_Import_Wiz
                 lblStep.Text = "Step 1)  Make sure your Columns are in the following order;" & vbCrLf & vbCrLf &
                            "Title, SKU, Cost of Part, Retail Price, Mfg, and Notes"
                 pbStep1.Visible = True
+                buttBack.Enabled = False
+                buttNext.Enabled = True
         End Select
     End Sub
 
