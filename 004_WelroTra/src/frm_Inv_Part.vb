@@ -4,6 +4,7 @@ Public Class frm_Inv_Part
     Public Set_Stock As Boolean
     Dim Part_Groups As List(Of PRIRELOR.Inventory.Part_Group__Detail)
     Public Part_Group_Data As String
+    Private Last_Part_Group_Menu As ContextMenu
 
     Public Sub New(ByVal MFG_List As List(Of String), ByVal Part_Type_list As List(Of String), Part_Groupsx As List(Of PRIRELOR.Inventory.Part_Group__Detail), ByVal Selected_Part_Group As PRIRELOR.Inventory.Part_Group__Detail)
         ' This call is required by the designer.
@@ -101,14 +102,16 @@ Public Class frm_Inv_Part
     End Sub
 
     Private Sub buttPartGroups_MouseUp(sender As Object, e As MouseEventArgs) Handles buttPartGroups.MouseUp
-        Dim menu As New ContextMenu
+        Dim menu As ContextMenu = Last_Part_Group_Menu
+        If menu IsNot Nothing Then menu.Dispose()
         Dim Menucontext = New ContextMenu
-        Dim groups = Part_Group_Data
+        Last_Part_Group_Menu = Menucontext
+        Dim groups = "*" & Part_Group_Data
         For Each item In Part_Groups
             ' Part_Group_Data holds each selected group ID followed by "*", e.g. "3*12*". A group
             ' already in it is shown checked and wired to remove, the rest to add, so each click
             ' toggles membership.
-            If groups.Contains(item.ID & "*") Then
+            If groups.Contains("*" & item.ID & "*") Then
                 With Menucontext.MenuItems.Add(item.Title, New EventHandler(AddressOf menu__Remove_Group))
                     .Checked = True
                     .Tag = item.ID
@@ -129,7 +132,7 @@ Public Class frm_Inv_Part
         If ID = 0 Then Exit Sub
         Dim itemx As PRIRELOR.Inventory.Part_Group__Detail = get_Part_Group(ID)
         If IsNothing(itemx) Then Exit Sub
-        If Not Part_Group_Data.Contains(itemx.ID & "*") Then
+        If Not ("*" & Part_Group_Data).Contains("*" & itemx.ID & "*") Then
             Part_Group_Data &= itemx.ID & "*"
 
             ' This item is only a helper that turns the ID list into the group titles shown in
@@ -151,9 +154,9 @@ Public Class frm_Inv_Part
         If IsNothing(itemx) Then Exit Sub
 
 
-        If Part_Group_Data.Contains(itemx.ID & "*") Then
-            ' Removes every copy of "ID*" from the list.
-            Part_Group_Data = Part_Group_Data.Replace(itemx.ID.ToString & "*", "")
+        If ("*" & Part_Group_Data).Contains("*" & itemx.ID & "*") Then
+            ' Removes "ID*" from the list.
+            Part_Group_Data = ("*" & Part_Group_Data).Replace("*" & itemx.ID.ToString & "*", "*").Substring(1)
             Dim _item As New PRIRELOR.Inventory.Inv_Item__Detail
             _item.Tracking_Groups = Part_Group_Data
             _item.update_Tracking_Groups(Part_Groups)
@@ -167,6 +170,10 @@ Public Class frm_Inv_Part
         Next
         Return Nothing
     End Function
+
+    Private Sub frm_Inv_Part_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        If Last_Part_Group_Menu IsNot Nothing Then Last_Part_Group_Menu.Dispose()
+    End Sub
 
     Private Sub txtInvoiceDescription_TextChanged(sender As Object, e As EventArgs) Handles txtInvoiceDescription.TextChanged
         Label18.Text = txtInvoiceDescription.Text.Length.ToString & " of 500 Characters"
