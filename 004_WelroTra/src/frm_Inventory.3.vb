@@ -60,8 +60,8 @@ Partial Public Class frm_Inventory
                             Refresh_ALL_Lists(0)
                         End If
                     Case IDSS.WCF_Engine.Headers.Update_Part
-                        If r.Result_to_Boolean Then
-                            If r.l(0) = 2 Then
+                        If r.l(0) = 2 Then
+                            If r.Result_to_Boolean Then
                                 Dim new_inv_part As New Inv_Item__Detail() : new_inv_part.DeCompile(r.s(0).ToString)
                                 new_inv_part.update_Tracking_Groups(inv.Part_Groups)
                                 ' The part is matched by title, not AutoNum. The existing object
@@ -69,14 +69,13 @@ Partial Public Class frm_Inventory
                                 ' values.
                                 Dim p = get_Inv_Item(new_inv_part.Part_Title)
                                 If Not IsNothing(p) Then p.DeCompile(new_inv_part.Compile)
-
-                                ' The import continues even when no local part matched.
-                                If Import_List.Count = 0 Then
-                                    Core.Loading__PB__End()
-                                    Refresh_ALL_Lists(0)
-                                Else
-                                    Import_Parts__Step()
-                                End If
+                            End If
+                            ' The import continues even when the update failed or no local part matched.
+                            If Import_List.Count = 0 Then
+                                Core.Loading__PB__End()
+                                Refresh_ALL_Lists(0)
+                            Else
+                                Import_Parts__Step()
                             End If
                         End If
                     Case IDSS.WCF_Engine.Headers.List_Part
@@ -219,6 +218,7 @@ Partial Public Class frm_Inventory
                     Case IDSS.WCF_Engine.Headers.Used_Delete
                         If r.Result_to_Boolean Then
                             Dim iu = get_Used_Stock_Item(r.l(0))
+                            If IsNothing(iu) Then Exit Sub
                             used_part_list__Remove(iu)
                             Refresh_Used_Parts()
                         Else
