@@ -163,8 +163,14 @@ Partial Public Class frm_Inventory
         ' Old tabs are removed first, so a second account selection does not stack duplicate part
         ' lists.
         If Active_List_Pages.Count > 0 Then
+            For Each oldLst As ucInvList In Active_List_List
+                RemoveHandler oldLst.Item_Updated, AddressOf invLst__Item_Updated
+                RemoveHandler oldLst.Refresh_Needed, AddressOf invLst__Refresh_Needed
+                RemoveHandler oldLst.Import_Request, AddressOf Import_Start
+            Next
             For Each pg As TabPage In Active_List_Pages
                 Me.tcParts.TabPages.Remove(pg)
+                pg.Dispose()
             Next
             Active_List_Pages.Clear()
             Active_List_List.Clear()
@@ -237,15 +243,17 @@ Partial Public Class frm_Inventory
     Private Sub Load__Parts()
         ' Baseline for the newest GMT_Changed found in the cache for the selected pricing group.
         Dim NewestUpdate As New Date(2000, 1, 1, 0, 0, 0, 0)
+        Dim cached As New List(Of Inv_Item__Detail)
         If IO.File.Exists(Paths.Data_Parts & inv.Selected_Pricing_Group.AutoNum & ".dat") Then
             Dim data As String = IO.File.ReadAllText(Paths.Data_Parts & inv.Selected_Pricing_Group.AutoNum & ".dat")
             Do While Not String.IsNullOrEmpty(data)
                 Dim iTem As New Inv_Item__Detail
                 iTem.DeCompile(data)
                 If iTem.GMT_Changed > NewestUpdate Then NewestUpdate = iTem.GMT_Changed
-                inv.Active_Parts.Add(iTem)
+                cached.Add(iTem)
             Loop
         End If
+        Me.Invoke(New MethodInvoker(Sub() inv.Active_Parts.AddRange(cached)))
         ' Asks the server only for parts changed after the newest cached change time. With no
         ' cache file the baseline stays at 1 Jan 2000, so every part newer than that is requested.
         WCF_Engine.SendData(4002, WCF_Engine.Sections.Accounting, 0, my_page_id, {Date_TS.get_SDT(NewestUpdate)}, {inv.Selected_Pricing_Group.AutoNum, inv.Selected_MA.AutoNum}, Nothing)
