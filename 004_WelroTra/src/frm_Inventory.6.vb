@@ -487,6 +487,11 @@ Again:
             Next
             Me.Invoke(New Action(AddressOf Used_Veh__Thread__Finished))
         Catch ex As Exception
+            System.Diagnostics.Debug.WriteLine(ex.ToString)
+            Try
+                Me.Invoke(New Action(AddressOf Used_Veh__Thread__Finished))
+            Catch
+            End Try
         End Try
         Used_Veh__Thread__Running = False
     End Sub
