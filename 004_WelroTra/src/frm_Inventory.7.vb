@@ -173,6 +173,7 @@ Partial Public Class frm_Inventory
         ' The supplier is set only when a new order starts; an open order keeps its supplier.
         If Used_Order_Active = False Then
             Used__Create_Order()
+            If Used_Order_Active = False Then Return
             Set_Supplier(sd.Title)
         End If
 
@@ -200,7 +201,8 @@ Partial Public Class frm_Inventory
     Private Sub used_menu__Add_All_To_Order(sender As Object, e As EventArgs)
         If Used_Order_Active = False Then
             Used__Create_Order()
-            Set_Supplier(gxUsed.SelectedItems(0).GetRow.Cells("Mfg").Value)
+            If Used_Order_Active = False Then Return
+            If gxUsed.SelectedItems.Count > 0 Then Set_Supplier(gxUsed.SelectedItems(0).GetRow.Cells("Mfg").Value)
         End If
 
         Dim ui As Inventory.Used_Stock_Item
@@ -219,6 +221,7 @@ Partial Public Class frm_Inventory
         If gxUsed.SelectedItems.Count = 0 Then Return
         If Used_Order_Active = False Then
             Used__Create_Order()
+            If Used_Order_Active = False Then Return
             Set_Supplier(gxUsed.SelectedItems(0).GetRow.Cells("Mfg").Value)
         End If
 
@@ -293,6 +296,7 @@ Partial Public Class frm_Inventory
     Private Sub buttUsed_Order__Create_Click(sender As Object, e As EventArgs) Handles buttUsed_Order__Create.Click
         ' The order panel is disabled while the request is sent so the order cannot be edited or
         ' sent twice.
+        If IsNothing(Used_Supplier) = True Then Return
         scOrders.Enabled = False
 
         Dim so As String = ""
