@@ -121,6 +121,11 @@ Public Class frm_Inventory_Control
         My.Settings.Save()
     End Sub
 
+    Private Sub Grab_Data__Start()
+        Dim new_thread As New System.Threading.Thread(AddressOf Grab_Data)
+        new_thread.Start()
+    End Sub
+
     Private Sub Grab_Data()
         Dim data() As Byte = Nothing
         Try
@@ -128,7 +133,7 @@ Public Class frm_Inventory_Control
             ' the buttons through Grab_Data__Finished.
             data = My.WebServices.WelroTra_torbeRia_p_Service1.Inventory("SERVICE_PASSWORD", 100, Group_ID.ToString, "", "", "")
         Catch ex As Exception
-
+            MessageBox.Show("Error loading inventory: " & ex.Message)
         End Try
 
         If IsNothing(data) = False Then
@@ -364,7 +369,7 @@ Public Class frm_Inventory_Control
         Dim new_Thread As New Threading.Thread(AddressOf Load_Orders__Thread)
         ' Options(0) carries the orders to auto-open. Options(1) is passed to the service as its
         ' fourth argument.
-        new_Thread.Start(New String() {Auto_Open_These, "False"})
+        new_Thread.Start(New String() {Auto_Open_These, fulfilled.ToString})
     End Sub
     Private Sub Load_Orders__Thread(ByVal Options() As String)
         Dim data() As Byte = Nothing
@@ -377,7 +382,7 @@ Public Class frm_Inventory_Control
 
             data = My.WebServices.WelroTra_torbeRia_p_Service1.Inventory("SERVICE_PASSWORD", 600, s, Options(1), "", "")
         Catch ex As Exception
-
+            MessageBox.Show("Error loading orders: " & ex.Message)
         End Try
 
         ' On failure str stays empty, so the grid is still cleared and the button re-enabled.
@@ -482,9 +487,9 @@ Public Class frm_Inventory_Control
             Dim data() As Byte = Nothing
             data = My.WebServices.WelroTra_torbeRia_p_Service1.Inventory("SERVICE_PASSWORD", 700, s, "", "", "")
 
-            ' A true reply reloads the inventory on the calling thread.
+            ' A true reply reloads the inventory on a worker thread.
             If sBool(System.Text.Encoding.UTF8.GetString(data)) Then
-                Grab_Data()
+                Grab_Data__Start()
             Else
                 MessageBox.Show("Error fulfilling order")
             End If
@@ -524,14 +529,14 @@ Public Class frm_Inventory_Control
     ''' </summary>
     Private Sub Show_Order(ByRef order As IDSS.Inventory.Stock_Order)
         Dim new_frm As New frm_Inventory__Part_List(order.Compile, frm_Inventory__Part_List.Part_List_Mgr_Types.Active_Order)
-        AddHandler new_frm.Saved_All, AddressOf Grab_Data
+        AddHandler new_frm.Saved_All, AddressOf Grab_Data__Start
         new_frm.Visible = True
         new_frm.BringToFront()
     End Sub
 
     Private Sub Show_Orders(ByVal orderdata As String)
         Dim new_frm As New frm_Inventory__Part_List(orderdata, frm_Inventory__Part_List.Part_List_Mgr_Types.Active_Order)
-        AddHandler new_frm.Saved_All, AddressOf Grab_Data
+        AddHandler new_frm.Saved_All, AddressOf Grab_Data__Start
         new_frm.Visible = True
         new_frm.BringToFront()
     End Sub
