@@ -146,4 +146,48 @@ Partial Public Class ServerTests
         Assert.True(ws.Accounts_Payable__Delete("k", uid))
         Assert.DoesNotContain(uid & "Ǵ", ws.Accounts_Payable__GetData("k", Now.Date.AddDays(-1), Now.Date.AddDays(1), "1<1<"))
     End Sub
+
+    ''' <summary>
+    ''' Accounts receivable (frm_Accounting_Manager): a job paid 25 and 125 under one check on one day;
+    ''' the 25 picked in its payments list and removed is the only payment gone from the job the server
+    ''' keeps, and the 125 stays whole.
+    ''' </summary>
+    <Fact>
+    Public Sub A_Payment_Removed_Leaves_The_Jobs_Other_Payment_Whole()
+        Signed_In()
+        Closed_Job("AR61", "Removal Fleet", "PO6101", New Calls.Call_Close__Packet With {.Invoice_Number = 6101, .Collected_Account = 150})
+        Dim pull = Function() Accounting(6000, {Today_From, Today_To, "", "Removal Fleet", "1", "0"}, {1})
+        ' Paid as the statement importer pays a job (6500): 25, then 125 under the same check.
+        Assert.Equal("Updated: Under Paid $25.00 / $150.00", Accounting(6500, {Today_From, "Removal Fleet", "PO6101", "25", "CK61", Date_TS.get_SDT(Now), "0"}, {1}))
+        Assert.Equal("Updated: Paid Full", Accounting(6500, {Today_From, "Removal Fleet", "PO6101", "125", "CK61", Date_TS.get_SDT(Now), "0"}, {1}))
+        Dim p As New Acc_Rec.Pull_Detail
+        p.DeCompile(pull())
+        Dim small = "25<CK61<" & Now.Date.ToShortDateString & "<"
+        Assert.Equal(small & "125<CK61<" & Now.Date.ToShortDateString & "<", p.Account_Payments)
+
+        Dim f = Form("WelroTra.frm_Accounting_Manager")
+        Try
+            f.GetType().GetField("Selected_Entry", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(f, p)
+            f.GetType().GetField("Selected_MA", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(f, New Master_Account.Master_Account__Detail)
+            ' A pull (Pull_Calls) starts the detail list empty: ReDim Working_AccountDetail(0).
+            Dim detail = f.GetType().GetField("Working_AccountDetail", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            detail.SetValue(f, Array.CreateInstance(detail.FieldType.GetElementType(), 1))
+            f.GetType().GetField("Selected_Invoice", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(f, 6101)
+            ' The payment's row as Refresh_Breakdown lays it out: amount, check, date, the stored entry.
+            Dim payments = CType(Member(f, "lvPayments"), Windows.Forms.ListView)
+            ' The list's window is made, so the row picked below counts as selected.
+            payments.Handle.ToString()
+            Dim row = payments.Items.Add("$25.00")
+            row.SubItems.AddRange({"CK61", Now.Date.ToShortDateString, small})
+            row.Selected = True
+            Queued().Clear()
+            Run(f, "buttRemovePayment_Click", Nothing, EventArgs.Empty)
+            Assert.True(Send_Queued(Queued().Dequeue()))
+        Finally
+            f.Dispose()
+        End Try
+        p.DeCompile(pull())
+        Assert.Equal("125<CK61<" & Now.Date.ToShortDateString & "<", p.Account_Payments)
+        Assert.Equal(125D, p.Total_Collected)
+    End Sub
 End Class
