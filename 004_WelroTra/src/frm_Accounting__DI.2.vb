@@ -133,10 +133,12 @@ Public Class frm_Accounting__DI
         RaiseEvent Open_Invoice(gx.SelectedItems(0).GetRow.Cells("CallID").Value)
     End Sub
     ''' <summary>
-    ''' Every invoice is checked against every working job. Any exception ends the pass silently:
-    ''' rows updated before it keep their new status, and columns are not resized.
+    ''' Every invoice is checked against every working job. Any exception ends the pass and is
+    ''' kept in Comparison_Error: rows updated before it keep their new status, and columns are
+    ''' not resized.
     ''' </summary>
     Public Sub Run_Comparison()
+        Comparison_Error = Nothing
         Try
             If Not IsNothing(newParent7) Then
                 For Each x As Invoice_Builder In Digital_Invoice_List
@@ -159,8 +161,10 @@ Public Class frm_Accounting__DI
             End If
             gx.AutoSizeColumns()
         Catch ex As Exception
+            Comparison_Error = ex
         End Try
     End Sub
+    Private Comparison_Error As Exception = Nothing
     ''' <summary>
     ''' Sets the status on the first row whose AutoNum matches, then stops.
     ''' </summary>
@@ -188,7 +192,11 @@ Public Class frm_Accounting__DI
     End Sub
     Private Sub RefreshComparisonToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RefreshComparisonToolStripMenuItem.Click
         Run_Comparison()
-        MessageBox.Show("Refreshed")
+        If IsNothing(Comparison_Error) Then
+            MessageBox.Show("Refreshed")
+        Else
+            MessageBox.Show("Refresh failed: " & Comparison_Error.Message)
+        End If
     End Sub
 
     Private Sub ConfirmMatchingInvoicesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ConfirmMatchingInvoicesToolStripMenuItem.Click
