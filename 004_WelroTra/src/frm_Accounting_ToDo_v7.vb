@@ -88,7 +88,7 @@ Public Class frm_Accounting_ToDo_v7
     End Sub
 
     Private Sub Decomplie_Data(ByVal s As String)
-        ' Rows with no matching record keep their old counts but lose the green colour.
+        ' Rows with no matching record lose their old counts and the green colour.
         ToDo_Emps.Clear()
         While Not String.IsNullOrEmpty(s)
             Dim p As New To_Do__Detail
@@ -122,6 +122,9 @@ Public Class frm_Accounting_ToDo_v7
         Dim li As New ListViewItem
         For Each li In lvPersonnelList.Items
             li.BackColor = Color.WhiteSmoke
+            For iSub As Integer = 4 To 9
+                li.SubItems(iSub).Text = ""
+            Next
             For Each x In ToDo_Emps
                 ' li.Text is the personnel ID in the zero-width first column.
                 If x.sTech = li.Text Then
