@@ -158,10 +158,10 @@ Public Class frm_Accounting_change7
             Exit Sub
         End If
 
-        ' Each Replace is case-sensitive and matches substrings, so only the listed spellings
-        ' change, and each rule sees the output of the earlier ones. For example "tirechange"
-        ' becomes "Tire", "jump" becomes "JS" and "Res.ls" becomes "Res.LS". Put a longer spelling
-        ' before any shorter one it contains.
+        ' Each Replace is case-sensitive and matches substrings ("tc" and "lp" only as whole
+        ' words), so only the listed spellings change, and each rule sees the output of the
+        ' earlier ones. For example "tirechange" becomes "Tire", "jump" becomes "JS" and "Res.ls"
+        ' becomes "Res.LS". Put a longer spelling before any shorter one it contains.
         New_Detail.Task = New_Detail.Task.Replace("Tirechange", "Tire")
         New_Detail.Task = New_Detail.Task.Replace("tirechange", "Tire")
         New_Detail.Task = New_Detail.Task.Replace("TIRECHANGE", "Tire")
@@ -170,7 +170,7 @@ Public Class frm_Accounting_change7
         New_Detail.Task = New_Detail.Task.Replace("Cdu", "CDU")
         New_Detail.Task = New_Detail.Task.Replace("cdu", "CDU")
         New_Detail.Task = New_Detail.Task.Replace("TC", "Tire")
-        New_Detail.Task = New_Detail.Task.Replace("tc", "Tire")
+        New_Detail.Task = System.Text.RegularExpressions.Regex.Replace(New_Detail.Task, "\btc\b", "Tire")
         New_Detail.Task = New_Detail.Task.Replace("js", "JS")
         New_Detail.Task = New_Detail.Task.Replace("Js", "JS")
         New_Detail.Task = New_Detail.Task.Replace("Jump", "JS")
@@ -181,7 +181,7 @@ Public Class frm_Accounting_change7
         New_Detail.Task = New_Detail.Task.Replace("Edu", "EDU")
         New_Detail.Task = New_Detail.Task.Replace("edu", "EDU")
         New_Detail.Task = New_Detail.Task.Replace("LP", "Pick")
-        New_Detail.Task = New_Detail.Task.Replace("lp", "Pick")
+        New_Detail.Task = System.Text.RegularExpressions.Regex.Replace(New_Detail.Task, "\blp\b", "Pick")
         New_Detail.Task = New_Detail.Task.Replace("ls", "LS")
         New_Detail.Task = New_Detail.Task.Replace("Ls", "LS")
         New_Detail.Task = New_Detail.Task.Replace("Locksmith", "LS")
