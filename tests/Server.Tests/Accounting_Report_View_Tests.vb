@@ -4,7 +4,8 @@ Imports Xunit
 
 ' The payroll screens' report views against the stand-in server: the Tech Sheet (a tech's drop
 ' sheet and its Input New Call), the Pay Breakdown of digital accounting and the Tech Detail
-' (TB) report's viewer, each fed by the request its screen sends and read by the screen's own code.
+' (TB) report's viewer, each fed by the request its screen sends and read by the screen's own code;
+' and a payment put on a payable of the Accounts Payable screen, kept through the torbeRia service.
 Partial Public Class ServerTests
 
     <Fact>
@@ -60,5 +61,34 @@ Partial Public Class ServerTests
         Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
         ' Cash & check, cash, check, credit, account, collected, parts, labor, tax, surcharge, pay, completed.
         Assert.Equal({M(85), M(85), M(0), M(120), M(0), M(205), M(0), M(195), M(10), "", M(70), "2"}, Row(Member(f, "lvOutput"), "TD37").Skip(1).Take(12).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub A_Payables_Payment_Typed_With_A_Thousands_Separator_Keeps_Its_Amount()
+        Dim keep = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Dim ws As New torbeRia_p.Service1
+        Dim uid = ws.Accounts_Payable__Insert("k", "0Ǵ" & Now.Date & "Ǵ2000ǴǴTool VendorǴPO-37ǴǴǴ1Ǵǵ")
+        Try
+            Dim f = Form("WelroTra.frm_Accounting_Payables")
+            Dim field = Sub(name As String, v As Object) f.GetType().GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(f, v)
+            ' As Load_data fetches the range and Data_Arrived lists it; the payable is then the selected one.
+            field("sBulk", ws.Accounts_Payable__GetData("k", Now.Date.AddDays(-1), Now.Date.AddDays(1), "1<1<"))
+            Run(f, "Data_Arrived")
+            Dim list As Array = Member(f, "Payable")
+            field("Selected_Payable", Enumerable.Range(1, list.Length - 1).First(Function(i) list(i).UID = uid))
+            ' Add Payment: $1,250.50 by check 1042, then the payment list unlocked and saved.
+            Member(f, "txtPaidAmt").Text = "$1,250.50"
+            Member(f, "txtPaidNumber").Text = "1042"
+            Run(f, "buttAccept_Paid_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(M(1250.5D), Member(f, "lvPayments").Items(0).SubItems(1).Text)
+            Run(f, "pbEdit_Payments_Click", Nothing, EventArgs.Empty)
+            Run(f, "pbEdit_Payments_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(M(1250.5D), Row(Member(f, "lvItems"), CStr(uid))(3))
+            Assert.Contains("<1250.50<1042<", ws.Accounts_Payable__GetData("k", Now.Date.AddDays(-1), Now.Date.AddDays(1), "1<1<"))
+        Finally
+            ws.Accounts_Payable__Delete("k", uid)
+            Threading.Thread.CurrentThread.CurrentCulture = keep
+        End Try
     End Sub
 End Class
