@@ -5,7 +5,8 @@ Imports Xunit
 ' The payroll screens' report views against the stand-in server: the Tech Sheet (a tech's drop
 ' sheet and its Input New Call), the Pay Breakdown of digital accounting and the Tech Detail
 ' (TB) report's viewer, each fed by the request its screen sends and read by the screen's own code;
-' and a payment put on a payable of the Accounts Payable screen, kept through the torbeRia service.
+' a payment put on a payable of the Accounts Payable screen, kept through the torbeRia service; and
+' the task choice of an authorized adjustment edited in Accounting v7.
 Partial Public Class ServerTests
 
     <Fact>
@@ -90,5 +91,17 @@ Partial Public Class ServerTests
             ws.Accounts_Payable__Delete("k", uid)
             Threading.Thread.CurrentThread.CurrentCulture = keep
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub An_Authorized_Adjustment_Limited_To_Gas_Keeps_Only_Gas()
+        ' Accounting v7's Authorized Adjustments > Update: the dialog on an adjustment of every task, Gas ticked, Save.
+        Dim adj As New Accounting.Auth_Adjustment__Detail With {.Title = "Fuel run", .Amount = "5", .Tasks = "2"}
+        Dim f = Form("WelroTra.frm_Accounting__AuthAdj")
+        f.Selected_Adj = adj
+        f.Show_Adj()
+        Member(f, "cbTask_Gas").Checked = True
+        Run(f, "buttSave_Click", Nothing, EventArgs.Empty)
+        Assert.Equal((False, True, False), (adj.Task__All, adj.Task__Gas, adj.Task__JS))
     End Sub
 End Class
