@@ -121,4 +121,58 @@ Partial Public Class ServerTests
         f.Close()
         Assert.Equal(0, listening())
     End Sub
+
+    <Fact>
+    Public Sub A_Percentage_Labor_Adjustment_Taken_Off_Again_Gives_The_Job_Its_Labor_Back()
+        Signed_In()
+        ' A job closed with labor 200, pulled as Accounting/Payroll v7 pulls a tech's jobs (5021).
+        Dim c = Closed_Job("ADJ63", "", "", New Calls.Call_Close__Packet With {.Invoice_Number = 6301, .Charged_Labor = 200, .Collected_Cash = 200})
+        Dim pulled = Function()
+                         Dim j As New Accounting.ACall__Detail
+                         j.DeCompile_v2(Accounting(5021, {Today_From, Today_To, "ADJ63", "1"}, {1}), True)
+                         Return j
+                     End Function
+        Dim job = pulled()
+        Assert.Equal(200D, job.Labor)
+        Using f As New frm_Accounting_v7
+            Dim t = GetType(frm_Accounting_v7)
+            Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+            CType(t.GetField("Working_Jobs", flags).GetValue(f), List(Of Accounting.ACall__Detail)).Add(job)
+            ' A saved adjustment of 10 % of labor that reduces it (Settings > Auth Adjustments).
+            Dim aa As New Accounting.Auth_Adjustment__Detail With {.Title = "Refund", .Affect_Gross = True, .Reduce_Labor = True, .Amount = "10%", .Based_On_Value = "3"}
+            CType(t.GetField("Auth_Adjustments", flags).GetValue(f), List(Of Accounting.Auth_Adjustment__Detail)).Add(aa)
+            ' The job's row, as the list shows the pulled jobs, selected.
+            Dim lv = CType(Field(f, "lvCalls"), ListView)
+            Assert.NotEqual(IntPtr.Zero, lv.Handle)
+            t.GetMethod("Refresh_DetailList", flags).Invoke(f, Nothing)
+            lv.Items(0).Selected = True
+            Dim menu = Sub(name As String, text As String)
+                           Try
+                               t.GetMethod(name, flags).Invoke(f, {New MenuItem(text), EventArgs.Empty})
+                           Catch ex As TargetInvocationException
+                               Throw ex.InnerException
+                           End Try
+                       End Sub
+            ' Change ? > Auth Adjustment > Refund (Adj Labor): 10 % of 200 comes off.
+            menu("Change__Auth_Adjustment", "Refund (Adj Labor)")
+            Assert.Equal(180D, job.Labor)
+            ' Its *Remove* entry, as the menu lists it: the 20 taken off goes back.
+            menu("Change__Auth_Adjustment__Remove", "Refund (Adj Labor): 20")
+            Assert.Equal(200D, job.Labor)
+            Assert.Equal("", job.Auth_Adj)
+        End Using
+        ' Both changes reach the server (5102), and the job is kept with its labor as before.
+        Dim q = Queued()
+        Dim sent As List(Of WCF_Engine.Request_Details)
+        SyncLock q
+            sent = q.ToList()
+            q.Clear()
+        End SyncLock
+        For Each r In sent.Where(Function(x) x.header = 5102)
+            Assert.True(Send_Queued(r))
+        Next
+        Dim back = pulled()
+        Assert.Equal(200D, back.Labor)
+        Assert.Equal("", back.Auth_Adj)
+    End Sub
 End Class
