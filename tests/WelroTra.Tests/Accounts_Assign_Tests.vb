@@ -113,6 +113,31 @@ Public Class Accounts_Assign_Tests
         Assert.True(Ctl(Of Janus.Windows.EditControls.UIButton)(F, "buttUpdateAssigned").Enabled)
     End Sub
 
+    <Fact>
+    Public Sub A_new_account_after_viewing_one_takes_none_of_its_charges_and_its_home_is_not_also_a_visible_location()
+        ' An account as the account list loads it (Compile_v5 from the server), with an air charge.
+        Own.Charge_Air = 45
+        Dim viewed As New Accountsx.Account__Detail
+        viewed.DeCompile_v5(Own.Compile_v5)
+        Put("Selected_Account", viewed)
+        Accounts_Loaded()
+        Call_("Show_Account")
+        Assert.Equal("45.00", Ctl(Of Windows.Forms.TextBox)(F, "txtCharge_Air").Text)
+        Call_("buttNewAccount_Click", F, EventArgs.Empty)
+        ' No location picked on the screen; the location selection fills the visible list in place.
+        CType(GetType(frm_Accounts).GetField("Locs_Visible", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(F), List(Of Long)).AddRange({9102L, 9103L})
+        Ctl(Of Windows.Forms.TextBox)(F, "txtName").Text = "Velmora"
+        Call_("buttAddAccount_Click", F, EventArgs.Empty)
+
+        Dim r = Sent().Single(Function(x) x.header = 5050)
+        Dim a As New Accountsx.Account__Detail
+        a.DeCompile_v5(String.Copy(r.s(0)))
+        Assert.Equal("Velmora", a.Account_Name)
+        Assert.Equal(0D, a.Charge_Air)
+        Assert.Equal(9102L, a.Loc_ID)
+        Assert.Equal("9103*", a.Locs_Vis)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         F.Dispose()
         Pulsar_Call_Screen.My_Settings.MeMe = MeMe_Was
