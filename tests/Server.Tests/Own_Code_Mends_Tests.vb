@@ -6,7 +6,8 @@ Imports WelroTra.PRIRELOR
 Imports Xunit
 
 ' The program's folders on this machine (a crop saved and read back by the image code), the
-' Personnel screen's Export Payroll, and the board's Discounts screen listing what it saves.
+' Personnel screen's Export Payroll, the board's Discounts screen listing what it saves, and the
+' tasks an authorized adjustment is saved for.
 Partial Public Class ServerTests
 
     Private Shared Function Field(o As Object, name As String) As Object
@@ -83,5 +84,20 @@ Partial Public Class ServerTests
             Assert.True(listed("Spring 7"), "Spring is not listed at 7 after its update")
         End Using
         Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+    End Sub
+
+    <Fact>
+    Public Sub An_Adjustment_Ticked_For_Tire_Only_Is_Saved_For_Tire_Only()
+        Signed_In()
+        ' Digital Accounting's New Auth Adjustment opens the item with All ticked; the user ticks Tire.
+        Using f As New frm_Auth_Adjustment__Item(New List(Of Accounting.Auth_Adjustment__Detail))
+            f.Show()
+            CType(Field(f, "txtaa_Title"), TextBox).Text = "Tire Promo"
+            CType(Field(f, "cbTask_Tire"), CheckBox).Checked = True
+            Click(f, "buttSave")
+            ' The call screen offers the adjustment by these (frm_CallScreen_New.21).
+            Assert.True(f.Selected_Adj.Task__Tire)
+            Assert.False(f.Selected_Adj.Task__LS_Auto, "a lockout call is offered the tire adjustment")
+        End Using
     End Sub
 End Class
