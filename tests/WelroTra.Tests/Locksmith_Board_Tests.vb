@@ -3,7 +3,7 @@ Imports WelroTra.PRIRELOR.Calls
 Imports Xunit
 
 ' L3: More -> Scheduled Locksmith (frm_CallList__LS) lists the board's locksmith and scheduled calls
-' from Calls.Mgr, and shows the scheduled ones on its calendar.
+' from Calls.Mgr, and shows the scheduled ones on its calendar. The main board keeps a moved column.
 Public Class Locksmith_Board_Tests
     Public Sub New()
         Signed_In()
@@ -43,5 +43,27 @@ Public Class Locksmith_Board_Tests
     Public Sub A_locksmith_call_with_no_task_id_is_a_locksmith_call()
         Dim c As New Call__Detail With {.Task = "Auto.LS"}
         Assert.True(c.is_Locksmith())
+    End Sub
+
+    ''' <summary>Issue 56: after Settings' Reset Call List empties the stored column order, a column moved on the next start's board is saved.</summary>
+    <Fact>
+    Public Sub A_column_moved_after_the_column_order_was_reset_is_saved()
+        Dim was = WelroTra.PRIRELOR.Settingsx.Main_Call_List.gCalls__Col_Order
+        WelroTra.PRIRELOR.Settingsx.Main_Call_List.gCalls__Col_Order = ""
+        Dim board As New frm_CallList_v6
+        Try
+            board.Handle.ToInt64()
+            ' As the board's Load runs them.
+            For Each m In {"Setup_Screen", "Column_Order__Load"}
+                board.GetType().GetMethod(m, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(board, Nothing)
+            Next
+            Dim g = Ctl(Of DataGridView)(board, "gCalls")
+            g.Columns(3).DisplayIndex = 0
+            ' Stored as "column,display index*" for each column (Column_Order__Load reads it back).
+            Assert.Equal(String.Concat(g.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.Index & "," & c.DisplayIndex & "*")), WelroTra.PRIRELOR.Settingsx.Main_Call_List.gCalls__Col_Order)
+        Finally
+            board.Dispose()
+            WelroTra.PRIRELOR.Settingsx.Main_Call_List.gCalls__Col_Order = was
+        End Try
     End Sub
 End Class
