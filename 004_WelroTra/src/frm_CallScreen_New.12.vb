@@ -169,7 +169,8 @@ Partial Public Class frm_CallScreen_New
     End Sub
     Private Sub Refresh__Account_Rules()
         buttAccount_Rules.Enabled = False
-        If IsNothing(Selected_Account) = False AndAlso String.IsNullOrEmpty(Selected_Account.Account_Notes) = False Then
+        txtAccountRequirements.Text = ""
+        If IsNothing(Selected_Account) = False AndAlso String.IsNullOrEmpty(Selected_Account.Requirements) = False Then
             txtAccountRequirements.Text = Selected_Account.Requirements
 
             buttAccount_Rules.Enabled = True
