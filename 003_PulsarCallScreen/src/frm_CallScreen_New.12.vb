@@ -491,9 +491,8 @@ Dont_Show_Loc:
 
         LS_ExrtaKeys = 0
         LS_Amt_PerKey = Amt_PerKey
-        ' Val turns non-numeric text into 0. CByte throws an OverflowException for counts above
-        ' 255 or below 0.
-        LS_Amt_Extra = CByte(Val(txtLSExtraCount.Text))
+        ' Val turns non-numeric text into 0. The count is held to 0 to 255 so it fits a Byte.
+        LS_Amt_Extra = CByte(Math.Max(0, Math.Min(255, Val(txtLSExtraCount.Text))))
         ' The Byte value is converted to text implicitly.
         lblLSExtraCount.Text = LS_Extra_Amount
         lblLSExtraPer.Text = String.Format("{0:c}", Amt_PerKey)
