@@ -298,12 +298,12 @@ Partial Public Class frm_CallScreen_New
 
             ' The callback number is appended to the query exactly as typed.
             Navigate_To_This("http://www.whitepages.com/5116/search/ReversePhone?phone=" & txtCallBack.Text)
-            ' The tab title changes only if navigation did not throw. Any exception is swallowed,
-            ' so a failed lookup leaves the screen unchanged.
+            ' The tab title changes only if navigation did not throw. On an exception the tab
+            ' keeps its title and a message is shown.
             tpBrowser.Text = "Web - Loading"
 
         Catch ex As Exception
-
+            MessageBox.Show("The phone lookup could not be opened: " & ex.Message, "Phone Lookup", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
     End Sub
