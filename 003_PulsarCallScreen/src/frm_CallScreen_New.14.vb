@@ -485,6 +485,7 @@ Partial Public Class frm_CallScreen_New
 
         ' The menu opens at the mouse point relative to the button, for any mouse button.
         cm.Show(sender, e.Location)
+        BeginInvoke(New MethodInvoker(AddressOf cm.Dispose))
     End Sub
 
 
