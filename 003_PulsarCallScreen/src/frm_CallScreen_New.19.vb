@@ -622,6 +622,8 @@ Go_Ahead:
 
         'This is used to gather the event log for a first call taker that is selected on the Nav Tab.
 
+        If gxNav.SelectedItems.Count = 0 Then Exit Sub
+
         Screen_Detail.CallInfo.Call_ID_Tracker = sLong(gxNav.SelectedItems(0).GetRow.Cells("TID").Text)
         Refresh_EventLog()
         tcView.SelectedTab = tpEventlog
