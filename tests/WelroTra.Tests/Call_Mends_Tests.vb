@@ -117,4 +117,48 @@ Public Class Call_Mends_Tests
             GetType(Scheduling.Schedule_Manager).GetMethod("delete_Schedule", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, {s.Schedule_ID})
         End Try
     End Sub
+
+    ''' <summary>Issue 56 (frm_CallScreen_New.4): a call with a tow (100, add-on 20) and a tire change (50, add-on 10) is quoted from the tow plus the tire's add-on.</summary>
+    <Fact>
+    Public Sub Two_Services_Are_Quoted_From_The_Dearer_One_Plus_The_Others_Add_On()
+        Dim n As Integer = 0
+        Dim loc = CType(Fill(New Location.Location__Detail, n), Location.Location__Detail)
+        loc.Services.Clear()
+        Dim tow As New Location.Service_Header__Detail With {.ID = frm_CallScreen_New.Services.Tow, .Short_Title = "TOW"}
+        Dim tire As New Location.Service_Header__Detail With {.ID = frm_CallScreen_New.Services.TireChange, .Short_Title = "TIRE"}
+        For Each x In {Tuple.Create(tow, 100.0, 20.0), Tuple.Create(tire, 50.0, 10.0)}
+            ' A time code with equal start and end holds all day, every day.
+            Dim tc As New mod_Location.TC_Service__Detail With {.Title = x.Item1.Short_Title & " day", .Charge_Full = x.Item2, .Charge_Additional = x.Item3}
+            For d = 0 To 6 : tc.Days(d) = True : Next
+            x.Item1.Detail_List = {tc}.ToList()
+            loc.Services.Add(x.Item1)
+        Next
+        Dim c As New Calls.Call__Detail With {.Call_UID = Guid.NewGuid, .Call_ID = 940002, .Loc_ID = loc.Loc_ID}
+        Using f As New frm_CallScreen_New(c, frm_CallScreen_New.CallTypes.Existing_Call__Active_Form)
+            f.GetType().GetField("Selected_Location", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, loc)
+            f.GetType().GetField("NowTime", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, Now)
+            ' The dispatcher ticks the tow, then the tire change.
+            Dim check = f.GetType().GetMethod("Services_Check_This", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(Location.Service_Header__Detail)}, Nothing)
+            check.Invoke(f, {tow})
+            check.Invoke(f, {tire})
+            Dim price = CDec(f.GetType().GetMethod("Refresh__Screen_Price_Service__New", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {"", "", ""}))
+            Assert.Equal(110D, price)
+        End Using
+    End Sub
+
+    ''' <summary>Issue 56 (frm_CallScreen_New.20): a digital job's GPS goes onto the call the screen builds to add it.</summary>
+    <Fact>
+    Public Sub A_Digital_Jobs_GPS_Goes_Onto_The_Call_It_Adds()
+        Dim n As Integer = 0
+        Dim loc = CType(Fill(New Location.Location__Detail, n), Location.Location__Detail)
+        loc.Services.Clear()
+        Dim job As New Call_old__Detail With {.Task = "", .Car_Make = "Ford", .GPS_Lat = 28.0836D, .GPS_Lon = -80.6081D}
+        Using f As New frm_CallScreen_New(frm_CallScreen_New.CallTypes.Digital, New Call_old__Detail, "", "", Nothing, "", "", "", "", "", False, "", False, 1)
+            f.GetType().GetField("Selected_Location", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, loc)
+            f.GetType().GetMethod("Setup__Digital__Show_Job", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {job})
+            Dim made = CType(f.GetType().GetMethod("Other__Get_Screen", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, Nothing), Call_old__Detail)
+            Assert.Equal(28.0836D, made.GPS_Lat)
+            Assert.Equal(-80.6081D, made.GPS_Lon)
+        End Using
+    End Sub
 End Class
