@@ -161,4 +161,25 @@ Public Class Call_Mends_Tests
             Assert.Equal(-80.6081D, made.GPS_Lon)
         End Using
     End Sub
+
+    ''' <summary>Issue 56 (frm_CallScreen_New.19): a call whose account is shown but whose location is not found (no area chosen) is built, at the unknown location.</summary>
+    <Fact>
+    Public Sub A_Call_With_An_Account_And_No_Location_Found_Is_Built()
+        ' The accounts the boot loaded (one is enough).
+        Dim other As New Accountsx.Account__Detail With {.Account_Name = "Road Club", .Loc_ID = 9040}
+        Accounts.Acc_List.Add(other)
+        Try
+            Using f As New frm_CallScreen_New(frm_CallScreen_New.CallTypes.New_Call, New Call_old__Detail, "", "", Nothing, "", "", "", "", "", False, "", False, 1)
+                ' As the screen shows a call's account that its list lacks (frm_CallScreen_New.4).
+                Dim acc = Ctl(Of ComboBox)(f, "cmbAccount")
+                acc.Items.Add("Acme Motor Club")
+                acc.Text = "Acme Motor Club"
+                Dim made = CType(f.GetType().GetMethod("Other__Get_Screen", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, Nothing), Call_old__Detail)
+                Assert.Equal("UNKNOWN", made.Loc)
+                Assert.Equal("Acme Motor Club", made.RCName)
+            End Using
+        Finally
+            Accounts.Acc_List.Remove(other)
+        End Try
+    End Sub
 End Class
