@@ -255,6 +255,7 @@ Partial Public Class frm_CallSearch_Cloud
             tRow.Cells("Account Mem").Value = tCall.RCMem
             tRow.Cells("Account PO").Value = tCall.RCPO
             tRow.Cells("Referral").Value = tCall.Referral
+            MyID += 1
             tRow.Cells("CallID").Value = MyID
             tRow.Cells("Billed").Value = Billing_Get_Type(CByte(tCall.Billed))
             tRow.Cells("Call Open").Value = tCall.Dispatched_By_Length
@@ -355,7 +356,7 @@ Partial Public Class frm_CallSearch_Cloud
                     Export_PHASEOUT.v2(gxData, "CallSearch", "", "", False, False, False, False)
                 End If
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, FILE_TAG)
             End Try
         End If
     End Sub
