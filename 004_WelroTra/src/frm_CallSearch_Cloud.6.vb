@@ -186,8 +186,8 @@ Partial Public Class frm_CallSearch_Cloud
                 For Each t As Personnel__Detail In all_techs
                     If t.ID = "" Then Continue For
                     If String.IsNullOrEmpty(t.Location) Then Continue For
-                    ' Matches by substring on the location's ID_String followed by "*".
-                    If t.Location.Contains(l.ID_String & "*") = False Then Continue For
+                    ' Matches the location's ID_String between "*" marks, so location 2 does not match "12*".
+                    If ("*" & t.Location).Contains("*" & l.ID_String & "*") = False Then Continue For
                     ' Techs with neither Operations nor AccReports set are left out.
                     If t.Opt_Operations = False AndAlso t.Opt_AccReports = False Then Continue For
                     m2 = New MenuItem(t.Display_Name & " (" & t.Displayed_ID & ")", AddressOf menu_Tech__Click)
