@@ -361,8 +361,10 @@ Kept:
 
             ' Pulled_Calls is replaced in place, so Reset and the category filters afterwards only
             ' see the matched calls. Getting the full set back takes a new search.
-            Pulled_Calls.Clear()
-            Pulled_Calls.AddRange(newlist)
+            Me.Invoke(New MethodInvoker(Sub()
+                                            Pulled_Calls.Clear()
+                                            Pulled_Calls.AddRange(newlist)
+                                        End Sub))
         Catch ex As Exception
             MessageBox.Show("Error: " & ex.Message)
         End Try
@@ -425,8 +427,10 @@ Kept:
 
             ' Pulled_Calls is replaced in place, so Reset and the category filters afterwards only
             ' see the matched calls. Getting the full set back takes a new search.
-            Pulled_Calls.Clear()
-            Pulled_Calls.AddRange(newlist)
+            Me.Invoke(New MethodInvoker(Sub()
+                                            Pulled_Calls.Clear()
+                                            Pulled_Calls.AddRange(newlist)
+                                        End Sub))
         Catch ex As Exception
             MessageBox.Show("Error: " & ex.Message)
         End Try
