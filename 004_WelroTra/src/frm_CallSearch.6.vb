@@ -281,11 +281,12 @@ NextPerson:
             If String.IsNullOrEmpty(s) Then Exit Sub
             Dim g As Guid = sGuid(s)
             ' An empty Guid counts as an invalid entry. Any failure here, including one from
-            ' Open_Call, is only logged and nothing is shown to the user.
+            ' Open_Call, is logged with its message and shown to the user.
             If g = Guid.Empty Then Throw New Exception("Invalid ID")
             IDSS.Calls.Storage.Open_Call(g)
         Catch ex As Exception
-            IDSS.Loggingx.Logger.Record("Invalid ID", "Fetch Call", FILE_TAG, False, "")
+            IDSS.Loggingx.Logger.Record(ex.Message, "Fetch Call", FILE_TAG, False, "")
+            MessageBox.Show("Error: " & ex.Message)
         End Try
     End Sub
 
