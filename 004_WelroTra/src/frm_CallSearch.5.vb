@@ -537,7 +537,7 @@ Partial Public Class frm_CallSearch
             Selected_Locations.AddRange(frm.Selected_Locations.ToArray)
             Refresh_Selected_Location_Dropdown()
         End If
-
+        frm.Dispose()
     End Sub
 
     Private Sub Refresh_Selected_Location_Dropdown()
