@@ -102,4 +102,31 @@ Partial Public Class ServerTests
         Assert.Contains(ots, Function(x) x.Make = 3 AndAlso x.Model = 302 AndAlso x.Opening.StartsWith("Long-reach"))
         Assert.Equal("", WCF_Engine.Send_Data__Direct(8000, 0, WCF_Engine.Sections.Location_Settings, Nothing, {ots.Max(Function(x) x.ANum)}))
     End Sub
+
+    <Fact>
+    Public Sub A_Saved_Call_Search_Loads_Back_Its_Locations_And_Date_Type()
+        Signed_In()
+        Dim title = "Criteria " & Guid.NewGuid.ToString("N")
+        Dim ctx = Threading.SynchronizationContext.Current
+        Using f As New frm_CallSearch_Cloud(False)
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+            ' Stored Criteria: Update saves the form's terms under the loaded title (criteria__Save), a click loads them back.
+            Dim locs = CType(Member(f, "Selected_Locations"), List(Of Long))
+            Dim dateType = CType(Member(f, "cmbSearch_Date"), System.Windows.Forms.ComboBox)
+            locs.Add(1)
+            dateType.Text = "Completed Time"
+            f.GetType().GetField("criteria__Selected", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(f, title)
+            Run(f, "criteria__Save", title)
+            Try
+                locs.Clear()
+                dateType.Text = "Dispatched Time"
+                Run(f, "criteria__Load", title)
+                Assert.Equal({1L}, locs)
+                Assert.Equal("Completed Time", dateType.Text)
+            Finally
+                Run(f, "criteria__Delete", title)
+            End Try
+        End Using
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+    End Sub
 End Class
