@@ -233,7 +233,7 @@ Public Class ucInvList
         For Each Active_Part In inv.Active_Parts
             If use_Tracking Then
                 ' A group ID of -1 shows only parts with no groups at all. Any other group shows
-                ' parts whose Tracking_Groups contain "ID*".
+                ' parts whose Tracking_Groups, with a "*" put in front, contain "*ID*".
                 If Selected_Tracking_Part_Group.ID = -1 Then
                     If Active_Part.Tracking_Groups.Length > 0 Then
                         Continue For
@@ -241,7 +241,7 @@ Public Class ucInvList
 
                 Else
                     ' Tracking_Groups is a list of IDs, each followed by "*", for example "3*12*".
-                    If Not Active_Part.Tracking_Groups.Contains(Selected_Tracking_Part_Group.ID & "*") Then
+                    If Not ("*" & Active_Part.Tracking_Groups).Contains("*" & Selected_Tracking_Part_Group.ID & "*") Then
                         Continue For
                     End If
                 End If
@@ -327,7 +327,7 @@ Public Class ucInvList
                     End If
 
                 Else
-                    If Not Active_Part.Tracking_Groups.Contains(Selected_Tracking_Part_Group.ID & "*") Then
+                    If Not ("*" & Active_Part.Tracking_Groups).Contains("*" & Selected_Tracking_Part_Group.ID & "*") Then
                         Continue For
                     End If
                 End If
@@ -461,7 +461,7 @@ Public Class ucInvList
                 ' it removes the part, and clicking an unchecked group adds it.
                 Dim ItemData As String = gxActive_Parts.SelectedItems(0).GetRow.Cells("GroupIDs").Value
                 For Each group In inv.Part_Groups
-                    If ItemData.Contains(group.ID & "*") Then
+                    If ("*" & ItemData).Contains("*" & group.ID & "*") Then
                         With Part_Groups.MenuItems.Add(group.Title, AddressOf menu__Remove_Group)
                             .Checked = True
                             .Tag = group.ID
@@ -636,12 +636,12 @@ Public Class ucInvList
 
                     If Not IsNothing(Part) Then
 
-                        If Part.Tracking_Groups.Contains(Tracking_Group.ID & "*") Then
+                        If ("*" & Part.Tracking_Groups).Contains("*" & Tracking_Group.ID & "*") Then
 
 
-                            ' Removes every "ID*" occurrence and changes the local part before the
-                            ' request is sent. For example, "3*7*" minus group 7 becomes "3*".
-                            Part.Tracking_Groups = Part.Tracking_Groups.Replace(Tracking_Group.ID.ToString & "*", "")
+                            ' Removes "ID*" and changes the local part before the request is sent.
+                            ' For example, "3*7*" minus group 7 becomes "3*", and "17*" stays.
+                            Part.Tracking_Groups = ("*" & Part.Tracking_Groups).Replace("*" & Tracking_Group.ID.ToString & "*", "*").Substring(1)
                             Part.update_Tracking_Groups(inv.Part_Groups)
 
                             PRIRELOR.WCF_Engine.SendData(4300, PRIRELOR.WCF_Engine.Sections.Accounting, 0, inv.parent_page_ID,
@@ -672,7 +672,7 @@ Public Class ucInvList
 
                     Dim Part As PRIRELOR.Inventory.Inv_Item__Detail = get_Inv_Item(Part_ID)
                     If Not IsNothing(Part) Then
-                        If Not Part.Tracking_Groups.Contains(Tracking_Group.ID & "*") Then
+                        If Not ("*" & Part.Tracking_Groups).Contains("*" & Tracking_Group.ID & "*") Then
 
                             ' Appends "ID*". For example, "3*" plus group 7 becomes "3*7*". The
                             ' Contains check above keeps an ID from being added twice.
