@@ -96,7 +96,7 @@ Partial Public Class frm_Inventory
             For Each part In Used_Part_List
                 If part.Vehicle_ID = Used_Vehicle.AutoNum Then
                     Check_Used_Part__Tracking_Group(part)
-                    If show_unsorted OrElse part.Tracking_Part_Group.Contains(selected_group) Then
+                    If show_unsorted OrElse ("*" & part.Tracking_Part_Group).Contains("*" & selected_group) Then
                         ' A part is skipped when Part_Already_Included reports its AutoNum and
                         ' vehicle, so it appears in the grid only once.
                         If Part_Already_Included(part.AutoNum, part.Vehicle_ID) = False Then
@@ -196,7 +196,7 @@ Partial Public Class frm_Inventory
             For Each Supplier In Suppliers_List
                 For Each item In Used_Part_List
                     If item.Owner_Title = owner AndAlso item.Mfg = Supplier Then
-                        If show_unsorted OrElse item.Tracking_Part_Group.Contains(selected_group) Then
+                        If show_unsorted OrElse ("*" & item.Tracking_Part_Group).Contains("*" & selected_group) Then
                             ' An item joins an existing order only when both supplier and
                             ' Vehicle_ID match; otherwise a new order is started for it.
                             For Each o In Order_Temp_List
