@@ -247,7 +247,7 @@ Public Class frm_Chatter
         Return "" & _
             "    <tr>" & _
             "        <td class=""style1"" style=""border-style: none none groove none;font-size: x-small"">" & _
-            IIf(o.GMT_Stamp.ToLocalTime.Day <> Now.Day, Gen.Gen.Day_Pretty(o.GMT_Stamp.ToLocalTime.Day), o.GMT_Stamp.ToLocalTime.ToShortTimeString) & "</td>" & _
+            IIf(o.GMT_Stamp.ToLocalTime.Date <> Now.Date, Gen.Gen.Day_Pretty(o.GMT_Stamp.ToLocalTime.Day), o.GMT_Stamp.ToLocalTime.ToShortTimeString) & "</td>" & _
             "        <td class=""style2"" style=""border-style: none none groove none;font-size: x-small"">" & HttpUtility.HtmlEncode(o.Posted_By) & "</td>" & _
             "  <td style=""border-style: none none groove none"">" & o.The_Post & _
             "        </td>" & _
