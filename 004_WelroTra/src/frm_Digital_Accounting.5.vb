@@ -109,25 +109,24 @@ Partial Public Class frm_Digital_Accounting
     End Sub
 
     Private Sub gxDetails_SizingColumn(sender As Object, e As Janus.Windows.GridEX.SizingColumnEventArgs) Handles gxDetails.SizingColumn
-        ' Both grids are addressed by the same column index, so they must hold the same columns in
-        ' the same index order. Each grid mirrors the other's width and position, and the layout
-        ' is saved.
-        gxDetails__Total.RootTable.Columns(e.Column.Index).Width = e.ProposedWidth
+        ' The grids add their columns in different orders, so each is addressed by the column's key.
+        ' Each grid mirrors the other's width and position, and the layout is saved.
+        gxDetails__Total.RootTable.Columns(e.Column.Key).Width = e.ProposedWidth
         Save_Column_Order_Size()
     End Sub
 
     Private Sub gxDetails_ColumnMoved(sender As Object, e As Janus.Windows.GridEX.ColumnActionEventArgs) Handles gxDetails.ColumnMoved
-        gxDetails__Total.RootTable.Columns(e.Column.Index).Position = e.Column.Position
+        gxDetails__Total.RootTable.Columns(e.Column.Key).Position = e.Column.Position
         Save_Column_Order_Size()
     End Sub
 
     Private Sub gxDetails__Total_SizingColumn(sender As Object, e As Janus.Windows.GridEX.SizingColumnEventArgs) Handles gxDetails__Total.SizingColumn
-        gxDetails.RootTable.Columns(e.Column.Index).Width = e.ProposedWidth
+        gxDetails.RootTable.Columns(e.Column.Key).Width = e.ProposedWidth
         Save_Column_Order_Size()
     End Sub
 
     Private Sub gxDetails__Total_ColumnMoved(sender As Object, e As Janus.Windows.GridEX.ColumnActionEventArgs) Handles gxDetails__Total.ColumnMoved
-        gxDetails.RootTable.Columns(e.Column.Index).Position = e.Column.Position
+        gxDetails.RootTable.Columns(e.Column.Key).Position = e.Column.Position
         Save_Column_Order_Size()
     End Sub
 
