@@ -35,4 +35,44 @@ Public Class StatusTests
         Next
         Assert.Equal("", G.Get_Title(12))
     End Sub
+
+    ''' <summary>
+    ''' Issue 56: an adjustment the call carries, which its master account also checks by default
+    ''' on a live close, shows twice in the close screen's list but goes into the close packet once.
+    ''' </summary>
+    <Fact>
+    Public Sub Close_call_puts_an_adjustment_also_checked_by_the_account_into_the_packet_once()
+        Signed_In()
+        Dim n As Integer = 0
+        Dim loc = CType(Fill(New WelroTra.PRIRELOR.Location.Location__Detail, n), WelroTra.PRIRELOR.Location.Location__Detail)
+        loc.Loc_ID = 9056 : loc.ID_Num = 956 : loc.Auth_Adj = "" : loc.Settings = "" : loc.MA_ID = 9056
+        Dim fuel As New WelroTra.PRIRELOR.Accounting.Auth_Adjustment__Detail With {.Title = "Fuel", .Amount = "15", .ID = Guid.NewGuid,
+                                                                                   .Selectable__Closeout = True, .Default_Checked_On_Live_Call_Complete = True}
+        Dim ma As New WelroTra.PRIRELOR.Master_Account.Master_Account__Detail With {.Title = "Issue 56", .AutoNum = 9056, .Auth_Adjustments = fuel.Compile_Setting}
+        WelroTra.PRIRELOR.Master_Account.MA_Mgr.Master_Accounts.Add(ma)
+        Dim unload = Location_Loaded(loc)
+        Try
+            Right_Clicked(New WelroTra.PRIRELOR.Calls.Call__Detail With {.Call_UID = Guid.NewGuid, .Call_ID = 910056, .Loc_ID = 9056, .Task = "CDU",
+                                                                        .RCName = "", .Auth_Adj = fuel.Compile_Call})
+            Friend_Call(Menu_Type, "menu__Close_Job", Nothing, EventArgs.Empty)
+            Dim f = System.Windows.Forms.Application.OpenForms.OfType(Of WelroTra.frm_CloseCall)().Last()
+            Try
+                Dim rows = Ctl(Of Janus.Windows.GridEX.GridEX)(f, "gxAA").GetRows()
+                Assert.Equal(2, rows.Count(Function(r) CStr(r.Cells("Auth Adj").Value) = "Fuel" AndAlso CBool(r.Cells("Selected").Value)))
+                Dim packet = CStr(f.GetType().GetMethod("Fetch_Auth_Adj", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, Nothing))
+                Dim charged As New List(Of String)
+                Do Until String.IsNullOrEmpty(packet)
+                    Dim a As New WelroTra.PRIRELOR.Accounting.Auth_Adjustment__Detail
+                    a.Decompile_Call(packet)
+                    charged.Add(a.Title & " " & a.Amount)
+                Loop
+                Assert.Equal({"Fuel 15"}, charged)
+            Finally
+                f.Close()
+            End Try
+        Finally
+            unload()
+            WelroTra.PRIRELOR.Master_Account.MA_Mgr.Master_Accounts.Remove(ma)
+        End Try
+    End Sub
 End Class
