@@ -39,4 +39,32 @@ Partial Public Class ServerTests
         Assert.Equal(a.AddDays(1).Date, split(1).End_Date.Date)
         Assert.Equal(split(0).End_Date, split(1).End_Date)
     End Sub
+
+    ''' <summary>
+    ''' Issue 56: in the edit-item dialog a task replaced with the LS Pick entry, from which the
+    ''' task menu then takes Pick, or LS, keeps a Task_ID that matches the task it shows.
+    ''' </summary>
+    <Fact>
+    Public Sub Taking_Pick_Or_LS_Off_An_LS_Pick_Task_Keeps_Its_Task_ID_With_The_Task()
+        Signed_In()
+        Dim loc = Location_Record()
+        Dim pick As New Location.Service_Header__Detail With {.Title = "Lock Picking", .Short_Title = "Pick", .UID = Guid.NewGuid}
+        Dim ls As New Location.Service_Header__Detail With {.Title = "Locksmith", .Short_Title = "LS", .UID = Guid.NewGuid}
+        loc.Services.AddRange({pick, ls})
+        For Each t In {(pick, "LS"), (ls, "Pick")}
+            Dim ctx = Threading.SynchronizationContext.Current
+            Dim f = New frm_Digital_Accounting__Edit_Item(New Accounting.ACall__Detail With {.Loc_ID = 1, .Task = "CDU", .Task_ID = "*CDU*", .Date_Dispatched = Now, .Date_PayPeriod = Today}, loc, 0)
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+            Try
+                f.Visible = True
+                Run(f, "menuTask__Replace_Task", New System.Windows.Forms.MenuItem With {.Tag = Location.Service_Header__Detail.LS_Pick}, EventArgs.Empty)
+                Run(f, "menuTask__Remove_Task", New System.Windows.Forms.MenuItem With {.Tag = t.Item1.UID}, EventArgs.Empty)
+                Dim c = CType(Member(f, "Selected_Call"), Accounting.ACall__Detail)
+                Assert.Equal(t.Item2, c.Task)
+                Assert.Equal("*" & t.Item2 & "*", c.Task_ID)
+            Finally
+                f.Close()
+            End Try
+        Next
+    End Sub
 End Class
