@@ -67,4 +67,26 @@ Partial Public Class ServerTests
             End Try
         Next
     End Sub
+
+    ''' <summary>
+    ''' Issue 56: Digital Accounting's Pull Digital Invoices asks the old table (101) first and the
+    ''' new table (110) once, when the old one has answered, so no invoice is listed twice.
+    ''' </summary>
+    <Fact>
+    Public Sub Pulling_Digital_Invoices_Asks_The_New_Table_Once_After_The_Old_One()
+        Signed_In()
+        Dim f = Form("WelroTra.frm_Digital_Accounting")
+        Run(f, "Setup_Screen")
+        Dim field = Function(name As String) f.GetType().GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        field("Selected_Tech").SetValue(f, New Personnel.Personnel__Detail With {.ID = "DA40"})
+        field("Selected_MA").SetValue(f, New Master_Account.Master_Account__Detail With {.AutoNum = 1})
+        Dim page = CLng(Member(f, "My_Page_ID"))
+        Dim asked = Function() Queued().ToArray().Where(Function(x) x.Page_ID = page).Select(Function(x) x.header).ToArray()
+        Run(f, "Pull_Digital_Invoices")
+        Assert.Equal({101}, asked())
+        ' The old table has no invoices for the range: the new table is asked from its start.
+        Dim old_ = Queued().ToArray().Last(Function(x) x.Page_ID = page)
+        Run(f, "Pull_digital_Invoices__Step", New WCF_Engine.Request_Details With {.header = 101, .s = old_.s, .l = old_.l, .Page_ID = page, .Results = ""}, True)
+        Assert.Equal({101, 110}, asked())
+    End Sub
 End Class
