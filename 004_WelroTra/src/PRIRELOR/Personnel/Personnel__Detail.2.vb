@@ -924,7 +924,7 @@ Partial Public Class Personnel__Detail
     End Sub
 
     ''' <summary>
-    ''' Needs Opt_AccReports set and the location's ID_String followed by "*" somewhere in Location.
+    ''' Needs Opt_AccReports set and the location's ID_String between "*" marks in Location.
     ''' </summary>
     Friend Function is_Reportable_For(ByVal selected_Location As Location.Location__Detail) As Boolean
         '----------------------------------------------------------------------------------------------------------------------------
@@ -933,7 +933,7 @@ Partial Public Class Personnel__Detail
         If Not Me.Opt_AccReports Then Return False
         If String.IsNullOrEmpty(Me.Location) Then Return False
 
-        Return Me.Location.Contains(selected_Location.ID_String & "*")
+        Return ("*" & Me.Location).Contains("*" & selected_Location.ID_String & "*")
 
     End Function
 
