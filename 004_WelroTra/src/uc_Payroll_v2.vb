@@ -47,10 +47,10 @@ Public Class uc_Payroll_v2
         Possible_Services.Clear()
         Dim Local_Pick_Location_IDs As New List(Of Long)
         For Each l In Locations.Loc_List
-            ' A location counts when the person's Location text contains its ID string followed by
-            ' "*". Each matching location adds its service titles once and its ID for the account
+            ' A location counts when the person's Location text holds its ID string between "*"
+            ' marks. Each matching location adds its service titles once and its ID for the account
             ' filter below.
-            If Target_Per.Location.Contains(l.ID_String & "*") Then
+            If ("*" & Target_Per.Location).Contains("*" & l.ID_String & "*") Then
                 For Each s In l.Services
                     If Not Possible_Services.Contains(s.Title) Then Possible_Services.Add(s.Title)
                 Next
