@@ -40,9 +40,9 @@ Partial Public Class frm_Mass_Billing_2
                 cmbAccount.Items.Add(ar)
                 Dim idx(0) As Long
                 For loc_id = 1 To Locs.Location.GetUpperBound(0)
-                    ' Account locations are stored as IDs, each followed by "*". The trailing "*"
-                    ' keeps one ID from matching a longer one that starts the same way.
-                    If My_Accounts(x).Location.Contains(Locs.Location(loc_id).ID_String & "*") Then
+                    ' Account locations are stored as IDs, each followed by "*". Matching between "*"
+                    ' marks keeps one ID from matching a longer one that starts or ends the same way.
+                    If ("*" & My_Accounts(x).Location).Contains("*" & Locs.Location(loc_id).ID_String & "*") Then
 
                         'Get profile information
                         Dim pros(0) As strucProfiles
@@ -264,7 +264,7 @@ Partial Public Class frm_Mass_Billing_2
         For x = 1 To Locs.Location.GetUpperBound(0)
 
             For l = 1 To My_Accounts.GetUpperBound(0)
-                If My_Accounts(l).Location.IndexOf(Locs.Location(x).ID_String & "*") > -1 Then Exit For
+                If ("*" & My_Accounts(l).Location).IndexOf("*" & Locs.Location(x).ID_String & "*") > -1 Then Exit For
             Next
             ' The inner loop only runs past the upper bound when no account lists this location.
             ' Such locations go into the unassigned list.
