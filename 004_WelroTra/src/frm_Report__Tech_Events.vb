@@ -131,9 +131,9 @@ Public Class frm_Report__Tech_Events
                 For I = 1 To Personnel_OLD_LIST.GetUpperBound(0)
 
                     If Personnel_OLD_LIST(I).InActive = False And Personnel_OLD_LIST(I).Invisible = False Then
-                        ' A person's Location field is matched against the location ID followed by
-                        ' "*".
-                        If Personnel_OLD_LIST(I).Location.Contains(Locs.Location(II).ID_String & "*") Then
+                        ' A person's Location field is matched against the location ID between "*"
+                        ' marks.
+                        If ("*" & Personnel_OLD_LIST(I).Location).Contains("*" & Locs.Location(II).ID_String & "*") Then
                             If Personnel_OLD_LIST(I).JobTitle = Per.Job_Titles.Tech Or Personnel_OLD_LIST(I).JobTitle = Per.Job_Titles.Locksmith _
                                 Or Personnel_OLD_LIST(I).JobTitle = Per.Job_Titles.Field_Manager Or Personnel_OLD_LIST(I).JobTitle = Per.Job_Titles.Owner Then
                                 If oTechs.Contains(Personnel_OLD_LIST(I).ID) = False Then
