@@ -450,8 +450,8 @@ Public Class frm_Report__Tech_Hourly
         Dim c As Integer = 0
         ' Personnel_OLD_LIST is read from index 1, so element 0 is never fetched.
         For i = 1 To Personnel_OLD_LIST.GetUpperBound(0)
-            ' Only locksmiths whose location text contains the id followed by * are fetched.
-            If Personnel_OLD_LIST(i).Location.Contains(d.Loc_id & "*") AndAlso Personnel_OLD_LIST(i).JobTitle = Per.mod_Per.Job_Titles.Locksmith Then
+            ' Only locksmiths whose location text holds the id between * marks are fetched.
+            If ("*" & Personnel_OLD_LIST(i).Location).Contains("*" & d.Loc_id & "*") AndAlso Personnel_OLD_LIST(i).JobTitle = Per.mod_Per.Job_Titles.Locksmith Then
                 Select Case IP_Active_Now
                     Case Active_Server.ST_VPS_1
                         alsaVan = My.WebServices.WelroTra_Reports_p_reports.Event_Log__Tech_Data("YOUR_REPORTS_SERVICE_KEY", Personnel_OLD_LIST(i).ID, d.Start_Date.ToLocalTime, d.End_Date.ToLocalTime, d.Ignore_Voids)
