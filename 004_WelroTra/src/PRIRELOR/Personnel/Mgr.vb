@@ -79,10 +79,9 @@ Public Class Mgr
                 If x.Opt_Operations = False Then Continue For
                 If Not x.isLanmenix() Then Continue For
 
-                ' Location is matched by substring. String.Contains with an empty id_string is
-                ' True, so an empty id_string matches every record that passes the other checks,
-                ' here and in the overloads below.
-                If MA.Loc_List.Contains(x.Master_Location_New) AndAlso x.Location.Contains(id_string) Then
+                ' Location is matched by id_string between "*" marks, so location 2 does not match
+                ' "12*", here and in the overloads below.
+                If MA.Loc_List.Contains(x.Master_Location_New) AndAlso ("*" & x.Location).Contains("*" & id_string & "*") Then
                     Personnel_List.Add(x)
                 End If
             Next
@@ -106,7 +105,7 @@ Public Class Mgr
                 If x.JobTitle <> title Then Continue For
                 If x.isLanmenix() Then Continue For
 
-                If x.Location.Contains(id_string) Then
+                If ("*" & x.Location).Contains("*" & id_string & "*") Then
                     Personnel_List.Add(x)
                 End If
             Next
@@ -147,7 +146,7 @@ Public Class Mgr
 
                 If Include_Ignore_Check AndAlso x.Ignore = True Then Continue For
 
-                If x.Location.Contains(id_string) Then
+                If ("*" & x.Location).Contains("*" & id_string & "*") Then
                     Personnel_List.Add(x)
                 End If
             Next
@@ -178,7 +177,7 @@ Public Class Mgr
                 If Include_Ignore_Check AndAlso x.Ignore = True Then Continue For
                 If String.IsNullOrEmpty(x.Location) Then Continue For
 
-                If x.Location.Contains(id_string) Then
+                If ("*" & x.Location).Contains("*" & id_string & "*") Then
                     Personnel_List.Add(x)
                 End If
             Next
@@ -196,7 +195,7 @@ Public Class Mgr
             For Each x In Per_List
                 If Include_Ignore_Check AndAlso x.Ignore = True Then Continue For
 
-                If x.Location.Contains(Loc.ID_String) Then
+                If ("*" & x.Location).Contains("*" & Loc.ID_String & "*") Then
                     Personnel_List.Add(x)
                 End If
             Next
@@ -382,7 +381,7 @@ Public Class Mgr
 
                 ' Exit For adds a person once even when several locations match.
                 For Each id In ID_List
-                    If x.Location.Contains(id) Then
+                    If ("*" & x.Location).Contains("*" & id & "*") Then
                         out.Add(x)
                         Exit For
                     End If
