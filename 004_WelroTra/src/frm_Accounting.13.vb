@@ -279,9 +279,9 @@ Partial Public Class frm_Accounting
             Exit Sub
         End If
 
-        ' The amount column holds currency text, so "$" and "," are stripped before Val;
-        ' "$1,250.00" becomes 1250. Button2 makes No the default.
-        If MessageBox.Show("Are you sure you want to delete this Deposit?" & vbNewLine & vbNewLine & "Deposited On: " & Me.lvDeposits.SelectedItems(0).SubItems(2).Text & vbNewLine & "Pay Period: " & Me.lvDeposits.SelectedItems(0).SubItems(3).Text & vbNewLine & "Amount: " & String.Format("{0:c}", Val(Me.lvDeposits.SelectedItems(0).SubItems(4).Text.Replace("$", "").Replace(",", ""))) & vbNewLine & "Entered By: " & Me.lvDeposits.SelectedItems(0).SubItems(5).Text, "Delete Deposit", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
+        ' The amount column holds currency text, so "$" and "," are stripped and "(" made "-" before Val;
+        ' "$1,250.00" becomes 1250, "($12.50)" -12.5. Button2 makes No the default.
+        If MessageBox.Show("Are you sure you want to delete this Deposit?" & vbNewLine & vbNewLine & "Deposited On: " & Me.lvDeposits.SelectedItems(0).SubItems(2).Text & vbNewLine & "Pay Period: " & Me.lvDeposits.SelectedItems(0).SubItems(3).Text & vbNewLine & "Amount: " & String.Format("{0:c}", Val(Me.lvDeposits.SelectedItems(0).SubItems(4).Text.Replace("$", "").Replace(",", "").Replace("(", "-"))) & vbNewLine & "Entered By: " & Me.lvDeposits.SelectedItems(0).SubItems(5).Text, "Delete Deposit", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
 
             Dim deleteOK As Boolean = False
 
