@@ -255,7 +255,7 @@ Partial Public Class frm_CallScreen_New
             Case "NS" : Return "Nova Scotia"
             Case "NT" : Return "Northwest Territories"
             Case "NU" : Return "Nunavut"
-            Case "QU" : Return "Quebec"
+            Case "QC" : Return "Quebec"
             Case "SK" : Return "Saskatchewan"
             Case "YT" : Return "Yukon"
             Case Else : Return ""
