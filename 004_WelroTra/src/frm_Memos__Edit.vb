@@ -533,10 +533,11 @@ Public Class frm_Memos__Edit
         ElseIf Me.buttSelectTargets.Text = "Select User" Then
 
             Dim f As New frm_Tech_Selection(Me.Selected_MA_ID, False)
-            If f.ShowDialog <> DialogResult.OK Then Exit Sub
+            If f.ShowDialog <> DialogResult.OK Then f.Dispose() : Exit Sub
             ' Only one user is kept, so a new pick replaces the old one.
             Me.Selected_Techs.Clear()
             Me.Selected_Techs.Add(f.Selected_Tech.ID)
+            f.Dispose()
         End If
 
         Me.Refresh_Selected()
