@@ -932,9 +932,10 @@ Partial Public Class uc_Personnel
     Private Sub AllFromATechToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AllFromATechToolStripMenuItem.Click
         If IsNothing(Selected_Per) Then Exit Sub
         Dim f As New frm_Tech_Selection(If(IsNothing(Selected_MA), Selected_Per.MA_ID, Selected_MA.AutoNum))
-        If f.ShowDialog <> DialogResult.OK AndAlso f.DialogResult <> DialogResult.Yes Then Exit Sub
-        If IsNothing(f.Selected_Tech) Then Exit Sub
+        If f.ShowDialog <> DialogResult.OK AndAlso f.DialogResult <> DialogResult.Yes Then f.Dispose() : Exit Sub
+        If IsNothing(f.Selected_Tech) Then f.Dispose() : Exit Sub
         Payroll__Merge(Payroll__Decompile(f.Selected_Tech.Payroll_Settings), True)
+        f.Dispose()
     End Sub
     Private Sub ReplaceExisitingWithCurrentPayrollToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ReplaceExisitingWithCurrentPayrollToolStripMenuItem.Click
         ' Each entry takes the amount of the Payroll tab's box of its own title where one matches.
