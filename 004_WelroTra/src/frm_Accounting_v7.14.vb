@@ -64,12 +64,20 @@ jump_here:
 
     ''' <summary>
     ''' The saved string is rebuilt without every entry whose title equals the clicked item's text.
-    ''' Auth_Adjustments is refilled from what remains.
+    ''' Auth_Adjustments is refilled from what remains, and saved to the location when one is pulled.
     ''' </summary>
     Private Sub Remove_Auth_Adjustment(sender As MenuItem, e As EventArgs)
         Dim s As String = My.Settings.Auth_Adjustments
         Dim aa As Accounting.Auth_Adjustment__Detail
         Dim r As String = ""
+        ' With a location pulled, the list also holds the location's adjustments (AA__Load), and
+        ' aa__Save has emptied the settings copy, so the list is what is rebuilt.
+        If Not IsNothing(Selected_Location) Then
+            s = ""
+            For Each aa In Auth_Adjustments
+                s &= aa.Compile_Call
+            Next
+        End If
         Auth_Adjustments.Clear()
 
         Do Until s = ""
@@ -84,6 +92,7 @@ skip_sub_engine:
 
         My.Settings.Auth_Adjustments = r
         My.Settings.Save()
+        aa__Save()
 
     End Sub
     Private Sub New_Auth_Adjustment(sender As Object, e As EventArgs)
@@ -119,20 +128,19 @@ skip_sub_engine:
                     aa = New Accounting.Auth_Adjustment__Detail
                     aa.Decompile_Call(sData)
 
-                    ' The matching record is kept aside and every other record is rebuilt into r.
-                    ' If several records share the title, the last one wins and all of them are
-                    ' removed.
+                    ' Every other record is rebuilt into r. If several records share the title,
+                    ' all of them are removed and each one's amount is added back.
                     If aa.Title = sAuth Then
                         temp.Decompile_Call(aa.Compile_Call)
+                        ' This adds back the stored amount of a labor-reducing adjustment, the
+                        ' reverse of the subtraction in Auth_Adj__Apply.
+                        If temp.Reduce_Labor Then
+                            c.Labor += temp.Amount
+                        End If
                     Else
                         r &= aa.Compile_Call
                     End If
                 Loop
-                ' This adds back the stored amount of a labor-reducing adjustment, the reverse of
-                ' the subtraction in Auth_Adj__Apply.
-                If temp.Reduce_Labor Then
-                    c.Labor += temp.Amount
-                End If
                 c.Auth_Adj = r
 
                 Payroll.Refresh__Labor_Paid(c)
