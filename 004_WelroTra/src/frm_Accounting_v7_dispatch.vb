@@ -13,9 +13,9 @@ Partial Public Class frm_Accounting_v7
 
         Dim Loca As IDSS.Location.Location__Detail = IDSS.Location.Locations.Get_Location(CD.Location)
         If IsNothing(Loca) = True Then GoTo x
-        ' Removes every occurrence of this entry from the location's adjustment string, then sends
-        ' the location name and the new string.
-        Loca.Pay_Adjustments = Loca.Pay_Adjustments.Replace(arC, "")
+        ' Removes every whole occurrence of this entry from the location's adjustment string (not
+        ' where it ends another name), then sends the location name and the new string.
+        Loca.Pay_Adjustments = ("iA8," & Loca.Pay_Adjustments).Replace("iA8," & arC, "iA8,").Substring(4)
         TCP_Con.Send_Data("10103" & Loca.Loc_Name & "<" & Loca.Pay_Adjustments)
         MessageBox.Show("Adjustment Removed", "Remove Adjustment", MessageBoxButtons.OK)
         Return
