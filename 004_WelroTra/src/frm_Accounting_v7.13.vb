@@ -477,7 +477,7 @@ Partial Public Class frm_Accounting_v7
             ' Fields are joined with "<" after the 08301 code, so a "<" in the comments would add
             ' a field. The pay period sent is the From date.
             TCP_Con.Send_Data("08301" & Tech & "<" & Amount & "<" & Date_Deposited & "<" & dtpFrom.Value & "<" & Check)
-            buttNewDeposit.Enabled = False
+            buttNewExpense.Enabled = False
         End If
     End Sub
 
