@@ -648,10 +648,10 @@ Partial Public Class uc_Personnel
         Dim cnt As Integer = 0
         For Each sID As String In CType(oIDs, String())
             Dim p As IDSS.Personnel.Personnel__Detail = IDSS.Personnel.Mgr.Get_Per(sID)
-            If IsNothing(p) OrElse Not If(p.Location, "").Contains(L.ID_String & "*") Then Continue For
+            If IsNothing(p) OrElse Not ("*" & p.Location).Contains("*" & L.ID_String & "*") Then Continue For
             Dim x As New IDSS.Personnel.Personnel__Detail
             x.Decompile_v5(p.Compile_v5)
-            x.Location = x.Location.Replace(L.ID_String & "*", "")
+            x.Location = ("*" & x.Location).Replace("*" & L.ID_String & "*", "*").Substring(1)
             IDSS.WCF_Engine.SendData(5111, IDSS.WCF_Engine.Sections.Personnel, x.Master_Location_New, My_ID, {x.Compile_v5, "False", IDSS.Personnel.Mgr.Get_Changes(x, p)}, Nothing, Nothing)
             cnt += 1
         Next
