@@ -40,4 +40,22 @@ Public Class Personnel_Tests
             Assert.Equal({"BMW", "Ford"}, lst.Items.Cast(Of Object).Select(Function(x) lst.GetItemText(x)).ToArray)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub A_tech_of_location_12_is_not_listed_under_location_2()
+        ' Location holds the person's location IDs, each closed by "*" (uc_Personnel's save); the
+        ' board, chat and e-mail lists take a location's staff with Mgr.Build_List(ID_String).
+        Dim mgr = GetType(Personnel.Mgr)
+        Dim flags = BindingFlags.Static Or BindingFlags.NonPublic
+        Dim p As New Personnel.Personnel__Detail With {.ID = "G9T12", .Location = "12*", .Opt_Operations = True}
+        Dim added = CType(mgr.GetMethod("Add", flags).Invoke(Nothing, {p.Compile_v5}), Personnel.Personnel__Detail)
+        Dim build = mgr.GetMethod("Build_List", flags, Nothing, {GetType(String), GetType(Boolean)}, Nothing)
+        Try
+            Assert.Contains(added, CType(build.Invoke(Nothing, {"12", False}), IEnumerable(Of Personnel.Personnel__Detail)))
+            Assert.DoesNotContain(added, CType(build.Invoke(Nothing, {"2", False}), IEnumerable(Of Personnel.Personnel__Detail)))
+            Assert.DoesNotContain(added, CType(build.Invoke(Nothing, {"1", False}), IEnumerable(Of Personnel.Personnel__Detail)))
+        Finally
+            mgr.GetMethod("Remove", flags, Nothing, {GetType(String)}, Nothing).Invoke(Nothing, {"G9T12"})
+        End Try
+    End Sub
 End Class
