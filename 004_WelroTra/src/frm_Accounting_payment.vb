@@ -77,6 +77,8 @@ Public Class frm_Accounting_payment
                 lblTaxStyle.Text = "Total will be taxed if parts are included."
             Case 1
                 lblTaxStyle.Text = "Only parts will be taxed."
+            Case 2  '  nothing will happen
+                lblTaxStyle.Text = "Tax will not be calculated."
             Case 3
                 lblTaxStyle.Text = "Total collected will be taxed."
             Case Else
