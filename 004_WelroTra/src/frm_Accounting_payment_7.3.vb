@@ -345,8 +345,8 @@ Partial Public Class frm_Accounting_payment_7
     End Sub
 
     ''' <summary>
-    ''' Only 0, 1 and 3 are handled, the same cases Refresh_Tax computes. Any other style, 2
-    ''' included, shows the not-setup text.
+    ''' 0, 1 and 3 are the cases Refresh_Tax computes; 2 computes no tax. Any other style
+    ''' shows the not-setup text.
     ''' </summary>
     Private Sub Refresh_Tax_Style()
         Select Case Tax_Style
@@ -354,6 +354,8 @@ Partial Public Class frm_Accounting_payment_7
                 lblTaxStyle.Text = "Total will be taxed if parts are included."
             Case 1
                 lblTaxStyle.Text = "Only parts will be taxed."
+            Case 2  '  nothing will happen
+                lblTaxStyle.Text = "Tax will not be calculated."
             Case 3
                 lblTaxStyle.Text = "Total collected will be taxed."
             Case Else
