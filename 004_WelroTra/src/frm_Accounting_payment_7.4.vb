@@ -324,7 +324,8 @@ Partial Public Class frm_Accounting_payment_7 : Inherits System.Windows.Forms.Fo
                 txtTask.Text = txtTask.Text.Replace(S.Short_Title & ".", "").Replace("." & S.Short_Title, "").Replace(S.Short_Title, "")
                 Selected_Call.Task = txtTask.Text
                 ' For example, removing B from "*A*B*" leaves "*A*", and removing A leaves "*B*".
-                Selected_Call.Task_ID = Selected_Call.Task_ID.Replace("*" & S.Short_Title & "*", "*").Replace("**", "*")
+                ' A replaced LS entry holds one dotted token, "*LS.Pick*": LS leaves "*Pick*".
+                Selected_Call.Task_ID = Selected_Call.Task_ID.Replace("*" & S.Short_Title & "*", "*").Replace("*" & S.Short_Title & ".", "*").Replace("." & S.Short_Title & "*", "*").Replace("**", "*")
 
                 New_Task_Selected() : Exit Sub
 
