@@ -78,9 +78,10 @@ Partial Public Class frm_Digital_Accounting
             Calls.Storage.Open_Call(call_ID)
             Exit Sub
         Catch ex As Exception
-            ' Every failure, including one raised while opening the call, is only logged as
-            ' "Invalid ID". The user sees no message.
-            Logger.Record("Invalid ID", "Fetch Call", FILE_TAG, False, "")
+            ' Every failure, including one raised while opening the call, is logged with its
+            ' message and shown to the user.
+            Logger.Record(ex.Message, "Fetch Call", FILE_TAG, False, "")
+            MessageBox.Show("Error: " & ex.Message)
         End Try
     End Sub
     ''' <summary>
