@@ -965,6 +965,7 @@ Public Class frm_Complaint
             Tech_ID = f.Selected_Tech.ID
             Me.txtTech.Text = f.Selected_Tech.Get_Name
         End If
+        f.Dispose()
     End Sub
 
     Private Sub buttSetInvoice_Click(sender As Object, e As EventArgs) Handles buttSetInvoice.Click
