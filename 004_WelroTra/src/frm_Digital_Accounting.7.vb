@@ -69,6 +69,7 @@ Partial Public Class frm_Digital_Accounting
                 X.TechID = iTech
                 WCF_Engine.SendData(5106, WCF_Engine.Sections.Accounting, X.Loc_ID, Me.My_Page_ID, {X.Compile_v2, X.Source}, {2L}, {X.Call_UID})
         End Select
+        F1.Dispose()
     End Sub
     Private Sub menu__Change_MA(ByVal sender As MenuItem, ByVal e As EventArgs)
         If menu__Selected_Jobs.Count = 0 Then Exit Sub
