@@ -133,7 +133,7 @@ Partial Public Class frm_CallScreen_New
         Else
             For i As Integer = 1 To Personnel.GetUpperBound(0)
                 If Not Personnel(i).Location = "" Then
-                    If Personnel(i).Location.IndexOf(Locs.Location(Selected_Location).ID_String) > -1 Then
+                    If ("*" & Personnel(i).Location).IndexOf("*" & Locs.Location(Selected_Location).ID_String & "*") > -1 Then
                         mySubMnuItem.MenuItems.Add(Personnel(i).Per_Name)
                     End If
                 End If
