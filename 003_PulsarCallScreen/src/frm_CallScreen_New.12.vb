@@ -351,9 +351,8 @@ Dont_Show_Loc:
             ' And binds tighter than Or here, so this matches job titles 20 to 30, or Owner at any
             ' title.
             If Personnel(paf).JobTitle > 19 And Personnel(paf).JobTitle < 31 Or Personnel(paf).JobTitle = Per.mod_Per.Job_Titles.Owner Then
-                ' Substring match: the tech's location list only has to contain this location's ID
-                ' string.
-                If Personnel(paf).Location.IndexOf(Locs.Location(Selected_Location).ID_String) > -1 Then 'This call involves this location and this tech's location
+                ' The tech's location list has to hold this location's ID between "*" marks.
+                If ("*" & Personnel(paf).Location).IndexOf("*" & Locs.Location(Selected_Location).ID_String & "*") > -1 Then 'This call involves this location and this tech's location
                     cmbLocksmith.Items.Add(Personnel(paf).ID & "     - " & Personnel(paf).Per_Name)
                 End If
             End If
