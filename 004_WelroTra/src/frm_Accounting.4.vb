@@ -296,7 +296,7 @@ Loc_Found:
             ' An empty sFilter matches every location.
             If (Personnel_OLD_LIST(i).Per_Name <> "") And (Personnel_OLD_LIST(i).JobTitle > 19) And
                 (Not Personnel_OLD_LIST(i).Invisible) AndAlso (Personnel_OLD_LIST(i).JobTitle <> Per.mod_Per.Job_Titles.Administrator) _
-                AndAlso (Personnel_OLD_LIST(i).JobTitle <> Per.mod_Per.Job_Titles.Supervisor) AndAlso (Personnel_OLD_LIST(i).Location.IndexOf(sFilter) <> -1) _
+                AndAlso (Personnel_OLD_LIST(i).JobTitle <> Per.mod_Per.Job_Titles.Supervisor) AndAlso (sFilter = "" OrElse ("*" & Personnel_OLD_LIST(i).Location).IndexOf("*" & sFilter & "*") <> -1) _
                 AndAlso (Not Personnel_OLD_LIST(i).Invisible) Then
                 Try
                     cmbWho.Items.Add(Personnel_OLD_LIST(i).Displayed_ID + " ---  " + Personnel_OLD_LIST(i).Per_Name)
