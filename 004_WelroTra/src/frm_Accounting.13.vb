@@ -53,8 +53,8 @@ Partial Public Class frm_Accounting
 
             For tth As Integer = 1 To Locs.Location.GetUpperBound(0)
                 ' A location is sent only if the current user has Accounting access to it and its
-                ' ID_String appears anywhere in the tech's Location text.
-                If Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Accounting, tth) AndAlso Personnel_OLD_LIST(g).Location.IndexOf(Locs.Location(tth).ID_String) <> -1 Then
+                ' ID_String stands between "*" marks in the tech's Location text.
+                If Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Accounting, tth) AndAlso ("*" & Personnel_OLD_LIST(g).Location).IndexOf("*" & Locs.Location(tth).ID_String & "*") <> -1 Then
                     loc_max = loc_max + 1
                     s = s & Locs.Location(tth).Loc_Name & "<"
                     viewable_locs = viewable_locs & Locs.Location(tth).Loc_Name & vbNewLine
@@ -361,9 +361,9 @@ Partial Public Class frm_Accounting
 
         For t As Integer = 1 To Locs.Location.GetUpperBound(0)
             Me.cmbLocInit.Items.Add(Locs.Location(t).Loc_Initial)
-            ' The location whose ID is followed by "*" in the tech's list becomes the default
+            ' The location whose ID stands between "*" marks in the tech's list becomes the default
             ' initial. If several match, the last one wins; if none match, it is left blank.
-            If Personnel_OLD_LIST(Person_Used).Location.IndexOf(Locs.Location(t).ID_String & "*") > -1 Then
+            If ("*" & Personnel_OLD_LIST(Person_Used).Location).IndexOf("*" & Locs.Location(t).ID_String & "*") > -1 Then
                 s = Locs.Location(t).Loc_Initial
             End If
         Next
@@ -402,7 +402,7 @@ Partial Public Class frm_Accounting
         Dim s As String = ""
         For t As Integer = 1 To Locs.Location.GetUpperBound(0)
             ' Unlike the reports, this includes every location of the tech with no access check.
-            If Personnel_OLD_LIST(Person_Used).Location.IndexOf(Locs.Location(t).ID_String) <> -1 Then
+            If ("*" & Personnel_OLD_LIST(Person_Used).Location).IndexOf("*" & Locs.Location(t).ID_String & "*") <> -1 Then
                 loc_max += 1
                 s = s & Locs.Location(t).Loc_Name & "<"
             End If
