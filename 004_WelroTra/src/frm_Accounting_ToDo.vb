@@ -186,8 +186,8 @@ Public Class frm_Accounting_ToDo
 
             For iTech As Integer = 1 To Personnel_OLD_LIST.GetUpperBound(0)
                 With Personnel_OLD_LIST(iTech)
-                    ' This is a substring test on the staff member's location string.
-                    If .Location.IndexOf(Locs.Location(icount).ID_String) <> -1 Then
+                    ' The location's ID must stand between "*" marks in the staff location string.
+                    If ("*" & .Location).IndexOf("*" & Locs.Location(icount).ID_String & "*") <> -1 Then
                         If .Per_Name <> "" And .JobTitle > 19 And Not .Invisible Then
                             If .JobTitle <> Per.mod_Per.Job_Titles.Administrator Then
                                 If .JobTitle <> Per.mod_Per.Job_Titles.Supervisor Then
