@@ -168,8 +168,8 @@ Public Class frm_Accounting_ToDo_v7
 
         For Each per As IDSS.Personnel.Personnel__Detail In Personnel.Mgr.Personnel_List
             If Not IsNothing(per.Location) Then
-                ' A substring match on the location text.
-                If per.Location.IndexOf(loc.ID_String) <> -1 Then
+                ' The location's ID must stand between "*" marks in the location text.
+                If ("*" & per.Location).IndexOf("*" & loc.ID_String & "*") <> -1 Then
                     If per.Display_Name <> "" And per.JobTitle > 19 And Not per.Invisible AndAlso per.JobTitle <> JobTitles.Locksmith AndAlso per.JobTitle <> JobTitles.SDT Then
                         Dim li As New ListViewItem(per.ID)
                         li.SubItems.Add(per.Displayed_ID)
