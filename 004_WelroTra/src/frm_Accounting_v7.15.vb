@@ -32,11 +32,11 @@ Partial Public Class frm_Accounting_v7
         Dim Ma_ID As Int64 = 0
 
         ' A location qualifies only if the user has accounting access to it and its ID_String
-        ' occurs in the tech's Location text. The first match fixes Ma_ID, and locations under any
-        ' other MA are skipped, so one report never mixes MAs.
+        ' stands between "*" marks in the tech's Location text. The first match fixes Ma_ID, and
+        ' locations under any other MA are skipped, so one report never mixes MAs.
         For Each lx In IDSS.Location.Locations.Loc_List
             If Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Accounting, lx) Then
-                If Target_Tech.Location.IndexOf(lx.ID_String) <> -1 Then
+                If ("*" & Target_Tech.Location).IndexOf("*" & lx.ID_String & "*") <> -1 Then
                     'only add if same MA
                     If Ma_ID = 0 Then
                         Ma_ID = lx.MA_ID
