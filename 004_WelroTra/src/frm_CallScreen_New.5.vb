@@ -208,7 +208,7 @@ Partial Public Class frm_CallScreen_New
         Else
             For i As Integer = 1 To Personnel_OLD_LIST.GetUpperBound(0)
                 If Not String.IsNullOrEmpty(Personnel_OLD_LIST(i).Location) Then
-                    If Personnel_OLD_LIST(i).Location.IndexOf(Selected_Location.ID_String) > -1 Then
+                    If ("*" & Personnel_OLD_LIST(i).Location).IndexOf("*" & Selected_Location.ID_String & "*") > -1 Then
                         mySubMnuItem.MenuItems.Add(Personnel_OLD_LIST(i).Per_Name)
                     End If
                 End If
