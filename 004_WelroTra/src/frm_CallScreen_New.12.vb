@@ -622,10 +622,10 @@ Partial Public Class frm_CallScreen_New
         Dim x As Integer
         For x = 1 To Personnel_OLD_LIST.GetUpperBound(0)
             ' Only job titles 20 through 30 or Owner qualify, and only personnel whose location
-            ' string contains this location's ID. The list is read from index 1.
+            ' string holds this location's ID between "*" marks. The list is read from index 1.
             If (Personnel_OLD_LIST(x).JobTitle > 19 And Personnel_OLD_LIST(x).JobTitle < 31 _
                 Or Personnel_OLD_LIST(x).JobTitle = Pulsar_Call_Screen.Per.mod_Per.Job_Titles.Owner) _
-                    AndAlso Personnel_OLD_LIST(x).Location.IndexOf(Selected_Location.ID_String) > -1 Then
+                    AndAlso ("*" & Personnel_OLD_LIST(x).Location).IndexOf("*" & Selected_Location.ID_String & "*") > -1 Then
                 ' Each entry begins with the person's ID, followed by the name.
                 cmbLocksmith.Items.Add(Personnel_OLD_LIST(x).ID & "     - " & Personnel_OLD_LIST(x).Per_Name)
             End If
