@@ -28,9 +28,9 @@ Partial Public Class frm_Digital_Accounting
             Location_Name_List = ""
             For Each l As Location__Detail In Locations.Loc_List
                 ' A location is included only if the user has Accounting access to it and its ID
-                ' string appears anywhere inside the tech's Location string.
+                ' string stands between "*" marks in the tech's Location string.
                 If Check_My_Access(Access_Levels.Accounting, l) = True Then
-                    If Selected_Tech.Location.IndexOf(l.ID_String) <> -1 Then
+                    If ("*" & Selected_Tech.Location).IndexOf("*" & l.ID_String & "*") <> -1 Then
                         ' The list is "<"-delimited with a trailing "<". If no location matches,
                         ' an empty list is still sent.
                         Location_List += l.Loc_ID & "<"
