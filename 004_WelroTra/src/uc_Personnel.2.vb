@@ -228,9 +228,9 @@ Partial Public Class uc_Personnel
 
                 '' LOCATION FILTER
                 If Location_Index > 0 Then
-                    ' Substring test, because Person.Location can hold several location ID
-                    ' strings.
-                    If Person.Location.IndexOf(Locs.Location(Location_Index).ID_String) = -1 Then Continue For
+                    ' Person.Location can hold several location ID strings, each closed by "*";
+                    ' the ID is matched between "*" marks, so location 2 does not match "12*".
+                    If ("*" & Person.Location).IndexOf("*" & Locs.Location(Location_Index).ID_String & "*") = -1 Then Continue For
                 End If
 
                 '' MASTER LOCATION FILTER
@@ -412,7 +412,7 @@ Next_Person:
 
             '' LOCATION FILTER
             If Location_Index > 0 Then
-                If Person.Location.IndexOf(Locs.Location(Location_Index).ID_String) = -1 Then Continue For
+                If ("*" & Person.Location).IndexOf("*" & Locs.Location(Location_Index).ID_String & "*") = -1 Then Continue For
             End If
 
             '' MASTER LOCATION FILTER
@@ -456,7 +456,7 @@ Next_Person:
     End Sub
 
     ''' <summary>
-    ''' Lists the names of every location whose ID string appears in the person's Location.
+    ''' Lists the names of every location whose ID string appears between "*" marks in the person's Location.
     ''' Remove(0, 2) drops the leading ", ", so ", North, East" becomes "North, East". An empty
     ''' result stays empty.
     ''' </summary>
@@ -464,7 +464,7 @@ Next_Person:
         Dim Temp_String As String = ""
 
         For X = 1 To Locs.Location.GetUpperBound(0)
-            If InStr(Personnel_OLD_LIST(who).Location, Locs.Location(X).ID_String) > 0 Then Temp_String = Temp_String & ", " & Locs.Location(X).Loc_Name
+            If InStr("*" & Personnel_OLD_LIST(who).Location, "*" & Locs.Location(X).ID_String & "*") > 0 Then Temp_String = Temp_String & ", " & Locs.Location(X).Loc_Name
         Next
         If Not Temp_String = "" Then Temp_String = Temp_String.Remove(0, 2)
 
