@@ -85,7 +85,7 @@ Public Class frm_Personnel_Schedule
                 ' invisible nor inactive.
                 If .JobTitle >= 20 And .JobTitle <= 90 Then
                     If .JobTitle <> IDSS.Personnel.Mgr.Job_Titles.Supervisor And .JobTitle <> IDSS.Personnel.Mgr.Job_Titles.Dispatch_Manager Then
-                        If .Location.IndexOf(Locs.Location(Selected_Location).ID_String) <> -1 Then
+                        If ("*" & .Location).IndexOf("*" & Locs.Location(Selected_Location).ID_String & "*") <> -1 Then
                             If Not .Invisible Then
                                 If Not .InActive Then
                                     ' Normal_Color starts as Bisque, so the first worker gets
