@@ -135,7 +135,7 @@ Get_OUT:
                 If Personnel_OLD_LIST(Counter).Invisible = True Then Continue For
 
                 For Detail = 1 To Loc_IDs.GetUpperBound(0)
-                    If Personnel_OLD_LIST(Counter).Location.IndexOf(Loc_IDs(Detail)) > -1 Then Exit For
+                    If ("*" & Personnel_OLD_LIST(Counter).Location).IndexOf("*" & Loc_IDs(Detail)) > -1 Then Exit For
                 Next
 
                 ' Detail past the upper bound means none of the allowed locations matched.
