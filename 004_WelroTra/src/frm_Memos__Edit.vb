@@ -526,9 +526,10 @@ Public Class frm_Memos__Edit
 
             Dim f As New frm_Location_Selection(Me.Selected_MA_ID, Me.Selected_Locations)
             ' Cancelling keeps the previous selection.
-            If f.ShowDialog <> DialogResult.OK Then Exit Sub
+            If f.ShowDialog <> DialogResult.OK Then f.Dispose() : Exit Sub
             Me.Selected_Locations.Clear()
             Me.Selected_Locations.AddRange(f.Selected_Locations.ToArray)
+            f.Dispose()
 
         ElseIf Me.buttSelectTargets.Text = "Select User" Then
 
