@@ -76,8 +76,8 @@ Partial Public Class uc_Personnel
     End Sub
 
     ''' <summary>
-    ''' Returns the full names of known locations whose ID_String, followed by an asterisk, appears
-    ''' in loclist, sorted and joined with ", ". For example, a list naming locations "North" and
+    ''' Returns the full names of known locations whose ID_String appears between "*" marks in
+    ''' loclist, sorted and joined with ", ". For example, a list naming locations "North" and
     ''' "East" gives "East, North".
     ''' </summary>
     Private Function Build_Locs(loclist As String) As String
@@ -86,7 +86,7 @@ Partial Public Class uc_Personnel
             If String.IsNullOrEmpty(loclist) Then Return ""
             Dim llist As New List(Of String)
             For Each l As IDSS.Location.Location__Detail In IDSS.Location.Locations.Loc_List
-                If loclist.Contains(l.ID_String & "*") Then
+                If ("*" & loclist).Contains("*" & l.ID_String & "*") Then
                     llist.Add(l.Loc_Name__Full)
                 End If
             Next
