@@ -895,7 +895,7 @@ Partial Public Class uc_Personnel
         Dim cnt As Integer = 0
         For Each sID As String In CType(oIDs, String())
             Dim p As IDSS.Personnel.Personnel__Detail = IDSS.Personnel.Mgr.Get_Per(sID)
-            If IsNothing(p) OrElse If(p.Location, "").Contains(L.ID_String & "*") Then Continue For
+            If IsNothing(p) OrElse ("*" & p.Location).Contains("*" & L.ID_String & "*") Then Continue For
             Dim x As New IDSS.Personnel.Personnel__Detail
             x.Decompile_v5(p.Compile_v5)
             x.Location = If(x.Location, "") & L.ID_String & "*"
