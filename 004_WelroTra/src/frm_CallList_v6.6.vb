@@ -15,14 +15,12 @@ Partial Public Class frm_CallList_v6
 
     Public Sub menu__Direct_Tech_Setup(Optional locfilter As String = "")
 
-        ' locfilter is matched with Contains against each location's ID_String. An empty filter
-        ' sets up every location.
+        ' locfilter is a person's location list ("1*12*"); a location is set up when its ID_String
+        ' stands in it between "*" marks. An empty filter sets up every location.
         For Each tmploc In IDSS.Location.Locations.Loc_List
 
             If locfilter <> "" Then
-                ' This is a substring match, so any ID_String that appears anywhere inside
-                ' locfilter passes.
-                If locfilter.Contains(tmploc.ID_String) = False Then Continue For
+                If ("*" & locfilter).Contains("*" & tmploc.ID_String & "*") = False Then Continue For
             End If
 
 
