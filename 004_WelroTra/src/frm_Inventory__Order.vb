@@ -157,16 +157,18 @@ Public Class frm_Inventory__Order
                         End If
                     End If
                 End If
-            ' This is sent only when the order had one item left. The part is added to the used
-            ' lists, and the form closes whatever the result.
+            ' This is sent only when the order had one item left. On success the part is added to
+            ' the used lists, and the form closes whatever the result.
             Case IDSS.WCF_Engine.networkHeader.Return_Part_To_Used
-                For Each x In Order_Items
-                    If x.AutoNum = r.l(0) Then
-                        Used_Part_List.Add(x)
-                        Used_Part_List__Autos.Add(x.AutoNum)
-                        Exit For
-                    End If
-                Next
+                If r.Result_to_Boolean Then
+                    For Each x In Order_Items
+                        If x.AutoNum = r.l(0) Then
+                            Used_Part_List.Add(x)
+                            Used_Part_List__Autos.Add(x.AutoNum)
+                            Exit For
+                        End If
+                    Next
+                End If
                 If r.l(2) = 0 Then
                     RaiseEvent Update_Orders()
                     RaiseEvent Update_Used_Parts()
@@ -223,6 +225,7 @@ Public Class frm_Inventory__Order
                 txt = x.Part_Location
             End If
             Dim input As String = InputBox("Enter New Part Location for " & m.Title, "Change Part Location", txt).Trim
+            If String.IsNullOrEmpty(input) Then Exit Sub
             ' The strings are location then title, and the longs are owner then part AutoNum. The
             ' response handler depends on this order.
             IDSS.WCF_Engine.Send_Data__Phaseout(IDSS.WCF_Engine.networkHeader.Change_Part_Location, 0, IDSS.WCF_Engine.Sections.Accounting, my_page_id, {input, m.Title}, {Selected_Order.Owner_ID, item.AutoNum}, Nothing)
@@ -539,6 +542,7 @@ next_item:
 
         Dim m As Integer = unboxed.Qty
         If m = 0 Then Exit Sub
+        Dim returnQty As Integer = m
         Dim bFullReturn As Boolean = False
         If unboxed.Qty = m Then bFullReturn = True
         ' The returned quantity is spread over order items with this title in list order. Items
@@ -556,11 +560,11 @@ next_item:
                 End If
             End If
         Next
-        If bFullReturn = False Then unboxed.Qty -= m
+        If bFullReturn = False Then unboxed.Qty -= returnQty
         Dim itm As New Unbox__Detail
         ' Part_Location is not part of the record, so this copy has none.
         itm.DeCompile(unboxed.Compile)
-        itm.Qty = m
+        itm.Qty = returnQty
         itm.Result = "Did Not Arrive"
         itm.Confirmed = True
         ' The suffix keeps the returned row from matching the original title in get_Unboxed and
@@ -583,6 +587,7 @@ next_item:
         If String.IsNullOrEmpty(m) Then Exit Sub
         Dim i As Integer = sInt(m)
         If i = 0 Then Exit Sub
+        Dim returnQty As Integer = i
         Dim bFullReturn As Boolean = False
         If unboxed.Qty = i Then bFullReturn = True
         ' The same spreading rule as menu_unbox__None applies, using the entered quantity.
@@ -597,10 +602,10 @@ next_item:
                 End If
             End If
         Next
-        If bFullReturn = False Then unboxed.Qty -= i
+        If bFullReturn = False Then unboxed.Qty -= returnQty
         Dim itm As New Unbox__Detail
         itm.DeCompile(unboxed.Compile)
-        itm.Qty = i
+        itm.Qty = returnQty
         itm.Result = "Did Not Arrive"
         itm.Confirmed = True
         itm.Title &= " Returned"
@@ -771,11 +776,11 @@ next_item:
         For Each x In cList
             If x.SKU = "" Then
                 Dim ms = inv.get_Part(x.Part_Title)
-                x.SKU = ms.SKU
+                If Not IsNothing(ms) Then x.SKU = ms.SKU
             End If
         Next
         cList.Sort(Function(x, y) x.Part_Title.CompareTo(y.Part_Title))
-        gxC.BoundMode = Janus.Windows.GridEX.BoundMode.Bound
+        gxC.BoundMode = Janus.Windows.GridEX.BoundMode.Unbound
         For Each c In cList
             Dim r = gxC.AddItem
             r.BeginEdit()
