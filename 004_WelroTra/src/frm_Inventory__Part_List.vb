@@ -75,7 +75,7 @@ NE:
             End While
 
             Used_Parts.Sort(Function(x, y) x.Part_Title.CompareTo(y.Part_Title))
-            Used_Parts.Sort(Function(x, y) x.Mfg.CompareTo(y.Mfg))
+            Used_Parts.Sort(Function(x, y) If(x.Mfg.CompareTo(y.Mfg) <> 0, x.Mfg.CompareTo(y.Mfg), x.Part_Title.CompareTo(y.Part_Title)))
 
             For Each tl As IDSS.Inventory.Used_Stock_Item In Used_Parts
                 ' Owner_List keeps each owner once, in row order, and sets the owner grouping of
@@ -125,7 +125,7 @@ NE:
             End While
 
             Used_Parts.Sort(Function(x, y) x.Part_Title.CompareTo(y.Part_Title))
-            Used_Parts.Sort(Function(x, y) x.Mfg.CompareTo(y.Mfg))
+            Used_Parts.Sort(Function(x, y) If(x.Mfg.CompareTo(y.Mfg) <> 0, x.Mfg.CompareTo(y.Mfg), x.Part_Title.CompareTo(y.Part_Title)))
 
             For Each tl As IDSS.Inventory.Used_Stock_Item In Used_Parts
                 If Not Owner_List.Contains(tl.Owner_ID) Then Owner_List.Add(tl.Owner_ID)
