@@ -97,7 +97,7 @@ Public Class frm_LanmenixSetup
         Dim reply_ As String = IDSS.Extern.Lanmenix.Verify_Account(txtCreatedID.Text.Trim, txt4DigitCode.Text.Trim)
         txtreply.Text = reply_
         Dim js As IDSS.JSUN.jsun = IDSS.JSUN.Parcer.Parce_This(reply_)
-        If js.Search__Return_Value("title") = "Server Busy" Then
+        If IsNothing(js) OrElse js.Search__Return_Value("title") = "Server Busy" Then
             MessageBox.Show("Failed to Verify")
             Exit Sub
         End If
