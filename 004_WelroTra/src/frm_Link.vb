@@ -12,6 +12,7 @@ Public Class frm_Link
     Dim Field_2 As IDSS.Reports.Designer.Field__Detail
     Dim isEdit As Boolean
     Dim Selected_Link As IDSS.Reports.Designer.Link__Detail
+    Dim Grid_Menu As ContextMenu
 
     Sub New(ByVal FieldMgr As IDSS.Reports.Designer.Field__Mgr, ByVal groupedSource As IDSS.Reports.Designer.Source__Detail)
         InitializeComponent()
@@ -123,7 +124,9 @@ Public Class frm_Link
     ''' </summary>
     Private Sub gxS1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles gxS1.MouseUp
 
-        Dim _menu As New ContextMenu
+        If Not IsNothing(Grid_Menu) Then Grid_Menu.Dispose()
+        Grid_Menu = New ContextMenu
+        Dim _menu As ContextMenu = Grid_Menu
         _menu.MenuItems.Add("Select Field", New EventHandler(AddressOf menu__Select_Field1))
         _menu.Show(CType(sender, Control), e.Location)
     End Sub
@@ -131,10 +134,10 @@ Public Class frm_Link
     Private Sub menu__Select_Field1(ByVal sender As Object, ByVal e As System.EventArgs)
         If gxS1.SelectedItems.Count = 0 Then Return
         Field_1 = Source_1.getField_By_Title(CStr(gxS1.SelectedItems(0).GetRow.Cells("Field").Value))
-        ' On a failed lookup the box is cleared, but Save keeps its current state because
-        ' Refresh_OK is not called.
+        ' On a failed lookup the box is cleared and Save is refreshed to match.
         If IsNothing(Field_1) Then
             txtSourceField.Text = ""
+            Refresh_OK()
         Else
             txtSourceField.Text = Field_1.Field_Title
             Refresh_OK()
@@ -148,7 +151,9 @@ Public Class frm_Link
     End Sub
 
     Private Sub gxS2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles gxS2.MouseUp
-        Dim _menu As New ContextMenu
+        If Not IsNothing(Grid_Menu) Then Grid_Menu.Dispose()
+        Grid_Menu = New ContextMenu
+        Dim _menu As ContextMenu = Grid_Menu
         _menu.MenuItems.Add("Select Field", New EventHandler(AddressOf menu__Select_Field2))
         _menu.Show(CType(sender, Control), e.Location)
     End Sub
@@ -158,6 +163,7 @@ Public Class frm_Link
         Field_2 = Source_2.getField_By_Title(CStr(gxS2.SelectedItems(0).GetRow.Cells("Field").Value))
         If IsNothing(Field_2) Then
             txtTargetField.Text = ""
+            Refresh_OK()
         Else
             txtTargetField.Text = Field_2.Field_Title
             Refresh_OK()
