@@ -508,7 +508,7 @@ Partial Public Class frm_Live_Map
         ' Local midnight of the picked date, converted to UTC, is where the day window starts.
         Dim SDT As New DateTime(Me.dtpHistory.Value.Year, Me.dtpHistory.Value.Month, Me.dtpHistory.Value.Day, 0, 0, 0, 0)
         Dim SDT_Offset As DateTime = SDT.ToUniversalTime
-        Dim EDT_Offset As DateTime = New DateTime(SDT_Offset.Year, SDT_Offset.Month, SDT_Offset.Day, 23, 59, 59, 999).ToUniversalTime
+        Dim EDT_Offset As DateTime = New DateTime(SDT.Year, SDT.Month, SDT.Day, 23, 59, 59, 999).ToUniversalTime
         Dim Historic_Points As String = ""
         Dim tmp_RTN As String = ""
         Try
@@ -552,7 +552,7 @@ Partial Public Class frm_Live_Map
                     ' SDT_Offset forward.
                     SDT = New DateTime(Me.dtpHistory.Value.Year, Me.dtpHistory.Value.Month, Me.dtpHistory.Value.Day, 0, 0, 0, 0)
                     SDT_Offset = SDT.ToUniversalTime
-                    EDT_Offset = New DateTime(SDT_Offset.Year, SDT_Offset.Month, SDT_Offset.Day, 23, 59, 59, 999).ToUniversalTime
+                    EDT_Offset = New DateTime(SDT.Year, SDT.Month, SDT.Day, 23, 59, 59, 999).ToUniversalTime
 
                     tmp_Return = "x"
                     tCount = 0
@@ -609,11 +609,10 @@ Partial Public Class frm_Live_Map
             If Not First Then
                 First = True
             Else
-                ' Points within 0.03 of the point just before them are skipped. The comparison
-                ' point still moves to the skipped point, so slow drift made of short steps is
-                ' never plotted. The first point is always kept.
+                ' Points within 0.03 of the last plotted point are skipped. The comparison
+                ' point stays on the last plotted point, so slow drift made of short steps is
+                ' plotted once it adds up. The first point is always kept.
                 If Mapping.geo.Distance(tmp_Prev_Prof.Lat, tmp_Prev_Prof.Lon, tmp_Prof.Lat, tmp_Prof.Lon) < 0.03 Then
-                    tmp_Prev_Prof = tmp_Prof
                     Continue While
 
                 End If
