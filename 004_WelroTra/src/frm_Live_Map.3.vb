@@ -199,7 +199,7 @@ Partial Public Class frm_Live_Map
                                 End If
                             End If
                             ' Update_Location is only set by the dots step when the latitude
-                            ' changed, so an icon moves only after a new position.
+                            ' or longitude changed, so an icon moves only after a new position.
                             If GPS_Profile.Update_Location Then
                                 GPS_Profile.Update_Location = False
                                 Pulsar_Drawing.Move_Tech(layerTechs, GPS_Profile, Prediction_Mode)
@@ -262,9 +262,9 @@ Partial Public Class frm_Live_Map
     End Sub
     Private Sub Update_GPS__Draw_Techs__Dots(ByRef p As GPS_Profile)
         ' Latitude is compared with Nothing, which for a number means zero. A previous latitude of
-        ' exactly 0 therefore counts as no previous ping, and a move that changes only longitude
-        ' adds no dot and does not move the icon.
-        If p.Current_Ping.Lat <> p.Last_Ping.Lat And p.Last_Ping.Lat <> Nothing Then
+        ' exactly 0 therefore counts as no previous ping. A change in latitude or longitude
+        ' counts as a move.
+        If (p.Current_Ping.Lat <> p.Last_Ping.Lat Or p.Current_Ping.Lon <> p.Last_Ping.Lon) And p.Last_Ping.Lat <> Nothing Then
             p.Update_Location = True
             ' The trail holds at most four past positions. The oldest point and its dot image are
             ' dropped together, so Last_Batch and Last_Batch_Imgs stay the same length and stay
@@ -468,11 +468,21 @@ Partial Public Class frm_Live_Map
         ' This assumes the edited row is the first selected row.
         Dim sel_GridEX_Row = gxLocations.SelectedItems(0).GetRow
         If sel_GridEX_Row.Cells("Selected").Value = False Then
-            Location_Filter__OIDs.Remove(sel_GridEX_Row.Cells("LID").Value)
-            Location_Filter__Names.Remove(sel_GridEX_Row.Cells("LName").Value)
+            Dim Filter_Index As Integer = Location_Filter__OIDs.IndexOf(sel_GridEX_Row.Cells("LID").Value)
+            If Filter_Index >= 0 Then
+                Location_Filter__OIDs.RemoveAt(Filter_Index)
+                Location_Filter__Names.RemoveAt(Filter_Index)
+                Location_Filter__LIDs.RemoveAt(Filter_Index)
+            End If
         Else
-            Location_Filter__OIDs.Add(sel_GridEX_Row.Cells("LID").Value)
-            Location_Filter__Names.Add(sel_GridEX_Row.Cells("LName").Value)
+            For Each Loc As Location__Detail In Locations.Loc_List
+                If Loc.ID_Num = sel_GridEX_Row.Cells("LID").Value Then
+                    Location_Filter__OIDs.Add(Loc.ID_Num)
+                    Location_Filter__Names.Add(sel_GridEX_Row.Cells("LName").Value)
+                    Location_Filter__LIDs.Add(Loc.Loc_ID)
+                    Exit For
+                End If
+            Next
         End If
     End Sub
     Private Sub gxLocations_CellEdited(sender As Object, e As ColumnActionEventArgs) Handles gxLocations.CellEdited
