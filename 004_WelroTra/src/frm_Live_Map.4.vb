@@ -216,7 +216,10 @@ Partial Public Class frm_Live_Map
     End Sub
     Private Sub Refresh_Images__Thread()
 
-        If IsNothing(Selected_Tech) Then Exit Sub
+        If IsNothing(Selected_Tech) Then
+            Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf Refresh_Images__Finished))
+            Exit Sub
+        End If
 
         ' An image is fetched only when its name differs from the last one fetched. The last name
         ' is set before the fetch, so a failed download is not tried again for the same name.
@@ -254,8 +257,12 @@ Partial Public Class frm_Live_Map
         Try
             Dim serverresponse As Net.HttpWebRequest = Net.WebRequest.Create(url)
             Dim weatherResponse As Net.HttpWebResponse = serverresponse.GetResponse
-            Dim serverImage As Image = Image.FromStream(weatherResponse.GetResponseStream)
-            weatherResponse.Close()
+            Dim serverImage As Image
+            Try
+                serverImage = Image.FromStream(weatherResponse.GetResponseStream)
+            Finally
+                weatherResponse.Close()
+            End Try
 
             If head Then
                 ' The image is set through Invoke because controls may only be touched on the UI
