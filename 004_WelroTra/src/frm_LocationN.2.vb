@@ -434,6 +434,9 @@ Partial Public Class frm_LocationN
             Dim ov_Control As New uc_Overridesv3(False, False, ov.Category)
             ' Each category tab refreshes its list whenever Override_Updated is raised.
             AddHandler Override_Updated, AddressOf ov_Control.refresh_List
+            AddHandler ov_Control.Disposed, Sub(s As Object, e As EventArgs)
+                                                RemoveHandler Override_Updated, AddressOf ov_Control.refresh_List
+                                            End Sub
             ov_t.Controls.Add(ov_Control)
             ov_Control.Dock = DockStyle.Fill
             ' The tab is bound to the location selected at the time it is created.
