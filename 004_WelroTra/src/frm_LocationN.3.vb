@@ -221,7 +221,7 @@ Partial Public Class frm_LocationN
                     ' At most 10 slots are written, and slots the loop does not reach keep their
                     ' stored values.
                     For iPosition = 1 To 10
-                        If iPosition > lvDiscounts.Items.Count - 1 Then Exit For
+                        If iPosition > lvDiscounts.Items.Count Then Exit For
                         .Discount(iPosition).Used = lvDiscounts.Items(iPosition - 1).Checked
                         If .Discount(iPosition).Used Then
                             .Discount(iPosition).Title = lvDiscounts.Items(iPosition - 1).SubItems(0).Text
