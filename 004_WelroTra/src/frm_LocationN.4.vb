@@ -170,6 +170,8 @@ Partial Public Class frm_LocationN
                     Case 3 : R.Cells("Coverage").Value = "Do Not Cover"
                     Case 4 : R.Cells("Coverage").Value = "Ask If Able"
                     Case 5 : R.Cells("Coverage").Value = "NO RC / Cash Only"
+                    Case 6 : R.Cells("Coverage").Value = "Message"
+                    Case 7 : R.Cells("Coverage").Value = "No Cover Message"
                 End Select
 
                 R.Cells("Tax Area").Value = sa.Tax_Area
