@@ -201,6 +201,7 @@ Partial Public Class frm_LocationN
                     CharNo = CharNo + 1
                     xlSheet.Range(Chr(CharNo) & intRowNo).Borders(Excel.XlBordersIndex.xlEdgeTop).LineStyle = Excel.XlLineStyle.xlContinuous
                 End With
+                Exit For
             Next
         End With
         xlApp.Visible = True
