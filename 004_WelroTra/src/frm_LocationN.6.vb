@@ -15,6 +15,12 @@ Partial Public Class frm_LocationN
     Friend WithEvents ap_cmbOwnedLocation As System.Windows.Forms.ComboBox
 
     Dim Selected_Access_Profile As Integer
+    Dim lvEmailAlerts_Menu As ContextMenu
+
+    Private Sub frm_LocationN_EmailMenu_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If lvEmailAlerts_Menu IsNot Nothing Then lvEmailAlerts_Menu.Dispose()
+        lvEmailAlerts_Menu = Nothing
+    End Sub
 
     Private Sub buttExportLocs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttExportLocs.Click
         Dim excel As New cls_Excel
@@ -137,7 +143,9 @@ Partial Public Class frm_LocationN
     End Sub
 
     Private Sub lvEmailAlerts_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lvEmailAlerts.MouseUp
+        If lvEmailAlerts_Menu IsNot Nothing Then lvEmailAlerts_Menu.Dispose()
         Dim cm As New ContextMenu
+        lvEmailAlerts_Menu = cm
 
         cm.MenuItems.Add("-")
 
@@ -393,6 +401,7 @@ Partial Public Class frm_LocationN
                 End If
             Next
         Catch ex As Exception
+            MessageBox.Show("Error loading Access Profiles: " & ex.Message, "Access", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 
