@@ -146,9 +146,10 @@ Partial Public Class frm_LocationN
             ' next midnight, 1440 in all.
             Do While lDay.Date = DateAndTime.Now.Date
                 lDay = lDay.AddMinutes(1)
-                ' For each minute, the first titled band for which Time_Within holds adds one and
-                ' ends the inner search, so overlapping bands count a minute once. Untitled bands
-                ' are skipped.
+                ' For each minute, the first titled band for which Time_Within holds marks it
+                ' covered and ends the inner search, and a minute no band covers adds one, so
+                ' overlapping bands count a minute once. Untitled bands are skipped.
+                Dim bCovered As Boolean = False
                 For Each oSD In Selected_Service.Detail_List
                     If oSD.Title <> "" Then
                         ' A titled band whose start equals its end covers the whole day, so the
@@ -157,17 +158,18 @@ Partial Public Class frm_LocationN
                             iMissing = 0
                             Exit Do
                         ElseIf Time_Within(lDay, oSD.Time_Start, oSD.Time_End, 0) Then
-                            iMissing += 1
+                            bCovered = True
                             Exit For
                         End If
                     End If
                 Next
+                If Not bCovered Then iMissing += 1
             Loop
             If iMissing = 0 Then
                 ser_lblMissing.Text = "All time is covered"
                 ser_lblMissing.ForeColor = Color.Black
             Else
-                ser_lblMissing.Text = (iMissing + 1) & " mins left uncovered!"
+                ser_lblMissing.Text = iMissing & " mins left uncovered!"
                 ser_lblMissing.ForeColor = Color.Red
             End If
         End If
@@ -258,16 +260,16 @@ Partial Public Class frm_LocationN
 
                 ser_pPie.Refresh()
 
-                ReDim lPercent(0 To oArray.GetUpperBound(0))
+                ReDim lPercent(0 To oArray.GetUpperBound(0) + 1)
 
                 'work out the percentage
                 Dim lDay As New DateTime(Now.Year, Now.Month, Now.Day, 0, 0, 0)
                 While lDay.Date = Now.Date
                     lDay = lDay.AddMinutes(1)
-                    ' Bands are tested from index 1 and the first match wins. Slot 0 of lPercent
-                    ' gathers the minutes that no titled band claims, and it is shown as "Not
-                    ' Set".
-                    For iLoop = 1 To oArray.GetUpperBound(0)
+                    ' Bands are tested from index 0 and the first match wins. The last slot of
+                    ' lPercent gathers the minutes that no titled band claims, and it is shown as
+                    ' "Not Set".
+                    For iLoop = 0 To oArray.GetUpperBound(0)
                         If oArray(iLoop).Title <> "" Then
                             If (oArray(iLoop).Time_Start = oArray(iLoop).Time_End) OrElse (Time_Within(lDay, oArray(iLoop).Time_Start, oArray(iLoop).Time_End, 0)) Then
                                 Exit For
@@ -275,8 +277,7 @@ Partial Public Class frm_LocationN
                         End If
                     Next
                     ' When the For runs out without Exit For, iLoop is one past the upper bound,
-                    ' so that minute goes to slot 0.
-                    If iLoop > oArray.GetUpperBound(0) Then iLoop = 0
+                    ' so that minute goes to the last slot.
                     lPercent(iLoop) += 1
                 End While
 
@@ -286,11 +287,11 @@ Partial Public Class frm_LocationN
                 Dim lRatio() As Single
                 Dim lPercentTotaled() As String
 
-                ReDim lRatio(0 To oArray.GetUpperBound(0))
-                ReDim lPercentTotaled(0 To oArray.GetUpperBound(0))
+                ReDim lRatio(0 To oArray.GetUpperBound(0) + 1)
+                ReDim lPercentTotaled(0 To oArray.GetUpperBound(0) + 1)
 
-                For iLoop = 0 To oArray.GetUpperBound(0)
-                    If iLoop = 0 Then
+                For iLoop = 0 To oArray.GetUpperBound(0) + 1
+                    If iLoop > oArray.GetUpperBound(0) Then
                         ' This is the percent of the 1440-minute day, so 360 minutes gives 25%.
                         lPercentTotaled(iLoop) = "Not Set " & Format((lPercent(iLoop) / (60 * 24)) * 100, "#00") & "%"
                     Else
@@ -311,7 +312,7 @@ Partial Public Class frm_LocationN
 
                 'Draw the pie
                 Dim iColor As Integer = 0
-                For iLoop = 1 To oArray.GetUpperBound(0)
+                For iLoop = 0 To oArray.GetUpperBound(0)
                     If oArray(iLoop).Title <> "" Then
                         iColor += 1
                         ' The colour index runs 1 to 20, then goes back to 0. The legend row
@@ -333,11 +334,13 @@ Partial Public Class frm_LocationN
                         oBrush = New LinearGradientBrush(New RectangleF(30, 10, iDiameterPixels, iDiameterPixels), Color.AliceBlue, oColor, LinearGradientMode.Vertical)
                         oDraw.FillPie(oBrush, 30, 10, iDiameterPixels, iDiameterPixels, iStart, lResult)
                         oDraw.DrawPie(oPen, 30, 10, iDiameterPixels, iDiameterPixels, iStart, lResult)
+                        oBrush.Dispose()
 
                         'Draw the color box
                         oBrush = New LinearGradientBrush(New RectangleF(10, 10, iDiameterPixels, iDiameterPixels), Color.AliceBlue, oColor, LinearGradientMode.Vertical)
                         oDraw.FillRectangle(oBrush, 10, iDiameterPixels + (20 * iColor), 20, 20)
                         oDraw.DrawString(lPercentTotaled(iLoop), oText2, Brushes.Black, 42, iDiameterPixels + (20 * iColor) + 2)
+                        oBrush.Dispose()
                     End If
                 Next iLoop
                 oDraw.DrawString("noon", oText, Brushes.Black, 88, 10)
@@ -348,6 +351,10 @@ Partial Public Class frm_LocationN
                 oDraw.DrawString("3am", oText, Brushes.Black, 46, 116)
                 oDraw.DrawString("6am", oText, Brushes.Black, 32, 72)
                 oDraw.DrawString("9am", oText, Brushes.Black, 46, 32)
+                oText.Dispose()
+                oText2.Dispose()
+                oPen.Dispose()
+                oDraw.Dispose()
             Catch ex As Exception
                 Loggingx.Logger.Record(ex, "ser_pChart:Paint", FILE_TAG, True)
             End Try
