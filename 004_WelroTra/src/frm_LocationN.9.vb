@@ -76,7 +76,7 @@ Partial Public Class frm_LocationN
             ' Weekday with Sunday first gives 1 (Sunday) through 7 (Saturday), which is used as
             ' the DaysAffected index.
             If vTC.TC(hiParam).DaysAffected(Weekday(o, FirstDayOfWeek.Sunday)) = False Then GoTo skipp
-            If Time_Within(o, vTC.TC(hiParam).Time_Start, vTC.TC(hiParam).Time_End, Selected_Location.TimeAdj - My_Settings.Time_Zone) = True Then Exit For
+            If Time_Within(o, vTC.TC(hiParam).Time_Start, vTC.TC(hiParam).Time_End, -My_Settings.Time_Zone) = True Then Exit For
 skipp:
         Next
 
