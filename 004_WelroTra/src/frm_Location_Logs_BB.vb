@@ -23,8 +23,8 @@ Public Class frm_Location_Logs_BB
     'When form first loads...
     Private Sub frm_Location_Logs_BB_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         'Set dates
-        dtpStart.Value = Now.Month & "/" & Now.Day & "/" & Now.Year & " 12:00 am"
-        dtpEnd.Value = Now.Month & "/" & Now.Day & "/" & Now.Year & " 11:59 pm"
+        dtpStart.Value = Now.Date
+        dtpEnd.Value = Now.Date.AddHours(23).AddMinutes(59)
 
         dtpStart.CustomFormat = "dddd, MMMM dd, yyyy  hh:mm tt"
         dtpEnd.CustomFormat = "dddd, MMMM dd, yyyy  hh:mm tt"
