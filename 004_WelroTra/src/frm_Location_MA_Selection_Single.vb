@@ -32,6 +32,7 @@ Public Class frm_Location_MA_Selection_Single
     ''' </summary>
     Private Sub ucLoc_Selection__Selected(ByVal Loc_ID As Long, ByVal DoubleClicked As Boolean, ByVal Selected_Type_isMA As Boolean, ByVal Title As String)
         Selected_Type_Is_MA = Selected_Type_isMA
+        buttAccept.Enabled = False
         If Selected_Type_isMA Then
             Selected_MA = PRIRELOR.Master_Account.MA_Mgr.Get_MA__By_MA_ID(Loc_ID)
             If IsNothing(Selected_MA) Then Exit Sub
