@@ -162,19 +162,19 @@ Public Class frm_Location_Zones
         For Each itm As ListViewItem In lvZones.Items
             ' Adding, updating and deleting change only the list. Nothing reaches the server until
             ' this button rebuilds the whole string.
-            ZONE_DATA &= itm.SubItems(0).Text & "*" 'Name
+            ZONE_DATA &= itm.SubItems(0).Text.Replace("*", "") & "*" 'Name
             ZONE_DATA &= itm.SubItems(1).Text & "*" 'Account
             ZONE_DATA &= itm.SubItems(2).Text & "*" 'Public
             ZONE_DATA &= itm.SubItems(3).Text & "*" 'LS
-            ZONE_DATA &= itm.SubItems(5).Text & "*" 'ETA
-            ZONE_DATA &= itm.SubItems(6).Text & "*" 'Price
+            ZONE_DATA &= itm.SubItems(5).Text.Replace("*", "") & "*" 'ETA
+            ZONE_DATA &= itm.SubItems(6).Text.Replace("*", "") & "*" 'Price
             ZONE_DATA &= itm.SubItems(7).Text & "*" 'Message
             ZONE_DATA &= itm.SubItems(8).Text & "*" 'Core
             ZONE_DATA &= itm.SubItems(9).Text & "*" 'LS
             ' Pick is written tenth so that Refresh_Screen reads it back into column 4.
             ZONE_DATA &= itm.SubItems(4).Text & "*" 'Pick
-            ZONE_DATA &= itm.SubItems(10).Text & "*" 'Target Location
-            ZONE_DATA &= itm.SubItems(11).Text & "*" 'Subname
+            ZONE_DATA &= itm.SubItems(10).Text.Replace("*", "") & "*" 'Target Location
+            ZONE_DATA &= itm.SubItems(11).Text.Replace("*", "") & "*" 'Subname
             ' This extra "*" ends the record and is the empty field that Refresh_Screen skips.
             ZONE_DATA &= "*"
         Next
@@ -261,6 +261,8 @@ Public Class frm_Location_Zones
         ' Changes.
         If MessageBox.Show("Delete " & lvZones.SelectedItems(0).Text & "?", "Delete", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             lvZones.SelectedItems(0).Remove()
+            Selected_List = Nothing
+            buttUpdate.Enabled = False
         End If
     End Sub
 
