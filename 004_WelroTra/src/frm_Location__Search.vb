@@ -84,7 +84,7 @@ Partial Public Class frm_Location__Search
 
                 End If
             Catch ex As Exception
-
+                System.Windows.Forms.MessageBox.Show(ex.Message, Me.Text, System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
             End Try
 
         End If
