@@ -43,14 +43,12 @@ Public Class frm_MA_Mover
             ' Each vehicle reply echoes the IDs still queued when it was sent, so the queue is
             ' rebuilt from r.l and the next vehicle is sent only after this one answers.
             Case 700 'vehicle
-                If r.l.Length > 0 Then
-                    Dim q As New Queue(Of Long)
-                    For Each vid As Long In r.l
-                        q.Enqueue(vid)
-                    Next
-                    Add_Note(String.Format("Vehicle {0} moved", r.s(1)))
-                    Transfer_MA__Vehicles(q)
-                End If
+                Dim q As New Queue(Of Long)
+                For Each vid As Long In r.l
+                    q.Enqueue(vid)
+                Next
+                Add_Note(String.Format("Vehicle {0} moved", r.s(1)))
+                Transfer_MA__Vehicles(q)
             Case 1700 'pricing books
                 Dim pBook As New IDSS.Pricing.Pricing_Group__Detail
                 pBook.DeCompile(r.Results.ToString)
@@ -286,7 +284,7 @@ entry:
         'new one
         Dim nma As New IDSS.Master_Account.Master_Account__Detail
         nma.DeCompile(transfer__TargetMA.Compile)
-        locIDs = ""
+        locIDs = transfer__Loc.Loc_ID.ToString & "*"
         loclist.Clear()
         ' Seeding loclist with the moved location puts it first and stops a duplicate when the
         ' target already lists it.
@@ -412,7 +410,6 @@ entry:
                                    Nothing)
             Next
         End If
-        Step5__Go()
     End Sub
 #End Region
 
