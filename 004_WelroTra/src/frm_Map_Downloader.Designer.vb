@@ -42,7 +42,7 @@ Partial Class frm_Map_Downloader
         'gxLocs
         '
         Me.gxLocs.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.[False]
-        Me.gxLocs.BoundMode = Janus.Windows.GridEX.BoundMode.Bound
+        Me.gxLocs.BoundMode = Janus.Windows.GridEX.BoundMode.Unbound
         Me.gxLocs.Dock = System.Windows.Forms.DockStyle.Fill
         Me.gxLocs.GroupByBoxVisible = False
         Me.gxLocs.Location = New System.Drawing.Point(0, 69)
