@@ -261,6 +261,9 @@ Partial Public Class frm_Map_Editor_v2
             Case 5005 'Header.Zone__Update_Settings
                 If Not r.Result_to_Boolean Then
                     Loggingx.Logger.Record("Failed to update map settings", "Connection Response", FILE_TAG, False, "")
+                    Update_Settings__Running = False
+                    buttSaveChanges.Enabled = True
+                    buttSaveChanges.Text = "Save Changes"
                 Else
                     ' This clears the settings half of the save. The label changes only if the map
                     ' reply has already cleared its own flag.
