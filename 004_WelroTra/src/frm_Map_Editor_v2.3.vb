@@ -71,8 +71,8 @@ NL:
 
         Selected_PD = Nothing
         Proly_Deselect()
-        ' True stops a second grid row being added for a zone that is already listed.
-        Refresh_Zones__This(Selected_Zone, True)
+        ' The layers and grid are rebuilt so each polygon, title and row of the zone is drawn once.
+        Refresh_Zones()
         Refresh__Selected_Zone()
         Changes_Made()
     End Sub
