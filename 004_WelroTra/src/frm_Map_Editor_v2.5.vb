@@ -44,13 +44,14 @@ Partial Public Class frm_Map_Editor_v2
 
     Private Sub buttExport_Json_Click(sender As Object, e As EventArgs) Handles buttExport_Json.Click
         Try
-            Dim Export_Json As New SaveFileDialog
+            Using Export_Json As New SaveFileDialog
             Export_Json.Filter = "Pulsar Map File (*.pjmap)|*.pjmap"
             If Export_Json.ShowDialog <> DialogResult.OK Then
             Else
                 File.WriteAllText(Export_Json.FileName, JsonConvert.SerializeObject(Selected_Map))
                 MessageBox.Show("Map Exported")
             End If
+            End Using
         Catch ex As Exception
             Loggingx.Logger.Record(ex, "Export Map", FILE_TAG, False)
         End Try
@@ -58,7 +59,7 @@ Partial Public Class frm_Map_Editor_v2
     Private Sub buttImport_Json_Click(sender As Object, e As EventArgs) Handles buttImport_Json.Click
         Try
 
-            Dim Import_Json As New OpenFileDialog
+            Using Import_Json As New OpenFileDialog
             Import_Json.Filter = "Pulsar Map File (*.pjmap)|*.pjmap"
             If Import_Json.ShowDialog <> DialogResult.OK Then
             Else
@@ -79,6 +80,7 @@ Partial Public Class frm_Map_Editor_v2
                 Reset_Screen__GO()
 
             End If
+            End Using
         Catch ex As Exception
 
             Loggingx.Logger.Record(ex, "Import Map", FILE_TAG, False)
