@@ -161,7 +161,7 @@ Public Class frm_Map_Editor_v2__Accounts
         Dim Row As Janus.Windows.GridEX.GridEXRow = gx.SelectedItems(0).GetRow
         Dim cm As New ContextMenu()
 
-        cm.MenuItems.Add("Add", Row.Cells("Account").Value)
+        cm.MenuItems.Add(CStr(Row.Cells("Account").Value))
         cm.MenuItems.Add("-")
         ' "All" here covers only Roadside and Locksmith. menu__Allow_All and menu__Deny_All touch
         ' just those two cells, and the other five are toggled one at a time.
