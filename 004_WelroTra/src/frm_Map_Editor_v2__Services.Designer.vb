@@ -76,8 +76,8 @@ Partial Class frm_Map_Editor_v2__Services
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(278, 349)
-        Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.gx)
+        Me.Controls.Add(Me.Panel1)
         Me.Name = "frm_Map_Editor_v2__Services"
         Me.Text = "Services Excluded"
         CType(Me.gx, System.ComponentModel.ISupportInitialize).EndInit()
