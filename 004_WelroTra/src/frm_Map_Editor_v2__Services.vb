@@ -88,9 +88,14 @@ Public Class frm_Map_Editor_v2__Services
 
     Private Sub gx_MouseDown(sender As Object, e As MouseEventArgs) Handles gx.MouseDown
 
-        If Me.gx.SelectedItems.Count <> 0 Then
+        ' Only a click on a data cell of the clicked row toggles it; the checkbox cell toggles itself.
+        Dim hitCol As Janus.Windows.GridEX.GridEXColumn = Nothing
+        If Me.gx.HitTest(e.X, e.Y) = Janus.Windows.GridEX.GridArea.Cell Then hitCol = Me.gx.ColumnFromPoint(e.X, e.Y)
+        Dim hitPos As Integer = Me.gx.RowPositionFromPoint(e.X, e.Y)
 
-            With Me.gx.SelectedItems(0).GetRow()
+        If hitCol IsNot Nothing AndAlso hitCol.Key <> "Excluded" AndAlso hitPos >= 0 Then
+
+            With Me.gx.GetRow(hitPos)
 
                 .BeginEdit()
                 ' The first "=" assigns and the second compares, so a ticked row becomes unticked

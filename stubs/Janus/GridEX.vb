@@ -307,6 +307,33 @@ Namespace Janus.Windows.GridEX
             Return ShownRow(index)
         End Function
 
+        ''' <summary>The part of the grid at a point of its client area (the mouse events' coordinates).</summary>
+        Public Function HitTest(x As Integer, y As Integer) As GridArea
+            EnsureView()
+            Dim h = Dgv.HitTest(x - Dgv.Left, y - Dgv.Top)
+            Select Case h.Type
+                Case DataGridViewHitTestType.Cell
+                    Return If(ShownRow(h.RowIndex)?.RowType = RowType.Record, GridArea.Cell, GridArea.GroupRow)
+                Case DataGridViewHitTestType.ColumnHeader
+                    Return GridArea.ColumnHeader
+                Case DataGridViewHitTestType.RowHeader
+                    Return GridArea.RowHeader
+                Case Else
+                    Return GridArea.Background
+            End Select
+        End Function
+        ''' <summary>The column at a point, Nothing off the columns.</summary>
+        Public Function ColumnFromPoint(x As Integer, y As Integer) As GridEXColumn
+            EnsureView()
+            Dim h = Dgv.HitTest(x - Dgv.Left, y - Dgv.Top)
+            Return If(h.ColumnIndex < 0, Nothing, TryCast(Dgv.Columns(h.ColumnIndex).Tag, GridEXColumn))
+        End Function
+        ''' <summary>The position (for GetRow) of the shown row at a point, -1 off the rows.</summary>
+        Public Function RowPositionFromPoint(x As Integer, y As Integer) As Integer
+            EnsureView()
+            Return Dgv.HitTest(x - Dgv.Left, y - Dgv.Top).RowIndex
+        End Function
+
         Public Function GetCheckedRows() As GridEXRow()
             EnsureView()
             Return AllRecords(_top).Where(Function(r) r.IsChecked).ToArray()

@@ -72,6 +72,13 @@ Namespace Janus.Windows.GridEX
         Ascending
         Descending
     End Enum
+    Public Enum GridArea
+        Background
+        Cell
+        ColumnHeader
+        GroupRow
+        RowHeader
+    End Enum
     Public Enum RowCheckState
         Unchecked
         Checked
