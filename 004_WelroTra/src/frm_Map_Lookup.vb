@@ -53,9 +53,9 @@ Public Class frm_Map_Lookup
         End If
 
         Pinned_Point = position                                 'set this early because Refresh_Selected uses this
-        Me.Invoke(New MethodInvoker(AddressOf Refresh_Selected))    'used to locate and set the header
         buttCus_Location__Yes.Enabled = True
         buttCus_Location__No.Enabled = True
+        Me.Invoke(New MethodInvoker(AddressOf Refresh_Selected))    'used to locate and set the header
         txtMileage.Text = ""
         ' This is raised for every pin, the digital point included, before the user confirms
         ' anything.
