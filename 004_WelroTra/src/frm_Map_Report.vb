@@ -47,8 +47,13 @@ Public Class frm_Map_Report
                 ' EndInvoke blocks this thread until the UI thread has drawn the call, so calls
                 ' are drawn one at a time in list order and the map is only touched on the UI
                 ' thread.
-                res = BeginInvoke(New Show_Calls__DrawD(AddressOf Show_Calls__Draw), New Object() {J})
-                EndInvoke(res)
+                Try
+                    res = BeginInvoke(New Show_Calls__DrawD(AddressOf Show_Calls__Draw), New Object() {J})
+                    EndInvoke(res)
+                Catch ex As InvalidOperationException When IsDisposed OrElse Disposing OrElse Not IsHandleCreated
+                    ' The form has closed; stop drawing.
+                    Exit For
+                End Try
 
             End If
         Next
