@@ -25,15 +25,21 @@ Partial Public Class frm_Mass_Billing_2
         Dim oRows() As Janus.Windows.GridEX.GridEXRow
         Dim oRow As Janus.Windows.GridEX.GridEXRow
 
-        ' The reply is written back into the slot that was selected. The grid row is located by
-        ' that same index.
+        ' The reply is written back into the slot holding its PID, or the selected slot if none
+        ' does. The grid row is located by that same index.
         Dim iIndex As Integer = Selected_Profile
+        For i As Integer = 1 To My_Profiles.GetUpperBound(0)
+            If My_Profiles(i).PID = strucT.PID Then
+                iIndex = i
+                Exit For
+            End If
+        Next
 
         My_Profiles(iIndex) = strucT
 
         oRows = gxProfiles.GetRows
         For Each oRow In oRows
-            If CInt(oRow.Cells("ID").Text) = Selected_Profile Then
+            If CInt(oRow.Cells("ID").Text) = iIndex Then
                 oRow.BeginEdit()
                 oRow.Cells("Profile").Value = strucT.Title
                 oRow.Cells("Rate").Value = strucT.Rate.ToString("c")
@@ -49,6 +55,8 @@ Partial Public Class frm_Mass_Billing_2
 
     End Sub
 
+    Private Removing_Profile As Integer
+
     Private Sub buttP_Remove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttP_Remove.Click
         ' Index 0 is the "no profile" slot that Clear selects. The loops over My_Profiles start at
         ' 1, so it is never listed.
@@ -56,6 +64,7 @@ Partial Public Class frm_Mass_Billing_2
 
         ' The button stays disabled until Profile_Delete handles the reply and re-enables it.
         buttP_Remove.Enabled = False
+        Removing_Profile = Selected_Profile
 
         WCF_Engine.Send_Data__Phaseout(WCF_Engine.Request_Type.ProAccount_Remove, 0, WCF_Engine.Sections.Accounting, my_page_id, Nothing, New Long() {My_Profiles(Selected_Profile).PID}, Nothing)
 
@@ -71,13 +80,13 @@ Partial Public Class frm_Mass_Billing_2
 
         ' Blanking the title hides the slot from the grid and the menus but keeps it in the array,
         ' so the array indexes stored in the ID cells of other rows stay valid.
-        My_Profiles(Selected_Profile).Title = ""
+        My_Profiles(Removing_Profile).Title = ""
 
         Dim oRow As Janus.Windows.GridEX.GridEXRow
 
         Dim oRows() As Janus.Windows.GridEX.GridEXRow = gxProfiles.GetRows
         For Each oRow In oRows
-            If CInt(oRow.Cells("ID").Text) = Selected_Profile Then
+            If CInt(oRow.Cells("ID").Text) = Removing_Profile Then
                 oRow.Delete()
                 Exit For
             End If
@@ -409,11 +418,17 @@ Partial Public Class frm_Mass_Billing_2
 
     Private Function Collect_Dates() As Boolean
         ' Holding Shift switches to a typed date range. The start is taken at 00:00:00 and the end
-        ' at 23:59:59, so both days are included. CDate throws if the text typed is not a date,
-        ' including an empty entry.
+        ' at 23:59:59, so both days are included. If the text typed is not a date, including an
+        ' empty entry, the pull is aborted and the buttons restored.
         If My.Computer.Keyboard.ShiftKeyDown = True Then
-            oStart = CDate(InputBox("Enter Start Date", "Special Date Range") & " 00:00:00")
-            oEnd = CDate(InputBox("Enter End Date", "Special Date Range") & " 23:59:59")
+            Try
+                oStart = CDate(InputBox("Enter Start Date", "Special Date Range") & " 00:00:00")
+                oEnd = CDate(InputBox("Enter End Date", "Special Date Range") & " 23:59:59")
+            Catch ex As InvalidCastException
+                buttPullReport.Enabled = True
+                buttPullReportP.Enabled = True
+                Return False
+            End Try
             ' Any answer except Yes, including Cancel, aborts the pull and restores the buttons.
             If MessageBox.Show("Is this correct?" & vbNewLine & oStart.ToShortDateString() & " - " & oEnd.ToShortDateString(), "Special Date Range", MessageBoxButtons.YesNoCancel) <> Windows.Forms.DialogResult.Yes Then
                 buttPullReport.Enabled = True
