@@ -464,7 +464,7 @@ Partial Public Class frm_Mass_Billing_2
     End Sub
 
     Private Sub buttPullReportP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles buttPullReportP.Click
-        If cmbMonth.Text <> "" Then
+        If cmbMonth.Text <> "" AndAlso cmbYear.Text <> "" Then
             buttPullReport.Enabled = False
             buttPullReportP.Enabled = False
             pbProgress.Value = 0
