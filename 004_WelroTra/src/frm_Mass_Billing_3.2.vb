@@ -111,11 +111,11 @@ Partial Public Class frm_Mass_Billing_3
 
             ' Replies can arrive off the UI thread, so Invoke moves the handling onto the form's
             ' thread before any control is touched. If the form's handle is gone, Invoke throws
-            ' and the reply is dropped silently by the Catch.
+            ' and the Catch reports the error to the user.
             Me.Invoke(New IDSS.WCF_Engine.Delegate__Response(AddressOf Connection__Response__Action), r)
 
         Catch ex As Exception
-
+            MessageBox.Show("Failed to process reply: " & ex.Message)
         End Try
     End Sub
 
