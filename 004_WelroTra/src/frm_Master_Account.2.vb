@@ -327,7 +327,10 @@ Partial Public Class frm_Master_Account
 
     Private Sub buttNewGroup_Click(sender As System.Object, e As System.EventArgs) Handles buttLoc_Groups__NewGroup.Click
         Dim lf As New frm_Location_Selection(Selected_MA.AutoNum)
-        If lf.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        If lf.ShowDialog() <> Windows.Forms.DialogResult.OK Then
+            lf.Dispose()
+            Exit Sub
+        End If
 
         Dim locs As New List(Of Long)
         ' The selection is copied out before the dialog is disposed.
@@ -439,7 +442,10 @@ Partial Public Class frm_Master_Account
         For Each group As IDSS.Master_Account.Location_Group__Detail In Selected_MA.Loc_Groups
             If group.ID = ID Then
                 Dim lf As New frm_Location_Selection(Selected_MA.AutoNum, group.Location_IDs)
-                If lf.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+                If lf.ShowDialog() <> Windows.Forms.DialogResult.OK Then
+                    lf.Dispose()
+                    Exit Sub
+                End If
 
                 ' The IDs are replaced in place on the group object, so Complile_Loc_Groups below
                 ' includes the change.
@@ -529,6 +535,7 @@ Partial Public Class frm_Master_Account
         MA_ID = IDSS.Master_Account.MA_Mgr.getMA_ID__By_Loc_ID(loc_ID)
         If MA_ID = 0 Then
             MessageBox.Show("Failed to find MA ID for " & loc_ID.ToString)
+            Exit Sub
         End If
         Dim Changed_By As String = "Master Account"
 
