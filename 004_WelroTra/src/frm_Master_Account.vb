@@ -442,9 +442,10 @@ NoAccess:
 
     Private Sub Connection__Data_Arrived(r As PRIRELOR.WCF_Engine.Request_Details)
         Try
-            ' Location_Settings replies are acted on whatever their Page_ID. Every other section
+            ' Location_Settings replies are acted on whatever their Page_ID, except 5300 save
+            ' results, which must answer this form. Every other section
             ' is handled only when it answers a request tagged with this form's My_Page_ID.
-            If r.Section = PRIRELOR.WCF_Engine.Sections.Location_Settings Then
+            If r.Section = PRIRELOR.WCF_Engine.Sections.Location_Settings AndAlso (r.header <> 5300 OrElse r.Page_ID = My_Page_ID) Then
                 ' The event arrives off the UI thread, so the work is marshalled with Invoke.
                 ' Invoke blocks the caller until the UI thread has finished.
                 Call Me.Invoke(New Connection__Data_Arrived__ActionDel(AddressOf Connection__Data_Arrived__Action), New Object() {r})
@@ -499,7 +500,7 @@ NoAccess:
                     MA_Temp.DeCompile(r.s1.ToString)
 
 
-                    If Selected_MA.Title <> MA_Temp.Title Then
+                    If Selected_MA.AutoNum = MA_Temp.AutoNum AndAlso Selected_MA.Title <> MA_Temp.Title Then
                         cmbMA.Items.Remove(Selected_MA.Title)
                         cmbMA.Items.Add(MA_Temp.Title)
                     End If
@@ -514,6 +515,10 @@ NoAccess:
                         For Each MAz In PRIRELOR.Master_Account.MA_Mgr.Master_Accounts
                             If MAz.AutoNum <> MA_Temp.AutoNum Then Continue For
 
+                            If MAz.Title <> MA_Temp.Title AndAlso cmbMA.Items.Contains(MAz.Title) Then
+                                cmbMA.Items.Remove(MAz.Title)
+                                cmbMA.Items.Add(MA_Temp.Title)
+                            End If
                             MAz.DeCompile(r.s1.ToString)
                             Exit For
                         Next
@@ -597,6 +602,8 @@ NoAccess:
                         Select Case r.l(1)
                             Case 5
                                 Call lckCompany_Profile.Save_Failed()
+                            Case 6
+                                Call lckSMS_Settings.Save_Failed()
                             Case 700
                                 Call lckDD_SMS.Save_Failed()
                         End Select
