@@ -106,7 +106,7 @@ Skip:
                     ' Invoke runs the result handlers on the form's thread, which the control and
                     ' Close calls need.
                     Me.Invoke(CType(AddressOf Update_Failed, Windows.Forms.MethodInvoker))
-                ElseIf r.Result_Is_Empty = "-1" Then
+                ElseIf r.Results = "-1" Then
                     Me.Invoke(CType(AddressOf Update_Failed_Remotely, Windows.Forms.MethodInvoker))
                 Else
                     Me.Invoke(CType(AddressOf Update_Success, Windows.Forms.MethodInvoker))
