@@ -58,7 +58,7 @@ Public Class frm_Migrator
 writeout:
             ' Same column order with text quoted and a trailing comma, e.g.
             ' 2015,"Ford","F-150","Up","",
-            sTempOut &= iYear.ToString & ",""" & sMake & """,""" & sModel & """,""" & sDir & """,""" & sNote & """," & vbCrLf
+            sTempOut &= iYear.ToString & ",""" & sMake.Replace("""", """""") & """,""" & sModel.Replace("""", """""") & """,""" & sDir.Replace("""", """""") & """,""" & sNote.Replace("""", """""") & """," & vbCrLf
         Loop
 
         System.IO.File.WriteAllText("D:\sys\Documents\temp\Lishi4.csv", sTempOut)
