@@ -240,12 +240,18 @@ Public Class frm_NASTF_Reader
     ''' forms take at least 20 seconds before the menu comes back.
     ''' </summary>
     Private Sub Print__Thread()
-        For Each g As Guid In Forms_To_Print
-            Me.Invoke(New Print__Print_Del(AddressOf Print__Print), New Object() {g})
-            Threading.Thread.Sleep(2000)
-        Next
-        ' MethodInvoker binds to the parameterless Print__Complete, which re-enables the menu.
-        Me.Invoke(New MethodInvoker(AddressOf Print__Complete))
+        Try
+            For Each g As Guid In Forms_To_Print
+                Me.Invoke(New Print__Print_Del(AddressOf Print__Print), New Object() {g})
+                Threading.Thread.Sleep(2000)
+            Next
+            ' MethodInvoker binds to the parameterless Print__Complete, which re-enables the menu.
+            Me.Invoke(New MethodInvoker(AddressOf Print__Complete))
+        Catch ex As ObjectDisposedException
+            ' The form was closed while the batch was running.
+        Catch ex As InvalidOperationException
+            ' The form's handle is gone, so the batch ends here.
+        End Try
     End Sub
     Private Sub Print__Complete()
         MenuStrip1.Enabled = True
