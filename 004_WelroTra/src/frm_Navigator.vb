@@ -69,6 +69,7 @@ Public Class frm_Navigator
     End Sub
 
     Private Sub gx_MouseUp(sender As Object, e As MouseEventArgs) Handles gx.MouseUp
+        If e.Button <> MouseButtons.Right Then Exit Sub
         If gx.SelectedItems.Count = 0 Then Exit Sub
         Dim m As New ContextMenu
         m.MenuItems.Add("Goto Call", New EventHandler(AddressOf menu__Goto_Call))
