@@ -49,6 +49,10 @@ Public Class frm_New_Account_LanneRo
         Me.Close()
     End Sub
 
+    Private Sub frm_New_Account_LanneRo_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        RemoveHandler WCF_Engine.Req.Response, AddressOf Connection__Data_Arrived
+    End Sub
+
     Private Sub Connection__Data_Arrived(r As WCF_Engine.Request_Details)
         Try
             ' The response event is shared by every listener, so only replies tagged with this
