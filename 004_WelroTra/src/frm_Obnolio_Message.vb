@@ -3,6 +3,7 @@ Public Class frm_Obnolio_Message
 
     Private dtStart As DateTime
     Private tmrWaiting As Timer
+    Private submitReason As String
 
     Private Selected_Call As Calls.Call__Detail
 
@@ -48,6 +49,7 @@ Public Class frm_Obnolio_Message
     Private Sub buttSubmit_Click(sender As Object, e As EventArgs) Handles buttSubmit.Click
         buttSubmit.Enabled = False
         txtReason.Enabled = False
+        Me.submitReason = txtReason.Text.Trim
         buttSubmit.Text = "Please Wait..."
         Me.dtStart = Now
         Me.tmrWaiting.Interval = 950 '.95 sec
@@ -58,13 +60,18 @@ Public Class frm_Obnolio_Message
     End Sub
     Private Sub submit__Thread()
         ' The request blocks, so it runs off the UI thread and reports back through Invoke.
-        If Digital.mgr.Submit_Message_General_Request(Selected_Call.Call_ID, Selected_Call.Call_UID, Selected_Call.Account__Tracking_ID, txtReason.Text.Trim) Then
-            'Success
-            Me.Invoke(New MethodInvoker(AddressOf submit__Success))
-        Else
-            'Failed
-            Me.Invoke(New MethodInvoker(AddressOf submit__Failed))
-        End If
+        Dim ok As Boolean = Digital.mgr.Submit_Message_General_Request(Selected_Call.Call_ID, Selected_Call.Call_UID, Selected_Call.Account__Tracking_ID, Me.submitReason)
+        Try
+            If ok Then
+                'Success
+                Me.Invoke(New MethodInvoker(AddressOf submit__Success))
+            Else
+                'Failed
+                Me.Invoke(New MethodInvoker(AddressOf submit__Failed))
+            End If
+        Catch ex As ObjectDisposedException
+        Catch ex As InvalidOperationException
+        End Try
     End Sub
     Private Sub submit__Success()
 
@@ -142,6 +149,8 @@ Public Class frm_Obnolio_Message
     Private Sub frm_Obnolio_Message_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If Me.Clear_To_Shutdown Then
             RemoveHandler WCF_Engine.Syncer.New_Data, AddressOf Connection__New_Data
+            Me.tmrWaiting.Stop()
+            Me.tmrWaiting.Dispose()
         Else
             e.Cancel = True
             Me.Visible = False
