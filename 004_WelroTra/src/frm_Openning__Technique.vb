@@ -13,6 +13,9 @@ Public Class frm_Openning__Technique
         AddHandler Req.Response, AddressOf Connection_Response
         Load_This()
     End Sub
+    Private Sub frm_Openning__Technique_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        RemoveHandler Req.Response, AddressOf Connection_Response
+    End Sub
 #Region "Load Data"
     Private Sub Connection_Response(r As Request_Details)
         ' Req.Response fires for every page, so replies carrying another page's ID are dropped.
