@@ -96,7 +96,7 @@ Public Class frm_Personnel_Schedule
                                         Normal_Color = Color.Cornsilk
                                     End If
                                     Dim Found_Name As Boolean = False
-                                    For Day = 0 To 6 ' Sunday to Saturday
+                                    For Day = 0 To 6 ' Monday to Sunday
                                         Shift_Count = 0
                                         Dim SDay As Byte = Day + (Selected_Week * 7)
                                         For Shift_ID = 1 To Schedule_Data.Shifts.GetUpperBound(0)
@@ -133,7 +133,7 @@ Public Class frm_Personnel_Schedule
                                                 LVit = New ListViewItem("")
                                             End If
                                             LVit.BackColor = Normal_Color
-                                            For Day = 0 To 6 ' Sunday to Saturday
+                                            For Day = 0 To 6 ' Monday to Sunday
                                                 LVit.SubItems.Add(Shift(Day, Shift_ID, Y))
                                                 ' Clearing each cell after use leaves the array
                                                 ' blank for the next worker.
@@ -192,9 +192,9 @@ Public Class frm_Personnel_Schedule
         Dim Temp As String = CutIt(data, "*")
         Schedule_Data.Start_Date = Now
 
-        ' Weekday gives 1 for Sunday under the default first day. This steps back zero to six days
-        ' to the latest Sunday and keeps the current time of day.
-        While Weekday(Schedule_Data.Start_Date) <> 1
+        ' Weekday gives 1 for Monday with Monday as the first day. This steps back zero to six days
+        ' to the latest Monday and keeps the current time of day.
+        While Weekday(Schedule_Data.Start_Date, FirstDayOfWeek.Monday) <> 1
             Schedule_Data.Start_Date = Schedule_Data.Start_Date.Subtract(New TimeSpan(1, 0, 0, 0))
         End While
 
@@ -342,8 +342,8 @@ Public Class frm_Personnel_Schedule
                     Exit For
                 End If
             Next
-            If Selected_Column = 0 Then
-                'Clicked on name so no schedule!
+            If Selected_Column = 0 OrElse Selected_Column >= lvSch.Columns.Count Then
+                'Clicked on name or past the last column so no schedule!
                 lvSch.ContextMenu = Nothing
                 Exit Sub
             End If
