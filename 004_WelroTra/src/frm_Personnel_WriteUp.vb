@@ -58,7 +58,13 @@ Public Class frm_Personnel_WriteUp
         Dim oExcel As New Microsoft.Office.Interop.Excel.Application
         Dim oBook As Microsoft.Office.Interop.Excel.Workbook
         Dim oSheet As Microsoft.Office.Interop.Excel.Worksheet
-        oBook = oExcel.Workbooks.Open("C:\Documents and Settings\Priraro\My Documents\Disciplinary Report.xlsx")
+        Try
+            oBook = oExcel.Workbooks.Open(System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Disciplinary Report.xlsx"))
+        Catch
+            oExcel.Quit()
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(oExcel)
+            Throw
+        End Try
         oExcel.Visible = False
 
         oSheet = oBook.Sheets(1)
@@ -110,7 +116,7 @@ Public Class frm_Personnel_WriteUp
             wu__lblOther.Visible = True
         Else
             wu__txtOther.Visible = False
-            wu__lblOther.Visible = True
+            wu__lblOther.Visible = False
         End If
     End Sub
 
