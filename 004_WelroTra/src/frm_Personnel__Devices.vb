@@ -231,7 +231,9 @@ Public Class frm_Personnel__Devices
             buttAddDevice.Enabled = False
             Send_Data__Phaseout(6120, 0, Sections.Personnel, My_ID, {d.Compile, xRow_User.Cells("Device ID").Value}, Nothing, Nothing)
         Catch ex As Exception
-
+            buttAddDevice.Enabled = gxRequests.SelectedItems.Count > 0
+            Logger.Record(ex, "Add Device", FILE_TAG, False)
+            MessageBox.Show("Failed to Add Device", "Add Device", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub buttRemoveDevice_Click(sender As Object,
