@@ -294,6 +294,7 @@ Partial Public Class frm_RSO
 
             Refresh_Vendor_IDs()
         End If
+        FSLS.Dispose()
     End Sub
 
     Private Sub cbHistory_Range_CheckedChanged(sender As Object, e As EventArgs) Handles cbHistory_Range.CheckedChanged
