@@ -120,8 +120,9 @@ Public Class frm_RSO__Account_Search
                     Next
                 End If
 
-                ' A full pass for the current term has finished, so leave the loop.
-                Exit Do
+                ' A full pass for the current term has finished, so leave the loop unless a newer
+                ' term arrived meanwhile.
+                If Search_Term = Search_Term_New Then Exit Do
             Loop
         Catch ex As Exception
 
@@ -205,6 +206,7 @@ Public Class frm_RSO__Account_Search
             Selected_Location = gx.SelectedItems(0).GetRow.Cells("Location").Value
 
             Dim Selected_LocID As Int64 = gx.SelectedItems(0).GetRow.Cells("LocID").Value
+            Selected_Account = Nothing
 
             ' The first account with this Loc_ID whose is_Swoop matches the form's mode wins.
             For Each A In Digital_Accounts
