@@ -14,6 +14,10 @@ Public Class frm_Ranking
     Private Class SORTER_Ranking__Speed : Implements IComparer
         Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
             ' Orders by average speed, lowest first, so the quickest dispatcher comes first.
+            ' Rows without a speed (NaN) go last.
+            Dim bNaN_X As Boolean = Single.IsNaN(CType(x, strucPerRanking).Avg_Speed)
+            Dim bNaN_Y As Boolean = Single.IsNaN(CType(y, strucPerRanking).Avg_Speed)
+            If bNaN_X OrElse bNaN_Y Then Return bNaN_X.CompareTo(bNaN_Y)
             If CType(x, strucPerRanking).Avg_Speed > CType(y, strucPerRanking).Avg_Speed Then
                 Return 1
             ElseIf CType(x, strucPerRanking).Avg_Speed = CType(y, strucPerRanking).Avg_Speed Then
@@ -37,13 +41,18 @@ Public Class frm_Ranking
     End Class
     Private Class SORTER_Ranking__Inform : Implements IComparer
         Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
-            ' Orders by informative rate, highest first. Ties go to the higher Score, and this
-            ' comparer never returns 0.
+            ' Orders by informative rate, highest first. Ties go to the higher Score, and equal
+            ' scores compare as equal. Rows without a rate (NaN) go last.
+            Dim bNaN_X As Boolean = Single.IsNaN(CType(x, strucPerRanking).Inform_Percent)
+            Dim bNaN_Y As Boolean = Single.IsNaN(CType(y, strucPerRanking).Inform_Percent)
+            If bNaN_X OrElse bNaN_Y Then Return bNaN_X.CompareTo(bNaN_Y)
             If CType(x, strucPerRanking).Inform_Percent > CType(y, strucPerRanking).Inform_Percent Then
                 Return -1
             ElseIf CType(x, strucPerRanking).Inform_Percent = CType(y, strucPerRanking).Inform_Percent Then
                 If CType(x, strucPerRanking).Score > CType(y, strucPerRanking).Score Then
                     Return -1
+                ElseIf CType(x, strucPerRanking).Score = CType(y, strucPerRanking).Score Then
+                    Return 0
                 Else
                     Return 1
                 End If
@@ -164,9 +173,10 @@ Public Class frm_Ranking
             Catch ex As Exception
             End Try
 
-            buttRefresh.Enabled = True
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            buttRefresh.Enabled = True
         End Try
     End Sub
     Private Sub buttExcel_Click(sender As Object, e As EventArgs) Handles buttExcel.Click
