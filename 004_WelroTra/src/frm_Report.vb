@@ -386,7 +386,7 @@ Public Class frm_Report
                 ' This second gate is narrower than the visibility rule in Load. A user shown the
                 ' button but outside this check gets no window and no message.
                 If My_Settings.MeMe.JobTitle = 90 Or My_Settings.MeMe.JobTitle = 100 Or My_Settings.MeMe.ID = "U100" Then
-                    Dim frm As New frm_Disclaimer
+                    Using frm As New frm_Disclaimer
                     ' ShowDialog blocks until the disclaimer closes, and the report opens only
                     ' when Accepted is True.
                     frm.ShowDialog()
@@ -396,13 +396,15 @@ Public Class frm_Report
                             x.Visible = True
                         End If
                     Catch ex As Exception
+                        MessageBox.Show(ex.Message)
                     End Try
+                    End Using
                 End If
             Case "e2e"
 
                 ' Unlike "th", no job-title check is made here, so the visibility rule in Load is
                 ' the only gate.
-                Dim frm As New frm_Disclaimer
+                Using frm As New frm_Disclaimer
                 frm.ShowDialog()
                 Try
                     If frm.Accepted = True Then
@@ -410,7 +412,9 @@ Public Class frm_Report
                         x.Visible = True
                     End If
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
                 End Try
+                End Using
 
             Case "subarea"
                 Dim x As New frm_Report__Sub_Volume
