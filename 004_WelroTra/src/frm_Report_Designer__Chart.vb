@@ -226,8 +226,7 @@ Public Class frm_Report_Designer__Chart
 
                 For Each col As Dictionary(Of String, String) In report__Data.Cols
                     ' A row whose dictionary lacks the chosen column raises KeyNotFoundException.
-                    ' That ends the build, and the chart is drawn from whatever series were built
-                    ' by then.
+                    ' That ends the build; the error is recorded and the chart is not redrawn.
                     Dim x_val As String = xCol.applyOutput(col.Item(xCol.getSQLName))
 
                     line_Title = lineCol.applyOutput(col.Item(lineCol.getSQLName)).Trim
@@ -247,6 +246,9 @@ Public Class frm_Report_Designer__Chart
                         ' Not first interation. See if line exists, if not create a new one
                         For Each subInspect As LineSeries In series_Lines
                             If subInspect.Title = line_Title Then
+                                For intr As Integer = subInspect.Values.Count To iter - 2
+                                    subInspect.Values.Add(0D)
+                                Next
                                 subInspect.Values.Add(Currency.Cleand(x_val))
                                 GoTo next_col
                             End If
@@ -286,7 +288,8 @@ next_col:
                 End If
             Next
         Catch ex As Exception
-
+            Logger.Record(ex, "Refresh_Report", FILE_TAG, False)
+            Return
         End Try
 
         ' The chart is rebuilt from scratch on every redraw, with one X label per pulled row.
