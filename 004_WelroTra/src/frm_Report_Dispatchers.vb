@@ -88,12 +88,12 @@ Public Class frm_Report_Dispatchers
                     lItem.SubItems.Add(iTechComplete)
                     lItem.SubItems.Add(iTechCancelGOA)
                     ' For example, 2 completes and 1 cancel show as "66.7%".
-                    lItem.SubItems.Add(Format(iTechComplete / (iTechCancelGOA + iTechComplete) * 100, "##0.#") & "%")
+                    lItem.SubItems.Add(If(iTechCancelGOA + iTechComplete = 0, "-", Format(iTechComplete / (iTechCancelGOA + iTechComplete) * 100, "##0.#") & "%"))
                     lItem.SubItems.Add(iLSComplete)
                     lItem.SubItems.Add(iLSCancelGOA)
                     ' The denominator is quotes plus tech completes plus tech cancels. For
                     ' example, 5, 10 and 5 show as "25%".
-                    lItem.SubItems.Add(Format(iQuoteCount / (iTechComplete + iQuoteCount + iTechCancelGOA) * 100, "##0.#") & "%")
+                    lItem.SubItems.Add(If(iTechComplete + iQuoteCount + iTechCancelGOA = 0, "-", Format(iQuoteCount / (iTechComplete + iQuoteCount + iTechCancelGOA) * 100, "##0.#") & "%"))
 
                     lvOutput.Items.Add(lItem)
                 End If
