@@ -223,9 +223,9 @@ Public Class frm_Report__Account_Compare
             Dim iNew As Integer = 0
 
             Try
-                ' Exit Sub leaves the whole routine, so lvList and Chart1 still show the previous
-                ' report while oAcc now holds only the grand total slot.
-                If sBatch = "" Then MsgBox("No Data") : Exit Sub
+                ' Exit Try skips the parsing only, so the selectors, chart and list below are
+                ' rebuilt from oAcc, which now holds only the grand total slot.
+                If sBatch = "" Then MsgBox("No Data") : Exit Try
 
                 Dim sHead As String, sDates As String
                 ' The batch has two parts split on "T#7&u": account rows first, then the list of
