@@ -65,6 +65,8 @@ Public Class frm_Report__Accounts_Billing
         End If
         buttPullReport.Enabled = False
         buttPullReport.Text = "Please Wait.."
+        buttPrev.Enabled = False
+        buttPrev.Text = "Please Wait.."
 
         ' The inputs are copied to fields so the worker thread never reads controls.
         sLocs = Get_Locs()
@@ -79,7 +81,7 @@ Public Class frm_Report__Accounts_Billing
     End Sub
     Private Function Get_IDs() As String
 
-        Dim iCount As Byte
+        Dim iCount As Integer
         Dim sIDs As String = ""
         Dim z As Integer = -1
         For Each u As ListViewItem In lvOutput.Items
@@ -371,6 +373,11 @@ Public Class frm_Report__Accounts_Billing
         Catch
             MessageBox.Show("Your internet connection has dropped or your firewall is currently blocking Pulsar.  Please try again.", "Pulsar", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Me.Invoke(New MethodInvoker(AddressOf Report_Error))
+            Me.Invoke(New MethodInvoker( _
+          Sub()
+              tsbuttDone.Enabled = True
+              tsbuttDone.Text = "Mark as Done"
+          End Sub))
         End Try
 
     End Sub
