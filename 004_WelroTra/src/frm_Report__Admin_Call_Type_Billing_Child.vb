@@ -495,11 +495,11 @@ Public Class frm_Report__Admin_Call_Type_Billing_Child
                             ' These writes replace whatever a task entry mapped to "Total" stored
                             ' in Total1 to Total5. The Total row therefore always shows the
                             ' computed column sums, not the values read from the data.
-                            grsRow.Cells("Total" & 1).Value = iCall_Center_Total
-                            grsRow.Cells("Total" & 2).Value = iLocation_Total
-                            grsRow.Cells("Total" & 3).Value = iDID_Total
-                            grsRow.Cells("Total" & 4).Value = iStatus_Total
-                            grsRow.Cells("Total" & 5).Value = iGrand_Total
+                            grsRow.Cells("Total" & 1).Value = iCall_Center_Total - CInt(Val(grsRow.Cells("Total" & 1).Value))
+                            grsRow.Cells("Total" & 2).Value = iLocation_Total - CInt(Val(grsRow.Cells("Total" & 2).Value))
+                            grsRow.Cells("Total" & 3).Value = iDID_Total - CInt(Val(grsRow.Cells("Total" & 3).Value))
+                            grsRow.Cells("Total" & 4).Value = iStatus_Total - CInt(Val(grsRow.Cells("Total" & 4).Value))
+                            grsRow.Cells("Total" & 5).Value = iGrand_Total - CInt(Val(grsRow.Cells("Total" & 5).Value))
 
                             grsRow.EndEdit()
                         Catch ex As Exception
