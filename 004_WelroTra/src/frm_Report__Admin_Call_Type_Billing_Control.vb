@@ -150,7 +150,7 @@ Public Class frm_Report__Admin_Call_Type_Billing_Control
             Me.sLoc = Get_Locs()
 
             ' The service calls run off the UI thread, and the button stays disabled until
-            ' Report_Finished re-enables it.
+            ' the last location has been handled and Report_Error re-enables it.
             Dim tReportStart As New Threading.Thread(AddressOf Report_Start)
             tReportStart.Start()
 
@@ -203,7 +203,12 @@ Public Class frm_Report__Admin_Call_Type_Billing_Control
 
                     ' Each location is sent on its own as a one-item list in the same
                     ' "count<name<" format, so each result opens its own child window.
-                    sData = My.WebServices.WelroTra_alsaVan_p_Service1.Report__Admin_Call_Type_Breakdown_Load(sError, "SERVICE_KEY_PLACEHOLDER", Me.dtp_From.Value, Me.dtp_To.Value, 1 & "<" & Loc & "<")
+                    Try
+                        sData = My.WebServices.WelroTra_alsaVan_p_Service1.Report__Admin_Call_Type_Breakdown_Load(sError, "SERVICE_KEY_PLACEHOLDER", dStart, dEnd, 1 & "<" & Loc & "<")
+                    Catch ex As Exception
+                        sError = ex.Message
+                        sData = ""
+                    End Try
 
 
                 Case TCP_Backend.mod_App_Integration.APPS.Driverbase
@@ -231,6 +236,7 @@ Public Class frm_Report__Admin_Call_Type_Billing_Control
         ' Clearing both strings here lets the next Get_Locs start from empty.
         sLoc = ""
         sLocs = ""
+        frmNewReport.Invoke(New MethodInvoker(AddressOf Report_Error))
 
 
     End Sub
@@ -239,9 +245,6 @@ Public Class frm_Report__Admin_Call_Type_Billing_Control
         Try
 
             Show_Report(sData)
-
-            Me.buttPullReport.Enabled = True
-            Me.buttPullReport.Text = "Pull Report"
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Report Finished", MessageBoxButtons.OK)
