@@ -66,12 +66,17 @@ Public Class frm_Report__Admin_SEM
         Dim sResult As String = ""
         Dim sResult2 As String = ""
         ' Any value other than 0 leaves sResult2 empty, which lists no rows and a total of 0.
-        Select Case mod_Local.IP_Active_Now
-            Case 0 : sResult2 = My.WebServices.WelroTra_alsaVan_p_Service1.Report__Admin_SEM_Calls_Load("YOUR_SERVICE_KEY", dtp_From.Value, dtp_To.Value)
-            Case 1
-        End Select
+        Try
+            Select Case mod_Local.IP_Active_Now
+                Case 0 : sResult2 = My.WebServices.WelroTra_alsaVan_p_Service1.Report__Admin_SEM_Calls_Load("YOUR_SERVICE_KEY", dStart, dEnd)
+                Case 1
+            End Select
+        Catch ex As Exception
+            sResult = "Error pulling report, " & ex.Message
+        End Try
         If sResult <> "" Then
             MessageBox.Show(sResult, "BRAVEBEX Calls Report - 1", MessageBoxButtons.OK)
+            Me.Invoke(New MethodInvoker(AddressOf Report_Error))
         End If
         If sResult = "" Then
             ' Controls must be updated on the UI thread, hence Invoke.
@@ -114,8 +119,8 @@ Public Class frm_Report__Admin_SEM
             End While
         End While
         Dim h As Integer = 0
-        ' Integer total, so each addition rounds: 2.5 then 1.25 sums to 3.
-        Dim total As Integer = 0
+        ' Double total, so fractional costs are kept: 2.5 then 1.25 sums to 3.75.
+        Dim total As Double = 0
         For Each itmX In ListView1.Items
             total += Val(ListView1.Items(h).SubItems(1).Text)
             h += 1
