@@ -59,17 +59,17 @@ Partial Public Class frm_Report__CallStats
         ' so the three percentages need not add up to 100. With LS_Cancel 2, LS_GOA 1, LS_Complete
         ' 9 and LS_Quote 8, this gives 3/12 = 25.0%, while the quote ratio is 8/20 = 40.0% and the
         ' capture ratio is 9/20 = 45.0%.
-        itmAIw.SubItems.Add(Format((((RC__Counts(0).LS_Cancel + RC__Counts(0).LS_GOA) / (RC__Counts(0).LS_Cancel + RC__Counts(0).LS_GOA + RC__Counts(0).LS_Complete)) * 100), "##0.0") & "%")
+        itmAIw.SubItems.Add(Format_Ratio(RC__Counts(0).LS_Cancel + RC__Counts(0).LS_GOA, RC__Counts(0).LS_Cancel + RC__Counts(0).LS_GOA + RC__Counts(0).LS_Complete))
         lvAIw.Add(itmAIw)
 
         itmAIw = New ListViewItem("Quote Ratio")
-        itmAIw.SubItems.Add(Format((RC__Counts(0).LS_Quote / (RC__Counts(0).LS_Cancel + RC__Counts(0).LS_GOA + RC__Counts(0).LS_Complete + RC__Counts(0).LS_Quote)) * 100, "##0.0") & "%")
+        itmAIw.SubItems.Add(Format_Ratio(RC__Counts(0).LS_Quote, RC__Counts(0).LS_Cancel + RC__Counts(0).LS_GOA + RC__Counts(0).LS_Complete + RC__Counts(0).LS_Quote))
         lvAIw.Add(itmAIw)
 
         itmAIw = New ListViewItem("Capture Ratio")
         ' Capture and quote ratios share one denominator, so together with the cancel/GOA share of
         ' all calls they cover every call.
-        itmAIw.SubItems.Add(Format((RC__Counts(0).LS_Complete / (RC__Counts(0).LS_Cancel + RC__Counts(0).LS_GOA + RC__Counts(0).LS_Complete + RC__Counts(0).LS_Quote)) * 100, "##0.0") & "%")
+        itmAIw.SubItems.Add(Format_Ratio(RC__Counts(0).LS_Complete, RC__Counts(0).LS_Cancel + RC__Counts(0).LS_GOA + RC__Counts(0).LS_Complete + RC__Counts(0).LS_Quote))
         lvAIw.Add(itmAIw)
 
         lvAIw.Add("")
@@ -96,15 +96,15 @@ Partial Public Class frm_Report__CallStats
         itmAIw = New ListViewItem("Cancel Ratio")
         ' The "##0.0" format keeps one decimal and at least one leading digit, so 7 cancels out of
         ' 9 calls shows as "77.8%".
-        itmAIw.SubItems.Add(Format((((RC__Counts(0).Cancel + RC__Counts(0).GOA) / (RC__Counts(0).Cancel + RC__Counts(0).GOA + RC__Counts(0).Complete)) * 100), "##0.0") & "%")
+        itmAIw.SubItems.Add(Format_Ratio(RC__Counts(0).Cancel + RC__Counts(0).GOA, RC__Counts(0).Cancel + RC__Counts(0).GOA + RC__Counts(0).Complete))
         lvAIw.Add(itmAIw)
 
         itmAIw = New ListViewItem("Quote Ratio")
-        itmAIw.SubItems.Add(Format((RC__Counts(0).Quote / (RC__Counts(0).Cancel + RC__Counts(0).GOA + RC__Counts(0).Complete + RC__Counts(0).Quote)) * 100, "##0.0") & "%")
+        itmAIw.SubItems.Add(Format_Ratio(RC__Counts(0).Quote, RC__Counts(0).Cancel + RC__Counts(0).GOA + RC__Counts(0).Complete + RC__Counts(0).Quote))
         lvAIw.Add(itmAIw)
 
         itmAIw = New ListViewItem("Capture Ratio")
-        itmAIw.SubItems.Add(Format((RC__Counts(0).Complete / (RC__Counts(0).Cancel + RC__Counts(0).GOA + RC__Counts(0).Complete + RC__Counts(0).Quote)) * 100, "##0.0") & "%")
+        itmAIw.SubItems.Add(Format_Ratio(RC__Counts(0).Complete, RC__Counts(0).Cancel + RC__Counts(0).GOA + RC__Counts(0).Complete + RC__Counts(0).Quote))
         lvAIw.Add(itmAIw)
 
         lvAIw.Add("")
@@ -134,15 +134,15 @@ Partial Public Class frm_Report__CallStats
         ' This is worked from the summed counts, not by averaging the two cancel ratios above.
         ' With 3 of 12 locksmith calls and 1 of 8 roadside calls cancelled, the result is 4/20 =
         ' 20.0%, while the average of the two ratios would be 18.75%.
-        itmAIw.SubItems.Add(Format((((RC__Counts(0).Cancel + RC__Counts(0).GOA + RC__Counts(0).LS_Cancel + RC__Counts(0).LS_GOA) / (RC__Counts(0).Cancel + RC__Counts(0).GOA + RC__Counts(0).Complete + RC__Counts(0).LS_Cancel + RC__Counts(0).LS_GOA + RC__Counts(0).LS_Complete)) * 100), "##0.0") & "%")
+        itmAIw.SubItems.Add(Format_Ratio(RC__Counts(0).Cancel + RC__Counts(0).GOA + RC__Counts(0).LS_Cancel + RC__Counts(0).LS_GOA, RC__Counts(0).Cancel + RC__Counts(0).GOA + RC__Counts(0).Complete + RC__Counts(0).LS_Cancel + RC__Counts(0).LS_GOA + RC__Counts(0).LS_Complete))
         lvAIw.Add(itmAIw)
 
         itmAIw = New ListViewItem("Quote Ratio")
-        itmAIw.SubItems.Add(Format((((RC__Counts(0).Quote + RC__Counts(0).LS_Quote) / (RC__Counts(0).Cancel + RC__Counts(0).GOA + RC__Counts(0).Complete + RC__Counts(0).Quote + RC__Counts(0).LS_Cancel + RC__Counts(0).LS_GOA + RC__Counts(0).LS_Complete + RC__Counts(0).LS_Quote))) * 100, "##0.0") & "%")
+        itmAIw.SubItems.Add(Format_Ratio(RC__Counts(0).Quote + RC__Counts(0).LS_Quote, RC__Counts(0).Cancel + RC__Counts(0).GOA + RC__Counts(0).Complete + RC__Counts(0).Quote + RC__Counts(0).LS_Cancel + RC__Counts(0).LS_GOA + RC__Counts(0).LS_Complete + RC__Counts(0).LS_Quote))
         lvAIw.Add(itmAIw)
 
         itmAIw = New ListViewItem("Capture Ratio")
-        itmAIw.SubItems.Add(Format((((RC__Counts(0).Complete + RC__Counts(0).LS_Complete) / (RC__Counts(0).Cancel + RC__Counts(0).GOA + RC__Counts(0).Complete + RC__Counts(0).Quote + RC__Counts(0).LS_Cancel + RC__Counts(0).LS_GOA + RC__Counts(0).LS_Complete + RC__Counts(0).LS_Quote))) * 100, "##0.0") & "%")
+        itmAIw.SubItems.Add(Format_Ratio(RC__Counts(0).Complete + RC__Counts(0).LS_Complete, RC__Counts(0).Cancel + RC__Counts(0).GOA + RC__Counts(0).Complete + RC__Counts(0).Quote + RC__Counts(0).LS_Cancel + RC__Counts(0).LS_GOA + RC__Counts(0).LS_Complete + RC__Counts(0).LS_Quote))
         lvAIw.Add(itmAIw)
 
         lvAIw.Add("")
@@ -170,7 +170,7 @@ Partial Public Class frm_Report__CallStats
         itmAIw = New ListViewItem("Cancel Ratio")
         ' Unlike the sections above, cancel and GOA can't be split here, and the denominator is
         ' simply this type's total from the heading row.
-        itmAIw.SubItems.Add(Format((RC__Counts(0).CDU_CancelGOA / (RC__Counts(0).CDU_CancelGOA + RC__Counts(0).CDU_Complete) * 100), "##0.0") & "%")
+        itmAIw.SubItems.Add(Format_Ratio(RC__Counts(0).CDU_CancelGOA, RC__Counts(0).CDU_CancelGOA + RC__Counts(0).CDU_Complete))
         itmAIw.SubItems.Add("")
         lvAIw.Add(itmAIw)
 
@@ -195,7 +195,7 @@ Partial Public Class frm_Report__CallStats
         lvAIw.Add(itmAIw)
 
         itmAIw = New ListViewItem("Cancel Ratio")
-        itmAIw.SubItems.Add(Format((RC__Counts(0).Pick_CancelGOA / (RC__Counts(0).Pick_CancelGOA + RC__Counts(0).Pick_Complete) * 100), "##0.0") & "%")
+        itmAIw.SubItems.Add(Format_Ratio(RC__Counts(0).Pick_CancelGOA, RC__Counts(0).Pick_CancelGOA + RC__Counts(0).Pick_Complete))
         itmAIw.SubItems.Add("")
         lvAIw.Add(itmAIw)
 
@@ -220,7 +220,7 @@ Partial Public Class frm_Report__CallStats
         lvAIw.Add(itmAIw)
 
         itmAIw = New ListViewItem("Cancel Ratio")
-        itmAIw.SubItems.Add(Format((RC__Counts(0).Tire_CancelGOA / (RC__Counts(0).Tire_CancelGOA + RC__Counts(0).Tire_Complete) * 100), "##0.0") & "%")
+        itmAIw.SubItems.Add(Format_Ratio(RC__Counts(0).Tire_CancelGOA, RC__Counts(0).Tire_CancelGOA + RC__Counts(0).Tire_Complete))
         itmAIw.SubItems.Add("")
         lvAIw.Add(itmAIw)
 
@@ -245,7 +245,7 @@ Partial Public Class frm_Report__CallStats
         lvAIw.Add(itmAIw)
 
         itmAIw = New ListViewItem("Cancel Ratio")
-        itmAIw.SubItems.Add(Format((RC__Counts(0).JS_CancelGOA / (RC__Counts(0).JS_CancelGOA + RC__Counts(0).JS_Complete) * 100), "##0.0") & "%")
+        itmAIw.SubItems.Add(Format_Ratio(RC__Counts(0).JS_CancelGOA, RC__Counts(0).JS_CancelGOA + RC__Counts(0).JS_Complete))
         itmAIw.SubItems.Add("")
         lvAIw.Add(itmAIw)
 
@@ -270,11 +270,16 @@ Partial Public Class frm_Report__CallStats
         lvAIw.Add(itmAIw)
 
         itmAIw = New ListViewItem("Cancel Ratio")
-        itmAIw.SubItems.Add(Format((RC__Counts(0).Gas_CancelGOA / (RC__Counts(0).Gas_CancelGOA + RC__Counts(0).Gas_Complete) * 100), "##0.0") & "%")
+        itmAIw.SubItems.Add(Format_Ratio(RC__Counts(0).Gas_CancelGOA, RC__Counts(0).Gas_CancelGOA + RC__Counts(0).Gas_Complete))
         itmAIw.SubItems.Add("")
         lvAIw.Add(itmAIw)
 
     End Sub
+
+    Private Function Format_Ratio(ByVal part As Double, ByVal whole As Double) As String
+        If whole = 0 Then Return Format(0, "##0.0") & "%"
+        Return Format((part / whole) * 100, "##0.0") & "%"
+    End Function
 
 #End Region
 
