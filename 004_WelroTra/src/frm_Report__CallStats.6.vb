@@ -129,26 +129,26 @@ Partial Public Class frm_Report__CallStats
                 If rbPRoadside.Checked = True Then
                     ' Quote is a share of all four outcomes, while Complete and Cancel/GOA are
                     ' shares of non-quote jobs only. For example, Quote 20, Complete 60, Cancel 15
-                    ' and GOA 5 chart as 20.0%, 75.0% and 25.0%. A period whose counts are all
-                    ' zero divides by zero here.
-                    dta_Percent(0).Values.Add(mod_General.sDecimal(Format(Me.Core__Counts(i).Quote / (Me.Core__Counts(i).Cancel + Me.Core__Counts(i).GOA + Me.Core__Counts(i).Complete + Me.Core__Counts(i).Quote) * 100, "##0.0")))
-                    dta_Percent(2).Values.Add(mod_General.sDecimal(Format((Me.Core__Counts(i).Cancel + Me.Core__Counts(i).GOA) / (Me.Core__Counts(i).Cancel + Me.Core__Counts(i).GOA + Me.Core__Counts(i).Complete) * 100, "##0.0")))
-                    dta_Percent(1).Values.Add(mod_General.sDecimal(Format(Me.Core__Counts(i).Complete / (Me.Core__Counts(i).Cancel + Me.Core__Counts(i).GOA + Me.Core__Counts(i).Complete) * 100, "##0.0")))
+                    ' and GOA 5 chart as 20.0%, 75.0% and 25.0%. A share whose total is zero
+                    ' charts as 0.0%.
+                    dta_Percent(0).Values.Add(Share_Percent(Me.Core__Counts(i).Quote, Me.Core__Counts(i).Cancel + Me.Core__Counts(i).GOA + Me.Core__Counts(i).Complete + Me.Core__Counts(i).Quote))
+                    dta_Percent(2).Values.Add(Share_Percent(Me.Core__Counts(i).Cancel + Me.Core__Counts(i).GOA, Me.Core__Counts(i).Cancel + Me.Core__Counts(i).GOA + Me.Core__Counts(i).Complete))
+                    dta_Percent(1).Values.Add(Share_Percent(Me.Core__Counts(i).Complete, Me.Core__Counts(i).Cancel + Me.Core__Counts(i).GOA + Me.Core__Counts(i).Complete))
 
                     If Include_Trends = True Then
-                        dta_Percent(3).Values.Add(mod_General.sDecimal(Format(Me.y1_Core__Counts(i).Quote / (Me.y1_Core__Counts(i).Cancel + Me.y1_Core__Counts(i).GOA + Me.y1_Core__Counts(i).Complete + Me.y1_Core__Counts(i).Quote) * 100, "##0.0")))
-                        dta_Percent(5).Values.Add(mod_General.sDecimal(Format((Me.y1_Core__Counts(i).Cancel + Me.y1_Core__Counts(i).GOA) / (Me.y1_Core__Counts(i).Cancel + Me.y1_Core__Counts(i).GOA + Me.y1_Core__Counts(i).Complete) * 100, "##0.0")))
-                        dta_Percent(4).Values.Add(mod_General.sDecimal(Format(Me.y1_Core__Counts(i).Complete / (Me.y1_Core__Counts(i).Cancel + Me.y1_Core__Counts(i).GOA + Me.y1_Core__Counts(i).Complete) * 100, "##0.0")))
+                        dta_Percent(3).Values.Add(Share_Percent(Me.y1_Core__Counts(i).Quote, Me.y1_Core__Counts(i).Cancel + Me.y1_Core__Counts(i).GOA + Me.y1_Core__Counts(i).Complete + Me.y1_Core__Counts(i).Quote))
+                        dta_Percent(5).Values.Add(Share_Percent(Me.y1_Core__Counts(i).Cancel + Me.y1_Core__Counts(i).GOA, Me.y1_Core__Counts(i).Cancel + Me.y1_Core__Counts(i).GOA + Me.y1_Core__Counts(i).Complete))
+                        dta_Percent(4).Values.Add(Share_Percent(Me.y1_Core__Counts(i).Complete, Me.y1_Core__Counts(i).Cancel + Me.y1_Core__Counts(i).GOA + Me.y1_Core__Counts(i).Complete))
                     End If
                 Else
-                    dta_Percent(0).Values.Add(mod_General.sDecimal(Format(Me.Core__Counts(i).LS_Quote / (Me.Core__Counts(i).LS_Cancel + Me.Core__Counts(i).LS_GOA + Me.Core__Counts(i).LS_Complete + Me.Core__Counts(i).LS_Quote) * 100, "##0.0")))
-                    dta_Percent(2).Values.Add(mod_General.sDecimal(Format((Me.Core__Counts(i).LS_Cancel + Me.Core__Counts(i).LS_GOA) / (Me.Core__Counts(i).LS_Cancel + Me.Core__Counts(i).LS_GOA + Me.Core__Counts(i).LS_Complete) * 100, "##0.0")))
-                    dta_Percent(1).Values.Add(mod_General.sDecimal(Format(Me.Core__Counts(i).LS_Complete / (Me.Core__Counts(i).LS_Cancel + Me.Core__Counts(i).LS_GOA + Me.Core__Counts(i).LS_Complete) * 100, "##0.0")))
+                    dta_Percent(0).Values.Add(Share_Percent(Me.Core__Counts(i).LS_Quote, Me.Core__Counts(i).LS_Cancel + Me.Core__Counts(i).LS_GOA + Me.Core__Counts(i).LS_Complete + Me.Core__Counts(i).LS_Quote))
+                    dta_Percent(2).Values.Add(Share_Percent(Me.Core__Counts(i).LS_Cancel + Me.Core__Counts(i).LS_GOA, Me.Core__Counts(i).LS_Cancel + Me.Core__Counts(i).LS_GOA + Me.Core__Counts(i).LS_Complete))
+                    dta_Percent(1).Values.Add(Share_Percent(Me.Core__Counts(i).LS_Complete, Me.Core__Counts(i).LS_Cancel + Me.Core__Counts(i).LS_GOA + Me.Core__Counts(i).LS_Complete))
 
                     If Include_Trends = True Then
-                        dta_Percent(3).Values.Add(mod_General.sDecimal(Format(Me.y1_Core__Counts(i).LS_Quote / (Me.y1_Core__Counts(i).LS_Cancel + Me.y1_Core__Counts(i).LS_GOA + Me.y1_Core__Counts(i).LS_Complete + Me.y1_Core__Counts(i).LS_Quote) * 100, "##0.0")))
-                        dta_Percent(5).Values.Add(mod_General.sDecimal(Format((Me.y1_Core__Counts(i).LS_Cancel + Me.y1_Core__Counts(i).LS_GOA) / (Me.y1_Core__Counts(i).LS_Cancel + Me.y1_Core__Counts(i).LS_GOA + Me.y1_Core__Counts(i).LS_Complete) * 100, "##0.0")))
-                        dta_Percent(4).Values.Add(mod_General.sDecimal(Format(Me.y1_Core__Counts(i).LS_Complete / (Me.y1_Core__Counts(i).LS_Cancel + Me.y1_Core__Counts(i).LS_GOA + Me.y1_Core__Counts(i).LS_Complete) * 100, "##0.0")))
+                        dta_Percent(3).Values.Add(Share_Percent(Me.y1_Core__Counts(i).LS_Quote, Me.y1_Core__Counts(i).LS_Cancel + Me.y1_Core__Counts(i).LS_GOA + Me.y1_Core__Counts(i).LS_Complete + Me.y1_Core__Counts(i).LS_Quote))
+                        dta_Percent(5).Values.Add(Share_Percent(Me.y1_Core__Counts(i).LS_Cancel + Me.y1_Core__Counts(i).LS_GOA, Me.y1_Core__Counts(i).LS_Cancel + Me.y1_Core__Counts(i).LS_GOA + Me.y1_Core__Counts(i).LS_Complete))
+                        dta_Percent(4).Values.Add(Share_Percent(Me.y1_Core__Counts(i).LS_Complete, Me.y1_Core__Counts(i).LS_Cancel + Me.y1_Core__Counts(i).LS_GOA + Me.y1_Core__Counts(i).LS_Complete))
                     End If
                 End If
             Next
@@ -179,6 +179,14 @@ Partial Public Class frm_Report__CallStats
         ccPB_Percents.Series.AddRange(dta_Percent.ToArray)
 
     End Sub
+
+    ''' <summary>
+    ''' Returns Part as a percentage of Total to one decimal place, or 0 when Total is zero.
+    ''' </summary>
+    Private Function Share_Percent(ByVal Part As Double, ByVal Total As Double) As Decimal
+        If Total = 0 Then Return 0
+        Return mod_General.sDecimal(Format(Part / Total * 100, "##0.0"))
+    End Function
 
 #End Region
 
