@@ -94,7 +94,7 @@ Public Class frm_Report__Call_Errors
                 Next
             Loop
             ' The list is rebuilt only when the second call returns no message. Otherwise the
-            ' earlier rows stay, and the tab still switches.
+            ' message is shown and the tab does not switch.
             lvDisp_Errors.Items.Clear()
             Fill_LV()
             Calc_Totals()
@@ -106,6 +106,10 @@ Public Class frm_Report__Call_Errors
             strReply3 = ""
             rec = 0
             rec2 = 0
+        Else
+            MessageBox.Show(strReply3, "Dispatcher Errors - SQL", MessageBoxButtons.OK)
+            ReDim disp_Error(0)
+            Exit Sub
         End If
         TabControl1.SelectTab(tpResults)
         Play_Sound(1)
@@ -167,8 +171,8 @@ Public Class frm_Report__Call_Errors
 
         ' For example, 1 error in 30 calls gives 3.333..., shown as "3.33%".
         Dim P_Total As Double = Val(CSng(Val(eCount_T) * 100)) / Val(cCount_T)
-        ' Rates under 0.01 percent, including zero errors, are shown as "<0%".
-        If P_Total < 0.01 Then
+        ' Rates under 0.01 percent, including zero errors or zero calls, are shown as "<0%".
+        If cCount_T = 0 OrElse P_Total < 0.01 Then
             item.SubItems.Add("<0%")
         Else
             item.SubItems.Add(Format(P_Total, "###.##") & "%")
