@@ -35,7 +35,10 @@ Public Class frm_Report__DORDAVIO
             Try
                 Invoke(New Delegate__Response(AddressOf Connection__Response__Action), New Object() {r})
             Catch ex As Exception
-
+                Try
+                    If IsHandleCreated AndAlso Not IsDisposed Then BeginInvoke(New MethodInvoker(AddressOf Pull_Next))
+                Catch
+                End Try
             End Try
         End If
     End Sub
@@ -43,7 +46,11 @@ Public Class frm_Report__DORDAVIO
     Private Sub Connection__Response__Action(r As Request_Details)
         Select Case r.header
             Case 6502, 6510
-                Data_Arrived(r.Results)
+                Try
+                    Data_Arrived(r.Results)
+                Catch ex As Exception
+                    Pull_Next()
+                End Try
         End Select
     End Sub
 
