@@ -35,17 +35,16 @@ Public Class frm_Report__Date_Selector
                 End If
 
                 If Me.cmbPP.Text.IndexOf("1st") > -1 Then 'First Half
-                    ' Pay period dates carry no time of day, so the end date is midnight, not
-                    ' 23:59:59.
+                    ' The end date is set to 23:59:59 so the whole last day is included.
                     Me.dtp_From.Value = New Date(bStart.Year, x, 1)
-                    Me.dtp_To.Value = New Date(bStart.Year, x, 15)
+                    Me.dtp_To.Value = New Date(bStart.Year, x, 15, 23, 59, 59)
                 ElseIf Me.cmbPP.Text.IndexOf("2nd") > -1 Then 'Second Half
                     Me.dtp_From.Value = New Date(bStart.Year, x, 16)
                     ' Runs from the 16th to the month's last day, e.g. 16 to 29 for February 2024.
-                    Me.dtp_To.Value = New Date(bStart.Year, x, Date.DaysInMonth(bStart.Year, x))
+                    Me.dtp_To.Value = New Date(bStart.Year, x, Date.DaysInMonth(bStart.Year, x), 23, 59, 59)
                 Else 'whole Month
                     Me.dtp_From.Value = New Date(bStart.Year, x, 1)
-                    Me.dtp_To.Value = New Date(bStart.Year, x, Date.DaysInMonth(bStart.Year, x))
+                    Me.dtp_To.Value = New Date(bStart.Year, x, Date.DaysInMonth(bStart.Year, x), 23, 59, 59)
                 End If
 
             End If
