@@ -135,12 +135,19 @@ Public Class frm_Report__Dispatch_Center
     End Sub
     Private Sub Pull_Report__Thread(ByVal values As String())
         Dim data As String = ""
+        Dim errMsg As String = Nothing
         ' A failed call leaves data empty. Finished still runs, so the grids clear and the button
         ' comes back.
         Try : data = System.Text.Encoding.UTF8.GetString(ws_pReports.Locations_by_Dispatch_Center("YOUR_ACCESS_CODE", values(0), values(1), values(2), values(3)))
-        Catch ex As Exception : End Try
+        Catch ex As Exception : errMsg = ex.Message : End Try
         ' The grids may only be touched on the UI thread, so the result is marshalled back.
-        Me.Invoke(New Pull_Report__Finished_Delegate(AddressOf Pull_Report__Finished), data)
+        If Me.IsDisposed Then Exit Sub
+        Try
+            Me.Invoke(New Pull_Report__Finished_Delegate(AddressOf Pull_Report__Finished), data)
+            If errMsg IsNot Nothing Then Me.Invoke(New MethodInvoker(Sub() MessageBox.Show(Me, "The report could not be pulled." & vbCrLf & errMsg, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)))
+        Catch ex As ObjectDisposedException
+        Catch ex As InvalidOperationException When Me.IsDisposed OrElse Not Me.IsHandleCreated
+        End Try
     End Sub
     Private Delegate Sub Pull_Report__Finished_Delegate(ByVal data As String)
     Private Sub Pull_Report__Finished(ByVal data As String)
