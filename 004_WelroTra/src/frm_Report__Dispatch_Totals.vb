@@ -36,7 +36,8 @@ Public Class frm_Report__Dispatch_Totals
         ' dispatch center, then the dispatched flag, each part ending in "hg95ks". Change both
         ' methods together.
         Dim locations As String = Cut(ss, "hg95ks")
-        cmbDispatchCenter.Text = Cut(ss, ("hg95ks"))
+        Dim Saved_Center As String = Cut(ss, ("hg95ks"))
+        If My_Settings.MeMe.JobTitle = 100 Then cmbDispatchCenter.Text = Saved_Center
         Dim OnDispatched As String = Cut(ss, ("hg95ks"))
 
         ' With no saved flag, dispatched time is the default.
