@@ -178,7 +178,16 @@ Public Class frm_Report__EI__Detail
     ''' Days still to request, taken one by one in Pull_Next.
     ''' </summary>
     Dim Dates_To_Pull As New Queue(Of Date)
+    Dim Last_Menu As ContextMenuStrip
+    Private Sub Release_Last_Menu()
+        If IsNothing(Last_Menu) Then Exit Sub
+        Dim f As Font = Last_Menu.Font
+        Last_Menu.Dispose()
+        f.Dispose()
+        Last_Menu = Nothing
+    End Sub
     Private Sub frm_Report__EI__Detail_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        Release_Last_Menu()
         frmR_EI__Detail = Nothing
     End Sub
 
@@ -198,7 +207,7 @@ Public Class frm_Report__EI__Detail
         If r.Page_ID = my_page_id Then
             ' Replies arrive here off the form's thread, and Invoke runs the action on the UI
             ' thread. Any exception from Invoke or from the action itself is caught and dropped
-            ' here, so the next day is then not requested.
+            ' here.
             Try
                 Me.Invoke(New Delegate__Response(AddressOf Connection__Response__Action), r)
             Catch ex As Exception
@@ -211,10 +220,16 @@ Public Class frm_Report__EI__Detail
         ' runs.
         Select Case r.header
             Case 3000
-                Show_Report(r.Results)
+                Try
+                    Show_Report(r.Results)
+                Catch ex As Exception
+                End Try
                 Pull_Next()
             Case 3010
-                Parts_Labor__Decompile(r.Results)
+                Try
+                    Parts_Labor__Decompile(r.Results)
+                Catch ex As Exception
+                End Try
                 Pull_Next()
 
         End Select
@@ -928,8 +943,10 @@ Public Class frm_Report__EI__Detail
                 Dim Qty As Integer = gx.SelectedItems(0).GetRow.Cells("Qty").Value
 
 
+                Release_Last_Menu()
                 Dim cms As New ContextMenuStrip
                 cms.Font = New Font("Courier New", 10, FontStyle.Regular)
+                Last_Menu = cms
 
 
                 If Qty > 30 Or rbGroup_Invoice.Checked Then
@@ -1116,10 +1133,11 @@ Public Class frm_Report__EI__Detail
         Dim panel_rect As Rectangle = Me.Panel2.ClientRectangle
 
         ' Create a linear gradient brush (left to right) 
-        Dim brush As New System.Drawing.Drawing2D.LinearGradientBrush(panel_rect, Color.White, Color.Green, System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
+        Using brush As New System.Drawing.Drawing2D.LinearGradientBrush(panel_rect, Color.White, Color.Green, System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
 
-        ' Fill the panel's rectangle with brush)
-        e.Graphics.FillRectangle(brush, panel_rect)
+            ' Fill the panel's rectangle with brush)
+            e.Graphics.FillRectangle(brush, panel_rect)
+        End Using
 
     End Sub
 
