@@ -396,10 +396,15 @@ Public Class frm_Report__ETA
 
                 ' Parsing has to finish before the location grid is rebuilt, because
                 ' Refresh_Locations only reads Location_List.
-                Decompile_Result(r.Results)
+                Try
+                    Decompile_Result(r.Results)
 
-                Refresh_Locations()
-                MA_Status__Arrived()
+                    Refresh_Locations()
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+                Finally
+                    MA_Status__Arrived()
+                End Try
 
         End Select
     End Sub
@@ -733,8 +738,9 @@ Public Class frm_Report__ETA
             mapControl.Cleanup()
             mapControl.Dispose()
         End If
-        ' Unhooks the map title event so it no longer calls into this closed form.
+        ' Unhooks the map title and response events so they no longer call into this closed form.
         RemoveHandler Mapping.Pulsar_Drawing.Zone_Title_Enter, AddressOf Map__Zone_Title__Mouse_Enter
+        RemoveHandler WCF_Engine.Req.Response, AddressOf Connection__Response
     End Sub
 
 #Region "Export"
