@@ -207,6 +207,7 @@ Public Class frm_Report__EventLog
     End Sub
 
     Private Sub Connection__Response__Action(r As IDSS.WCF_Engine.Request_Details)
+        If r.Page_ID <> my_ID Then Return
         If r.Section <> IDSS.WCF_Engine.Sections.Reporting Then Return
         Select Case r.header
             Case 110
@@ -323,6 +324,7 @@ Public Class frm_Report__EventLog
 
         gxEventLog.ClearItems()
         EL_List.Clear()
+        my_ID = IDSS.Misc.Get_Special_ID
 
         Dim el As strucEvent_Log
         Dim d As Date = dStart
@@ -664,7 +666,7 @@ Public Class frm_Report__EventLog
         ' IDs not found in Personnel_OLD_LIST are cached too, so the list is not scanned again for
         ' them.
         Tech_ID_List.Add(s)
-        Tech_ID_Name_List.Add(s & "_id")
+        Tech_ID_Name_List.Add(s)
 
         Return s
 
