@@ -444,17 +444,17 @@ Public Class frm_Report__GPS_Compliance
             Me.dtp_From.Value = New Date(ddate.Year, iMonth, 1)
 
 
-            Me.dtp_To.Value = New Date(ddate.Year, iMonth, 15)
+            Me.dtp_To.Value = New Date(ddate.Year, iMonth, 15, 23, 59, 59)
 
         Else
             If cmbPP.Text.IndexOf("2nd") > -1 Then
                 Me.dtp_From.Value = New Date(ddate.Year, iMonth, 16)
-                Me.dtp_To.Value = New Date(ddate.Year, iMonth, Date.DaysInMonth(ddate.Year, iMonth))
+                Me.dtp_To.Value = New Date(ddate.Year, iMonth, Date.DaysInMonth(ddate.Year, iMonth), 23, 59, 59)
 
             Else
                 Me.dtp_From.Value = New Date(ddate.Year, iMonth, 1)
 
-                Me.dtp_To.Value = New Date(ddate.Year, iMonth, Date.DaysInMonth(ddate.Year, iMonth))
+                Me.dtp_To.Value = New Date(ddate.Year, iMonth, Date.DaysInMonth(ddate.Year, iMonth), 23, 59, 59)
             End If
         End If
     End Sub
