@@ -127,9 +127,14 @@ Public Class frm_Report__Location__Totals
             ' Results go back through Invoke because Show_Report touches controls.
             Me.Invoke(New Report_Finished_Delegate(AddressOf Report_Finished), sData)
         Catch
+            If Me.IsDisposed OrElse Not Me.IsHandleCreated Then Exit Sub
             MessageBox.Show("Your internet connection has dropped or your firewall is currently blocking Pulsar.  Please try again.", "Pulsar", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ' Any failure re-enables the button through the UI thread.
-            Me.Invoke(New MethodInvoker(AddressOf Report_Error))
+            Try
+                Me.Invoke(New MethodInvoker(AddressOf Report_Error))
+            Catch ex As ObjectDisposedException
+            Catch ex As InvalidOperationException
+            End Try
         End Try
     End Sub
 
@@ -147,6 +152,11 @@ Public Class frm_Report__Location__Totals
 
 
     End Sub
+
+    Private Function Pct(ByVal n As Long, ByVal d As Long) As String
+        If d = 0 Then Return "0%"
+        Return Format(n / d * 100, "##0.#") & "%"
+    End Function
 
     Sub Report_Error()
         buttPullReport.Enabled = True
@@ -205,18 +215,18 @@ Public Class frm_Report__Location__Totals
             lvi.SubItems.Add(total_pub.ToString)
             lvi.SubItems.Add(complete_pub.ToString)
             lvi.SubItems.Add(quote_pub.ToString)
-            lvi.SubItems.Add(Format(capture_pub / total_pub * 100, "###.#") & "%")
+            lvi.SubItems.Add(Pct(capture_pub, total_pub))
             ' Completion is a share of captured work, not of the total. 30 completed out of 40
             ' captured shows 75%.
-            lvi.SubItems.Add(Format(complete_pub / capture_pub * 100, "###.#") & "%")
-            lvi.SubItems.Add(Format(quote_pub / total_pub * 100, "###.#") & "%")
+            lvi.SubItems.Add(Pct(complete_pub, capture_pub))
+            lvi.SubItems.Add(Pct(quote_pub, total_pub))
 
             lvi.SubItems.Add(total_acc.ToString)
             lvi.SubItems.Add(complete_acc.ToString)
             lvi.SubItems.Add(quote_acc.ToString)
-            lvi.SubItems.Add(Format(capture_acc / total_acc * 100, "###.#") & "%")
-            lvi.SubItems.Add(Format(complete_acc / capture_acc * 100, "###.#") & "%")
-            lvi.SubItems.Add(Format(quote_acc / total_acc * 100, "###.#") & "%")
+            lvi.SubItems.Add(Pct(capture_acc, total_acc))
+            lvi.SubItems.Add(Pct(complete_acc, capture_acc))
+            lvi.SubItems.Add(Pct(quote_acc, total_acc))
 
 
             lvOutput.Items.Add(lvi)
