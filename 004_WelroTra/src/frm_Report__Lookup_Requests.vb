@@ -16,6 +16,7 @@ Public Class frm_Report__Lookup_Requests
     End Sub
 
     Private Sub frm_Report__Lookup_Requests_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        RemoveHandler IDSS.WCF_Engine.Req.Response, AddressOf Connection__Response
         frmR_EComm = Nothing
     End Sub
 
@@ -91,7 +92,11 @@ Public Class frm_Report__Lookup_Requests
                 ' first.
                 TabControl1.SelectTab(1)
 
-                Show_Report(r.Results)
+                Try
+                    Show_Report(r.Results)
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+                End Try
 
                 ' This re-enables the button disabled by the click handlers. If no response
                 ' arrives, it stays disabled.
@@ -259,6 +264,10 @@ Public Class frm_Report__Lookup_Requests
         Dim GRW As Janus.Windows.GridEX.GridEXRow = gx.SelectedItems(0).GetRow
 
         Dim Loc_Deet As IDSS.Location.Location__Detail = IDSS.Location.Locations.Get_Location(sLong(GRW.Cells("Loc_ID").Value))
+        If IsNothing(Loc_Deet) Then
+            MessageBox.Show("Location not found")
+            Exit Sub
+        End If
 
         Dim MapDeet As IDSS.Mapping.Zone_Map__Detail = Nothing
         ' Only v2 maps are used. Any other map leaves MapDeet empty and shows "Map out of date".
