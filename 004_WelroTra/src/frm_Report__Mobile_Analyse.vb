@@ -47,6 +47,7 @@ Public Class frm_Report__Mobile_Analyse
 
     Private GPS_Connection As GPS_FetchIClient
     Private Stop_Report As Boolean = False
+    Private GPS_Thread As System.Threading.Thread
 
     Private DT_Start, DT_End As DateTime
 
@@ -82,6 +83,7 @@ Public Class frm_Report__Mobile_Analyse
         RemoveHandler WCF_Engine.Req.Response, AddressOf Connection_Response
         ' The worker thread ends at its next Stop_Report check.
         Stop_Report = True
+        If GPS_Connection IsNot Nothing Then GPS_Connection.Abort()
         '===Need to stop loop.
     End Sub
 
@@ -213,6 +215,7 @@ Public Class frm_Report__Mobile_Analyse
         tpGPSBreakdown.Text = "GPS Breakdown: " & DT_Start.ToString
 
 
+        pToCheck.Clear()
         For Each np As Personnel__Detail In pAll_Lst
             s = New mod_Per.Mobile_Settings
             s.DeCompile(np.Mobile_Settings.ToString)
@@ -236,14 +239,26 @@ Public Class frm_Report__Mobile_Analyse
 
         '==== Start Thread
         Dim t As New System.Threading.Thread(AddressOf Fetch_History__Thread)
+        GPS_Thread = t
         t.Start()
     End Sub
 
     Private Sub Fetch_History__Thread()
         '=== Spawned Thread
         If IsNothing(GPS_Connection) Then
-            GPS_Connection = New GPS_FetchIClient
-            GPS_Connection.Open()
+            Try
+                GPS_Connection = New GPS_FetchIClient
+                GPS_Connection.Open()
+            Catch ex As Exception
+                Logger.Record(ex, "GPS History", FILE_TAG, False)
+                If GPS_Connection IsNot Nothing Then GPS_Connection.Abort()
+                GPS_Connection = Nothing
+                Try
+                    If Not Stop_Report AndAlso GPS_Thread Is System.Threading.Thread.CurrentThread Then Me.Invoke(New Action(AddressOf GPS_Finished))
+                Catch
+                End Try
+                Exit Sub
+            End Try
         End If
 
         Dim s As New mod_Per.Mobile_Settings
@@ -255,7 +270,7 @@ Public Class frm_Report__Mobile_Analyse
         Do Until pToCheck.Count = 0
             ' Leaves without GPS_Finished, because the stop click or form closing has already
             ' handled the button.
-            If Stop_Report Then Exit Sub
+            If Stop_Report OrElse GPS_Thread IsNot System.Threading.Thread.CurrentThread Then Exit Sub
 
             '=== Get new Person
             Dim p As Personnel__Detail = pToCheck.Dequeue
@@ -275,7 +290,7 @@ Public Class frm_Report__Mobile_Analyse
                 ' reply is where the next page starts, and an empty value means the last page. The
                 ' 21st call throws, and the data gathered so far is still counted.
                 Do Until String.IsNullOrEmpty(Slam)
-                    If Stop_Report Then Exit Sub
+                    If Stop_Report OrElse GPS_Thread IsNot System.Threading.Thread.CurrentThread Then Exit Sub
 
                     dpart = GPS_Connection.Collect_History(IDSS.Mapping.Map_Manager.GPS_Code, GID, SDT, EDT)
                     Slam = Cut(dpart, "*")
@@ -288,12 +303,15 @@ Public Class frm_Report__Mobile_Analyse
             Catch ex As Exception
                 Logger.Record(ex, "GPS History", FILE_TAG, False)
             End Try
-            If Stop_Report Then Exit Sub
+            If Stop_Report OrElse GPS_Thread IsNot System.Threading.Thread.CurrentThread Then Exit Sub
             Call GPS__Decompile_Data(data, p, s.GPS_Transmit_Rate)
         Loop
 
         '=== Thread Finished
-        Me.Invoke(New Action(AddressOf GPS_Finished))
+        Try
+            Me.Invoke(New Action(AddressOf GPS_Finished))
+        Catch
+        End Try
     End Sub
 
     '=== Count the pings.
@@ -342,7 +360,10 @@ Public Class frm_Report__Mobile_Analyse
         Next
 
         ' Runs on the worker thread, so the grid update is marshalled to the UI thread.
-        Me.Invoke(New Update_GPS_BreakdownDel(AddressOf Update_GPS_Breakdown), p.ID, Ping_Count, Total_Secs, Delayed_Pings, Delayed_Secs, Largest_Delay)
+        Try
+            Me.Invoke(New Update_GPS_BreakdownDel(AddressOf Update_GPS_Breakdown), p.ID, Ping_Count, Total_Secs, Delayed_Pings, Delayed_Secs, Largest_Delay)
+        Catch
+        End Try
 
     End Sub
 
