@@ -202,7 +202,11 @@ Public Class frm_Report__Part_Details
 
         ' This runs after the loop, including after a caught error, so the button is always
         ' re-enabled.
-        Me.Invoke(New MethodInvoker(AddressOf Report_Cleanup))
+        Try
+            Me.Invoke(New MethodInvoker(AddressOf Report_Cleanup))
+        Catch ex As InvalidOperationException
+            ' The form was closed while the report was running; there is no button left to reset.
+        End Try
     End Sub
 
     Private Delegate Sub Report_Finished_Delegate(ByVal Loc_ID As Single, ByVal sData As String, ByVal sParts As String)
