@@ -62,8 +62,10 @@ Public Class frm_Report__Parts_Child
             varPrice = CutIt(varBreaked, "`")
             varPart_Name = CutIt(varBreaked, "`")
             vRow = New ListViewItem
-            vRow.Text = varPart_Name
+            vRow.Text = ""
+            vRow.SubItems.add(varPart_Name)
             vRow.subitems.add(varParts_Used)
+            vRow.SubItems.add("")
             vRow.SubItems.add(varPrice)
             lvBreakdown.Items.add(vRow)
         Loop
