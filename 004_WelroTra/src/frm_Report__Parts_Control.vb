@@ -52,7 +52,7 @@ Public Class frm_Report__Parts_Control
 
             If Error_Message <> "" Then MessageBox.Show(Error_Message, "Report__Parts_Per_Tech_Load", MessageBoxButtons.OK)
             ' Any service error stops the run; no later techs are requested.
-            If Error_Message <> "" Then GoTo Get_OUT
+            If Error_Message <> "" Then buttPullReport.Enabled = True : buttPullReport.Text = "Pull Report" : GoTo Get_OUT
 
             Tech_ID = CutIt(Report__Run, "~")
 
@@ -101,8 +101,8 @@ Get_OUT:
         ' On or before the 15th, the defaults cover the 16th to the last day of the previous
         ' month.
         If Now.Day > 15 Then
-            dtp_From.Value = New Date(Now.AddMonths(-1).Year, Now.AddMonths(-1).Month, 1, 0, 0, 0)
-            dtp_To.Value = New Date(Now.AddMonths(-1).Year, Now.AddMonths(-1).Month, 1, 23, 59, 59)
+            dtp_From.Value = New Date(Now.Year, Now.Month, 1, 0, 0, 0)
+            dtp_To.Value = New Date(Now.Year, Now.Month, 15, 23, 59, 59)
         Else
             dtp_From.Value = New Date(Now.AddMonths(-1).Year, Now.AddMonths(-1).Month, 16, 0, 0, 0)
             dtp_To.Value = New Date(Now.AddMonths(-1).Year, Now.AddMonths(-1).Month, Date.DaysInMonth(Now.AddMonths(-1).Year, Now.AddMonths(-1).Month), 23, 59, 59)
