@@ -227,6 +227,7 @@ Public Class frm_Report__Parts_Invoiced
             found_one = False
             For Each ggRow As Janus.Windows.GridEX.GridEXRow In gxLocs.GetRows
                 If ggRow.CheckState = Janus.Windows.GridEX.RowCheckState.Checked Then
+                    found_one = False
                     sID &= "," & ggRow.Cells("ID").Text
                     tscmbLS.Items.Add(ggRow.Cells("Location").Text)
                     tscmbLS.Items.Add("----------")
