@@ -125,7 +125,21 @@ Public Class frm_Report__Parts_Totals
 
             lvi = New ListViewItem(tC)
             Dim R As Integer = -1
-            R = R + 1
+            For i As Integer = 0 To lvParts.Items.Count - 1
+                If lvParts.Items(i).Text = tC Then
+                    R = i
+                    Exit For
+                End If
+            Next
+            If R = -1 Then
+                For i As Integer = 1 To 11
+                    lvi.SubItems.Add("")
+                Next
+                lvParts.Items.Add(lvi)
+                R = lvi.Index
+            Else
+                lvi = lvParts.Items(R)
+            End If
             lvi.SubItems.Item(1).Text = tC
             lvi.SubItems.Item(3).Text = Val(lvParts.Items(R).SubItems.Item(3).Text) + 1
             lvi.SubItems.Item(4).Text = Val(lvParts.Items(R).SubItems.Item(4).Text) + Val(Cut(sWork, "~")).ToString("c")
@@ -136,7 +150,7 @@ Public Class frm_Report__Parts_Totals
             lvi.SubItems.Item(9).Text = Val(lvParts.Items(R).SubItems.Item(9).Text) + Val(Cut(sWork, "~")).ToString("c")
             lvi.SubItems.Item(10).Text = Val(lvParts.Items(R).SubItems.Item(10).Text) + Val(Cut(sWork, "~")).ToString("c")
 
-            tD = sData
+            tD = sWork
             If tD <> "" Then
                 lvi.SubItems.Item(11).Text = lvi.SubItems.Item(11).Text & tD & "<"
             End If
