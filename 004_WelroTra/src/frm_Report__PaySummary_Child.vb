@@ -287,7 +287,7 @@ Public Class frm_Report__PaySummary_Child
                     MessageBox.Show("You can not run this report using backup site connection", "Error", MessageBoxButtons.OK)
             End Select
         Catch ex As Exception
-
+            MessageBox.Show("Error Loading Adjustments. Admin adjustments are not included in this report.", "Cycle Time Report")
         End Try
 
         Do Until sData = ""
