@@ -113,12 +113,17 @@ Public Class frm_Report__SEM
         Dim sError As String = ""
         Dim sData As String = ""
         ' If neither service is active, sData stays empty and an empty report is shown.
-        Select Case IP_Active_Now
-            Case enuTCPIP.PrimaryBRAVEBEX
-                sData = My.WebServices.WelroTra_alsaVan_p_Service1.Report__SEM_Calls_Load("YOUR_SERVICE_PASSPHRASE", dtp_From.Value, dtp_To.Value, sLocs)
-            Case enuTCPIP.Backup
-                sData = My.WebServices.WelroTra_alsaVan_b_Service1.Report__SEM_Calls_Load("YOUR_SERVICE_PASSPHRASE", dtp_From.Value, dtp_To.Value, sLocs)
-        End Select
+        Try
+            Select Case IP_Active_Now
+                Case enuTCPIP.PrimaryBRAVEBEX
+                    sData = My.WebServices.WelroTra_alsaVan_p_Service1.Report__SEM_Calls_Load("YOUR_SERVICE_PASSPHRASE", dStart, dEnd, sLocs)
+                Case enuTCPIP.Backup
+                    sData = My.WebServices.WelroTra_alsaVan_b_Service1.Report__SEM_Calls_Load("YOUR_SERVICE_PASSPHRASE", dStart, dEnd, sLocs)
+            End Select
+        Catch ex As Exception
+            sError = ex.Message
+            Me.Invoke(New MethodInvoker(AddressOf Report_Error))
+        End Try
         If sError <> "" Then
             MessageBox.Show(sError, "BRAVEBEX Calls Report - 1", MessageBoxButtons.OK)
         End If
@@ -212,9 +217,9 @@ Public Class frm_Report__SEM
                 lvItem.SubItems.Add(LPCalls)
 
                 Dim Cost As Double
-                ' With Double division, an AddCount of 0 gives Infinity or NaN here instead of an
-                ' exception.
-                Cost = total_total / AddCount
+                ' An AddCount of 0 leaves Cost at 0 rather than dividing.
+                Cost = 0
+                If AddCount <> 0 Then Cost = total_total / AddCount
 
                 ' The value read into avg_total fills the Total Calls column, and AVG $ shows
                 ' Cost, which is total_total / AddCount. For example, a total of 500 over 4
