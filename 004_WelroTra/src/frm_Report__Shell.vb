@@ -78,11 +78,11 @@ Public Class frm_Report__Shell
             dtp_To.MinDate = "1/1/2000"
 
             If dtp_From.Value > "12/31/" & Now.AddYears(-3).Year Then
-                dtp_From.Value = New Date(Now.AddYears(-3).Year, dtp_From.Value.Month, dtp_From.Value.Day, dtp_From.Value.Hour, dtp_From.Value.Minute, dtp_From.Value.Second)
+                dtp_From.Value = dtp_From.Value.AddYears(Now.AddYears(-3).Year - dtp_From.Value.Year)
             End If
 
             If dtp_To.Value > "12/31/" & Now.AddYears(-3).Year Then
-                dtp_To.Value = New Date(Now.AddYears(-3).Year, dtp_To.Value.Month, dtp_To.Value.Day, dtp_To.Value.Hour, dtp_To.Value.Minute, dtp_To.Value.Second)
+                dtp_To.Value = dtp_To.Value.AddYears(Now.AddYears(-3).Year - dtp_To.Value.Year)
             End If
 
             dtp_To.MaxDate = "12/31/" & Now.AddYears(-3).Year
@@ -96,11 +96,11 @@ Public Class frm_Report__Shell
             dtp_To.MaxDate = "1/1/9998"
 
             If dtp_From.Value < "1/1/" & Now.AddYears(-2).Year Then
-                dtp_From.Value = New Date(Now.Year, dtp_From.Value.Month, dtp_From.Value.Day, dtp_From.Value.Hour, dtp_From.Value.Minute, dtp_From.Value.Second)
+                dtp_From.Value = dtp_From.Value.AddYears(Now.Year - dtp_From.Value.Year)
             End If
 
             If dtp_To.Value < "1/1/" & Now.AddYears(-2).Year Then
-                dtp_To.Value = New Date(Now.Year, dtp_To.Value.Month, dtp_To.Value.Day, dtp_To.Value.Hour, dtp_To.Value.Minute, dtp_To.Value.Second)
+                dtp_To.Value = dtp_To.Value.AddYears(Now.Year - dtp_To.Value.Year)
             End If
 
             dtp_From.MinDate = "1/1/" & Now.AddYears(-2).Year
