@@ -2,10 +2,11 @@ Imports System.ComponentModel
 Imports Janus.Windows.GridEX
 Public Class frm_Report__TechCompare
     ''' <summary>
-    ''' Standard and breakdown pulls share this queue, so starting one clears whatever the other
-    ''' still had queued.
+    ''' Standard pulls use this queue. Breakdown pulls use their own queue, so neither clears the
+    ''' other.
     ''' </summary>
     Dim Locs_To_Pull As New System.Collections.Generic.Queue(Of Long)
+    Dim Breakdown_Locs_To_Pull As New System.Collections.Generic.Queue(Of Long)
     Dim loc_List As New List(Of Long)
     Private My_ID As Long = IDSS.Misc.Get_Special_ID
     Dim Approved_MAs As New List(Of Long)
@@ -390,7 +391,7 @@ Skip_To_next:
         ' The location was already dequeued when this response was sent, so a non-empty queue
         ' means more locations follow. A blank separator row is then added, and none is added
         ' after the last location.
-        If Locs_To_Pull.Count > 0 Then
+        If Breakdown_Locs_To_Pull.Count > 0 Then
             With gxB.AddItem
                 .BeginEdit()
 
@@ -451,16 +452,16 @@ Skip_To_next:
             lvi.SubItems.Add(A) 'Complete
             ' Summed for the Complete cell of the totals row.
             x_tot += A
-            ' For a tech with no jobs this is 0/0 in Double, which gives NaN and not an error.
-            lvi.SubItems.Add(Format(A / (A + B + C), "##0.0%"))
+            ' For a tech with no jobs the percentage cells are left empty.
+            lvi.SubItems.Add(If(A + B + C = 0, "", Format(A / (A + B + C), "##0.0%")))
             ' The average is a per-tech mean of completion ratios that skips techs with no
             ' completes. For example, 8/10 and 3/6 give (0.8 + 0.5) / 2 = 65.0%, not 11/16 =
             ' 68.8%.
             If A > 0 Then avg += A / (A + B + C) : ats += 1
             lvi.SubItems.Add(B) 'Cancel
-            lvi.SubItems.Add(Format(B / (A + B + C), "##0.0%"))
+            lvi.SubItems.Add(If(A + B + C = 0, "", Format(B / (A + B + C), "##0.0%")))
             lvi.SubItems.Add(C) 'GOA
-            lvi.SubItems.Add(Format(C / (A + B + C), "##0.0%"))
+            lvi.SubItems.Add(If(A + B + C = 0, "", Format(C / (A + B + C), "##0.0%")))
             lvi.SubItems.Add(CutIt(item, "<")) 'CDU
             lvi.SubItems.Add(CutIt(item, "<")) 'Tire
             lvi.SubItems.Add(CutIt(item, "<")) 'JS
@@ -529,8 +530,8 @@ Skip_To_next:
 
 
         lvi.SubItems.Add(x_tot) 'Complete
-        ' If no tech had a completed job, ats is 0 and this is 0/0.
-        lvi.SubItems.Add(Format(avg / ats, "##0.0%"))
+        ' If no tech had a completed job, ats is 0 and the cell is left empty.
+        lvi.SubItems.Add(If(ats = 0, "", Format(avg / ats, "##0.0%")))
 
 
         lvi.SubItems.Add("") 'Cancel
@@ -808,9 +809,9 @@ Skip_To_next:
             End If
         Else
             'run one at a time.
-            Locs_To_Pull.Clear()
+            Breakdown_Locs_To_Pull.Clear()
             For Each l As Long In UcReport_Feilds1.get_Selected_Locations
-                Locs_To_Pull.Enqueue(l)
+                Breakdown_Locs_To_Pull.Enqueue(l)
             Next
             Report__Locs = alsaVan
             Report__H1 = H1
@@ -821,9 +822,9 @@ Skip_To_next:
     End Sub
 
     Private Sub Breakdown__Next()
-        If Locs_To_Pull.Count > 0 Then
+        If Breakdown_Locs_To_Pull.Count > 0 Then
             IDSS.WCF_Engine.SendData(1202, IDSS.WCF_Engine.Sections.Reporting, 0, My_ID,
-                {CStr(Locs_To_Pull.Dequeue), UcReport_Feilds1.getDate_Start_SDT,
+                {CStr(Breakdown_Locs_To_Pull.Dequeue), UcReport_Feilds1.getDate_Start_SDT,
                 UcReport_Feilds1.getDate_End_SDT, Report__H1,
                 Report__H2, CStr(cbPublic.Checked)}, {UcReport_Feilds1.getMA_ID}, Nothing)
         Else
