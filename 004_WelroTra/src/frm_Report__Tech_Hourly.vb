@@ -821,7 +821,7 @@ Public Class frm_Report__Tech_Hourly
 
         Loop
 
-        Dim lTotalHours As Long = 0
+        Dim lTotalHours As Double = 0
         Dim lTotalCompleted As Long = 0
         Dim lTotalCore As Long = 0
 
@@ -831,8 +831,7 @@ Public Class frm_Report__Tech_Hourly
             ' The core share is taken over completed calls. Zero completed gives NaN or Infinity
             ' rather than an exception.
             oTechs(i).Core_Percent = (oTechs(i).Total_Core / oTechs(i).Total_Completed) * 100
-            ' The same Long rounding applies here, so Worked_Percent is taken against a whole-hour
-            ' total.
+            ' Worked_Percent is taken against the fractional hour total.
             lTotalHours = lTotalHours + oTechs(i).TotalHours
         Next
 
@@ -1384,6 +1383,7 @@ Public Class frm_Report__Tech_Hourly
             s &= IDSS.Location.Locations.Get__Name_Full(l) & vbNewLine
         Next
         sLocs = loc_Qty & "<" & sLocs
+        txtResultDescription.Text = s
 
         Try
             If My.Computer.Keyboard.ShiftKeyDown = False Then
@@ -1393,6 +1393,8 @@ Public Class frm_Report__Tech_Hourly
                 Report_Tech_Totals__Finished(sData)
             End If
         Catch
+            buttPullTotals.Enabled = True
+            buttPullTotals.Text = "Tech Totals"
             MessageBox.Show("Your internet connection has dropped or your firewall is currently blocking Pulsar.  Please try again.", "Pulsar", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
@@ -1589,6 +1591,8 @@ Public Class frm_Report__Tech_Hourly
             Next
             Pull_Range__Next()
         Catch ex As Exception
+            buttPullRange.Enabled = True
+            buttPullRange.Text = "Tech Range"
             MessageBox.Show("Your internet connection has dropped or your firewall is currently blocking Pulsar.  Please try again.", "Pulsar", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
@@ -1677,12 +1681,18 @@ Public Class frm_Report__Tech_Hourly
             ' done
             Invoke(New MethodInvoker(AddressOf Pull_Range__Finished))
         Catch ex As Exception
-            MessageBox.Show("Your internet connection has dropped or your firewall is currently blocking Pulsar.  Please try again.", "Pulsar", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Invoke(New MethodInvoker(AddressOf Pull_Range__Failed))
         End Try
     End Sub
 
     Private Sub Pull_Range__Progress(ByVal i As Integer, ByVal iTotal As Integer)
         buttPullRange.Text = "Progress " & i & "/" & iTotal
+    End Sub
+
+    Private Sub Pull_Range__Failed()
+        buttPullRange.Enabled = True
+        buttPullRange.Text = "Tech Range"
+        MessageBox.Show("Your internet connection has dropped or your firewall is currently blocking Pulsar.  Please try again.", "Pulsar", MessageBoxButtons.OK, MessageBoxIcon.Warning)
     End Sub
 
     Private Sub Pull_Range__Finished()
@@ -2093,9 +2103,9 @@ Public Class frm_Report__Tech_Hourly
     End Sub
 
     Private Sub gxData_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles gxData.MouseUp
-        ' The menu opens on any button except the right one, and its first item is only the tech's
+        ' The menu opens on the right button, and its first item is only the tech's
         ' name.
-        If e.Button <> Windows.Forms.MouseButtons.Right Then
+        If e.Button = Windows.Forms.MouseButtons.Right Then
             If gxData.SelectedItems.Count <> 0 Then
                 Dim mnu As New ContextMenu
                 With mnu
