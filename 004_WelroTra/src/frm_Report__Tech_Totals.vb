@@ -531,6 +531,7 @@ Public Class frm_Report__Tech_Totals
 
     Private Sub lvBreakdown_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles lvBreakdown.MouseUp
         If e.Button = Windows.Forms.MouseButtons.Right Then
+            lvBreakdown.ContextMenu = Nothing
             If lvBreakdown.SelectedItems.Count = 0 Then Exit Sub
             Dim gItem As Guid
             ' Rows without a Tag, such as the spacer and sub-total rows, yield an empty Guid here.
@@ -828,7 +829,8 @@ Public Class frm_Report__Tech_Totals
         buttPullReport.Enabled = False
         Dim lName As String = cmbTech.Text
 
-        Tech = CutIt(lName, " - ")
+        CutIt(lName, "Ǵ")
+        Tech = CutIt(lName, "Ǵ")
 
         Dim report_thread As New Threading.Thread(AddressOf Report_Start_2)
         report_thread.Start()
