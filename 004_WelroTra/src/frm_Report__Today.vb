@@ -67,6 +67,7 @@ Public Class frm_Report__Today
         o = Now
         '//locations should come from all
 
+        Try
         Select Case IP_Active_Now
             Case 0
                 tmp = My.WebServices.WelroTra_alsaVan_p_Service1.Report__Today("YOUR_SERVICE_KEY", o, sLocs)
@@ -75,6 +76,10 @@ Public Class frm_Report__Today
                 tmp = My.WebServices.WelroTra_alsaVan_b_Service1.Report__Today("YOUR_SERVICE_KEY", o, sLocs)
 
         End Select
+        Catch ex As Exception
+            Me.Invoke(New MethodInvoker(AddressOf Report_Error))
+            Exit Sub
+        End Try
 
         ' This runs on a worker thread, so the result is handed back to the UI thread before any
         ' control is touched.
