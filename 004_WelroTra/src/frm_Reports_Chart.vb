@@ -332,7 +332,7 @@ Public Class frm_Reports_Chart
                     Sig_Can = Val(CutIt(sData, "<"))
                     iItem.SubItems.Add(Loc_Can)
                     iItem.SubItems.Add(Sig_Can)
-                    iItem.SubItems.Add((CType((Loc_Can + Sig_Can) / (Sig_Can), Double) * 100) & "%")
+                    iItem.SubItems.Add(If((Loc_Can + Sig_Can) = 0, 0, CType(Sig_Can / (Loc_Can + Sig_Can), Double) * 100) & "%")
                     lvOutput.Items.Add(iItem)
                 Loop
 
@@ -429,6 +429,7 @@ Public Class frm_Reports_Chart
             If iCen <= Dispatch_Centers.Main_List.Count - 1 Then
 
                 iItem = New ListViewItem(Locs.Location(iLoc).Loc_Name)
+                iItem.SubItems.Add("")
                 For iCen = 0 To Dispatch_Centers.Main_List.Count - 1
                     With oCalls(iLoc, iCen)
                         iItem.SubItems.Add(.Core_Can + .Core_Comp + .LS_Can + .LS_Comp + .LS_Unass + .Core_Unass)
@@ -622,6 +623,7 @@ Public Class frm_Reports_Chart
 
                 iCount = 0
                 iItem = New ListViewItem("Completed Calls")
+                iItem.SubItems.Add("")
                 For iCen = 0 To Dispatch_Centers.Main_List.Count - 1
                     iItem.SubItems.Add(oCalls(iLoc, iCen).Core_Comp)
                     iCount += oCalls(iLoc, iCen).Core_Comp
@@ -631,6 +633,7 @@ Public Class frm_Reports_Chart
 
                 iCount = 0
                 iItem = New ListViewItem("Cancelled Calls")
+                iItem.SubItems.Add("")
                 For iCen = 0 To Dispatch_Centers.Main_List.Count - 1
                     iItem.SubItems.Add(oCalls(iLoc, iCen).Core_Can)
                     iCount += oCalls(iLoc, iCen).Core_Can
@@ -640,6 +643,7 @@ Public Class frm_Reports_Chart
 
                 iCount = 0
                 iItem = New ListViewItem("Unassigned Calls")
+                iItem.SubItems.Add("")
                 For iCen = 0 To Dispatch_Centers.Main_List.Count - 1
                     iItem.SubItems.Add(oCalls(iLoc, iCen).Core_Unass)
                     iCount += oCalls(iLoc, iCen).Core_Unass
@@ -649,6 +653,7 @@ Public Class frm_Reports_Chart
 
                 iCount = 0
                 iItem = New ListViewItem("Quoted Calls")
+                iItem.SubItems.Add("")
                 For iCen = 0 To Dispatch_Centers.Main_List.Count - 1
                     iItem.SubItems.Add(oCalls(iLoc, iCen).Core_Quote)
                     iCount += oCalls(iLoc, iCen).Core_Quote
@@ -658,6 +663,7 @@ Public Class frm_Reports_Chart
 
                 iCount = 0
                 iItem = New ListViewItem("SubTotal Calls")
+                iItem.SubItems.Add("")
                 For iCen = 0 To Dispatch_Centers.Main_List.Count - 1
                     iItem.SubItems.Add(oCalls(iLoc, iCen).Core_Total)
                     iCount += oCalls(iLoc, iCen).Core_Total
@@ -668,6 +674,7 @@ Public Class frm_Reports_Chart
 
                 iCount = 0
                 iItem = New ListViewItem("Completed L/S")
+                iItem.SubItems.Add("")
                 For iCen = 0 To Dispatch_Centers.Main_List.Count - 1
                     iItem.SubItems.Add(oCalls(iLoc, iCen).LS_Comp)
                     iCount += oCalls(iLoc, iCen).LS_Comp
@@ -677,6 +684,7 @@ Public Class frm_Reports_Chart
 
                 iCount = 0
                 iItem = New ListViewItem("Cancelled L/S")
+                iItem.SubItems.Add("")
                 For iCen = 0 To Dispatch_Centers.Main_List.Count - 1
                     iItem.SubItems.Add(oCalls(iLoc, iCen).LS_Can)
                     iCount += oCalls(iLoc, iCen).LS_Can
@@ -686,6 +694,7 @@ Public Class frm_Reports_Chart
 
                 iCount = 0
                 iItem = New ListViewItem("Unassigned L/S")
+                iItem.SubItems.Add("")
                 For iCen = 0 To Dispatch_Centers.Main_List.Count - 1
                     iItem.SubItems.Add(oCalls(iLoc, iCen).LS_Unass)
                     iCount += oCalls(iLoc, iCen).LS_Unass
@@ -695,6 +704,7 @@ Public Class frm_Reports_Chart
 
                 iCount = 0
                 iItem = New ListViewItem("Quoted L/S")
+                iItem.SubItems.Add("")
                 For iCen = 0 To Dispatch_Centers.Main_List.Count - 1
                     iItem.SubItems.Add(oCalls(iLoc, iCen).LS_Quote)
                     iCount += oCalls(iLoc, iCen).LS_Quote
@@ -704,6 +714,7 @@ Public Class frm_Reports_Chart
 
                 iCount = 0
                 iItem = New ListViewItem("SubTotal L/S")
+                iItem.SubItems.Add("")
                 For iCen = 0 To Dispatch_Centers.Main_List.Count - 1
                     iItem.SubItems.Add(oCalls(iLoc, iCen).LS_Total)
                     iCount += oCalls(iLoc, iCen).LS_Total
@@ -713,6 +724,7 @@ Public Class frm_Reports_Chart
 
                 iCount = 0
                 iItem = New ListViewItem("Grand Total")
+                iItem.SubItems.Add("")
                 For iCen = 0 To Dispatch_Centers.Main_List.Count - 1
                     iItem.SubItems.Add(oCalls(iLoc, iCen).LS_Total + oCalls(iLoc, iCen).Core_Total)
                     iCount += oCalls(iLoc, iCen).LS_Total
@@ -1470,7 +1482,7 @@ Public Class frm_Reports_Chart
         Dim xlWS_Home As Excel.Worksheet
 
         For i = 1 To lvOutput.SelectedItems.Count
-            If i = 6 Or i = 11 Or i = 16 Or i = 21 Then
+            If i Mod 6 = 0 Then
                 j = j + 1
                 xlWS_Home = xlWB.Sheets(1)
                 xlWS_Home.Copy(Missing.Value, xlWB.Sheets(j))
