@@ -37,12 +37,14 @@ Public Class frm_Request_Additional_Service
     End Sub
 
     ''' <summary>
-    ''' Closing without Clear_To_Shutdown only hides the form, so a late reply still reaches
+    ''' Closing without Clear_To_Shutdown while a request is waiting only hides the form, so a late reply still reaches
     ''' Connection__New_Data and shows the form again.
     ''' </summary>
     Private Sub frm_Request_Additional_Service_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        If Clear_To_Shutdown = True Then
+        If Clear_To_Shutdown = True OrElse Not tmrWaiting.Enabled Then
             RemoveHandler PRIRELOR.WCF_Engine.Syncer.New_Data, AddressOf Connection__New_Data
+            tmrWaiting.Stop()
+            tmrWaiting.Dispose()
         Else
             e.Cancel = True
             Me.Visible = False
@@ -84,6 +86,8 @@ Public Class frm_Request_Additional_Service
 
             Case Else '3 = fail
                 Dim result_as_string As String = ""
+                lblStatus.Text = "Failed: " & data & vbCrLf & vbCrLf & get_Time()
+                buttSubmit.Enabled = True
         End Select
         buttCancel.Text = "Close"
         If WindowState = FormWindowState.Minimized Then WindowState = FormWindowState.Normal
