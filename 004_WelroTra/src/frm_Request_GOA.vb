@@ -60,6 +60,7 @@ Public Class frm_Request_GOA
     Private Sub frm_Request_GOA_FormClosing(sender As Object, e As Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Clear_To_Shutdown = True Then
             RemoveHandler Syncer.New_Data, AddressOf Connection__New_Data
+            If tmrWaiting IsNot Nothing Then tmrWaiting.Dispose()
         Else
             e.Cancel = True
             Me.Visible = False
@@ -142,6 +143,7 @@ Public Class frm_Request_GOA
         Dim Status As String = Cut(data, "*")
         Dim PO As String = Cut(data, "*")
 
+        Me.Visible = True
         tmrWaiting.Stop()
         ' Any other status leaves the label and button unchanged, so the report below sends the
         ' button's current text.
