@@ -7,6 +7,7 @@ Public Class frm_SVP
     Private defaultadd_continue As Boolean = False
     Private defaultadd_inprogress As Boolean = False
     Private defaultadd_stop As Boolean = False
+    Private defaultadd_error As String = ""
 
     ''' <summary>
     ''' Selected_Loc indexes Locs.Location and Selected_SVP indexes SVP_OLD. In both, 0 means
@@ -252,9 +253,9 @@ Public Class frm_SVP
         ' Show_SVP fills this box in currency format. When a "$" is present the first character is
         ' dropped, so "$25.00" and "25" both give 25.
         If txtExtra.Text.IndexOf("$") = -1 Then
-            Get_Screen.Amt = Val(txtExtra.Text)
+            Get_Screen.Amt = Val(txtExtra.Text.Replace(",", ""))
         Else
-            Get_Screen.Amt = Val(txtExtra.Text.Substring(1))
+            Get_Screen.Amt = Val(txtExtra.Text.Substring(1).Replace(",", ""))
         End If
         Get_Screen.Auto_ID = SVP_OLD(Selected_SVP).Auto_ID
             Get_Screen.Loc_ID = Locs.Location(Selected_Loc).ID_Num
@@ -278,6 +279,10 @@ Public Class frm_SVP
             Exit Sub
         End If
 
+        ' An empty title is built from the fields. For example, Lexus with no model and years 0
+        ' and 9999 gives "Lexus  0 - 9999".
+        If txtTitle.Text.Trim = "" Then txtTitle.Text = cmbMake.Text & " " & cmbModel.Text & " " & cmbFromYear.Text & " - " & cmbToYear.Text
+
         'test the svp name is not in use
         With SVP_OLD
             For Each sVP In .ToArray
@@ -290,10 +295,6 @@ Public Class frm_SVP
                 End If
             Next
         End With
-
-        ' An empty title is built from the fields. For example, Lexus with no model and years 0
-        ' and 9999 gives "Lexus  0 - 9999".
-        If txtTitle.Text.Trim = "" Then txtTitle.Text = cmbMake.Text & " " & cmbModel.Text & " " & cmbFromYear.Text & " - " & cmbToYear.Text
 
         'add new screen
         Dim n As strucSVP
@@ -372,7 +373,11 @@ Public Class frm_SVP
         Dim l As ListViewItem
         For Each l In lvSVP.CheckedItems
             'delete
-            TCP_Con.Send_Data("10020" & SVP_OLD(Val(l.SubItems(7).Text)).Auto_ID)
+            Dim idx As Integer = Val(l.SubItems(7).Text)
+            TCP_Con.Send_Data("10020" & SVP_OLD(idx).Auto_ID)
+            SVP_OLD(idx).SVP_Name = ""
+            SVP_OLD(idx).Loc_ID = 0
+            SVP_OLD(idx).Auto_ID = 0
             ' Each delete waits two seconds, calling DoEvents meanwhile. The list and button are
             ' disabled so the checked set cannot be changed during the loop.
             t = Now.AddSeconds(2)
@@ -420,6 +425,7 @@ Public Class frm_SVP
                 Me.Enabled = False
                 defaultadd_inprogress = True
                 defaultadd_stop = False
+                defaultadd_error = ""
                 Dim thd = New Threading.Thread(AddressOf Default_Add__Thread)
                 thd.Start()
 
@@ -459,7 +465,7 @@ Public Class frm_SVP
 
                 ' Only one insert is in flight at a time. This polls once a second until
                 ' SVP_Arrived or SVP_Errored sets defaultadd_continue. Setting defaultadd_stop
-                ' ends the run through the empty Catch, and the finish step still runs.
+                ' ends the run through the Catch, and the finish step still runs.
                 Do Until defaultadd_continue
                     System.Threading.Thread.Sleep(1000)
                     If defaultadd_stop Then
@@ -469,7 +475,7 @@ Public Class frm_SVP
                 defaultadd_continue = False
             Loop
         Catch ex As Exception
-
+            If Not defaultadd_stop Then defaultadd_error = ex.Message
         End Try
         ' Me.Enabled and the message box must run on the UI thread, so this goes through Invoke.
         ' It runs after a normal finish and after a stop.
@@ -479,7 +485,11 @@ Public Class frm_SVP
         Me.Enabled = True
         ' This allows the "SVP Added" and error messages to show again.
         defaultadd_inprogress = False
-        MessageBox.Show("Done", "Add Defaults")
+        If defaultadd_error <> "" Then
+            MessageBox.Show("Error Adding SVP: " & defaultadd_error, "Add Defaults")
+        Else
+            MessageBox.Show("Done", "Add Defaults")
+        End If
     End Sub
     Private Sub buttHelp_Click(sender As Object, e As EventArgs) Handles buttHelp.Click
 
