@@ -16,6 +16,7 @@ Public Class frm_ServerControl
     Private Sub buttChangeVersion_Click(sender As Object, e As EventArgs) Handles buttChangeVersion.Click
         Dim sVersion As String
         sVersion = InputBox("Enter Version", "New Version", WelroTra.PRIRELOR.Versioning.Current_Version).Trim
+        If sVersion = "" Then Exit Sub
         TCP_Con.Send_Data("20000" & sVersion)
     End Sub
 
@@ -194,7 +195,7 @@ Public Class frm_ServerControl
                 row.Cells("Index").Value = Per_D.Index
                 row.Cells("Login").Value = Per_D.Login
                 row.Cells("IP").Value = Per_D.IP
-                row.Cells("House").Value = Personnel_OLD_LIST(j).Dispatch_Center
+                row.Cells("House").Value = Personnel_OLD_LIST(j).House
                 row.Cells("Status").Value = sStatus
                 row.Cells("Locations").Value = Per_D.Locs
                 row.Cells("Version").Value = Per_D.Version
