@@ -120,11 +120,12 @@ Public Class frm_Service_Selector
 
     ''' <summary>
     ''' Grid editing is switched off, so this handler is what flips a row's tick, acting on the
-    ''' first selected row.
+    ''' row under the pointer.
     ''' </summary>
     Private Sub gx_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles gx.MouseDown
-        If Not Me.gx.SelectedItems.Count = 0 Then
-            With Me.gx.SelectedItems(0).GetRow
+        Dim hitPos As Integer = Me.gx.RowPositionFromPoint(e.X, e.Y)
+        If hitPos >= 0 AndAlso Me.gx.HitTest(e.X, e.Y) = GridArea.Cell Then
+            With Me.gx.GetRow(hitPos)
                 .BeginEdit()
                 .Cells("Service").Value = (.Cells("Service").Value = False)
                 .EndEdit()
