@@ -122,6 +122,15 @@ Public Class frm_Settings_v3
 
     End Sub
 
+    Private Sub frm_Settings_v3_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        RemoveHandler PRIRELOR.Accounts.PB_Finished, AddressOf Accounts_Reset__Finished
+        RemoveHandler PRIRELOR.Accounts.PB_Setup, AddressOf Accounts_Reset__PB_Setup
+        RemoveHandler PRIRELOR.Accounts.PB_Tick, AddressOf Accounts_Reset__PB_Tick
+        RemoveHandler PRIRELOR.Personnel.Mgr.PB_Finished, AddressOf Personnel_Reset__Finished
+        RemoveHandler PRIRELOR.Personnel.Mgr.PB_Setup, AddressOf Personnel_Reset__PB_Setup
+        RemoveHandler PRIRELOR.Personnel.Mgr.PB_Tick, AddressOf Personnel_Reset__PB_Tick
+    End Sub
+
     Private Sub cbAreaView_Click(sender As Object, e As EventArgs)
         Changes_Made = True
     End Sub
@@ -169,6 +178,7 @@ Public Class frm_Settings_v3
                 zBoot_Save_Everything()
             Else
                 ' Declining leaves the setting untouched and does not mark the form as changed.
+                cbDisableEncode.Checked = False
                 Exit Sub
             End If
         End If
@@ -194,7 +204,7 @@ Public Class frm_Settings_v3
     Private Sub Update_Maps_Download(ByVal iLoc As Integer)
         Try
             Try
-                Kill(Locs.Location(iLoc).Map_Name & "_")
+                Kill(My.Settings.Map_Path & Locs.Location(iLoc).Map_Name & "_")
             Catch
 
             End Try
@@ -216,6 +226,7 @@ Public Class frm_Settings_v3
                     If MsgBox("File has been downloading for over 60 seconds.  If you are using high-speed internet then your connection might of been Interrupted." & vbNewLine & vbNewLine & "Continue?", MsgBoxStyle.YesNo, "Download Map") = MsgBoxResult.No Then
                         Update_File_Failed = True
                     End If
+                    wait_time = Now.AddMinutes(1)
                 End If
 
             Loop
@@ -230,7 +241,8 @@ Public Class frm_Settings_v3
                 Try
                     Rename(My.Settings.Map_Path & Locs.Location(iLoc).Map_Name & "_", My.Settings.Map_Path & Locs.Location(iLoc).Map_Name)
                 Catch e As Exception
-
+                    Update_File_Failed = True
+                    Exit Sub
                 End Try
                 Try
                     ' Removes the temporary file if the rename did not consume it.
@@ -452,8 +464,9 @@ Public Class frm_Settings_v3
             cd.AnyColor = True
             cd.AllowFullOpen = True
             cd.FullOpen = True
-            cd.ShowDialog()
-            buttBackColor.BackColor = cd.Color
+            If cd.ShowDialog() = DialogResult.OK Then
+                buttBackColor.BackColor = cd.Color
+            End If
         Else
             buttBackColor.BackColor = Color.MidnightBlue
         End If
