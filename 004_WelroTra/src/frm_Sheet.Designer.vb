@@ -38,7 +38,7 @@ Partial Class frm_Sheet
         'gxSheet
         '
         Me.gxSheet.AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.True
-        Me.gxSheet.BoundMode = Janus.Windows.GridEX.BoundMode.Bound
+        Me.gxSheet.BoundMode = Janus.Windows.GridEX.BoundMode.Unbound
         Me.gxSheet.Dock = System.Windows.Forms.DockStyle.Fill
         Me.gxSheet.GroupByBoxVisible = False
         Me.gxSheet.HideSelection = Janus.Windows.GridEX.HideSelection.HighlightInactive
