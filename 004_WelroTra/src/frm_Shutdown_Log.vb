@@ -32,7 +32,11 @@ Public Class frm_Shutdown_Log
             ' grid then shows headers with no rows.
             Case eTCP_Send_IP.Main
                 ' Call and get the data back
-                sData = My.WebServices.WelroTra_alsaVan_p_Service1.Logs__Location_Shutdown__Load("And don't call me Surley")
+                Try
+                    sData = My.WebServices.WelroTra_alsaVan_p_Service1.Logs__Location_Shutdown__Load("And don't call me Surley")
+                Catch ex As Exception
+                    sError = ex.Message
+                End Try
 
         End Select
 
@@ -42,7 +46,13 @@ Public Class frm_Shutdown_Log
         End If
 
         ' Setup the delegate
-        Me.Invoke(New Report_Finished_Delegate(AddressOf Report_Finished), New Object() {sData})
+        Try
+            Me.Invoke(New Report_Finished_Delegate(AddressOf Report_Finished), New Object() {sData})
+        Catch ex As ObjectDisposedException
+            ' The form was closed before the data came back
+        Catch ex As InvalidOperationException
+            ' The form's window handle is gone, so there is nothing to show
+        End Try
     End Sub
     Private Delegate Sub Report_Finished_Delegate(ByVal sData As String)
     ''' <summary>
