@@ -164,6 +164,12 @@ Public Class frm_Swoop_Sites
     End Sub
 
     Private Sub NewSiteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NewSiteToolStripMenuItem.Click
+        Selected_Site_ID = ""
+        txtSite_Address.Text = ""
+        txtSite_Title.Text = ""
+        txtSite_GoogleID.Text = ""
+        txtSite_lat.Text = ""
+        txtSite_Lon.Text = ""
         buttUpdate.Visible = False
         buttCreate.Visible = True
         SplitContainer1.Panel2Collapsed = False
