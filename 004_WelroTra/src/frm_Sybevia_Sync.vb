@@ -209,9 +209,9 @@ Public Class frm_Sybevia_Sync
         cSettings.Disable_Filter_Change = cbDisable_Filter_Change.Checked
 
 
-        ' Closing is cancelled whenever the parsed amount is zero, whatever mileage option is
-        ' chosen, so nothing is saved until a non-zero amount is entered.
-        If cSettings.Mileage_Amt = 0 Then
+        ' Closing is cancelled when the Custom mileage option is chosen and the parsed amount is
+        ' zero, so nothing is saved until a non-zero amount is entered.
+        If rbMileage__Custom.Checked AndAlso cSettings.Mileage_Amt = 0 Then
             txtMileage_Amt.Focus()
             MessageBox.Show("If you select the Custom mileage amount, you must enter an amount to continue")
             e.Cancel = True
