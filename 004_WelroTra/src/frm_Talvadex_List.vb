@@ -533,6 +533,7 @@ End Class
         Refresh__Abort = False
 
         Dim t As New Threading.Thread(AddressOf Refresh_gx__Thread)
+        Refresh__Running = True
         t.Start()
 
     End Sub
@@ -602,8 +603,11 @@ ReStart:
                 ' Invoke waits for each row to be added before the next contact is checked.
                 Invoke(New Refresh_gx__Update_del(AddressOf Refresh_gx__Update), New Object() {c})
             Next
+            If Refresh__Restart Then GoTo ReStart
         Catch ex As Exception
-
+            If Not Refresh__Abort AndAlso IsHandleCreated Then
+                BeginInvoke(New MethodInvoker(Sub() MessageBox.Show(Me, "Search failed: " & ex.Message)))
+            End If
         End Try
 
         ' Reached even after a caught exception, so later searches are not locked out by a stale
