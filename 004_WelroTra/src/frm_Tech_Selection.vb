@@ -119,7 +119,7 @@ Public Class frm_Tech_Selection
             ' Tech_Counter counts locations added to the combo, not people. With more than 10, the
             ' list starts on a single location instead of "All Locations".
             If Tech_Counter > 10 Then
-                cmbLocation.Text = IDSS.Location.Locations.Loc_List(0).Loc_Name__Full
+                cmbLocation.Text = CStr(cmbLocation.Items(1))
             Else
                 cmbLocation.Text = "All Locations"
             End If
@@ -195,6 +195,13 @@ Public Class frm_Tech_Selection
             End If
 
             For Each p In IDSS.Personnel.Mgr.Personnel_List
+                ' A request made during this run sets the flag. The scan restarts from a
+                ' cleared grid with the filter and location stored last.
+                If refresh__Reset Then
+                    refresh__Reset = False
+                    Refresh__Thread()
+                    Exit Sub
+                End If
 
 
                 If Opt_Operations_Required Then
@@ -230,19 +237,17 @@ Public Class frm_Tech_Selection
                 If Filter_All OrElse (p.Get_Name & p.Job_Title__To_String & p.Displayed_ID).ToUpper.Contains(Filter) Then
                     async = Me.BeginInvoke(New Refresh__Insert_Del(AddressOf Refresh__Insert), p, Loc.Loc_Name__Full)
                     Me.EndInvoke(async)
-
-                    ' A request made during this run sets the flag. The scan restarts from a
-                    ' cleared grid with the filter and location stored last.
-                    If refresh__Reset Then
-                        refresh__Reset = False
-                        Refresh__Thread()
-                        Exit Sub
-                    End If
                 End If
             Next
 
             async = Me.BeginInvoke(New Windows.Forms.MethodInvoker(AddressOf Refresh__Finished))
             Me.EndInvoke(async)
+
+            If refresh__Reset Then
+                refresh__Reset = False
+                Refresh__Thread()
+                Exit Sub
+            End If
 
         Catch ex As Exception
 
