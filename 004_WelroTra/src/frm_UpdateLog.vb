@@ -13,8 +13,6 @@ Public Class frm_UpdateLog
     Private Sub frm_UpdateLog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Add_Note puts the line break before its text, so the box opens with one empty line and
         ' this header sits on the second line.
-        Add_Note("Version 4.45   09-25-06")
-
         ' Headers are plain text and this form never parses them. Nothing here checks or sorts by
         ' the version number or date, so a header placed out of order will simply show out of
         ' order.
@@ -43,6 +41,8 @@ Public Class frm_UpdateLog
         Add_Note("  -On server resets a new timer will reconnect the client after a certain amount of time, around 90 to 150 seconds.")
         Add_Note("  -Key holes should now display when a dispatcher takes a res keymake.")
         Add_Note("  -Added the option in call search to exclude Acc.Accounts.")
+        Add_Note("")
+        Add_Note("")
 
         Add_Note("Version 3.34   08-01-06")
         ' The literal starts with a doubled quote, so the item reads -"Added eta" with a quote
