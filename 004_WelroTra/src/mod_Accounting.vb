@@ -91,9 +91,9 @@ Module mod_Accounting
     ''' -2.789 gives -2.78. Text without a "." is returned unchanged.
     ''' </summary>
     Public Function Round_Down(ByVal d As Double) As Double
-        ' The padding keeps Substring in range when fewer than two decimals exist. For example,
-        ' "2.5    " cut to "2.5 " still parses as 2.5.
-        Dim d2 As String = d & "    " 'pads for return val
+        ' F15 writes fixed notation with 15 decimals, so there is no exponent to cut off and the
+        ' Substring stays in range. For example, 1E-20 gives "0.000000000000000", cut to "0.00".
+        Dim d2 As String = d.ToString("F15") & "    " 'pads for return val
 
         If d2.IndexOf(".") > -1 Then
             Return Val(d2.Substring(0, d2.IndexOf(".") + 3))
