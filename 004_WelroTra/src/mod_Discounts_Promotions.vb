@@ -19,8 +19,8 @@ Module mod_Discounts_Promotions
                       AutoNum & "hg95ks" & _
                       Title & "hg95ks" & _
                       Description & "hg95ks" & _
-                      Adjust_Amount & "hg95ks" & _
-                      Adjust_Percent & "hg95ks" & _
+                      Adjust_Amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks" & _
+                      Adjust_Percent.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks" & _
                       Location_Restriction & "hg95ks" & _
                       Code_ID & "hg95ks" & _
                       Services & "hg95ks" & _
