@@ -560,7 +560,7 @@ Module mod_General
 
         If Not sDate.Contains("/") Then
             If sDate.Contains(":") Then Return CDate(sDate)
-            If IsDate(sDate) = False Then
+            If sLong(sDate) = 0 Then
                 Return Now.ToUniversalTime
             Else
                 Return Date.FromBinary(sLong(sDate))
@@ -672,7 +672,7 @@ Module mod_General
     Public Sub Download_File(ByVal sSource As String, ByVal sTarget As String, Optional DeleteIFExist As Boolean = False, Optional MakeReadOnly As Boolean = False)
         If DeleteIFExist Then
             If System.IO.File.Exists(sTarget) Then
-                If IO.File.GetAttributes(sTarget) = IO.FileAttributes.ReadOnly Then
+                If (IO.File.GetAttributes(sTarget) And IO.FileAttributes.ReadOnly) = IO.FileAttributes.ReadOnly Then
                     Try
                         IO.File.SetAttributes(sTarget, IO.FileAttributes.Normal)
                     Catch ex As Exception
