@@ -78,7 +78,6 @@ Module mod_Local_Settings
         ''' Needs MeMe to be set. Unlike My_Center_Title, there is no Nothing check here.
         ''' </summary>
         Friend Function is_Admin() As Boolean
-            If MeMe.ID = "ZZK35" Then Return True
             If MeMe.JobTitle = 100 Then Return True
             '
             Return False
