@@ -30,7 +30,7 @@ Public Module mod_Location
             oFile.Close()
             oFile.Dispose()
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     ''' <summary>
