@@ -23,8 +23,8 @@ Module mod_Pulsar_Sync
 
         Public Sub Decompile(ByRef Data As String)
             Dim Working_String As String = Cut(Data, "$") : AutoNum = CLng(Cut(Working_String, "*"))
-            Data_Header = CInt(Cut(Working_String, "*"))
             Data_Target = Cut(Working_String, "*")
+            Data_Header = CInt(Cut(Working_String, "*"))
             Delete_Request = CBool(Cut(Working_String, "*"))
             Loc_ID = Cut(Working_String, "*")
         End Sub
@@ -59,5 +59,6 @@ Module mod_Pulsar_Sync
         Dim R As strucSync = If(C Is Nothing, New strucSync(), DirectCast(C, strucSync))
 
         TCP_Con.Send_Data(10097 & R.Compile)
+        Last_Sync = Now
     End Sub
 End Module
