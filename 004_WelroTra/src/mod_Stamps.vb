@@ -17,13 +17,14 @@ Module mod_Stamps
     ''' </summary>
     Sub Stamps_Load(Optional sPath As String = "")
         Try
-            Dim Fram As New IO.FileStream(IDSS.Paths.Install__Data & "Stamps.dat", IO.FileMode.Open), BinR As New IO.BinaryReader(Fram)
+            Using Fram As New IO.FileStream(IDSS.Paths.Install__Data & "Stamps.dat", IO.FileMode.Open), BinR As New IO.BinaryReader(Fram)
             Stamps.Personnel = CDate(BinR.ReadString)
             Stamps.MakesModels = CDate(BinR.ReadString)
             Stamps.Location = CDate(BinR.ReadString)
             Stamps.Area = CDate(BinR.ReadString)
             Stamps.My_Name = BinR.ReadString
             BinR.Close()
+            End Using
         Catch
         End Try
     End Sub
