@@ -66,8 +66,9 @@ Public Class strucAccounts
 
     ''' <summary>
     ''' Writes 49 fields, each followed by hg95ks, and ends the record with juAfj4 so several
-    ''' records can be joined in one string. Numbers and booleans take their default string form, so
-    ''' booleans go out as True or False.
+    ''' records can be joined in one string. Charges and Gas_Collect are written in the invariant
+    ''' culture (a dot before the fraction); other numbers and booleans take their default string
+    ''' form, so booleans go out as True or False.
     ''' </summary>
     Public Function Compile() As String
         Dim sTemp As String = ""
@@ -88,14 +89,14 @@ Public Class strucAccounts
         sTemp &= Terms & "hg95ks"
         sTemp &= Resale_Number & "hg95ks"
         sTemp &= IsRC & "hg95ks"
-        sTemp &= Charge_Air & "hg95ks"
-        sTemp &= Charge_CDU & "hg95ks"
-        sTemp &= Charge_JS & "hg95ks"
-        sTemp &= Charge_Tire & "hg95ks"
-        sTemp &= Charge_LockPick & "hg95ks"
-        sTemp &= Charge_Gas & "hg95ks"
-        sTemp &= Charge_GOA & "hg95ks"
-        sTemp &= Charge_Battery & "hg95ks"
+        sTemp &= Charge_Air.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
+        sTemp &= Charge_CDU.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
+        sTemp &= Charge_JS.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
+        sTemp &= Charge_Tire.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
+        sTemp &= Charge_LockPick.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
+        sTemp &= Charge_Gas.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
+        sTemp &= Charge_GOA.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
+        sTemp &= Charge_Battery.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
         sTemp &= Charge_Discount & "hg95ks"
         sTemp &= Accept_LS & "hg95ks"
         sTemp &= Accept_Pick & "hg95ks"
@@ -103,7 +104,7 @@ Public Class strucAccounts
         sTemp &= Send_Price & "hg95ks"
         sTemp &= Requirements & "hg95ks"
         sTemp &= Gas_Delivery & "hg95ks"
-        sTemp &= Gas_Collect & "hg95ks"
+        sTemp &= Gas_Collect.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
         sTemp &= ETA_TC1 & "hg95ks"
         sTemp &= ETA_TC2 & "hg95ks"
         sTemp &= ETA_TC3 & "hg95ks"
@@ -145,14 +146,14 @@ Public Class strucAccounts
         sTemp &= Terms & "hg95ks"
         sTemp &= Resale_Number & "hg95ks"
         sTemp &= IsRC & "hg95ks"
-        sTemp &= Charge_Air & "hg95ks"
-        sTemp &= Charge_CDU & "hg95ks"
-        sTemp &= Charge_JS & "hg95ks"
-        sTemp &= Charge_Tire & "hg95ks"
-        sTemp &= Charge_LockPick & "hg95ks"
-        sTemp &= Charge_Gas & "hg95ks"
-        sTemp &= Charge_GOA & "hg95ks"
-        sTemp &= Charge_Battery & "hg95ks"
+        sTemp &= Charge_Air.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
+        sTemp &= Charge_CDU.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
+        sTemp &= Charge_JS.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
+        sTemp &= Charge_Tire.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
+        sTemp &= Charge_LockPick.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
+        sTemp &= Charge_Gas.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
+        sTemp &= Charge_GOA.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
+        sTemp &= Charge_Battery.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
         sTemp &= Charge_Discount & "hg95ks"
         sTemp &= Accept_LS & "hg95ks"
         sTemp &= Accept_Pick & "hg95ks"
@@ -160,7 +161,7 @@ Public Class strucAccounts
         sTemp &= Send_Price & "hg95ks"
         sTemp &= Requirements & "hg95ks"
         sTemp &= Gas_Delivery & "hg95ks"
-        sTemp &= Gas_Collect & "hg95ks"
+        sTemp &= Gas_Collect.ToString(System.Globalization.CultureInfo.InvariantCulture) & "hg95ks"
         sTemp &= ETA_TC1 & "hg95ks"
         sTemp &= ETA_TC2 & "hg95ks"
         sTemp &= ETA_TC3 & "hg95ks"
