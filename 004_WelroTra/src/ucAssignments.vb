@@ -161,6 +161,7 @@ Public Class ucAssignments
     End Sub
 
     Private Sub gx_MouseUp(sender As Object, e As MouseEventArgs) Handles gx.MouseUp
+        If Selected_Per Is Nothing OrElse Selected_MA Is Nothing Then Exit Sub
 
         Dim mnu As New ContextMenu
 
@@ -291,8 +292,8 @@ Public Class ucAssignments
             ' An all-space name passes here but is rejected by the caller's whitespace check.
             If Regex.IsMatch(Name, "^[a-zA-Z0-9 ]{1,50}$") Then
                 ' The name is a duplicate only if it differs from the default. With the default
-                ' "", any match counts. The comparison is case-sensitive and covers only groups
-                ' assigned to the selected person.
+                ' "", any match counts. The comparison is case-sensitive and covers all groups
+                ' of the selected account.
                 If checkDuplicateGroups(Name) And Not Name = dfString Then
                     MessageBox.Show("Duplicate group name. Please try another group name", "Invalid Input", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
@@ -305,10 +306,10 @@ Public Class ucAssignments
         Return Name
     End Function
 
-    ' Checks whether the name is already used by one of the assigned groups
+    ' Checks whether the name is already used by one of the account's groups
     Private Function checkDuplicateGroups(ByVal grpNames As String) As Boolean
         Dim duplFlag = False
-        Dim lstActGrps As List(Of Personnel.SkillSets.Groups__Detail) = Personnel.SkillSets.Mgr_Skill_Sets.getGroups(Selected_Per.SkillSets__Assigned_Groups, Selected_MA.AutoNum)
+        Dim lstActGrps As List(Of Personnel.SkillSets.Groups__Detail) = Personnel.SkillSets.Mgr_Skill_Sets.getGroups(Selected_MA.AutoNum)
         For Each item As Personnel.SkillSets.Groups__Detail In lstActGrps
             If grpNames = item.Title Then
                 duplFlag = True
