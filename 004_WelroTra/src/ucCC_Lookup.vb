@@ -83,6 +83,9 @@ Public Class ucCC_Lookup
     End Sub
 
     Private Function getScanPay_Invoice(ByVal InvoiceNumber As String) As Invoices.Invoice
+        For Each c In CC_List
+            If Not IsNothing(c.ScanPay_Invoice) AndAlso c.ScanPay_Invoice.invoiceNumber = InvoiceNumber Then Return c.ScanPay_Invoice
+        Next
         For Each x In ScanPay_Results
             For Each y In x.data.invoices
                 If y.invoiceNumber = InvoiceNumber Then
@@ -357,9 +360,7 @@ Public Class ucCC_Lookup
                 ' above, so only unmatched ones remain here.
                 If y.status = "PENDING" Then Continue For
 
-                If y.Pulsar_Job_ID = Guid.Empty Then
-                    Await Find_Job_For_CC(y)
-                End If
+                Await Find_Job_For_CC(y)
 
                 Dim row As GridEXRow = gx.AddItem
                 row.BeginEdit()
@@ -427,12 +428,12 @@ Public Class ucCC_Lookup
         ' but not one at 10:45.
         If Pass AndAlso Counter < 30 Then
             x.Pulsar_Job_ID = Target.Call_UID
-            x.Pulsar_Job_Status = "Found Match in " & Target.Process_Flag__to_String
+            If Counter > 1 Then x.Pulsar_Job_Status = "Found Match in " & Target.Process_Flag__to_String
 
             ' A matched job with Process_Flag 0 becomes a new card record in CC2_List, so Push To
             ' Pending sends it along with CC_List.
             If Target.Process_Flag <> 0 Then
-                x.Pulsar_Job_Status = "Found Match in " & Target.Process_Flag__to_String
+                If Counter > 1 Then x.Pulsar_Job_Status = "Found Match in " & Target.Process_Flag__to_String
             Else
 
                 Dim cc As New CC__Detail
