@@ -5,6 +5,7 @@
 Public Class ucDate_Setter
     Private dtStart As DateTimePicker = Nothing
     Private dtEnd As DateTimePicker = Nothing
+    Private moreMenu As ContextMenu = Nothing
 
     Public Sub Setup(ByVal dt_Start As DateTimePicker, ByVal dt_End As DateTimePicker)
         Me.dtStart = dt_Start
@@ -20,6 +21,11 @@ Public Class ucDate_Setter
 
     Private Sub UcDate_Setter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+    End Sub
+
+    Private Sub UcDate_Setter_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+        If IsNothing(Me.moreMenu) = False Then Me.moreMenu.Dispose()
+        Me.moreMenu = Nothing
     End Sub
 
     Private Sub buttYesterday_LinkClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttYesterday.Click
@@ -64,7 +70,9 @@ Public Class ucDate_Setter
     ''' month back three months.
     ''' </summary>
     Private Sub buttMore_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles buttMore.MouseUp
+        If IsNothing(Me.moreMenu) = False Then Me.moreMenu.Dispose()
         Dim months = New ContextMenu
+        Me.moreMenu = months
 
         Dim sel_month = New Date(Now.Year, Now.Month, 1, 0, 0, 0)
         ' Whole days elapsed since the 1st, so on the 1st this reads 0 days.
