@@ -148,6 +148,7 @@ Public Class ucGroups
 
             'When the External director causes a change to a user's data 
             isUser_Data_Loaded = True
+            SandG.Clear()
             ' BuildUserAssignments matches against SandG as it stands when its reply arrives.
             ' Skills or groups that arrive after that reply are not shown as assigned until data
             ' is requested again.
@@ -710,7 +711,7 @@ Public Class ucGroups
                 ' An item without an AutoNum tag sends nothing.
                 If String.IsNullOrWhiteSpace(ID) Then Return
 
-                If menuItem.Checked Then
+                If Not menuItem.Checked Then
                     ' Build / Send packet
                     IDSS.WCF_Engine.SendData(CommsInterface.TCP_Header.Ack_UG_Assign, IDSS.WCF_Engine.Sections.Location_Settings, 0, my_page_id, {per_id, ID, Type}, Nothing, Nothing)
                 Else
