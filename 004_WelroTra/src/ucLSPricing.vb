@@ -97,13 +97,13 @@ Public Class ucLSPricing
     Private Sub FormInit()
         LoadVendorInfo()
         ' Runs after LoadVendorInfo has already bound the vendor list through its own Invoke, so
-        ' SelectedIndex below has items to pick from.
+        ' the list is filled, if the reply held vendors, before SelectedIndex below.
         Me.Invoke(New MethodInvoker(AddressOf FormInit__Finished))
     End Sub
     Private Sub FormInit__Finished()
-        ' Needs at least one vendor in the list. Selecting it fires the vendor handler, which
-        ' loads makes.
-        vVendor.SelectedIndex = 0
+        ' With at least one vendor in the list, the first is selected. Selecting it fires the
+        ' vendor handler, which loads makes.
+        If vVendor.Items.Count > 0 Then vVendor.SelectedIndex = 0
         CheckedListBox1.CheckOnClick = True
         Keyinfo.TabPages(0).Text = "Vehicle Info"
         Keyinfo.TabPages(1).Text = "Key Prices"
@@ -461,8 +461,8 @@ Public Class ucLSPricing
         CurrentPartsList = Decoded
     End Sub
     Private Sub CheckedListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CheckedListBox1.SelectedIndexChanged
-        ' Any failure here, such as no parts list or an image that fails to download, is caught
-        ' silently. The grid is left as far as it got.
+        ' Any failure here, such as no parts list, is reported and the grid is left as far as it
+        ' got. An image that fails to download leaves its cell empty.
         Try
 
             ShowPartsList.Clear()
@@ -519,14 +519,23 @@ Public Class ucLSPricing
                 For Each r As DataGridViewRow In DataGridView1.Rows
                     Dim imgStream As System.IO.Stream
 
-                    With r.Cells(0)
-                        ' Downloads each row's image synchronously, one request per row.
-                        imgStream = WebRequest.Create(.Value).GetResponse.GetResponseStream
-                    End With
-
-                    ' Scaled to 150x150 whatever the source shape, to match the column width and
-                    ' row height.
-                    r.Cells("Image").Value = New Bitmap(New Bitmap(imgStream), New Size(150, 150))
+                    Try
+                        With r.Cells(0)
+                            ' Downloads each row's image synchronously, one request per row.
+                            Using imgResp As WebResponse = WebRequest.Create(.Value).GetResponse
+                                imgStream = imgResp.GetResponseStream
+                                Using imgStream
+                                    ' Scaled to 150x150 whatever the source shape, to match the column width and
+                                    ' row height.
+                                    Using srcBmp As New Bitmap(imgStream)
+                                        r.Cells("Image").Value = New Bitmap(srcBmp, New Size(150, 150))
+                                    End Using
+                                End Using
+                            End Using
+                        End With
+                    Catch
+                        ' A missing or unreachable image leaves the cell empty.
+                    End Try
                     r.Height = 150
                 Next
 
@@ -540,7 +549,7 @@ Public Class ucLSPricing
             DataGridView1.Update()
             DataGridView1.Refresh()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
 
@@ -550,7 +559,7 @@ Public Class ucLSPricing
             ' change.
             rSku.Text = DataGridView1.SelectedRows(0).Cells("SKU").Value
             rPrice.Text = DataGridView1.SelectedRows(0).Cells("PRICE").Value
-            rType.Text = CheckedListBox1.CheckedItems(0).ToString()
+            rType.Text = If(CheckedListBox1.CheckedItems.Count > 0, CheckedListBox1.CheckedItems(0).ToString(), "")
             ' E.g. type "Remote", vendor "V1", SKU "123", price "45.00" gives
             ' "Remote/V1/123/$45.00 plus tax".
             rAddInfo.Text = rType.Text & "/" & rVendor.Text & "/" & rSku.Text & "/$" & rPrice.Text & " plus tax"
