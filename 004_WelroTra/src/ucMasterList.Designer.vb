@@ -125,7 +125,7 @@ Partial Class ucMasterList
         '
         'btRename
         '
-        Me.btRename.Location = New System.Drawing.Point(615, 155)
+        Me.btRename.Location = New System.Drawing.Point(534, 155)
         Me.btRename.Name = "btRename"
         Me.btRename.Size = New System.Drawing.Size(75, 23)
         Me.btRename.TabIndex = 23
