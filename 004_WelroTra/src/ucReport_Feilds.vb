@@ -390,9 +390,9 @@ Public Class ucReport_Feilds
         If Auto_End_Date_Shift__Days > 0 Then
 
             Dim d As Date = New Date(Me.getDate_Start.Year, Me.getDate_Start.Month, Me.getDate_Start.Day, 23, 59, 59, 998)
-            ' The end becomes 23:59:59.998 six days after the start day. For example, a start of 3
-            ' Mar gives an end of 9 Mar 23:59:59.998.
-            Me.set_Date_End(d.AddDays(6))
+            ' The end becomes 23:59:59.998 the set number of days after the start day. For example,
+            ' with a shift of six, a start of 3 Mar gives an end of 9 Mar 23:59:59.998.
+            Me.set_Date_End(d.AddDays(Auto_End_Date_Shift__Days))
         End If
     End Sub
 End Class
