@@ -57,6 +57,9 @@ Public Class ucSquareSettings
                     If r.Result_to_Boolean() = False Then
                         registerButton.Enabled = True
                         registerButton.Text = "Register"
+                    Else
+                        registerButton.Enabled = False
+                        registerButton.Text = "Already Registered"
                     End If
 
             End Select
