@@ -88,13 +88,13 @@ Public Class ucSwoopAPSettings
                 rbProcess_Match.Checked = False
                 rbProcess_All.Checked = False
             Case Is = 1
-                rbProcess_Disabled.Checked = False
                 rbProcess_Match.Checked = True
+                rbProcess_Disabled.Checked = False
                 rbProcess_All.Checked = False
             Case Is = 2
+                rbProcess_All.Checked = True
                 rbProcess_Disabled.Checked = False
                 rbProcess_Match.Checked = False
-                rbProcess_All.Checked = True
         End Select
 
 
