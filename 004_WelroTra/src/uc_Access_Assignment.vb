@@ -160,9 +160,9 @@ Public Class uc_Access_Assignment
             Dim tAccess As New PRIRELOR.Access.Access_Applied__Detail
             tAccess.DeCompile(results)
             For Each oAccess As PRIRELOR.Access.Access_Applied__Detail In Applied_Profiles
-                ' Each returned record replaces the cached one with the same Target_ID, or is
-                ' added when no cached record matches.
-                If oAccess.Target_ID = tAccess.Target_ID Then
+                ' Each returned record replaces the cached one with the same Target_ID and
+                ' Target_Type, or is added when no cached record matches.
+                If oAccess.Target_ID = tAccess.Target_ID AndAlso oAccess.Target_Type = tAccess.Target_Type Then
                     Applied_Profiles.Remove(oAccess)
                     Applied_Profiles.Add(tAccess)
                     ' The GoTo leaves the For Each right after the list is changed, because
@@ -301,7 +301,7 @@ NextOne:
             End With
 
 
-            dRow.BeginEdit()
+            dRow.EndEdit()
             Dim blocs As Boolean = False
             For Each oLoc As PRIRELOR.Location.Location__Detail In Selected_Locations
                 If oLoc.MA_ID = oMA.AutoNum Then
@@ -332,7 +332,7 @@ NextOne:
                     dLocRow.Cells.Item("bg").Value = bg
                     dLocRow.Cells.Item("ID").Value = oLoc.Loc_ID
                     dLocRow.Cells.Item("isMA").Value = False
-                    dLocRow.BeginEdit()
+                    dLocRow.EndEdit()
                 End If
             Next
             ' With locations hidden, an MA row that still reads "No Access" is blanked once any of
@@ -576,9 +576,9 @@ NextOne:
             If oAccess.AutoNum = 1 Then Continue For
             If oAccess.MA_ID = 0 Then
                 System_Profiles_ML.DropDownItems.Add(oAccess.Title, Nothing, AddressOf menu__Apply_All_MAs_Profile).Tag = oAccess.AutoNum
-                System_Profiles.DropDownItems.Add(oAccess.Title, Nothing, AddressOf menu__Apply_All_MAs_Profile).Tag = oAccess.AutoNum
+                System_Profiles.DropDownItems.Add(oAccess.Title, Nothing, AddressOf menu__Apply_All_Locs_Profile).Tag = oAccess.AutoNum
             Else
-                Custom_Profiles_ML.DropDownItems.Add(oAccess.Title, Nothing, AddressOf menu__Apply_All_Locs_Profile).Tag = oAccess.AutoNum
+                Custom_Profiles_ML.DropDownItems.Add(oAccess.Title, Nothing, AddressOf menu__Apply_All_MAs_Profile).Tag = oAccess.AutoNum
                 Custom_Profiles.DropDownItems.Add(oAccess.Title, Nothing, AddressOf menu__Apply_All_Locs_Profile).Tag = oAccess.AutoNum
             End If
         Next
@@ -650,6 +650,7 @@ NextOne:
         For Each ap As PRIRELOR.Access.Access_Applied__Detail In Changes
             bData &= ap.Compile
         Next
+        Enable_All(False)
         Call PRIRELOR.WCF_Engine.SendData(7260, PRIRELOR.WCF_Engine.Sections.Personnel, 0, my_page_id, {bData, Selected_User.ID}, Nothing, Nothing)
     End Sub
 
