@@ -102,8 +102,9 @@ Public Class uc_Assessment__Setup
                 Case IDSS.WCF_Engine.Sections.Location_Settings
                     Select Case r.header
                         Case 8700 'New_Assess__Request
-                            ' The list is not reloaded after a create.
+                            ' The list is reloaded after a create.
                             buttNewAssignment.Enabled = True
+                            Refresh_Assessments()
 
                         Case 8710 'Assessment List
                             Decompile_Result(r.Results)
@@ -165,6 +166,7 @@ Public Class uc_Assessment__Setup
     End Sub
 
     Private Ass_List As New List(Of Assessment__Detail)
+    Private Grid_Menu As ContextMenu
 
 
     Private Sub QuestionnaireToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles QuestionnaireToolStripMenuItem.Click
@@ -193,13 +195,20 @@ Public Class uc_Assessment__Setup
     Private Sub gx_MouseUp(sender As Object, e As MouseEventArgs) Handles gx.MouseUp
         If gx.SelectedItems.Count = 0 Then Exit Sub
 
+        If Grid_Menu IsNot Nothing Then Grid_Menu.Dispose()
         Dim menu As New ContextMenu()
+        Grid_Menu = menu
         With menu.MenuItems
             ' Only the first selected row is offered.
             .Add("Open " & gx.SelectedItems(0).GetRow.Cells("Title").Value, AddressOf menu__Open_Ass)
 
         End With
         menu.Show(sender, e.Location)
+    End Sub
+
+    Private Sub uc_Assessment__Setup_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        If Grid_Menu IsNot Nothing Then Grid_Menu.Dispose()
+        Grid_Menu = Nothing
     End Sub
 
     Private Sub menu__Open_Ass(sender As Object, e As EventArgs)
