@@ -25,6 +25,10 @@ Public Class uc_Digital_Offer
 		' receiving them.
 		RemoveHandler PRIRELOR.WCF_Engine.Req.Response, AddressOf Connection__Response
 		RemoveHandler PRIRELOR.WCF_Engine.Syncer.New_Data, AddressOf Connection__New_Data
+		If tmr1 IsNot Nothing Then
+			tmr1.Stop()
+			tmr1.Dispose()
+		End If
 	End Sub
 
 
@@ -145,8 +149,9 @@ Public Class uc_Digital_Offer
 		Dim iETA As Integer = 0
 		Dim dAmt As Decimal = 0
 		iETA = mod_General.sInt(InputBox("Enter ETA", "Counter", mod_General.sInt(Parent_Call.Screen_Fix_ETA)))
-		' Zero aborts before anything is disabled or sent.
-		If iETA = 0 Then
+		' Zero, or an offer that expired while the prompt was open, aborts before anything is
+		' disabled or sent.
+		If iETA = 0 OrElse DateDiff(DateInterval.Second, Now, Expires_At) < 0 Then
 			' Abort
 			Exit Sub
 		End If
@@ -186,7 +191,7 @@ Public Class uc_Digital_Offer
 		' Send command
 		Dim iETA As Integer = 0
 		iETA = mod_General.sInt(InputBox("Enter ETA", "Accept", mod_General.sInt(Parent_Call.Screen_Fix_ETA)))
-		If iETA = 0 Then
+		If iETA = 0 OrElse DateDiff(DateInterval.Second, Now, Expires_At) < 0 Then
 			' Abort
 			Exit Sub
 		End If
@@ -212,7 +217,7 @@ Public Class uc_Digital_Offer
 		End Try
 		' Runs whether or not the send threw, so the screen always ends in the declined state and
 		' the timer stops.
-		Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf Reject__Success))
+		Try : Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf Reject__Success)) : Catch ex As Exception : End Try
 
 	End Sub
 	Private Sub Counter__Thread(ByVal amt As Decimal)
@@ -234,7 +239,7 @@ Public Class uc_Digital_Offer
 			PRIRELOR.Loggingx.Logger.Record(ex, "Counter__Thread", FILE_TAG, True)
 			' An exception while countering ends the offer: the timer stops and the controls stay
 			' disabled.
-			Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf Reply__Declined))
+			Try : Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf Reply__Declined)) : Catch exInv As Exception : End Try
 		End Try
 
 	End Sub
@@ -253,7 +258,7 @@ Public Class uc_Digital_Offer
 
 		Catch ex As Exception
 			PRIRELOR.Loggingx.Logger.Record(ex, "Accept__Thread", FILE_TAG, True)
-			Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf Reply__Declined))
+			Try : Me.Invoke(New System.Windows.Forms.MethodInvoker(AddressOf Reply__Declined)) : Catch exInv As Exception : End Try
 		End Try
 
 	End Sub
@@ -261,7 +266,7 @@ Public Class uc_Digital_Offer
 
 	Private Sub Reply__Counter_Declined()
 		lblStatus.Text = "Counter Declined"
-		Enable_All()
+		If DateDiff(DateInterval.Second, Now, Expires_At) >= 0 Then Enable_All()
 	End Sub
 	Private Sub Reply__Declined()
 		lblStatus.Text = "Offer Declined"
