@@ -57,7 +57,7 @@ Public Class uc_Digital_Settings
         End If
         ' This account type is deleted straight away, with no online check and no confirmation.
         If Me.Selected_Digital_Account.is_TowMagic Then
-            Dim lvItem As ListViewItem = Me.lvDigitals.SelectedItems(0)
+            Dim lvItem As ListViewItem = If(Me.lvDigitals.SelectedItems.Count > 0, Me.lvDigitals.SelectedItems(0), Nothing)
             PRIRELOR.WCF_Engine.SendData(6520, PRIRELOR.WCF_Engine.Sections.Location_Settings, Me.Selected_Location_ID, My_ID, {CStr(My_Settings.MeMe.Display_Name)}, Nothing, {Me.Selected_Digital_Account.Account_UID})
             ' Delete stays disabled until the 6520 reply re-enables it, in both the success and
             ' failure case.
@@ -80,7 +80,7 @@ Public Class uc_Digital_Settings
                 End If
             End If
 
-            Dim lvItem As ListViewItem = Me.lvDigitals.SelectedItems(0)
+            Dim lvItem As ListViewItem = If(Me.lvDigitals.SelectedItems.Count > 0, Me.lvDigitals.SelectedItems(0), Nothing)
             PRIRELOR.WCF_Engine.SendData(6520, PRIRELOR.WCF_Engine.Sections.Location_Settings, Me.Selected_Location_ID, My_ID, {CStr(My_Settings.MeMe.Display_Name)}, Nothing, {Me.Selected_Digital_Account.Account_UID})
             Me.buttRemoveDigital.Enabled = False
         End If
@@ -350,9 +350,8 @@ Public Class uc_Digital_Settings
         ' keeps the last selected account.
         Me.Selected_Digital_Account = get_Digital(Me.lvDigitals.SelectedItems(0).Tag)
         buttUnregister.Enabled = True
-        ' The indexes here must follow the column order built in Refresh_Digitals: 1 is Vendor ID,
-        ' 3 is Status, 5 is Club Loc ID and 6 is Option1 (the hidden token column). Other handlers
-        ' read the same indexes.
+        ' The index here must follow the column order built in Refresh_Digitals: 3 is Status. The
+        ' other handlers read the account object instead.
         If Me.lvDigitals.SelectedItems(0).SubItems(3).Text = "Unregistered" Then
             buttRegister.Enabled = True
         Else
@@ -403,20 +402,20 @@ Public Class uc_Digital_Settings
         If IsNothing(Me.Selected_Digital_Account) = False Then
             'send unregistration notice
             Dim _Account = Me.Selected_Digital_Account
-            ' Values are read from the selected row's cells rather than from the account object.
+            ' Values are read from the account object.
             ' Only Client IDs "GCOAPI" and "RDAM" send a LocationID.
-            Dim AssetCenterID As String = Me.lvDigitals.SelectedItems(0).SubItems(5).Text
+            Dim AssetCenterID As String = _Account.Club_Loc_ID
             Dim newURL As String = ""
             If _Account.Client_ID = "GCOAPI" Or _Account.Client_ID = "RDAM" Then
                 newURL = newURL & """ClientID"": """ & _Account.Client_ID & ""","
-                newURL = newURL & """ContractorID"": """ & Me.lvDigitals.SelectedItems(0).SubItems(1).Text & ""","
+                newURL = newURL & """ContractorID"": """ & _Account.Vendor_ID & ""","
                 newURL = newURL & """LocationID"": """ & AssetCenterID & ""","
-                newURL = newURL & """Token"": """ & Me.lvDigitals.SelectedItems(0).SubItems(6).Text & """"
+                newURL = newURL & """Token"": """ & _Account.Option1 & """"
                 newURL = "{" & newURL & "}"
             Else
                 newURL = newURL & """ClientID"": """ & _Account.Client_ID & ""","
-                newURL = newURL & """ContractorID"": """ & Me.lvDigitals.SelectedItems(0).SubItems(1).Text & ""","
-                newURL = newURL & """Token"": """ & Me.lvDigitals.SelectedItems(0).SubItems(6).Text & """"
+                newURL = newURL & """ContractorID"": """ & _Account.Vendor_ID & ""","
+                newURL = newURL & """Token"": """ & _Account.Option1 & """"
                 newURL = "{" & newURL & "}"
             End If
 
@@ -510,12 +509,12 @@ Public Class uc_Digital_Settings
     Private Sub buttRegisterNew_Click(sender As Object, e As EventArgs) Handles buttRegisterNew.Click
         If IsNothing(Me.Selected_Digital_Account) = False Then
             Dim _Account = Me.Selected_Digital_Account
-            Dim AssetCenterID As String = Me.lvDigitals.SelectedItems(0).SubItems(5).Text
+            Dim AssetCenterID As String = _Account.Club_Loc_ID
             If _Account.Account <> "Sybevia" Then
                 If _Account.Client_ID = "GCOAPI" Or _Account.Client_ID = "RDAM" Then
                     Dim newURL As String = ""
                     newURL = newURL & """ClientID"": """ & _Account.Client_ID & ""","
-                    newURL = newURL & """ContractorID"": """ & Me.lvDigitals.SelectedItems(0).SubItems(1).Text & ""","
+                    newURL = newURL & """ContractorID"": """ & _Account.Vendor_ID & ""","
                     newURL = newURL & """LocationID"": """ & AssetCenterID & ""","
                     newURL = newURL & """TaxID"": """ & _Account.Tax_ID & ""","
                     newURL = newURL & """ContactName"": """ & _Account.Contact_Name & ""","
@@ -532,7 +531,7 @@ Public Class uc_Digital_Settings
                 Else
                     Dim newURL As String = ""
                     newURL = newURL & """ClientID"": """ & _Account.Client_ID & ""","
-                    newURL = newURL & """ContractorID"": """ & Me.lvDigitals.SelectedItems(0).SubItems(1).Text & ""","
+                    newURL = newURL & """ContractorID"": """ & _Account.Vendor_ID & ""","
                     newURL = newURL & """TaxID"": """ & _Account.Tax_ID & ""","
                     newURL = newURL & """ContactName"": """ & _Account.Contact_Name & ""","
                     newURL = newURL & """ContactPhone"": """ & _Account.Contact_Phone & ""","
@@ -931,6 +930,7 @@ Public Class uc_Digital_Settings
             Swoop.Created_On = Now.ToUniversalTime
 
             Me.Swoop_Is_Test = False
+            Swoop.Account = "Sybevia-Swoop"
             ' Only admins are asked about a test account. Button2 is the default, so pressing
             ' Enter answers No and creates a live account.
             If My_Settings.is_Admin Then
@@ -1007,6 +1007,7 @@ Public Class uc_Digital_Settings
                 With _Sybevia
                     .UID = Guid.NewGuid
                     .Acc_ID = PRIRELOR.Misc.Get_Special_ID
+                    .Loc_ID = Me.New_Account.Loc_ID
                     If Me.Swoop_Is_Test = True Then
                         .Account_Name = "Sybevia-Swoop.STAGING"
                     Else
@@ -1168,7 +1169,7 @@ Public Class uc_Digital_Settings
                     Dim newURL As String = ""
                     Dim splitter As String = "*Ak33%"
                     newURL = newURL & _Account.Client_ID & splitter
-                    newURL = newURL & Me.lvDigitals.SelectedItems(0).SubItems(1).Text & splitter
+                    newURL = newURL & _Account.Vendor_ID & splitter
                     newURL = newURL & _Account.Club_Loc_ID & splitter
                     newURL = newURL & _Account.Tax_ID & splitter
                     newURL = newURL & _Account.Contact_Name & splitter
