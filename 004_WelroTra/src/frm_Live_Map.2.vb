@@ -353,10 +353,10 @@ Partial Public Class frm_Live_Map
                 Try
                     If ((isVehicle = False) AndAlso (tmp_P2.Tech_Device_ID = p.Device_ID)) OrElse
                         (isVehicle AndAlso (tmp_P2.Vehicle_Device_ID = p.Device_ID)) Then
-                        ' A ping is used only when its latitude differs from the current ping and
-                        ' it is not older than it. Repeated or out-of-order pings leave the
-                        ' profile unchanged.
-                        If tmp_P2.Current_Ping.Lat <> p.Lat Then
+                        ' A ping is used only when its latitude or longitude differs from the
+                        ' current ping and it is not older than it. Repeated or out-of-order pings
+                        ' leave the profile unchanged.
+                        If tmp_P2.Current_Ping.Lat <> p.Lat OrElse tmp_P2.Current_Ping.Lon <> p.Lon Then
                             If tmp_P2.Current_Ping.GMT_Stamp <= p.GMT_Stamp Then
 
                                 'Assumption---Profiles List is already Sorted via LinQ when Created
