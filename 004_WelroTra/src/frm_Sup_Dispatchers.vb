@@ -7,8 +7,8 @@ Public Class frm_Sup_Dispatchers
         Me.Icon = My.Resources.icon_dispatcher
         Refresh_List()
 
-        dtpStart.Value = Now.Month & "/" & Now.Day & "/" & Now.Year & " 12:00 am"
-        dtpEnd.Value = Now.Month & "/" & Now.Day & "/" & Now.Year & " 11:59 pm"
+        dtpStart.Value = Now.Date
+        dtpEnd.Value = Now.Date.AddHours(23).AddMinutes(59)
         dtpStart.CustomFormat = "dddd, MMMM dd, yyyy  hh:mm tt"
         dtpEnd.CustomFormat = "dddd, MMMM dd, yyyy  hh:mm tt"
 
