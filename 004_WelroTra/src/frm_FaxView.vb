@@ -181,8 +181,8 @@ Public Class frm_FaxView
     End Function
 
     Private Sub frm_FaxView_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        dtpStart.Value = CDate(Date.Now.Month & "/" & Date.Now.Day & "/" & Date.Now.Year & " 12:00 am")
-        dtpEnd.Value = CDate(Date.Now.Month & "/" & Date.Now.Day & "/" & Date.Now.Year & " 11:59 pm")
+        dtpStart.Value = Date.Now.Date
+        dtpEnd.Value = Date.Now.Date.AddHours(23).AddMinutes(59)
         dtpStart.CustomFormat = "dddd, MMMM dd, yyyy  hh:mm tt"
         dtpEnd.CustomFormat = "dddd, MMMM dd, yyyy  hh:mm tt"
     End Sub
