@@ -94,10 +94,9 @@ Public Class frm_BluePhone
         'Set up the Columns with appropriate headings
         Setup_Columns_Detailed()
 
-        ' The text is converted with the current culture, so it assumes month-first order.
         ' Together the two values cover today from midnight to 11:59 pm.
-        dtpStart.Value = Now.Month & "/" & Now.Day & "/" & Now.Year & " 12:00 am"
-        dtpEnd.Value = Now.Month & "/" & Now.Day & "/" & Now.Year & " 11:59 pm"
+        dtpStart.Value = Now.Date
+        dtpEnd.Value = Now.Date.AddHours(23).AddMinutes(59)
 
         dtpStart.CustomFormat = "dddd, MMMM dd, yyyy  hh:mm tt"
         dtpEnd.CustomFormat = "dddd, MMMM dd, yyyy  hh:mm tt"
