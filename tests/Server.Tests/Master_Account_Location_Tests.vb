@@ -175,4 +175,26 @@ Partial Public Class ServerTests
         Assert.Equal(200D, back.Labor)
         Assert.Equal("", back.Auth_Adj)
     End Sub
+
+    <Fact>
+    Public Sub A_Locations_Tenth_Discount_Is_Saved()
+        Signed_In()
+        Dim loc = Location_Record()
+        Loc_List().Add(loc)
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim f As New frm_LocationN
+        f.Show()
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        CType(Field(f, "cmbLocations"), ComboBox).Text = loc.Loc_Name__Full
+        Loc_List().Remove(loc)
+        ' The last of the ten discount rows ticked and filled in, then read as Save Changes reads the screen.
+        Dim li = CType(Field(f, "lvDiscounts"), ListView).Items(9)
+        li.Checked = True
+        li.SubItems(0).Text = "Seniors"
+        li.SubItems(1).Text = "10"
+        Dim l = CType(GetType(frm_LocationN).GetMethod("Get_Screen", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, Nothing), Location.Location__Detail)
+        f.Close()
+        Assert.True(l.Discount(10).Used)
+        Assert.Equal("Seniors", l.Discount(10).Title)
+    End Sub
 End Class
