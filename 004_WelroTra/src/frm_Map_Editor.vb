@@ -20,6 +20,7 @@ Public Class frm_Map_Editor
     Private Selected_Map As Map_Manager__Detail = Nothing
     Private Selected_ZD As Zone_Settings__Detail = Nothing
     Private Org_Map As String = ""
+    Private Org_Map__Sent As String = ""
 
     'Is this map an Alt Map
     Private Is_Altmap As Boolean
@@ -185,6 +186,7 @@ Public Class frm_Map_Editor
                             mm.Set_Values()
                         End If
 
+                        Org_Map = Org_Map__Sent
                         Update_Map__Running = False
 
                         ' Save may send two requests, for the map and for the settings. "Changes
@@ -217,6 +219,9 @@ Public Class frm_Map_Editor
             Case 5005 'Update Settings
                 If Not r.Result_to_Boolean Then
                     Logger.Record("Failed to update map settings", "Connection Response", FILE_TAG, False, "")
+                    Update_Settings__Running = False
+                    buttSaveChanges.Enabled = True
+                    buttSaveChanges.Text = "Save Changes"
                 Else
                     Update_Settings__Running = False
                     ' The server's settings string becomes the new baseline that the next Save
@@ -1246,9 +1251,9 @@ Get_ID:
 
         With Selected_ZD
             .No_Public_Range__Start = dtpCore_Start.Value
-            .No_Public_Range__End = dtpCore_Start.Value
+            .No_Public_Range__End = dtpCore_End.Value
 
-            .No_LS_Range__Start = dtpLS_End.Value
+            .No_LS_Range__Start = dtpLS_Start.Value
             .No_LS_Range__End = dtpLS_End.Value
         End With
     End Sub
@@ -1279,6 +1284,13 @@ Get_ID:
         Selected_Map.Zone_Settings.Remove(Selected_ZD)
 
         'Delete
+        Selected_Zone = Nothing
+        Selected_Poly = Nothing
+        Selected_ZD = Nothing
+        Selected_Pin_To_Move = Nothing
+        Selected_Pin_Locked = Nothing
+        Pin_Move_Active = False
+        pinLayer.Children.Clear()
 
         Refresh_Screen()
         buttDeleteZone.Enabled = False
@@ -1298,8 +1310,9 @@ Get_ID:
         Dim Title As String
 
         ' The map is sent only when its compiled form differs from Org_Map, the baseline taken
-        ' when the screen was last reset.
+        ' when the screen was last reset or a save was last confirmed.
         If m1 <> Org_Map Then
+            Org_Map__Sent = m1
             buttSaveChanges.Enabled = False
             Update_Map__Running = True
             buttSaveChanges.Text = "Please Wait..."
