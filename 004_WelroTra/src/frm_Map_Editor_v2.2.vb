@@ -227,6 +227,8 @@ Partial Public Class frm_Map_Editor_v2
                     ' A save sends the map and the settings as separate requests. "Changes
                     ' Applied" is shown only once both running flags are cleared, whichever reply
                     ' comes last.
+                    ' What was sent becomes the baseline that the next save compares against.
+                    Org_Map = r.s(0)
                     Update_Map__Running = False
 
                     If Not Update_Settings__Running Then
