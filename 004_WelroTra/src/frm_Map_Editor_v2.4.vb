@@ -188,6 +188,7 @@ Partial Public Class frm_Map_Editor_v2
 
     Private Sub buttDeleteZone_Click(sender As Object, e As EventArgs) Handles buttDeleteZone.Click
         Selected_Map.Zones.Remove(Selected_Zone)
+        Selected_Zone = Nothing
 
         Refresh_Screen()
         buttDeleteZone.Enabled = False
@@ -450,6 +451,7 @@ Partial Public Class frm_Map_Editor_v2
 
             'Remove Poly
             Selected_Map.Zones.Remove(Selected_Zone)
+            Selected_Zone = Nothing
 
         Else
             Selected_Zone.Poly_List.Remove(Selected_PD)
