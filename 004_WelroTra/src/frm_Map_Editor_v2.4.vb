@@ -320,13 +320,14 @@ Partial Public Class frm_Map_Editor_v2
 
     Private Sub buttExportMap_Click(sender As Object, e As EventArgs) Handles buttExportMap.Click
         Try
-            Dim t As New SaveFileDialog
+            Using t As New SaveFileDialog
             t.Filter = "Pulsar Map File (*.pmap)|*.pmap"
 
             If t.ShowDialog = DialogResult.OK Then
                 System.IO.File.WriteAllText(t.FileName, Selected_Map.Compile)
                 MessageBox.Show("Map Exported")
             End If
+            End Using
         Catch ex As Exception
             Logger.Record(ex, "Export Map", FILE_TAG)
         End Try
@@ -334,7 +335,7 @@ Partial Public Class frm_Map_Editor_v2
 
     Private Sub buttImportMap_Click(sender As Object, e As EventArgs) Handles buttImportMap.Click
         Try
-            Dim t As New OpenFileDialog
+            Using t As New OpenFileDialog
             t.Filter = "Pulsar Map File (*.pmap)|*.pmap"
 
             If t.ShowDialog = DialogResult.OK Then
@@ -359,6 +360,7 @@ Partial Public Class frm_Map_Editor_v2
                 Changes_Made()
 
             End If
+            End Using
         Catch ex As Exception
             Logger.Record(ex, "Import Map", FILE_TAG)
         End Try
