@@ -1398,13 +1398,14 @@ Get_ID:
             Map += "(Akad33_f" & Selected_Map.Export_Settings
 
             'Get Filename
-            Dim savefile As New SaveFileDialog
+            Using savefile As New SaveFileDialog
             savefile.Filter = "Pulsar Map File (*.pmapx)|*.pmapx"
             If savefile.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
 
             'Now Save
             IO.File.WriteAllText(savefile.FileName, Map)
             MessageBox.Show("Map Exported")
+            End Using
         Catch ex As Exception
             Logger.Record(ex, "Export Map", FILE_TAG, False)
         End Try
@@ -1412,7 +1413,7 @@ Get_ID:
 
     Private Sub buttImportMap_Click(sender As Object, e As EventArgs) Handles buttImportMap.Click
         Try
-            Dim openfile As New OpenFileDialog
+            Using openfile As New OpenFileDialog
             openfile.Filter = "Pulsar Map File (*.pmapx)|*.pmapx"
             If openfile.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
 
@@ -1436,6 +1437,7 @@ Get_ID:
 
             ' Org_Map is reset to the imported map, so Save compares later edits against it.
             Reset_Screen__GO()
+            End Using
 
         Catch ex As Exception
             Logger.Record(ex, "Import Map", FILE_TAG, False)
