@@ -41,4 +41,29 @@ Partial Public Class ServerTests
         Assert.Contains(seed.TimeZone, TimeZoneInfo.GetSystemTimeZones.Select(Function(z) z.Id))
         Assert.Equal(seed.TimeZone, made.TimeZone)
     End Sub
+
+    <Fact>
+    Public Sub A_Location_Moved_After_Its_Last_Vehicle_Is_Listed_By_The_Target_Master_Account()
+        Signed_In()
+        ' Two master accounts (200: s = {locations, title}): the source lists the seed's location, the target none.
+        Dim source = CLng(WCF_Engine.Send_Data__Direct__PHASOUT(200, "1*", "Move From Towing", 0, 0, 0, 0, WCF_Engine.Sections.Location_Settings))
+        Dim target = CLng(WCF_Engine.Send_Data__Direct__PHASOUT(200, "", "Move To Towing", 0, 0, 0, 0, WCF_Engine.Sections.Location_Settings))
+        ' The digital accounts, which the board's start loads (RSO.Setup), and which the move's last step reads.
+        Dim da = GetType(Digital.RSO).GetField("_Digital_Accounts", BindingFlags.Static Or BindingFlags.NonPublic)
+        If da.GetValue(Nothing) Is Nothing Then da.SetValue(Nothing, New List(Of Digital.Account__Detail))
+        ' Master Account's Move MA with the location picked, at the reply for its last vehicle (700, no ID left).
+        Using f = CType(Form("WelroTra.frm_MA_Mover"), System.Windows.Forms.Form)
+            Assert.NotEqual(IntPtr.Zero, f.Handle)
+            Dim loc = Location_Record()
+            For Each x In {("transfer__SourceMA", CObj(MA_Of(source))), ("transfer__TargetMA", CObj(MA_Of(target))), ("transfer__Loc", CObj(loc))}
+                f.GetType().GetField(x.Item1, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, x.Item2)
+            Next
+            Run(f, "Connection__Data_Arrivedb__Action", New WCF_Engine.Request_Details With {.header = 700, .s = {"", "Truck 1"}, .l = {}})
+            ' The two accounts' saves (210) that the move goes on to, sent as the requester thread sends them.
+            For Each r In Queued().ToList().Where(Function(x) x.header = 210 AndAlso x.s(0).Contains("Move "))
+                Assert.True(Send_Queued(r))
+            Next
+            Assert.Equal({loc.Loc_ID}, MA_Of(target).Loc_List)
+        End Using
+    End Sub
 End Class
