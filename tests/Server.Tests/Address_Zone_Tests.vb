@@ -66,4 +66,22 @@ Partial Public Class ServerTests
             Assert.Equal({loc.Loc_ID}, MA_Of(target).Loc_List)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub A_Click_On_The_Zone_Service_Lists_Header_Leaves_Its_Ticks()
+        ' The map editor's zone services (Services...): one service, not excluded, its row selected.
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim s As New Services.Service__Detail With {.UID = Guid.NewGuid, .Title = "Lockout"}
+        Using f As New frm_Map_Editor_v2__Services(New List(Of Services.Service__Detail) From {s}, New List(Of Guid))
+            f.Show()
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+            Dim gx = CType(Field(f, "gx"), Janus.Windows.GridEX.GridEX)
+            gx.MoveToRowIndex(0)
+            ' A press on the column header, then Accept.
+            Run(f, "gx_MouseDown", gx, New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 1, 20, 5, 0))
+            Run(f, "buttAccept_Click", f, EventArgs.Empty)
+            Assert.Empty(CType(Member(f, "svrExcluded"), List(Of Guid)))
+        End Using
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+    End Sub
 End Class
