@@ -271,7 +271,7 @@ Public Class frm_Memos__Edit
                     Me.dtpExpire.Enabled = True
             End Select
             Me.txtTitle.Text = .Title
-            Me.dtpExpire.Value = .Expire_Date_UT
+            Me.dtpExpire.Value = .Expire_Date_UT.ToLocalTime
             If .Memo_Type = IDSS.Memos.Memo_Types.Attachments Then
                 Me.txtURL.Text = .Memo
                 Me.txtURL.Enabled = True
@@ -282,6 +282,15 @@ Public Class frm_Memos__Edit
                 Me.txtBody.Enabled = True
             End If
             refresh_Icons()
+            Me.Selected_Locations.Clear()
+            Me.Selected_Techs.Clear()
+            For Each t As String In .Target_IDs.Split(New Char() {"*"c}, StringSplitOptions.RemoveEmptyEntries)
+                If .Target_Type = IDSS.Memos.Target_Types.Target_Locations Then
+                    Me.Selected_Locations.Add(sLong(t))
+                ElseIf .Target_Type = IDSS.Memos.Target_Types.Target_User Then
+                    Me.Selected_Techs.Add(t)
+                End If
+            Next
             Me.cbRequired.Checked = .Required
             ' This must run after Required is loaded. Setting cmbAck above already ran the ack
             ' handler, so this reapplies the rule that a memo without acknowledgement is never
