@@ -55,6 +55,9 @@ Public Class frm_Inv_Manage_Groups
 
         Call WelroTra.PRIRELOR.Core.setDefault_Font(Me)
     End Sub
+    Private Sub frm_Inv_Manage_Groups_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        RemoveHandler IDSS.WCF_Engine.Req.Response, AddressOf Connection__Reasponse
+    End Sub
 
     Private Sub Refresh_Screen()
         ' The grid is rebuilt entirely from Group_Entries, so any edit to that list shows only
