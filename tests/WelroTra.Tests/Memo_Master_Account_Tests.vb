@@ -23,4 +23,19 @@ Public Class Memo_Master_Account_Tests
             Assert.Equal("1*2*", saved.Target_IDs)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub A_settings_save_of_another_screen_for_another_account_leaves_the_shown_account_alone()
+        Using f As New frm_Master_Account
+            Dim shown As New Master_Account.Master_Account__Detail With {.AutoNum = 1}
+            shown.Swoop_Processing = 1
+            GetType(frm_Master_Account).GetField("Selected_MA", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, shown)
+            f.Handle.ToInt64()
+            ' The Swoop tab of the verify screen saving account 2 (ucSwoopAPSettings: 5300, l = {account, 800, connection}), answered True.
+            Dim r As New WCF_Engine.Request_Details With {.header = 5300, .Section = WCF_Engine.Sections.Location_Settings, .Page_ID = 4242,
+                .s = {"SWPC:+:2k?v+"}, .l = {2, 800, 0}, .Results = "True"}
+            GetType(frm_Master_Account).GetMethod("Connection__Data_Arrived", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {r})
+            Assert.Equal(1, shown.Swoop_Processing)
+        End Using
+    End Sub
 End Class
