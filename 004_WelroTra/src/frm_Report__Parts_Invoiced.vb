@@ -201,7 +201,10 @@ Public Class frm_Report__Parts_Invoiced
         Next
         ' This enables the parts grid but not buttStep. buttStep comes back once a part is
         ' checked.
-        Me.Invoke(New MethodInvoker(AddressOf Refresh_Parts__Thread__Finished))
+        Try
+            Me.Invoke(New MethodInvoker(AddressOf Refresh_Parts__Thread__Finished))
+        Catch ex As InvalidOperationException
+        End Try
     End Sub
     Private Sub Refresh_Parts__Thread__Finished()
         gxParts.Enabled = True 'Finished with Parts
@@ -316,7 +319,10 @@ Public Class frm_Report__Parts_Invoiced
             MessageBox.Show(ex.Message, "Report Run")
         End Try
         ' Runs after success or failure, so the menu is always enabled again.
-        Me.Invoke(New MethodInvoker(AddressOf Run_Report__Finished))
+        Try
+            Me.Invoke(New MethodInvoker(AddressOf Run_Report__Finished))
+        Catch ex As InvalidOperationException
+        End Try
     End Sub
     ''' <summary>
     ''' Each record ends at "N/!Z2" and each field ends at "0Li]". The fields are read in the fixed
