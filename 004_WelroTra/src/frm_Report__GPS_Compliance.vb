@@ -671,7 +671,10 @@ Public Class frm_Report__GPS_Compliance
 
             End Try
         Next
-        Me.Invoke(New MethodInvoker(AddressOf techc_Finished))
+        Try
+            Me.Invoke(New MethodInvoker(AddressOf techc_Finished))
+        Catch ex As InvalidOperationException
+        End Try
 
 
     End Sub
@@ -690,7 +693,10 @@ Public Class frm_Report__GPS_Compliance
 
         End Try
         'may not be thread safe, invoke it.
-        Me.Invoke(New PassStringDelegate(AddressOf techc_completed), sData)
+        Try
+            Me.Invoke(New PassStringDelegate(AddressOf techc_completed), sData)
+        Catch ex As InvalidOperationException
+        End Try
 
 
     End Sub
