@@ -94,8 +94,12 @@ Public Class frm_Report__Dispatcher_Accept
             Me.Invoke(New Report_Finished_Delegate(AddressOf Report_Finished), sData)
 
         Catch eX As Exception
+            If Me.IsDisposed OrElse Not Me.IsHandleCreated Then Exit Sub
             MessageBox.Show(eX.Message, "report start")
-            Me.Invoke(New MethodInvoker(AddressOf Report_Error))
+            Try
+                Me.Invoke(New MethodInvoker(AddressOf Report_Error))
+            Catch ex2 As InvalidOperationException
+            End Try
         End Try
     End Sub
 
