@@ -76,4 +76,13 @@ Partial Public Class ServerTests
         Assert.Contains("To: uma@example.com", kept)
         Assert.EndsWith(body, kept)
     End Sub
+
+    <Fact>
+    Public Sub Dispatch_Center_Pull_Ends_Quietly_When_Its_Form_Was_Closed()
+        Signed_In()
+        Dim f = Form("WelroTra.frm_Report__Dispatch_Center")
+        ' The window closed while the pull's thread waited on the service.
+        f.Show() : f.Close()
+        Run(f, "Pull_Report__Thread", New Object() {New String() {"0<" & Location_1(), "North Center*", Today & " 00:00:00", Today & " 11:59:59 PM"}})
+    End Sub
 End Class
