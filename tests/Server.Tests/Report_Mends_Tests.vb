@@ -85,4 +85,14 @@ Partial Public Class ServerTests
         f.Show() : f.Close()
         Run(f, "Pull_Report__Thread", New Object() {New String() {"0<" & Location_1(), "North Center*", Today & " 00:00:00", Today & " 11:59:59 PM"}})
     End Sub
+
+    <Fact>
+    Public Sub Location_Totals_Show_No_Share_For_A_Location_Without_Calls()
+        Signed_In()
+        Dim f = Form("WelroTra.frm_Report__Location__Totals")
+        Dim day = Today.AddYears(-5)
+        Run(f, "Show_Report", New Reports_p.reports().report__Location__Totals("YOUR_REPORTS_SERVICE_KEY", day, day.AddDays(1).AddSeconds(-1), Location_1()))
+        Dim r = Row(Member(f, "lvOutput"), Location_1().Split("<"c)(1))
+        Assert.Equal({"0", "0%", "0%", "0%", "0%", "0%", "0%"}, {r(1), r(5), r(6), r(7), r(11), r(12), r(13)})
+    End Sub
 End Class
