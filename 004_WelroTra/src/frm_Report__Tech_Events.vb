@@ -211,7 +211,7 @@ Public Class frm_Report__Tech_Events
                     ' sent for call details.
                     If strucC.lID <> 0 Then
                         Techs(I).Call_Actions.Add(strucC)
-                        If Techs(I).Call_IDs.Contains(strucC.lID & "<") = False Then
+                        If ("<" & Techs(I).Call_IDs).Contains("<" & strucC.lID & "<") = False Then
                             Techs(I).Call_IDs &= strucC.lID & "<"
                         End If
                     End If
