@@ -601,7 +601,7 @@ Public Class frm_Report__Tech_Hourly
         ' TotalHours is read.
         oTechs(i).TotalHours = oTechs(i).Day1 + oTechs(i).Day2 + oTechs(i).Day3 + oTechs(i).Day4 + oTechs(i).Day5 + oTechs(i).Day6 + oTechs(i).Day7
 
-        Dim lTotalHours As Long = 0
+        Dim lTotalHours As Double = 0
         Dim lTotalCompleted As Long = 0
         Dim lTotalCore As Long = 0
 
@@ -614,9 +614,7 @@ Public Class frm_Report__Tech_Hourly
             ' calls. With zero calls the / operator divides as Double and gives NaN or Infinity
             ' instead of throwing.
             oTechs(i).Core_Percent = (oTechs(i).Total_Core / oTechs(i).Total_Calls) * 100
-            ' lTotalHours is a Long, so each running sum is rounded to a whole hour before the
-            ' shares are taken. Two techs at 10.4 hours give running totals of 10, then 20, and
-            ' each reads 52%.
+            ' Worked_Percent is taken against the fractional hour total.
             lTotalHours = lTotalHours + oTechs(i).TotalHours
         Next
 
