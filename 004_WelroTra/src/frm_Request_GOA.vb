@@ -54,11 +54,11 @@ Public Class frm_Request_GOA
         End If
     End Sub
     ''' <summary>
-    ''' Until a reply, a timeout or Cancel sets Clear_To_Shutdown, closing only hides the form. The
-    ''' New_Data handler then stays attached so a late reply can still be shown.
+    ''' Once a request is sent, until a reply, a timeout or Cancel sets Clear_To_Shutdown, closing only
+    ''' hides the form. The New_Data handler then stays attached so a late reply can still be shown.
     ''' </summary>
     Private Sub frm_Request_GOA_FormClosing(sender As Object, e As Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If Clear_To_Shutdown = True Then
+        If Clear_To_Shutdown = True OrElse (tmrWaiting Is Nothing AndAlso lblStatus.Text <> "Status:  Sending...") Then
             RemoveHandler Syncer.New_Data, AddressOf Connection__New_Data
             If tmrWaiting IsNot Nothing Then tmrWaiting.Dispose()
         Else
