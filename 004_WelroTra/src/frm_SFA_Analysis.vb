@@ -390,10 +390,10 @@ Public Class frm_SFA_Analysis
             dtp_From.MinDate = "1/1/2000"
             dtp_To.MinDate = "1/1/2000"
             If dtp_From.Value > New Date(Now.AddYears(-3).Year, 12, 31) Then
-                dtp_From.Value = New Date(Now.AddYears(-3).Year, dtp_From.Value.Month, dtp_From.Value.Day, dtp_From.Value.Hour, dtp_From.Value.Minute, dtp_From.Value.Second)
+                dtp_From.Value = dtp_From.Value.AddYears(Now.AddYears(-3).Year - dtp_From.Value.Year)
             End If
             If dtp_To.Value > New Date(Now.AddYears(-3).Year, 12, 31) Then
-                dtp_To.Value = New Date(Now.AddYears(-3).Year, dtp_To.Value.Month, dtp_To.Value.Day, dtp_To.Value.Hour, dtp_To.Value.Minute, dtp_To.Value.Second)
+                dtp_To.Value = dtp_To.Value.AddYears(Now.AddYears(-3).Year - dtp_To.Value.Year)
             End If
             dtp_To.MaxDate = New Date(Now.AddYears(-3).Year, 12, 31)
             dtp_From.MaxDate = New Date(Now.AddYears(-3).Year, 12, 31)
@@ -404,10 +404,10 @@ Public Class frm_SFA_Analysis
             ' Otherwise the earliest date is 1 Jan two years back. Older values are moved to this
             ' year before the minimum is raised.
             If dtp_From.Value < CDate("1/1/" & Now.AddYears(-2).Year) Then
-                dtp_From.Value = New Date(Now.Year, dtp_From.Value.Month, dtp_From.Value.Day, dtp_From.Value.Hour, dtp_From.Value.Minute, dtp_From.Value.Second)
+                dtp_From.Value = dtp_From.Value.AddYears(Now.Year - dtp_From.Value.Year)
             End If
             If dtp_To.Value < CDate("1/1/" & Now.AddYears(-2).Year) Then
-                dtp_To.Value = New Date(Now.Year, dtp_To.Value.Month, dtp_To.Value.Day, dtp_To.Value.Hour, dtp_To.Value.Minute, dtp_To.Value.Second)
+                dtp_To.Value = dtp_To.Value.AddYears(Now.Year - dtp_To.Value.Year)
             End If
 
             dtp_From.MinDate = CDate("1/1/" & Now.AddYears(-2).Year)
