@@ -235,4 +235,14 @@ Partial Public Class ServerTests
         Signed_In()
         Assert.Equal("1*", Settings(WCF_Engine.Messaging.Codes.Location_Gather, {"ADMIN", "100"}))
     End Sub
+
+    <Fact>
+    Public Sub Tech_Compare_Shows_No_Shares_For_A_Tech_Whose_Calls_Are_All_Open()
+        Signed_In()
+        Worked_Call("2175550177", "Car Door Unlocking", "TECHOPEN", "ADMIN")
+        Dim f = Form("WelroTra.frm_Report__TechCompare")
+        Run(f, "Show_Report", Reporting(1220, {"1<", Day_From, Day_To, "", "", "False"}, {1}))
+        ' Complete, Cancel and GOA, each with its share of the three: none closed, so no share (not NaN).
+        Assert.Equal({"0", "", "0", "", "0", ""}, Row(Member(f, "lvTechs"), "TECHOPEN").GetRange(7, 6).ToArray())
+    End Sub
 End Class
