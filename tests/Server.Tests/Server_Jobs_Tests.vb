@@ -245,4 +245,16 @@ Partial Public Class ServerTests
         ' Complete, Cancel and GOA, each with its share of the three: none closed, so no share (not NaN).
         Assert.Equal({"0", "", "0", "", "0", ""}, Row(Member(f, "lvTechs"), "TECHOPEN").GetRange(7, 6).ToArray())
     End Sub
+
+    <Fact>
+    Public Sub Service_Selector_Keeps_The_Tick_When_The_Column_Header_Is_Clicked()
+        Dim svc As New Services.Service__Detail With {.UID = Guid.NewGuid, .Title = "Jump Start"}
+        Using f As New frm_Service_Selector(New List(Of Services.Service__Detail) From {svc}, New List(Of Guid) From {svc.UID})
+            f.Show()
+            Dim gx = CType(Member(f, "gx"), Janus.Windows.GridEX.GridEX)
+            gx.MoveTo(gx.GetRow(0))
+            Run(f, "gx_MouseDown", gx, New Windows.Forms.MouseEventArgs(Windows.Forms.MouseButtons.Left, 1, 5, 5, 0))
+            Assert.Equal(True, gx.GetRow(0).Cells("Service").Value)
+        End Using
+    End Sub
 End Class
