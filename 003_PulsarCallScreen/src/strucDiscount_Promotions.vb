@@ -13,8 +13,8 @@ Public Structure strucDiscount_Promotions
         s &= AutoNum & Key_Mid
         s &= Title & Key_Mid
         s &= Description & Key_Mid
-        s &= Adjust_Amount & Key_Mid
-        s &= Adjust_Percent & Key_Mid
+        s &= Adjust_Amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & Key_Mid
+        s &= Adjust_Percent.ToString(System.Globalization.CultureInfo.InvariantCulture) & Key_Mid
         s &= Location_Restriction & Key_Mid
         s &= Code_ID & Key_Mid
         s &= Services & Key_Mid
