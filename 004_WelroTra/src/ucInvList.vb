@@ -741,9 +741,12 @@ Public Class ucInvList
             End If
             ntitle = InputBox("Enter Part Type", "Change Part Type", item.Part_Type)
         End If
+        If String.IsNullOrEmpty(ntitle) Then
+            Exit Sub
+        End If
 
         ' Selected IDs are copied into a list first, so the send loop depends only on that list.
-        ' The entered text is sent as typed.
+        ' The entered text is sent as typed; Cancel or an empty entry sends nothing.
         Dim allParts As New List(Of Long)
         For Each i As Janus.Windows.GridEX.GridEXSelectedItem In gxActive_Parts.SelectedItems
             allParts.Add(sLong(i.GetRow.Cells("AutoNum").Value))
@@ -774,6 +777,9 @@ Public Class ucInvList
                 Exit Sub
             End If
             ntitle = InputBox("Enter new Supplier", "Change Supplier", item.Supplier)
+        End If
+        If String.IsNullOrEmpty(ntitle) Then
+            Exit Sub
         End If
 
         Dim allParts As New List(Of Long)
@@ -1095,8 +1101,12 @@ Public Class ucInvList
             Dim set_Stock As Decimal = 0D
             If gxActive_Parts.SelectedItems.Count > 1 Then
                 ' With several parts selected, the same value goes to all of them, and a value of
-                ' 0 is still sent.
-                set_Stock = sDecimal(InputBox("Set Stock for " & gxActive_Parts.SelectedItems.Count.ToString & " parts.  Enter new Stock Amount", "Set Stock"))
+                ' 0 is still sent. Cancel or an empty entry sends nothing.
+                Dim stock_Entry As String = InputBox("Set Stock for " & gxActive_Parts.SelectedItems.Count.ToString & " parts.  Enter new Stock Amount", "Set Stock")
+                If String.IsNullOrWhiteSpace(stock_Entry) Then
+                    Exit Sub
+                End If
+                set_Stock = sDecimal(stock_Entry)
                 For Each sel As Janus.Windows.GridEX.GridEXSelectedItem In gxActive_Parts.SelectedItems
 
                     Dim Part_ID As Long = sel.GetRow.Cells("AutoNum").Value
@@ -1248,10 +1258,11 @@ Public Class ucInvList
 
         Dim Existing_Stock_fStock As Decimal = fStock_Item.Stock_Count
         ' Example: the source has 5, the destination has 2, and 3 is transferred, so 2 and 5 are
-        ' sent. The source is never sent below 0.
+        ' sent. No more than the source holds is moved, so the source is never sent below 0.
         Existing_Stock_fStock -= newPrice
 
         If Existing_Stock_fStock < 0 Then
+            newPrice = fStock_Item.Stock_Count
             Existing_Stock_fStock = 0D
         End If
 
