@@ -177,7 +177,7 @@ Public Class ucMap_Edit
 
         Try
 
-            Dim requestUrl As String = "http://dev.virtualearth.net/REST/v1/Locations" & "?countryRegion=" & country & "&adminDistrict=" & state
+            Dim requestUrl As String = "http://dev.virtualearth.net/REST/v1/Locations" & "?countryRegion=" & Uri.EscapeDataString(country & "") & "&adminDistrict=" & Uri.EscapeDataString(state & "")
             requestUrl &= "&addressLine=" & Uri.EscapeDataString(addressQuery & "")
             requestUrl &= "&o=xml&key=YOUR_BING_MAPS_KEY"
             Dim xmlDoc As XmlDocument = GetXmlResponse(requestUrl)
@@ -196,16 +196,16 @@ Public Class ucMap_Edit
             ' For Canada the fields go in query parameters. Postal code and address line are added
             ' only when non-empty; province and city are always sent.
             If country = "CA" Then
-                requestUrl = "http://dev.virtualearth.net/REST/v1/Locations" & "?countryRegion=CA&adminDistrict=" & state
-                requestUrl &= "&locality=" & city
-                If Not String.IsNullOrEmpty(zipcode) Then requestUrl &= "&postalCode=" & zipcode
+                requestUrl = "http://dev.virtualearth.net/REST/v1/Locations" & "?countryRegion=CA&adminDistrict=" & Uri.EscapeDataString(state & "")
+                requestUrl &= "&locality=" & Uri.EscapeDataString(city & "")
+                If Not String.IsNullOrEmpty(zipcode) Then requestUrl &= "&postalCode=" & Uri.EscapeDataString(zipcode)
                 If Not String.IsNullOrEmpty(addressQuery) Then requestUrl &= "&addressLine=" & Uri.EscapeDataString(addressQuery & "")
                 requestUrl &= "&o=xml&key=YOUR_BING_MAPS_KEY"
             Else
                 ' For other countries the fields go in the path in a fixed order:
                 ' /Locations/{country}/{state}/{zipcode}/{city}/{address}. An empty field leaves
                 ' an empty segment.
-                requestUrl = "http://dev.virtualearth.net/REST/v1/Locations/" & country & "/" & state & "/" & zipcode & "/" & city & "/" & Uri.EscapeDataString(addressQuery & "") & "?o=xml&key=YOUR_BING_MAPS_KEY"
+                requestUrl = "http://dev.virtualearth.net/REST/v1/Locations/" & Uri.EscapeDataString(country & "") & "/" & Uri.EscapeDataString(state & "") & "/" & Uri.EscapeDataString(zipcode & "") & "/" & Uri.EscapeDataString(city & "") & "/" & Uri.EscapeDataString(addressQuery & "") & "?o=xml&key=YOUR_BING_MAPS_KEY"
             End If
 
             Dim xmlDoc As XmlDocument = GetXmlResponse(requestUrl)
@@ -300,8 +300,8 @@ Public Class ucMap_Edit
                 ' missing.
                 Try
                     addMap.Name = rPoint.SelectSingleNode(".//rest:Name", nsmgr).InnerText
-                    addMap.Lat = CDec(rPoint.SelectSingleNode(".//rest:Point/rest:Latitude", nsmgr).InnerText)
-                    addMap.Lon = CDec(rPoint.SelectSingleNode(".//rest:Point/rest:Longitude", nsmgr).InnerText)
+                    addMap.Lat = Decimal.Parse(rPoint.SelectSingleNode(".//rest:Point/rest:Latitude", nsmgr).InnerText, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture)
+                    addMap.Lon = Decimal.Parse(rPoint.SelectSingleNode(".//rest:Point/rest:Longitude", nsmgr).InnerText, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture)
                     addMap.Confidence = rPoint.SelectSingleNode(".//rest:Confidence", nsmgr).InnerText
                     addMap.MatchCode = rPoint.SelectSingleNode(".//rest:MatchCode", nsmgr).InnerText
                     addMap.EntityType = rPoint.SelectSingleNode(".//rest:EntityType", nsmgr).InnerText
