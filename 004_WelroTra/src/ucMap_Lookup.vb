@@ -80,6 +80,7 @@ Public Class ucMap_Lookup
     Public Sub Reset_Zones()
         zoneLayer.Children.Clear()
         titleLayer.Children.Clear()
+        Selected_Loc_ID = 0
     End Sub
     Public Sub Create_Zones(zList As List(Of Zone__Detail), zHeader As Zone__Detail, location As IDSS.Location.Location__Detail, Optional do_not_reset As Boolean = False)
         Try
@@ -372,7 +373,7 @@ Public Class ucMap_Lookup
 
         Try
 
-            Dim requestUrl As String = "http://dev.virtualearth.net/REST/v1/Locations?countryRegion=" + country + "&adminDistrict=" + state
+            Dim requestUrl As String = "http://dev.virtualearth.net/REST/v1/Locations?countryRegion=" + Uri.EscapeDataString(country & "") + "&adminDistrict=" + Uri.EscapeDataString(state & "")
             requestUrl = requestUrl + "&addressLine=" + Uri.EscapeDataString(addressQuery & "")
             requestUrl += "&o=xml&key=YOUR_BING_MAPS_KEY"
 
@@ -394,9 +395,9 @@ Public Class ucMap_Lookup
             ' when present. Every other country uses the path form, with segments in the fixed
             ' order country/state/zip/city/address.
             If country = "CA" Then
-                requestUrl = "http://dev.virtualearth.net/REST/v1/Locations?countryRegion=CA&adminDistrict=" + state + "&locality=" + city
+                requestUrl = "http://dev.virtualearth.net/REST/v1/Locations?countryRegion=CA&adminDistrict=" + Uri.EscapeDataString(state & "") + "&locality=" + Uri.EscapeDataString(city & "")
                 If Not String.IsNullOrEmpty(zipcode) Then
-                    requestUrl += "&postalCode=" + zipcode
+                    requestUrl += "&postalCode=" + Uri.EscapeDataString(zipcode)
                 End If
                 If Not String.IsNullOrEmpty(addressQuery) Then
                     requestUrl += "&addressLine=" + Uri.EscapeDataString(addressQuery & "")
@@ -404,7 +405,7 @@ Public Class ucMap_Lookup
                 requestUrl += "&o=xml&key=YOUR_BING_MAPS_KEY"
 
             Else
-                requestUrl = "http://dev.virtualearth.net/REST/v1/Locations/" + country + "/" + state + "/" + zipcode + "/" + city + "/" + Uri.EscapeDataString(addressQuery & "") + "?o=xml&key=YOUR_BING_MAPS_KEY"
+                requestUrl = "http://dev.virtualearth.net/REST/v1/Locations/" + Uri.EscapeDataString(country & "") + "/" + Uri.EscapeDataString(state & "") + "/" + Uri.EscapeDataString(zipcode & "") + "/" + Uri.EscapeDataString(city & "") + "/" + Uri.EscapeDataString(addressQuery & "") + "?o=xml&key=YOUR_BING_MAPS_KEY"
             End If
             Dim xmlDoc As XmlDocument = GetXmlResponse(requestUrl)
 
@@ -472,8 +473,8 @@ Public Class ucMap_Lookup
                 Try
 
                     map.Name = listNode.SelectSingleNode(".//rest:Name", nsmgr).InnerText
-                    map.Lat = CDec(listNode.SelectSingleNode(".//rest:Point/rest:Latitude", nsmgr).InnerText)
-                    map.Lon = CDec(listNode.SelectSingleNode(".//rest:Point/rest:Longitude", nsmgr).InnerText)
+                    map.Lat = Decimal.Parse(listNode.SelectSingleNode(".//rest:Point/rest:Latitude", nsmgr).InnerText, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture)
+                    map.Lon = Decimal.Parse(listNode.SelectSingleNode(".//rest:Point/rest:Longitude", nsmgr).InnerText, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture)
                     map.Confidence = listNode.SelectSingleNode(".//rest:Confidence", nsmgr).InnerText
                     map.MatchCode = listNode.SelectSingleNode(".//rest:MatchCode", nsmgr).InnerText
                     map.EntityType = listNode.SelectSingleNode(".//rest:EntityType", nsmgr).InnerText
