@@ -103,8 +103,8 @@ Public Class geo
                     ' Name of the location
                     location.Name = node.SelectSingleNode(".//rest:Name", xmlnsManager).InnerText
                     ' Latitude and longitude of the geocoded entity
-                    location.Lat = node.SelectSingleNode(".//rest:Point/rest:Latitude", xmlnsManager).InnerText
-                    location.Lon = node.SelectSingleNode(".//rest:Point/rest:Longitude", xmlnsManager).InnerText
+                    location.Lat = Decimal.Parse(node.SelectSingleNode(".//rest:Point/rest:Latitude", xmlnsManager).InnerText, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture)
+                    location.Lon = Decimal.Parse(node.SelectSingleNode(".//rest:Point/rest:Longitude", xmlnsManager).InnerText, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture)
                     ' Confidence level for the geocoded results
                     location.Confidence = node.SelectSingleNode(".//rest:Confidence", xmlnsManager).InnerText
                     ' Match code which indicates success or failure status of geocoding
@@ -136,8 +136,8 @@ Public Class geo
                 ' Selects the GeocodePoint whose UsageType is Display. If a Location has none,
                 ' points(0) fails and the whole call returns an empty list.
                 Dim points As XmlNodeList = locations(j).SelectNodes(".//rest:GeocodePoint/rest:UsageType[.='Display']/parent::node()", xmlnsManager)
-                location.Lat = points(0).SelectSingleNode(".//rest:Latitude", xmlnsManager).InnerText
-                location.Lon = points(0).SelectSingleNode(".//rest:Longitude", xmlnsManager).InnerText
+                location.Lat = Decimal.Parse(points(0).SelectSingleNode(".//rest:Latitude", xmlnsManager).InnerText, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture)
+                location.Lon = Decimal.Parse(points(0).SelectSingleNode(".//rest:Longitude", xmlnsManager).InnerText, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture)
                 location.Name = points(0).SelectSingleNode(".//rest:Name", xmlnsManager).InnerText
                 location.UsageType = points(0).SelectSingleNode(".//rest:UsageType", xmlnsManager).InnerText
                 RetResults.Add(location)
@@ -173,8 +173,8 @@ Public Class geo
             For j = 0 To locations.Count - 1
                 location = New Map_Result__Detail
                 Dim points As XmlNodeList = locations(j).SelectNodes(".//rest:GeocodePoint/rest:UsageType[.='Display']/parent::node()", xmlnsManager)
-                location.Lat = points(0).SelectSingleNode(".//rest:Latitude", xmlnsManager).InnerText
-                location.Lon = points(0).SelectSingleNode(".//rest:Longitude", xmlnsManager).InnerText
+                location.Lat = Decimal.Parse(points(0).SelectSingleNode(".//rest:Latitude", xmlnsManager).InnerText, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture)
+                location.Lon = Decimal.Parse(points(0).SelectSingleNode(".//rest:Longitude", xmlnsManager).InnerText, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture)
                 location.CalculationMethod = points(0).SelectSingleNode(".//rest:CalculationMethod", xmlnsManager).InnerText
                 location.UsageType = points(0).SelectSingleNode(".//rest:UsageType", xmlnsManager).InnerText
                 RetResults.Add(location)
