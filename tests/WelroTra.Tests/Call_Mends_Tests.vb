@@ -183,3 +183,72 @@ Public Class Call_Mends_Tests
         End Try
     End Sub
 End Class
+
+' Issue 58: the call screen's LS quoter with no vendors, a Swoop sign-up by a non-admin and an
+' access profile assigned to all master accounts.
+Public Class Quoter_And_Settings_Tests
+    Public Sub New()
+        Signed_In()
+    End Sub
+
+    ''' <summary>The pricing server gives no vendors (it can't be reached): the LS quoter still finishes its setup.</summary>
+    <Fact>
+    Public Sub The_LS_Quoter_Finishes_Its_Setup_With_No_Vendors()
+        Using q As New ucLSPricing
+            q.GetType().GetMethod("FormInit__Finished", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(q, Nothing)
+            Assert.Equal("Key Prices", CType(q.Controls.Find("Keyinfo", True)(0), TabControl).TabPages(1).Text)
+        End Using
+    End Sub
+
+    ''' <summary>A non-admin's first step of the guided Swoop sign-up saves the account as "Sybevia-Swoop" (6510).</summary>
+    <Fact>
+    Public Sub A_Swoop_Sign_Up_By_A_Non_Admin_Saves_A_Named_Account()
+        Dim n As Integer = 0
+        Dim loc = CType(Fill(New Location.Location__Detail, n), Location.Location__Detail)
+        loc.Loc_ID = 9058 : loc.MA_ID = 9058 : loc.Settings = ""
+        Dim ma As New Master_Account.Master_Account__Detail With {.Title = "Night Towing", .AutoNum = 9058}
+        Master_Account.MA_Mgr.Master_Accounts.Add(ma)
+        Dim unload = Location_Loaded(loc)
+        Try
+            Using uc As New uc_Digital_Settings
+                uc.GetType().GetField("Selected_Location_ID", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(uc, 9058L)
+                uc.Controls.Find("txtSwoop_EmailAddress", True)(0).Text = "ops@example.com"
+                uc.Controls.Find("txtSwoopContact", True)(0).Text = "2175550123"
+                Sent()
+                uc.GetType().GetMethod("ButtSwoopNext_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(uc, {Nothing, EventArgs.Empty})
+                Dim a As New Digital.Account__Detail
+                a.DeCompile_v2(Sent().Single(Function(x) x.header = 6510).s(0))
+                Assert.Equal("Sybevia-Swoop", a.Account)
+            End Using
+        Finally
+            unload()
+            Master_Account.MA_Mgr.Master_Accounts.Remove(ma)
+        End Try
+    End Sub
+
+    ''' <summary>Assign Access → Assign to all MAs → a custom profile assigns it to the master accounts (7260), not to locations.</summary>
+    <Fact>
+    Public Sub A_Custom_Profile_Assigned_To_All_MAs_Goes_To_The_MAs()
+        Dim ma As New Master_Account.Master_Account__Detail With {.Title = "Night Towing", .AutoNum = 9058}
+        Dim p As New Access.Access_Profile__Detail With {.AutoNum = 958, .Title = "Night desk", .MA_ID = 9058}
+        Dim profiles = CType(GetType(Access.Mgr_Access).GetField("Profiles", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing), List(Of Access.Access_Profile__Detail))
+        profiles.Add(p)
+        Try
+            Using uc As New uc_Access_Assignment
+                uc.GetType().GetMethod("New_User_Selected", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(uc, {ma, New Personnel.Personnel__Detail With {.ID = "T9", .Location = ""}})
+                CType(uc.GetType().GetField("Selected_MAs", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(uc), List(Of Master_Account.Master_Account__Detail)).Add(ma)
+                Dim all_MAs = CType(uc.GetType().GetProperty("AssignToAllMAsToolStripMenuItem", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(uc), ToolStripMenuItem)
+                Dim custom = CType(all_MAs.DropDownItems(1), ToolStripMenuItem)
+                Sent()
+                custom.DropDownItems.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Night desk").PerformClick()
+                Dim sent_ As String = Sent().Single(Function(x) x.header = 7260).s(0)
+                Dim a As New Access.Access_Applied__Detail
+                a.DeCompile(sent_)
+                Assert.Equal(Access.Access_Applied__Detail.Target_Types.MA, a.Target_Type)
+                Assert.Equal(9058L, a.Target_ID)
+            End Using
+        Finally
+            profiles.Remove(p)
+        End Try
+    End Sub
+End Class
