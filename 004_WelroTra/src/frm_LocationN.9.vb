@@ -746,6 +746,7 @@ jane.roe@mail.example"
         Refresh__Restart = False
         Refresh__Abort = False
         Dim tThread As New Threading.Thread(AddressOf Refresh_gx__Thread)
+        Refresh__Running = True
         tThread.Start()
     End Sub
 #End Region
