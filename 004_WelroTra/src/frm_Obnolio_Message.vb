@@ -143,11 +143,11 @@ Public Class frm_Obnolio_Message
     End Sub
 
     ''' <summary>
-    ''' Without Clear_To_Shutdown, closing only hides the form, so it stays subscribed to New_Data
+    ''' Without Clear_To_Shutdown, closing while a request waits only hides the form, so it stays subscribed to New_Data
     ''' and can still show the insurer's reply. The handler is removed only on a real shutdown.
     ''' </summary>
     Private Sub frm_Obnolio_Message_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        If Me.Clear_To_Shutdown Then
+        If Me.Clear_To_Shutdown OrElse Not Me.tmrWaiting.Enabled Then
             RemoveHandler WCF_Engine.Syncer.New_Data, AddressOf Connection__New_Data
             Me.tmrWaiting.Stop()
             Me.tmrWaiting.Dispose()
