@@ -212,11 +212,16 @@ Public Class frm_Request_GOA
         End If
 
         ' On failure Submit is re-enabled so the operator can retry.
-        If TowMagic.Actions.send_GOA("", cbCustomerContacted.Checked, VIN_Last5, Selected_Code, Lat, Lon) = True Then
-            Me.Invoke(New MethodInvoker(AddressOf send_GOA__Finished))
-        Else
-            Me.Invoke(New MethodInvoker(AddressOf send_GOA__Failed))
-        End If
+        Dim ok As Boolean = TowMagic.Actions.send_GOA("", cbCustomerContacted.Checked, VIN_Last5, Selected_Code, Lat, Lon)
+        Try
+            If ok = True Then
+                Me.Invoke(New MethodInvoker(AddressOf send_GOA__Finished))
+            Else
+                Me.Invoke(New MethodInvoker(AddressOf send_GOA__Failed))
+            End If
+        Catch ex As ObjectDisposedException
+        Catch ex As InvalidOperationException
+        End Try
     End Sub
     Private Sub send_GOA__Failed()
         lblStatus.Text = "Status:  Failed to Connect"
