@@ -197,4 +197,28 @@ Partial Public Class ServerTests
         Assert.True(l.Discount(10).Used)
         Assert.Equal("Seniors", l.Discount(10).Title)
     End Sub
+
+    <Fact>
+    Public Sub A_TowMagic_GOA_Cancelled_Before_Its_Send_Returns_Does_Not_Throw()
+        Signed_In()
+        ' The board's Request GOA on a Tow Magic job (its tracking ID holds *TM*), a reason picked, then Cancel.
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim f As New frm_Request_GOA(New Calls.Call__Detail With {.Call_UID = Guid.NewGuid, .RCName = "Torsarix", .Account__Tracking_ID = "12345*TM*"}, True)
+        f.Show()
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        CType(Field(f, "cmbGOA_Reason"), ComboBox).SelectedIndex = 0
+        Click(f, "buttCancel")
+        ' Submit's send thread, returning after the form is gone.
+        Dim err As Exception = Nothing
+        Dim t As New Threading.Thread(Sub()
+                                          Try
+                                              GetType(frm_Request_GOA).GetMethod("send_GOA", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, Nothing)
+                                          Catch ex As TargetInvocationException
+                                              err = ex.InnerException
+                                          End Try
+                                      End Sub)
+        t.Start()
+        t.Join()
+        Assert.Null(err)
+    End Sub
 End Class
