@@ -97,7 +97,7 @@ Partial Public Class frm_LocationN
                     If Refresh__Restart Then Continue Do
                 Next
 
-                Exit Do
+                If Not Refresh__Restart Then Exit Do
 
             Loop
 
