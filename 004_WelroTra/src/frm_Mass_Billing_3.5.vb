@@ -201,10 +201,15 @@ Partial Public Class frm_Mass_Billing_3
     End Sub
     Private Function Collect_Dates() As Boolean
         ' Holding Shift switches to a typed date range. Returning False re-enables the button that
-        ' the caller disabled.
+        ' the caller disabled, also when the text typed is not a date.
         If My.Computer.Keyboard.ShiftKeyDown Then
-            oStart = InputBox("Enter Start Date", "Special Date Range") & " 00:00:00"
-            oEnd = InputBox("Enter End Date", "Special Date Range") & " 23:59:59"
+            Try
+                oStart = InputBox("Enter Start Date", "Special Date Range") & " 00:00:00"
+                oEnd = InputBox("Enter End Date", "Special Date Range") & " 23:59:59"
+            Catch ex As InvalidCastException
+                buttPullReport.Enabled = True
+                Return False
+            End Try
 
             If MessageBox.Show("Is this correct?" & vbCrLf & oStart.ToShortDateString & " - " & oEnd.ToShortDateString, "Special Date Range", MessageBoxButtons.YesNoCancel) <> System.Windows.Forms.DialogResult.Yes Then
                 buttPullReport.Enabled = True
