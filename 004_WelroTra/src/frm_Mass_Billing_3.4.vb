@@ -282,34 +282,39 @@ Partial Public Class frm_Mass_Billing_3
         ' The AutoNum comes back in the long array that buttP_Update_Click sent as {p.AutoNum}.
         l.AutoNum = r.l(0)
 
-        ' This copies the confirmed values into the selected profile, so My_Profile_List holds
-        ' what the server returned.
-        Selected_PProfile.DeCompile(l.Compile)
+        ' This copies the confirmed values into the profile of that AutoNum, which need not be the
+        ' one selected now, so My_Profile_List holds what the server returned.
+        Dim p As WelroTra.PRIRELOR.Billing.Profile__Detail = My_Profile_List.Find(Function(x) x.AutoNum = l.AutoNum)
+        If IsNothing(p) Then Exit Sub
+        p.DeCompile(l.Compile)
 
         For Each w As Janus.Windows.GridEX.GridEXRow In gxProfiles.GetRows
-            If CLng(w.Cells("ID").Text) = Selected_PProfile.AutoNum Then
+            If CLng(w.Cells("ID").Text) = p.AutoNum Then
                 w.BeginEdit()
                 w.Cells("Profile").Value = l.Title
                 w.Cells("Rate").Value = l.Rate.ToString("c")
-                w.Cells("ID").Value = Selected_PProfile.AutoNum
+                w.Cells("ID").Value = p.AutoNum
                 w.EndEdit()
                 Exit For
             End If
         Next
 
         MessageBox.Show("Updated", "Update")
-        Set_Status(Selected_PProfile.Title & " has been updated")
+        Set_Status(p.Title & " has been updated")
 
     End Sub
 
     Private Sub buttP_Remove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttP_Remove.Click
         If IsNothing(Selected_PProfile) Then Exit Sub
         buttP_Remove.Enabled = False
+        Removing_PProfile = Selected_PProfile
 
         ' The string argument is left empty. Only the profile's AutoNum identifies what to remove.
         IDSS.WCF_Engine.Send_Data__Phaseout(9060, 0, IDSS.WCF_Engine.Sections.Accounting, Me.my_page_id, , {Selected_PProfile.AutoNum})
 
     End Sub
+    Private Removing_PProfile As WelroTra.PRIRELOR.Billing.Profile__Detail
+
     Private Sub Profile_Delete(ByVal oResult As Boolean)
         buttP_Remove.Enabled = True
         If Not oResult Then
@@ -317,12 +322,12 @@ Partial Public Class frm_Mass_Billing_3
             Exit Sub
         End If
 
-        ' A blank title hides the profile, because Refresh_Profiles skips empty titles. The object
-        ' stays in My_Profile_List and in Selected_PProfile.
-        Selected_PProfile.Title = ""
+        ' A blank title hides the profile removed, because Refresh_Profiles skips empty titles. The
+        ' object stays in My_Profile_List.
+        Removing_PProfile.Title = ""
 
         For Each l As Janus.Windows.GridEX.GridEXRow In gxProfiles.GetRows
-            If CLng(l.Cells("ID").Text) = Selected_PProfile.AutoNum Then l.Delete() : Exit For
+            If CLng(l.Cells("ID").Text) = Removing_PProfile.AutoNum Then l.Delete() : Exit For
         Next
     End Sub
 
