@@ -72,7 +72,7 @@ Partial Public Class frm_Mass_Billing_2
             Me.Invoke(New WCF_Engine.Delegate__Response(AddressOf Me.Connection__Response__Action), r)
 
         Catch ex As System.Exception
-
+            MessageBox.Show("Failed to process reply: " & ex.Message)
         End Try
     End Sub
     Private Sub Connection__Response__Action(ByVal r As WCF_Engine.Request_Details)
