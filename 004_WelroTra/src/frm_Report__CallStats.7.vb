@@ -42,19 +42,19 @@ Partial Public Class frm_Report__CallStats
         lvX = New ListViewItem("Cancel Ratio")
         ' The cancel ratio leaves quotes out of the base. Cancel 4 + GOA 6 with 30 complete gives
         ' 10 / 40 = 25.0%.
-        lvX.SubItems.Add(Format(((Core__Counts(0).LS_Cancel + Core__Counts(0).LS_GOA) / (Core__Counts(0).LS_Cancel + Core__Counts(0).LS_GOA + Core__Counts(0).LS_Complete)) * 100, "##0.0") + "%")
+        lvX.SubItems.Add(Format_Ratio(Core__Counts(0).LS_Cancel + Core__Counts(0).LS_GOA, Core__Counts(0).LS_Cancel + Core__Counts(0).LS_GOA + Core__Counts(0).LS_Complete))
         lvX.SubItems.Add("")
         lvItems.Add(lvX)
 
         lvX = New ListViewItem("Quote Ratio")
         ' The quote and capture ratios use all four outcomes as the base. With 10 quotes, 30
         ' complete and 10 cancel/GOA, quotes are 10 / 50 = 20.0% and capture is 30 / 50 = 60.0%.
-        lvX.SubItems.Add(Format(((Core__Counts(0).LS_Quote) / (Core__Counts(0).LS_Cancel + Core__Counts(0).LS_GOA + Core__Counts(0).LS_Complete + Core__Counts(0).LS_Quote)) * 100, "##0.0") + "%")
+        lvX.SubItems.Add(Format_Ratio(Core__Counts(0).LS_Quote, Core__Counts(0).LS_Cancel + Core__Counts(0).LS_GOA + Core__Counts(0).LS_Complete + Core__Counts(0).LS_Quote))
         lvX.SubItems.Add("")
         lvItems.Add(lvX)
 
         lvX = New ListViewItem("Capture Ratio")
-        lvX.SubItems.Add(Format(((Core__Counts(0).LS_Complete) / (Core__Counts(0).LS_Cancel + Core__Counts(0).LS_GOA + Core__Counts(0).LS_Complete + Core__Counts(0).LS_Quote)) * 100, "##0.0") + "%")
+        lvX.SubItems.Add(Format_Ratio(Core__Counts(0).LS_Complete, Core__Counts(0).LS_Cancel + Core__Counts(0).LS_GOA + Core__Counts(0).LS_Complete + Core__Counts(0).LS_Quote))
         lvX.SubItems.Add("")
         lvItems.Add(lvX)
 
@@ -82,17 +82,17 @@ Partial Public Class frm_Report__CallStats
         lvItems.Add(lvX)
 
         lvX = New ListViewItem("Cancel Ratio")
-        lvX.SubItems.Add(Format(((Core__Counts(0).Cancel + Core__Counts(0).GOA) / (Core__Counts(0).Cancel + Core__Counts(0).GOA + Core__Counts(0).Complete)) * 100, "##0.0") + "%")
+        lvX.SubItems.Add(Format_Ratio(Core__Counts(0).Cancel + Core__Counts(0).GOA, Core__Counts(0).Cancel + Core__Counts(0).GOA + Core__Counts(0).Complete))
         lvX.SubItems.Add("")
         lvItems.Add(lvX)
 
         lvX = New ListViewItem("Quote Ratio")
-        lvX.SubItems.Add(Format(((Core__Counts(0).Quote) / (Core__Counts(0).Cancel + Core__Counts(0).GOA + Core__Counts(0).Complete + Core__Counts(0).Quote)) * 100, "##0.0") + "%")
+        lvX.SubItems.Add(Format_Ratio(Core__Counts(0).Quote, Core__Counts(0).Cancel + Core__Counts(0).GOA + Core__Counts(0).Complete + Core__Counts(0).Quote))
         lvX.SubItems.Add("")
         lvItems.Add(lvX)
 
         lvX = New ListViewItem("Capture Ratio")
-        lvX.SubItems.Add(Format(((Core__Counts(0).Complete) / (Core__Counts(0).Cancel + Core__Counts(0).GOA + Core__Counts(0).Complete + Core__Counts(0).Quote)) * 100, "##0.0") + "%")
+        lvX.SubItems.Add(Format_Ratio(Core__Counts(0).Complete, Core__Counts(0).Cancel + Core__Counts(0).GOA + Core__Counts(0).Complete + Core__Counts(0).Quote))
         lvX.SubItems.Add("")
         lvItems.Add(lvX)
 
@@ -123,17 +123,17 @@ Partial Public Class frm_Report__CallStats
         ' The combined ratio pools the raw counts rather than averaging the two ratios. With 10 of
         ' 40 locksmith and 30 of 60 roadside calls cancelled, it gives 40 / 100 = 40.0%, not
         ' 37.5%.
-        lvX.SubItems.Add(Format(((Core__Counts(0).Cancel + Core__Counts(0).GOA + Core__Counts(0).LS_Cancel + Core__Counts(0).LS_GOA) / (Core__Counts(0).Cancel + Core__Counts(0).GOA + Core__Counts(0).Complete + Core__Counts(0).LS_Cancel + Core__Counts(0).LS_GOA + Core__Counts(0).LS_Complete)) * 100, "##0.0") + "%")
+        lvX.SubItems.Add(Format_Ratio(Core__Counts(0).Cancel + Core__Counts(0).GOA + Core__Counts(0).LS_Cancel + Core__Counts(0).LS_GOA, Core__Counts(0).Cancel + Core__Counts(0).GOA + Core__Counts(0).Complete + Core__Counts(0).LS_Cancel + Core__Counts(0).LS_GOA + Core__Counts(0).LS_Complete))
         lvX.SubItems.Add("")
         lvItems.Add(lvX)
 
         lvX = New ListViewItem("Quote Ratio")
-        lvX.SubItems.Add(Format(((Core__Counts(0).Quote + Core__Counts(0).LS_Quote) / (Core__Counts(0).Cancel + Core__Counts(0).GOA + Core__Counts(0).Complete + Core__Counts(0).Quote + Core__Counts(0).LS_Cancel + Core__Counts(0).LS_GOA + Core__Counts(0).LS_Complete + Core__Counts(0).LS_Quote)) * 100, "##0.0") + "%")
+        lvX.SubItems.Add(Format_Ratio(Core__Counts(0).Quote + Core__Counts(0).LS_Quote, Core__Counts(0).Cancel + Core__Counts(0).GOA + Core__Counts(0).Complete + Core__Counts(0).Quote + Core__Counts(0).LS_Cancel + Core__Counts(0).LS_GOA + Core__Counts(0).LS_Complete + Core__Counts(0).LS_Quote))
         lvX.SubItems.Add("")
         lvItems.Add(lvX)
 
         lvX = New ListViewItem("Capture Ratio")
-        lvX.SubItems.Add(Format(((Core__Counts(0).Complete + Core__Counts(0).LS_Complete) / (Core__Counts(0).Cancel + Core__Counts(0).GOA + Core__Counts(0).Complete + Core__Counts(0).Quote + Core__Counts(0).LS_Cancel + Core__Counts(0).LS_GOA + Core__Counts(0).LS_Complete + Core__Counts(0).LS_Quote)) * 100, "##0.0") + "%")
+        lvX.SubItems.Add(Format_Ratio(Core__Counts(0).Complete + Core__Counts(0).LS_Complete, Core__Counts(0).Cancel + Core__Counts(0).GOA + Core__Counts(0).Complete + Core__Counts(0).Quote + Core__Counts(0).LS_Cancel + Core__Counts(0).LS_GOA + Core__Counts(0).LS_Complete + Core__Counts(0).LS_Quote))
         lvX.SubItems.Add("")
         lvItems.Add(lvX)
 
@@ -159,7 +159,7 @@ Partial Public Class frm_Report__CallStats
         lvItems.Add(lvX)
 
         lvX = New ListViewItem("Cancel Ratio")
-        lvX.SubItems.Add(Format(((Core__Counts(0).CDU_CancelGOA) / (Core__Counts(0).CDU_CancelGOA + Core__Counts(0).CDU_Complete)) * 100, "##0.0") + "%")
+        lvX.SubItems.Add(Format_Ratio(Core__Counts(0).CDU_CancelGOA, Core__Counts(0).CDU_CancelGOA + Core__Counts(0).CDU_Complete))
         lvX.SubItems.Add("")
         lvItems.Add(lvX)
 
@@ -181,7 +181,7 @@ Partial Public Class frm_Report__CallStats
         lvItems.Add(lvX)
 
         lvX = New ListViewItem("Cancel Ratio")
-        lvX.SubItems.Add(Format(((Core__Counts(0).Pick_CancelGOA) / (Core__Counts(0).Pick_CancelGOA + Core__Counts(0).Pick_Complete)) * 100, "##0.0") + "%")
+        lvX.SubItems.Add(Format_Ratio(Core__Counts(0).Pick_CancelGOA, Core__Counts(0).Pick_CancelGOA + Core__Counts(0).Pick_Complete))
         lvX.SubItems.Add("")
         lvItems.Add(lvX)
 
@@ -203,7 +203,7 @@ Partial Public Class frm_Report__CallStats
         lvItems.Add(lvX)
 
         lvX = New ListViewItem("Cancel Ratio")
-        lvX.SubItems.Add(Format(((Core__Counts(0).Tire_CancelGOA) / (Core__Counts(0).Tire_CancelGOA + Core__Counts(0).Tire_Complete)) * 100, "##0.0") + "%")
+        lvX.SubItems.Add(Format_Ratio(Core__Counts(0).Tire_CancelGOA, Core__Counts(0).Tire_CancelGOA + Core__Counts(0).Tire_Complete))
         lvX.SubItems.Add("")
         lvItems.Add(lvX)
 
@@ -225,7 +225,7 @@ Partial Public Class frm_Report__CallStats
         lvItems.Add(lvX)
 
         lvX = New ListViewItem("Cancel Ratio")
-        lvX.SubItems.Add(Format(((Core__Counts(0).JS_CancelGOA) / (Core__Counts(0).JS_CancelGOA + Core__Counts(0).JS_Complete)) * 100, "##0.0") + "%")
+        lvX.SubItems.Add(Format_Ratio(Core__Counts(0).JS_CancelGOA, Core__Counts(0).JS_CancelGOA + Core__Counts(0).JS_Complete))
         lvX.SubItems.Add("")
         lvItems.Add(lvX)
 
@@ -247,7 +247,7 @@ Partial Public Class frm_Report__CallStats
         lvItems.Add(lvX)
 
         lvX = New ListViewItem("Cancel Ratio")
-        lvX.SubItems.Add(Format(((Core__Counts(0).Gas_CancelGOA) / (Core__Counts(0).Gas_CancelGOA + Core__Counts(0).Gas_Complete)) * 100, "##0.0") + "%")
+        lvX.SubItems.Add(Format_Ratio(Core__Counts(0).Gas_CancelGOA, Core__Counts(0).Gas_CancelGOA + Core__Counts(0).Gas_Complete))
         lvX.SubItems.Add("")
         lvItems.Add(lvX)
 
