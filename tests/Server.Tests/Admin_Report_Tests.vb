@@ -41,4 +41,14 @@ Partial Public Class ServerTests
         Assert.Equal("", pull(1))
         Assert.EndsWith("hg95ks" & Today.ToShortDateString & "hg95ksoo45Pf", pull(2))
     End Sub
+
+    <Fact>
+    Public Sub Accounts_Billing_Marks_An_Account_With_Over_255_Jobs_As_Done()
+        ' A fleet account's 300 unbilled jobs, in the reply's layout (hidden ID, customer, invoice, PO, billed, paid).
+        Dim rows = String.Concat(Enumerable.Range(1, 300).Select(Function(i) String.Join("hg95ks", {CStr(9000 + i), "Fleet Caller", CStr(7000 + i), "PO" & i, "40", "0", ""})))
+        Dim f = Form("WelroTra.frm_Report__Accounts_Billing")
+        Run(f, "Show_Report", "Big Fleet" & "hg95ks" & rows & "oo45Pf")
+        Dim ids = CStr(f.GetType().GetMethod("Get_IDs", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, Nothing))
+        Assert.StartsWith("300<9001<9002<", ids)
+    End Sub
 End Class
