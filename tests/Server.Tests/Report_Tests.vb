@@ -273,4 +273,15 @@ Partial Public Class ServerTests
         Assert.Equal(1, CInt(Member(area, "Comp")))
         Assert.Equal(40D, CDec(Member(area, "Collected")))
     End Sub
+    <Fact>
+    Public Sub Call_Stats_Gives_The_Ratios_Of_A_Day_Without_Jobs_As_Zero()
+        Signed_In()
+        Dim f = Form("WelroTra.frm_Report__CallStats")
+        Run(f, "Setup_Data_GX")
+        Dim day = #1/5/2001#
+        Run(f, "Connection_Response_Action", New WCF_Engine.Request_Details With {.header = 2210, .Results = Reporting(2210, {"1<", Date_TS.get_SDT(day), Date_TS.get_SDT(day.AddDays(1).AddMilliseconds(-1)), "Daily"}, {1})})
+        ' The locksmith cancel ratio, accounts (lvAcQB) and public (lvQB).
+        Assert.Equal("0.0%", Row(Member(f, "lvAcQB"), "Cancel Ratio", True)(1))
+        Assert.Equal("0.0%", Row(Member(f, "lvQB"), "Cancel Ratio", True)(1))
+    End Sub
 End Class
