@@ -527,8 +527,9 @@ Public Class frm_AccessProfiles
     Private Sub SelectedMasterAccountToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SelectedMasterAccountToolStripMenuItem.Click
         Dim M As New frm_Location_MA_Selection_Single(Per.mod_Per.Access_Levels.Location_Access_Profiles)
         ' The selector can return either a master account or a location. For a location, the
-        ' master account is looked up from its Loc_ID.
-        If M.ShowDialog = DialogResult.Yes Then
+        ' master account is looked up from its Loc_ID. Yes (double-click) or OK (Accept) applies the pick.
+        Dim Resp As DialogResult = M.ShowDialog
+        If Resp = DialogResult.Yes OrElse Resp = DialogResult.OK Then
             If M.Selected_Type_Is_MA = True Then
                 Selected_MA = M.Selected_MA
             Else
