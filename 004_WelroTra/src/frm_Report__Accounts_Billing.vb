@@ -149,9 +149,13 @@ Public Class frm_Report__Accounts_Billing
         End Select
             Me.Invoke(New Report_Finished_Delegate(AddressOf Report_Finished), tseOut)
         Catch
+            If Me.IsDisposed OrElse Not Me.IsHandleCreated Then Exit Sub
             MessageBox.Show("Your internet connection has dropped or your firewall is currently blocking Pulsar.  Please try again.", "Pulsar", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             ' Buttons are re-enabled through Invoke because this code runs on the worker thread.
-            Me.Invoke(New MethodInvoker(AddressOf Report_Error))
+            Try
+                Me.Invoke(New MethodInvoker(AddressOf Report_Error))
+            Catch ex As InvalidOperationException
+            End Try
         End Try
 
     End Sub
@@ -371,13 +375,17 @@ Public Class frm_Report__Accounts_Billing
               Report_Finished_Done(p1)
           End Sub), CStr(bReply))
         Catch
+            If Me.IsDisposed OrElse Not Me.IsHandleCreated Then Exit Sub
             MessageBox.Show("Your internet connection has dropped or your firewall is currently blocking Pulsar.  Please try again.", "Pulsar", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Try
             Me.Invoke(New MethodInvoker(AddressOf Report_Error))
             Me.Invoke(New MethodInvoker( _
           Sub()
               tsbuttDone.Enabled = True
               tsbuttDone.Text = "Mark as Done"
           End Sub))
+            Catch ex As InvalidOperationException
+            End Try
         End Try
 
     End Sub
