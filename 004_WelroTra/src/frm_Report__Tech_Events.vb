@@ -257,8 +257,12 @@ Public Class frm_Report__Tech_Events
             Me.Invoke(New Report_Finished_Delegate(AddressOf Report_Finished), sData)
 
         Catch
+            If Me.IsDisposed OrElse Not Me.IsHandleCreated Then Exit Sub
             MessageBox.Show("Your internet connection has dropped or your firewall is currently blocking Pulsar.  Please try again.", "Pulsar", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            Me.Invoke(New MethodInvoker(AddressOf Report_Error))
+            Try
+                Me.Invoke(New MethodInvoker(AddressOf Report_Error))
+            Catch ex As InvalidOperationException
+            End Try
 
         End Try
 
