@@ -76,11 +76,17 @@ Public Class frm_Report__Admin_SEM
         End Try
         If sResult <> "" Then
             MessageBox.Show(sResult, "BRAVEBEX Calls Report - 1", MessageBoxButtons.OK)
-            Me.Invoke(New MethodInvoker(AddressOf Report_Error))
+            Try
+                Me.Invoke(New MethodInvoker(AddressOf Report_Error))
+            Catch ex As InvalidOperationException
+            End Try
         End If
         If sResult = "" Then
             ' Controls must be updated on the UI thread, hence Invoke.
-            Me.Invoke(New Report_Finished_Delegate(AddressOf Report_Finished), New Object() {sResult2})
+            Try
+                Me.Invoke(New Report_Finished_Delegate(AddressOf Report_Finished), New Object() {sResult2})
+            Catch ex As InvalidOperationException
+            End Try
         End If
     End Sub
     ''' <summary>
