@@ -122,14 +122,20 @@ Public Class frm_Report__SEM
             End Select
         Catch ex As Exception
             sError = ex.Message
-            Me.Invoke(New MethodInvoker(AddressOf Report_Error))
+            Try
+                Me.Invoke(New MethodInvoker(AddressOf Report_Error))
+            Catch ex2 As InvalidOperationException
+            End Try
         End Try
         If sError <> "" Then
             MessageBox.Show(sError, "BRAVEBEX Calls Report - 1", MessageBoxButtons.OK)
         End If
 
         If sError = "" Then
-            Me.Invoke(New Report_Finished_Delegate(AddressOf Report_Finished), sData)
+            Try
+                Me.Invoke(New Report_Finished_Delegate(AddressOf Report_Finished), sData)
+            Catch ex As InvalidOperationException
+            End Try
         End If
     End Sub
 
