@@ -77,13 +77,19 @@ Public Class frm_Report__Today
 
         End Select
         Catch ex As Exception
-            Me.Invoke(New MethodInvoker(AddressOf Report_Error))
+            Try
+                Me.Invoke(New MethodInvoker(AddressOf Report_Error))
+            Catch ex2 As InvalidOperationException
+            End Try
             Exit Sub
         End Try
 
         ' This runs on a worker thread, so the result is handed back to the UI thread before any
         ' control is touched.
-        Me.Invoke(New Report_Finished_Delegate(AddressOf Report_Finished), tmp)
+        Try
+            Me.Invoke(New Report_Finished_Delegate(AddressOf Report_Finished), tmp)
+        Catch ex As InvalidOperationException
+        End Try
 
     End Sub
 
