@@ -288,7 +288,13 @@ Partial Public Class uc_Personnel
             Exit Sub
         End If
         Search_Active = True
-        Dim th As New Threading.Thread(AddressOf Refresh_Personnel__Thread) With {.IsBackground = True}
+        ' A list closed while it refreshes ends the refresh, as its Invoke calls then throw.
+        Dim th As New Threading.Thread(Sub()
+                                           Try
+                                               Refresh_Personnel__Thread()
+                                           Catch ex As InvalidOperationException When IsDisposed OrElse Not IsHandleCreated
+                                           End Try
+                                       End Sub) With {.IsBackground = True}
         th.Start()
     End Sub
     Private Sub Refresh_Personnel__Start()
