@@ -63,8 +63,8 @@ Public Class frm_Master_Account__Create
                     Else
                         For Each mas As IDSS.Master_Account.Master_Account__Detail In IDSS.Master_Account.MA_Mgr.Master_Accounts
                             ' IDs are wrapped in asterisks so that one ID cannot match inside
-                            ' another. For example, "*3*12*" contains "*12*" but not "*1*".
-                            If mas.Loc_IDs.Contains("*" & loc.Loc_ID.ToString & "*") Then '' This loc is already in use by another Master Account.
+                            ' another. For example, "*3*12*" (or "3*12*") contains "*12*" but not "*1*".
+                            If ("*" & mas.Loc_IDs).Contains("*" & loc.Loc_ID.ToString & "*") Then '' This loc is already in use by another Master Account.
                                 GoTo Skip
                             End If
                         Next
