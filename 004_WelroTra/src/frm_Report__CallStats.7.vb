@@ -266,10 +266,10 @@ Partial Public Class frm_Report__CallStats
 
         lvX = New ListViewItem("Public")
         lvX.SubItems.Add("")
-        ' lCoreTotal and lTotal are Long, so / gives a Double. If lTotal is 0 the result is NaN or
-        ' Infinity and no exception is thrown. "#00.0" keeps two integer digits, so 5.3 shows as
+        ' lCoreTotal and lTotal are Long, so / gives a Double. If lTotal is 0 the share is shown as 0
+        ' (as Format_Ratio does). "#00.0" keeps two integer digits, so 5.3 shows as
         ' "05.3%".
-        lvX.SubItems.Add(Format(((lCoreTotal / lTotal) * 100), "#00.0") + "%")
+        lvX.SubItems.Add(Format(If(lTotal = 0, 0, (lCoreTotal / lTotal) * 100), "#00.0") + "%")
         ' The header takes Label30's colour so this section matches that label on the form.
         lvX.BackColor = Me.Label30.BackColor
         lvItems.Add(lvX)
@@ -309,7 +309,7 @@ Partial Public Class frm_Report__CallStats
 
         lvX = New ListViewItem("ACCOUNTS")
         lvX.SubItems.Add("")
-        lvX.SubItems.Add(Format(((lRCTotal / lTotal) * 100), "#00.0") + "%")
+        lvX.SubItems.Add(Format(If(lTotal = 0, 0, (lRCTotal / lTotal) * 100), "#00.0") + "%")
         ' The header takes Label31's colour so this section matches that label on the form.
         lvX.BackColor = Me.Label31.BackColor
         lvItems.Add(lvX)
