@@ -24,7 +24,7 @@ Partial Public Class frm_Report__CallStats
         ' Long / Long gives a Double, so the share is not cut down to a whole number. With 300 of
         ' 1200 calls this shows "25.0%"; 50 of 1200 shows "04.2%". A zero lTotal raises no error
         ' but prints a non-number.
-        l.SubItems.Add(Format((lCoreTotal / lTotal) * 100, "#00.0") & "%")
+        l.SubItems.Add(Format(If(lTotal = 0, 0, (lCoreTotal / lTotal) * 100), "#00.0") & "%")
         l.BackColor = Label30.BackColor
         lvi.Add(l)
 
@@ -66,7 +66,7 @@ Partial Public Class frm_Report__CallStats
 
         l = New ListViewItem("ACCOUNTS")
         l.SubItems.Add("")
-        l.SubItems.Add(Format((lRCTotal / lTotal) * 100, "#00.0") & "%")
+        l.SubItems.Add(Format(If(lTotal = 0, 0, (lRCTotal / lTotal) * 100), "#00.0") & "%")
         l.BackColor = Label31.BackColor
         lvi.Add(l)
 
