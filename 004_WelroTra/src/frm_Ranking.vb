@@ -118,8 +118,11 @@ Public Class frm_Ranking
             MessageBox.Show(ex.Message, "Ranking")
         End Try
         ' This runs even after a failure, so the list is rebuilt from whatever was parsed and
-        ' Refresh gets enabled again.
-        Invoke(New MethodInvoker(AddressOf Report_Finished))
+        ' Refresh gets enabled again. A window closed meanwhile ends it quietly.
+        Try
+            Invoke(New MethodInvoker(AddressOf Report_Finished))
+        Catch ex As InvalidOperationException
+        End Try
     End Sub
     Private Sub Report_Finished()
         Try
