@@ -40,6 +40,20 @@ Public Module Admin_Store
         Return "True"
     End Function
 
+    ''' <summary>5140 (frm_MA_Mover): s = {Per_ID, location, name}, l = {the target master account, ...}. Announced as 1020.</summary>
+    Public Function Move_Person(r As Req) As String
+        Dim p As New Personnel.Personnel__Detail
+        SyncLock Lock
+            Dim rec = Store.T("personnel").Get(r.S_(0))
+            If rec Is Nothing Then Return "False"
+            p.Decompile_v5(rec.Data)
+            p.MA_ID = r.L_(0)
+            Store.T("personnel").Put(rec.Key, rec.Num, p.MA_ID, p.Compile_v5())
+        End SyncLock
+        SyncLog.Add(1020, p.Emp_ID, p.UID, p.Master_Location_New, p.ID)
+        Return "True"
+    End Function
+
     ''' <summary>111: the person whose Emp_ID is l1.</summary>
     Public Function Person_By_Emp_ID(r As Req) As String
         Dim rec = Store.T("personnel").Find(Function(x) x.Num = r.L_(0))
@@ -54,6 +68,20 @@ Public Module Admin_Store
         l.Decompile_v5(r.S_(0))
         If l.Loc_ID = 0 Then Return "False"
         Store.T("locations").Put(l.Loc_ID.ToString, l.Loc_ID, l.MA_ID, l.Compile_v5())
+        SyncLog.Add(1001, l.Loc_ID, , l.Loc_ID)
+        Return "True"
+    End Function
+
+    ''' <summary>4990 (frm_MA_Mover): l = {Loc_ID, the target master account}. Announced as 1001.</summary>
+    Public Function Move_Location(r As Req) As String
+        Dim l As New Location.Location__Detail
+        SyncLock Lock
+            Dim rec = Store.T("locations").Get(r.L_(0).ToString)
+            If rec Is Nothing Then Return "False"
+            l.Decompile_v5(rec.Data)
+            l.MA_ID = r.L_(1)
+            Store.T("locations").Put(rec.Key, l.Loc_ID, l.MA_ID, l.Compile_v5())
+        End SyncLock
         SyncLog.Add(1001, l.Loc_ID, , l.Loc_ID)
         Return "True"
     End Function

@@ -36,6 +36,8 @@ Public Module Handlers
         ' 3400: the user's settings (strucMy_Settings.Compile), given back at the next sign-in.
         ' 5111 a person saved; 110 (s1 = Per_ID) and 111 (l1 = Emp_ID) one person, as the Syncer fetches on 1020.
         Add("Personnel", 5111, AddressOf Admin_Store.Save_Person)
+        ' 5140 a person moved to another master account (the master-account mover).
+        Add("Personnel", 5140, AddressOf Admin_Store.Move_Person)
         Add("Personnel", 110, Function(r) Admin_Store.One("personnel", r.S_(0)))
         Add("Personnel", 111, AddressOf Admin_Store.Person_By_Emp_ID)
         Add("Personnel", 3400, Function(r)
@@ -88,6 +90,8 @@ Public Module Handlers
 
         '--- Location_Settings: saves of the boot's records, and the fetches the Syncer makes on their sync entries
         Add("Location_Settings", 5001, AddressOf Admin_Store.Save_Location)
+        ' 4990 a location moved to another master account (the master-account mover).
+        Add("Location_Settings", 4990, AddressOf Admin_Store.Move_Location)
         Add("Location_Settings", 5020, Function(r) Admin_Store.One("locations", r.L_(0).ToString))
         Add("Location_Settings", 5150, AddressOf Admin_Store.Save_Sub_Area)
         Add("Location_Settings", 5160, AddressOf Admin_Store.Save_Sub_Area)
