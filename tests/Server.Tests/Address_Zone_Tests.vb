@@ -51,6 +51,12 @@ Partial Public Class ServerTests
         ' The digital accounts, which the board's start loads (RSO.Setup), and which the move's last step reads.
         Dim da = GetType(Digital.RSO).GetField("_Digital_Accounts", BindingFlags.Static Or BindingFlags.NonPublic)
         If da.GetValue(Nothing) Is Nothing Then da.SetValue(Nothing, New List(Of Digital.Account__Detail))
+        ' A person of the source account, kept (5111) and on the board's list, whom the personnel step moves (5140).
+        Dim p As New Personnel.Personnel__Detail
+        p.Decompile_v5(WCF_Engine.Send_Data__Direct(110, 0, WCF_Engine.Sections.Personnel, {"ADMIN"}))
+        p.ID = "MOVER7" : p.Emp_ID = 0 : p.UID = Guid.NewGuid : p.MA_ID = source
+        Assert.Equal("True", WCF_Engine.Send_Data__Direct(5111, 1, WCF_Engine.Sections.Personnel, {p.Compile_v5, "True", "New Personnel"}))
+        CType(GetType(Personnel.Mgr).GetField("Per_List", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing), List(Of Personnel.Personnel__Detail)).Add(p)
         ' Master Account's Move MA with the location picked, at the reply for its last vehicle (700, no ID left).
         Using f = CType(Form("WelroTra.frm_MA_Mover"), System.Windows.Forms.Form)
             Assert.NotEqual(IntPtr.Zero, f.Handle)
@@ -59,11 +65,25 @@ Partial Public Class ServerTests
                 f.GetType().GetField(x.Item1, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, x.Item2)
             Next
             Run(f, "Connection__Data_Arrivedb__Action", New WCF_Engine.Request_Details With {.header = 700, .s = {"", "Truck 1"}, .l = {}})
-            ' The two accounts' saves (210) that the move goes on to, sent as the requester thread sends them.
-            For Each r In Queued().ToList().Where(Function(x) x.header = 210 AndAlso x.s(0).Contains("Move "))
+            ' The location's move (4990), the two accounts' saves (210) and the person's move (5140) that the move goes on to, sent as the requester thread sends them;
+            ' the person's reply handed to the screen (its Load, which joins it to the replies, is not run here). Taken off the queue, so no later start sends them again.
+            Dim q = Queued()
+            Dim sent As List(Of WCF_Engine.Request_Details)
+            SyncLock q
+                sent = q.ToList()
+                q.Clear()
+            End SyncLock
+            For Each r In sent.Where(Function(x) x.header = 4990 OrElse x.header = 5140 OrElse x.header = 210 AndAlso x.s(0).Contains("Move "))
                 Assert.True(Send_Queued(r))
+                If r.header = 5140 Then Run(f, "Connection__Data_Arrivedb__Action", r)
             Next
             Assert.Equal({loc.Loc_ID}, MA_Of(target).Loc_List)
+            Assert.Contains("Personnel Done", CType(Member(f, "lv"), System.Windows.Forms.ListView).Items.Cast(Of System.Windows.Forms.ListViewItem).Select(Function(i) i.SubItems(1).Text))
+            p.Decompile_v5(WCF_Engine.Send_Data__Direct(110, 0, WCF_Engine.Sections.Personnel, {"MOVER7"}))
+            Assert.Equal(target, p.MA_ID)
+            Assert.Equal(target, Location_Record().MA_ID)
+            ' The seed's location back in its own master account.
+            Assert.Equal("True", Settings(4990, l:={loc.Loc_ID, loc.MA_ID}))
         End Using
     End Sub
 
