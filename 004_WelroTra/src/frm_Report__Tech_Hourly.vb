@@ -1589,9 +1589,7 @@ Public Class frm_Report__Tech_Hourly
             Next
             Pull_Range__Next()
         Catch ex As Exception
-            buttPullRange.Enabled = True
-            buttPullRange.Text = "Tech Range"
-            MessageBox.Show("Your internet connection has dropped or your firewall is currently blocking Pulsar.  Please try again.", "Pulsar", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Pull_Range__Failed()
         End Try
     End Sub
     Private Sub Pull_Range__Next()
