@@ -137,12 +137,10 @@ Public Class frm_Link
         ' On a failed lookup the box is cleared and Save is refreshed to match.
         If IsNothing(Field_1) Then
             txtSourceField.Text = ""
-            Refresh_OK()
         Else
             txtSourceField.Text = Field_1.Field_Title
-            Refresh_OK()
-
         End If
+        Refresh_OK()
     End Sub
 
 
@@ -163,12 +161,10 @@ Public Class frm_Link
         Field_2 = Source_2.getField_By_Title(CStr(gxS2.SelectedItems(0).GetRow.Cells("Field").Value))
         If IsNothing(Field_2) Then
             txtTargetField.Text = ""
-            Refresh_OK()
         Else
             txtTargetField.Text = Field_2.Field_Title
-            Refresh_OK()
-
         End If
+        Refresh_OK()
     End Sub
 
     Private Sub Refresh_OK()
