@@ -132,11 +132,11 @@ Public Class uc_EComm_Settings
 
         pbStatus2.Image = My.Resources.checkun_0_1x
         lblStatus2.Text = "Check Pricing"
-        lblStatus2.Tag = 0
+        pbStatus2.Tag = 0
 
         pbStatus3.Image = My.Resources.checkun_0_1x
         lblStatus3.Text = "Enable Ecommerce"
-        lblStatus3.Tag = 0
+        pbStatus3.Tag = 0
 
     End Sub
 
