@@ -122,11 +122,13 @@ Public Class uc_EI_Header_Edit
     End Sub
     Private Sub ButtSave_Click(sender As Object, e As EventArgs) Handles buttSave.Click
         ' The button caption doubles as the screen state. "Unlock" enables editing. Any other
-        ' caption, including "Saving.." and "Error", sends the current fields.
+        ' caption, including "Saving.." and "Error", sends the current fields, when a location is
+        ' selected.
         If buttSave.Text = "Unlock" Then
             Panel2.Enabled = True
             buttSave.Text = "Save"
         Else
+            If IsNothing(Selected_Location) = True Then Exit Sub
             buttSave.Text = "Saving.."
             Dim NewLoc As New PRIRELOR.Location.Location__Detail
             NewLoc.Decompile_v5(Selected_Location.Compile_v5)
