@@ -72,7 +72,7 @@ Public Class uc_Filter
         Dim listBox As ListBox = DirectCast(sender, ListBox)
 
         ' Start the drag-and-drop operation
-        If listBox.SelectedItem IsNot Nothing Then
+        If listBox.SelectedItem IsNot Nothing AndAlso e.Clicks = 1 Then
             ' The "ListBoxItem" format must match the checks in DragEnter and DragDrop. Drags from
             ' anywhere else are refused.
             Dim dragData As New DataObject("ListBoxItem", listBox.SelectedItem)
