@@ -622,6 +622,7 @@ Public Class uc_Overrides
             If rbPrice_Add.Checked Then
                 o_txtPrice_New.Enabled = True
                 pPublicPricing.BackColor = Color.AliceBlue
+                cbPassAsHoliday.Enabled = True
             Else
                 o_txtPrice_New.Enabled = True
                 pPublicPricing.BackColor = Color.AliceBlue
@@ -674,7 +675,8 @@ Public Class uc_Overrides
         x.Version = 0
         x.isHoliday = isHoliday
         If isHoliday Then
-            ' Selected_Holiday is the value last set by the new-holiday menu or by cmbHoliday.
+            ' Selected_Holiday is the value last set by the new-holiday menu, the loaded override or
+            ' cmbHoliday.
             x.Holiday_ID = Selected_Holiday
         Else
             x.Holiday_ID = 0
@@ -846,6 +848,7 @@ Public Class uc_Overrides
         End While
 
         If isHoliday Then
+            Selected_Holiday = CType(x.Holiday_ID, IDSS.Location.Override__Detail.Holidays)
             If x.Holiday_ID > 0 Then
                 pHolidayDates.Visible = True
                 pHoliday.BringToFront()
@@ -853,8 +856,8 @@ Public Class uc_Overrides
                 Select Case x.Holiday_ID
                     Case IDSS.Location.Override__Detail.Holidays.Christmas_Day
                         ' Setting cmbHoliday.Text raises SelectedIndexChanged when the index
-                        ' changes. That sets Selected_Holiday for a later save and resets
-                        ' dtpHoliday_Start.
+                        ' changes. That sets Selected_Holiday and resets dtpHoliday_Start, so the
+                        ' override's start is set again after this Select.
                         cmbHoliday.Text = "Christmas Day"
                     Case IDSS.Location.Override__Detail.Holidays.Christmas_Eve
                         cmbHoliday.Text = "Christmas Eve"
@@ -871,6 +874,7 @@ Public Class uc_Overrides
                     Case IDSS.Location.Override__Detail.Holidays.Thanksgiving
                         cmbHoliday.Text = "Thanksgiving"
                 End Select
+                dtpHoliday_Start.Value = x.Start_DT
 
             End If
         End If
