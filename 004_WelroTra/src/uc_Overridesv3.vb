@@ -353,9 +353,9 @@ Public Class uc_Overridesv3
             pExpire.BackColor = pBG.BackColor
         Else
             pExpire.BackColor = Color.AliceBlue
-            ' Expiry is compared with the machine clock (Now). The start label uses the location's
-            ' local time from Get_Local_Now.
-            If dtpExpireTime.Value <= Now Then
+            ' Expiry is compared with the location's local time from Get_Local_Now, as the start
+            ' label is.
+            If dtpExpireTime.Value <= Selected_Location.Get_Local_Now(False) Then
                 lblEndLen.Text = "Override time in the past, is Expired."
                 Exit Sub
             End If
@@ -468,10 +468,10 @@ Public Class uc_Overridesv3
             r.Cells("Expire").Value = x.get_Expire_Friendly
             r.Cells("Category").Value = x.Category
             r.Cells("Description").Value = x.Get_Description(False)
-            ' In this MA loop the expiry test has no isHoliday exclusion.
+            ' In this MA loop the expiry test also excludes holiday rows.
             If x.Override_Disabled Then
                 r.Cells("ISDisabled").Value = True
-            ElseIf x.Expire_Option = WelroTra.PRIRELOR.Location.Override__Detail.DT_Options.DT_Used AndAlso Now > x.Expire_DT Then
+            ElseIf x.Expire_Option = WelroTra.PRIRELOR.Location.Override__Detail.DT_Options.DT_Used AndAlso Now > x.Expire_DT AndAlso Not x.isHoliday Then
                 r.Cells("ISDisabled").Value = True
             Else
                 r.Cells("ISDisabled").Value = False
