@@ -45,6 +45,9 @@ Public Class uc_Payroll_v2
     Private Sub Reset()
 
         Possible_Services.Clear()
+        Possible_Accounts__Local.Clear()
+        Possible_Accounts__MotorClub.Clear()
+        Possible_Accounts__National.Clear()
         Dim Local_Pick_Location_IDs As New List(Of Long)
         For Each l In Locations.Loc_List
             ' A location counts when the person's Location text holds its ID string between "*"
@@ -69,8 +72,8 @@ Nxt_Account:
             ' Only types 2, 3 and 4 are offered, in the Local, Motorclub and National menus.
             ' Accounts of any other type never appear in a menu.
             If a.Account_Type = 2 Then
-                ' These lists are not cleared in Reset, so the Contains checks are what keep names
-                ' unique across repeated Setup calls.
+                ' The Contains checks keep each name once when accounts of the same name appear
+                ' more than once.
                 If Not Possible_Accounts__Local.Contains(a.Account_Name) Then Possible_Accounts__Local.Add(a.Account_Name)
             End If
             If a.Account_Type = 3 Then
