@@ -60,10 +60,10 @@ Partial Public Class uc_Personnel
         ' administrators. Switching to OrElse would skip that call whenever I_Admin is True.
         If Check_My_Access(Access_Levels.Personnel_TitleLoc) = True Or I_Admin Then
             SplitContainer7.Enabled = True
-            txtName.Text = ""
         Else
             SplitContainer7.Enabled = False
         End If
+        txtName.Text = ""
         ' These fields are emptied outside the access check. A section the user cannot edit is
         ' disabled but still shows blank fields, not the previous record's values.
         txtID.Text = ""
@@ -131,7 +131,8 @@ Partial Public Class uc_Personnel
         txtPaging2.Text = ""
         txtPaging3.Text = ""
         txtPaging4.Text = ""
-        cbPageAUsed1.Checked = Not cbPageAUsed2.Checked
+        cbPageAUsed1.Checked = False
+        cbPageAUsed2.Checked = False
         cbPageAUsed3.Checked = False
         cbPageAUsed4.Checked = False
         cbPageA1Type.Checked = False
