@@ -137,7 +137,7 @@ Partial Public Class uc_Personnel
             'Display each personnels here
 
             i = 3
-            For Each it In lvPersonnel.SelectedItems
+            For Each it In lvPersonnel.CheckedItems
                 For n = 1 To Personnel_OLD_LIST.GetUpperBound(0)
                     If it.Text = Personnel_OLD_LIST(n).Per_Name And it.SubItems(1).Text = Personnel_OLD_LIST(n).ID Then
                         Exit For 'this means the current personnel is found
