@@ -474,7 +474,7 @@ Partial Public Class uc_Personnel
         lvItmEvaluations = New ListViewItem
         lvItmEvaluations.Text = CutIt(The_Data, "<")
         [cDate] = CutIt(The_Data, "<")
-        If [cDate] <> "00:00:00 AM" Then
+        If [cDate] = "00:00:00 AM" Then
             lvItmEvaluations.SubItems.Add(Now)
         Else
             lvItmEvaluations.SubItems.Add([cDate])
@@ -507,6 +507,7 @@ Partial Public Class uc_Personnel
     Private Sub per__adv_Evaluations_Load(ByVal sBox As String)
         Dim lvItmEvaluations As ListViewItem
         wu_lvWrite_Ups.Items.Clear()
+        cmon__lvEvaluations.Items.Clear()
         ' Each record is 21 "<"-delimited fields. All of them are read even when the first is
         ' empty, so later records stay aligned.
         Do While sBox <> ""
@@ -551,7 +552,7 @@ Partial Public Class uc_Personnel
     End Sub
 
     Private Sub Evaluations_pEdit_Click(sender As Object, e As EventArgs) Handles wu_pEdit.Click
-        If wu_buttNew_Write_Up.Enabled = False Then
+        If cmon__buttNew_Evaluation.Enabled = False Then
             cmon_pEdit.Image = My.Resources.pSave
             per__adv_Evaluations_Enable(True)
         Else
