@@ -171,10 +171,12 @@ Partial Public Class uc_Personnel
         sEmailBox(iTot) = sTemp
         ' Drops the final ";" and removes double quotes and apostrophes. Only the last batch goes
         ' to the clipboard straight away.
-        sTemp = sTemp.Substring(0, sTemp.Length - 1)
-        sTemp = sTemp.Replace(Chr(34), "")
-        sTemp = sTemp.Replace("'", "")
-        Clipboard.SetText(sTemp)
+        If sTemp.Length > 0 Then
+            sTemp = sTemp.Substring(0, sTemp.Length - 1)
+            sTemp = sTemp.Replace(Chr(34), "")
+            sTemp = sTemp.Replace("'", "")
+            Clipboard.SetText(sTemp)
+        End If
     End Sub
 
 
