@@ -11,7 +11,10 @@ Partial Public Class uc_Personnel
         ofd = New OpenFileDialog
         ofd.Filter = "Image Files (*.jpg,*.gif,*.png,*.bmp)|*.jpg;*.gif;*.png;*.bmp"
 
-        If ofd.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
+        If ofd.ShowDialog = Windows.Forms.DialogResult.Cancel Then
+            ofd.Dispose()
+            Exit Sub
+        End If
 
         Try
             name_img = ""
@@ -23,9 +26,12 @@ Partial Public Class uc_Personnel
                 frm_Img = New Image_Crop(bm, 243, 153)
                 If frm_Img.ShowDialog = Windows.Forms.DialogResult.OK Then
                     name_img = Save_This(frm_Img.target_image)
+                    bm.Dispose()
+                    frm_Img.Dispose()
                     If name_img = "" Then Exit Sub
                 Else
                     bm.Dispose()
+                    frm_Img.Dispose()
                     Exit Sub
                 End If
             Else
@@ -49,18 +55,20 @@ Partial Public Class uc_Personnel
 
             Selected_Head_Image = IO.Path.GetFileName(name_img).Trim
             Selected_Head_Image__Last = Selected_Head_Image
+            Changes_Made()
 
-            LoadImageFromUrl(pbHead, "https://images.example/img-open/" & Selected_Head_Image)
             Try
                 My.Application.DoEvents()
                 IO.File.Delete(name_img)
             Catch ex As System.Exception
 
             End Try
+            LoadImageFromUrl(pbHead, "https://images.example/img-open/" & Selected_Head_Image)
         Catch ex As System.Exception
             MessageBox.Show("Bad Image", "New Headshot")
+        Finally
+            ofd.Dispose()
         End Try
-        Changes_Made()
     End Sub
 
     Private Function Save_This(ByRef bm As Bitmap) As String
@@ -129,6 +137,7 @@ Partial Public Class uc_Personnel
                 frm_Img = New Image_Crop(bm, 153, 243)
                 If frm_Img.ShowDialog = Windows.Forms.DialogResult.OK Then
                     name_img = Save_This(frm_Img.target_image)
+                    bm.Dispose()
                     If name_img = "" Then Exit Sub
                 Else
                     bm.Dispose()
@@ -156,13 +165,13 @@ Partial Public Class uc_Personnel
             Selected_Veh_Image = IO.Path.GetFileName(name_img).Trim
             Selected_Veh_Image__Last = Selected_Veh_Image
 
-            LoadImageFromUrl(pbVeh, "https://images.example/img-open/" & Selected_Veh_Image)
             Try
                 My.Application.DoEvents()
                 IO.File.Delete(name_img)
             Catch ex As System.Exception
 
             End Try
+            LoadImageFromUrl(pbVeh, "https://images.example/img-open/" & Selected_Veh_Image)
         Catch ex As System.Exception
             MessageBox.Show("Bad Image", "New Vehicle Image")
         End Try
@@ -258,7 +267,14 @@ Partial Public Class uc_Personnel
                 Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Veh), newImage)
             End If
         Catch ex As System.Exception
-
+            Try
+                If head Then
+                    Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Head), New Object() {Nothing})
+                Else
+                    Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Veh), New Object() {Nothing})
+                End If
+            Catch ex2 As System.Exception
+            End Try
         End Try
     End Sub
     Private Sub Refresh_Images__Finished()
@@ -276,8 +292,11 @@ Partial Public Class uc_Personnel
 
         myRequest = System.Net.HttpWebRequest.Create(url)
         myResponse = myRequest.GetResponse()
-        newImage = Image.FromStream(myResponse.GetResponseStream())
-        myResponse.Close()
+        Try
+            newImage = Image.FromStream(myResponse.GetResponseStream())
+        Finally
+            myResponse.Close()
+        End Try
 
         pb.Image = newImage
 
@@ -364,7 +383,7 @@ Partial Public Class uc_Personnel
                 tmp &= Locs.Location(i).Loc_Name & vbNewLine
             End If
         Next
-        Clipboard.SetText(tmp)
+        If tmp <> "" Then Clipboard.SetText(tmp)
     End Sub
 
     Private Sub cbMainCenters_CheckedChanged(sender As Object, e As EventArgs) Handles cbMainCenters.CheckedChanged
