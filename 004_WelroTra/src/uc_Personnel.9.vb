@@ -385,7 +385,7 @@ Partial Public Class uc_Personnel
 
 
     Private Sub cbAccess__Loc_Overrides_CheckedChanged(sender As Object, e As EventArgs) Handles cbAccess__Loc_Overrides.CheckedChanged, cbAccess__Change_Options.CheckedChanged
-        Changes_Made()
+        If sender.Focused Then Changes_Made()
     End Sub
 
     Private Sub buttEmail_LORRILIA_Click(sender As Object, e As EventArgs) Handles buttEmail_LORRILIA.Click
