@@ -61,6 +61,7 @@ Public Class uc_SMS_Messages
             Exit Sub
         Else
             Selected_MA = MA
+            Reset_Screen()
         End If
 
 
@@ -277,6 +278,7 @@ Public Class uc_SMS_Messages
     Private Sub Show_Selected()
 
         buttNew_Entry.Enabled = False
+        buttDelete.Text = "Delete"
         p.Enabled = True
         txtMsg.Text = Selected_Msg.SMS_Msg
         txtTitle.Text = Selected_Msg.Title
