@@ -111,8 +111,8 @@ Public Class uc_ScanPay
                         If r.l(1) = 20 Then
                             cbPrePay_Dispatch.Enabled = True
                             If r.Result_to_Boolean = True Then
-                                Selected_MA.ScanPay__PrePay = True
-                                cbPrePay_Dispatch.Checked = True
+                                Selected_MA.ScanPay__PrePay = Not cbPrePay_Dispatch.Checked
+                                cbPrePay_Dispatch.Checked = Selected_MA.ScanPay__PrePay
                                 For Each loc As PRIRELOR.Location.Location__Detail In Selected_MA.Locations
                                     loc.canScanPay_PrePay = Selected_MA.ScanPay__PrePay
                                 Next
@@ -453,7 +453,8 @@ RETRY:
         a.Tag = item.ID
         ' Register is offered only while the account is not status 9.
         If item.Status <> 9 Then
-            c.MenuItems.Add("Register Account", New EventHandler(AddressOf menu__Register_Account))
+            Dim ar As MenuItem = c.MenuItems.Add("Register Account", New EventHandler(AddressOf menu__Register_Account))
+            ar.Tag = item.ID
         End If
 
         c.MenuItems.Add("-")
@@ -492,7 +493,9 @@ RETRY:
     End Sub
     Private Sub menu__Register_Account(sender As Object, e As EventArgs)
         If IsNothing(Selected_MA) Then Exit Sub
-        Dim ua As New frm_Account_Setup(Selected_MA.AutoNum, Selected_Account.ID)
+        Dim acc As PRIRELOR.Digital.ScanPay.Account_Header__Detail = getAccount(sender.Tag)
+        If IsNothing(acc) Then Exit Sub
+        Dim ua As New frm_Account_Setup(Selected_MA.AutoNum, acc.ID)
         ua.Show()
         ua.BringToFront()
     End Sub
