@@ -126,9 +126,11 @@ Public Class uc_Schedule
                     Dim Rec As New Rectangle(e.Bounds.X + 1, e.Bounds.Y + 1, e.Bounds.Width - 2, e.Bounds.Height)
 
                     e.Graphics.FillRectangle(Brushes.DarkGray, e.Bounds)
-                    e.Graphics.FillRectangle(New SolidBrush(loc.Color_Back), Rec)
+                    Using backBrush As New SolidBrush(loc.Color_Back), foreBrush As New SolidBrush(loc.Color_Fore)
+                        e.Graphics.FillRectangle(backBrush, Rec)
 
-                    e.Graphics.DrawString(e.GroupRow.GroupCaption, Me.TimeLine1.Font, New SolidBrush(loc.Color_Fore), New Rectangle(e.Bounds.X + 4, e.Bounds.Y + 4, e.Bounds.Width - 4, e.Bounds.Height - 4))
+                        e.Graphics.DrawString(e.GroupRow.GroupCaption, Me.TimeLine1.Font, foreBrush, New Rectangle(e.Bounds.X + 4, e.Bounds.Y + 4, e.Bounds.Width - 4, e.Bounds.Height - 4))
+                    End Using
                     e.Handled = True
                     Return
                 End If
@@ -174,9 +176,10 @@ Public Class uc_Schedule
                 e.Graphics.DrawString(call_.Task, Me.TimeLine1.BottomTier.Font, e.ForeBrush, r_Top)
                 e.Graphics.DrawString(call_.Brief, Me.TimeLine1.BottomTier.Font, e.ForeBrush, r_Bot, strf)
 
-                e.Graphics.DrawRectangle(New Pen(Color.DarkGray), r_Bar)
+                e.Graphics.DrawRectangle(Pens.DarkGray, r_Bar)
 
             End If
+            strf.Dispose()
         End If
 
 
