@@ -222,10 +222,10 @@ Public Class uc_Scheduler
             ' Fill the entire group caption area in dark gray.
             e.Graphics.FillRectangle(Brushes.DarkGray, e.Bounds)
             ' Fill the group caption area in light blue but leave 1 pixel border on all sides.
-            e.Graphics.FillRectangle(New SolidBrush(Color.LightBlue), GroupCaptionBounds)
+            e.Graphics.FillRectangle(Brushes.LightBlue, GroupCaptionBounds)
             ' Draw the group caption text inside the specified rectangle that is 4 pixels dwarfed in.
             e.Graphics.DrawString(e.GroupRow.GroupCaption, TimeLine1x.Font, _
-                New SolidBrush(Color.Black), New Rectangle(e.Bounds.X + 4, e.Bounds.Y + 4, e.Bounds.Width - 4, e.Bounds.Height - 4))
+                Brushes.Black, New Rectangle(e.Bounds.X + 4, e.Bounds.Y + 4, e.Bounds.Width - 4, e.Bounds.Height - 4))
             ' Indicate that the area has been customized.
             e.Handled = True
             e.Graphics.DrawLine(Pens.Red, New PointF(0, 0), e.Bounds.Location)
@@ -252,7 +252,8 @@ Public Class uc_Scheduler
                 sf.FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip
                 e.Graphics.FillRectangle(Brushes.LightCoral, bar_Rect)
                 e.Graphics.DrawString("Off Schedule", TimeLine1x.BottomTier.Font, e.ForeBrush, top_Rect, sf)
-                e.Graphics.DrawRectangle(New Pen(Color.DarkGray), bar_Rect)
+                e.Graphics.DrawRectangle(Pens.DarkGray, bar_Rect)
+                sf.Dispose()
             Else
                 If sched.Range > 0 Then
                     sched.Range = sched.Range
@@ -276,7 +277,8 @@ Public Class uc_Scheduler
                 End If
                 e.Graphics.DrawString(sched.Task, TimeLine1x.BottomTier.Font, e.ForeBrush, top_Rect)
                 e.Graphics.DrawString(sched.Brief, TimeLine1x.BottomTier.Font, e.ForeBrush, bottom_Rect, sf)
-                e.Graphics.DrawRectangle(New Pen(Color.DarkGray), bar_Rect)
+                e.Graphics.DrawRectangle(Pens.DarkGray, bar_Rect)
+                sf.Dispose()
             End If
             e.Handled = True
 
@@ -368,7 +370,7 @@ Public Class uc_Scheduler
             Refresh_List()
             ' The timeline scrolls only when the day changes. It brings the two hours before the
             ' picked time into view.
-            If Last_Selected_Date.Day <> dtpSch.Value.Day Then
+            If Last_Selected_Date.Date <> dtpSch.Value.Date Then
                 TimeLine1x.EnsureVisible(dtpSch.Value.AddHours(-2))
             End If
             Last_Selected_Date = dtpSch.Value
@@ -501,6 +503,8 @@ Public Class uc_Scheduler
         Select Case s
             Case "30 mins"
                 Return 30
+            Case "45 mins"
+                Return 45
             Case "1 hour"
                 Return 60
             Case "1.5 hours"
@@ -514,7 +518,7 @@ Public Class uc_Scheduler
             Case "3.5 hours"
                 Return 210
             Case "4 hours"
-                Return 270
+                Return 240
             Case "4.5 hours"
                 Return 270
             Case "5 hours"
@@ -1141,7 +1145,7 @@ Public Class uc_Scheduler
         If buttLockSch.Text = "Lock Schedule" Then
             If is_Set_Schedules Then
                 If String.IsNullOrEmpty(cmbSlot.Text) Then
-                    Select_Tech(buttSelect_Tech.Location)
+                    Select_Tech(New Point(0, buttSelect_Tech.Height))
                     Exit Sub
                 End If
 
