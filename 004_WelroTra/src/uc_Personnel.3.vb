@@ -40,6 +40,7 @@ Partial Public Class uc_Personnel
 
         cbLanmenixUser.Checked = False
         txtJOBOXID.Text = ""
+        lanmenix__txtFee.Text = ""
 
         cmbApp__Pricing_Group.Items.Clear()
         cmbApp__Pricing_Group.Items.Add("Not Set")
@@ -54,6 +55,8 @@ Partial Public Class uc_Personnel
 
         cbOpt_Operations.Checked = False
         cbOpt_Accounting.Checked = False
+        cbHideFromSchedule.Checked = False
+        cbTrace_User.Checked = False
 
         ' Each section is enabled when the user holds that section's right or I_Admin is set.
         ' Because VB's Or does not short-circuit, Check_My_Access is still called for
@@ -70,6 +73,7 @@ Partial Public Class uc_Personnel
         txtDID.Text = ""
         txtNameFirst.Text = ""
         txtNameLast.Text = ""
+        txtTitle.Text = ""
         cmbTitle.SelectedIndex = -1
         cbInvis.Checked = False
         txtHouse.Text = ""
@@ -241,6 +245,12 @@ Partial Public Class uc_Personnel
         txtPickTC3.Text = ""
         txtPickTC4.Text = ""
         txtPickTC5.Text = ""
+
+        txtLaborTC1.Text = ""
+        txtLaborTC2.Text = ""
+        txtLaborTC3.Text = ""
+        txtLaborTC4.Text = ""
+        txtLaborTC5.Text = ""
 
         txtTaxable.Text = ""
         txtNonTaxable.Text = ""
