@@ -955,6 +955,7 @@ Public Class uc_Overridesv3
 
         ' The holiday panel appears only in holiday mode and for a named holiday. A custom holiday
         ' override uses the regular start and expire panels.
+        Selected_Holiday = x.Holiday_ID
         If isHoliday AndAlso x.Holiday_ID > 0 Then
             pHolidayDates.Visible = True
             pHolidayDates.BringToFront()
@@ -987,6 +988,8 @@ Public Class uc_Overridesv3
                 Case WelroTra.PRIRELOR.Location.Override__Detail.Holidays.Black_Friday
                     cmbHoliday.Text = "Black Friday"
             End Select
+            ' The combo's handler reset the start time, so the override's own is set again.
+            dtpHoliday_Start.Value = x.Start_DT
         Else
             pHolidayDates.Visible = False
         End If
