@@ -430,11 +430,12 @@ Public Class uc_Overridesv3
             r.Cells("Category").Value = x.Category
             r.Cells("Description").Value = x.Get_Description(False)
             ' Disabled rows and expired non-holiday rows are flagged so gx_FormattingRow greys
-            ' them. Holiday times sit on 1 Jan 2000, so comparing their Expire_DT with Now would
-            ' always read as expired.
+            ' them. Expiry is judged on the location's local time, as the call screen judges it.
+            ' Holiday times sit on 1 Jan 2000, so comparing their Expire_DT with it would always
+            ' read as expired.
             If x.Override_Disabled Then
                 r.Cells("ISDisabled").Value = True
-            ElseIf x.Expire_Option = WelroTra.PRIRELOR.Location.Override__Detail.DT_Options.DT_Used AndAlso Now > x.Expire_DT AndAlso Not x.isHoliday Then
+            ElseIf x.Expire_Option = WelroTra.PRIRELOR.Location.Override__Detail.DT_Options.DT_Used AndAlso Selected_Location.Get_Local_Now(False) > x.Expire_DT AndAlso Not x.isHoliday Then
                 r.Cells("ISDisabled").Value = True
             Else
                 r.Cells("ISDisabled").Value = False
@@ -471,7 +472,7 @@ Public Class uc_Overridesv3
             ' In this MA loop the expiry test also excludes holiday rows.
             If x.Override_Disabled Then
                 r.Cells("ISDisabled").Value = True
-            ElseIf x.Expire_Option = WelroTra.PRIRELOR.Location.Override__Detail.DT_Options.DT_Used AndAlso Now > x.Expire_DT AndAlso Not x.isHoliday Then
+            ElseIf x.Expire_Option = WelroTra.PRIRELOR.Location.Override__Detail.DT_Options.DT_Used AndAlso Selected_Location.Get_Local_Now(False) > x.Expire_DT AndAlso Not x.isHoliday Then
                 r.Cells("ISDisabled").Value = True
             Else
                 r.Cells("ISDisabled").Value = False
