@@ -263,8 +263,8 @@ Public Class uc_Overrides
             pExpire.BackColor = pBG.BackColor
         Else
             pExpire.BackColor = Color.AliceBlue
-            ' The expired check uses this machine's Now.
-            If Now() >= dtpExpireTime.Value Then
+            ' The expired check uses the location's local time, as the start check does.
+            If Selected_Location.Get_Local_Now >= dtpExpireTime.Value Then
                 lblEndLen.Text = "Override time in the past, is Expired."
                 Exit Sub
             End If
@@ -371,11 +371,11 @@ Public Class uc_Overrides
                     gxr.Cells("Expire").Value = x.get_Expire_Friendly
                     gxr.Cells("Description").Value = x.get_Description
                     ' ISDisabled only drives the grey styling in gx_FormattingRow. It is true for
-                    ' a switched-off override or one whose expiry has passed on this machine's
-                    ' clock.
+                    ' a switched-off override or one whose expiry has passed in the location's
+                    ' local time.
                     If x.Override_Disabled Then
                         gxr.Cells("ISDisabled").Value = True
-                    ElseIf x.Expire_Option = IDSS.Location.Override__Detail.DT_Options.DT_Used AndAlso Now > x.Expire_DT Then
+                    ElseIf x.Expire_Option = IDSS.Location.Override__Detail.DT_Options.DT_Used AndAlso Selected_Location.Get_Local_Now > x.Expire_DT Then
                         gxr.Cells("ISDisabled").Value = True
                     Else
                         gxr.Cells("ISDisabled").Value = False
@@ -407,7 +407,7 @@ Public Class uc_Overrides
                     gxr.Cells("Description").Value = x.get_Description()
                     If x.Override_Disabled Then
                         gxr.Cells("ISDisabled").Value = True
-                    ElseIf x.Expire_Option = IDSS.Location.Override__Detail.DT_Options.DT_Used AndAlso Now > x.Expire_DT Then
+                    ElseIf x.Expire_Option = IDSS.Location.Override__Detail.DT_Options.DT_Used AndAlso Selected_Location.Get_Local_Now > x.Expire_DT Then
                         gxr.Cells("ISDisabled").Value = True
                     Else
                         gxr.Cells("ISDisabled").Value = False
