@@ -4,7 +4,7 @@ Imports WelroTra
 Imports WelroTra.PRIRELOR
 Imports Xunit
 
-' The master account screen's saves, its vehicles, a location's overrides and SVP rules, the
+' The master account screen's saves, its vehicles, a location's overrides (holidays too) and SVP rules, the
 ' pricing profiles a master account lists and Location Settings' Ecommerce tab, through TPop's own
 ' record classes against the stand-in server, as the screens send them.
 Partial Public Class ServerTests
@@ -82,6 +82,74 @@ Partial Public Class ServerTests
         Dim args As Object() = {"30-45 min"}
         GetType(Location.Override__Detail).GetMethod("increase_ETA", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(o, args)
         Assert.Equal("45-60 min", CStr(args(0)))
+    End Sub
+
+    ''' <summary>Location Settings opened on the seeded location, at Overrides > Holidays; its holiday overrides control.</summary>
+    Private Shared Function Holiday_Overrides(ByRef f As frm_LocationN) As uc_Overridesv3
+        ' The master accounts, loaded as the boot does (240): the overrides list reads the location's.
+        GetType(Master_Account.MA_Mgr).GetMethod("Sync__Thread", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, Nothing)
+        Dim loc = Location_Record()
+        Loc_List().Add(loc)
+        Dim ctx = Threading.SynchronizationContext.Current
+        f = New frm_LocationN
+        f.Show()
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        CType(Field(f, "cmbLocations"), ComboBox).Text = loc.Loc_Name__Full
+        Loc_List().Remove(loc)
+        CType(Field(f, "tcLocation"), TabControl).SelectedTab = CType(Field(f, "tpOverrides"), TabPage)
+        CType(Field(f, "TabControl2"), TabControl).SelectedTab = CType(Field(f, "tpOverrides_Holidays"), TabPage)
+        Return CType(GetType(frm_LocationN).GetField("LocOverrides_Holidays", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), uc_Overridesv3)
+    End Function
+
+    Private Shared Function Holiday(id As Location.Override__Detail.Holidays, s As Date, e As Date) As Location.Override__Detail
+        Return New Location.Override__Detail With {.ID = Misc.Get_Special_ID(), .Title = id.ToString, .isHoliday = True, .Holiday_ID = id, .Version = 3,
+            .Start_Option = Location.Override__Detail.DT_Options.DT_Used, .Start_DT = s,
+            .Expire_Option = Location.Override__Detail.DT_Options.DT_Used, .Expire_DT = e, .Category = ""}
+    End Function
+
+    <Fact>
+    Public Sub A_Holiday_Override_Opened_And_Saved_Keeps_Its_Holiday_And_Start()
+        Signed_In()
+        Dim f As frm_LocationN = Nothing
+        Dim uc = Holiday_Overrides(f)
+        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+        ' A saved override opened from the list (a copy, as gx_MouseUp makes it), then Save; what 5200 carries.
+        Dim saved = Function(x As Location.Override__Detail)
+                        Dim o As New Location.Override__Detail
+                        o.Decompile(x.Compile)
+                        GetType(uc_Overridesv3).GetMethod("Select_Override", flags).Invoke(uc, {o, False})
+                        Click(uc, "buttSave")
+                        Dim back As New Location.Override__Detail
+                        SyncLock Queued()
+                            back.Decompile(CStr(Queued().Last(Function(r) r.header = 5200).s(0)))
+                            Queued().Clear()
+                        End SyncLock
+                        Return back
+                    End Function
+        ' Christmas Eve from 6:30 PM, not the 5:00 PM the holiday starts at by default.
+        Dim eve = saved(Holiday(Location.Override__Detail.Holidays.Christmas_Eve, New Date(2000, 1, 1, 18, 30, 0), New Date(2000, 1, 1, 23, 59, 59, 998)))
+        Assert.Equal(Location.Override__Detail.Holidays.Christmas_Eve, eve.Holiday_ID)
+        Assert.Equal(New TimeSpan(18, 30, 0), eve.Start_DT.TimeOfDay)
+        ' Then a custom holiday (its own dates): it stays custom.
+        Dim custom = saved(Holiday(Location.Override__Detail.Holidays.Custom, New Date(2026, 12, 26, 8, 0, 0), New Date(2026, 12, 26, 20, 0, 0)))
+        f.Close()
+        Assert.Equal(Location.Override__Detail.Holidays.Custom, custom.Holiday_ID)
+    End Sub
+
+    <Fact>
+    Public Sub A_Master_Accounts_Holiday_Override_Is_Not_Listed_As_Disabled()
+        Signed_In()
+        ' Christmas Day saved as the Holidays tab saves it for the master account (5206): its times on 1 Jan 2000, expiry used.
+        Dim ma = Location_Record().MA_ID
+        Dim o = Holiday(Location.Override__Detail.Holidays.Christmas_Day, New Date(2000, 1, 1), New Date(2000, 1, 1, 23, 59, 59, 998))
+        Assert.Equal("True", Settings(5206, {o.Compile, "New Override"}, {ma, 1, 0}))
+        Dim f As frm_LocationN = Nothing
+        Dim uc = Holiday_Overrides(f)
+        Dim row = CType(Field(uc, "gx"), Janus.Windows.GridEX.GridEX).GetRows().Single(Function(r) CLng(r.Cells("ID").Value) = o.ID)
+        f.Close()
+        Assert.Equal("True", Settings(5226, {"Override deleted"}, {ma, 1, 0, o.ID}))
+        Assert.True(CBool(row.Cells("ISMA").Value))
+        Assert.False(CBool(row.Cells("ISDisabled").Value))
     End Sub
 
     <Fact>
