@@ -383,7 +383,7 @@ Public Class uc_Scheduler
             Dim d As Date = Calendar1.SelectedDates(0)
             dtpSch.Value = New Date(d.Year, d.Month, d.Day, dtpSch.Value.Hour, dtpSch.Value.Minute, 0, 0)
             Refresh_List()
-            If Last_Selected_Date.Day <> dtpSch.Value.Day Then
+            If Last_Selected_Date.Date <> dtpSch.Value.Date Then
                 TimeLine1x.EnsureVisible(dtpSch.Value.AddHours(-2))
             End If
             Last_Selected_Date = dtpSch.Value
@@ -398,7 +398,7 @@ Public Class uc_Scheduler
         Dim d As Date = Calendar1.SelectedDates(0)
         dtpSch.Value = New Date(d.Year, d.Month, d.Day, dtpSch.Value.Hour, dtpSch.Value.Minute, 0, 0)
         Refresh_List()
-        If Last_Selected_Date.Day <> dtpSch.Value.Day Then
+        If Last_Selected_Date.Date <> dtpSch.Value.Date Then
             TimeLine1x.EnsureVisible(dtpSch.Value.AddHours(-2))
         End If
         Last_Selected_Date = dtpSch.Value
