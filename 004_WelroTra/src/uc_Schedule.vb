@@ -244,13 +244,13 @@ Public Class uc_Schedule
     End Sub
     Private Sub TimeLine1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TimeLine1.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
-            ' Only a right-click over an item with a job raises Open_Menu. The point is in
-            ' TimeLine1 coordinates.
+            ' Only a right-click over an item with a job raises Open_Menu. The point is in this
+            ' control's coordinates, where the menu is shown.
             Dim call_ As Janus.Windows.TimeLine.TimeLineItem = Me.TimeLine1.GetItemAt(e.X, e.Y)
             If Not IsNothing(call_) Then
                 If Not IsNothing(call_.DataRow) Then
                     Dim sch As Calls.Scheduled__Detail = call_.DataRow
-                    RaiseEvent Open_Menu(sch.Call_UID, e.Location)
+                    RaiseEvent Open_Menu(sch.Call_UID, New Point(e.X + Me.TimeLine1.Left, e.Y + Me.TimeLine1.Top))
                 End If
             End If
         End If
