@@ -257,4 +257,19 @@ Partial Public Class ServerTests
             Assert.Equal(True, gx.GetRow(0).Cells("Service").Value)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub The_Schedulers_45_Minute_Range_Opens_The_Arrival_Window_45_Minutes_Early()
+        Dim ctx = SynchronizationContext.Current
+        Using f As New frm_CallScreen_New(frm_CallScreen_New.CallTypes.Phone, New Call_old__Detail, "", "", Nothing, "", "", "", "", "", False, "", True, 1),
+              s As New uc_Scheduler(f)
+            SynchronizationContext.SetSynchronizationContext(ctx)
+            ' The call screen's scheduler: 10:00 picked, then "45 mins" from the Range Visit list.
+            Dim at As New Date(2026, 12, 17, 10, 0, 0)
+            CType(Member(s, "dtpSch"), Windows.Forms.DateTimePicker).Value = at
+            CType(Member(s, "cmbRange"), Windows.Forms.ComboBox).SelectedItem = "45 mins"
+            Assert.Equal("Locksmith will be arriving between " & at.AddMinutes(-45).ToShortTimeString & " and " & at.ToShortTimeString, CType(Member(s, "lblRange"), Windows.Forms.Label).Text)
+        End Using
+        SynchronizationContext.SetSynchronizationContext(ctx)
+    End Sub
 End Class
