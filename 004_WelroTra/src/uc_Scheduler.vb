@@ -636,7 +636,7 @@ Public Class uc_Scheduler
 
         End If
 
-        If Selected_Schedules.Count > 0 Then
+        If Not IsNothing(Selected_Schedules) AndAlso Selected_Schedules.Count > 0 Then
             Dim Unscheduled_Techs As New List(Of IDSS.Personnel.Personnel__Detail)
             Unscheduled_Techs.AddRange(Scheduled_Techs)
 
