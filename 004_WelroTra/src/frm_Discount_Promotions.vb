@@ -208,7 +208,7 @@ Public Class frm_Discount_Promotions
         Next
         d.Target_Locations = ""
         For Each l In IDSS.Location.Locations.Loc_List
-            If oDP.Location_Restriction.Contains(l.ID_String & "oo45Pf") Then d.Target_Locations &= l.Loc_ID & "*"
+            If ("oo45Pf" & oDP.Location_Restriction).Contains("oo45Pf" & l.ID_String & "oo45Pf") Then d.Target_Locations &= l.Loc_ID & "*"
         Next
         Return d
     End Function
@@ -348,7 +348,7 @@ Public Class frm_Discount_Promotions
             Next
             For Each row In gxLoc.GetRows
                 row.BeginEdit()
-                If .Location_Restriction.Contains(row.Cells("ID").Text & "oo45Pf") Then
+                If ("oo45Pf" & .Location_Restriction).Contains("oo45Pf" & row.Cells("ID").Text & "oo45Pf") Then
                     row.Cells.Row.CheckState = RowCheckState.Checked
                 Else
                     row.Cells.Row.CheckState = RowCheckState.Unchecked
