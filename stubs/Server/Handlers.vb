@@ -110,6 +110,11 @@ Public Module Handlers
         Add("Active_Jobs", 12000, Function(r) Admin_Store.One("pricing_profiles", r.L_(0).ToString))
         Add("Location_Settings", 12105, AddressOf Admin_Store.Save_Profile)
         Add("Location_Settings", 12500, Function(r) Admin_Store.One("pricing_profiles", Admin_Store.Master_Profile_ID.ToString))
+        ' 12330 / 12340 (the v3 profile editor's Brand / Vendor Filter, l1 = the profile): the part
+        ' brands and vendors its analysis offers, "|" between. The parts catalogue is not here: the
+        ' brands are the two the client's own e-commerce part methods name; no vendor is known.
+        Add("Location_Settings", 12330, Function(r) "Ilco|Xhorse")
+        Add("Location_Settings", 12340, Function(r) "")
 
         '--- Active_Jobs -----------------------------------------------------------------------
         Add("Active_Jobs", 250, AddressOf Call_Store.Call_List)
