@@ -6,8 +6,9 @@ Imports WelroTra.PRIRELOR
 Imports Xunit
 
 ' The program's folders on this machine (a crop saved and read back by the image code), the
-' Personnel screen's Export Payroll, the board's Discounts screen listing what it saves, and the
-' tasks an authorized adjustment is saved for.
+' Personnel screen's Export Payroll, the board's Discounts screen listing what it saves and the
+' locations it saves a promotion for, the tasks an authorized adjustment is saved for, and the
+' Master Account's Invoice Headers saved for an account without locations.
 Partial Public Class ServerTests
 
     Private Shared Function Field(o As Object, name As String) As Object
@@ -98,6 +99,69 @@ Partial Public Class ServerTests
             ' The call screen offers the adjustment by these (frm_CallScreen_New.21).
             Assert.True(f.Selected_Adj.Task__Tire)
             Assert.False(f.Selected_Adj.Task__LS_Auto, "a lockout call is offered the tire adjustment")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub A_Promotion_For_Location_261_Is_Saved_And_Shown_For_It_Alone()
+        Signed_In()
+        ' Two locations of the account, 61 and 261, as the screen lists them (by ID_String).
+        Dim locs As New List(Of Location.Location__Detail)
+        For Each n In {61, 261}
+            Dim l As New Location.Location__Detail
+            l.Decompile_v5(Settings(5020, l:={1}))
+            l.Loc_ID = n : l.ID_String = n.ToString : l.Loc_Name = "Harbor " & n
+            locs.Add(l)
+        Next
+        Loc_List().AddRange(locs)
+        Dim ctx = Threading.SynchronizationContext.Current
+        Try
+            Using f As New frm_Discount_Promotions
+                f.Show()
+                Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+                Dim gxLoc = CType(Field(f, "gxLoc"), Janus.Windows.GridEX.GridEX)
+                Dim row = Function(id As String) gxLoc.GetRows.Single(Function(r) r.Cells("ID").Text = id)
+                row("261").CheckState = Janus.Windows.GridEX.RowCheckState.Checked
+                CType(Field(f, "txtTitle"), TextBox).Text = "Harbor 261 Only"
+                CType(Field(f, "txtAmount"), TextBox).Text = "4"
+                Click(f, "buttInsert")
+                Dim gx = CType(Field(f, "gxDP"), Janus.Windows.GridEX.GridEX)
+                Dim until = Now.AddSeconds(20)
+                Do Until Now > until OrElse gx.GetRows.Any(Function(r) r.Cells("Title").Text = "Harbor 261 Only")
+                    Application.DoEvents()
+                Loop
+                ' The Discounts tab's record of it, as the server sent it back (13200).
+                Dim loaded = CType(GetType(frm_Discount_Promotions).GetField("Loaded", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), List(Of Discounts.Discount__Detail))
+                Assert.Equal("261*", loaded.Single(Function(d) d.Title = "Harbor 261 Only").Target_Locations)
+                ' Picked again from the list, it shows location 261 ticked and 61 not.
+                gx.SelectedItems.Add(gx.GetRows.Single(Function(r) r.Cells("Title").Text = "Harbor 261 Only").Position)
+                Application.DoEvents()
+                Assert.True(row("261").IsChecked)
+                Assert.False(row("61").IsChecked, "location 61 is shown as targeted")
+            End Using
+        Finally
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+            For Each l In locs
+                Loc_List().Remove(l)
+            Next
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Invoice_Headers_Of_An_Account_Without_Locations_Stay_Unsaved_On_Save()
+        Signed_In()
+        ' Master Account > Digital Invoicing > Invoice Headers of an account none of whose locations
+        ' the user may manage: the Location list is empty. Unlock, type a title, Save.
+        Using f As New Form, u As New uc_EI_Header_Edit
+            f.Controls.Add(u)
+            f.Show()
+            u.Setup(New Master_Account.Master_Account__Detail With {.AutoNum = 987654, .Title = "Empty Holdings"})
+            Assert.Equal(0, CType(Field(u, "cmbLoc"), ComboBox).Items.Count)
+            Click(u, "ButtSave")
+            CType(Field(u, "txtDI_Title"), TextBox).Text = "Empty Holdings LLC"
+            Click(u, "ButtSave")
+            Assert.Equal("Save", CType(Field(u, "buttSave"), Button).Text)
+            u.Cleanup()
         End Using
     End Sub
 End Class
