@@ -138,9 +138,11 @@ Partial Public Class uc_Personnel
                 If frm_Img.ShowDialog = Windows.Forms.DialogResult.OK Then
                     name_img = Save_This(frm_Img.target_image)
                     bm.Dispose()
+                    frm_Img.Dispose()
                     If name_img = "" Then Exit Sub
                 Else
                     bm.Dispose()
+                    frm_Img.Dispose()
                     Exit Sub
                 End If
             Else
@@ -164,6 +166,7 @@ Partial Public Class uc_Personnel
 
             Selected_Veh_Image = IO.Path.GetFileName(name_img).Trim
             Selected_Veh_Image__Last = Selected_Veh_Image
+            Changes_Made()
 
             Try
                 My.Application.DoEvents()
@@ -175,7 +178,6 @@ Partial Public Class uc_Personnel
         Catch ex As System.Exception
             MessageBox.Show("Bad Image", "New Vehicle Image")
         End Try
-        Changes_Made()
     End Sub
 
     Private Sub tpPics_Click(sender As Object, e As EventArgs) Handles tpPics.Click
@@ -258,8 +260,11 @@ Partial Public Class uc_Personnel
         Try
             myRequest = System.Net.HttpWebRequest.Create(url)
             myResponse = myRequest.GetResponse()
-            newImage = Image.FromStream(myResponse.GetResponseStream())
-            myResponse.Close()
+            Try
+                newImage = Image.FromStream(myResponse.GetResponseStream())
+            Finally
+                myResponse.Close()
+            End Try
 
             If head Then
                 Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Head), newImage)
