@@ -312,22 +312,27 @@ Public Class uc_Vehicle_Mgr
     Private Sub Refresh_Images__Fetch(ByVal url As String, ByVal head As Boolean)
         Dim th As System.Drawing.Image
 
-        ' Any failure is swallowed and the box keeps its current image, while the thread still
-        ' signals finished.
+        ' A failure empties the box, and the thread still signals finished.
         Try
 
             Dim myhttp As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create(url)
             Dim resp As System.Net.HttpWebResponse = myhttp.GetResponse
             Dim str As IO.Stream = resp.GetResponseStream
-            th = Image.FromStream(str)
-            resp.Close()
+            Try
+                th = Image.FromStream(str)
+            Finally
+                resp.Close()
+            End Try
 
             '   show him
             Me.Invoke(New Refresh_Images__Result(AddressOf Me.Refresh_Images__Veh), th)
 
 
         Catch ex As Exception
-
+            Try
+                Me.Invoke(New Refresh_Images__Result(AddressOf Me.Refresh_Images__Veh), New Object() {Nothing})
+            Catch ex2 As Exception
+            End Try
         End Try
 
 
@@ -346,8 +351,12 @@ Public Class uc_Vehicle_Mgr
         Dim myhttp As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create(url)
         Dim resp As System.Net.HttpWebResponse = myhttp.GetResponse
         Dim str As IO.Stream = resp.GetResponseStream
-        Dim th As Image = Image.FromStream(str)
-        resp.Close()
+        Dim th As Image
+        Try
+            th = Image.FromStream(str)
+        Finally
+            resp.Close()
+        End Try
         pb.Image = th
     End Sub
 
@@ -371,10 +380,13 @@ Public Class uc_Vehicle_Mgr
 
                     If img_cr.ShowDialog = Windows.Forms.DialogResult.OK Then
                         s = IDSS.Image_Storage.Save_This(img_cr.target_image)
+                        bmpNew.Dispose()
+                        img_cr.Dispose()
                         ' Save_This returns an empty string on failure, which stops the upload.
                         If s = "" Then Exit Sub
                     Else
                         bmpNew.Dispose()
+                        img_cr.Dispose()
                         Exit Sub
                     End If
                 Else
@@ -408,15 +420,15 @@ Public Class uc_Vehicle_Mgr
                 Me.Selected_Vehicle_Image = IO.Path.GetFileName(s).Trim
                 Me.Selected_Vehicle_Image__Last = Me.Selected_Vehicle_Image
 
-                ' This download runs on the UI thread, unlike the one in Refresh_Images.
-                Me.LoadImageFromUrl(pbVeh, "https://images.example/img-open/" & Me.Selected_Vehicle_Image)
-
                 Try
                     My.Application.DoEvents()
                     System.IO.File.Delete(s)
                 Catch ex As Exception
 
                 End Try
+
+                ' This download runs on the UI thread, unlike the one in Refresh_Images.
+                Me.LoadImageFromUrl(pbVeh, "https://images.example/img-open/" & Me.Selected_Vehicle_Image)
 
             Catch ex As Exception
                 MessageBox.Show("Bad Image", "New Vehicle Image")
