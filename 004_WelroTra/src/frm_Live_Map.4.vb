@@ -253,7 +253,7 @@ Partial Public Class frm_Live_Map
     End Sub
     Private Sub Refresh_Images__Fetch(ByVal url As String, ByVal head As Boolean)
 
-        ' Any download or decode error is swallowed, and the picture box keeps its previous image.
+        ' A download or decode error empties the picture box.
         Try
             Dim serverresponse As Net.HttpWebRequest = Net.WebRequest.Create(url)
             Dim weatherResponse As Net.HttpWebResponse = serverresponse.GetResponse
@@ -272,6 +272,14 @@ Partial Public Class frm_Live_Map
                 Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Veh), serverImage)
             End If
         Catch ex As Exception
+            Try
+                If head Then
+                    Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Head), New Object() {Nothing})
+                Else
+                    Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Veh), New Object() {Nothing})
+                End If
+            Catch ex2 As Exception
+            End Try
         End Try
 
     End Sub
