@@ -28,6 +28,7 @@ Public Class uc_EI_Books
         gxMainList.RootTable.Columns.Add("Title")
     End Sub
     Public Sub Refresh_Screen(ByRef MA As IDSS.Master_Account.Master_Account__Detail)
+        If IsNothing(Selected_MA) = False AndAlso Selected_MA.AutoNum <> MA.AutoNum Then Reset_Screen()
         Selected_MA = MA
 
         Refresh_Pricing()
