@@ -344,6 +344,7 @@ Public Class frm_SVP2
 
         buttNew.Enabled = True
         buttDelete.Enabled = True
+        buttDelete.Text = "Delete"
 
         With Selected_SVP
             txtTitle.Text = .SVP_Name
