@@ -1,10 +1,11 @@
+Imports System.Windows.Forms
 Imports WelroTra
 Imports WelroTra.PRIRELOR
 Imports Xunit
 
 ' The personnel screen's storage tab (a person put in storage is listed and restored), the access
-' profiles screen's saves and the master account's ScanPay accounts and keys, through TPop's own
-' engine and record classes against the stand-in server.
+' profiles screen's saves, the master account's ScanPay accounts, keys and prepay box, and its SMS
+' tab's Delete, through TPop's own engine and record classes against the stand-in server.
 Partial Public Class ServerTests
 
     Private Shared Function Personnel(header As Integer, Optional s() As String = Nothing, Optional l() As Long = Nothing) As String
@@ -115,5 +116,62 @@ Partial Public Class ServerTests
         ' 5330 (Set Key) keeps the keys; 5340 (Get Key) gives them back as the tab reads them.
         Assert.Equal("True", Settings(5330, {"{""4242"":""KEY-1""}", "201"}, {1}))
         Assert.Equal("{""4242"":""KEY-1""}", Settings(5340, {"201"}, {1}))
+    End Sub
+
+    <Fact>
+    Public Sub ScanPay_Prepay_Clicked_On_And_Off_Is_Shown_And_Kept_Off()
+        Signed_In()
+        Dim ma = CLng(WCF_Engine.Send_Data__Direct__PHASOUT(200, "1*", "Prepay Towing", 0, 0, 0, 0, WCF_Engine.Sections.Location_Settings))
+        Dim m = MA_Of(ma)
+        Dim ctx = Threading.SynchronizationContext.Current
+        Using u As New uc_ScanPay
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+            u.CreateControl()
+            Run(u, "Refresh_Screen", m)
+            Dim cb = CType(Field(u, "cbPrePay_Dispatch"), CheckBox)
+            Dim page = CLng(Member(u, "my_page_id"))
+            ' The box clicked on, then off; each click's save (5300, section 20) sent as the engine's thread sends it.
+            For Each wanted In {True, False}
+                Run(u, "cbPrePay_Dispatch_MouseUp", cb, New MouseEventArgs(MouseButtons.Left, 1, 4, 4, 0))
+                Assert.True(Send_Queued(Queued().Last(Function(x) x.Page_ID = page)))
+                Assert.Equal(wanted, cb.Checked)
+                Assert.Equal(wanted, m.ScanPay__PrePay)
+                Assert.Equal(wanted, MA_Of(ma).ScanPay__PrePay)
+            Next
+            Run(u, "Shutdown")
+        End Using
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+    End Sub
+
+    <Fact>
+    Public Sub An_SMS_Message_Picked_After_Another_Ones_Delete_Click_Asks_Again()
+        Signed_In()
+        Dim ma = CLng(WCF_Engine.Send_Data__Direct__PHASOUT(200, "1*", "Text Line Towing", 0, 0, 0, 0, WCF_Engine.Sections.Location_Settings))
+        For Each title In {"Arrived", "Delayed"}
+            Assert.True(CLng(Settings(13010, {New SMS.SMS_Message__Detail With {.Title = title, .SMS_Msg = title, .MA_ID = ma}.Compile})) > 0)
+        Next
+        Dim ctx = Threading.SynchronizationContext.Current
+        Using u As New uc_SMS_Messages
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+            u.CreateControl()
+            ' The master account's SMS tab viewed; its list (13000) sent as the engine's thread sends it.
+            u.Refresh_Screen(New Master_Account.Master_Account__Detail With {.AutoNum = ma})
+            u.Screen_Viewed()
+            Dim page = CLng(Member(u, "my_page_id"))
+            Assert.True(Send_Queued(Queued().Last(Function(x) x.Page_ID = page)))
+            Dim gx = CType(Field(u, "gx"), Janus.Windows.GridEX.GridEX)
+            Dim delete = CType(Field(u, "buttDelete"), Button)
+            Assert.Equal(2, gx.RowCount)
+            ' Delete clicked once on the second message, then the first picked and Delete clicked once.
+            gx.MoveToRowIndex(1)
+            Click(u, "buttDelete")
+            Assert.Equal("Confirm", delete.Text)
+            gx.MoveToRowIndex(0)
+            Click(u, "buttDelete")
+            Assert.Equal("Confirm", delete.Text)
+            Assert.DoesNotContain(Queued().ToArray(), Function(x) x.Page_ID = page AndAlso x.header = 13030)
+            u.Shutdown()
+        End Using
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
     End Sub
 End Class
