@@ -861,6 +861,7 @@ Public Class uc_Overridesv3
     ''' state.
     ''' </summary>
     Private Sub fill_Screen(ByVal x As Location.Override__Detail)
+        buttDelete.Text = "Delete"
 
         action_Message_Op = x.Message_To_Op
         action_Message_Customer = x.Message_To_Customer
