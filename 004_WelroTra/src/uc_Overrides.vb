@@ -762,6 +762,7 @@ Public Class uc_Overrides
         Next
     End Sub
     Private Sub fill_Screen(ByVal x As IDSS.Location.Override__Detail)
+        buttDelete.Text = "Delete"
         o_txtMsg.Text = x.Message_To_Op
         txtTitle.Text = x.Title
 
