@@ -253,33 +253,27 @@ Partial Public Class frm_Live_Map
     End Sub
     Private Sub Refresh_Images__Fetch(ByVal url As String, ByVal head As Boolean)
 
-        ' A download or decode error empties the picture box.
+        ' A download or decode error leaves serverImage empty, so the picture box is emptied.
+        Dim serverImage As Image = Nothing
         Try
             Dim serverresponse As Net.HttpWebRequest = Net.WebRequest.Create(url)
             Dim weatherResponse As Net.HttpWebResponse = serverresponse.GetResponse
-            Dim serverImage As Image
             Try
                 serverImage = Image.FromStream(weatherResponse.GetResponseStream)
             Finally
                 weatherResponse.Close()
             End Try
-
+        Catch ex As Exception
+        End Try
+        Try
             If head Then
                 ' The image is set through Invoke because controls may only be touched on the UI
                 ' thread.
-                Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Head), serverImage)
+                Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Head), New Object() {serverImage})
             Else
-                Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Veh), serverImage)
+                Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Veh), New Object() {serverImage})
             End If
         Catch ex As Exception
-            Try
-                If head Then
-                    Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Head), New Object() {Nothing})
-                Else
-                    Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Veh), New Object() {Nothing})
-                End If
-            Catch ex2 As Exception
-            End Try
         End Try
 
     End Sub

@@ -255,8 +255,9 @@ Partial Public Class uc_Personnel
     Private Sub Refresh_Images__Fetch(url As String, head As Boolean)
         Dim myRequest As System.Net.HttpWebRequest
         Dim myResponse As System.Net.HttpWebResponse
-        Dim newImage As Image
+        Dim newImage As Image = Nothing
 
+        ' A failed download or decode leaves newImage empty, so the box is emptied.
         Try
             myRequest = System.Net.HttpWebRequest.Create(url)
             myResponse = myRequest.GetResponse()
@@ -265,21 +266,17 @@ Partial Public Class uc_Personnel
             Finally
                 myResponse.Close()
             End Try
+        Catch ex As System.Exception
 
+        End Try
+        Try
             If head Then
-                Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Head), newImage)
+                Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Head), New Object() {newImage})
             Else
-                Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Veh), newImage)
+                Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Veh), New Object() {newImage})
             End If
         Catch ex As System.Exception
-            Try
-                If head Then
-                    Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Head), New Object() {Nothing})
-                Else
-                    Me.Invoke(New Refresh_Images__Result(AddressOf Refresh_Images__Veh), New Object() {Nothing})
-                End If
-            Catch ex2 As System.Exception
-            End Try
+
         End Try
     End Sub
     Private Sub Refresh_Images__Finished()

@@ -310,9 +310,9 @@ Public Class uc_Vehicle_Mgr
     '__________________________________________________________
     '
     Private Sub Refresh_Images__Fetch(ByVal url As String, ByVal head As Boolean)
-        Dim th As System.Drawing.Image
+        Dim th As System.Drawing.Image = Nothing
 
-        ' A failure empties the box, and the thread still signals finished.
+        ' A failure leaves th empty, so the box is emptied, and the thread still signals finished.
         Try
 
             Dim myhttp As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create(url)
@@ -323,16 +323,12 @@ Public Class uc_Vehicle_Mgr
             Finally
                 resp.Close()
             End Try
-
-            '   show him
-            Me.Invoke(New Refresh_Images__Result(AddressOf Me.Refresh_Images__Veh), th)
-
-
         Catch ex As Exception
-            Try
-                Me.Invoke(New Refresh_Images__Result(AddressOf Me.Refresh_Images__Veh), New Object() {Nothing})
-            Catch ex2 As Exception
-            End Try
+        End Try
+        Try
+            '   show him
+            Me.Invoke(New Refresh_Images__Result(AddressOf Me.Refresh_Images__Veh), New Object() {th})
+        Catch ex As Exception
         End Try
 
 
