@@ -223,7 +223,7 @@ Partial Public Class frm_CallScreen_New
         boot_log &= "3" & vbNewLine
         ' Appending "" lets a Dispatch_Center of Nothing pass to ToUpper. Administrators get price
         ' checking whatever their center.
-        If CStr(My_Settings.MeMe.Dispatch_Center & "").ToUpper.Contains("HOUSTON") = True Or My_Settings.MeMe.JobTitle = Per.Job_Titles.Administrator Then
+        If (My_Settings.MeMe.Dispatch_Center & "").ToUpper.Contains("HOUSTON") = True Or My_Settings.MeMe.JobTitle = Per.Job_Titles.Administrator Then
             buttCheckPrice.Enabled = True
         Else
             buttCheckPrice.Enabled = False

@@ -210,8 +210,8 @@ Partial Public Class frm_CallScreen_New
                 MsgBox("There is no pricing setup for this time")
                 Exit Sub
             End If
-            Detailed_Quote = Detailed_Quote & "Pricing: " & Selected_TimeCode.TC(CInt(x)).Name & vbCrLf
-            p_TC = Selected_TimeCode.TC(CInt(x)).TC_ID
+            Detailed_Quote = Detailed_Quote & "Pricing: " & Selected_TimeCode.TC(x).Name & vbCrLf
+            p_TC = Selected_TimeCode.TC(x).TC_ID
             Selected_TimeCode.TimeCode = x
             Detailed_Quote = Detailed_Quote & "TC: " & p_TC & vbCrLf
             PU_ETA = Selected_TimeCode.TC(Selected_TimeCode.TimeCode).Core_ETA

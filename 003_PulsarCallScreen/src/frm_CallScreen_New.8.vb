@@ -438,7 +438,7 @@ NextSVP:
         If Discount_Used = True Then
             ' Rounds to two decimals by a string round trip, and only when a discount applied. For
             ' example, 68.333 becomes 68.33.
-            Amt = CStr(Amt.ToString("##########0.00"))
+            Amt = Amt.ToString("##########0.00")
         End If
     End Sub
 
