@@ -597,9 +597,7 @@ Pull_Finished:
         ' Leave this stream open. An Image built by Image.FromStream needs its stream for as long
         ' as the image is used.
         Dim m As New IO.MemoryStream(myByteArray, 0, myByteArray.Length)
-        Dim i As System.Drawing.Image
-        i = Image.FromStream(m, True)
-        Return i
+        Return Image.FromStream(m, True)
     End Function
 
     Private Sub buttGetFaxes_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles buttGetFaxes.MouseDown

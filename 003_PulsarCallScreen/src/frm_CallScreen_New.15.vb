@@ -275,9 +275,7 @@ Partial Public Class frm_CallScreen_New
 
     Private Function Other__Get_CallCount() As Integer
 
-        Dim retValue As Integer = 0
-
-        Return retValue
+        Return 0
 
     End Function
 

@@ -199,8 +199,7 @@ Partial Public Class frm_CallScreen_New
         Try
             ' Dashes, brackets and spaces are removed before the lookup. "AB-12 (3)" is sent as
             ' "AB123". Any exception is reported to the operator as a failed lookup.
-            Dim neString As String = Encoding.UTF8.GetString(My.WebServices.Pulsar_Call_Screen_com_torbeRia_Service1.Discount_Promotions__Lookup_v2("YOUR_SERVICE_KEY", txtDiscountCode.Text.Trim.Replace("-", "").Replace("(", "").Replace(")", "").Replace(" ", "")))
-            Thread_Msg = neString
+            Thread_Msg = Encoding.UTF8.GetString(My.WebServices.Pulsar_Call_Screen_com_torbeRia_Service1.Discount_Promotions__Lookup_v2("YOUR_SERVICE_KEY", txtDiscountCode.Text.Trim.Replace("-", "").Replace("(", "").Replace(")", "").Replace(" ", "")))
         Catch ex As Exception
             Lookup_Failed = True
             Thread_Msg = ex.Message
