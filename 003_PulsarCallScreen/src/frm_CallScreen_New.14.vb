@@ -305,118 +305,118 @@ Partial Public Class frm_CallScreen_New
 
         Dim cm As New ContextMenu
 
-        Dim tmer As String = Live_BB(Selected_Location).LiveText(4)
+        Dim contactArr_String As String = Live_BB(Selected_Location).LiveText(4)
 
         ' LiveText(4) holds "*"-separated pairs, with an ID at each even index and its rank tag
         ' after it. For example "12*(P-T)*7*(Sec)" splits to {"12", "(P-T)", "7", "(Sec)"}. Each
         ' pass below builds one group, in the order (P-T), (S-T), (Prim), (Sec), (LCR).
-        Dim ue() As String = tmer.Split("*"c)
+        Dim contactArr() As String = contactArr_String.Split("*"c)
 
         Dim iP, iT As Integer
 
-        Dim m_m1 As Boolean = False
+        Dim Flag_Valid As Boolean = False
 
-        Dim m_m1_m1 As MenuItem
-        Dim m_m1_m2 As MenuItem
-        Dim m_m2_m1 As MenuItem
-        Dim m_m3_m1 As MenuItem
-        Dim m_m4_m1 As MenuItem
+        Dim MenuItem_PrimTech As MenuItem
+        Dim MenuItem_SecTech As MenuItem
+        Dim MenuItem_Prim As MenuItem
+        Dim MenuItem_Sec As MenuItem
+        Dim MenuItem_LCR As MenuItem
 
         Dim sRank As String
 
         sRank = "(P-T)"
-        m_m1 = False
+        Flag_Valid = False
 
-        ' Every ID needs a rank after it, because ue(iP + 1) is read whenever the ID matches a
+        ' Every ID needs a rank after it, because contactArr(iP + 1) is read whenever the ID matches a
         ' staff record.
-        For iP = 0 To ue.GetUpperBound(0) Step 2
-            If ue(iP) <> "" Then
+        For iP = 0 To contactArr.GetUpperBound(0) Step 2
+            If contactArr(iP) <> "" Then
                 ' Personnel is searched from index 1, so index 0 is never matched. IDs with no
                 ' match are neither shown nor cleared.
                 For iT = 1 To Personnel.GetUpperBound(0)
-                    If Personnel(iT).ID = ue(iP) Then
+                    If Personnel(iT).ID = contactArr(iP) Then
                         ' Locksmiths are kept out of the two tech groups and the last-resort
                         ' group, but they can still appear under (Prim) and (Sec).
                         If Personnel(iT).JobTitle = Per.Job_Titles.Locksmith Then Exit For
-                        ' Exit For leaves ue(iP) in place, so a later pass can still claim this
+                        ' Exit For leaves contactArr(iP) in place, so a later pass can still claim this
                         ' entry.
-                        If ue(iP + 1) <> sRank Then Exit For
-                        If Not m_m1 Then
+                        If contactArr(iP + 1) <> sRank Then Exit For
+                        If Not Flag_Valid Then
                             ' The header is plain text with no handler. It is added only before
                             ' the first match, so an empty group gets neither a header nor a
                             ' separator.
                             cm.MenuItems.Add("Primary Tech Contacts")
-                            m_m1 = True
+                            Flag_Valid = True
                         End If
-                        m_m1_m1 = New MenuItem(Personnel(iT).Per_Name & " (" & Personnel(iT).ID & ")")
+                        MenuItem_PrimTech = New MenuItem(Personnel(iT).Per_Name & " (" & Personnel(iT).ID & ")")
 
-                        If Personnel(iT).Contact_Work <> "" Then m_m1_m1.MenuItems.Add("Work: " & Personnel(iT).Contact_Work)
-                        If Personnel(iT).Contact_Per <> "" Then m_m1_m1.MenuItems.Add("Per: " & Personnel(iT).Contact_Per)
-                        If Personnel(iT).Contact_Home <> "" Then m_m1_m1.MenuItems.Add("Home: " & Personnel(iT).Contact_Home)
+                        If Personnel(iT).Contact_Work <> "" Then MenuItem_PrimTech.MenuItems.Add("Work: " & Personnel(iT).Contact_Work)
+                        If Personnel(iT).Contact_Per <> "" Then MenuItem_PrimTech.MenuItems.Add("Per: " & Personnel(iT).Contact_Per)
+                        If Personnel(iT).Contact_Home <> "" Then MenuItem_PrimTech.MenuItems.Add("Home: " & Personnel(iT).Contact_Home)
                         ' Every message item is wired to Contact_Message, which only shows a
                         ' notice.
-                        m_m1_m1.MenuItems.Add("*Message " & Personnel(iT).ID & "*", AddressOf Contact_Message)
-                        cm.MenuItems.Add(m_m1_m1)
+                        MenuItem_PrimTech.MenuItems.Add("*Message " & Personnel(iT).ID & "*", AddressOf Contact_Message)
+                        cm.MenuItems.Add(MenuItem_PrimTech)
                         ' Clearing the ID marks it as used, so later passes skip it and each entry
                         ' is listed once.
-                        ue(iP) = ""
+                        contactArr(iP) = ""
                     End If
                 Next
             End If
         Next
 
         'cascading
-        If m_m1 Then cm.MenuItems.Add("-")
+        If Flag_Valid Then cm.MenuItems.Add("-")
 
         sRank = "(S-T)"
-        m_m1 = False
+        Flag_Valid = False
 
-        For iP = 0 To ue.GetUpperBound(0) Step 2
-            If ue(iP) <> "" Then
+        For iP = 0 To contactArr.GetUpperBound(0) Step 2
+            If contactArr(iP) <> "" Then
                 For iT = 1 To Personnel.GetUpperBound(0)
-                    If Personnel(iT).ID = ue(iP) Then
+                    If Personnel(iT).ID = contactArr(iP) Then
                         If Personnel(iT).JobTitle = Per.Job_Titles.Locksmith Then Exit For
-                        If ue(iP + 1) <> sRank Then Exit For
-                        If Not m_m1 Then
+                        If contactArr(iP + 1) <> sRank Then Exit For
+                        If Not Flag_Valid Then
                             cm.MenuItems.Add("Secondary Tech Contacts")
-                            m_m1 = True
+                            Flag_Valid = True
                         End If
-                        m_m1_m2 = New MenuItem(Personnel(iT).Per_Name & " (" & Personnel(iT).ID & ")")
+                        MenuItem_SecTech = New MenuItem(Personnel(iT).Per_Name & " (" & Personnel(iT).ID & ")")
 
-                        If Personnel(iT).Contact_Work <> "" Then m_m1_m2.MenuItems.Add("Work: " & Personnel(iT).Contact_Work)
-                        If Personnel(iT).Contact_Per <> "" Then m_m1_m2.MenuItems.Add("Per: " & Personnel(iT).Contact_Per)
-                        If Personnel(iT).Contact_Home <> "" Then m_m1_m2.MenuItems.Add("Home: " & Personnel(iT).Contact_Home)
-                        m_m1_m2.MenuItems.Add("*Message " & Personnel(iT).ID & "*", AddressOf Contact_Message)
-                        cm.MenuItems.Add(m_m1_m2)
-                        ue(iP) = ""
+                        If Personnel(iT).Contact_Work <> "" Then MenuItem_SecTech.MenuItems.Add("Work: " & Personnel(iT).Contact_Work)
+                        If Personnel(iT).Contact_Per <> "" Then MenuItem_SecTech.MenuItems.Add("Per: " & Personnel(iT).Contact_Per)
+                        If Personnel(iT).Contact_Home <> "" Then MenuItem_SecTech.MenuItems.Add("Home: " & Personnel(iT).Contact_Home)
+                        MenuItem_SecTech.MenuItems.Add("*Message " & Personnel(iT).ID & "*", AddressOf Contact_Message)
+                        cm.MenuItems.Add(MenuItem_SecTech)
+                        contactArr(iP) = ""
                     End If
                 Next
             End If
         Next
 
         'cascading
-        If m_m1 Then cm.MenuItems.Add("-")
+        If Flag_Valid Then cm.MenuItems.Add("-")
 
         sRank = "(Prim)"
-        m_m1 = False
+        Flag_Valid = False
 
-        For iP = 0 To ue.GetUpperBound(0) Step 2
-            If ue(iP) <> "" Then
+        For iP = 0 To contactArr.GetUpperBound(0) Step 2
+            If contactArr(iP) <> "" Then
                 For iT = 1 To Personnel.GetUpperBound(0)
-                    If Personnel(iT).ID = ue(iP) Then
-                        If ue(iP + 1) <> sRank Then Exit For
-                        If Not m_m1 Then
+                    If Personnel(iT).ID = contactArr(iP) Then
+                        If contactArr(iP + 1) <> sRank Then Exit For
+                        If Not Flag_Valid Then
                             cm.MenuItems.Add("Primary Contacts")
-                            m_m1 = True
+                            Flag_Valid = True
                         End If
-                        m_m2_m1 = New MenuItem(Personnel(iT).Per_Name & " (" & Personnel(iT).ID & ")")
+                        MenuItem_Prim = New MenuItem(Personnel(iT).Per_Name & " (" & Personnel(iT).ID & ")")
 
-                        If Personnel(iT).Contact_Work <> "" Then m_m2_m1.MenuItems.Add("Work: " & Personnel(iT).Contact_Work)
-                        If Personnel(iT).Contact_Per <> "" Then m_m2_m1.MenuItems.Add("Per: " & Personnel(iT).Contact_Per)
-                        If Personnel(iT).Contact_Home <> "" Then m_m2_m1.MenuItems.Add("Home: " & Personnel(iT).Contact_Home)
-                        m_m2_m1.MenuItems.Add("*Message " & Personnel(iT).ID & "*", AddressOf Contact_Message)
-                        cm.MenuItems.Add(m_m2_m1)
-                        ue(iP) = ""
+                        If Personnel(iT).Contact_Work <> "" Then MenuItem_Prim.MenuItems.Add("Work: " & Personnel(iT).Contact_Work)
+                        If Personnel(iT).Contact_Per <> "" Then MenuItem_Prim.MenuItems.Add("Per: " & Personnel(iT).Contact_Per)
+                        If Personnel(iT).Contact_Home <> "" Then MenuItem_Prim.MenuItems.Add("Home: " & Personnel(iT).Contact_Home)
+                        MenuItem_Prim.MenuItems.Add("*Message " & Personnel(iT).ID & "*", AddressOf Contact_Message)
+                        cm.MenuItems.Add(MenuItem_Prim)
+                        contactArr(iP) = ""
 
                     End If
                 Next
@@ -424,64 +424,64 @@ Partial Public Class frm_CallScreen_New
         Next
 
         'cascading
-        If m_m1 Then cm.MenuItems.Add("-")
+        If Flag_Valid Then cm.MenuItems.Add("-")
 
         sRank = "(Sec)"
-        m_m1 = False
+        Flag_Valid = False
 
-        For iP = 0 To ue.GetUpperBound(0) Step 2
-            If ue(iP) <> "" Then
+        For iP = 0 To contactArr.GetUpperBound(0) Step 2
+            If contactArr(iP) <> "" Then
                 For iT = 1 To Personnel.GetUpperBound(0)
-                    If Personnel(iT).ID = ue(iP) Then
-                        If ue(iP + 1) <> sRank Then Exit For
-                        If Not m_m1 Then
+                    If Personnel(iT).ID = contactArr(iP) Then
+                        If contactArr(iP + 1) <> sRank Then Exit For
+                        If Not Flag_Valid Then
                             cm.MenuItems.Add("Secondary Contacts")
-                            m_m1 = True
+                            Flag_Valid = True
                         End If
-                        m_m3_m1 = New MenuItem(Personnel(iT).Per_Name & " (" & Personnel(iT).ID & ")")
+                        MenuItem_Sec = New MenuItem(Personnel(iT).Per_Name & " (" & Personnel(iT).ID & ")")
 
-                        If Personnel(iT).Contact_Work <> "" Then m_m3_m1.MenuItems.Add("Work: " & Personnel(iT).Contact_Work)
-                        If Personnel(iT).Contact_Per <> "" Then m_m3_m1.MenuItems.Add("Per: " & Personnel(iT).Contact_Per)
-                        If Personnel(iT).Contact_Home <> "" Then m_m3_m1.MenuItems.Add("Home: " & Personnel(iT).Contact_Home)
-                        m_m3_m1.MenuItems.Add("*Message " & Personnel(iT).ID & "*", AddressOf Contact_Message)
-                        cm.MenuItems.Add(m_m3_m1)
-                        ue(iP) = ""
+                        If Personnel(iT).Contact_Work <> "" Then MenuItem_Sec.MenuItems.Add("Work: " & Personnel(iT).Contact_Work)
+                        If Personnel(iT).Contact_Per <> "" Then MenuItem_Sec.MenuItems.Add("Per: " & Personnel(iT).Contact_Per)
+                        If Personnel(iT).Contact_Home <> "" Then MenuItem_Sec.MenuItems.Add("Home: " & Personnel(iT).Contact_Home)
+                        MenuItem_Sec.MenuItems.Add("*Message " & Personnel(iT).ID & "*", AddressOf Contact_Message)
+                        cm.MenuItems.Add(MenuItem_Sec)
+                        contactArr(iP) = ""
                     End If
                 Next
             End If
         Next
 
         'cascading
-        If m_m1 Then cm.MenuItems.Add("-")
+        If Flag_Valid Then cm.MenuItems.Add("-")
 
         sRank = "(LCR)"
-        m_m1 = False
+        Flag_Valid = False
 
-        For iP = 0 To ue.GetUpperBound(0) Step 2
-            If ue(iP) <> "" Then
+        For iP = 0 To contactArr.GetUpperBound(0) Step 2
+            If contactArr(iP) <> "" Then
                 For iT = 1 To Personnel.GetUpperBound(0)
-                    If Personnel(iT).ID = ue(iP) Then
+                    If Personnel(iT).ID = contactArr(iP) Then
                         If Personnel(iT).JobTitle = Per.Job_Titles.Locksmith Then Exit For
-                        If ue(iP + 1) <> sRank Then Exit For
-                        If Not m_m1 Then
+                        If contactArr(iP + 1) <> sRank Then Exit For
+                        If Not Flag_Valid Then
                             cm.MenuItems.Add("Last Resort Contacts")
-                            m_m1 = True
+                            Flag_Valid = True
                         End If
-                        m_m4_m1 = New MenuItem(Personnel(iT).Per_Name & " (" & Personnel(iT).ID & ")")
+                        MenuItem_LCR = New MenuItem(Personnel(iT).Per_Name & " (" & Personnel(iT).ID & ")")
 
-                        If Personnel(iT).Contact_Work <> "" Then m_m4_m1.MenuItems.Add("Work: " & Personnel(iT).Contact_Work)
-                        If Personnel(iT).Contact_Per <> "" Then m_m4_m1.MenuItems.Add("Per: " & Personnel(iT).Contact_Per)
-                        If Personnel(iT).Contact_Home <> "" Then m_m4_m1.MenuItems.Add("Home: " & Personnel(iT).Contact_Home)
-                        m_m4_m1.MenuItems.Add("*Message " & Personnel(iT).ID & "*", AddressOf Contact_Message)
-                        cm.MenuItems.Add(m_m4_m1)
-                        ue(iP) = ""
+                        If Personnel(iT).Contact_Work <> "" Then MenuItem_LCR.MenuItems.Add("Work: " & Personnel(iT).Contact_Work)
+                        If Personnel(iT).Contact_Per <> "" Then MenuItem_LCR.MenuItems.Add("Per: " & Personnel(iT).Contact_Per)
+                        If Personnel(iT).Contact_Home <> "" Then MenuItem_LCR.MenuItems.Add("Home: " & Personnel(iT).Contact_Home)
+                        MenuItem_LCR.MenuItems.Add("*Message " & Personnel(iT).ID & "*", AddressOf Contact_Message)
+                        cm.MenuItems.Add(MenuItem_LCR)
+                        contactArr(iP) = ""
                     End If
                 Next
             End If
         Next
 
         'cascading
-        If m_m1 Then cm.MenuItems.Add("-")
+        If Flag_Valid Then cm.MenuItems.Add("-")
 
         ' The menu opens at the mouse point relative to the button, for any mouse button.
         cm.Show(sender, e.Location)
