@@ -67,9 +67,9 @@ Partial Public Class frm_CallScreen_New
                     ' b runs 1 to 7 with Sunday first, and the same b indexes TC_Day.
                     mySubMnuItem = New MenuItem(WeekdayName(b, False, FirstDayOfWeek.Sunday))
                     For ii As Byte = 1 To 5
-                        ' iiii keeps the label number while ii is rewritten. Slots 1 to 4 are
+                        ' iLabel keeps the label number while ii is rewritten. Slots 1 to 4 are
                         ' shown as TC1 to TC4, and slot 0 is shown last as TC5.
-                        Dim iiii As Byte = ii
+                        Dim iLabel As Byte = ii
 
                         If ii = 5 Then
                             ii = 0
@@ -78,7 +78,7 @@ Partial Public Class frm_CallScreen_New
                         If Locs.TimeCode(Locs.Location(i).TC_Day(b)).TC(ii).Used = True Then
                             With Locs.TimeCode(Locs.Location(i).TC_Day(b)).TC(ii)
 
-                                mySubMnuSubItem = New MenuItem("TC" & iiii & " (" & .Time_Starts & " to " & .Time_Ends & ")")
+                                mySubMnuSubItem = New MenuItem("TC" & iLabel & " (" & .Time_Starts & " to " & .Time_Ends & ")")
                                 If .CDU_Used = True Then
                                     mySubMnuSubItem.MenuItems.Add(.CDU & " - CDU ")
                                 End If
@@ -143,23 +143,23 @@ Partial Public Class frm_CallScreen_New
     End Sub
 
     Private Sub Refresh__AddEnable()
-        Dim EnabledXX As Boolean = True
-        If SubArea_Disabled = True Then EnabledXX = False
-        If Service_Disbled = True Then EnabledXX = False
-        If Locs.Location(Selected_Location).Loc_Set(Loc_Settings.Shutdown_Location) = True Then EnabledXX = False
+        Dim Add_Enabled As Boolean = True
+        If SubArea_Disabled = True Then Add_Enabled = False
+        If Service_Disbled = True Then Add_Enabled = False
+        If Locs.Location(Selected_Location).Loc_Set(Loc_Settings.Shutdown_Location) = True Then Add_Enabled = False
         ' A zone of 0 or -1 means no zone, so the no-accounts block is skipped and Active_Zones is
         ' not indexed.
         If Not Selected_Zone <= 0 Then
-            If Active_Zones(Selected_Zone).NoAccounts = True AndAlso cmbAccount.Text <> "" Then EnabledXX = False
+            If Active_Zones(Selected_Zone).NoAccounts = True AndAlso cmbAccount.Text <> "" Then Add_Enabled = False
         End If
         ' Task_Disable is read inverted: True means the zone check passed, and False blocks adding
         ' the call.
-        If Task_Disable = False Then EnabledXX = False
+        If Task_Disable = False Then Add_Enabled = False
         ' Overrides count only until override__Expire, held in this computer's time, so compared with Now.
         If Now < override__Expire Then
-            If override__Shutdown = True Then EnabledXX = False
+            If override__Shutdown = True Then Add_Enabled = False
         End If
-        buttAddCall.Enabled = EnabledXX
+        buttAddCall.Enabled = Add_Enabled
     End Sub
 
     Private Sub Refresh__Screen()
@@ -402,11 +402,11 @@ Partial Public Class frm_CallScreen_New
 
         'The first service in the list is the manditory service the other are just added on
         'First we need to get the highest priced initial service and TC
-        Dim Highest_Service_ID As Integer = 0, HighestTC_ID As Integer, oStr_Holder As Double
+        Dim Highest_Service_ID As Integer = 0, HighestTC_ID As Integer, oAmt_Holder As Double
 
-        ' oStr_Holder starts at 0, so a checked service whose only valid full charge is 0 is never
+        ' oAmt_Holder starts at 0, so a checked service whose only valid full charge is 0 is never
         ' picked and falls through to the zero-price branch.
-        Refresh__Screen_Price_Service__New_CheckAmt(oStr_Holder, Highest_Service_ID, HighestTC_ID)
+        Refresh__Screen_Price_Service__New_CheckAmt(oAmt_Holder, Highest_Service_ID, HighestTC_ID)
         ' When no priced service matched, Current_Task becomes the checked initials joined by
         ' dots, for example "A.B". Returning 0 leaves the quote at 0, so the caller shows Free or
         ' ????.
@@ -425,7 +425,7 @@ Partial Public Class frm_CallScreen_New
             Screen_Detail.Current_Task = Locs.Location(Selected_Location).Services(Highest_Service_ID).Description
             ' This is an assignment, not an append, so the quote breakdown starts again with the
             ' main service line.
-            Detailed_Quote = Locs.Location(Selected_Location).Services(Highest_Service_ID).Description & ": " & oStr_Holder & " (" & Locs.Location(Selected_Location).Services(Highest_Service_ID).Details(HighestTC_ID).Title & ")" & vbCrLf
+            Detailed_Quote = Locs.Location(Selected_Location).Services(Highest_Service_ID).Description & ": " & oAmt_Holder & " (" & Locs.Location(Selected_Location).Services(Highest_Service_ID).Details(HighestTC_ID).Title & ")" & vbCrLf
             sPublic_ETA = Locs.Location(Selected_Location).Services(Highest_Service_ID).Details(HighestTC_ID).ETA_Core
             sEDU_ETA = Locs.Location(Selected_Location).Services(Highest_Service_ID).Details(HighestTC_ID).ETA_EDU
             sAcc_EDU = Locs.Location(Selected_Location).Services(Highest_Service_ID).Details(HighestTC_ID).ETA_Acc
@@ -443,9 +443,9 @@ Partial Public Class frm_CallScreen_New
                 End If
             End If
         Next i
-        oStr_Holder += oAddHolder
+        oAmt_Holder += oAddHolder
         p_TC = CByte(Locs.Location(Selected_Location).Services(Highest_Service_ID).Details(HighestTC_ID).Time_Code_ID)
-        Return oStr_Holder
+        Return oAmt_Holder
     End Function
 
     ''' <summary>
