@@ -463,7 +463,7 @@ ContinueHere:
         Dim X As Integer
 
         'Get the Old Fax Pic (OFP) and the Comptuer Generated (CGF) pics.
-        Dim Fig5 As com.Dormetix.strucFax()
+        Dim Faxes As com.Dormetix.strucFax()
         Temp = ""
         For X = 1 To Locs.Location.GetUpperBound(0) - 1
             Temp = Temp & "(Loc_ID = " & Locs.Location(X).ID_Num & ") OR "
@@ -483,21 +483,21 @@ ContinueHere:
 
         Temp2 = ""
         Try
-            Fig5 = My.WebServices.Pulsar_Call_Screen_com_Dormetix_Service1.Grab_Faxes__Length("555", Now, Now, dAdj)
+            Faxes = My.WebServices.Pulsar_Call_Screen_com_Dormetix_Service1.Grab_Faxes__Length("555", Now, Now, dAdj)
 
-            ReDim Fax_List(Fig5.GetUpperBound(0))
-            ' Both arrays start at 1, so element 0 of Fig5 is never copied and Fax_List(0) stays
+            ReDim Fax_List(Faxes.GetUpperBound(0))
+            ' Both arrays start at 1, so element 0 of Faxes is never copied and Fax_List(0) stays
             ' empty.
-            For X = 1 To Fig5.GetUpperBound(0)
+            For X = 1 To Faxes.GetUpperBound(0)
                 With Fax_List(X)
-                    .Fax_Img = ConvertByteArrayToImage(Fig5(X).bPic)
-                    .Arrived = Fig5(X).Arrived
+                    .Fax_Img = ConvertByteArrayToImage(Faxes(X).bPic)
+                    .Arrived = Faxes(X).Arrived
                     ' Arrival times are shifted forward by Time_Zone hours, undoing the shift used
                     ' in the request.
                     .Arrived = .Arrived.AddHours(My_Settings.Time_Zone)
-                    .Auto_ID = Fig5(X).Auto_ID
-                    .Cus_Name = Fig5(X).Account_Name
-                    .Confirmed_PO = Fig5(X).Confirmed_ID
+                    .Auto_ID = Faxes(X).Auto_ID
+                    .Cus_Name = Faxes(X).Account_Name
+                    .Confirmed_PO = Faxes(X).Confirmed_ID
                 End With
             Next
         Catch
@@ -669,11 +669,11 @@ Pull_Finished:
     Private Sub txtCallID_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCallID.Leave
 
         Try
-            Dim Cip As String = Windows.Forms.Clipboard.GetText
+            Dim sClip As String = Windows.Forms.Clipboard.GetText
 
             ' If the clipboard still holds the call ID, it is overwritten so the ID cannot be
             ' pasted elsewhere. Clipboard errors are ignored.
-            If Cip = txtCallID.Text Then
+            If sClip = txtCallID.Text Then
                 Windows.Forms.Clipboard.SetText("Ask for the number!")
             End If
         Catch
