@@ -491,17 +491,17 @@ Partial Public Class frm_CallScreen_New
     ''' </summary>
     Private Sub Check_Model_Selection()
 
-        Dim iModel As String
+        Dim sModel As String
         cmbModel.BackColor = SystemColors.Window
         If txtCarYear.Text = "" Then Exit Sub
         If cmbMake.Text = "" Then Exit Sub
         If cmbModel.Text = "" Then Exit Sub
 
-        iModel = cmbModel.Text
-        If iModel.Contains("--") Then
-            iModel = Cut(iModel, "--").Trim
+        sModel = cmbModel.Text
+        If sModel.Contains("--") Then
+            sModel = Cut(sModel, "--").Trim
         End If
-        If cmbModel.Items.Contains(iModel) = True Then
+        If cmbModel.Items.Contains(sModel) = True Then
             cmbModel.BackColor = Color.LightGreen
         Else
             cmbModel.BackColor = Color.LightCoral
