@@ -347,13 +347,13 @@ Dont_Show_Loc:
         cmbLocksmith.Items.Clear()
         cmbLocksmith.Items.Add("Did not talk to locksmith")
         ' Index 0 of Personnel is skipped.
-        For paf As Integer = 1 To Personnel.GetUpperBound(0)
+        For i As Integer = 1 To Personnel.GetUpperBound(0)
             ' And binds tighter than Or here, so this matches job titles 20 to 30, or Owner at any
             ' title.
-            If Personnel(paf).JobTitle > 19 And Personnel(paf).JobTitle < 31 Or Personnel(paf).JobTitle = Per.mod_Per.Job_Titles.Owner Then
+            If Personnel(i).JobTitle > 19 And Personnel(i).JobTitle < 31 Or Personnel(i).JobTitle = Per.mod_Per.Job_Titles.Owner Then
                 ' The tech's location list has to hold this location's ID between "*" marks.
-                If ("*" & Personnel(paf).Location).IndexOf("*" & Locs.Location(Selected_Location).ID_String & "*") > -1 Then 'This call involves this location and this tech's location
-                    cmbLocksmith.Items.Add(Personnel(paf).ID & "     - " & Personnel(paf).Per_Name)
+                If ("*" & Personnel(i).Location).IndexOf("*" & Locs.Location(Selected_Location).ID_String & "*") > -1 Then 'This call involves this location and this tech's location
+                    cmbLocksmith.Items.Add(Personnel(i).ID & "     - " & Personnel(i).Per_Name)
                 End If
             End If
         Next
