@@ -19,14 +19,14 @@ Partial Public Class frm_CallScreen_New
     Private Sub lvServices__Item_Check(ByVal sTitle As String, ByVal oChecked As Boolean, ByVal oHunt_Checked As Boolean)
 
         Dim Ind As Integer
-        Dim uSer As Services
+        Dim Service_ID As Services
 
         ' The quote box is hidden on every toggle and shown again only when the toggled item is a
         ' qualifying locksmith service, so it follows the last item changed.
         txtLSQuote.Visible = False
         Select Case sTitle
             Case "Car Door Unlocking"
-                uSer = Services.CDU
+                Service_ID = Services.CDU
                 If oChecked Then
                     '09/11/2017
                     If Locs.Location(Selected_Location).Note_CDU <> "" Then
@@ -34,7 +34,7 @@ Partial Public Class frm_CallScreen_New
                     End If
                 End If
             Case "Trunk Opening"
-                uSer = Services.Trunk
+                Service_ID = Services.Trunk
                 If oChecked Then
                     '09/11/2017
                     If Locs.Location(Selected_Location).Note_CDU <> "" Then
@@ -42,7 +42,7 @@ Partial Public Class frm_CallScreen_New
                     End If
                 End If
             Case "Gas Delivery"
-                uSer = Services.Gas
+                Service_ID = Services.Gas
                 If oChecked Then
                     '09/11/2017
                     If Locs.Location(Selected_Location).Note_CDU <> "" Then
@@ -50,7 +50,7 @@ Partial Public Class frm_CallScreen_New
                     End If
                 End If
             Case "Jumpstart"
-                uSer = Services.Jump
+                Service_ID = Services.Jump
                 If oChecked Then
                     '09/11/2017
                     If Locs.Location(Selected_Location).Note_CDU <> "" Then
@@ -58,7 +58,7 @@ Partial Public Class frm_CallScreen_New
                     End If
                 End If
             Case "Tire Change"
-                uSer = Services.TireChange
+                Service_ID = Services.TireChange
                 If oChecked Then
                     '09/11/2017
                     If Locs.Location(Selected_Location).Note_CDU <> "" Then
@@ -66,7 +66,7 @@ Partial Public Class frm_CallScreen_New
                     End If
                 End If
             Case "Air Service"
-                uSer = Services.Air
+                Service_ID = Services.Air
                 If oChecked Then
                     '09/11/2017
                     If Locs.Location(Selected_Location).Note_CDU <> "" Then
@@ -74,7 +74,7 @@ Partial Public Class frm_CallScreen_New
                     End If
                 End If
             Case "Lock Pick"
-                uSer = Services.Pick
+                Service_ID = Services.Pick
                 If oChecked Then
                     '09/11/2017
                     If Locs.Location(Selected_Location).Note_CDU <> "" Then
@@ -82,7 +82,7 @@ Partial Public Class frm_CallScreen_New
                     End If
                 End If
             Case "Auto Locksmith"
-                uSer = Services.LS_Auto
+                Service_ID = Services.LS_Auto
                 If oChecked Then
                     '09/11/2017
                     If Locs.Location(Selected_Location).Note_CDU <> "" Then
@@ -90,7 +90,7 @@ Partial Public Class frm_CallScreen_New
                     End If
                 End If
             Case "Res Locksmith"
-                uSer = Services.LS_Res
+                Service_ID = Services.LS_Res
                 If oChecked Then
                     '09/11/2017
                     If Locs.Location(Selected_Location).Note_CDU <> "" Then
@@ -98,7 +98,7 @@ Partial Public Class frm_CallScreen_New
                     End If
                 End If
             Case "Bus Locksmith"
-                uSer = Services.LS_Bus
+                Service_ID = Services.LS_Bus
                 If oChecked Then
                     '09/11/2017
                     If Locs.Location(Selected_Location).Note_CDU <> "" Then
@@ -109,7 +109,7 @@ Partial Public Class frm_CallScreen_New
             Case "Medium Duty Tire"
 
             Case "Battery Assist"
-                uSer = Services.Battery
+                Service_ID = Services.Battery
                 If oChecked Then
                     '09/11/2017
                     If Locs.Location(Selected_Location).Note_CDU <> "" Then
@@ -117,28 +117,28 @@ Partial Public Class frm_CallScreen_New
                     End If
                 End If
             Case "Message"
-                uSer = Services.Message
+                Service_ID = Services.Message
             Case "Towing Service"
-                uSer = Services.Tow
+                Service_ID = Services.Tow
             Case "Ultimate Lock"
-                uSer = Services.Ult_Lock
+                Service_ID = Services.Ult_Lock
             Case "Vehicle Inspection"
-                uSer = Services.VI
+                Service_ID = Services.VI
         End Select
 
         '2012-04-19 Hunter select
         If oHunt_Checked Then
-            ' With Hunter select, uSer becomes the lowest already-checked index from 1 up. If
-            ' nothing is checked, uSer keeps the value from the title.
+            ' With Hunter select, Service_ID becomes the lowest already-checked index from 1 up. If
+            ' nothing is checked, Service_ID keeps the value from the title.
             For Ind = 1 To Services_Checked.GetUpperBound(0)
-                If Services_Checked(Ind) Then uSer = Ind : Exit For
+                If Services_Checked(Ind) Then Service_ID = Ind : Exit For
             Next
         End If
 
         'Populate Check list
-        Services_Checked(uSer) = oChecked
+        Services_Checked(Service_ID) = oChecked
         'Vehicle Problem Verification
-        If Not Check_Service(uSer) Then Exit Sub  'Bypass Problem Code Checks
+        If Not Check_Service(Service_ID) Then Exit Sub  'Bypass Problem Code Checks
 
         'New 2016.01.13
         If Locs.Location(Selected_Location).Loc_Set(Loc_Settings.NewPricing_Active) Then
@@ -146,7 +146,7 @@ Partial Public Class frm_CallScreen_New
             If oChecked Then
                 ' The return value is not used; when the service is unavailable the operator only
                 ' sees the message and the check stays set.
-                lvServices_ItemCheck__Check(uSer)
+                lvServices_ItemCheck__Check(Service_ID)
 
                 Select Case sTitle
                     Case "Car Door Unlocking"
@@ -279,19 +279,19 @@ Partial Public Class frm_CallScreen_New
         'Problem Verification
 
         Dim Ind As Integer
-        Dim CDU As Integer = 0
-        Dim Lock As Integer = 0
+        Dim iLafayette As Integer = 0
+        Dim iLafayette_LS As Integer = 0
 
         'Find Lafayette and Lafayette Locksmith Locations
         For Ind = 1 To Locs.Location.GetUpperBound(0)
-            If Locs.Location(Ind).Loc_Name = "Lafayette" Then CDU = Ind
-            If Locs.Location(Ind).Loc_Name = "Lafayette Locksmith" Then Lock = Ind
-            If CDU <> 0 And Lock <> 0 Then Exit For
+            If Locs.Location(Ind).Loc_Name = "Lafayette" Then iLafayette = Ind
+            If Locs.Location(Ind).Loc_Name = "Lafayette Locksmith" Then iLafayette_LS = Ind
+            If iLafayette <> 0 And iLafayette_LS <> 0 Then Exit For
         Next
 
         ' Both Lafayette locations must exist for the redirect; if either is missing, every
         ' service passes unchanged.
-        If CDU = 0 Or Lock = 0 Then Return True
+        If iLafayette = 0 Or iLafayette_LS = 0 Then Return True
 
         Select Case iSer
             Case Services.CDU
@@ -300,37 +300,37 @@ Partial Public Class frm_CallScreen_New
                     ' Moving the selection and re-running Area_Selected replaces the location, so
                     ' False tells the caller to stop before the availability and note checks run
                     ' against the old location.
-                    Selected_Location = CDU : Area_Selected(False)
+                    Selected_Location = iLafayette : Area_Selected(False)
                     Return False
                 End If
             Case Services.Air
                 'Lafayette Locksmith - Send them to Lafayette
                 If Locs.Location(Selected_Location).Loc_Name = "Lafayette Locksmith" Then
-                    Selected_Location = CDU : Area_Selected(False)
+                    Selected_Location = iLafayette : Area_Selected(False)
                     Return False
                 End If
             Case Services.Jump
                 'Lafayette Locksmith - Send them to Lafayette
                 If Locs.Location(Selected_Location).Loc_Name = "Lafayette Locksmith" Then
-                    Selected_Location = CDU : Area_Selected(False)
+                    Selected_Location = iLafayette : Area_Selected(False)
                     Return False
                 End If
             Case Services.LS_Auto
                 'Lafayette - Send them to Lafayette Locksmith
                 If Locs.Location(Selected_Location).Loc_Name = "Lafayette" Then
-                    Selected_Location = Lock : Area_Selected(False)
+                    Selected_Location = iLafayette_LS : Area_Selected(False)
                     Return False
                 End If
             Case Services.LS_Bus
                 'Lafayette - Send them to Lafayette Locksmith
                 If Locs.Location(Selected_Location).Loc_Name = "Lafayette" Then
-                    Selected_Location = Lock : Area_Selected(False)
+                    Selected_Location = iLafayette_LS : Area_Selected(False)
                     Return False
                 End If
             Case Services.LS_Res
                 'Lafayette - Send them to Lafayette Locksmith
                 If Locs.Location(Selected_Location).Loc_Name = "Lafayette" Then
-                    Selected_Location = Lock : Area_Selected(False)
+                    Selected_Location = iLafayette_LS : Area_Selected(False)
                     Return False
                 End If
             Case Services.Message
@@ -338,13 +338,13 @@ Partial Public Class frm_CallScreen_New
             Case Services.Pick
                 'Lafayette - Send them to Lafayette Locksmith
                 If Locs.Location(Selected_Location).Loc_Name = "Lafayette" Then
-                    Selected_Location = Lock : Area_Selected(False)
+                    Selected_Location = iLafayette_LS : Area_Selected(False)
                     Return False
                 End If
             Case Services.TireChange
                 'Lafayette Locksmith - Send them to Lafayette
                 If Locs.Location(Selected_Location).Loc_Name = "Lafayette Locksmith" Then
-                    Selected_Location = CDU : Area_Selected(False)
+                    Selected_Location = iLafayette : Area_Selected(False)
                     Return False
                 End If
             Case Services.Tow
@@ -363,13 +363,13 @@ Partial Public Class frm_CallScreen_New
         Dim Ind2 As Integer
         Dim Ind3 As Integer
         Dim sAvail As String = ""
-        Dim uSer As Integer = iSer_Check
+        Dim Service_ID As Integer = iSer_Check
 
         'Convert General Type into Bus\Res\Auto Type
-        If uSer = 14 Then uSer = 8
+        If Service_ID = 14 Then Service_ID = 8
         Dim bFlg As Boolean = False
         For Ind = 1 To Locs.Location(Selected_Location).Services.GetUpperBound(0)
-            If Locs.Location(Selected_Location).Services(Ind).ID = uSer Then
+            If Locs.Location(Selected_Location).Services(Ind).ID = Service_ID Then
                 For Ind2 = 1 To Locs.Location(Selected_Location).Services(Ind).Details.GetUpperBound(0)
                     ' A detail whose start and end share hour and minute counts as open all day
                     ' and skips the time-window test; otherwise a detail whose window misses
@@ -412,12 +412,12 @@ Partial Public Class frm_CallScreen_New
 
         Dim Ind As Integer
         Dim Ind2 As Integer
-        Dim uSer As Integer = iSer_Check
+        Dim Service_ID As Integer = iSer_Check
 
         'Convert General Type into Bus\Res\Auto Type
-        If uSer = 14 Then uSer = 8
+        If Service_ID = 14 Then Service_ID = 8
         For Ind = 1 To Locs.Location(Selected_Location).Services.GetUpperBound(0)
-            If Locs.Location(Selected_Location).Services(Ind).ID = uSer Then
+            If Locs.Location(Selected_Location).Services(Ind).ID = Service_ID Then
                 For Ind2 = 1 To Locs.Location(Selected_Location).Services(Ind).Details.GetUpperBound(0)
                     ' Same window and day rules as lvServices_ItemCheck__Check, but it shows no
                     ' messages. True only when an in-window detail covers today.
