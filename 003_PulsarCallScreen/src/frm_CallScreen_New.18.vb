@@ -366,7 +366,7 @@ Partial Public Class frm_CallScreen_New
         Dim Service_ID As Integer = iSer_Check
 
         'Convert General Type into Bus\Res\Auto Type
-        If Service_ID = 14 Then Service_ID = 8
+        If Service_ID = Services.Ult_Lock Then Service_ID = Services.LS_Res
         Dim bFlg As Boolean = False
         For Ind = 1 To Locs.Location(Selected_Location).Services.GetUpperBound(0)
             If Locs.Location(Selected_Location).Services(Ind).ID = Service_ID Then
@@ -415,7 +415,7 @@ Partial Public Class frm_CallScreen_New
         Dim Service_ID As Integer = iSer_Check
 
         'Convert General Type into Bus\Res\Auto Type
-        If Service_ID = 14 Then Service_ID = 8
+        If Service_ID = Services.Ult_Lock Then Service_ID = Services.LS_Res
         For Ind = 1 To Locs.Location(Selected_Location).Services.GetUpperBound(0)
             If Locs.Location(Selected_Location).Services(Ind).ID = Service_ID Then
                 For Ind2 = 1 To Locs.Location(Selected_Location).Services(Ind).Details.GetUpperBound(0)
