@@ -100,17 +100,17 @@ Namespace IDSS
                     v.Make = m
 
                     While s2 <> ""
-                        Dim dum As String = Cut(s2, "*")
+                        Dim sYear As String = Cut(s2, "*")
 
-                        If dum.Contains("-") Then
-                            i2 = sInt(Cut(dum, "-"))
-                            i3 = sInt(dum)
+                        If sYear.Contains("-") Then
+                            i2 = sInt(Cut(sYear, "-"))
+                            i3 = sInt(sYear)
 
                             For i = i2 To i3
                                 v.Years.Add(i)
                             Next
                         Else
-                            v.Years.Add(sInt(dum))
+                            v.Years.Add(sInt(sYear))
                         End If
                     End While
 
@@ -268,17 +268,17 @@ Namespace IDSS
                     If v.Name = "" Then Continue While
 
                     While s2 <> ""
-                        Dim dum As String = Cut(s2, "*")
+                        Dim sYear As String = Cut(s2, "*")
 
-                        If dum.Contains("-") Then
-                            i2 = sInt(Cut(dum, "-"))
-                            i3 = sInt(dum)
+                        If sYear.Contains("-") Then
+                            i2 = sInt(Cut(sYear, "-"))
+                            i3 = sInt(sYear)
 
                             For i = i2 To i3
                                 v.Years.Add(i)
                             Next
                         Else
-                            v.Years.Add(sInt(dum))
+                            v.Years.Add(sInt(sYear))
                         End If
                     End While
 
