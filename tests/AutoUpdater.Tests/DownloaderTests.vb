@@ -124,7 +124,7 @@ Public Class DownloaderTests
         End SyncLock
     End Sub
 
-    ' Issue 54: a reply with no length (chunked) is read to its end, then completed once.
+    ' A reply with no length (chunked) is read to its end, then completed once.
     <Fact>
     Public Sub Downloads_a_file_sent_without_a_length_in_full_with_one_completion()
         Dim data(300000 - 1) As Byte

@@ -4,7 +4,7 @@ Imports WelroTra
 Imports WelroTra.PRIRELOR
 Imports Xunit
 
-' Issue 40: a closed call's invoice number changed from its view is the one stored and shown on reopening.
+' A closed call's invoice number changed from its view is the one stored and shown on reopening.
 Partial Public Class ServerTests
 
     <Fact>

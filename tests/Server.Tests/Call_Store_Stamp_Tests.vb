@@ -4,7 +4,7 @@ Imports WelroTra
 Imports WelroTra.PRIRELOR
 Imports Xunit
 
-' Issue 45: a call's status and close stamps in its location's time, and a closed call's change
+' A call's status and close stamps in its location's time, and a closed call's change
 ' from its view keeping the fields the view does not hold.
 Partial Public Class ServerTests
 

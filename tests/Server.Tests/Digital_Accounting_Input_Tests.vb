@@ -28,7 +28,7 @@ Partial Public Class ServerTests
         Assert.Equal({"6001", "Walk In Smith", "CDU", "75", "75", "3"}, {"Invoice #", "Customer Name", "Task", "Cash", "Labor", "TC"}.Select(Function(k) CStr(rows(0).Cells(k).Value)).ToArray())
     End Sub
 
-    ''' <summary>Issue 54: Digital Accounting pulls 4 days a piece; a piece that crosses a table boundary is split, and the second table's piece still reaches the end of the last day.</summary>
+    ''' <summary>Digital Accounting pulls 4 days a piece; a piece that crosses a table boundary is split, and the second table's piece still reaches the end of the last day.</summary>
     <Fact>
     Public Sub A_Pull_Piece_Split_Across_Two_Tables_Reaches_The_End_Of_Its_Last_Day_In_Both()
         Dim a = Calls.DB_Shift.get_A_Oldest()
@@ -41,7 +41,7 @@ Partial Public Class ServerTests
     End Sub
 
     ''' <summary>
-    ''' Issue 56: in the edit-item dialog a task replaced with the LS Pick entry, from which the
+    ''' In the edit-item dialog a task replaced with the LS Pick entry, from which the
     ''' task menu then takes Pick, or LS, keeps a Task_ID that matches the task it shows.
     ''' </summary>
     <Fact>
@@ -69,7 +69,7 @@ Partial Public Class ServerTests
     End Sub
 
     ''' <summary>
-    ''' Issue 56: Digital Accounting's Pull Digital Invoices asks the old table (101) first and the
+    ''' Digital Accounting's Pull Digital Invoices asks the old table (101) first and the
     ''' new table (110) once, when the old one has answered, so no invoice is listed twice.
     ''' </summary>
     <Fact>

@@ -4,7 +4,7 @@ Imports WelroTra
 Imports WelroTra.PRIRELOR
 Imports Xunit
 
-' Issue 45: the seed's past closed call at Springfield gives the location panel's test calls
+' The seed's past closed call at Springfield gives the location panel's test calls
 ' (CallGenerator, its customer by 98000; a business for Bus.LS) a customer from the first run.
 Partial Public Class ServerTests
 

@@ -5,7 +5,7 @@ Imports WelroTra
 Imports WelroTra.PRIRELOR
 Imports Xunit
 
-' Issue 48: a call opened from the window thread (Storage.Open_Call's 155, Keyword Search's
+' A call opened from the window thread (Storage.Open_Call's 155, Keyword Search's
 ' double-click) comes back at once while another thread of the program asks the same server.
 Partial Public Class ServerTests
 
@@ -45,7 +45,7 @@ Partial Public Class ServerTests
         End Try
     End Sub
 
-    ' Issue 54: the Syncer's check after a finished sync (Sync__Check_Sync) reads the server's reply,
+    ' The Syncer's check after a finished sync (Sync__Check_Sync) reads the server's reply,
     ' so a sync number the server's log never reached (OUTOFSYNC) sends it into a full sync again.
     <Fact>
     Public Sub A_Sync_Number_Past_The_Server_Log_Makes_The_Syncer_Rebuild()

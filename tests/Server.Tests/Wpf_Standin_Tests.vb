@@ -4,7 +4,7 @@ Imports WelroTra
 Imports WelroTra.PRIRELOR
 Imports Xunit
 
-' Issue 45: the program's WPF calls on the run-time stand-ins (stubs/Wpf): Call Stats drawing its
+' The program's WPF calls on the run-time stand-ins (stubs/Wpf): Call Stats drawing its
 ' chart lines and giving its button back, and the group editor's own message for a wrong name.
 Partial Public Class ServerTests
 

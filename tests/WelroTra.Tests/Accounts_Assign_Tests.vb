@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports WelroTra.PRIRELOR
 Imports Xunit
 
-' M5 (Account List, tab Assigned, shown to job title 100): Assign Account copies the selected
+' The Account List's Assigned tab (shown to job title 100): Assign Account copies the selected
 ' account to the other locations and Update Assigned copies its settings onto the accounts of its
 ' name there, one location a request, each next one sent from the server's reply. No server runs:
 ' what the screen sends is read from the engine's queue and answered as the stand-in does ("True").

@@ -5,7 +5,7 @@ Imports WelroTra.PRIRELOR.Calls
 Imports WelroTra.PRIRELOR.Complaints
 Imports Xunit
 
-' Follow-up on a call from the board (issue 14): updating its ETA, asking the club for a GOA,
+' Follow-up on a call from the board: updating its ETA, asking the club for a GOA,
 ' closing it, changing its schedule, and the complaint records. The screens are made and shown
 ' as the board's menu makes them (under Xvfb). No server runs: WCF_Engine.Req is made at start
 ' but only started by the sign-in, so what a job sends stays in its queue and is read from there.
@@ -67,7 +67,7 @@ Public Class CallFollowUpTests
     End Sub
 
     ''' <summary>
-    ''' G1 (club calls): the new ETA is the upper end of the current one plus the minutes typed;
+    ''' Club calls: the new ETA is the upper end of the current one plus the minutes typed;
     ''' Submit stays off until a number and a reason are given, and "Unexpected Delay" needs details.
     ''' </summary>
     <Fact>
@@ -99,7 +99,7 @@ Public Class CallFollowUpTests
     End Sub
 
     ''' <summary>
-    ''' H1: the board's Request GOA opens the request; after Submit it waits for the club's answer
+    ''' The board's Request GOA opens the request; after Submit it waits for the club's answer
     ''' (push 5006 "tracking*status*PO"), ignores answers for other jobs, shows this one's and
     ''' reports the shown answer to the call's history (4020).
     ''' </summary>
@@ -136,7 +136,7 @@ Public Class CallFollowUpTests
     End Sub
 
     ''' <summary>
-    ''' I1: a club call is charged to its account, whose amount follows the status (GOA amount,
+    ''' A club call is charged to its account, whose amount follows the status (GOA amount,
     ''' quoted price, 0.00 on cancel); cash on a complete starts at the quote; a locksmith job's
     ''' total time is its length from ten minutes before en-route plus the typed cycle adjustment.
     ''' </summary>
@@ -178,7 +178,7 @@ Public Class CallFollowUpTests
     End Sub
 
     ''' <summary>
-    ''' G5 (board's ETA list): each club's column shows the location's ETA without its "%", unless
+    ''' The board's ETA list: each club's column shows the location's ETA without its "%", unless
     ''' that club's account at this location has an ETA of its own.
     ''' </summary>
     <Fact>
@@ -205,7 +205,7 @@ Public Class CallFollowUpTests
     End Sub
 
     ''' <summary>
-    ''' A4/L1: a scheduled call's status change from the board menu puts the new status on the
+    ''' A scheduled call's status change from the board menu puts the new status on the
     ''' first line of its notes (replacing a status the menu wrote, keeping any other line as
     ''' history) and a slot change sets the slot; both go out as the encrypted call record (210).
     ''' </summary>
@@ -241,7 +241,7 @@ Public Class CallFollowUpTests
     End Sub
 
     ''' <summary>
-    ''' J1: complaints come from the server as a run of records (pull 9000) and go back one at a
+    ''' Complaints come from the server as a run of records (pull 9000) and go back one at a
     ''' time (save 9060), the selected one's notes likewise; each must read back as written. The
     ''' incident date alone comes back in local time.
     ''' </summary>

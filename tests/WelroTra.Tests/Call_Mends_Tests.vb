@@ -4,8 +4,9 @@ Imports WelroTra
 Imports WelroTra.PRIRELOR
 Imports Xunit
 
-' Issue 40: the board's colour after a Settings save, the location panel's test-call buttons and
-' a locksmith call's refresh on the call screen.
+' The board's colour after a Settings save, the location panel's test-call buttons and
+' a locksmith call's refresh on the call screen; the call screen's history, schedules and
+' quotes, and the calls it builds.
 Public Class Call_Mends_Tests
     Public Sub New()
         Signed_In()
@@ -15,7 +16,7 @@ Public Class Call_Mends_Tests
         Return Asm.GetType("WelroTra.mod_Local", True).GetField("My_Settings").GetValue(Nothing)
     End Function
 
-    ''' <summary>A1-repaint: a user who never picked a Call List colour (0) saves Settings; the board keeps its own, opaque colour.</summary>
+    ''' <summary>A user who never picked a Call List colour (0) saves Settings; the board keeps its own, opaque colour.</summary>
     <Fact>
     Public Sub A_Settings_Save_With_No_Colour_Picked_Keeps_The_Boards_Colour()
         Dim board = Calls.Mgr.Call_Board
@@ -36,7 +37,7 @@ Public Class Call_Mends_Tests
         End Try
     End Sub
 
-    ''' <summary>A2-gen: the location panel's "LS" button makes a locksmith test call (job stage 1; a roadside one is stage 9).</summary>
+    ''' <summary>The location panel's "LS" button makes a locksmith test call (job stage 1; a roadside one is stage 9).</summary>
     <Fact>
     Public Sub The_Location_Panels_LS_Button_Makes_A_Locksmith_Test_Call()
         Dim n As Integer = 0
@@ -79,7 +80,7 @@ Public Class Call_Mends_Tests
         End Try
     End Sub
 
-    ''' <summary>B1-LS: a change on an Auto Lockout call at a location quoting on the V2 tab (LS_Quote_Used 0), which this screen lacks, refreshes to its price with no error report.</summary>
+    ''' <summary>A change on an Auto Lockout call at a location quoting on the V2 tab (LS_Quote_Used 0), which this screen lacks, refreshes to its price with no error report.</summary>
     <Fact>
     Public Sub An_Auto_Lockout_Call_Refreshes_To_Its_Price_Without_An_Error()
         Dim n As Integer = 0
@@ -96,7 +97,7 @@ Public Class Call_Mends_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 54: the call screen's history builds each entry's description twice (Update_Descriptions); a PrePay link sent by email reads once, with the address it went to.</summary>
+    ''' <summary>The call screen's history builds each entry's description twice (Update_Descriptions); a PrePay link sent by email reads once, with the address it went to.</summary>
     <Fact>
     Public Sub A_PrePay_Link_Entry_In_The_Call_History_Reads_Once()
         Dim el As New EventLog.Event_Log__Detail With {.iAction = Calls.Mgr.Tech_Actions.CC_Link__Sent__Email, .sPer = "Ann", .sMsg = "cus@example.com", .sOrgMsg = "cus@example.com"}
@@ -118,7 +119,7 @@ Public Class Call_Mends_Tests
         End Try
     End Sub
 
-    ''' <summary>Issue 56 (frm_CallScreen_New.4): a call with a tow (100, add-on 20) and a tire change (50, add-on 10) is quoted from the tow plus the tire's add-on.</summary>
+    ''' <summary>frm_CallScreen_New.4: a call with a tow (100, add-on 20) and a tire change (50, add-on 10) is quoted from the tow plus the tire's add-on.</summary>
     <Fact>
     Public Sub Two_Services_Are_Quoted_From_The_Dearer_One_Plus_The_Others_Add_On()
         Dim n As Integer = 0
@@ -146,7 +147,7 @@ Public Class Call_Mends_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 56 (frm_CallScreen_New.20): a digital job's GPS goes onto the call the screen builds to add it.</summary>
+    ''' <summary>frm_CallScreen_New.20: a digital job's GPS goes onto the call the screen builds to add it.</summary>
     <Fact>
     Public Sub A_Digital_Jobs_GPS_Goes_Onto_The_Call_It_Adds()
         Dim n As Integer = 0
@@ -162,7 +163,7 @@ Public Class Call_Mends_Tests
         End Using
     End Sub
 
-    ''' <summary>Issue 56 (frm_CallScreen_New.19): a call whose account is shown but whose location is not found (no area chosen) is built, at the unknown location.</summary>
+    ''' <summary>frm_CallScreen_New.19: a call whose account is shown but whose location is not found (no area chosen) is built, at the unknown location.</summary>
     <Fact>
     Public Sub A_Call_With_An_Account_And_No_Location_Found_Is_Built()
         ' The accounts the boot loaded (one is enough).
@@ -184,7 +185,7 @@ Public Class Call_Mends_Tests
     End Sub
 End Class
 
-' Issue 58: the call screen's LS quoter with no vendors, a Swoop sign-up by a non-admin and an
+' The call screen's LS quoter with no vendors, a Swoop sign-up by a non-admin and an
 ' access profile assigned to all master accounts.
 Public Class Quoter_And_Settings_Tests
     Public Sub New()

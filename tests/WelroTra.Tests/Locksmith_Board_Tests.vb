@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports WelroTra.PRIRELOR.Calls
 Imports Xunit
 
-' L3: More -> Scheduled Locksmith (frm_CallList__LS) lists the board's locksmith and scheduled calls
+' More -> Scheduled Locksmith (frm_CallList__LS) lists the board's locksmith and scheduled calls
 ' from Calls.Mgr, and shows the scheduled ones on its calendar. The main board keeps a moved column.
 Public Class Locksmith_Board_Tests
     Public Sub New()
@@ -38,14 +38,14 @@ Public Class Locksmith_Board_Tests
         End Try
     End Sub
 
-    ''' <summary>Issue 54: a call with an empty Task_ID and a locksmith task is a locksmith call (its board colours and auto-close follow is_Locksmith).</summary>
+    ''' <summary>A call with an empty Task_ID and a locksmith task is a locksmith call (its board colours and auto-close follow is_Locksmith).</summary>
     <Fact>
     Public Sub A_locksmith_call_with_no_task_id_is_a_locksmith_call()
         Dim c As New Call__Detail With {.Task = "Auto.LS"}
         Assert.True(c.is_Locksmith())
     End Sub
 
-    ''' <summary>Issue 56: after Settings' Reset Call List empties the stored column order, a column moved on the next start's board is saved.</summary>
+    ''' <summary>After Settings' Reset Call List empties the stored column order, a column moved on the next start's board is saved.</summary>
     <Fact>
     Public Sub A_column_moved_after_the_column_order_was_reset_is_saved()
         Dim was = WelroTra.PRIRELOR.Settingsx.Main_Call_List.gCalls__Col_Order

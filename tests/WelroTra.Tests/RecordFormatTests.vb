@@ -2,7 +2,7 @@ Imports WelroTra.PRIRELOR
 Imports WelroTra.PRIRELOR.Calls
 Imports Xunit
 
-' The text records the server and TPop exchange (start-and-protocol.md §2.6). Every sync loop
+' The text records the server and TPop exchange. Every sync loop
 ' reads a buffer of records back to back with "Do Until buffer empty: DeCompile(buffer)", so each
 ' decoder must read every field into the place its encoder wrote it from and take exactly one
 ' record off the buffer. Each record is filled with a distinct value in every field, written

@@ -37,7 +37,7 @@ Public Class StatusTests
     End Sub
 
     ''' <summary>
-    ''' Issue 56: an adjustment the call carries, which its master account also checks by default
+    ''' An adjustment the call carries, which its master account also checks by default
     ''' on a live close, shows twice in the close screen's list but goes into the close packet once.
     ''' </summary>
     <Fact>

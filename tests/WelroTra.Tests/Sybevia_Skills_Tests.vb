@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports WelroTra.PRIRELOR
 Imports Xunit
 
-' Issue 58: the Sybevia sync settings (Accounting Manager) and the personnel Skill Sets tab.
+' The Sybevia sync settings (Accounting Manager) and the personnel Skill Sets tab.
 Public Class Sybevia_Skills_Tests
 
     Private Shared Sub Run(o As Object, name As String, ParamArray args() As Object)

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports Xunit
 
-' B1: the call screen's vehicle-location dialog (Veh Location choice or "L") hands its summary back
+' The call screen's vehicle-location dialog (Veh Location choice or "L") hands its summary back
 ' and ends its ShowDialog so that the call screen under it takes input again.
 Public Class Vehicle_Location_Dialog_Tests
     <Fact>
