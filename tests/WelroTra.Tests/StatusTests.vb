@@ -48,7 +48,7 @@ Public Class StatusTests
         loc.Loc_ID = 9056 : loc.ID_Num = 956 : loc.Auth_Adj = "" : loc.Settings = "" : loc.MA_ID = 9056
         Dim fuel As New WelroTra.PRIRELOR.Accounting.Auth_Adjustment__Detail With {.Title = "Fuel", .Amount = "15", .ID = Guid.NewGuid,
                                                                                    .Selectable__Closeout = True, .Default_Checked_On_Live_Call_Complete = True}
-        Dim ma As New WelroTra.PRIRELOR.Master_Account.Master_Account__Detail With {.Title = "Issue 56", .AutoNum = 9056, .Auth_Adjustments = fuel.Compile_Setting}
+        Dim ma As New WelroTra.PRIRELOR.Master_Account.Master_Account__Detail With {.Title = "Day Towing", .AutoNum = 9056, .Auth_Adjustments = fuel.Compile_Setting}
         WelroTra.PRIRELOR.Master_Account.MA_Mgr.Master_Accounts.Add(ma)
         Dim unload = Location_Loaded(loc)
         Try
