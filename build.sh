@@ -5,7 +5,7 @@ cd "$(dirname "$0")"
 export MONO_IOMAP=all
 fail=0
 
-# Parts that compile: a build error fails the run.
+# The stand-ins and 001-003: a build error fails the run.
 for p in stubs/*/*.vbproj stubs/Wpf/*/*.vbproj 001_AutoUpdater/src/AutoUpdater.vbproj 002_Starter/src/Starter.csproj \
          003_PulsarCallScreen/src/PulsarCallScreen.vbproj; do
   [ -f "$p" ] || continue
