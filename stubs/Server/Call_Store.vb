@@ -64,12 +64,12 @@ Public Module Call_Store
         Return Nothing
     End Function
 
-    ''' <summary>202: s1 = 3DES-Base64 of the call's Compile_4, l1 = the location's time offset, LID = its location. Reply "True" (the call screen closes on it).</summary>
     ''' <summary>The number after every call kept, open or closed (a closed call keeps its number).</summary>
     Friend Function Next_Call_ID() As Long
         Return Math.Max(Store.T("calls").Next_Num(100001), Store.T("closed_calls").Next_Num(100001))
     End Function
 
+    ''' <summary>202: s1 = 3DES-Base64 of the call's Compile_4, l1 = the location's time offset, LID = its location. Reply "True" (the call screen closes on it).</summary>
     Public Function New_Call(r As Req) As String
         Dim c = Read(Key.Decrypt_B64(r.S_(0)))
         SyncLock Lock

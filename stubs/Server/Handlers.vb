@@ -33,13 +33,13 @@ Public Module Handlers
         Add("Personnel", 108, Function(r) Paging.By_Stamp(Store.T("personnel").All().Where(AddressOf Off_Roster), r.S_(0)))
         ' 102: the people's app status (Personnel.Mgr.Per_Status__Detail), paged by position.
         Add("Personnel", 102, Function(r) Paging.By_Offset(Store.T("per_status").All().OrderBy(Function(x) x.Key).ToList(), Offset_Of(r.S_(0))))
-        ' 3400: the user's settings (strucMy_Settings.Compile), given back at the next sign-in.
         ' 5111 a person saved; 110 (s1 = Per_ID) and 111 (l1 = Emp_ID) one person, as the Syncer fetches on 1020.
         Add("Personnel", 5111, AddressOf Admin_Store.Save_Person)
         ' 5140 a person moved to another master account (the master-account mover).
         Add("Personnel", 5140, AddressOf Admin_Store.Move_Person)
         Add("Personnel", 110, Function(r) Admin_Store.One("personnel", r.S_(0)))
         Add("Personnel", 111, AddressOf Admin_Store.Person_By_Emp_ID)
+        ' 3400: the user's settings (strucMy_Settings.Compile), given back at the next sign-in.
         Add("Personnel", 3400, Function(r)
                                    Store.T("user_settings").Put(r.Session.Per_ID, r.Session.Emp_ID, r.Session.MA_ID, r.S_(0))
                                    Return "True"

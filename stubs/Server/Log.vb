@@ -20,7 +20,7 @@ Public Module Log
         End SyncLock
     End Sub
 
-    ''' <summary>A request no handler knows: section, header and arguments, so later work can see what each job asks.</summary>
+    ''' <summary>A request no handler knows: section, header and arguments, so the log shows what each job asks.</summary>
     Public Sub Unknown(r As Req)
         Write("UNKNOWN " & r.Section & " " & r.Header & " " & r.Describe())
     End Sub

@@ -3,8 +3,7 @@
 ' Close_Information): the Tech Hourly sheet (frm_Report__Tech_Hourly), Call Stats with trends
 ' (frm_Report__CallStats, Reports.vb's 2210 over the moved ranges) and the accounts-receivable
 ' reports of frm_Accounting_Manager. An invoice's amount owed is its close packet's account amount
-' (Collected_Account); no payment or bad-debt mark on an invoice is kept here (6010 / 6012 are not
-' served), so every such invoice is unpaid and the bad-debt report has nothing to list.
+' (Collected_Account) less the payments Receivables.vb keeps on it; the bad-debt report answers empty.
 Imports System.Globalization
 Imports System.Text
 Imports WelroTra.PRIRELOR
@@ -32,7 +31,7 @@ Public Module Reports_2
         add("Reporting", 6152, Function(r) Aging(r, True))
         ' 6130 (delinquency by year): s = {year, MA_ID}, l = locations.
         add("Reporting", 6130, AddressOf Delinquency)
-        ' RServer 6140 (bad debt of a year): the invoices marked bad debt; no mark is kept, so none.
+        ' RServer 6140 (bad debt of a year): answered empty.
         add("RServer", 6140, Function(r) "")
     End Sub
 
@@ -186,7 +185,7 @@ Public Module Reports_2
     ''' <summary>
     ''' 6150 / 6152: a record an account ("Fs4$6" after each, "*A7a3" after each field): the name,
     ''' the amounts owed on invoices 0-30, 30-60, 60-90 and 90+ days old (v2: 90-120), the invoice
-    ''' count, the partly paid count (none), the oldest invoice's date, then the four counts; v2 then
+    ''' count, the partly paid count (always 0), the oldest invoice's date, then the four counts; v2 then
     ''' amount and count from 120 days to the start of that year and for each of the three years before.
     ''' </summary>
     Private Function Aging(r As Req, v2 As Boolean) As String
@@ -218,7 +217,7 @@ Public Module Reports_2
         Return sb.ToString
     End Function
 
-    ''' <summary>6130: for the year s1, a record an account: name, amount owed, partly paid count (none), unpaid count, payments received (none).</summary>
+    ''' <summary>6130: for the year s1, a record an account: name, amount owed, partly paid count (always 0), unpaid count, payments received (always 0).</summary>
     Private Function Delinquency(r As Req) As String
         Const f As String = "*A7a3"
         Dim yr = CInt(Val(r.S_(0)))

@@ -119,7 +119,7 @@ Public Module Stamps
         End SyncLock
     End Function
 
-    ''' <summary>The newest change so far (or now, if later); what a reply gives as its date when all changes went out.</summary>
+    ''' <summary>The newest change so far; what a reply gives as its date when all changes went out.</summary>
     Public Function High_Water() As String
         SyncLock Lock
             Return Last.ToString(Format)
