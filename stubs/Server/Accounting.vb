@@ -266,7 +266,7 @@ Public Module Accountings
                           .Where(Function(x) x.Payment_CC > 0 AndAlso (r.L_(0) = 0 OrElse x.MA_ID = r.L_(0)) AndAlso (r.L_(1) = 0 OrElse x.Loc_ID = r.L_(1)) AndAlso
                                              (r.S_(0) = "" OrElse String.Equals(x.TechID, r.S_(0), StringComparison.OrdinalIgnoreCase))) _
                           .Select(Function(x) New CC.CC__Detail With {.AutoNum = x.Index, .GMT_Stamp = x.GMT_Completed, .MA_ID = x.MA_ID, .Loc_ID = x.Loc_ID,
-                                                                      .EI_Loc_ID = CLng(x.InvoiceNum), .Amount = x.Payment_CC, .Call_UID = x.Call_UID, .Tech_ID = x.TechID}) _
+                                                                      .EI_Loc_ID = x.InvoiceNum, .Amount = x.Payment_CC, .Call_UID = x.Call_UID, .Tech_ID = x.TechID}) _
                           .Where(Function(c) c.GMT_Stamp.ToLocalTime >= a AndAlso c.GMT_Stamp.ToLocalTime <= b).OrderBy(Function(c) c.GMT_Stamp)
             sb.Append(j.Compile())
         Next

@@ -105,7 +105,7 @@ Public Module Receivables
                     .FirstOrDefault(Function(t) String.Equals(If(t.Item1.RCName, "").Trim, acct, StringComparison.OrdinalIgnoreCase) AndAlso
                                                 String.Equals(Detail(t.Item1, t.Item2, t.Item3, 0).Account_PO.Trim, po, StringComparison.OrdinalIgnoreCase))
         If po = "" OrElse x Is Nothing Then Return "Not Updated:  No Job Found"
-        Dim p = Detail(x.Item1, x.Item2, x.Item3, CInt(Calls.DB_Shift.get_Target_Table(x.Item3)))
+        Dim p = Detail(x.Item1, x.Item2, x.Item3, Calls.DB_Shift.get_Target_Table(x.Item3))
         Dim f = (p.Account_Payments & "").Split("<"c)
         For i = 0 To f.Length - 3 Step 3
             If Currency.Cleand(f(i)) = amt AndAlso String.Equals(f(i + 1).Trim, chk, StringComparison.OrdinalIgnoreCase) Then Return "Not Updated:  Already Assigned"
@@ -124,7 +124,7 @@ Public Module Receivables
     Private Function Import_Payments(r As Req) As String
         Dim x = Billed({}, 0, Date.MinValue, Date.MaxValue).FirstOrDefault(Function(t) t.Item1.Call_UID = r.G_(0))
         If x Is Nothing Then Return "False"
-        Dim p = Detail(x.Item1, x.Item2, x.Item3, CInt(Calls.DB_Shift.get_Target_Table(x.Item3)))
+        Dim p = Detail(x.Item1, x.Item2, x.Item3, Calls.DB_Shift.get_Target_Table(x.Item3))
         p.Account_Payments = r.S_(0)
         Store.T("receivables").Put(p.Call_UID.ToString, p.Call_ID, p.Loc_ID, p.Compile())
         Return "True"

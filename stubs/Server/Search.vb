@@ -168,7 +168,7 @@ Public Module Search
             Case "11"
                 ' 4 complete, 5 cancelled, 6 GOA, 7 void, 8 quote; 46 complete or GOA, 47 complete,
                 ' cancelled or GOA, 48 cancelled or GOA.
-                Dim s = If(c.Cancelled, Call_Status.Canceled, CType(c.Status, Call_Status))
+                Dim s = If(c.Cancelled, Call_Status.Canceled, c.Status)
                 Select Case v
                     Case "46" : Return s = Call_Status.Completed OrElse s = Call_Status.GOA
                     Case "47" : Return s = Call_Status.Completed OrElse s = Call_Status.Canceled OrElse s = Call_Status.GOA
