@@ -388,7 +388,7 @@ Public Module Accountings
         Dim calls As New List(Of Call__Detail)
         For Each rec In Store.T("calls").All().Concat(Store.T("closed_calls").All())
             Dim c As New Call__Detail
-            c.DeCompile_5(String.Copy(rec.Data & ""))
+            c.DeCompile_5(rec.Data & "")
             If locs.Contains(c.Loc_ID) AndAlso c.StatusDate.Dispatched >= a AndAlso c.StatusDate.Dispatched <= b Then calls.Add(c)
         Next
         Dim sb As New Text.StringBuilder

@@ -144,7 +144,7 @@ Public Module Calls_Extra
     ''' <summary>3310: s1 = EComm_Settings.Compile; part values without an AutoNum get one. Answers the kept record.</summary>
     Private Function Save_EComm(r As Req) As String
         Dim es As New EComm_Settings
-        es.DeCompile(String.Copy(r.S_(0)))
+        es.DeCompile(r.S_(0))
         SyncLock Lock
             Dim parts = Parts_Of(r.S_(0))
             Dim n = Store.T("ecomm_settings").All().SelectMany(Function(x) Parts_Of(x.Data)).Select(Function(p) p.AutoNum).DefaultIfEmpty(0).Max()

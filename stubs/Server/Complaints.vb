@@ -33,7 +33,7 @@ Public Module Complaints
     ''' <summary>A kept record, read by the client's class; DeCompile turns the incident date to local time, which is undone so a save keeps it.</summary>
     Private Function Read(data As String) As Complaint__Detail
         Dim c As New Complaint__Detail
-        c.DeCompile(String.Copy(data))
+        c.DeCompile(data)
         c.C_Date_Of_Incident = c.C_Date_Of_Incident.ToUniversalTime
         Return c
     End Function

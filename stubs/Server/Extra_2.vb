@@ -76,7 +76,7 @@ Public Module Extra_2
     ''' <summary>5500 appends the adjustment, 5510 replaces the one of its ID, 5520 removes it.</summary>
     Private Function Save_Adjustment(r As Req, header As Integer) As String
         Dim a As New Adj
-        a.Decompile_Setting(String.Copy(r.S_(0)))
+        a.Decompile_Setting(r.S_(0))
         If String.IsNullOrEmpty(a.Title) Then Return "False"
         Dim ok = Change_MA(r.L_(0), Function(m)
                                         Dim rest = If(m.Auth_Adjustments, ""), kept = "", found = False

@@ -29,7 +29,7 @@ Public Module Receivables
         Dim list As New List(Of Tuple(Of Call__Detail, Call_Close__Packet, Date))
         For Each rec In Store.T("closed_calls").All()
             Dim c As New Call__Detail
-            c.DeCompile_5(String.Copy(rec.Data & ""))
+            c.DeCompile_5(rec.Data & "")
             Dim cp = Packet_Of(c)
             Dim d = If(c.StatusDate.CompleteJob.Year > 1980, c.StatusDate.CompleteJob, c.StatusDate.Dispatched)
             If cp.Collected_Account = 0 OrElse d < a OrElse d > b Then Continue For
@@ -85,7 +85,7 @@ Public Module Receivables
     ''' <summary>6010 / 6012: keeps the changed record (s1) as the job's receivable.</summary>
     Private Function Keep(r As Req) As String
         Dim p As New Pull_Detail
-        p.DeCompile(String.Copy(r.S_(0)))
+        p.DeCompile(r.S_(0))
         Dim uid = If(r.G_(0) <> Guid.Empty, r.G_(0), p.Call_UID)
         Store.T("receivables").Put(uid.ToString, p.Call_ID, p.Loc_ID, r.S_(0))
         Log.Write("receivable " & p.Call_ID & " saved (" & r.Header & "), paid " & p.Total_Collected.ToString(CultureInfo.InvariantCulture))

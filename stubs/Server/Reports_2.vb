@@ -56,7 +56,7 @@ Public Module Reports_2
         Dim list As New List(Of KeyValuePair(Of Call__Detail, Call_Close__Packet))
         For Each rec In Store.T("calls").All().Concat(Store.T("closed_calls").All())
             Dim c As New Call__Detail
-            c.DeCompile_5(String.Copy(rec.Data & ""))
+            c.DeCompile_5(rec.Data & "")
             Dim cp = Packet_Of(c)
             list.Add(New KeyValuePair(Of Call__Detail, Call_Close__Packet)(c, cp))
         Next

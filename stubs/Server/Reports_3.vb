@@ -564,7 +564,7 @@ Public Module Reports_3
     Private Function Pull_Logs(r As Req) As String
         Dim logs = Store.T("logs").All().Select(Function(x)
                                                       Dim l As New Loggingx.Log_Detail
-                                                      l.DeCompile_NOLIMIT(String.Copy(x.Data & ""))
+                                                      l.DeCompile_NOLIMIT(x.Data & "")
                                                       Return l
                                                   End Function).OrderByDescending(Function(l) l.DT).ToList()
         If r.S_(4).ToUpperInvariant = "TRUE" Then Return String.Concat(logs.Take(50).Select(Function(l) l.Compile()))
