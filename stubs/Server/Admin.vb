@@ -292,9 +292,8 @@ Public Module Admin
 
     ''' <summary>6130: s1 = Per_Devices__Detail.Compile (device, person, who added it). Kept with the next AutoNum and the time.</summary>
     Private Function Add_Device(r As Req) As String
-        Dim data = r.S_(0)
         Dim d As New WelroTra.frm_Personnel__Devices.Per_Devices__Detail
-        d.DeCompile(data)
+        d.DeCompile(r.S_(0))
         If String.IsNullOrEmpty(d.Per_ID) OrElse String.IsNullOrEmpty(d.Device_ID) Then Return "False"
         SyncLock Lock
             Dim t = Store.T("per_devices")

@@ -33,8 +33,7 @@ Public Module AlsaVan_Asmx
         Dim locs = Loc_IDs_Named(sLocs)
         Dim calls = Reports.All_Calls().Where(Function(c) locs.Contains(c.Loc_ID)).ToList()
         Dim sb As New StringBuilder
-        For Each one_Day In {o.Date, o.Date.AddDays(-7)}
-            Dim d = one_Day
+        For Each d In {o.Date, o.Date.AddDays(-7)}
             Dim taken = calls.Where(Function(c) c.StatusDate.Dispatched.Date = d).ToList()
             Dim jobs = taken.Where(Function(c) c.Status <> Call_Status.Quote).ToList()
             Dim ata = jobs.Where(Function(c) c.StatusDate.Arrived > c.StatusDate.Dispatched).Select(Function(c) (c.StatusDate.Arrived - c.StatusDate.Dispatched).TotalMinutes).ToList()

@@ -38,8 +38,7 @@ Public Module Call_Store
     ''' <summary>A record read and written again by the client's own Call__Detail, so it holds all of Compile_5's fields.</summary>
     Friend Function Read(record As String) As Call__Detail
         Dim c As New Call__Detail
-        Dim s = record
-        c.DeCompile_5(s)
+        c.DeCompile_5(record)
         Return c
     End Function
 

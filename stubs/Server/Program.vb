@@ -47,9 +47,7 @@ Public Module Program
 
         ' Under Mono each hosted endpoint's receive loop holds a pool thread: enough threads from the start, or a request waits until its client gives up.
         ThreadPool.SetMinThreads(Math.Max(64, Environment.ProcessorCount), 64)
-        Dim baseAddress = Config.Base_Address
-        Dim cloud As New Cloud_Service
-        Host(cloud, bind, {(GetType(full.clientI), Config.Value("Path_Full", "pulsar/full")),
+        Host(New Cloud_Service, bind, {(GetType(full.clientI), Config.Value("Path_Full", "pulsar/full")),
                            (GetType(fullb.clientI), Config.Value("Path_FullB", "pulsar/fullb"))})
         Host(New Sync_Service, bind, {(GetType(WelroTra.com.pulsar.sync.syncI), Config.Value("Path_Sync", "pulsar/sync"))})
         Host(New Primary_Service, bind, {(GetType(primary.clientI), Config.Value("Path_Primary", "pulsar/primary"))})
@@ -72,7 +70,7 @@ Public Module Program
         Host(New Lanmenix_Service, bind, {(GetType(ILanmenix), Config.Value("Path_Lanmenix", "lanmenix/outbound"))})
         Host(New Mirror_Service, bind, {(GetType(IMirror), Config.Value("Path_Mirror", "pulsar/mirror"))})
         Host(New Cynelix_Connect_Service, bind, {(GetType(ICynelix_Connect), Config.Value("Path_Cynelix_Connect", "cynelix/connect"))})
-        Log.Write("TPopServer listening on " & baseAddress & " (data in " & data & ")")
+        Log.Write("TPopServer listening on " & Config.Base_Address & " (data in " & data & ")")
     End Sub
 
     Private Sub Host(service As Object, bind As BasicHttpBinding, endpoints As (Contract As Type, Path As String)())

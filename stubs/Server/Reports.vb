@@ -23,8 +23,7 @@ Public Module Reports
         Dim list As New List(Of Call__Detail)
         For Each rec In Store.T("calls").All().Concat(Store.T("closed_calls").All())
             Dim c As New Call__Detail
-            Dim s = rec.Data & ""
-            c.DeCompile_5(s)
+            c.DeCompile_5(rec.Data & "")
             list.Add(c)
         Next
         Return list
@@ -148,8 +147,7 @@ Public Module Reports
               .Append(mins(done, Function(c) c.StatusDate.Dispatched, Function(c) c.StatusDate.CompleteJob)).Append("<") _
               .Append(done.Count).Append("<").Append(cancelled).Append("<").Append(goa).Append("<")
             For Each k In {"CDU", "Tire", "JS", "Gas", "Pick"}
-                Dim kk = k
-                sb.Append(g.Where(Function(c) Kind(c.Task) = kk).Count).Append("<")
+                sb.Append(g.Where(Function(c) Kind(c.Task) = k).Count).Append("<")
             Next
             sb.Append(g.Where(Function(c) Kind(c.Task) = "Other" OrElse Kind(c.Task) = "EDU").Count).Append("<")
             For q = 1 To 6
@@ -183,21 +181,18 @@ Public Module Reports
     Private Function Stats_Block(calls As List(Of Call__Detail)) As String
         Dim n = Function(f As Func(Of Call__Detail, Boolean)) calls.Where(f).Count
         Dim t = Function(f As Func(Of Call__Detail, Boolean)) calls.Where(Function(c) c.Status <> Call_Status.Quote AndAlso f(c)).Count
-        Dim kindIs = Function(k As String) Function(c As Call__Detail) Stats_Kind(c.Task) = k
         Dim cancelGOA = Function(c As Call__Detail) c.Cancelled OrElse c.Status = Call_Status.Canceled OrElse c.Status = Call_Status.GOA OrElse c.Status = Call_Status.GOA_NO_Pay
         Dim done = Function(c As Call__Detail) c.Status = Call_Status.Completed
         Dim v As New List(Of Integer)
         For Each k In {"CDU", "EDU", "Gas", "JS", "LS", "MedDuty", "Other", "Pick", "Tire"}
-            Dim kk = k
-            v.Add(t(Function(c) Stats_Kind(c.Task) = kk))
+            v.Add(t(Function(c) Stats_Kind(c.Task) = k))
             Select Case k
                 Case "CDU", "Gas", "JS", "Pick", "Tire"
-                    v.Add(n(Function(c) Stats_Kind(c.Task) = kk AndAlso cancelGOA(c)))
-                    v.Add(n(Function(c) Stats_Kind(c.Task) = kk AndAlso done(c)))
+                    v.Add(n(Function(c) Stats_Kind(c.Task) = k AndAlso cancelGOA(c)))
+                    v.Add(n(Function(c) Stats_Kind(c.Task) = k AndAlso done(c)))
                 Case "LS"
                     For Each sub_ In {"AUTO.LS", "BUS.LS", "RES.LS"}
-                        Dim ss = sub_
-                        v.Add(t(Function(c) If(c.Task, "").ToUpperInvariant.Contains(ss)))
+                        v.Add(t(Function(c) If(c.Task, "").ToUpperInvariant.Contains(sub_)))
                     Next
             End Select
         Next

@@ -124,8 +124,7 @@ Public Module Reports_3
         Next
         three(all("LP")) : three(all("LS"))
         For Each k In {"RES.LS", "AUTO.LS", "BUS.LS"}
-            Dim kk = k
-            three(all("LS").Where(Function(x) If(x.Item1.Task, "").ToUpperInvariant.Contains(kk)))
+            three(all("LS").Where(Function(x) If(x.Item1.Task, "").ToUpperInvariant.Contains(k)))
         Next
         three(all("Trunk"))
         f(all("EDU").Count) : f(all("EDU").Sum(Function(x) x.Item2.Gross_Pay))
@@ -147,8 +146,7 @@ Public Module Reports_3
         f(worked.Sum(Function(x) x.Item2.Charged_Labor + x.Item2.Charged_Parts + x.Item2.Charged_Surcharge))
         f(worked.Sum(Function(x) x.Item2.Charged_Labor_NonTax + x.Item2.Charged_Parts_NonTax + x.Item2.Charged_Surcharge__Non_Tax))
         For Each ls In {True, False}
-            Dim l_ = ls
-            f(worked.Where(Function(x) Is_LS(x.Item1.Task) = l_).Sum(Function(x) x.Item2.Charged_Surcharge + x.Item2.Charged_Surcharge__Non_Tax))
+            f(worked.Where(Function(x) Is_LS(x.Item1.Task) = ls).Sum(Function(x) x.Item2.Charged_Surcharge + x.Item2.Charged_Surcharge__Non_Tax))
         Next
         f(all("EDU").Sum(Function(x) Paid(x.Item2)))
         three(all("Batt"))
@@ -244,8 +242,7 @@ Public Module Reports_3
                                                         End Function).FirstOrDefault(Function(pd) String.Equals(pd.ID, g.Key, StringComparison.OrdinalIgnoreCase))
             sb.Append(If(per Is Nothing, g.First.Dispatched_By, per.Display_Name)).Append("`").Append(g.First.Dispatched_By).Append("`")
             For Each overnight In {False, True}
-                Dim o = overnight
-                Dim cs = g.Where(Function(c) night(c) = o).ToList()
+                Dim cs = g.Where(Function(c) night(c) = overnight).ToList()
                 Dim done = Function(c As Call__Detail) c.Status = Call_Status.Completed
                 Dim gone = Function(c As Call__Detail) c.Cancelled OrElse c.Status = Call_Status.Canceled
                 Dim digital = Function(c As Call__Detail) Not String.IsNullOrEmpty(c.Account__Vendor_ID)
@@ -302,8 +299,7 @@ Public Module Reports_3
         For i = 0 To marks.Length
             Dim k = If(i = marks.Length, -1, i)
             For Each ls In {False, True}
-                Dim l_ = ls
-                sb.Append(quoted.Where(Function(c) reason(c) = k AndAlso Is_LS(c.Task) = l_).Count).Append("<")
+                sb.Append(quoted.Where(Function(c) reason(c) = k AndAlso Is_LS(c.Task) = ls).Count).Append("<")
             Next
         Next
         Return sb.ToString
