@@ -179,7 +179,7 @@ Public Module Call_Store
                         c.StatusGMTDate.Arrived = Date.UtcNow : c.StatusDate.Arrived = now_
                     Case Call_Status.On_Site : c.StatusGMTDate.Arrived = Date.UtcNow : c.StatusDate.Arrived = now_
                 End Select
-                If status = 0 Then
+                If status = Call_Status.Dispatched Then
                     c.Tech_Direct = ""
                 ElseIf tech <> "" Then
                     c.Tech_Direct = tech.Split({"(}F0"}, StringSplitOptions.None)(0)

@@ -40,42 +40,42 @@ Public Module Handlers
         Add("Personnel", 110, Function(r) Admin_Store.One("personnel", r.S_(0)))
         Add("Personnel", 111, AddressOf Admin_Store.Person_By_Emp_ID)
         ' 3400: the user's settings (strucMy_Settings.Compile), given back at the next sign-in.
-        Add("Personnel", 3400, Function(r)
-                                   Store.T("user_settings").Put(r.Session.Per_ID, r.Session.Emp_ID, r.Session.MA_ID, r.S_(0))
-                                   Return "True"
-                               End Function)
+        Add("Personnel", WCF_Engine.Send_Methods.Save_User_Settings, Function(r)
+                                                                         Store.T("user_settings").Put(r.Session.Per_ID, r.Session.Emp_ID, r.Session.MA_ID, r.S_(0))
+                                                                         Return "True"
+                                                                     End Function)
 
         '--- Location_Settings: the boot ---------------------------------------------------------
-        ' 240 (Commands.Get_MA_List): every master account, Master_Account__Detail records.
-        Add("Location_Settings", 240, Function(r) Paging.Concat(Store.T("master_accounts").All().OrderBy(Function(x) x.Num)))
+        ' 240: every master account, Master_Account__Detail records.
+        Add("Location_Settings", WCF_Engine.Commands.Get_MA_List, Function(r) Paging.Concat(Store.T("master_accounts").All().OrderBy(Function(x) x.Num)))
         ' 400 pricing groups, 500 vehicles, 6550 invoice books: those of the master accounts in s1 ("5*9*").
         Add("Location_Settings", 400, Function(r) Of_Accounts("pricing_groups", r.S_(0)))
         Add("Location_Settings", 500, Function(r) Of_Accounts("vehicles", r.S_(0)))
         Add("Location_Settings", 6550, Function(r) Of_Accounts("invoice_books", r.S_(0)))
         ' 5011: locations changed since the cursor (s1) with an id above l1, Location__Detail.Compile_v5 records.
         Add("Location_Settings", 5011, Function(r) Paging.By_Num(Store.T("locations").All(), r.S_(0), r.L_(0)))
-        ' 5190 (WCF_Functions.Sync__Accounts): accounts changed since the cursor, of the master accounts in l.
-        Add("Location_Settings", 5190, Function(r)
-                                           Dim mas As New HashSet(Of Long)(r.l)
-                                           Return Paging.By_Stamp(Store.T("accounts").All().Where(Function(x) mas.Count = 0 OrElse mas.Contains(x.Group)), Paging.Cursor_Of(r.S_(0)))
-                                       End Function)
-        ' 7000 SVP rules, 5030 boards, 5180 (Server_Ops.Sub_Areas__SYNC) sub areas: changed since the cursor.
+        ' 5190: accounts changed since the cursor, of the master accounts in l.
+        Add("Location_Settings", WCF_Helper.WCF_Functions.Sync__Accounts, Function(r)
+                                                                              Dim mas As New HashSet(Of Long)(r.l)
+                                                                              Return Paging.By_Stamp(Store.T("accounts").All().Where(Function(x) mas.Count = 0 OrElse mas.Contains(x.Group)), Paging.Cursor_Of(r.S_(0)))
+                                                                          End Function)
+        ' 7000 SVP rules, 5030 boards, 5180 sub areas: changed since the cursor.
         Add("Location_Settings", 7000, Function(r) Paging.By_Stamp(Store.T("svp").All(), Paging.Cursor_Of(r.S_(0))))
         Add("Location_Settings", 5030, Function(r) Paging.By_Stamp(Store.T("bb").All(), Paging.Cursor_Of(r.S_(0))))
-        Add("Location_Settings", 5180, Function(r) Paging.By_Stamp(Store.T("sub_areas").All(), Paging.Cursor_Of(r.S_(0))))
+        Add("Location_Settings", TCP_Base.IShared_TCP.Server_Ops.Sub_Areas__SYNC, Function(r) Paging.By_Stamp(Store.T("sub_areas").All(), Paging.Cursor_Of(r.S_(0))))
         ' 7200 access levels, 7400 dispatch centres: paged by position.
         Add("Location_Settings", 7200, Function(r) Paging.By_Offset(Store.T("access_levels").All().OrderBy(Function(x) x.Num).ToList(), Offset_Of(r.S_(0))))
         Add("Location_Settings", 7400, Function(r) Paging.By_Offset(Store.T("dispatch_centers").All().OrderBy(Function(x) x.Num).ToList(), Offset_Of(r.S_(0))))
         ' 7210: the access profiles.
         Add("Location_Settings", 7210, Function(r) Paging.Concat(Store.T("access_profiles").All().OrderBy(Function(x) x.Num)))
-        ' 7340 (Commands.Get_sg_List) skill groups: all of them when any changed after s1's date, else nothing.
-        Add("Location_Settings", 7340, Function(r) If(Changed_Since("skill_groups", r.S_(0)), Paging.Concat(Store.T("skill_groups").All().OrderBy(Function(x) x.Num)), ""))
-        ' 7350 (Commands.Get_sS_List) skill sets: likewise, led by the newest change's date and "*".
-        Add("Location_Settings", 7350, Function(r)
-                                           If Not Changed_Since("skill_sets", r.S_(0)) Then Return ""
-                                           Dim all = Store.T("skill_sets").All()
-                                           Return all.Max(Function(x) x.Stamp) & "*" & Paging.Concat(all.OrderBy(Function(x) x.Num))
-                                       End Function)
+        ' 7340 skill groups: all of them when any changed after s1's date, else nothing.
+        Add("Location_Settings", WCF_Engine.Commands.Get_sg_List, Function(r) If(Changed_Since("skill_groups", r.S_(0)), Paging.Concat(Store.T("skill_groups").All().OrderBy(Function(x) x.Num)), ""))
+        ' 7350 skill sets: likewise, led by the newest change's date and "*".
+        Add("Location_Settings", WCF_Engine.Commands.Get_sS_List, Function(r)
+                                                                      If Not Changed_Since("skill_sets", r.S_(0)) Then Return ""
+                                                                      Dim all = Store.T("skill_sets").All()
+                                                                      Return all.Max(Function(x) x.Stamp) & "*" & Paging.Concat(all.OrderBy(Function(x) x.Num))
+                                                                  End Function)
         ' 4100: the job stages, a JSON list of Stages__Detail.
         Add("Location_Settings", 4100, Function(r) "[" & String.Join(",", Store.T("stages").All().OrderBy(Function(x) x.Num).Select(Function(x) x.Data)) & "]")
         ' 6020 makes; 6030 models, in three parts (l1 = 1..3) that the client joins.
@@ -85,8 +85,8 @@ Public Module Handlers
                                            Dim part = CInt(Math.Max(1, Math.Min(3, r.L_(0))))
                                            Return Paging.Concat(all.Where(Function(x, i) i * 3 \ Math.Max(1, all.Count) = part - 1))
                                        End Function)
-        ' 5600 (Messaging.Codes.Location_Gather): the locations this user works, "*"-separated Loc_IDs.
-        Add("Location_Settings", 5600, AddressOf Location_Gather)
+        ' 5600: the locations this user works, "*"-separated Loc_IDs.
+        Add("Location_Settings", WCF_Engine.Messaging.Codes.Location_Gather, AddressOf Location_Gather)
 
         '--- Location_Settings: saves of the boot's records, and the fetches the Syncer makes on their sync entries
         Add("Location_Settings", 5001, AddressOf Admin_Store.Save_Location)
@@ -117,7 +117,7 @@ Public Module Handlers
         Add("Location_Settings", 12340, Function(r) "")
 
         '--- Active_Jobs -----------------------------------------------------------------------
-        Add("Active_Jobs", 250, AddressOf Call_Store.Call_List)
+        Add("Active_Jobs", WCF_Engine.Commands.Get_Call_List, AddressOf Call_Store.Call_List)
         Add("Active_Jobs", 202, AddressOf Call_Store.New_Call)
         Add("Active_Jobs", 230, Function(r) Call_Store.Change_Call(r, True))
         Add("Active_Jobs", 210, Function(r) Call_Store.Change_Call(r, False))

@@ -25,7 +25,7 @@ Partial Public Class ServerTests
         Dim num = CLng(Settings(60006, {"1", "Road Crew"}, picked.ToArray))
         Assert.True(num > 0)
         ' The boot's 7340 (Mgr_Skill_Sets' group load) gives it back with the skills picked.
-        Dim s = Settings(7340, {Date_TS.get_SDT(#1/1/1980#)})
+        Dim s = Settings(WCF_Engine.Commands.Get_sg_List, {Date_TS.get_SDT(#1/1/1980#)})
         Dim groups As New List(Of Personnel.SkillSets.Groups__Detail)
         Do Until String.IsNullOrEmpty(s)
             Dim g As New Personnel.SkillSets.Groups__Detail
