@@ -25,10 +25,10 @@ Partial Public Class ServerTests
                         Dim r = Row(Member(f, "lvBreakdown"), "Invoice")
                         Return {r(1), r(3), r(4), r(5)}
                     End Function
-        Assert.Equal({"CDU", "Walk In", "5003", M(60)}, sheet())
+        Assert.Equal({"CDU", "Walk In", "5003", Money(60)}, sheet())
         ' Its right-click Change Cash (7024) is on the sheet pulled again.
         Assert.Equal("True", WCF_Engine.Send_Data__Direct(7024, 1, WCF_Engine.Sections.Active_Jobs, {"3", "65", "Cash Amount: $60.00 to $65.00"}, {1, 0}, {c.Call_UID}))
-        Assert.Equal({"CDU", "Walk In", "5003", M(65)}, sheet())
+        Assert.Equal({"CDU", "Walk In", "5003", Money(65)}, sheet())
     End Sub
 
     <Fact>
@@ -49,7 +49,7 @@ Partial Public Class ServerTests
         Run(f, "Show_Jobs", New List(Of Accounting.ACall__Detail) From {pull()})
         Dim rows = Member(f, "gx").GetRows()
         Assert.Equal(1, rows.Length)
-        Assert.Equal({"Service Labor", M(85), M(30), "35%"}, {"Field", "Labor", "Paid", "Percent"}.Select(Function(k) CStr(rows(0).Cells(k).Value)).ToArray())
+        Assert.Equal({"Service Labor", Money(85), Money(30), "35%"}, {"Field", "Labor", "Paid", "Percent"}.Select(Function(k) CStr(rows(0).Cells(k).Value)).ToArray())
     End Sub
 
     <Fact>
@@ -61,7 +61,7 @@ Partial Public Class ServerTests
         Dim f = Activator.CreateInstance(GetType(frm_Reports_Chart), CByte(0), frm_Reports_Chart.tReports.Tech_Detail2, data)
         Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
         ' Cash & check, cash, check, credit, account, collected, parts, labor, tax, surcharge, pay, completed.
-        Assert.Equal({M(85), M(85), M(0), M(120), M(0), M(205), M(0), M(195), M(10), "", M(70), "2"}, Row(Member(f, "lvOutput"), "TD37").Skip(1).Take(12).ToArray())
+        Assert.Equal({Money(85), Money(85), Money(0), Money(120), Money(0), Money(205), Money(0), Money(195), Money(10), "", Money(70), "2"}, Row(Member(f, "lvOutput"), "TD37").Skip(1).Take(12).ToArray())
     End Sub
 
     <Fact>
@@ -82,10 +82,10 @@ Partial Public Class ServerTests
             Member(f, "txtPaidAmt").Text = "$1,250.50"
             Member(f, "txtPaidNumber").Text = "1042"
             Run(f, "buttAccept_Paid_Click", Nothing, EventArgs.Empty)
-            Assert.Equal(M(1250.5D), Member(f, "lvPayments").Items(0).SubItems(1).Text)
+            Assert.Equal(Money(1250.5D), Member(f, "lvPayments").Items(0).SubItems(1).Text)
             Run(f, "pbEdit_Payments_Click", Nothing, EventArgs.Empty)
             Run(f, "pbEdit_Payments_Click", Nothing, EventArgs.Empty)
-            Assert.Equal(M(1250.5D), Row(Member(f, "lvItems"), CStr(uid))(3))
+            Assert.Equal(Money(1250.5D), Row(Member(f, "lvItems"), CStr(uid))(3))
             Assert.Contains("<1250.50<1042<", ws.Accounts_Payable__GetData("k", Now.Date.AddDays(-1), Now.Date.AddDays(1), "1<1<"))
         Finally
             ws.Accounts_Payable__Delete("k", uid)

@@ -18,7 +18,7 @@ Partial Public Class ServerTests
         Assert.StartsWith("TECHLS~", reply)
         Dim f = Form("WelroTra.frm_Report__Parts_Child")
         Run(f, "Get_It", reply.Substring("TECHLS~".Length))
-        Assert.Equal({c.Call_ID.ToString, Today.ToShortDateString, "5137", M(85), "", "", "", M(80), M(5), M(12), ""}, Row(Member(f, "lvParts"), c.Call_ID.ToString).ToArray())
+        Assert.Equal({c.Call_ID.ToString, Today.ToShortDateString, "5137", Money(85), "", "", "", Money(80), Money(5), Money(12), ""}, Row(Member(f, "lvParts"), c.Call_ID.ToString).ToArray())
         ' Yesterday holds none of the tech's jobs.
         Assert.Equal("TECHLS~", New alsaVan_p.Service1().Report__Parts_Per_Tech_Load(er, "TECHLS", "", Today.AddDays(-1), Today.AddSeconds(-1)))
     End Sub
@@ -33,7 +33,7 @@ Partial Public Class ServerTests
         Dim f = Form("WelroTra.frm_Report__Accounts_Billing")
         Run(f, "Show_Report", pull(1))
         ' Hidden ID, customer, invoice, PO, billed to the account, paid.
-        Assert.Equal({c.Call_ID.ToString, "BILL37 Caller", "5237", "PO3737", M(150), M(60)}, Row(Member(f, "lvOutput"), c.Call_ID.ToString).ToArray())
+        Assert.Equal({c.Call_ID.ToString, "BILL37 Caller", "5237", "PO3737", Money(150), Money(60)}, Row(Member(f, "lvOutput"), c.Call_ID.ToString).ToArray())
         ' Mark as Done sends the rows' IDs (Get_IDs); the job then comes only with the previously confirmed, dated.
         Dim ids = CStr(f.GetType().GetMethod("Get_IDs", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, Nothing))
         Assert.Equal("1<" & c.Call_ID & "<", ids)

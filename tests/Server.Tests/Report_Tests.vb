@@ -41,7 +41,7 @@ Partial Public Class ServerTests
         Worked_Call(phone, "Car Door Unlocking", tech, dispatcher)
     End Sub
 
-    Private Shared Function M(x As Decimal) As String
+    Private Shared Function Money(x As Decimal) As String
         Return x.ToString("c")
     End Function
 
@@ -83,7 +83,7 @@ Partial Public Class ServerTests
         ' Confirmed (the Pull button, "2"): the two closed calls.
         f.Setup_View(Reporting(1002, {"1<", "2", Day_From, Day_To, "2175550401*"}, {1}), Now)
         Dim cdu = Row(Member(f, "lvOutput"), "CDU", True)
-        Assert.Equal({"CDU", "2", M(205.00D), M(102.50D), "100.00%", "100.00%", M(70.00D)}, cdu.ToArray())
+        Assert.Equal({"CDU", "2", Money(205.00D), Money(102.50D), "100.00%", "100.00%", Money(70.00D)}, cdu.ToArray())
         Assert.Equal(2, CInt(Member(f, "Complete_Count")))
         ' Projected ("0"): the open call as well.
         f.Setup_View(Reporting(1002, {"1<", "0", Day_From, Day_To, "2175550401*"}, {1}), Now)
@@ -97,7 +97,7 @@ Partial Public Class ServerTests
         Dim f = Form("WelroTra.frm_Report__Commissions_Child")
         f.Work_This_Commissions(Reporting(2850, {"", Day_From, Day_To, "TECHC"}, {1}), 100D, 0D, Today, Today, False)
         Dim count = Row(Member(f, "lvOutput"), "Count")
-        Assert.Equal({"Count", "2 Invoices", "", "", M(205.00D), M(195.00D), M(0.00D), M(10.00D), M(70.00D), ""}, count.ToArray())
+        Assert.Equal({"Count", "2 Invoices", "", "", Money(205.00D), Money(195.00D), Money(0.00D), Money(10.00D), Money(70.00D), ""}, count.ToArray())
     End Sub
 
     <Fact>
@@ -107,8 +107,8 @@ Partial Public Class ServerTests
         Dim f = Form("WelroTra.frm_Report__PaySummary_Child")
         f.Work_This(Reporting(2800, {Day_From, Day_To, "TECHP"}, {1}), 100D, 0D, False)
         Dim lv = Member(f, "lvOutput")
-        Assert.Equal(M(30.00D), Row(lv, "5001")(2))
-        Assert.Equal({"Count", "2 Invoices", M(70.00D)}, Row(lv, "Count").Take(3).ToArray())
+        Assert.Equal(Money(30.00D), Row(lv, "5001")(2))
+        Assert.Equal({"Count", "2 Invoices", Money(70.00D)}, Row(lv, "Count").Take(3).ToArray())
     End Sub
 
     <Fact>
