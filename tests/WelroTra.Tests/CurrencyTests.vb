@@ -7,7 +7,7 @@ Imports Xunit
 ' ~370 uses), divided for the reports (Frendly_Divide*, ~300 uses) and summed (Currency amounts).
 Public Class CurrencyTests
     Implements IDisposable
-    Private Const C As String = "WelroTra.PRIRELOR.Currency"
+    Private Const Currency_Type As String = "WelroTra.PRIRELOR.Currency"
     Private ReadOnly oldCulture As CultureInfo = Thread.CurrentThread.CurrentCulture
 
     Public Sub New()
@@ -40,13 +40,13 @@ Public Class CurrencyTests
     ''' <summary>Report ratios never divide by zero.</summary>
     <Fact>
     Public Sub Frendly_Divide_family_gives_zero_forms_for_a_zero_divisor()
-        Assert.Equal(2.5D, CDec(Friend_Call(C, "Frendly_Divide", 5D, 2D)))
-        Assert.Equal(0D, CDec(Friend_Call(C, "Frendly_Divide", 5D, 0D)))
-        Assert.Equal("12.50%", CStr(Friend_Call(C, "Frendly_DivideP", 1D, 8D)))
-        Assert.Equal("0.00%", CStr(Friend_Call(C, "Frendly_DivideP", 1D, 0D)))
-        Assert.Equal("$2.50", CStr(Friend_Call(C, "Frendly_DivideC", 5D, 2D)))
-        Assert.Equal("$0.00", CStr(Friend_Call(C, "Frendly_DivideC", 5D, 0D)))
-        Assert.Equal("", CStr(Friend_Call(C, "Frendly_DivideCE", 5D, 0D)))
+        Assert.Equal(2.5D, CDec(Friend_Call(Currency_Type, "Frendly_Divide", 5D, 2D)))
+        Assert.Equal(0D, CDec(Friend_Call(Currency_Type, "Frendly_Divide", 5D, 0D)))
+        Assert.Equal("12.50%", CStr(Friend_Call(Currency_Type, "Frendly_DivideP", 1D, 8D)))
+        Assert.Equal("0.00%", CStr(Friend_Call(Currency_Type, "Frendly_DivideP", 1D, 0D)))
+        Assert.Equal("$2.50", CStr(Friend_Call(Currency_Type, "Frendly_DivideC", 5D, 2D)))
+        Assert.Equal("$0.00", CStr(Friend_Call(Currency_Type, "Frendly_DivideC", 5D, 0D)))
+        Assert.Equal("", CStr(Friend_Call(Currency_Type, "Frendly_DivideCE", 5D, 0D)))
     End Sub
 
     ''' <summary>Every amount that comes in is rounded to cents under the amount's rounding mode.</summary>

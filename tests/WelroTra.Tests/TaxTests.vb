@@ -6,7 +6,7 @@ Imports Tax_Types = WelroTra.PRIRELOR.TAX.Tax_Types
 ' Sales tax: which style a job is taxed by (the location's Tax_Style unless the service says
 ' always/never), and the payroll solver that splits a payment into labor and tax by that style.
 Public Class TaxTests
-    Private Const P As String = "WelroTra.PRIRELOR.Accounting.Payroll"
+    Private Const Payroll_Type As String = "WelroTra.PRIRELOR.Accounting.Payroll"
 
     Private Shared Function Rate(percent As Decimal) As Taxes.Tax_Detail
         Return New Taxes.Tax_Detail With {.Title = "Parish", .Rate = percent}
@@ -22,7 +22,7 @@ Public Class TaxTests
     <InlineData(Tax_Types.Tax_Nothing, "110", "0")>
     Public Sub Payment_is_split_into_labor_and_tax_by_the_tax_style(style As Tax_Types, labor As String, tax As String)
         Dim w As New ACall__Detail With {.Payment_Cash = 150D, .Parts = 40D}
-        Friend_Call(P, "Roll_LaborT", w, style, Nothing, Rate(8D))
+        Friend_Call(Payroll_Type, "Roll_LaborT", w, style, Nothing, Rate(8D))
         Assert.Equal(Decimal.Parse(labor, Globalization.CultureInfo.InvariantCulture), w.Labor)
         Assert.Equal(Decimal.Parse(tax, Globalization.CultureInfo.InvariantCulture), w.Tax)
         Assert.True(w.is_Balanced())
@@ -32,7 +32,7 @@ Public Class TaxTests
     <Fact>
     Public Sub Parts_style_leaves_a_job_without_parts_untouched()
         Dim w As New ACall__Detail With {.Payment_Cash = 108D}
-        Friend_Call(P, "Roll_LaborT", w, Tax_Types.Tax_Total_If_Parts_Included, Nothing, Rate(8D))
+        Friend_Call(Payroll_Type, "Roll_LaborT", w, Tax_Types.Tax_Total_If_Parts_Included, Nothing, Rate(8D))
         Assert.Equal(0D, w.Labor)
         Assert.Equal(0D, w.Tax)
     End Sub
@@ -41,11 +41,11 @@ Public Class TaxTests
     <Fact>
     Public Sub Tax_is_added_to_an_amount_or_backed_out_of_a_total()
         Dim args() As Object = {100D, 8D, 0D}
-        Friend_Call(P, "get_Tax_Amount", args)
+        Friend_Call(Payroll_Type, "get_Tax_Amount", args)
         Assert.Equal(8D, CDec(args(2)))
 
         args = New Object() {107.25D, 7.25D, 0D, 0D}
-        Friend_Call(P, "get_Tax_Amount_From_EverythingIncludedTotal", args)
+        Friend_Call(Payroll_Type, "get_Tax_Amount_From_EverythingIncludedTotal", args)
         Assert.Equal(100D, CDec(args(2)))
         Assert.Equal(7.25D, CDec(args(3)))
     End Sub
@@ -112,7 +112,7 @@ Public Class TaxTests
         Try
             Dim w As New ACall__Detail With {.TechID = "GOA54", .Task = "CDU", .Account = "", .Auth_Adj = "", .Status = 6,
                                              .Labor = 80D, .Payment_Cash = 80D}
-            Friend_Call(P, "Calculate_Pay", w, False, False, False)
+            Friend_Call(Payroll_Type, "Calculate_Pay", w, False, False, False)
             Assert.Equal(80D, w.Labor)
             Assert.Equal(15D, w.Labor_Paid)
             Assert.Equal(15D, w.Pay)
