@@ -225,19 +225,19 @@ Public Class CallFollowUpTests
 
         c.Schedule_Details = New Scheduled__Detail With {.Notes = "Pending" & vbCrLf & "Wants mornings", .Slot = 2}.Compile()
         Friend_Call(Menu_Type, "menu__Change_Status", New MenuItem("Waiting on Parts"), EventArgs.Empty)
-        Dim sd1 = Sent_Schedule()
-        Assert.Equal("Waiting on Parts" & vbCrLf & "Wants mornings", sd1.Notes)
-        Assert.Equal("Waiting on Parts", sd1.get_Status.Trim)
-        Assert.Equal(2, sd1.Slot)
+        Dim after_Status = Sent_Schedule()
+        Assert.Equal("Waiting on Parts" & vbCrLf & "Wants mornings", after_Status.Notes)
+        Assert.Equal("Waiting on Parts", after_Status.get_Status.Trim)
+        Assert.Equal(2, after_Status.Slot)
 
         c.Schedule_Details = New Scheduled__Detail With {.Notes = "Called twice", .Slot = 2}.Compile()
         Friend_Call(Menu_Type, "menu__Change_Status", New MenuItem("Scheduled"), EventArgs.Empty)
         Assert.Equal("Scheduled" & vbCrLf & "Called twice", Sent_Schedule().Notes)
 
         Friend_Call(Menu_Type, "menu__Change_Slot", New MenuItem("7"), EventArgs.Empty)
-        Dim sd3 = Sent_Schedule()
-        Assert.Equal(7, sd3.Slot)
-        Assert.Equal("Scheduled" & vbCrLf & "Called twice", sd3.Notes)
+        Dim after_Slot = Sent_Schedule()
+        Assert.Equal(7, after_Slot.Slot)
+        Assert.Equal("Scheduled" & vbCrLf & "Called twice", after_Slot.Notes)
     End Sub
 
     ''' <summary>
