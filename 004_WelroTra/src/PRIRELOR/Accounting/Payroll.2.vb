@@ -199,8 +199,7 @@ Public Class Storage
     End Function
 
     Friend Shared Function get_Target_Table(ByVal dGMT As Date) As Integer
-        Dim k As Integer = Target_Tables.m3
-        Return k
+        Return Target_Tables.m3
     End Function
     Public Enum Target_Tables
         m3 = 1

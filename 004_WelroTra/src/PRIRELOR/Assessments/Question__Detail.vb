@@ -38,8 +38,7 @@ Public Class Question__Detail
     End Function
 
     Friend Function getQuestion() As String
-        Dim ret As String = Chop_This_Up(Question)
-        Return ret
+        Return Chop_This_Up(Question)
     End Function
 
     Friend Function getAnswers() As String

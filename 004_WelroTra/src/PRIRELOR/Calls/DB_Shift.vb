@@ -91,8 +91,7 @@ Public Class DB_Shift
     ''' Example: C of 1 Mar 2023 gives 1 Sep 2023.
     ''' </summary>
     Public Shared Function get_B_Oldest() As Date            '    '---First date= 6 months after the C date
-        Dim dt = get_C_Oldest().AddMonths(6)
-        Return dt
+        Return get_C_Oldest().AddMonths(6)
     End Function
 
     ''' <summary>

@@ -1089,8 +1089,7 @@ Public Class NewCall_Interface
         Return out
     End Function
     Public Shared Function Get_PO(Digital_JobID As String, Digital_Account As String) As String
-        Dim PO As String = ""
-        Return PO
+        Return ""
     End Function
 
 End Class

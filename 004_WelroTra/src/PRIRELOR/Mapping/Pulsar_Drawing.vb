@@ -39,8 +39,7 @@ Public Class Pulsar_Drawing
 
         newImage.Foreground = New SolidColorBrush(Colors.Black)
         newImage.FontSize = 18
-        Dim paddingOrigin1 As PositionOrigin = PositionOrigin.Center
-        layer.AddChild(newImage, loc, paddingOrigin1)
+        layer.AddChild(newImage, loc, PositionOrigin.Center)
     End Sub
     ''' <summary>
     ''' Tag holds the label text, which PlaceText sets only when asked to include it.
@@ -61,8 +60,7 @@ Public Class Pulsar_Drawing
         newImage.FontSize = 18
         newImage.Tag = tag
 
-        Dim paddingOrigin1 As PositionOrigin = PositionOrigin.Center
-        layer.AddChild(newImage, loc, paddingOrigin1)
+        layer.AddChild(newImage, loc, PositionOrigin.Center)
 
         Return newImage
     End Function
@@ -545,8 +543,7 @@ Public Class Pulsar_Drawing
             img.Source = src1
             img.Opacity = 1.0
             img.Stretch = Stretch.Fill
-            Dim paddingOrigin1 As PositionOrigin = PositionOrigin.BottomCenter
-            layer.AddChild(img, loc, paddingOrigin1)
+            layer.AddChild(img, loc, PositionOrigin.BottomCenter)
             Return img
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(ex.Message)
@@ -822,8 +819,7 @@ Public Class Pulsar_Drawing
             itemImage1.Opacity = 1.0
             itemImage1.Stretch = Stretch.Fill
 
-            Dim paddingOrigin1 As PositionOrigin = PositionOrigin.BottomCenter
-            layer.AddChild(itemImage1, loc, paddingOrigin1)
+            layer.AddChild(itemImage1, loc, PositionOrigin.BottomCenter)
             Return itemImage1
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(ex.Message)
@@ -851,8 +847,7 @@ Public Class Pulsar_Drawing
             itemImage1.Opacity = 1
             itemImage1.Stretch = Stretch.Fill
 
-            Dim paddingOrigin1 As PositionOrigin = PositionOrigin.BottomCenter
-            layer.AddChild(itemImage1, loc, paddingOrigin1)
+            layer.AddChild(itemImage1, loc, PositionOrigin.BottomCenter)
 
             Return itemImage1
         Catch ex As Exception
@@ -1052,8 +1047,7 @@ Public Class Pulsar_Drawing
             image.Source = src1
             image.Opacity = opac
             image.Stretch = Stretch.Fill
-            Dim paddingOrigin1 As PositionOrigin = PositionOrigin.BottomCenter
-            layer.AddChild(image, loc, paddingOrigin1)
+            layer.AddChild(image, loc, PositionOrigin.BottomCenter)
 
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(ex.Message)

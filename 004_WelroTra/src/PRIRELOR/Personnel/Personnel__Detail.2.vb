@@ -17,8 +17,7 @@ Partial Public Class Personnel__Detail
     ''' Strips commas so the name can't split a comma list. Display_Name must not be Nothing.
     ''' </summary>
     Friend Function get_Swoop_Name() As String
-        Dim s As String = Me.Display_Name.Replace(",", "")
-        Return s
+        Return Me.Display_Name.Replace(",", "")
     End Function
 
     ''' <summary>

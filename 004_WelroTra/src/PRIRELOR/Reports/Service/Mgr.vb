@@ -36,8 +36,7 @@ Public Class Mgr
     Private Shared Function Send_Data_GO(ByVal token As Guid, x As Submit_Details) As String
         ' Blocks the calling pool thread until the service replies. A fault surfaces as an
         ' AggregateException.
-        Dim results As String = Connection.Send_Data(token, x).Result
-        Return results
+        Return Connection.Send_Data(token, x).Result
 
     End Function
 
