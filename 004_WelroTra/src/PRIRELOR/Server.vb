@@ -908,7 +908,7 @@ dc:
     Friend Shared Sub Process_This(ByRef si As Sync.Sync_Detail)
         Try
             Select Case si.Data_Header
-                Case 5016
+                Case Sync.Header_Types.Digital__Cancelled
                     Dim c As Call__Detail
                     ' With no Target_UID, the call is looked up from Data_Target with
                     ' get__Call_by_RC_ID.
@@ -920,13 +920,13 @@ dc:
                     If Not IsNothing(c) Then
                         Calls.Mgr.Mark_Cancelled(c, "Account cancelled job")
                     End If
-                Case 68
+                Case Sync.Header_Types.Active_Call__New_Status__Enroute
                     Dim c = Calls.Mgr.Get__Call(si.Target_UID)
                     If IsNothing(c) Then Exit Sub
                     If c.is_Swoop Then
                         Digital.Swoop.set_Status(c.Account__Tracking_ID, "EnRoute", c, Locations.Get_Location(c.Loc_ID), c.is_Swoop_Test)
                     End If
-                Case 69
+                Case Sync.Header_Types.Active_Call__New_Status__OnSite
                     Dim c = Calls.Mgr.Get__Call(si.Target_UID)
                     If IsNothing(c) Then Exit Sub
                     If c.is_LanneRo Then
@@ -935,7 +935,7 @@ dc:
                     If c.is_Swoop Then
                         Digital.Swoop.set_Status(c.Account__Tracking_ID, "OnSite", c, Locations.Get_Location(c.Loc_ID), c.is_Swoop_Test)
                     End If
-                Case 67
+                Case Sync.Header_Types.Active_Call__New_Status__Accepted
                     Dim l = Locations.Get_Location(si.Location_ID)
                     Dim c = Calls.Mgr.Get__Call(si.Target_UID)
                     If IsNothing(c) Then Exit Sub
@@ -954,7 +954,7 @@ dc:
                     ElseIf c.is_Swoop Then
                         Digital.Swoop.direct_Tech(c.Account__Tracking_ID, p.get_Swoop_Name, Locations.Get_Location(c.Loc_ID), c.Call_UID, c.is_Swoop_Test)
                     End If
-                Case 1034
+                Case Sync.Header_Types.Calls__zNew__New
                     Dim l = Locations.Get_Location(si.Location_ID)
                     If l.PP Then Exit Sub
                     Dim c As Call__Detail
@@ -966,7 +966,7 @@ dc:
                     If Not IsNothing(c) Then
                         Email.Mass_Broadcast(l, c, Email.Email_Type.Regular)
                     End If
-                Case 1033
+                Case Sync.Header_Types.Calls__zNew__Closed
                     Dim c = Calls.Mgr.Get__Call(si.Target_UID)
                     If Not IsNothing(c) AndAlso c.is_LanneRo Then
                         check_LanneRo__Closed(c, False)
@@ -976,7 +976,7 @@ dc:
                     End If
                     If Not IsNothing(c) AndAlso c.is_Lanmenix_Direct Then
                     End If
-                Case 1040
+                Case Sync.Header_Types.Calls__ReSend
                     Dim l = Locations.Get_Location(si.Location_ID)
                     If l.PP Then Exit Sub
                     Dim target As String = si.Data_Target
@@ -991,7 +991,7 @@ dc:
                         c = Calls.Mgr.Get__Call(Guid.Parse(target))
                         Email.ReSend(l, c, False)
                     End If
-                Case 1041
+                Case Sync.Header_Types.Calls__ReSend_ToEveryone
                     Dim l = Locations.Get_Location(si.Location_ID)
                     If l.PP Then Exit Sub
                     Dim target As String = si.Data_Target
@@ -1004,7 +1004,7 @@ dc:
                         c = Calls.Mgr.Get__Call(Guid.Parse(target))
                         Email.Mass_Broadcast(l, c, Email.Email_Type.Regular)
                     End If
-                Case 63
+                Case Sync.Header_Types.Active_Call__Cancelled
                     Dim l = Locations.Get_Location(si.Location_ID)
                     Dim c As Call__Detail
                     If si.Target_ID = 0 Then
@@ -1025,7 +1025,7 @@ dc:
                     Else
                         Email.Mass_Broadcast(l, c, Email.Email_Type.Regular)
                     End If
-                Case 61
+                Case Sync.Header_Types.Active_Call__New_Status__Direct_Tech
                     Dim l = Locations.Get_Location(si.Location_ID)
                     If IsNothing(l) Then Exit Sub
                     Dim c = Calls.Mgr.Get__Call(si.Target_ID)
@@ -1035,7 +1035,7 @@ dc:
                     If c.is_Swoop AndAlso Not String.IsNullOrEmpty(c.Account__Tracking_ID) Then
                         Digital.Swoop.direct_Tech(c.Account__Tracking_ID, p.get_Swoop_Name, l, c.Call_UID, c.is_Swoop_Test)
                     End If
-                Case 1091
+                Case Sync.Header_Types.Calls__New_ETA__From_Mobile
             End Select
         Catch ex As Exception
             Logger.Record(ex, "Server Run: " + CStr(si.Data_Header), FILE_TAG, True)

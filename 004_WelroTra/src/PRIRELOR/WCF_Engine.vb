@@ -1199,7 +1199,7 @@ Public Class WCF_Engine
 
                 Select Case si.Data_Header
 
-                    Case 1072
+                    Case Sync.Header_Types.Calls__Flip
 
                         Calls.Mgr.Remove__Entry(si.Target_UID)
                         If Location.Locations.is_Location(si.Target_ID) Then
@@ -1213,19 +1213,19 @@ Public Class WCF_Engine
                             End If
                         End If
 
-                    Case 1052
+                    Case Sync.Header_Types.Calls__Marked
 
                         If si.Target_ID <> Core.My_Connection_ID Then
                             Calls.Mgr.Update__Marked(si.Target_UID, sBool(si.Data_Target))
                         End If
 
-                    Case 4000
+                    Case Sync.Header_Types.Vehicles__Updated
 
                         If si.Target_ID <> Core.My_Connection_ID Then
                             Vehicles.update_Vehicle(Sync__Send(True, Sections.Location_Settings, 710, , {sLong(si.Data_Target)}))
                         End If
 
-                    Case 1007
+                    Case Sync.Header_Types.MA_Update__Everything
 
                         If si.Target_ID <> Core.My_Connection_ID Then
 
@@ -1236,11 +1236,11 @@ Public Class WCF_Engine
 
                         End If
 
-                    Case 1010
+                    Case Sync.Header_Types.Account_Update
 
                         Accounts.Add_Update(Sync__Send(True, Sections.Location_Settings, 5080, , {si.Location_ID}, {si.Target_UID}), False)
 
-                    Case 1004
+                    Case Sync.Header_Types.Location_Update__Overrides
 
                         Dim sArgs As String = Sync__Send(True, Sections.Location_Settings, 5210, , {si.Location_ID})
                         If IsNothing(sArgs) Then Return True
@@ -1254,7 +1254,7 @@ Public Class WCF_Engine
 
                         RaiseEvent New_Data(New New_Data__Details(si.Data_Header, "", "", si.Location_ID, si.Target_ID))
 
-                    Case 1005
+                    Case Sync.Header_Types.MA_Update__Overrides
 
                         Dim sArgs As String = Sync__Send(True, Sections.Location_Settings, 5216, , {si.Location_ID})
                         If IsNothing(sArgs) Then Return True
@@ -1269,7 +1269,7 @@ Public Class WCF_Engine
                         RaiseEvent New_Data(New New_Data__Details(si.Data_Header, "", "", si.Location_ID, si.Target_ID))
 
 
-                    Case 1006
+                    Case Sync.Header_Types.MA_Update__Settings
 
                         If si.Target_ID = Core.My_Connection_ID Then Return True
 
@@ -1293,14 +1293,14 @@ Public Class WCF_Engine
                         End If
                         RaiseEvent New_Data(New New_Data__Details(si.Data_Header, "", "", si.Location_ID, sLong(si.Data_Target)))
 
-                    Case 3000
+                    Case Sync.Header_Types.Schedule__Updated
 
                         Dim s As String = Sync__Send(True, Sections.Location_Settings, 3140, , , {si.Target_UID})
                         If IsNothing(s) Then Return True
                         If s = "-1" Then Return True
                         Scheduling.Schedule_Manager.update_Schedule(s)
 
-                    Case 3010
+                    Case Sync.Header_Types.Schedule__Shift__Updated
 
                         If Scheduling.Schedule_Manager.is_Shift_Tracked(sGuid(si.Data_Target)) Then
 
@@ -1311,68 +1311,68 @@ Public Class WCF_Engine
 
                         End If
 
-                    Case 3011
+                    Case Sync.Header_Types.Schedule__Shift__Deleted
 
                         Scheduling.Schedule_Manager.delete_Shift(si.Target_UID, sGuid(si.Data_Target))
 
-                    Case 2310
+                    Case Sync.Header_Types.Lanmenix__Message_Location
 
                         Dim s As String = Sync__Send(True, Sections.Active_Jobs, 3800, , {sLong(si.Data_Target)})
                         RaiseEvent New_Data(New New_Data__Details(si.Data_Header, s, "") With {.g = {si.Target_UID}})
 
-                    Case 2320
+                    Case Sync.Header_Types.Lanmenix__Message_Dispatched_By
 
                         Dim s As String = Sync__Send(True, Sections.Active_Jobs, 3800, , {sLong(si.Data_Target)})
                         RaiseEvent New_Data(New New_Data__Details(si.Data_Header, s, "") With {.g = {si.Target_UID}})
 
-                    Case 1003
+                    Case Sync.Header_Types.Location_Map_Details_Update
 
                         Dim sMap As String = Sync__Send(True, Sections.Location_Settings, 102, , {si.Location_ID})
                         Mapping.Map_Manager.Update_Map(si.Location_ID, sMap)
                         Dim sMap_Detail As String = Sync__Send(True, Sections.Location_Settings, 5006, , , , , si.Location_ID)
                         Location.Locations.Update_Map_Detail(si.Location_ID, sMap_Detail)
 
-                    Case 2070
+                    Case Sync.Header_Types.Calls__Stage_Updated
 
                         If si.Target_ID <> Core.My_Connection_ID Then
                             Calls.Mgr.update_Stage(si.Data_Target, si.Target_UID)
                         End If
 
-                    Case 2080
+                    Case Sync.Header_Types.Calls__Flags_Added
 
                         If si.Target_ID <> Core.My_Connection_ID Then
                             Calls.Mgr.update_Flag_Add(si.Data_Target, si.Target_UID)
                         End If
                         RaiseEvent New_Data(New New_Data__Details(si.Data_Header, si.Data_Target, "") With {.g = {si.Target_UID}, .l1 = si.Target_ID})
 
-                    Case 2081
+                    Case Sync.Header_Types.Calls__Flags_Removed
 
                         If si.Target_ID <> Core.My_Connection_ID Then
                             Calls.Mgr.update_Flag_Remove(si.Data_Target, si.Target_UID)
                         End If
 
-                    Case 2090
+                    Case Sync.Header_Types.Calls__Last_Msg
 
                         Dim s As String = Sync__Send(True, Sections.Active_Jobs, 11200, , , {si.Target_UID})
                         Calls.Mgr.update_Last_Message(si.Target_UID, s)
 
-                    Case 2060
+                    Case Sync.Header_Types.Calls__Tech_Assigned
 
                         If si.Target_ID <> Core.My_Connection_ID Then
                             Calls.Mgr.update_Tech_Assigned(si.Data_Target, si.Target_UID)
                         End If
 
-                    Case 2062
+                    Case Sync.Header_Types.Calls__Tech_UnAssigned
 
                         If si.Target_ID <> Core.My_Connection_ID Then
                             Calls.Mgr.update_Tech_UnAssigned(si.Data_Target, si.Target_UID)
                         End If
 
-                    Case 5002
+                    Case Sync.Header_Types.Digital__Job_Fetched
 
                         RaiseEvent New_Data(New New_Data__Details(si.Data_Header, si.Data_Target, "") With {.g = {si.Target_UID}})
 
-                    Case 5000, 5030
+                    Case Sync.Header_Types.Digital__New_Job, Sync.Header_Types.Digital__New_MA_Job
 
                         If Not Digital.RSO.Popup_Enabled And Not Digital.RSO.GreenScreen_Enabled Then Return True
                         Dim s As String = Sync__Send(True, Sections.Active_Jobs, 6500, , , {si.Target_UID})
@@ -1381,7 +1381,7 @@ Public Class WCF_Engine
 
                         End If
 
-                    Case 5001
+                    Case Sync.Header_Types.Digital__New_Transcript_PCD_Push
 
                         If Not Digital.RSO.Popup_Enabled And Not Digital.RSO.GreenScreen_Enabled Then Return True
                         Dim s As String = Sync__Send(True, Sections.Active_Jobs, 6500, , , {si.Target_UID})
@@ -1390,7 +1390,7 @@ Public Class WCF_Engine
 
                         End If
 
-                    Case 5003
+                    Case Sync.Header_Types.Digital__New_Approved_Digital
 
                         If Not Digital.RSO.Popup_Enabled And Not Digital.RSO.GreenScreen_Enabled Then Return True
                         Dim s As String = Sync__Send(True, Sections.Active_Jobs, 6500, , , {si.Target_UID})
@@ -1399,39 +1399,39 @@ Public Class WCF_Engine
 
                         End If
 
-                    Case 5011
+                    Case Sync.Header_Types.Digital__Accepted__BigData
 
                         RaiseEvent New_Data(New New_Data__Details(si.Data_Header, si.Data_Target, "", si.Target_ID))
 
-                    Case 5010, 5012, 5014
+                    Case Sync.Header_Types.Digital__Accepted, Sync.Header_Types.Digital__Rejected, Sync.Header_Types.Digital__Expired
 
                         RaiseEvent New_Data(New New_Data__Details(si.Data_Header, si.Data_Target, "") With {.g = {si.Target_UID}})
 
-                    Case 5009, 5016
+                    Case Sync.Header_Types.Digital__Result__SWOOP, Sync.Header_Types.Digital__Cancelled
 
                         RaiseEvent New_Data(New New_Data__Details(si.Data_Header, si.Data_Target, "") With {.g = {si.Target_UID}})
 
-                    Case 991
+                    Case Sync.Header_Types.Analyse_Response
 
                         If si.Target_UID = My_Settings.MeMe.UID Then
                             WCF_Engine.Send_Data__Phaseout(992, si.Location_ID, Sections.Personnel, 0, , , {sGuid(si.Data_Target)})
                         End If
 
-                    Case 992
+                    Case Sync.Header_Types.Device_Log__Response
 
                         If si.Target_UID = My_Settings.MeMe.UID Then
                             Dim s As String = Sync__Send(True, Sections.Personnel, 180, , {si.Target_ID})
                             RaiseEvent New_Data(New New_Data__Details(si.Data_Header, si.Data_Target, s))
                         End If
 
-                    Case 2500
+                    Case Sync.Header_Types.Chat_User__Msg
 
                         If si.Target_ID = My_Settings.MeMe.Emp_ID Then
                             Dim s As String = Sync__Send(True, Sections.Active_Jobs, 20030, , {sLong(si.Data_Target)})
                             If Not String.IsNullOrEmpty(s) Then Chat.New_Message(s)
                         End If
 
-                    Case 2502
+                    Case Sync.Header_Types.Chat_User__Msg_RoomBased
 
                         If Chat.is_Room_Active(si.Target_ID) Then
 
@@ -1444,38 +1444,38 @@ Public Class WCF_Engine
 
                         End If
 
-                    Case 2400
+                    Case Sync.Header_Types.Chat_Start__User
 
                         If si.Target_ID = My_Settings.MeMe.Emp_ID Then
                             Dim s As String = Sync__Send(True, Sections.Active_Jobs, 20010, , {sLong(si.Data_Target)})
                             If Not String.IsNullOrEmpty(s) Then Chat.Load__Room(s, sLong(si.Data_Target))
                         End If
 
-                    Case 2401
+                    Case Sync.Header_Types.Chat_Start__Center
 
-                    Case 2402
+                    Case Sync.Header_Types.Chat_Start__Location
 
-                    Case 1001
+                    Case Sync.Header_Types.Location_Update
 
                         Location.Locations.Update_Location(Sync__Send(True, Sections.Location_Settings, 5020, , {si.Target_ID}), si.Target_ID)
 
-                    Case 1002
+                    Case Sync.Header_Types.BB_Update
 
                         BB.Update_BB(Sync__Send(True, Sections.Location_Settings, 5034, , {si.Target_ID}), si.Target_ID)
 
-                    Case 1025 'Status Changed Online/Dispatching/Driving
+                    Case Sync.Header_Types.Personnel_Status__Logon 'Status Changed Online/Dispatching/Driving
                         Personnel.Mgr.Status__Update(Sync__Send(True, Sections.Personnel, 105, {si.Data_Target}))
                         RaiseEvent New_Data(New New_Data__Details(si.Data_Header, si.Data_Target))
 
-                    Case 1027 'Status Changed to Offline
+                    Case Sync.Header_Types.Personnel_Status__Logoff 'Status Changed to Offline
                         Personnel.Mgr.Status__Update__Offline(si.Data_Target)
                         RaiseEvent New_Data(New New_Data__Details(si.Data_Header, si.Data_Target))
 
-                    Case 1026
+                    Case Sync.Header_Types.Personnel_Status__Update
                         Personnel.Mgr.Status__Update(Sync__Send(True, Sections.Personnel, 105, {si.Data_Target}))
                         RaiseEvent New_Data(New New_Data__Details(si.Data_Header, si.Data_Target))
 
-                    Case 1024
+                    Case Sync.Header_Types.Personnel_SkillGroup_Assigned
 
                         Dim rPer As Personnel.Personnel__Detail = Personnel.Mgr.Get_Per(si.Data_Target)
                         If Not IsNothing(rPer) Then
@@ -1489,7 +1489,7 @@ Public Class WCF_Engine
                             End If
                         End If
 
-                    Case 1022
+                    Case Sync.Header_Types.Personnel_SkillSet_Update
 
                         Dim rPer As Personnel.Personnel__Detail = Personnel.Mgr.Get_Per(si.Data_Target)
                         If Not IsNothing(rPer) Then
@@ -1502,19 +1502,19 @@ Public Class WCF_Engine
                             End If
                         End If
 
-                    Case 1023
+                    Case Sync.Header_Types.Personnel_SkillGroup_Moded
 
                         Dim sRaw As String = Sync__Send(True, Sections.Personnel, 60060, , {si.Target_ID})
                         If Not String.IsNullOrEmpty(sRaw) Then
                             Personnel.SkillSets.Mgr_Skill_Sets.newGroup(sRaw)
                         End If
 
-                    Case 1021
+                    Case Sync.Header_Types.Personnel_Delete
 
                         Personnel.Mgr.Per__Delete(si.Data_Target)
                         RaiseEvent New_Data(New New_Data__Details(si.Data_Header, si.Data_Target))
 
-                    Case 1020
+                    Case Sync.Header_Types.Personnel_Update
 
                         If si.Target_ID > 0 Then
 
@@ -1532,7 +1532,7 @@ Public Class WCF_Engine
 
                         End If
 
-                    Case 70, 1034
+                    Case Sync.Header_Types.Active_Call__New_Entry, Sync.Header_Types.Calls__zNew__New
 
                         If si.Target_UID = Guid.Empty Then
                             If Not Calls.Mgr.Call_Exists(si.Target_ID) Then
@@ -1560,39 +1560,39 @@ Public Class WCF_Engine
                             End If
                         End If
 
-                    Case 1033
+                    Case Sync.Header_Types.Calls__zNew__Closed
                         Calls.Mgr.Remove__Entry(si.Target_UID)
 
-                    Case 1032
+                    Case Sync.Header_Types.Calls__Closed
                         Calls.Mgr.Remove__Entry(si.Target_ID)
 
-                    Case 64
+                    Case Sync.Header_Types.Active_Call__Close
                         Calls.Mgr.Remove__Entry(si.Target_ID)
 
-                    Case 67
+                    Case Sync.Header_Types.Active_Call__New_Status__Accepted
                         Calls.Mgr.Update__Status(si.Target_UID, si.Data_Target, si.Target_ID, 1, False, 0)
 
-                    Case 61
+                    Case Sync.Header_Types.Active_Call__New_Status__Direct_Tech
                         Calls.Mgr.Update__Status(si.Data_Target, si.Target_UID, Pulsar_Call_Screen.Call_Status.Dispatching, False)
 
-                    Case 62
+                    Case Sync.Header_Types.Active_Call__Clear_Tech
                         Calls.Mgr.Update__Status(si.Target_UID, "", si.Target_ID, 0, False, 0)
 
-                    Case 63
+                    Case Sync.Header_Types.Active_Call__Cancelled
                         If si.Target_UID = Guid.Empty Then
                             Calls.Mgr.Cancel_Call(si.Target_ID)
                         Else
                             Calls.Mgr.Cancel_Call(si.Target_UID)
                         End If
 
-                    Case 80
+                    Case Sync.Header_Types.Cancelled_UnDo
                         Calls.Mgr.Update__Cancelled(si.Target_UID, False)
 
-                    Case 2020
+                    Case Sync.Header_Types.Calls__Call_Status_Updated
                         Calls.Mgr.Update_Call_Status(si.Target_UID, si.Data_Target)
                         RaiseEvent New_Data(New New_Data__Details(si.Data_Header, si.Data_Target, "") With {.g = {si.Target_UID}, .l1 = si.Target_ID})
 
-                    Case 1031
+                    Case Sync.Header_Types.Calls__Updated
                         Dim s As String
                         If si.Target_UID = Guid.Empty Then
                             s = Sync__Send(True, Sections.Active_Jobs, 251, , {si.Target_ID})
@@ -1601,40 +1601,40 @@ Public Class WCF_Engine
                         End If
                         Calls.Mgr.Update__Entry(s)
 
-                    Case 65
+                    Case Sync.Header_Types.Active_Call__Changed
                         Calls.Mgr.Update__Entry(Sync__Send(True, Sections.Active_Jobs, 251, , {si.Target_ID}))
 
-                    Case 1090
+                    Case Sync.Header_Types.Calls__New_ETA
                         Calls.Mgr.Update__ETA(si.Target_UID, sInt(si.Data_Target))
 
-                    Case 1091
+                    Case Sync.Header_Types.Calls__New_ETA__From_Mobile
                         Dim sVal As String = si.Data_Target.ToString
                         Dim iETA As Integer = sInt(Cut(sVal, "Iu3a"))
                         Calls.Mgr.Update__ETA(si.Target_UID, iETA)
 
-                    Case 66
+                    Case Sync.Header_Types.Active_Call__New_Status
                         Calls.Mgr.Update__Status(si.Target_UID, "", si.Target_ID, sInt(si.Data_Target), True, 0)
-                    Case 68
+                    Case Sync.Header_Types.Active_Call__New_Status__Enroute
                         Calls.Mgr.Update__Status(si.Target_UID, si.Data_Target, si.Target_ID, 2, False, 0)
-                    Case 71
+                    Case Sync.Header_Types.Active_Call__New_Status__Approaching
                         Calls.Mgr.Update__Status(si.Target_UID, si.Data_Target, si.Target_ID, 25, False, 0)
-                    Case 69
+                    Case Sync.Header_Types.Active_Call__New_Status__OnSite
                         Calls.Mgr.Update__Status(si.Target_UID, si.Data_Target, si.Target_ID, 3, False, 0)
 
-                    Case 1050
+                    Case Sync.Header_Types.Calls__Transfer__New
                         If si.Target_ID = Emp_ID Then
 
                             Dim sCall As String = Sync__Send(True, Sections.Active_Jobs, 1001, , {sLong(si.Data_Target)})
                             Calls.Mgr.Call_Board.Invoke(New mod_Local.PassStringDelegate(AddressOf Calls.Mgr.Call_Board.Call_Transfer), sCall)
                         End If
-                    Case 1051
+                    Case Sync.Header_Types.Calls__Transfer__Live
                         If si.Target_ID = Emp_ID Then
 
                             Calls.Mgr.Call_Board.Invoke(New mod_Local.PassStringDelegate(AddressOf Calls.Mgr.Call_Board.Call_Open), si.Data_Target)
 
                         End If
 
-                    Case 5029
+                    Case Sync.Header_Types.Digital__Account_Updated
 
                         If si.Target_ID = 0 Then
                             Dim s As String = Sync__Send(True, Sections.Location_Settings, 6540, , , {si.Target_UID})
@@ -1645,7 +1645,7 @@ Public Class WCF_Engine
                             RaiseEvent New_Data(New New_Data__Details(si.Data_Header, "", "1") With {.g = {si.Target_UID}})
                         End If
 
-                    Case 5036
+                    Case Sync.Header_Types.Digital__New_Import_Job
 
                         If Not Digital.RSO.Popup_Enabled And Not Digital.RSO.GreenScreen_Enabled Then Return True
                         Dim s As String = Sync__Send(True, Sections.Active_Jobs, 6500, , , {si.Target_UID})
@@ -1654,24 +1654,24 @@ Public Class WCF_Engine
 
                         End If
 
-                    Case 5040
+                    Case Sync.Header_Types.Digital__Terminated
 
                         If Core.is_Server Then
                             Digital.Swoop.Digital_Terminated(si.Target_UID)
                         End If
 
-                    Case 5078
+                    Case Sync.Header_Types.Digital__General_Message__Result__SELVATIA
 
                         Dim s As String = Sync__Send(True, Sections.Active_Jobs, 6700, , , {si.Target_UID})
                         RaiseEvent New_Data(New New_Data__Details(si.Data_Header, s, "") With {.g = {si.Target_UID}, .l1 = si.Target_ID})
 
-                    Case 6000
+                    Case Sync.Header_Types.Accounting_Calls_Confirmed
 
                         If Not IsNothing(Core.Accounting_Payroll__Digital) Then
                             Core.Accounting_Payroll__Digital.Invoke(New frm_Digital_Accounting.Update_Totals_from_Sync_Del(AddressOf Core.Accounting_Payroll__Digital.Update_Totals_from_Sync), si.Data_Target, si.Location_ID, si.Target_ID)
                         End If
 
-                    Case 7010
+                    Case Sync.Header_Types.Master_Account___Auth_Adj_Updated
 
                         Dim s As String = Sync__Send(True, Sections.Location_Settings, 310, , {si.Location_ID})
                         If String.IsNullOrEmpty(s) Then
@@ -1684,14 +1684,14 @@ Public Class WCF_Engine
                         Master_Account.MA_Mgr.Get_MA__By_MA_ID(si.Location_ID).Auth_Adjustments = s
                         RaiseEvent New_Data(New New_Data__Details(si.Data_Header, s, "0", si.Location_ID, si.Target_ID) With {.g = {si.Target_UID}})
 
-                    Case 8000
+                    Case Sync.Header_Types.Techs__Heartbeat
 
                         If Now > lastHeartbeat Then
                             Sync__Send(False, Sections.Active_Jobs, 7500, , , {Core.Device_ID})
                             lastHeartbeat = Now.AddMinutes(20)
                         End If
 
-                    Case 50000
+                    Case Sync.Header_Types.Boot_Off
 
                         If Per_ID = si.Data_Target Then
                             WCF_Engine.Shutdown()
@@ -1707,7 +1707,7 @@ Public Class WCF_Engine
             Catch ex As Exception
                 Update_Log(ex.Message & vbNewLine & "/" & si.Compile, "Sync Process Data: " & si.Data_Header)
                 Select Case si.Data_Header
-                    Case 70
+                    Case Sync.Header_Types.Active_Call__New_Entry
                         Return False
                 End Select
             End Try

@@ -319,7 +319,7 @@ Namespace PRIRELOR.Digital
 
         Private Shared Sub Connection__New_Data(e As New_Data__Details)
             ' Only header 5002 is handled, and only while the floater is open.
-            If e.header = 5002 AndAlso Floater_Active Then 'Fetch__Update_Status
+            If e.header = Sync.Header_Types.Digital__Job_Fetched AndAlso Floater_Active Then 'Fetch__Update_Status
                 Try
                     For Each d In Title_List
                         If e.g(0) = d.Digital_UID Then
