@@ -42,7 +42,7 @@ Public Class Export_PHASEOUT
                 ' Set before the retry so the recursive call takes the CSV branch and stops. It
                 ' stays set, so later exports also skip the direct attempt.
                 My_Settings.Excel_SVC_Export = True
-                WCF_Engine.Send_Data__Phaseout(3400, My_Settings.Compile(), "", 0L, 0L, 0L, 0L, WCF_Engine.Sections.Personnel, 0L)
+                WCF_Engine.Send_Data__Phaseout(WCF_Engine.Send_Methods.Save_User_Settings, My_Settings.Compile(), "", 0L, 0L, 0L, 0L, WCF_Engine.Sections.Personnel, 0L)
                 v2(gx, section, sTitle, sSecond_Title, oHeaders_Only, oTop_Only, Multi_Col__Headers, No_Export)
             End If
         End If

@@ -50,10 +50,10 @@ Partial Public Class frm_Pricing_Profile_EComm
         ' Master_Group and realigns.
         If Selected_PP.Auto_Sync Then
             '' send down fresh copy of master for comparison and subroutine updates
-            WCF_Engine.Send_Data__Phaseout(12310, 0, WCF_Engine.Sections.Location_Settings, Me.my_page_id, New String() {"1"}, New Long() {2}, Nothing) '2 IS THE PROFILE ID
+            WCF_Engine.Send_Data__Phaseout(WCF_Engine.Headers.Get_Location_Profile, 0, WCF_Engine.Sections.Location_Settings, Me.my_page_id, New String() {"1"}, New Long() {2}, Nothing) '2 IS THE PROFILE ID
         ElseIf Selected_PP.Auto_Sync_Exceptions Then
             '' send down fresh copy of master for comparison and subroutine updates
-            WCF_Engine.Send_Data__Phaseout(12310, 0, WCF_Engine.Sections.Location_Settings, Me.my_page_id, New String() {"1"}, New Long() {MASTER_EXCEPTION_PROFILE_ID}, Nothing)
+            WCF_Engine.Send_Data__Phaseout(WCF_Engine.Headers.Get_Location_Profile, 0, WCF_Engine.Sections.Location_Settings, Me.my_page_id, New String() {"1"}, New Long() {MASTER_EXCEPTION_PROFILE_ID}, Nothing)
 
         End If
         ' A master profile cannot be updated from itself.
@@ -165,7 +165,7 @@ Partial Public Class frm_Pricing_Profile_EComm
         Select Case r.header
 
 
-            Case 12000
+            Case WCF_Engine.Headers.Get_LORRILIA_Profile
                 If String.IsNullOrEmpty(r.Results) Then
                     MessageBox.Show("Profile not found", "Import Profile")
                     Exit Sub
@@ -176,7 +176,7 @@ Partial Public Class frm_Pricing_Profile_EComm
                 PP.Decompile(r.Results.ToString)
                 Import__From_PP(PP)
 
-            Case 12102, 12105
+            Case WCF_Engine.Headers.Save_LORRILIA_Profile, WCF_Engine.Headers.Save_LORRILIA_Pricing_Profile
                 buttSaveChanges.Text = "Save All Profile Changes"
 
                 ' On failure Changes_Made marks the form dirty again, so the user can retry.
@@ -192,7 +192,7 @@ Partial Public Class frm_Pricing_Profile_EComm
                 Dim Thread1 As System.Threading.Thread = New System.Threading.Thread(AddressOf Mgr.Force_Ecom_Refresh__LORRILIA_Profile)
                 Thread1.Start(Selected_PP.ID)
 
-            Case 12300, 12302 'MSGP THROW
+            Case WCF_Engine.Headers.Get_Child_Profile_List, WCF_Engine.Headers.Start_Child_Profile_List_Update 'MSGP THROW
                 'Get list of children
                 Dim s As String
                 s = r.Results
@@ -213,7 +213,7 @@ Partial Public Class frm_Pricing_Profile_EComm
 
                 Child_Profiles__Next()
 
-            Case 12310 'Throw Master Profile down
+            Case WCF_Engine.Headers.Get_Location_Profile 'Throw Master Profile down
                 'SIMPLE KEY
                 'If master profile isnt selected, we check it against the children, and if it is, we make changes to it
                 ' AND we use it as  the "master profile" to update everything else
@@ -231,7 +231,7 @@ Partial Public Class frm_Pricing_Profile_EComm
                     Child_Profiles__Update_Profile(r.Results)
                 End If
 
-            Case 12320
+            Case WCF_Engine.Headers.Update_Child_Profile_In_List
                 If r.Result_to_Boolean Then
                     Child_Profiles__Next()
                 Else
@@ -349,7 +349,7 @@ Top2:
 
             ' The reply comes back as 12320, which either moves to the next child or stops the
             ' run.
-            WCF_Engine.Send_Data__Phaseout(12320, 0, WCF_Engine.Sections.Location_Settings, Me.my_page_id, New String() {SVP_List_Compile}, New Long() {PD.ID}, Nothing)
+            WCF_Engine.Send_Data__Phaseout(WCF_Engine.Headers.Update_Child_Profile_In_List, 0, WCF_Engine.Sections.Location_Settings, Me.my_page_id, New String() {SVP_List_Compile}, New Long() {PD.ID}, Nothing)
 
         Catch ex As Exception
             Loggingx.Logger.Record(ex, "Child_Profiles__Update_Profile", FILE_TAG, True)
@@ -382,7 +382,7 @@ Top2:
         ' The value is capped at the maximum so the increment cannot exceed the bar's range.
         If pbUpdate_Child.Value < pbUpdate_Child.Maximum Then pbUpdate_Child.Value += 1
         ' Flag "0" sends the reply to the child-update branch of 12310.
-        WCF_Engine.Send_Data__Phaseout(12310, 0, WCF_Engine.Sections.Location_Settings, Me.my_page_id, New String() {"0"}, New Long() {pid}, Nothing)
+        WCF_Engine.Send_Data__Phaseout(WCF_Engine.Headers.Get_Location_Profile, 0, WCF_Engine.Sections.Location_Settings, Me.my_page_id, New String() {"0"}, New Long() {pid}, Nothing)
 
 
     End Sub
@@ -534,7 +534,7 @@ Top2:
 
         'step 4:  Send Vehicle pricing profile
         'change VPP back to compile
-        WCF_Engine.Send_Data__Phaseout(12105, 0, WCF_Engine.Sections.Location_Settings, Me.my_page_id, New String() {Selected_PP.Compile_v2(Nothing), CStr(Access_Changes)}, Nothing, Nothing)
+        WCF_Engine.Send_Data__Phaseout(WCF_Engine.Headers.Save_LORRILIA_Pricing_Profile, 0, WCF_Engine.Sections.Location_Settings, Me.my_page_id, New String() {Selected_PP.Compile_v2(Nothing), CStr(Access_Changes)}, Nothing, Nothing)
 
 
         'will respond in Response event

@@ -532,7 +532,7 @@ Partial Public Class frm_Pricing_Profile
         End If
 
         ' Send Request
-        WCF_Engine.Send_Data__Phaseout(12000, 0, WCF_Engine.Sections.Location_Settings, my_page_id, Nothing, {l_signup_id}, Nothing)
+        WCF_Engine.Send_Data__Phaseout(IDSS_Exchange__Headers.pp__get, 0, WCF_Engine.Sections.Location_Settings, my_page_id, Nothing, {l_signup_id}, Nothing)
     End Sub
 
     Private Sub Import__From_PP(ByVal pp As Pricing_Profile__Detail)

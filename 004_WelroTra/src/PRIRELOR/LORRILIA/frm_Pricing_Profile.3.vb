@@ -602,7 +602,7 @@ Partial Public Class frm_Pricing_Profile
         ' Turned off before sending, so the upgrade can't be sent twice from this form.
         UpgradeToV2ToolStripMenuItem.Enabled = False
 
-        WCF_Engine.Send_Data__Phaseout(12110, Nothing, WCF_Engine.Sections.Location_Settings, my_page_id, {"1.0"}, {Selected_PP.ID}, Nothing)
+        WCF_Engine.Send_Data__Phaseout(IDSS_Exchange__Headers.pp__update_to_v2, Nothing, WCF_Engine.Sections.Location_Settings, my_page_id, {"1.0"}, {Selected_PP.ID}, Nothing)
     End Sub
 End Class
 End Namespace

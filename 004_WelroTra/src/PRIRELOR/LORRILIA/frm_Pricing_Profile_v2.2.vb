@@ -75,9 +75,9 @@ Partial Public Class frm_Pricing_Profile_v2
             ' An auto-synced profile fetches its master with flag "1": profile 2, or the
             ' exceptions master. The reply is kept in Master_Group, and matching groups get the
             ' gold star in the group list.
-            WCF_Engine.Send_Data__Phaseout(12310, 0, WCF_Engine.Sections.Location_Settings, my_page_id, {"1"}, {2}, Nothing)
+            WCF_Engine.Send_Data__Phaseout(WCF_Engine.Headers.Get_Location_Profile, 0, WCF_Engine.Sections.Location_Settings, my_page_id, {"1"}, {2}, Nothing)
         ElseIf Selected_PP.Auto_Sync_Exceptions Then
-            WCF_Engine.Send_Data__Phaseout(12310, 0, WCF_Engine.Sections.Location_Settings, my_page_id, {"1"}, {MASTER_EXCEPTION_PROFILE_ID}, Nothing)
+            WCF_Engine.Send_Data__Phaseout(WCF_Engine.Headers.Get_Location_Profile, 0, WCF_Engine.Sections.Location_Settings, my_page_id, {"1"}, {MASTER_EXCEPTION_PROFILE_ID}, Nothing)
         End If
 
         ' A master profile cannot pull master changes into itself.
@@ -138,7 +138,7 @@ Partial Public Class frm_Pricing_Profile_v2
     Private Sub Connection__Response__Action(ByVal r As WCF_Engine.Request_Details)
         Select Case r.header
 
-            Case 12000
+            Case WCF_Engine.Headers.Get_LORRILIA_Profile
                 If String.IsNullOrEmpty(r.Results) Then
                     MessageBox.Show("Profile not found", "Import Profile")
                     Return
@@ -149,7 +149,7 @@ Partial Public Class frm_Pricing_Profile_v2
 
             ' On failure, Changes_Made keeps the form marked as changed so the user can save
             ' again. On success, the caller's profile object is overwritten with the saved state.
-            Case 12102, 12105
+            Case WCF_Engine.Headers.Save_LORRILIA_Profile, WCF_Engine.Headers.Save_LORRILIA_Pricing_Profile
                 buttSaveChanges.Text = "Save All Profile Changes"
 
                 If Not r.Result_to_Boolean Then
@@ -169,7 +169,7 @@ Partial Public Class frm_Pricing_Profile_v2
 
             ' Results hold profile IDs separated by "*". Cut must consume s up to each "*" or this
             ' loop never ends. IDs that parse to 0 are skipped.
-            Case 12300, 12302
+            Case WCF_Engine.Headers.Get_Child_Profile_List, WCF_Engine.Headers.Start_Child_Profile_List_Update
                 Dim s = r.Results
                 While Not String.IsNullOrEmpty(s)
                     Dim ProfileID = sLong(Cut(s, "*"))
@@ -187,7 +187,7 @@ Partial Public Class frm_Pricing_Profile_v2
             ' The flag in s(0) tells the two 12310 uses apart. "1" is the master fetch sent at
             ' load; it fills Master_Group. "0" is a child fetch sent by Child_Profiles__Next; it
             ' is merged and saved.
-            Case 12310
+            Case WCF_Engine.Headers.Get_Location_Profile
                 If r.s(0) = "1" Then
                     Master_Group = New Pricing_Profile__Detail
                     Master_Group.Decompile(r.Results.ToString)
@@ -197,7 +197,7 @@ Partial Public Class frm_Pricing_Profile_v2
                     Child_Profiles__Update_Profile(r.Results)
                 End If
 
-            Case 12320
+            Case WCF_Engine.Headers.Update_Child_Profile_In_List
                 If r.Result_to_Boolean Then
                     Child_Profiles__Next()
                 Else
@@ -333,7 +333,7 @@ ReStart2:
 
             ' The 12320 reply drives the chain. On success the next queued profile is fetched. On
             ' failure the chain stops and the start button is enabled again.
-            WCF_Engine.Send_Data__Phaseout(12320, 0, WCF_Engine.Sections.Location_Settings, my_page_id, {BACKUP__Child_SVP}, {Child.ID}, Nothing)
+            WCF_Engine.Send_Data__Phaseout(WCF_Engine.Headers.Update_Child_Profile_In_List, 0, WCF_Engine.Sections.Location_Settings, my_page_id, {BACKUP__Child_SVP}, {Child.ID}, Nothing)
         Catch ex As Exception
             ' No 12320 request is sent on this path, so no reply arrives and the next queued child
             ' profile is never requested.
@@ -366,7 +366,7 @@ ReStart2:
         ' Value rises once per dequeued profile. The guard keeps it from passing Maximum, which
         ' was set to the queue count.
         If pbUpdate_Child.Value < pbUpdate_Child.Maximum Then pbUpdate_Child.Value += 1
-        WCF_Engine.Send_Data__Phaseout(12310, 0, WCF_Engine.Sections.Location_Settings, my_page_id, {"0"}, {ProfileID}, Nothing)
+        WCF_Engine.Send_Data__Phaseout(WCF_Engine.Headers.Get_Location_Profile, 0, WCF_Engine.Sections.Location_Settings, my_page_id, {"0"}, {ProfileID}, Nothing)
     End Sub
     Private Sub Setup_GX()
 
@@ -531,7 +531,7 @@ ReStart2:
         Dim AccessChange = Selected_PP.Approved_Users <> Orginal_Profile.Approved_Users
         buttSaveChanges.Text = "Saving Changes, Please Wait.."
 
-        WCF_Engine.Send_Data__Phaseout(12105, 0,
+        WCF_Engine.Send_Data__Phaseout(WCF_Engine.Headers.Save_LORRILIA_Pricing_Profile, 0,
                                        WCF_Engine.Sections.Location_Settings,
                                        my_page_id,
                                        {Selected_PP.Compile_v2(Nothing), CStr(AccessChange)},

@@ -1004,16 +1004,16 @@ jmp:
         If String.IsNullOrEmpty(x) Then Return
         Dim id = sLong(x)
         If id = 0 Then Return
-        Send_Data__Phaseout(12000, , Sections.Location_Settings, my_page_id, , {id})
+        Send_Data__Phaseout(WCF_Engine.Headers.Get_LORRILIA_Profile, , Sections.Location_Settings, my_page_id, , {id})
     End Sub
 
     Private Sub MasterGroupToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MasterGroupToolStripMenuItem.Click
         ' Uses the same profile ID 2 that buttStartUpdate_Click handles with request 12300.
-        Send_Data__Phaseout(12000, , Sections.Location_Settings, my_page_id, , {2})
+        Send_Data__Phaseout(WCF_Engine.Headers.Get_LORRILIA_Profile, , Sections.Location_Settings, my_page_id, , {2})
     End Sub
 
     Private Sub MasterExceptionsProfileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MasterExceptionsProfileToolStripMenuItem.Click
-        Send_Data__Phaseout(12000, , Sections.Location_Settings, my_page_id, , {MASTER_EXCEPTION_PROFILE_ID})
+        Send_Data__Phaseout(WCF_Engine.Headers.Get_LORRILIA_Profile, , Sections.Location_Settings, my_page_id, , {MASTER_EXCEPTION_PROFILE_ID})
     End Sub
 
     Private Sub VehicleGroupsToolStripMenuItem1_Click(sender As Object, e As EventArgs)
@@ -1033,9 +1033,9 @@ jmp:
         ' Only profile 2 and the master exception profile send an update request. The button is
         ' disabled afterwards in every case.
         If Selected_PP.ID = 2 Then
-            Send_Data__Phaseout(12300, , Sections.Location_Settings, my_page_id)
+            Send_Data__Phaseout(WCF_Engine.Headers.Get_Child_Profile_List, , Sections.Location_Settings, my_page_id)
         ElseIf Selected_PP.ID = MASTER_EXCEPTION_PROFILE_ID Then
-            Send_Data__Phaseout(12302, , Sections.Location_Settings, my_page_id)
+            Send_Data__Phaseout(WCF_Engine.Headers.Start_Child_Profile_List_Update, , Sections.Location_Settings, my_page_id)
         End If
         buttStartUpdate.Enabled = False
     End Sub

@@ -75,7 +75,7 @@ Public Class frm_Royalty_Breakdown
     End Sub
     Private Sub Connection__Response__Action(r As Request_Details)
         Select Case r.Header
-            Case 500
+            Case RLoader_Comm_Headers.Pull_Royalty_Report
                 ' Every reply with header 500 lowers the count, even one whose tag matches no case
                 ' below, so the grid is built only once all requests sent by the last pull have
                 ' answered.
@@ -168,18 +168,18 @@ Cont:
             Pulls = 1
             ' Each request sends the same locations and dates, then a name list and the tag the
             ' reply handler switches on.
-            WCF_Engine.Send_Data__Phaseout(500, 0, Sections.Reporting, my_page_id, _
+            WCF_Engine.Send_Data__Phaseout(RLoader_Comm_Headers.Pull_Royalty_Report, 0, Sections.Reporting, my_page_id, _
                                            New String() {rf.get_Locs, rf.getDate_Start_SDT, rf.getDate_End_SDT, s, "1"}, Nothing, Nothing)
             ' With no road club account in the selected locations, no request is sent and the
             ' count is not raised. Those columns keep the blank breakdowns set at the start of the
             ' pull.
             If Len(sr) > 0 Then
-                WCF_Engine.Send_Data__Phaseout(500, 0, Sections.Reporting, my_page_id, _
+                WCF_Engine.Send_Data__Phaseout(RLoader_Comm_Headers.Pull_Royalty_Report, 0, Sections.Reporting, my_page_id, _
                                                New String() {rf.get_Locs, rf.getDate_Start_SDT, rf.getDate_End_SDT, sr, "2"}, Nothing, Nothing)
                 Pulls += 1
             End If
             If Len(sn) > 0 Then
-                WCF_Engine.Send_Data__Phaseout(500, 0, Sections.Reporting, my_page_id, _
+                WCF_Engine.Send_Data__Phaseout(RLoader_Comm_Headers.Pull_Royalty_Report, 0, Sections.Reporting, my_page_id, _
                                                New String() {rf.get_Locs, rf.getDate_Start_SDT, rf.getDate_End_SDT, sn, "3"}, Nothing, Nothing)
                 Pulls += 1
             End If

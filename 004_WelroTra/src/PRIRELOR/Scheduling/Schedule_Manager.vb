@@ -52,7 +52,7 @@ Public Class Schedule_Manager
             If r.Page_ID <> My_Page_ID Then Exit Sub
 
             Select Case r.header
-                Case 3002
+                Case WCF_Engine.Headers.Shifts__Get
                     '************ DATA COMING BACK FROM THE SERVER ******************** 
                     Dim sql As String = r.Results
                     Dim cnt As Integer = 0
@@ -72,7 +72,7 @@ Public Class Schedule_Manager
                     ' last shift's id as the start point. A short page, even an empty one, ends
                     ' loading and sorts.
                     If cnt = 50 Then
-                        Send_Data__Phaseout(3002, r.l(0), Sections.Location_Settings, My_Page_ID, Nothing, New Long() {r.l(0)}, New Guid() {r.g(0), GUID_DT_Out})
+                        Send_Data__Phaseout(WCF_Engine.Headers.Shifts__Get, r.l(0), Sections.Location_Settings, My_Page_ID, Nothing, New Long() {r.l(0)}, New Guid() {r.g(0), GUID_DT_Out})
                     Else
                         sLoc.is_Updating = False
                         sLoc.Sort_List()
@@ -247,7 +247,7 @@ Public Class Schedule_Manager
         For Each s In schLst
             If s.Shifts_List.Count = 0 AndAlso Not s.is_Updating Then
                 s.is_Updating = True
-                Send_Data__Phaseout(3002, s.MA_ID, Sections.Location_Settings, My_Page_ID, Nothing, New Long() {s.MA_ID}, New Guid() {s.Schedule_ID, Guid.Empty})
+                Send_Data__Phaseout(WCF_Engine.Headers.Shifts__Get, s.MA_ID, Sections.Location_Settings, My_Page_ID, Nothing, New Long() {s.MA_ID}, New Guid() {s.Schedule_ID, Guid.Empty})
             End If
         Next
 

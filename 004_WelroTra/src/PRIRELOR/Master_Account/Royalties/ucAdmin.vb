@@ -134,7 +134,7 @@ Public Class ucAdmin
                     buttPullRoyalty_Report.Enabled = True
                     Posted_List__Refrseh()
 
-                Case 320
+                Case RLoader_Comm_Headers.Open_Specific_Sales_Report
                     ' An empty reply is logged below and no sheet is opened.
                     If String.IsNullOrEmpty(r.Results) Then Throw New Exception("Report Failed")
 
@@ -161,7 +161,7 @@ Public Class ucAdmin
             End Select
         Catch ex As Exception
             Loggingx.Logger.Record(ex, "Data Arrived", FILE_TAG, False)
-            If r.header = 320 Then gxPosted.Enabled = True
+            If r.header = RLoader_Comm_Headers.Open_Specific_Sales_Report Then gxPosted.Enabled = True
         End Try
     End Sub
     Private Sub Update_Record(ByVal aid As Long, ByVal New_Status As Integer)
@@ -214,7 +214,7 @@ Public Class ucAdmin
         gxPosted.Enabled = False
 
         Dim my_row As Janus.Windows.GridEX.GridEXRow = gxPosted.SelectedItems(0).GetRow
-        WCF_Engine.Send_Data__Phaseout(320, 0, WCF_Engine.Sections.Reporting, my_page_id, , New Long() {CLng(my_row.Cells("AutoNum").Value)})
+        WCF_Engine.Send_Data__Phaseout(RLoader_Comm_Headers.Open_Specific_Sales_Report, 0, WCF_Engine.Sections.Reporting, my_page_id, , New Long() {CLng(my_row.Cells("AutoNum").Value)})
     End Sub
     Private Sub Flag_Rejected(sender As Object, e As EventArgs)
         Dim r_id As Long = sender.Tag

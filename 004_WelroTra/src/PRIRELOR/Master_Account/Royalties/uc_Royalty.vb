@@ -94,7 +94,7 @@ Public Class uc_Royalty
     End Sub
     Private Sub Refresh_Reports()
         buttRefresh.Enabled = False
-        WCF_Engine.Send_Data__Phaseout(310, 0, WCF_Engine.Sections.Reporting, My_Page_ID, Nothing, New Long() {Selected_MA.AutoNum}, Nothing)
+        WCF_Engine.Send_Data__Phaseout(RLoader_Comm_Headers.Get_Posted_Reports, 0, WCF_Engine.Sections.Reporting, My_Page_ID, Nothing, New Long() {Selected_MA.AutoNum}, Nothing)
     End Sub
     ' --------------------------------------------------------------------------------
     Private Delegate Sub Connection__Data_ArrivedDel(r As WCF_Engine.Request_Details)
