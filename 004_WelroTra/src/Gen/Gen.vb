@@ -23,18 +23,18 @@ Public Module Gen
     End Enum
     Public Function Get_Title(bTitle As Byte) As String
         Select Case bTitle
-            Case 10 : Return "Dispatcher"
-            Case 11 : Return "Navigator"
-            Case 20 : Return "Tech"
-            Case 21 : Return "Locksmith"
-            Case 29 : Return "Assitant Supervisor"
-            Case 30 : Return "Field Manager"
-            Case 31 : Return "Supervisor"
-            Case 32 : Return "Accountant"
-            Case 33 : Return "Dispatch Manager"
-            Case 90 : Return "Owner"
-            Case 99 : Return "Admin"
-            Case 100 : Return "Administrator"
+            Case Titles.Dispatcher : Return "Dispatcher"
+            Case Titles.Navigator : Return "Navigator"
+            Case Titles.Tech : Return "Tech"
+            Case Titles.Locksmith : Return "Locksmith"
+            Case Titles.Assitant_Supervisor : Return "Assitant Supervisor"
+            Case Titles.Field_Manager : Return "Field Manager"
+            Case Titles.Supervisor : Return "Supervisor"
+            Case Titles.Accountant : Return "Accountant"
+            Case Titles.Dispatch_Manager : Return "Dispatch Manager"
+            Case Titles.Owner : Return "Owner"
+            Case Titles.Admin : Return "Admin"
+            Case Titles.Administrator : Return "Administrator"
             Case Else : Return ""
         End Select
     End Function

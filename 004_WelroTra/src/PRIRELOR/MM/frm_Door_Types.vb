@@ -286,24 +286,24 @@ Public Class Model__Detail
     Friend Shared ReadOnly Property Model__Type_ID(ByVal title As String) As Integer
         Get
             Select Case title
-                Case "Unknown" : Return 0
-                Case "Subcompact Car" : Return 1
-                Case "Compant Car" : Return 2
-                Case "Mid-Size Car" : Return 3
-                Case "Full-Size Car" : Return 4
-                Case "Convertible" : Return 5
-                Case "Minivan/MPV" : Return 6
-                Case "Van" : Return 7
-                Case "SUV" : Return 8
-                Case "Pickup" : Return 9
-                Case "Heavy Duty Pickup" : Return 10
-                Case "Special Purpose Vehicle" : Return 11
-                Case "Limousine" : Return 12
-                Case "Big Rig/Trailer Truck" : Return 13
-                Case "Motorcycle" : Return 14
-                Case "Scooter" : Return 15
-                Case "ATV" : Return 16
-                Case "Snowmobile" : Return 17
+                Case "Unknown" : Return Model_Types.Unknown
+                Case "Subcompact Car" : Return Model_Types.Subcompact_Car
+                Case "Compant Car" : Return Model_Types.Compact_Car
+                Case "Mid-Size Car" : Return Model_Types.Mid_Size_Car
+                Case "Full-Size Car" : Return Model_Types.Full_Size_Car
+                Case "Convertible" : Return Model_Types.Convertible
+                Case "Minivan/MPV" : Return Model_Types.Minivan_MPV
+                Case "Van" : Return Model_Types.Van
+                Case "SUV" : Return Model_Types.SUV
+                Case "Pickup" : Return Model_Types.Pickup
+                Case "Heavy Duty Pickup" : Return Model_Types.Heavy_Duty_Pickup
+                Case "Special Purpose Vehicle" : Return Model_Types.Special_Purpose_Vehicle
+                Case "Limousine" : Return Model_Types.Limousine
+                Case "Big Rig/Trailer Truck" : Return Model_Types.Big_Rig_Trailer_Truck
+                Case "Motorcycle" : Return Model_Types.Motorcycle
+                Case "Scooter" : Return Model_Types.Scooter
+                Case "ATV" : Return Model_Types.ATV
+                Case "Snowmobile" : Return Model_Types.Snowmobile
             End Select
             Return (0)
         End Get
@@ -314,24 +314,24 @@ Public Class Model__Detail
     Friend Shared ReadOnly Property Model__Type_Title(ByVal ID As Integer) As String
         Get
             Select Case ID
-                Case 0 : Return "Unknown"
-                Case 1 : Return "Subcompact Car"
-                Case 2 : Return "Compant Car"
-                Case 3 : Return "Mid-Size Car"
-                Case 4 : Return "Full-Size Car"
-                Case 5 : Return "Convertible"
-                Case 6 : Return "Minivan/MPV"
-                Case 7 : Return "Van"
-                Case 8 : Return "SUV"
-                Case 9 : Return "Pickup"
-                Case 10 : Return "Heavy Duty Pickup"
-                Case 11 : Return "Special Purpose Vehicle"
-                Case 12 : Return "Limousine"
-                Case 13 : Return "Big Rig/Trailer Truck"
-                Case 14 : Return "Motorcycle"
-                Case 15 : Return "Scooter"
-                Case 16 : Return "ATV"
-                Case 17 : Return "Snowmobile"
+                Case Model_Types.Unknown : Return "Unknown"
+                Case Model_Types.Subcompact_Car : Return "Subcompact Car"
+                Case Model_Types.Compact_Car : Return "Compant Car"
+                Case Model_Types.Mid_Size_Car : Return "Mid-Size Car"
+                Case Model_Types.Full_Size_Car : Return "Full-Size Car"
+                Case Model_Types.Convertible : Return "Convertible"
+                Case Model_Types.Minivan_MPV : Return "Minivan/MPV"
+                Case Model_Types.Van : Return "Van"
+                Case Model_Types.SUV : Return "SUV"
+                Case Model_Types.Pickup : Return "Pickup"
+                Case Model_Types.Heavy_Duty_Pickup : Return "Heavy Duty Pickup"
+                Case Model_Types.Special_Purpose_Vehicle : Return "Special Purpose Vehicle"
+                Case Model_Types.Limousine : Return "Limousine"
+                Case Model_Types.Big_Rig_Trailer_Truck : Return "Big Rig/Trailer Truck"
+                Case Model_Types.Motorcycle : Return "Motorcycle"
+                Case Model_Types.Scooter : Return "Scooter"
+                Case Model_Types.ATV : Return "ATV"
+                Case Model_Types.Snowmobile : Return "Snowmobile"
             End Select
             Return ("Unknown")
         End Get

@@ -66,7 +66,7 @@ Partial Public Class Personnel__Detail
     Function is_Field_OR_Owner() As Boolean
 
         Select Case JobTitle
-            Case 20, 21, 30, 90
+            Case Mgr.Job_Titles.Tech, Mgr.Job_Titles.Locksmith, Mgr.Job_Titles.Field_Manager, Mgr.Job_Titles.Owner
                 Return True
 
             Case Else

@@ -38,9 +38,9 @@ Public Class Report_Designer_Detail
     ''' </summary>
     Friend Function getStatus() As String
         Select Case Status
-            Case 0
+            Case Report_Statuses.Under_Construction
                 Return "Under Construction"
-            Case 100
+            Case Report_Statuses.Published
                 Return "Published"
             Case Else
                 Return CStr(Status)

@@ -537,11 +537,11 @@ Namespace PRIRELOR.Reports.Designer
         ''' </summary>
         Friend Function getStatus() As String
             Select Case Me.Sub_Status
-                Case 0
+                Case Sub_Statuses.Ready_To_Setup
                     Return "Creating Report Structures"
-                Case 10
+                Case Sub_Statuses.Populating_Current
                     Return "Populating current date period"
-                Case 100
+                Case Sub_Statuses.Building_Historical
                     If String.IsNullOrEmpty(Me.Progress_Data) Then
                         Return "Building Historical"
                     End If
@@ -549,7 +549,7 @@ Namespace PRIRELOR.Reports.Designer
                     ' accepts in the current culture.
                     Dim JData As JObject = JObject.Parse(Me.Progress_Data)
                     Return "Build Historical, Finished up to: " & DateTime.Parse(CType(JData("last_date"), String)).ToShortDateString
-                Case 200
+                Case Sub_Statuses.Complete
                     Return "Complete"
             End Select
             Return Me.Sub_Status

@@ -254,7 +254,7 @@ Public Class frmReport_Edit
             ' form closes.
             Case 20330
                 If r.Result_to_Boolean Then
-                    Selected_Design.Status = 100
+                    Selected_Design.Status = Report_Designer_Detail.Report_Statuses.Published
                     RaiseEvent Report_Published(Selected_Design.AutoNum)
 
                     Dim sub1 As Sub__Detail = New Sub__Detail

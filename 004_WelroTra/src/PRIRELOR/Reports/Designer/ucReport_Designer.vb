@@ -296,7 +296,7 @@ Public Class ucReport_Designer
 
                 ' Designs with status 100 cannot be edited from here, but duplicate and delete
                 ' stay available.
-                If report__Designer__Detail.Status = 100 Then
+                If report__Designer__Detail.Status = Report_Designer_Detail.Report_Statuses.Published Then
 
                     menu.MenuItems.Add("Edit Report (Published)").Enabled = False
                 Else
