@@ -109,7 +109,7 @@ Execute__PayPro:
             'good criteria fit, on to execute
 
             'dispatched, or time to do the others?
-            If w.Status = 6 Then
+            If w.Status = Pulsar_Call_Screen.Call_Status.GOA Then
                 'is dispatched
                 'is this a GOA?
                 'is this GOA already paid?
@@ -127,7 +127,7 @@ Execute__PayPro:
                         End If
                     End If
                 End If
-            ElseIf w.Status = 4 Then
+            ElseIf w.Status = Pulsar_Call_Screen.Call_Status.Completed Then
                 'is completed call event
 OOA:
                 'check the completed call event criteria
@@ -297,7 +297,7 @@ OOA:
                 If Not .Account = "" Then
                     ' For an account call with status 6 and nothing collected, Payment_Account
                     ' takes the account's Charge_GOA. The base pay sum below then includes it.
-                    If .Status = 6 Then
+                    If .Status = Pulsar_Call_Screen.Call_Status.GOA Then
                         If .Payment = 0 Then
                             Dim xLoc As Location.Location__Detail
                             Dim xAcct As Accountsx.Account__Detail
@@ -359,7 +359,7 @@ OOA:
 
                 ' Any status other than 6 or 4 leaves the call with zero pay. Changes made above
                 ' to Task, Auth_Adj and Payment_Account stay on w.
-                If Not (.Status = 6) And Not (.Status = 4) Then
+                If Not (.Status = Pulsar_Call_Screen.Call_Status.GOA) And Not (.Status = Pulsar_Call_Screen.Call_Status.Completed) Then
                     .OOA = 0
                     .OOA_Paid = 0
                     .HolHaz = 0
@@ -379,7 +379,7 @@ OOA:
                 If My.Settings.Acc__Parts_Labor_Tax Then
                     .Labor_Paid = 0
                     .Parts_Paid = 0
-                    If .Status = 6 Then
+                    If .Status = Pulsar_Call_Screen.Call_Status.GOA Then
                         'Clear Out The OOA and HolHaz
                         .OOA = 0
                         .OOA_Paid = 0
@@ -387,7 +387,7 @@ OOA:
                         .HolHaz_Paid = 0
                         'Pay Call
                         .Labor_Paid = Get_BasePay_Amount(xTech.Payroll.GOA, .Payment)
-                    ElseIf .Status = 4 Then
+                    ElseIf .Status = Pulsar_Call_Screen.Call_Status.Completed Then
                         'Only When Completed
                     End If
                 Else
@@ -396,7 +396,7 @@ OOA:
                     If Not Task_Is_Locksmith(.Task) Then
                         'LS/Pick/Kluts/etc Configuration: Pay First, Total Labor - Kluts
 
-                        If .Status = 6 Then
+                        If .Status = Pulsar_Call_Screen.Call_Status.GOA Then
                             'Clear Out The OOA and HolHaz
                             .OOA = 0
                             .OOA_Paid = 0
@@ -404,7 +404,7 @@ OOA:
                             .HolHaz_Paid = 0
                             'Pay Call
                             If .BasePay = 0 Then .BasePay = Get_BasePay_Amount(xTech.Payroll.GOA, .Payment_Account + .Payment_Cash + .Payment_CC + .Payment_Check)
-                        ElseIf .Status = 4 Then
+                        ElseIf .Status = Pulsar_Call_Screen.Call_Status.Completed Then
                             'Only When Completed
                             'Get the Take of %, etc and place into OOA_Paid variable
                             'Not really Paid until the beginning of Ledger_Master, but
@@ -439,7 +439,7 @@ OOA:
                         .OOA = 0
                         .OOA_Paid = 0
 
-                        If .Status = 6 Then
+                        If .Status = Pulsar_Call_Screen.Call_Status.GOA Then
                             'Clear Out The OOA and HolHaz
                             .HolHaz = 0
                             .HolHaz_Paid = 0

@@ -53,7 +53,7 @@ Public Class Call_List
         End If
         CM.MenuItems.Add("-")
 
-        If My_Settings.MeMe.JobTitle = 20 Or My_Settings.MeMe.JobTitle = 21 Or My_Settings.MeMe.JobTitle = 30 Then
+        If My_Settings.MeMe.JobTitle = Personnel.Mgr.Job_Titles.Tech Or My_Settings.MeMe.JobTitle = Personnel.Mgr.Job_Titles.Locksmith Or My_Settings.MeMe.JobTitle = Personnel.Mgr.Job_Titles.Field_Manager Then
             If menu__Selected_Call.Tech_Direct = My_Settings.MeMe.ID AndAlso menu__Selected_Call.Status = Call_Status.Accepted Then
                 CM.MenuItems.Add("Accept (already on job)").Enabled = False
             Else

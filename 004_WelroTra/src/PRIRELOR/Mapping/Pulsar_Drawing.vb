@@ -712,7 +712,7 @@ Public Class Pulsar_Drawing
         ' This count-to-icon mapping must match Draw_Tech__Draw_Tech, because the Current_Icon set
         ' there is compared below. Title 21 maps 0 to sign3, 1–2 to sign2 and 3+ to sign4. Other
         ' titles map 0 to sign3, 1 to sign2 and 2+ to sign4. A negative count gets sign5.
-        If p.per_detail.JobTitle = 21 Then
+        If p.per_detail.JobTitle = Personnel.Mgr.Job_Titles.Locksmith Then
             If p.Job_Count = 0 Then
                 sIconFile = "sign3"
                 iIcon = 3
@@ -749,9 +749,9 @@ Public Class Pulsar_Drawing
             src1.BeginInit()
             ' Titles 20 and 21 each have their own vehicle image; every other title uses the
             ' manager image.
-            If p.per_detail.JobTitle = 20 Then
+            If p.per_detail.JobTitle = Personnel.Mgr.Job_Titles.Tech Then
                 src1.UriSource = New Uri(Image_Folder & sIconFile & "__tech_vehicle.png")
-            ElseIf p.per_detail.JobTitle = 21 Then
+            ElseIf p.per_detail.JobTitle = Personnel.Mgr.Job_Titles.Locksmith Then
                 src1.UriSource = New Uri(Image_Folder & sIconFile & "__ls_vehicle.png")
             Else
                 src1.UriSource = New Uri(Image_Folder & sIconFile & "__mgr_vehicle.png")

@@ -849,7 +849,7 @@ Partial Public Class Personnel__Detail
         ElseIf Me.Emp_ID = 0 Then
             Return True
 
-        ElseIf Me.JobTitle = 100 Then
+        ElseIf Me.JobTitle = Mgr.Job_Titles.Administrator Then
             Return True
 
         ElseIf Me.Invisible Then

@@ -492,7 +492,7 @@ Cont:
     Private Sub buttShowOther_Click(sender As Object, e As EventArgs) Handles buttManage_Accounts.Click
         ' Either the Accounts access level or job title 100 opens the account list. Or evaluates
         ' both sides.
-        If Per.Check_My_Access(Per.Access_Levels.Accounts) Or My_Settings.MeMe.JobTitle = 100 Then
+        If Per.Check_My_Access(Per.Access_Levels.Accounts) Or My_Settings.MeMe.JobTitle = Personnel.Mgr.Job_Titles.Administrator Then
             Accounts.Open_Accounts()
 
         End If

@@ -338,7 +338,7 @@ In_Location:
     Private Sub gxPosted_FormattingRow(sender As Object, e As Janus.Windows.GridEX.RowLoadEventArgs) Handles gxPosted.FormattingRow
     End Sub
     Private Sub buttDefine_Accounts_Click(sender As Object, e As EventArgs) Handles buttDefine_Accounts.Click
-        If mod_Per.Check_My_Access(mod_Per.Access_Levels.Accounts) = True Or My_Settings.MeMe.JobTitle = 100 Then
+        If mod_Per.Check_My_Access(mod_Per.Access_Levels.Accounts) = True Or My_Settings.MeMe.JobTitle = Personnel.Mgr.Job_Titles.Administrator Then
             Accounts.Open_Accounts()
         End If
     End Sub
