@@ -1570,13 +1570,13 @@ Public Class WCF_Engine
                         Calls.Mgr.Remove__Entry(si.Target_ID)
 
                     Case Sync.Header_Types.Active_Call__New_Status__Accepted
-                        Calls.Mgr.Update__Status(si.Target_UID, si.Data_Target, si.Target_ID, 1, False, 0)
+                        Calls.Mgr.Update__Status(si.Target_UID, si.Data_Target, si.Target_ID, Pulsar_Call_Screen.Call_Status.Accepted, False, 0)
 
                     Case Sync.Header_Types.Active_Call__New_Status__Direct_Tech
                         Calls.Mgr.Update__Status(si.Data_Target, si.Target_UID, Pulsar_Call_Screen.Call_Status.Dispatching, False)
 
                     Case Sync.Header_Types.Active_Call__Clear_Tech
-                        Calls.Mgr.Update__Status(si.Target_UID, "", si.Target_ID, 0, False, 0)
+                        Calls.Mgr.Update__Status(si.Target_UID, "", si.Target_ID, Pulsar_Call_Screen.Call_Status.Dispatched, False, 0)
 
                     Case Sync.Header_Types.Active_Call__Cancelled
                         If si.Target_UID = Guid.Empty Then
@@ -1615,11 +1615,11 @@ Public Class WCF_Engine
                     Case Sync.Header_Types.Active_Call__New_Status
                         Calls.Mgr.Update__Status(si.Target_UID, "", si.Target_ID, sInt(si.Data_Target), True, 0)
                     Case Sync.Header_Types.Active_Call__New_Status__Enroute
-                        Calls.Mgr.Update__Status(si.Target_UID, si.Data_Target, si.Target_ID, 2, False, 0)
+                        Calls.Mgr.Update__Status(si.Target_UID, si.Data_Target, si.Target_ID, Pulsar_Call_Screen.Call_Status.Enroute, False, 0)
                     Case Sync.Header_Types.Active_Call__New_Status__Approaching
                         Calls.Mgr.Update__Status(si.Target_UID, si.Data_Target, si.Target_ID, 25, False, 0)
                     Case Sync.Header_Types.Active_Call__New_Status__OnSite
-                        Calls.Mgr.Update__Status(si.Target_UID, si.Data_Target, si.Target_ID, 3, False, 0)
+                        Calls.Mgr.Update__Status(si.Target_UID, si.Data_Target, si.Target_ID, Pulsar_Call_Screen.Call_Status.On_Site, False, 0)
 
                     Case Sync.Header_Types.Calls__Transfer__New
                         If si.Target_ID = Emp_ID Then
