@@ -9,10 +9,10 @@ Public Class Locksmith_Pricing
     ''' fails for any reason.
     ''' </summary>
     Friend Shared Function Lookup(pricing_code As Long, make_id As Integer, model_id As Integer, car_year As Integer) As String
-        Dim iling As com.lorrilia.pricelookup.Service1Client = Nothing
+        Dim client As com.lorrilia.pricelookup.Service1Client = Nothing
         Try
-            iling = New com.lorrilia.pricelookup.Service1Client
-            Dim b As Byte() = iling.Price_This(pricing_code, make_id, model_id, car_year)
+            client = New com.lorrilia.pricelookup.Service1Client
+            Dim b As Byte() = client.Price_This(pricing_code, make_id, model_id, car_year)
             Dim s As String = Encoding.UTF8.GetString(b)
 
             Dim sPrice As String
@@ -22,11 +22,11 @@ Public Class Locksmith_Pricing
                 sPrice = s
             End If
 
-            iling.Close()
+            client.Close()
             Return sPrice
 
         Catch
-            If iling IsNot Nothing Then iling.Abort()
+            If client IsNot Nothing Then client.Abort()
             Return ""
         End Try
 

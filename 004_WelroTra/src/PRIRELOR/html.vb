@@ -136,11 +136,11 @@ Public Class html
             ' bBody is decoded and re-encoded, and the length comes from the re-encoding. Invalid
             ' UTF-8 bytes become U+FFFD (3 bytes each), so the sent length can differ from
             ' bBody.Length.
-            Dim sBaody__x1 As String = System.Text.Encoding.UTF8.GetString(bBody)
-            myWebRequest.ContentLength = System.Text.Encoding.UTF8.GetByteCount(sBaody__x1)
+            Dim sBody_Decoded As String = System.Text.Encoding.UTF8.GetString(bBody)
+            myWebRequest.ContentLength = System.Text.Encoding.UTF8.GetByteCount(sBody_Decoded)
 
             Using stOut As StreamWriter = New StreamWriter(myWebRequest.GetRequestStream())
-                stOut.Write(sBaody__x1)
+                stOut.Write(sBody_Decoded)
             End Using
 
         End If

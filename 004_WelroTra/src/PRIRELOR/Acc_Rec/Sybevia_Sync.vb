@@ -57,19 +57,19 @@ Public Class Sybevia_Sync
         lblStatus = lblStatus_Update
 
         wv = New Microsoft.Web.WebView2.WinForms.WebView2
-        ftest.Controls.Add(wv)
+        Site_Form.Controls.Add(wv)
         Call WebView.Setup(wv, "SybeviaSync")
         wv.Dock = DockStyle.Fill
 
-        ftest.Visible = False
-        ftest.ControlBox = False
-        ftest.Size = New Size(800, 670)
-        ftest.Text = "Sybevia Support Website"
+        Site_Form.Visible = False
+        Site_Form.ControlBox = False
+        Site_Form.Size = New Size(800, 670)
+        Site_Form.Text = "Sybevia Support Website"
         Dim bt As New Button
-        ftest.Controls.Add(bt)
+        Site_Form.Controls.Add(bt)
         bt.Dock = DockStyle.Top
         bt.Text = "Close"
-        AddHandler bt.Click, AddressOf ftest__Close
+        AddHandler bt.Click, AddressOf Site_Form__Close
         AddHandler wv.NavigationCompleted, AddressOf wv__NavigationCompleted
         login_user = ""
         login_pw = ""
@@ -99,14 +99,14 @@ Public Class Sybevia_Sync
 
 #End Region
 
-    Private ftest As New Form
-    Private Sub ftest__Close(sender As Object, e As System.EventArgs)
-        Me.ftest.Visible = False
+    Private Site_Form As New Form
+    Private Sub Site_Form__Close(sender As Object, e As System.EventArgs)
+        Me.Site_Form.Visible = False
     End Sub
 
     Public Sub Show()
-        ftest.Visible = True
-        ftest.BringToFront()
+        Site_Form.Visible = True
+        Site_Form.BringToFront()
     End Sub
 
     Friend Settings As New Settings__Details
@@ -619,8 +619,8 @@ l1:
     ''' </summary>
     Friend Sub Close()
         Try
-            ftest.Close()
-            ftest.Dispose()
+            Site_Form.Close()
+            Site_Form.Dispose()
         Catch ex As Exception
 
         End Try

@@ -28,7 +28,7 @@ Namespace PRIRELOR.Digital
         End Class
         Private Shared Status_Relayed_Calls As New List(Of Status_Relayer__Detail)
 
-        Private Shared Sub update_Status_Replay(ByVal target_UID As Guid, newstatus As Pulsar_Call_Screen.Call_Status)
+        Private Shared Sub update_Status_Relay(ByVal target_UID As Guid, newstatus As Pulsar_Call_Screen.Call_Status)
 
             SyncLock Status_Relayed_Calls
 
@@ -1193,23 +1193,23 @@ Namespace PRIRELOR.Digital
         End Function
 
         Friend Shared Sub Digital_Terminated(target_UID As Guid)
-            update_Status_Replay(target_UID, Pulsar_Call_Screen.Call_Status.Completed)
+            update_Status_Relay(target_UID, Pulsar_Call_Screen.Call_Status.Completed)
         End Sub
 
         Friend Shared Function get_Job_Contacts(ByVal opt1 As String, ByVal opt2 As String, ByVal jobid As String, ByRef txtName As TextBox, ByRef txtContact As TextBox, isTest As Boolean) As Boolean
 
             Dim j = JSUN.Parcer.Parce_This(get_Job_v2(opt1, opt2, jobid, isTest))
 
-            Dim junk = j.Search("pickupContact")
-            Dim pName = junk.Search__Return_Value("name")
-            Dim pPhone = junk.Search__Return_Value("phone")
+            Dim contact = j.Search("pickupContact")
+            Dim pName = contact.Search__Return_Value("name")
+            Dim pPhone = contact.Search__Return_Value("phone")
 
             If pName = "null" Then pName = ""
             If pPhone = "null" Then pPhone = ""
 
-            junk = j.Search("customer")
-            If String.IsNullOrEmpty(pName) Then pName = junk.Search__Return_Value("name")
-            If String.IsNullOrEmpty(pPhone) Then pPhone = junk.Search__Return_Value("phone")
+            contact = j.Search("customer")
+            If String.IsNullOrEmpty(pName) Then pName = contact.Search__Return_Value("name")
+            If String.IsNullOrEmpty(pPhone) Then pPhone = contact.Search__Return_Value("phone")
 
             If pPhone.Length = 12 AndAlso pPhone.Substring(0, 2) = "+1" Then pPhone = pPhone.Substring(2).Trim
 

@@ -110,7 +110,7 @@ Partial Public Class frm_Pricing_Profile_v2
         If x1.Year_Start = x2.Year_Start AndAlso x2.Year_End = x1.Year_End Then Return "All Years"
 
         Dim x As String = ""
-        Dim ysx1 As Int32 = -1
+        Dim last_year As Int32 = -1
 
         Dim y_start As Int32
         If x1.Year_Start = 0 Then
@@ -129,25 +129,25 @@ Partial Public Class frm_Pricing_Profile_v2
         Dim doubling As Boolean = False
         For year As Int32 = y_start To y_end
             If x2.is_Within_Year(year) Then
-                If ysx1 = -1 Then
-                    ysx1 = year
+                If last_year = -1 Then
+                    last_year = year
                     x &= year & " "
-                ElseIf ysx1 = year - 1 Then
-                    ysx1 = year
+                ElseIf last_year = year - 1 Then
+                    last_year = year
                     doubling = True
                 Else
                     If doubling Then
                         doubling = False
-                        x = x.Trim & "-" & ysx1 & " "
+                        x = x.Trim & "-" & last_year & " "
                     End If
-                    ysx1 = year
+                    last_year = year
                     x &= year & " "
                 End If
             End If
         Next
         If doubling Then
             x = x.Trim & "-"
-            x &= ysx1 & " "
+            x &= last_year & " "
         End If
         Return x.Trim
     End Function

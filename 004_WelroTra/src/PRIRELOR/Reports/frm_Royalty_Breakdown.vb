@@ -253,22 +253,22 @@ Cont:
         fee.EndEdit()
 
 
-        Dim roraek = gx.AddItem
-        roraek.BeginEdit()
-        roraek.Cells("Type").Value = "Emergency Door Unlocking"
-        roraek.Cells("Core Count").Value = Empty_Or_Int(Core_Breakdown.EDU_Count)
+        Dim edu = gx.AddItem
+        edu.BeginEdit()
+        edu.Cells("Type").Value = "Emergency Door Unlocking"
+        edu.Cells("Core Count").Value = Empty_Or_Int(Core_Breakdown.EDU_Count)
         ' No collected amount is shown for emergency door unlocking, only counts.
-        roraek.Cells("Core Collected").Value = ""
+        edu.Cells("Core Collected").Value = ""
 
-        roraek.Cells("RC L25 Count").Value = Empty_Or_Int(RoadClub_L25_Breakdown.EDU_Count)
-        roraek.Cells("RC L25 Collected").Value = ""
+        edu.Cells("RC L25 Count").Value = Empty_Or_Int(RoadClub_L25_Breakdown.EDU_Count)
+        edu.Cells("RC L25 Collected").Value = ""
 
-        roraek.Cells("RC G25 Count").Value = Empty_Or_Int(RoadClub_G25_Breakdown.EDU_Count)
-        roraek.Cells("RC G25 Collected").Value = ""
+        edu.Cells("RC G25 Count").Value = Empty_Or_Int(RoadClub_G25_Breakdown.EDU_Count)
+        edu.Cells("RC G25 Collected").Value = ""
 
-        roraek.Cells("Nat'l Count").Value = Empty_Or_Int(National_Breakdown.EDU_Count)
-        roraek.Cells("Nat'l Collected").Value = ""
-        roraek.EndEdit()
+        edu.Cells("Nat'l Count").Value = Empty_Or_Int(National_Breakdown.EDU_Count)
+        edu.Cells("Nat'l Collected").Value = ""
+        edu.EndEdit()
 
 
         Dim rga = gx.AddItem

@@ -8,7 +8,7 @@ Namespace PRIRELOR.Digital.Swoopx
 ''' </summary>
 Public Class Inv_Mgr
     Private wv As WebView2
-    Private ftest As New Form
+    Private Site_Form As New Form
     Private login_user As String
     Private login_pw As String
     Private Target_Job As String = ""
@@ -22,19 +22,19 @@ Public Class Inv_Mgr
 
     Public Sub New()
         wv = New WebView2()
-        ftest.Controls.Add(wv)
+        Site_Form.Controls.Add(wv)
         PRIRELOR.WebView.Setup(wv, "Swoop")
         wv.Dock = DockStyle.Fill
-        ftest.Visible = False
-        ftest.ControlBox = False
-        ftest.Size = New Size(800, 670)
-        ftest.Text = "Swoop Support Website"
+        Site_Form.Visible = False
+        Site_Form.ControlBox = False
+        Site_Form.Size = New Size(800, 670)
+        Site_Form.Text = "Swoop Support Website"
 
         Dim b As New Button
-        ftest.Controls.Add(b)
+        Site_Form.Controls.Add(b)
         b.Dock = DockStyle.Top
         b.Text = "Close"
-        AddHandler b.Click, AddressOf ftest__Close
+        AddHandler b.Click, AddressOf Site_Form__Close
 
         AddHandler wv.NavigationCompleted, AddressOf wv__NavigationCompleted
 
@@ -47,9 +47,9 @@ Public Class Inv_Mgr
         set_SourceDoc
     End Sub
 
-    Private Sub ftest__Close(sender As Object, e As EventArgs)
+    Private Sub Site_Form__Close(sender As Object, e As EventArgs)
         get_Value
-        ftest.Visible = False
+        Site_Form.Visible = False
     End Sub
 
     ''' <summary>
@@ -64,8 +64,8 @@ Public Class Inv_Mgr
     End Sub
 
     Public Sub Show
-        ftest.Visible = True
-        ftest.BringToFront
+        Site_Form.Visible = True
+        Site_Form.BringToFront
     End Sub
     Private Function set_Value(ByVal target As String, ByVal value As String) As String
         Return "document.getElementById('" & target & "').value = '" & value & "';"

@@ -248,18 +248,18 @@ Public Class uc_Royalty
         Loc_List = ""
         Dim LID As New List(Of Long)
 
-        Dim Fst_Gen As Integer = 0
+        Dim Loc_Count As Integer = 0
         For Each Loc As Location__Detail In Selected_Locations
             LID.Add(Loc.Loc_ID)
             ' Each ID is followed by "<", and the count is prefixed later. For IDs 12 and 15 the
             ' result is "2<12<15<".
-            strLocs &= Loc.Loc_ID & "<" : Fst_Gen += 1 'Have to make them numerical for this table option
+            strLocs &= Loc.Loc_ID & "<" : Loc_Count += 1 'Have to make them numerical for this table option
             Loc_List &= Loc.Loc_ID.ToString & ","
             If String.IsNullOrEmpty(Timezone) Then Timezone = Loc.TimeZone
         Next
 
         If Not String.IsNullOrEmpty(strLocs) Then
-            strLocs = Fst_Gen & "<" & strLocs
+            strLocs = Loc_Count & "<" & strLocs
             Dim pFrom As DateTime = New Date(dtp_From.Value.Year, dtp_From.Value.Month, 1, 0, 0, 0, 0)
             ' This is the last millisecond of the month: the 1st at 00:00 plus one month, minus 1
             ' ms, is the last day at 23:59:59.999.
