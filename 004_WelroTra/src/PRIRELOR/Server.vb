@@ -466,8 +466,6 @@ cont:
             If deviceList.Count = 0 Then Exit Sub
 
             Dim device As GPS.Device__Detail
-            Dim locs = New List(Of Guid)
-            Dim susos = New List(Of Guid)
             Dim s_Device = GPS_Connection.Collect_Points_Lots("<GPS_FETCH_KEY>", deviceList.ToArray)
             ' Removal is deferred to this list because a List cannot change while a For Each runs
             ' over it. Every request matching the point's device is pinged, so one device on two
