@@ -375,14 +375,14 @@ Public Class Pulsar_Drawing
 
         lblStatus.Foreground = New SolidColorBrush(Colors.LightGray)
         lblStatus.FontSize = 9
-        Dim paddingOrigin1 As PositionOrigin = PositionOrigin.CenterRight
+        Dim origin As PositionOrigin = PositionOrigin.CenterRight
         ' PositionOrigin values are fractions of the element's own size. CenterRight (1, 0.5)
         ' moved by (-0.5, +0.9) gives (0.5, 1.4). The anchor then sits below the label, so the
         ' label draws centred, 0.4 of its height above the point. Changing the font size therefore
         ' moves it.
-        paddingOrigin1.Y = paddingOrigin1.Y + 0.9
-        paddingOrigin1.X = paddingOrigin1.X + -0.5
-        layer.AddChild(lblStatus, loc, paddingOrigin1)
+        origin.Y = origin.Y + 0.9
+        origin.X = origin.X + -0.5
+        layer.AddChild(lblStatus, loc, origin)
 
         Return lblStatus
     End Function
@@ -417,17 +417,17 @@ Public Class Pulsar_Drawing
         End If
 
         sTechName.FontSize = 9
-        Dim paddingOrigin1 As PositionOrigin = PositionOrigin.CenterRight
+        Dim origin As PositionOrigin = PositionOrigin.CenterRight
         ' The anchor becomes (0.5, 5.0), so the name is centred and its bottom sits four of its
         ' own heights above the point.
-        paddingOrigin1.Y = paddingOrigin1.Y + 4.5
-        paddingOrigin1.X = paddingOrigin1.X + -0.5
+        origin.Y = origin.Y + 4.5
+        origin.X = origin.X + -0.5
         Dim Label As New Label
         Label.Content = txt
         Label.Foreground = New SolidColorBrush(Colors.White)
         Label.FontSize = 9
 
-        layer.AddChild(sTechName, loc, paddingOrigin1)
+        layer.AddChild(sTechName, loc, origin)
 
         Return sTechName
     End Function
@@ -450,8 +450,8 @@ Public Class Pulsar_Drawing
 
         End If
         sTechName.FontSize = 9
-        Dim paddingOrigin1 As PositionOrigin = PositionOrigin.CenterRight
-        paddingOrigin1.Y = paddingOrigin1.Y + 1.9
+        Dim origin As PositionOrigin = PositionOrigin.CenterRight
+        origin.Y = origin.Y + 1.9
 
         sTechName.Margin = New Thickness(0, 0, -22, 0)
 
@@ -460,7 +460,7 @@ Public Class Pulsar_Drawing
         Label.Foreground = New SolidColorBrush(Colors.White)
         Label.FontSize = 9
 
-        layer.AddChild(sTechName, loc, paddingOrigin1)
+        layer.AddChild(sTechName, loc, origin)
 
         Return sTechName
     End Function
@@ -477,9 +477,9 @@ Public Class Pulsar_Drawing
         lblStatus.HorizontalContentAlignment = HorizontalAlignment.Right
 
         lblStatus.Margin = New Thickness(0, 0, -28, 0)
-        Dim paddingOrigin1 As PositionOrigin = PositionOrigin.CenterRight
-        paddingOrigin1.Y = paddingOrigin1.Y + 1.6
-        layer.AddChild(lblStatus, loc, paddingOrigin1)
+        Dim origin As PositionOrigin = PositionOrigin.CenterRight
+        origin.Y = origin.Y + 1.6
+        layer.AddChild(lblStatus, loc, origin)
 
         Return lblStatus
     End Function
@@ -571,8 +571,8 @@ Public Class Pulsar_Drawing
             img_label.HorizontalContentAlignment = HorizontalAlignment.Center
             img_label.Margin = New Thickness(0, 0, -58, 0)
             img_label.Tag = id
-            Dim paddingOrigin1 As PositionOrigin = PositionOrigin.Center
-            layer.AddChild(img_label, loc, paddingOrigin1)
+            Dim origin As PositionOrigin = PositionOrigin.Center
+            layer.AddChild(img_label, loc, origin)
 
 
             Dim img As New Image()
@@ -593,8 +593,8 @@ Public Class Pulsar_Drawing
             img.Source = src_dot
             img.Opacity = 1
             img.Stretch = Stretch.Fill
-            paddingOrigin1 = PositionOrigin.Center
-            layer.AddChild(img, loc, paddingOrigin1)
+            origin = PositionOrigin.Center
+            layer.AddChild(img, loc, origin)
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
@@ -630,10 +630,10 @@ Public Class Pulsar_Drawing
             Label.Padding = New Thickness(18, 4.5, 2, 4.5)
             Label.Width = 60
 
-            Dim paddingOrigin1 As PositionOrigin = PositionOrigin.Center
-            paddingOrigin1.Y = paddingOrigin1.Y + 2.3
-            paddingOrigin1.X = paddingOrigin1.X + -1
-            layer.AddChild(Label, loc, paddingOrigin1)
+            Dim origin As PositionOrigin = PositionOrigin.Center
+            origin.Y = origin.Y + 2.3
+            origin.X = origin.X + -1
+            layer.AddChild(Label, loc, origin)
 
             image = New Image()
             image.Height = 15
@@ -645,10 +645,10 @@ Public Class Pulsar_Drawing
             image.Source = src1
             image.Opacity = 1.0
             image.Stretch = Stretch.Fill
-            paddingOrigin1 = PositionOrigin.Center
-            paddingOrigin1.Y = paddingOrigin1.Y + 3.25
-            paddingOrigin1.X = paddingOrigin1.X + -2.6
-            layer.AddChild(image, loc, paddingOrigin1)
+            origin = PositionOrigin.Center
+            origin.Y = origin.Y + 3.25
+            origin.X = origin.X + -2.6
+            layer.AddChild(image, loc, origin)
 
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(ex.Message)
@@ -700,7 +700,7 @@ Public Class Pulsar_Drawing
         Else
             center = New Microsoft.Maps.MapControl.WPF.Location(Convert.ToDouble(p.Current_Ping.Lat), Convert.ToDouble(p.Current_Ping.Lon))
         End If
-        Dim paddingOrigin1 As PositionOrigin = PositionOrigin.BottomCenter
+        Dim origin As PositionOrigin = PositionOrigin.BottomCenter
         ' An element can be in Children only once, so each one is removed before being added back
         ' at the new location.
         layerTechs.Children.Remove(p.mapTechImg)
@@ -763,18 +763,18 @@ Public Class Pulsar_Drawing
 
         End If
 
-        layerTechs.AddChild(p.mapTechImg, center, paddingOrigin1)
+        layerTechs.AddChild(p.mapTechImg, center, origin)
 
 
         ' TECH NAME
         layerTechs.Children.Remove(p.mapTechName)
-        paddingOrigin1 = PositionOrigin.Center
-        paddingOrigin1.Y = paddingOrigin1.Y + 2.05
-        paddingOrigin1.X = paddingOrigin1.X + 0.01
-        layerTechs.AddChild(p.mapTechName, center, paddingOrigin1)
+        origin = PositionOrigin.Center
+        origin.Y = origin.Y + 2.05
+        origin.X = origin.X + 0.01
+        layerTechs.AddChild(p.mapTechName, center, origin)
 
         ' JOB COUNT
-        paddingOrigin1 = PositionOrigin.Center
+        origin = PositionOrigin.Center
         layerTechs.Children.Remove(p.mapCount)
 
         ' Must stay in step with Draw_Tech__Count, which builds this label with the same content,
@@ -782,16 +782,16 @@ Public Class Pulsar_Drawing
         If p.Job_Count = 0 Then
             p.mapCount.Content = "clear"
             p.mapCount.FontSize = 9
-            paddingOrigin1.Y = paddingOrigin1.Y + 1.7
+            origin.Y = origin.Y + 1.7
             p.mapCount.Foreground = New SolidColorBrush(Colors.Black)
         Else
             p.mapCount.Content = (p.Job_Count)
             p.mapCount.FontSize = 12
-            paddingOrigin1.Y = paddingOrigin1.Y + 1.45
+            origin.Y = origin.Y + 1.45
             p.mapCount.Foreground = New SolidColorBrush(Colors.Black)
         End If
 
-        layerTechs.AddChild(p.mapCount, center, paddingOrigin1)
+        layerTechs.AddChild(p.mapCount, center, origin)
     End Sub
 
 
@@ -937,25 +937,25 @@ Public Class Pulsar_Drawing
 
         Label = New Label
 
-        Dim paddingOrigin1 As PositionOrigin = PositionOrigin.Center
+        Dim origin As PositionOrigin = PositionOrigin.Center
         ' Zero shows "clear" at size 9 with Y +1.7; other counts show the number at size 12 with Y
         ' +1.45. Move_Tech repeats these values.
         If iCount = 0 Then
             Label.Content = "clear"
             Label.FontSize = 9
-            paddingOrigin1.Y = paddingOrigin1.Y + 1.7
+            origin.Y = origin.Y + 1.7
             Label.Foreground = New SolidColorBrush(Colors.Black)
         Else
             Label.Content = (iCount)
             Label.FontSize = 12
-            paddingOrigin1.Y = paddingOrigin1.Y + 1.45
+            origin.Y = origin.Y + 1.45
             Label.Foreground = New SolidColorBrush(Colors.Black)
         End If
         Label.Opacity = opac
         Label.HorizontalContentAlignment = HorizontalAlignment.Center
         Label.Margin = New Thickness(0, 0, 0, 0)
 
-        layer.AddChild(Label, loc, paddingOrigin1)
+        layer.AddChild(Label, loc, origin)
 
     End Sub
     Private Shared Sub Draw_Tech__Tech_Name(ByVal loc As Microsoft.Maps.MapControl.WPF.Location,
@@ -979,10 +979,10 @@ Public Class Pulsar_Drawing
         Label.HorizontalContentAlignment = HorizontalAlignment.Center
         Label.Margin = New Thickness(0, 0, 0, 0)
         Label.Opacity = opac
-        Dim paddingOrigin1 As PositionOrigin = PositionOrigin.Center
-        paddingOrigin1.Y = paddingOrigin1.Y + 2.05
-        paddingOrigin1.X = paddingOrigin1.X + 0.01
-        layer.AddChild(Label, loc, paddingOrigin1)
+        Dim origin As PositionOrigin = PositionOrigin.Center
+        origin.Y = origin.Y + 2.05
+        origin.X = origin.X + 0.01
+        layer.AddChild(Label, loc, origin)
 
     End Sub
     Private Shared Sub Draw_Tech__Draw_Tech(ByVal loc As Microsoft.Maps.MapControl.WPF.Location,
@@ -1114,11 +1114,11 @@ Public Class Pulsar_Drawing
             image.Source = src1
             image.Opacity = opac
             image.Stretch = Stretch.Fill
-            Dim paddingOrigin1 As PositionOrigin = PositionOrigin.BottomCenter
+            Dim origin As PositionOrigin = PositionOrigin.BottomCenter
             Dim a As New Point
             set_Slot_Adj(p.Slot, a)
 
-            layer.AddChild(image, loc, paddingOrigin1)
+            layer.AddChild(image, loc, origin)
 
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(ex.Message)
