@@ -234,12 +234,12 @@ Public Class Event_Log__Detail
 
             ' The raw text is folded into sMsg through sLMsg, then cleared so it is not shown
             ' twice.
-            Case 40
+            Case Calls.Mgr.Tech_Actions.SMS_to_Customer
                 sAction = "SMS To Customer"
                 sMsg = sPer & " has sent " & sLMsg & " to the customer."
                 sLMsg = ""
 
-            Case 41
+            Case Calls.Mgr.Tech_Actions.Phone_Call_to_Customer
                 sAction = "Phone Call To Customer"
                 sMsg = sPer & " has called " & sLMsg & "."
                 sLMsg = ""
@@ -297,7 +297,7 @@ Public Class Event_Log__Detail
                 sAction = "On-Site"
                 sMsg = sPer & " has set " & sTech & " On-Site on this call"
 
-            Case 8
+            Case Calls.Mgr.Tech_Actions.Approaching
                 sAction = "Approaching"
                 sMsg = sPer & " is approaching the customer's site."
 
