@@ -367,9 +367,9 @@ l0:
                 ' 1 picks a random whole number from 3 to 15. Anything still 0 becomes 11.
                 Dim tmp_Mileage As Integer = target_Mileage
                 If tmp_Mileage = 0 Then
-                    If Settings.Mileage_Action = 0 Then
+                    If Settings.Mileage_Action = mileage_choice.Custom Then
                         tmp_Mileage = Settings.Mileage_Amt
-                    ElseIf Settings.Mileage_Action = 1 Then
+                    ElseIf Settings.Mileage_Action = mileage_choice.Random Then
                         tmp_Mileage = CInt(Rnd() * 12 + 3)
                     End If
                 End If
@@ -525,9 +525,9 @@ l0:
             Case 20
                 Dim tmp_Mileage As Integer = target_Mileage
                 If tmp_Mileage = 0 Then
-                    If Settings.Mileage_Action = 0 Then
+                    If Settings.Mileage_Action = mileage_choice.Custom Then
                         tmp_Mileage = Settings.Mileage_Amt
-                    ElseIf Settings.Mileage_Action = 1 Then
+                    ElseIf Settings.Mileage_Action = mileage_choice.Random Then
                         tmp_Mileage = Rnd() * 12 + 3
                     End If
                 End If
@@ -747,7 +747,7 @@ l1:
         ' always gets a value.
         Dim mileage As Integer = x.Tech_Mileage
         If mileage = 0 Then
-            If Settings.Mileage_Action = 3 Then
+            If Settings.Mileage_Action = mileage_choice.Figure Then
                 If x.GPS_Lat <> 0 AndAlso x.GPS_Lon <> 0 Then
                     Dim mapdev As Mapping.Zone_Map__Detail = Mapping.Map_Manager.Get_Detailv2(x.Loc_ID)
                     If IsNothing(mapdev) Then

@@ -465,11 +465,11 @@ Public Class Account__Detail
     End Function
     Public Function is_Account() As Boolean
         ' Only types 2, 3 and 4 count as accounts.
-        If Me.Account_Type = 2 Then
+        If Me.Account_Type = Account_Types.Customer__Core Then
             Return True
-        ElseIf Me.Account_Type = 3 Then
+        ElseIf Me.Account_Type = Account_Types.Customer__Road_Club Then
             Return True
-        ElseIf Me.Account_Type = 4 Then
+        ElseIf Me.Account_Type = Account_Types.Customer__National Then
             Return True
         End If
 
@@ -481,10 +481,10 @@ Public Class Account__Detail
     Friend Function getPay_Option() As String
         ' Codes 0 to 3 have labels, and any other value returns Nothing.
         Select Case Me.Pay__Options
-            Case 0 : Return "Disabled"
-            Case 1 : Return "Account Pays"
-            Case 2 : Return "Customer Pays"
-            Case 3 : Return "Account or Customer Pays"
+            Case Pay__Options_Types.Unknown : Return "Disabled"
+            Case Pay__Options_Types.Account_Pays : Return "Account Pays"
+            Case Pay__Options_Types.Customer_Pays : Return "Customer Pays"
+            Case Pay__Options_Types.Either : Return "Account or Customer Pays"
             Case Else
         End Select
         Return Nothing

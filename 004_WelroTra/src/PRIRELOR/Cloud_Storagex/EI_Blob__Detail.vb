@@ -32,7 +32,7 @@ Public Class EI_Blob__Detail
                 Return "After Service"
             Case 4
                 Return "Image of Document"
-            Case 5
+            Case FiletypeEnum.ef_O365_Document
                 Return "Link"
             Case 6
                 Return "ID"
@@ -52,7 +52,7 @@ Public Class EI_Blob__Detail
     End Function
 
     Friend Function getDescription() As String
-        If File_Type = 5 Then
+        If File_Type = FiletypeEnum.ef_O365_Document Then
             Dim pass As String = Description
             Cut(pass, "!&km42T")
             Return Cut(pass, "!&km42T")
