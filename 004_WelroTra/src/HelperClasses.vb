@@ -382,7 +382,7 @@ Public Class AutoV2Price
 
     ' Convert to string for encode
     Private Function GetPriceString(key As String) As String
-        Return CStr(GetPrice(key))
+        Return GetPrice(key)
     End Function
 
     Public Sub New(dictPrice As Dictionary(Of String, String), partKey As String, Markup As String, TC As String)

@@ -77,14 +77,14 @@ while_Next:
         Next
 
         For I = 1 To 12
-            cmbMonth.Items.Add(CStr(I) & ") " & CStr(MonthName(I)))
+            cmbMonth.Items.Add(CStr(I) & ") " & MonthName(I))
         Next
 
         txtYear.Text = CStr(Now.Year)
 
         ' This text matches the item format above, so the drop-down list selects the current
         ' month.
-        cmbMonth.Text = CStr(Now.Month) & ") " & CStr(MonthName(Now.Month))
+        cmbMonth.Text = CStr(Now.Month) & ") " & MonthName(Now.Month)
 
         If cmbLocation.Items.Count > 0 Then cmbLocation.SelectedIndex = 0
     End Sub

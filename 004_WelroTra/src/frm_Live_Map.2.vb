@@ -46,7 +46,7 @@ Partial Public Class frm_Live_Map
         Filter_Jobs__Roadside = My.Settings.Live_Map__Tech_Jobs
         Filter_Techs = My.Settings.Live_Map__Tech_Icons
 
-        Fade_Mins = CType(My.Settings.Live_Map__DT_Fade, Integer)
+        Fade_Mins = My.Settings.Live_Map__DT_Fade
         ' For an Integer, Nothing is 0, so a zero fade time is replaced by 30 minutes and saved.
         If Fade_Mins = Nothing Then
             My.Settings.Live_Map__DT_Fade = 30

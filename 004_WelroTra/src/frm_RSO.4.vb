@@ -908,7 +908,7 @@ Partial Public Class frm_RSO
     Private Sub Refresh_List()
         Dim o As New Refresh_List__Options
         Dim loc As PRIRELOR.Location.Location__Detail = Nothing
-        If cmbDA_Locs.SelectedIndex > 0 Then loc = PRIRELOR.Location.Locations.Get_Location(CStr(cmbDA_Locs.Text))
+        If cmbDA_Locs.SelectedIndex > 0 Then loc = PRIRELOR.Location.Locations.Get_Location(cmbDA_Locs.Text)
         o.Locs = If(IsNothing(loc), RSO.Locations_Allowed.ToArray, {loc.Loc_ID})
         o.FOption = 0
         WCF_Engine.SendData(6700, WCF_Engine.Sections.Location_Settings, 0, My_Page_ID, {o.FOption.ToString}, o.Locs, Nothing)

@@ -43,7 +43,7 @@ Public Class frm_Report__GPS_Compliance
         Function Display() As String
             If Me.Total = 0 Then Return ""
 
-            Return Format(CDbl(Me.Yes / CDbl(Me.Total)), "##0.0%") & " (" & Me.Total & ")"
+            Return Format(Me.Yes / CDbl(Me.Total), "##0.0%") & " (" & Me.Total & ")"
         End Function
 
         Function Total() As Integer

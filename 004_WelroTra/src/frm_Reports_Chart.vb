@@ -332,7 +332,7 @@ Public Class frm_Reports_Chart
                     Sig_Can = Val(CutIt(sData, "<"))
                     iItem.SubItems.Add(Loc_Can)
                     iItem.SubItems.Add(Sig_Can)
-                    iItem.SubItems.Add(If((Loc_Can + Sig_Can) = 0, 0, CType(Sig_Can / (Loc_Can + Sig_Can), Double) * 100) & "%")
+                    iItem.SubItems.Add(If((Loc_Can + Sig_Can) = 0, 0, Sig_Can / (Loc_Can + Sig_Can) * 100) & "%")
                     lvOutput.Items.Add(iItem)
                 Loop
 

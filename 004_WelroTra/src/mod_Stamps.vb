@@ -38,7 +38,7 @@ Module mod_Stamps
         BinW.Write(CStr(Stamps.MakesModels))
         BinW.Write(CStr(Stamps.Location))
         BinW.Write(CStr(Stamps.Area))
-        BinW.Write(CStr(Stamps.My_Name))
+        BinW.Write(Stamps.My_Name)
         BinW.Close()
     End Sub
 End Module

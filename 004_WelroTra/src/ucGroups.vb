@@ -480,7 +480,7 @@ Public Class ucGroups
                 If selection.ShowDialog() = DialogResult.OK Then
                     'gather the selection from the assign dialog
 
-                    Dim selectedItems As Array = CType(selection.GetSelectedItems().ToArray(), Array)
+                    Dim selectedItems As Array = selection.GetSelectedItems().ToArray()
                     ' Build / Send packet 
                     IDSS.WCF_Engine.SendData(CommsInterface.TCP_Header.Req_UG_Add_Group, IDSS.WCF_Engine.Sections.Location_Settings, 0, my_page_id, {Selected_MA.MA_ID, GroupName}, selectedItems, Nothing)
                 End If
@@ -528,7 +528,7 @@ Public Class ucGroups
                 Next
                 Dim AddSetToGroupDialog As New SelectionDialog(subMenu, True, "Select Skills to Assign")
                 If AddSetToGroupDialog.ShowDialog = DialogResult.OK Then
-                    Dim NewSelection As Array = CType(AddSetToGroupDialog.GetSelectedItems().ToArray, Array)
+                    Dim NewSelection As Array = AddSetToGroupDialog.GetSelectedItems().ToArray
                     IDSS.WCF_Engine.SendData(CommsInterface.TCP_Header.Req_UG_Edit_Group, IDSS.WCF_Engine.Sections.Location_Settings, 0, my_page_id, {SelectedGroup, groupName}, NewSelection, Nothing)
                 End If
             End If

@@ -58,7 +58,7 @@ Public Class uc_Digital_Settings
         ' This account type is deleted straight away, with no online check and no confirmation.
         If Me.Selected_Digital_Account.is_TowMagic Then
             Dim lvItem As ListViewItem = If(Me.lvDigitals.SelectedItems.Count > 0, Me.lvDigitals.SelectedItems(0), Nothing)
-            PRIRELOR.WCF_Engine.SendData(6520, PRIRELOR.WCF_Engine.Sections.Location_Settings, Me.Selected_Location_ID, My_ID, {CStr(My_Settings.MeMe.Display_Name)}, Nothing, {Me.Selected_Digital_Account.Account_UID})
+            PRIRELOR.WCF_Engine.SendData(6520, PRIRELOR.WCF_Engine.Sections.Location_Settings, Me.Selected_Location_ID, My_ID, {My_Settings.MeMe.Display_Name}, Nothing, {Me.Selected_Digital_Account.Account_UID})
             ' Delete stays disabled until the 6520 reply re-enables it, in both the success and
             ' failure case.
             Me.buttRemoveDigital.Enabled = False
@@ -76,12 +76,12 @@ Public Class uc_Digital_Settings
                 If Me.Selected_Digital_Account.Status = "Offline" Then
                     ' An offline account of this type first gets a 6625 request carrying Option1.
                     ' The delete request is then sent regardless of how that turns out.
-                    PRIRELOR.WCF_Engine.SendData(6625, PRIRELOR.WCF_Engine.Sections.Location_Settings, 0, My_ID, {CStr(Me.Selected_Digital_Account.Option1)}, Nothing, {Me.Selected_Digital_Account.Account_UID})
+                    PRIRELOR.WCF_Engine.SendData(6625, PRIRELOR.WCF_Engine.Sections.Location_Settings, 0, My_ID, {Me.Selected_Digital_Account.Option1}, Nothing, {Me.Selected_Digital_Account.Account_UID})
                 End If
             End If
 
             Dim lvItem As ListViewItem = If(Me.lvDigitals.SelectedItems.Count > 0, Me.lvDigitals.SelectedItems(0), Nothing)
-            PRIRELOR.WCF_Engine.SendData(6520, PRIRELOR.WCF_Engine.Sections.Location_Settings, Me.Selected_Location_ID, My_ID, {CStr(My_Settings.MeMe.Display_Name)}, Nothing, {Me.Selected_Digital_Account.Account_UID})
+            PRIRELOR.WCF_Engine.SendData(6520, PRIRELOR.WCF_Engine.Sections.Location_Settings, Me.Selected_Location_ID, My_ID, {My_Settings.MeMe.Display_Name}, Nothing, {Me.Selected_Digital_Account.Account_UID})
             Me.buttRemoveDigital.Enabled = False
         End If
     End Sub
@@ -1050,7 +1050,7 @@ Public Class uc_Digital_Settings
         If Me.Swoop_Step = 1 Then
             ' From step 1 the account already exists on the server, so cancelling deletes it
             ' again. At step 0 nothing has been confirmed as saved yet.
-            PRIRELOR.WCF_Engine.SendData(6520, PRIRELOR.WCF_Engine.Sections.Location_Settings, Me.Selected_Location_ID, My_ID, {CStr(My_Settings.MeMe.Display_Name)}, Nothing, {Me.New_Account.Account_UID})
+            PRIRELOR.WCF_Engine.SendData(6520, PRIRELOR.WCF_Engine.Sections.Location_Settings, Me.Selected_Location_ID, My_ID, {My_Settings.MeMe.Display_Name}, Nothing, {Me.New_Account.Account_UID})
         End If
         Swoop_Close()
     End Sub

@@ -849,7 +849,7 @@ Public Class uc_Overrides
         End While
 
         If isHoliday Then
-            Selected_Holiday = CType(x.Holiday_ID, IDSS.Location.Override__Detail.Holidays)
+            Selected_Holiday = x.Holiday_ID
             If x.Holiday_ID > 0 Then
                 pHolidayDates.Visible = True
                 pHoliday.BringToFront()
