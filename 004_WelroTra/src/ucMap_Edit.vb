@@ -181,8 +181,7 @@ Public Class ucMap_Edit
             requestUrl &= "&addressLine=" & Uri.EscapeDataString(addressQuery & "")
             requestUrl &= "&o=xml&key=YOUR_BING_MAPS_KEY"
             Dim xmlDoc As XmlDocument = GetXmlResponse(requestUrl)
-            Dim rPoints As List(Of Map_Result__Detail) = Get_Points(xmlDoc)
-            Return rPoints
+            Return Get_Points(xmlDoc)
 
         Catch ex As Exception
             MessageBox.Show("Mapping GEO Error A:" & ex.Message)
@@ -209,8 +208,7 @@ Public Class ucMap_Edit
             End If
 
             Dim xmlDoc As XmlDocument = GetXmlResponse(requestUrl)
-            Dim rPoints As List(Of Map_Result__Detail) = Get_Points(xmlDoc)
-            Return rPoints
+            Return Get_Points(xmlDoc)
 
         Catch ex As Exception
             MessageBox.Show("Mapping GEO Error B:" & ex.Message)
