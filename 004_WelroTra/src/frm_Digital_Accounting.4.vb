@@ -318,7 +318,7 @@ Partial Public Class frm_Digital_Accounting
         If w.Process_Flag = False AndAlso Not String.IsNullOrEmpty(w.Account) Then
             ' The account is applied only to unprocessed calls with an account, no account payment
             ' yet, and status 4 or 6.
-            If w.Payment_Account = 0 AndAlso (w.Status = 4 Or w.Status = 6) Then
+            If w.Payment_Account = 0 AndAlso (w.Status = Accounting.ACall__Status.Complete Or w.Status = Accounting.ACall__Status.GOA) Then
                 Apply_Account(w)
             End If
         End If
@@ -553,7 +553,7 @@ Partial Public Class frm_Digital_Accounting
 
 
                         If J.Process_Flag = False AndAlso Not String.IsNullOrEmpty(J.Account) Then
-                            If J.Payment_Account = 0 AndAlso (J.Status = 4 Or J.Status = 6) Then
+                            If J.Payment_Account = 0 AndAlso (J.Status = Accounting.ACall__Status.Complete Or J.Status = Accounting.ACall__Status.GOA) Then
                                 Apply_Account(J)
                             End If
                         End If

@@ -46,7 +46,7 @@ Partial Public Class frm_Digital_Accounting__Edit_Item
 
         Selected_Call.Call_Tracking_ID = Misc.Get_Special_ID
         Selected_Call.Call_UID = Guid.NewGuid
-        Selected_Call.Status = 4
+        Selected_Call.Status = Accounting.ACall__Status.Complete
         Selected_Call.Date_Dispatched = Now
         Selected_Call.Date_PayPeriod = Start_Date
         ' Source is compiled here, after the tracking ID, UID, status and dates are set but before

@@ -33,9 +33,9 @@ Module mod_Accounting
 
         Public Function get_St() As String
             ' Status 4 maps to "C" and 6 to "G". Every other value, including 0, maps to "X".
-            If Status = 4 Then
+            If Status = Pulsar_Call_Screen.Call_Status.Completed Then
                 Return "C"
-            ElseIf Status = 6 Then
+            ElseIf Status = Pulsar_Call_Screen.Call_Status.GOA Then
                 Return "G"
             Else
                 Return "X"
