@@ -379,7 +379,7 @@ Partial Public Class frm_Digital_Accounting
 
                     ' Auto adjustments apply only while the call is still unprocessed. The Title
                     ' check keeps an adjustment the call already holds from being appended twice.
-                    If oDCall.Process_Flag = 0 Then
+                    If oDCall.Process_Flag = Accounting.Process_Flags.UnConfirmed Then
                         For Each Auth_Adj In Auth_Adjustments
                             If Auth_Adj.AutoApply AndAlso oDCall.contains_Auth_Adj(Auth_Adj.Title) = False Then
                                 If Auth_Adj.Task__All Then
@@ -427,7 +427,7 @@ Partial Public Class frm_Digital_Accounting
                     ' The dialog is skipped only when the no-prompt option is checked, the call is
                     ' unprocessed and payment equals invoiced. Pay is calculated before the flag
                     ' is set, and adjustments are rechecked afterwards.
-                    If oDCall.Process_Flag = 0 AndAlso NoPromptOnBalancedConfirmToolStripMenuItem.Checked AndAlso oDCall.Payment = oDCall.Invoiced Then
+                    If oDCall.Process_Flag = Accounting.Process_Flags.UnConfirmed AndAlso NoPromptOnBalancedConfirmToolStripMenuItem.Checked AndAlso oDCall.Payment = oDCall.Invoiced Then
                         Accounting.Payroll.Calculate_Pay_Pro(oDCall)
                         oDCall.Process_Flag = Accounting.Process_Flags.Completed
                         oDCall.Processed_By = My_Settings.ID

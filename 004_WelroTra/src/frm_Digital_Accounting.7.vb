@@ -310,10 +310,10 @@ Partial Public Class frm_Digital_Accounting
 
         ' Only jobs with Process_Flag 1 are moved to flag 2; all other jobs are left as they are.
         For Each Job As ACall__Detail In Working_Jobs
-            If Job.Process_Flag = 1 Then
+            If Job.Process_Flag = Accounting.Process_Flags.Completed Then
                 Dim Comp_Disp As ACall__Detail = New ACall__Detail
                 Comp_Disp.DeCompile_v2(Job.Compile_v2, True)
-                Comp_Disp.Process_Flag = 2
+                Comp_Disp.Process_Flag = Accounting.Process_Flags.Confirmed
                 l_Loc_ID = Comp_Disp.Loc_ID
 
 

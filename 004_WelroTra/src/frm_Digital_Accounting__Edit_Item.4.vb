@@ -148,7 +148,7 @@ Partial Public Class frm_Digital_Accounting__Edit_Item
     ''' </summary>
     Private Function ReCheck_AAs() As Boolean
 
-        If Selected_Call.Process_Flag = 2 Then Return True
+        If Selected_Call.Process_Flag = Call_Process_Flags.Confirmed Then Return True
 
         Dim bExit As Boolean = True
         Dim bMatches As Boolean = True

@@ -432,7 +432,7 @@ Public Class ucCC_Lookup
 
             ' A matched job with Process_Flag 0 becomes a new card record in CC2_List, so Push To
             ' Pending sends it along with CC_List.
-            If Target.Process_Flag <> 0 Then
+            If Target.Process_Flag <> Process_Flags.UnConfirmed Then
                 If Counter > 1 Then x.Pulsar_Job_Status = "Found Match in " & Target.Process_Flag__to_String
             Else
 
