@@ -74,7 +74,7 @@ Partial Public Class frm_Digital_Accounting
                     Accounts.Add_Update(r.s(0), False)
                     Me.Selected_Accounts.Add(n)
                 End If
-            Case 5102, 5104                     'Update Call Info
+            Case WCF_Msg_Types.Accounting__Save_Call, 5104 'Update Call Info
                 If Not r.Result_to_Boolean Then
                     MessageBox.Show("Failed to Update Call")
                 Else

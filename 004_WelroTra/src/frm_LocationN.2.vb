@@ -29,7 +29,7 @@ Partial Public Class frm_LocationN
     ''' </summary>
     Private Sub Connection__Response__Action__LocationSettings(r As WCF_Engine.Request_Details)
         Select Case r.header
-            Case 102
+            Case WCF_Commands.Location__Re_Download_Map
                 Map_Manager.Delete_Map(r.Loc_ID)
                 Map_Manager.Update_Map(r.Loc_ID, r.Results)
                 Map_Manager.Save()
@@ -42,7 +42,7 @@ Partial Public Class frm_LocationN
                     buttRedownloadMap.Text = "Download Complete"
                     buttRedownloadMap.Enabled = True
                 End If
-            Case 5006
+            Case WCF_Commands.Get_DARS
                 Locations.Update_Map_Detail(r.Loc_ID, r.Results)
                 If buttRedownloadMap.Text = "Downloading Part 1 of 2" Then
                     buttRedownloadMap.Text = "Downloading Part 2 of 2"
@@ -139,7 +139,7 @@ Partial Public Class frm_LocationN
 
         If r.Page_ID = My_ID Then
             Select Case r.header
-                Case 260
+                Case WCF_Commands.Location__Personnel_Granted_List
                     Dim data As String = r.Results
                     Dispatch_Center_Flag_List.Clear()
                     Do While Not String.IsNullOrEmpty(data)
@@ -148,7 +148,7 @@ Partial Public Class frm_LocationN
                         Dispatch_Center_Flag_List.Add(new_c)
                     Loop
                     Refresh_DispatchCenter_Flagging()
-                Case 274
+                Case WCF_Commands.Location__Dispatch_Center__Access_Change
                     If r.Result_to_Boolean = False Then Exit Sub
                     Dim n As New Center_Flag__Detail
                     n.DeCompile(r.s(0).ToString)
@@ -156,7 +156,7 @@ Partial Public Class frm_LocationN
                     If IsNothing(org) Then Exit Sub
                     org.DeCompile(n.Compile)
                     Refresh_DispatchCenter_Flagging()
-                Case 270
+                Case WCF_Engine.CSD_Value.Handle_Request__Location__Dispatch_Remove
                     If r.Result_to_Boolean = True Then
                         'successful
                         Dim c_id As Integer = sInt(r.s(0))
@@ -177,7 +177,7 @@ Partial Public Class frm_LocationN
                         'Failed
                         MessageBox.Show("Failed to remove Dispatch Center")
                     End If
-                Case 280
+                Case WCF_Commands.Location__Assign__Dispatch_Center
                     ' A positive result is the new AutoNum. Zero or less means the assignment
                     ' failed.
                     If r.Result_to_Long > 0 Then
@@ -200,7 +200,7 @@ Partial Public Class frm_LocationN
                     Else
                         MessageBox.Show("Failed to assign Dispatch Center")
                     End If
-                Case 4900
+                Case WCF_Engine.CSD_Value.LanmenixIDAdminUpdate
                     'Lanmenix Activated
                     If r.Result_to_Boolean = True Then
                         Selected_Location.Lanmenix_ID = r.s(0)
@@ -223,7 +223,7 @@ Partial Public Class frm_LocationN
                         lblLanmenixStatus.Text = "Failed to Activate Account"
                     End If
 
-                Case 12000
+                Case WCF_Commands.Edit_Pricing_Code
                     'edit Pricing Profile
                     If String.IsNullOrEmpty(r.Results) Then
                         MessageBox.Show("Profile Not Found")
@@ -248,7 +248,7 @@ Partial Public Class frm_LocationN
                     End If
                     ' The button is re-enabled whether or not the profile was found.
                     buttEdit.Enabled = True
-                Case 50100
+                Case WCF_Commands.Location__Status__Change
                     'Location status updated
                     If r.Result_to_Boolean = True Then
                         Selected_Location.Status = r.s(0)

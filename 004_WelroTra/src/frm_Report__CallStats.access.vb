@@ -332,7 +332,7 @@ Partial Public Class frm_Report__CallStats
         If cmbDaily.Text = "Daily" Then
             Include_Trends = False
             Pull_Report__Setup_Screen()
-            WCF_Engine.SendData(2210, WCF_Engine.Sections.Reporting, 0,
+            WCF_Engine.SendData(MT.Call_Stats__Get_Call_TypeS, WCF_Engine.Sections.Reporting, 0,
                                 Me.my_page_id,
                                 {sLocs,
                                rf.getDate_Start_SDT,
@@ -364,7 +364,7 @@ Partial Public Class frm_Report__CallStats
         ' splitter makes room for the two extra year columns.
         If Include_Trends Then
             SplitContainer1.SplitterDistance = 340
-            WCF_Engine.SendData(2212, WCF_Engine.Sections.Reporting, 0,
+            WCF_Engine.SendData(MT.Call_Stats__Get_Call_TypeS_2, WCF_Engine.Sections.Reporting, 0,
                                 Me.my_page_id,
                                 {sLocs,
                                Date_TS.SDT(DT_Start.AddYears(-2)),
@@ -376,7 +376,7 @@ Partial Public Class frm_Report__CallStats
             SplitContainer1.SplitterDistance = 211
 
             ' Without trends, only the selected range is requested with code 2210.
-            WCF_Engine.SendData(2210, WCF_Engine.Sections.Reporting, 0,
+            WCF_Engine.SendData(MT.Call_Stats__Get_Call_TypeS, WCF_Engine.Sections.Reporting, 0,
                                 Me.my_page_id,
                                 {sLocs, Date_TS.SDT(DT_Start),
                                  Date_TS.SDT(DT_End), cmbDaily.Text},
