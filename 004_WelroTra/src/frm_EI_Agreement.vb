@@ -96,17 +96,17 @@ Public Class frm_EI_Agreement
     Private Sub menu__Service_Add(sender As Object, e As System.EventArgs)
         Dim clickedMenuItem As MenuItem = CType(sender, MenuItem)
         ' Tag holds the service UID set when the menu was built.
-        Dim selectedBtn_name As Guid = clickedMenuItem.Tag
-        Selected_Agreement.Target_Services_List.Add(selectedBtn_name)
+        Dim service_UID As Guid = clickedMenuItem.Tag
+        Selected_Agreement.Target_Services_List.Add(service_UID)
 
         buttServices.Text = Selected_Agreement.getServices_Titles
     End Sub
 
     Private Sub menu__Service_Remove(sender As Object, e As System.EventArgs)
         Dim clickedMenuItem As MenuItem = CType(sender, MenuItem)
-        Dim selectedBtn_name As Guid = clickedMenuItem.Tag
+        Dim service_UID As Guid = clickedMenuItem.Tag
 
-        Selected_Agreement.Target_Services_List.Remove(selectedBtn_name)
+        Selected_Agreement.Target_Services_List.Remove(service_UID)
 
         buttServices.Text = Selected_Agreement.getServices_Titles
     End Sub

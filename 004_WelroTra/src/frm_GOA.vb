@@ -62,11 +62,11 @@ Public Class frm_GOA
             Case 11000
                 GOA_Con.Clear()
                 Dim temp As String
-                Dim xyz As String = r.Results
+                Dim sData As String = r.Results
                 ' Records are split on "Zmf84" and fields on "KJs4". The field order must be ID,
                 ' Account, Contact.
-                Do Until String.IsNullOrEmpty(xyz)
-                    temp = Cut(xyz, "Zmf84")
+                Do Until String.IsNullOrEmpty(sData)
+                    temp = Cut(sData, "Zmf84")
                     Dim x As New GOA_Contact__Detail
                     x.ID = Cut(temp, "KJs4")
                     x.Account = Cut(temp, "KJs4")

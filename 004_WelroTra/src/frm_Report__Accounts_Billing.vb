@@ -389,8 +389,8 @@ Public Class frm_Report__Accounts_Billing
         End Try
 
     End Sub
-    Public Sub Report_Finished_Done(ByVal oboo As Boolean)
-        If oboo = True Then
+    Public Sub Report_Finished_Done(ByVal updated As Boolean)
+        If updated = True Then
             MessageBox.Show("Updated")
         Else
             MessageBox.Show("Error Updating")

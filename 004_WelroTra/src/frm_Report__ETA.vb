@@ -160,11 +160,11 @@ Public Class frm_Report__ETA
             '///default to first
             cmbMasterAccount.SelectedItem = cmbMasterAccount.Items(0)
         Else
-            Dim ntpa = Master_Account.MA_Mgr.Get_MA__By_MA_ID(sLong(My.Settings.AP__Last_MA))
-            If IsNothing(ntpa) Then
+            Dim oMA = Master_Account.MA_Mgr.Get_MA__By_MA_ID(sLong(My.Settings.AP__Last_MA))
+            If IsNothing(oMA) Then
                 cmbMasterAccount.SelectedItem = cmbMasterAccount.Items(0)
             Else
-                cmbMasterAccount.Text = ntpa.Title
+                cmbMasterAccount.Text = oMA.Title
 
             End If
         End If
@@ -479,15 +479,15 @@ Public Class frm_Report__ETA
         nSearch.Visible = True : nSearch.txtFilter.Focus()
     End Sub
     Private Sub Location_Filter__Selected(ByVal loc_id As Long)
-        Dim ntpa = Master_Account.MA_Mgr.Get_MA__By_Loc_ID(loc_id)
-        If IsNothing(ntpa) Then
+        Dim oMA = Master_Account.MA_Mgr.Get_MA__By_Loc_ID(loc_id)
+        If IsNothing(oMA) Then
             MessageBox.Show("Master Account not found")
             Throw New Exception("Master Account not found")
 
         End If
         ' Setting the Text selects the account, which fires SelectedIndexChanged and sends a new
         ' request.
-        cmbMasterAccount.Text = ntpa.Title
+        cmbMasterAccount.Text = oMA.Title
 
     End Sub
 
