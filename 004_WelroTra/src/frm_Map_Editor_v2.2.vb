@@ -200,7 +200,7 @@ Partial Public Class frm_Map_Editor_v2
 
     End Sub
 
-    Private Sub Connection__Response__Action(r As WCF_Engine.Request_Details) '8/18/20: Ticket 1074:  Update switch to request details instead of connectionx
+    Private Sub Connection__Response__Action(r As WCF_Engine.Request_Details) '8/18/20: Update switch to request details instead of connectionx
 
         Select Case r.header
             Case 110 'Header.Locations__Update
