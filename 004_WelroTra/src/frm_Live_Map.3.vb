@@ -91,16 +91,16 @@ Partial Public Class frm_Live_Map
             p.Stopped = True
             If Not IsNothing(p.mapTechImg) Then
                 p.mapIsSetup = False
-                CType(layerTechs, System.Windows.Controls.Panel).Children.Remove(p.mapTechImg)
-                CType(layerTechs, System.Windows.Controls.Panel).Children.Remove(p.mapTechName)
-                CType(layerTechs, System.Windows.Controls.Panel).Children.Remove(p.mapCount)
+                layerTechs.Children.Remove(p.mapTechImg)
+                layerTechs.Children.Remove(p.mapTechName)
+                layerTechs.Children.Remove(p.mapCount)
                 p.mapTechImg = Nothing
                 p.mapTechName = Nothing
                 p.mapCount = Nothing
             End If
             If p.map_Disconnect_Placed Then
-                CType(layerTechs, System.Windows.Controls.Panel).Children.Remove(p.map_Disconnect_Img)
-                CType(layerTechs, System.Windows.Controls.Panel).Children.Remove(p.map_Disconnect_Label)
+                layerTechs.Children.Remove(p.map_Disconnect_Img)
+                layerTechs.Children.Remove(p.map_Disconnect_Label)
                 p.map_Disconnect_Img = Nothing
                 p.map_Disconnect_Label = Nothing
                 p.map_Disconnect_Placed = False
@@ -109,7 +109,7 @@ Partial Public Class frm_Live_Map
                 ' Last_Batch is trimmed together with the images, because the dots code expects
                 ' both lists to stay the same length.
                 Do Until p.Last_Batch_Imgs.Count = 0
-                    CType(layerDots, System.Windows.Controls.Panel).Children.Remove(p.Last_Batch_Imgs(0))
+                    layerDots.Children.Remove(p.Last_Batch_Imgs(0))
                     p.Last_Batch.RemoveAt(0) : p.Last_Batch_Imgs.RemoveAt(0)
                 Loop
             End If
@@ -130,7 +130,7 @@ Partial Public Class frm_Live_Map
                 Dim Hide_Time As Date = (Now.AddMinutes(60 * (-Hide_Hours))).ToUniversalTime
                 Dim Fade_Time As Date = (Now.AddMinutes(-Fade_Mins)).ToUniversalTime
 
-                CType(layerTest, System.Windows.Controls.Panel).Children.Clear()
+                layerTest.Children.Clear()
 
                 Dim Techs_GPS_Profiles As List(Of GPS_Profile) = New List(Of GPS_Profile)
                 ' The loop works on a snapshot copy, so adding to GPS_Profiles during the loop
@@ -191,8 +191,8 @@ Partial Public Class frm_Live_Map
                                 ' marker left from a stale period.
                                 Update_GPS__Draw_Techs__Dots(GPS_Profile)
                                 If GPS_Profile.map_Disconnect_Placed Then
-                                    CType(layerTechs, System.Windows.Controls.Panel).Children.Remove(GPS_Profile.map_Disconnect_Img)
-                                    CType(layerTechs, System.Windows.Controls.Panel).Children.Remove(GPS_Profile.map_Disconnect_Label)
+                                    layerTechs.Children.Remove(GPS_Profile.map_Disconnect_Img)
+                                    layerTechs.Children.Remove(GPS_Profile.map_Disconnect_Label)
                                     GPS_Profile.map_Disconnect_Img = Nothing
                                     GPS_Profile.map_Disconnect_Label = Nothing
                                     GPS_Profile.map_Disconnect_Placed = False
@@ -271,7 +271,7 @@ Partial Public Class frm_Live_Map
             ' aligned by index.
             If p.Last_Batch.Count = 4 Then
                 p.Last_Batch.RemoveAt(0)
-                CType(layerDots, System.Windows.Controls.Panel).Children.Remove(p.Last_Batch_Imgs(0))
+                layerDots.Children.Remove(p.Last_Batch_Imgs(0))
                 p.Last_Batch_Imgs.RemoveAt(0)
             End If
             p.Last_Batch.Add(p.Last_Ping)
@@ -434,8 +434,8 @@ Partial Public Class frm_Live_Map
     Private Sub Refresh_Zone_Polys()
         ' Both layers are cleared every time, so turning Show_Zones off removes zones already
         ' drawn.
-        CType(layerZones, System.Windows.Controls.Panel).Children.Clear()
-        CType(layerZoneTitles, System.Windows.Controls.Panel).Children.Clear()
+        layerZones.Children.Clear()
+        layerZoneTitles.Children.Clear()
         For Each Location As Location__Detail In Locations.Loc_List
             If Location_Filter__OIDs.Contains(Location.ID_Num) AndAlso Show_Zones Then
                 Dim Zone_Map As Zone_Map__Detail = Map_Manager.Get_Detailv2(Location.Loc_ID)
