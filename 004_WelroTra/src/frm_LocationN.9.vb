@@ -302,7 +302,7 @@ skipp:
     rbQ__Use_LSQuoter.CheckedChanged
         ' The late-bound Focused call needs every handled control to expose Focused. It filters
         ' out programmatic changes, as with the other handlers.
-        If CType(sender, Object).Focused = False Then Exit Sub
+        If sender.Focused = False Then Exit Sub
         Change_Made()
     End Sub
 
