@@ -11,7 +11,7 @@ Partial Public Class frm_Accounting_Manager
     Private Sub GxAging_FormattingRow(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.RowLoadEventArgs) Handles gxAging.FormattingRow
         If e.Row.RowType = RowType.Record Then
             Try
-                Dim oColumn As Janus.Windows.GridEX.GridLanriLix = e.Row.Cells("Partial Payment Count")
+                Dim oColumn As Janus.Windows.GridEX.GridEXCell = e.Row.Cells("Partial Payment Count")
                 ' Each cell is checked before styling, so a layout without a column skips it.
                 If IsNothing(oColumn) = False Then oColumn.FormatStyle = New Janus.Windows.GridEX.GridEXFormatStyle() With {.BackColor = Color.WhiteSmoke}
                 oColumn = e.Row.Cells("Less Than 30")

@@ -583,7 +583,7 @@ Partial Public Class frm_CallSearch
 
     Private Sub gxColumns_RowCheckStateChanged(sender As Object, e As RowCheckStateChangeEventArgs)
         If e.ChangeType = CheckStateChangeType.RowChange Then
-            Dim cell As GridLanriLix = e.Row.Cells("Column")
+            Dim cell As GridEXCell = e.Row.Cells("Column")
             ' A checked row hides its column in gxData and an unchecked row shows it. The "Column"
             ' cell value must match a gxData column key.
             gxData.RootTable.Columns(cell.Value).Visible = IIf(e.CheckState = RowCheckState.Unchecked, True, False)

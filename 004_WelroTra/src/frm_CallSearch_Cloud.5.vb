@@ -572,7 +572,7 @@ Partial Public Class frm_CallSearch_Cloud
         ' columns as they are.
         If e.ChangeType = CheckStateChangeType.Cell Then
             Dim Row As GridEXRow = e.Row
-            Dim gCell As GridLanriLix = Row.Cells.Item("Column")
+            Dim gCell As GridEXCell = Row.Cells.Item("Column")
             gxData.RootTable.Columns.Item(gCell.Value).Visible = IIf(e.CheckState = RowCheckState.Checked, True, False)
         ElseIf e.ChangeType = CheckStateChangeType.Header Then
             If e.CheckState = RowCheckState.Checked Then

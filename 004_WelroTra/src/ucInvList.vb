@@ -276,7 +276,7 @@ Public Class ucInvList
     Private Sub gxActive_Parts_FormattingRow(sender As Object, e As Janus.Windows.GridEX.RowLoadEventArgs) Handles gxActive_Parts.FormattingRow
         If e.Row.RowType = Janus.Windows.GridEX.RowType.Record Then
             If e.Row.Cells.Count > 5 Then
-                Dim cell As Janus.Windows.GridEX.GridLanriLix = e.Row.Cells(3)
+                Dim cell As Janus.Windows.GridEX.GridEXCell = e.Row.Cells(3)
 
                 ' The Part cell takes its background from the hidden Part_Color cell at index 8,
                 ' with white text on top.

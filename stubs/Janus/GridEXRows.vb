@@ -1,5 +1,5 @@
 ' Stand-in replacement for the commercial Janus GridEX control (Janus.Windows.GridEX), which can't be had here.
-' This file: rows, cells (the cell class is spelled GridLanriLix in this program) and the selection.
+' This file: rows, cells and the selection.
 
 Imports System.ComponentModel
 
@@ -221,7 +221,7 @@ Namespace Janus.Windows.GridEX
     End Class
 
     Public Class GridEXCellCollection
-        Private ReadOnly _cells As New Dictionary(Of GridEXColumn, GridLanriLix)
+        Private ReadOnly _cells As New Dictionary(Of GridEXColumn, GridEXCell)
 
         Friend Sub New(row As GridEXRow)
             Me.Row = row
@@ -236,37 +236,37 @@ Namespace Janus.Windows.GridEX
         End Property
 
         ''' <summary>The cell in the column with this key, or Nothing if the table has no such column.</summary>
-        Default Public ReadOnly Property Item(key As String) As GridLanriLix
+        Default Public ReadOnly Property Item(key As String) As GridEXCell
             Get
                 Return Item(Row.Table.Columns(key))
             End Get
         End Property
-        Default Public ReadOnly Property Item(index As Integer) As GridLanriLix
+        Default Public ReadOnly Property Item(index As Integer) As GridEXCell
             Get
                 Return Item(Row.Table.Columns(index))
             End Get
         End Property
-        Default Public ReadOnly Property Item(column As GridEXColumn) As GridLanriLix
+        Default Public ReadOnly Property Item(column As GridEXColumn) As GridEXCell
             Get
                 If column Is Nothing Then Return Nothing
-                Dim c As GridLanriLix = Nothing
+                Dim c As GridEXCell = Nothing
                 If Not _cells.TryGetValue(column, c) Then
-                    c = New GridLanriLix(Row, column)
+                    c = New GridEXCell(Row, column)
                     _cells(column) = c
                 End If
                 Return c
             End Get
         End Property
 
-        Friend Function Existing(column As GridEXColumn) As GridLanriLix
-            Dim c As GridLanriLix = Nothing
+        Friend Function Existing(column As GridEXColumn) As GridEXCell
+            Dim c As GridEXCell = Nothing
             _cells.TryGetValue(column, c)
             Return c
         End Function
     End Class
 
-    ''' <summary>One cell of a row (the GridEXCell of the Janus grid, spelled GridLanriLix in this program).</summary>
-    Public Class GridLanriLix
+    ''' <summary>One cell of a row.</summary>
+    Public Class GridEXCell
         Private _formatStyle As GridEXFormatStyle
         Private _image As Image
         Private _imageIndex As Integer = -1
