@@ -65,7 +65,7 @@ Partial Class frm_Report__Admin_Call_Type_Billing_Control
         Me.tsbuttExport.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbuttExport.Name = "tsbuttExport"
         Me.tsbuttExport.Size = New System.Drawing.Size(109, 22)
-        Me.tsbuttExport.Text = "Lanrilix Export All"
+        Me.tsbuttExport.Text = "Excel Export All"
         '
         'ToolStripSeparator1
         '

@@ -278,7 +278,7 @@ Partial Class frm_Report__Admin_SEM
         Me.tsbuttExport.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbuttExport.Name = "tsbuttExport"
         Me.tsbuttExport.Size = New System.Drawing.Size(89, 22)
-        Me.tsbuttExport.Text = "Export Lanrilix"
+        Me.tsbuttExport.Text = "Export Excel"
         '
         'ToolStripSeparator1
         '

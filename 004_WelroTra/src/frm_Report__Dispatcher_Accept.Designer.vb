@@ -229,7 +229,7 @@ Partial Class frm_Report__Dispatcher_Accept
         Me.tsbuttExport.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbuttExport.Name = "tsbuttExport"
         Me.tsbuttExport.Size = New System.Drawing.Size(89, 22)
-        Me.tsbuttExport.Text = "Export Lanrilix"
+        Me.tsbuttExport.Text = "Export Excel"
         '
         'ToolStripSeparator1
         '

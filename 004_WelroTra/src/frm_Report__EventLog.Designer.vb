@@ -290,7 +290,7 @@ Partial Class frm_Report__EventLog
         Me.tsbuttExport.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbuttExport.Name = "tsbuttExport"
         Me.tsbuttExport.Size = New System.Drawing.Size(92, 22)
-        Me.tsbuttExport.Text = "Export Lanrilix"
+        Me.tsbuttExport.Text = "Export Excel"
         '
         'ToolStripSeparator1
         '
@@ -312,7 +312,7 @@ Partial Class frm_Report__EventLog
         Me.ToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton1.Name = "ToolStripButton1"
         Me.ToolStripButton1.Size = New System.Drawing.Size(92, 22)
-        Me.ToolStripButton1.Text = "Export Lanrilix"
+        Me.ToolStripButton1.Text = "Export Excel"
         '
         'ToolStripSeparator2
         '

@@ -274,7 +274,7 @@ Partial Class frm_Report__Location__Totals
         Me.tsbuttExport.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbuttExport.Name = "tsbuttExport"
         Me.tsbuttExport.Size = New System.Drawing.Size(89, 22)
-        Me.tsbuttExport.Text = "Export Lanrilix"
+        Me.tsbuttExport.Text = "Export Excel"
         '
         'ToolStripSeparator1
         '

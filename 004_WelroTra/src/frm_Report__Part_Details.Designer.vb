@@ -68,7 +68,7 @@ Partial Class frm_Report__Part_Details
         Me.tsbuttExport.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbuttExport.Name = "tsbuttExport"
         Me.tsbuttExport.Size = New System.Drawing.Size(92, 22)
-        Me.tsbuttExport.Text = "Export Lanrilix"
+        Me.tsbuttExport.Text = "Export Excel"
         '
         'ToolStripSeparator1
         '
