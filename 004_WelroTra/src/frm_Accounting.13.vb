@@ -51,13 +51,13 @@ Partial Public Class frm_Accounting
             Dim loc_max As Byte = 0
             Dim viewable_locs As String = ""
 
-            For tth As Integer = 1 To Locs.Location.GetUpperBound(0)
+            For iLoc As Integer = 1 To Locs.Location.GetUpperBound(0)
                 ' A location is sent only if the current user has Accounting access to it and its
                 ' ID_String stands between "*" marks in the tech's Location text.
-                If Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Accounting, tth) AndAlso ("*" & Personnel_OLD_LIST(g).Location).IndexOf("*" & Locs.Location(tth).ID_String & "*") <> -1 Then
+                If Per.mod_Per.Check_My_Access(Per.mod_Per.Access_Levels.Accounting, iLoc) AndAlso ("*" & Personnel_OLD_LIST(g).Location).IndexOf("*" & Locs.Location(iLoc).ID_String & "*") <> -1 Then
                     loc_max = loc_max + 1
-                    s = s & Locs.Location(tth).Loc_Name & "<"
-                    viewable_locs = viewable_locs & Locs.Location(tth).Loc_Name & vbNewLine
+                    s = s & Locs.Location(iLoc).Loc_Name & "<"
+                    viewable_locs = viewable_locs & Locs.Location(iLoc).Loc_Name & vbNewLine
                 End If
             Next
 

@@ -27,13 +27,13 @@ Partial Public Class frm_Accounting_v7
 			.Add("Mileage", 50)
 		End With
 
-		Dim xta As String
+		Dim TPayMeth As String
 		Dim xTemp As ListViewItem
 		' Slots 1 to 3 hold the second and later payment methods; with all four methods present,
 		' account takes the main row and cash, card and check fill slots 1 to 3, so the array
 		' never overflows.
-		Dim xar(3) As String
-		Dim Xai As Byte
+		Dim aPayMeth(3) As String
+		Dim numPayMeth As Byte
 
 		Dim Labor_Pay_Sub_Total, Part_Pay_Sub_Total As Double
 		Dim Payroll_Base_Pay_Total, SubTotal_Pay As Double
@@ -43,18 +43,18 @@ Partial Public Class frm_Accounting_v7
 		Dim Tax_Total, Collected_Payment As Double
 		Dim SubTotal_Mileage As Double
 
-		Dim xstt As String
-		For Each xj In Working_Jobs
-			If xj.Process_Flag <> Current_View Then Continue For
-			With xj
-				xar(1) = ""
-				xar(2) = ""
-				xar(3) = ""
+		Dim sTask As String
+		For Each Working_Job In Working_Jobs
+			If Working_Job.Process_Flag <> Current_View Then Continue For
+			With Working_Job
+				aPayMeth(1) = ""
+				aPayMeth(2) = ""
+				aPayMeth(3) = ""
 
-				xstt = .Task
-				If .Status = 6 Then xstt = "GOA"
+				sTask = .Task
+				If .Status = 6 Then sTask = "GOA"
 
-				If Refresh_Pass_Check(xj) Then
+				If Refresh_Pass_Check(Working_Job) Then
 					' Month is unpadded and day is two digits, e.g. 3/07.
 					xTemp = New ListViewItem(.Date_PayPeriod.Month & "/" & Format(.Date_PayPeriod.Day, "00"))
 					If .Status = 6 Then
@@ -62,46 +62,46 @@ Partial Public Class frm_Accounting_v7
 						' plain GOA.
 						If .Account <> "" Then xTemp.SubItems.Add("AC-GOA") Else xTemp.SubItems.Add("GOA")
 					Else
-						xTemp.SubItems.Add(xstt)
+						xTemp.SubItems.Add(sTask)
 					End If
 					xTemp.SubItems.Add(.InvoiceNum)
-					xta = ""
+					TPayMeth = ""
 
 					If .Status <> 5 Then
-						Xai = 0
+						numPayMeth = 0
 						If .Payment_Account > 0 Then
 							' The account amount is shown net of Additional_Pay, e.g. 150.00 and
 							' 20.00 show "130.00 ac", while Collected_Payment below adds the full
 							' 150.00.
-							xta = Format(.Payment_Account - .Additional_Pay, "####0.00") & " ac"
+							TPayMeth = Format(.Payment_Account - .Additional_Pay, "####0.00") & " ac"
 						End If
 
 						If .Payment_Cash > 0 Then
-							If xta <> "" Then
-								Xai += 1
+							If TPayMeth <> "" Then
+								numPayMeth += 1
 								' Format "####0.00" always gives two decimals and at least one
 								' leading digit, e.g. 0.5 becomes "0.50".
-								xar(Xai) = Format(.Payment_Cash, "####0.00") & " ca"
+								aPayMeth(numPayMeth) = Format(.Payment_Cash, "####0.00") & " ca"
 							Else
-								xta = Format(.Payment_Cash, "####0.00") & " ca"
+								TPayMeth = Format(.Payment_Cash, "####0.00") & " ca"
 							End If
 						End If
 
 						If .Payment_CC > 0 Then
-							If xta <> "" Then
-								Xai += 1
-								xar(Xai) = Format(.Payment_CC, "####0.00") & " cc"
+							If TPayMeth <> "" Then
+								numPayMeth += 1
+								aPayMeth(numPayMeth) = Format(.Payment_CC, "####0.00") & " cc"
 							Else
-								xta = Format(.Payment_CC, "####0.00") & " cc"
+								TPayMeth = Format(.Payment_CC, "####0.00") & " cc"
 							End If
 						End If
 
 						If .Payment_Check > 0 Then
-							If xta <> "" Then
-								Xai += 1
-								xar(Xai) = Format(.Payment_Check, "####0.00") & " ck"
+							If TPayMeth <> "" Then
+								numPayMeth += 1
+								aPayMeth(numPayMeth) = Format(.Payment_Check, "####0.00") & " ck"
 							Else
-								xta = Format(.Payment_Check, "####0.00") & " ck"
+								TPayMeth = Format(.Payment_Check, "####0.00") & " ck"
 							End If
 						End If
 					End If
@@ -110,7 +110,7 @@ Partial Public Class frm_Accounting_v7
 					' collected total.
 					Collected_Payment += CDbl(.Payment_Account + .Payment_Cash + .Payment_CC + .Payment_Check)
 
-					xTemp.SubItems.Add(xta)
+					xTemp.SubItems.Add(TPayMeth)
 					xTemp.SubItems.Add(.TC)
 					xTemp.SubItems.Add(IIf(.BasePay <> 0, String.Format("{0:c}", .BasePay), ""))
 					Payroll_Base_Pay_Total += CDbl(.BasePay)
@@ -138,25 +138,25 @@ Partial Public Class frm_Accounting_v7
 					lvTemp.Items.Add(xTemp)
 
 					' Extra payment rows come out in reverse order: with account, cash and check
-					' paid, the job row shows account, then a check row, then a cash row. Xai
+					' paid, the job row shows account, then a check row, then a cash row. numPayMeth
 					' always ends at zero here, so a status 5 job, which skips the reset, adds no
 					' extra rows.
-					While Xai <> 0
+					While numPayMeth <> 0
 						xTemp = New ListViewItem
 						xTemp.SubItems.Add("")
 						xTemp.SubItems.Add("")
 						' Two empty subitems plus the item's own empty text put this amount under
 						' the Payment column.
-						xTemp.SubItems.Add(xar(Xai))
+						xTemp.SubItems.Add(aPayMeth(numPayMeth))
 						lvTemp.Items.Add(xTemp)
-						Xai -= 1
+						numPayMeth -= 1
 					End While
 
-					xta = ""
-					If .Account <> "" Then xta = "     Account: " & .Account
-					If .Notes <> "" Then xta &= "     Notes: " & .Notes
+					TPayMeth = ""
+					If .Account <> "" Then TPayMeth = "     Account: " & .Account
+					If .Notes <> "" Then TPayMeth &= "     Notes: " & .Notes
 					' Account and notes go on one row of their own, starting in the Date column.
-					If xta <> "" Then lvTemp.Items.Add(xta)
+					If TPayMeth <> "" Then lvTemp.Items.Add(TPayMeth)
 				End If
 			End With
 		Next
@@ -325,10 +325,10 @@ Partial Public Class frm_Accounting_v7
 		xTemp.Add("Sub Area", 50)
 		xTemp.Add("Account", 50)
 
-		Dim xta As String
+		Dim TPayMeth As String
 		Dim xlv As ListViewItem
-		Dim xar(3) As String
-		Dim Xai As Byte
+		Dim aPayMeth(3) As String
+		Dim numPayMeth As Byte
 
 		Dim Invoice_Labor_Total, Labor_Pay_Sub_Total As Double
 		Dim Payroll_Base_Pay_Total, SubTotal_Pay As Double
@@ -338,69 +338,69 @@ Partial Public Class frm_Accounting_v7
 		Dim Tax_Total, Collected_Payment As Double
 		Dim SubTotal_Mileage As Double
 
-		Dim xstt As String
+		Dim sTask As String
 		' Decimal, matching Cost_of_Goods, which is added without conversion.
 		Dim Invoice_CoGoods As Decimal = 0
 		Dim Subtotal_Parts_Paid As Double = 0
 
-		For Each xj In Working_Jobs
-			If xj.Process_Flag <> Current_View Then Continue For
-			With xj
-				xar(1) = ""
-				xar(2) = ""
-				xar(3) = ""
+		For Each Working_Job In Working_Jobs
+			If Working_Job.Process_Flag <> Current_View Then Continue For
+			With Working_Job
+				aPayMeth(1) = ""
+				aPayMeth(2) = ""
+				aPayMeth(3) = ""
 
-				xstt = .Task
-				If .Status = 6 Then xstt = "GOA"
+				sTask = .Task
+				If .Status = 6 Then sTask = "GOA"
 
-				If Refresh_Pass_Check(xj) Then
+				If Refresh_Pass_Check(Working_Job) Then
 					xlv = New ListViewItem(.Date_PayPeriod.Month & "/" & Format(.Date_PayPeriod.Day, "00"))
 					If .Status = 6 Then
 						If .Account <> "" Then xlv.SubItems.Add("AC-GOA") Else xlv.SubItems.Add("GOA")
 					Else
-						xlv.SubItems.Add(xstt)
+						xlv.SubItems.Add(sTask)
 					End If
 
 					xlv.SubItems.Add(.InvoiceNum)
-					xta = ""
+					TPayMeth = ""
 
 					If .Status <> 5 Then
-						Xai = 0
+						numPayMeth = 0
 						If .Payment_Account > 0 Then
-							xta = Format(.Payment_Account - .Additional_Pay, "####0.00") & " ac"
+							TPayMeth = Format(.Payment_Account - .Additional_Pay, "####0.00") & " ac"
 						End If
 
 						If .Payment_Cash > 0 Then
-							If xta <> "" Then
-								Xai += 1
-								xar(Xai) = Format(.Payment_Cash, "####0.00") & " ca"
+							If TPayMeth <> "" Then
+								numPayMeth += 1
+								aPayMeth(numPayMeth) = Format(.Payment_Cash, "####0.00") & " ca"
 							Else
-								xta = Format(.Payment_Cash, "####0.00") & " ca"
+								TPayMeth = Format(.Payment_Cash, "####0.00") & " ca"
 							End If
 						End If
 
 						If .Payment_CC > 0 Then
-							If xta <> "" Then
-								Xai += 1
-								xar(Xai) = Format(.Payment_CC, "####0.00") & " cc"
+							If TPayMeth <> "" Then
+								numPayMeth += 1
+								aPayMeth(numPayMeth) = Format(.Payment_CC, "####0.00") & " cc"
 							Else
-								xta = Format(.Payment_CC, "####0.00") & " cc"
+								TPayMeth = Format(.Payment_CC, "####0.00") & " cc"
 							End If
 						End If
 
 						If .Payment_Check > 0 Then
-							If xta <> "" Then
-								Xai += 1
-								xar(Xai) = Format(.Payment_Check, "####0.00") & " ck"
+							If TPayMeth <> "" Then
+								numPayMeth += 1
+								aPayMeth(numPayMeth) = Format(.Payment_Check, "####0.00") & " ck"
 							Else
-								xta = Format(.Payment_Check, "####0.00") & " ck"
+								TPayMeth = Format(.Payment_Check, "####0.00") & " ck"
 							End If
 						End If
 					End If
 
 					Collected_Payment += CDbl(.Payment_Account + .Payment_Cash + .Payment_CC + .Payment_Check)
 
-					xlv.SubItems.Add(xta)
+					xlv.SubItems.Add(TPayMeth)
 					xlv.SubItems.Add(.TC)
 					xlv.SubItems.Add(IIf(.BasePay <> 0, String.Format("{0:c}", .BasePay), ""))
 					Payroll_Base_Pay_Total += CDbl(.BasePay)
@@ -433,19 +433,19 @@ Partial Public Class frm_Accounting_v7
 
 					lvTemp.Items.Add(xlv)
 
-					While Xai <> 0
+					While numPayMeth <> 0
 						xlv = New ListViewItem
 						xlv.SubItems.Add("")
 						xlv.SubItems.Add("")
-						xlv.SubItems.Add(xar(Xai))
+						xlv.SubItems.Add(aPayMeth(numPayMeth))
 						lvTemp.Items.Add(xlv)
-						Xai -= 1
+						numPayMeth -= 1
 					End While
 
-					xta = ""
+					TPayMeth = ""
 					' Account is already in its own column, so only notes go on this row.
-					If .Notes <> "" Then xta &= "     Notes: " & .Notes
-					If xta <> "" Then lvTemp.Items.Add(xta)
+					If .Notes <> "" Then TPayMeth &= "     Notes: " & .Notes
+					If TPayMeth <> "" Then lvTemp.Items.Add(TPayMeth)
 				End If
 			End With
 		Next

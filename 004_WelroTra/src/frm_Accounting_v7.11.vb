@@ -50,17 +50,17 @@ Partial Public Class frm_Accounting_v7
         End If
 
         ''make headers
-        Dim Asb As String
+        Dim sCell As String
         ' Column 4 of lvCalls becomes four columns (Cash, Check, Credit, Ac). Every later column
         ' in Tmp_View therefore sits three places to the right of its lvCalls index.
-        For Asb0 As Integer = 0 To lvCalls.Columns.Count - 1
-            If Asb0 = 4 Then
+        For iCol As Integer = 0 To lvCalls.Columns.Count - 1
+            If iCol = 4 Then
                 Tmp_View.Columns.Add("Cash")
                 Tmp_View.Columns.Add("Check")
                 Tmp_View.Columns.Add("Credit")
                 Tmp_View.Columns.Add("Ac")
             Else
-                Tmp_View.Columns.Add(lvCalls.Columns(Asb0).Text.ToString(), lvCalls.Columns(Asb0).Width)
+                Tmp_View.Columns.Add(lvCalls.Columns(iCol).Text.ToString(), lvCalls.Columns(iCol).Width)
             End If
         Next
 
@@ -68,13 +68,13 @@ Partial Public Class frm_Accounting_v7
         For Each CurRow As ListViewItem In lvCalls.Items
             Dim curSubItem As ListViewItem = New ListViewItem(CurRow.Text.ToString)
 
-            For Asb0 As Integer = 1 To CurRow.SubItems.Count - 1
+            For iCol As Integer = 1 To CurRow.SubItems.Count - 1
 
-                If Asb0 = 4 Then
-                    If CurRow.SubItems(Asb0).Text <> "" Then
+                If iCol = 4 Then
+                    If CurRow.SubItems(iCol).Text <> "" Then
 
                         ''parse the string
-                        Dim Tmp_String As String = CurRow.SubItems(Asb0).Text.ToUpper 'I#### CA##/## CC##/## AC##/##
+                        Dim Tmp_String As String = CurRow.SubItems(iCol).Text.ToUpper 'I#### CA##/## CC##/## AC##/##
                         ' Removing the space before each tag joins the tag to the text before it,
                         ' so each split part carries one tag. Val reads only the leading number of
                         ' a part, so "20 CA" becomes "20CA" and gives 20. A part that starts with
@@ -119,21 +119,21 @@ Partial Public Class frm_Accounting_v7
                         curSubItem.SubItems.Add("")
                     End If
 
-                ElseIf Asb0 = 11 Then
+                ElseIf iCol = 11 Then
                     ' This index is the lvCalls column 11, which lands at Tmp_View position 14.
-                    Asb = CurRow.SubItems(Asb0).Text
+                    sCell = CurRow.SubItems(iCol).Text
                     ' Option 3 keeps only the text before the "/" in this column. Other options
                     ' leave it unchanged.
                     If Number = 3 Then
-                        If Asb.Contains("/") Then
-                            Asb = Asb.Substring(0, Asb.IndexOf("/")).Trim
+                        If sCell.Contains("/") Then
+                            sCell = sCell.Substring(0, sCell.IndexOf("/")).Trim
                         End If
                     End If
-                    curSubItem.SubItems.Add(Asb)
+                    curSubItem.SubItems.Add(sCell)
 
                 Else
-                    Asb = CurRow.SubItems(Asb0).Text
-                    curSubItem.SubItems.Add(Asb)
+                    sCell = CurRow.SubItems(iCol).Text
+                    curSubItem.SubItems.Add(sCell)
 
                 End If
             Next
@@ -146,16 +146,16 @@ Partial Public Class frm_Accounting_v7
         For Each CurRow As ListViewItem In lvTotals.Items
             Dim curSubItem As ListViewItem = New ListViewItem(CurRow.Text.ToString)
 
-            For Asb0 As Integer = 1 To CurRow.SubItems.Count - 1
+            For iCol As Integer = 1 To CurRow.SubItems.Count - 1
                 ' The totals row puts its column 4 value under Cash and leaves the other three
                 ' payment cells blank. This keeps the totals aligned with the call columns.
-                If Asb0 = 4 Then
-                    curSubItem.SubItems.Add(CurRow.SubItems(Asb0).Text.ToString)
+                If iCol = 4 Then
+                    curSubItem.SubItems.Add(CurRow.SubItems(iCol).Text.ToString)
                     curSubItem.SubItems.Add("")
                     curSubItem.SubItems.Add("")
                     curSubItem.SubItems.Add("")
                 Else
-                    curSubItem.SubItems.Add(CurRow.SubItems(Asb0).Text.ToString)
+                    curSubItem.SubItems.Add(CurRow.SubItems(iCol).Text.ToString)
                 End If
             Next
             Tmp_View.Items.Add(curSubItem)
@@ -165,77 +165,77 @@ Partial Public Class frm_Accounting_v7
         For Each Item As ListViewItem In Tmp_View.Items
             ' Rows with fewer than 8 cells, such as the empty separator row, are not formatted.
             If Item.SubItems.Count >= 8 Then
-                Dim Asb0 As Integer
+                Dim iCol As Integer
                 Dim TmpStr As String
 
                 ' These indexes are Tmp_View positions after the payment split. 8, 9, 11, 12 and
                 ' 15 here correspond to lvCalls columns 5, 6, 8, 9 and 12.
-                Asb0 = 8
-                If Item.SubItems(Asb0).Text <> "" Then
-                    If Item.SubItems(Asb0).Text.IndexOf("/") > -1 Then
+                iCol = 8
+                If Item.SubItems(iCol).Text <> "" Then
+                    If Item.SubItems(iCol).Text.IndexOf("/") > -1 Then
                         ''if number format it
-                        TmpStr = Item.SubItems(Asb0).Text
+                        TmpStr = Item.SubItems(iCol).Text
                         ' Keeps only the text after the first "/", so "3/4.5" is written as
                         ' "4.50".
                         TmpStr = TmpStr.Substring(TmpStr.IndexOf("/") + 1)
-                        Item.SubItems(Asb0).Text = Format(Val(TmpStr), "###0.00")
+                        Item.SubItems(iCol).Text = Format(Val(TmpStr), "###0.00")
                     End If
                 End If
 
-                Asb0 = 9
-                If Item.SubItems(Asb0).Text <> "" Then
-                    If Item.SubItems(Asb0).Text.IndexOf("/") > -1 Then
+                iCol = 9
+                If Item.SubItems(iCol).Text <> "" Then
+                    If Item.SubItems(iCol).Text.IndexOf("/") > -1 Then
                         ''if number format it
-                        TmpStr = Item.SubItems(Asb0).Text
+                        TmpStr = Item.SubItems(iCol).Text
                         TmpStr = TmpStr.Substring(TmpStr.IndexOf("/") + 1)
-                        Item.SubItems(Asb0).Text = Format(Val(TmpStr), "###0.00")
+                        Item.SubItems(iCol).Text = Format(Val(TmpStr), "###0.00")
                     End If
                 End If
 
                 ''formats hrs
-                Asb0 = 11
-                If Item.SubItems(Asb0).Text <> "" Then
-                    If Item.SubItems(Asb0).Text.IndexOf("/") > -1 Then
+                iCol = 11
+                If Item.SubItems(iCol).Text <> "" Then
+                    If Item.SubItems(iCol).Text.IndexOf("/") > -1 Then
                         ''if number format it
-                        TmpStr = Item.SubItems(Asb0).Text
+                        TmpStr = Item.SubItems(iCol).Text
                         TmpStr = TmpStr.Substring(TmpStr.IndexOf("/") + 1)
-                        Item.SubItems(Asb0).Text = Format(Val(TmpStr), "###0.00")
+                        Item.SubItems(iCol).Text = Format(Val(TmpStr), "###0.00")
                     End If
                 End If
 
                 ''formats rate
-                Asb0 = 12
-                If Item.SubItems(Asb0).Text <> "" Then
-                    If Item.SubItems(Asb0).Text.IndexOf("/") > -1 Then
+                iCol = 12
+                If Item.SubItems(iCol).Text <> "" Then
+                    If Item.SubItems(iCol).Text.IndexOf("/") > -1 Then
                         ''if number format it
-                        TmpStr = Item.SubItems(Asb0).Text
+                        TmpStr = Item.SubItems(iCol).Text
                         TmpStr = TmpStr.Substring(TmpStr.IndexOf("/") + 1)
-                        Item.SubItems(Asb0).Text = Format(Val(TmpStr), "###0.00")
+                        Item.SubItems(iCol).Text = Format(Val(TmpStr), "###0.00")
                     End If
                 End If
 
                 '' miles
-                Asb0 = 15
+                iCol = 15
                 If Number = 3 Then
 
-                    If Item.SubItems(Asb0).Text <> "" Then
-                        If Item.SubItems(Asb0).Text.IndexOf("/") > -1 Then
+                    If Item.SubItems(iCol).Text <> "" Then
+                        If Item.SubItems(iCol).Text.IndexOf("/") > -1 Then
                             ''if number format it
-                            TmpStr = Item.SubItems(Asb0).Text
+                            TmpStr = Item.SubItems(iCol).Text
                             ' Option 3 keeps the miles before the "/" instead of after it, so
                             ' "12/8" is written as "12.00".
-                            TmpStr = TmpStr.Substring(0, Item.SubItems(Asb0).Text.IndexOf("/"))
-                            Item.SubItems(Asb0).Text = Format(Val(TmpStr), "###0.00")
+                            TmpStr = TmpStr.Substring(0, Item.SubItems(iCol).Text.IndexOf("/"))
+                            Item.SubItems(iCol).Text = Format(Val(TmpStr), "###0.00")
                         End If
                     End If
                 Else
 
-                    If Item.SubItems(Asb0).Text <> "" Then
-                        If Item.SubItems(Asb0).Text.IndexOf("/") > -1 Then
+                    If Item.SubItems(iCol).Text <> "" Then
+                        If Item.SubItems(iCol).Text.IndexOf("/") > -1 Then
                             ''if number format it
-                            TmpStr = Item.SubItems(Asb0).Text
+                            TmpStr = Item.SubItems(iCol).Text
                             TmpStr = TmpStr.Substring(TmpStr.IndexOf("/") + 1)
-                            Item.SubItems(Asb0).Text = Format(Val(TmpStr), "###0.00")
+                            Item.SubItems(iCol).Text = Format(Val(TmpStr), "###0.00")
                         End If
                     End If
 

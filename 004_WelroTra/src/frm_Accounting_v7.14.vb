@@ -184,12 +184,12 @@ skip_sub_engine:
 ' When the loop is left through GoTo, aa still holds the matching entry. If nothing matched, the
 ' loop finishes and Exit Sub runs first.
 found_auth_adj:
-        Dim slaa As New Accounting.Auth_Adjustment__Detail
-        slaa.Decompile_Call(aa.Compile_Call)
+        Dim aa_Copy As New Accounting.Auth_Adjustment__Detail
+        aa_Copy.Decompile_Call(aa.Compile_Call)
 
         For Each c In Working_Jobs
             If c.Call_UID = sGuid(lvCalls.SelectedItems(0).SubItems(30).Text) Then
-                Auth_Adj__Apply(slaa, c, sAuth, False)
+                Auth_Adj__Apply(aa_Copy, c, sAuth, False)
                 Refresh_Totals()
                 Refresh_Changes()
                 Exit Sub

@@ -435,10 +435,10 @@ Partial Public Class frm_Accounts
         If MessageBox.Show("This account will be created for every location, Continue?", "Create Accounts", MessageBoxButtons.YesNoCancel) <> Windows.Forms.DialogResult.Yes Then Exit Sub
 
 
-        Dim LAL As Accountsx.Account__Detail = Get_Screen(4, 4, True)
+        Dim New_Acc As Accountsx.Account__Detail = Get_Screen(4, 4, True)
 
 
-        Dim Rab As Location.Location__Detail = Nothing
+        Dim oLoc As Location.Location__Detail = Nothing
         Dim G As Guid = Guid.NewGuid
 
         Clipboard.SetText(G.ToString)
@@ -448,29 +448,29 @@ Partial Public Class frm_Accounts
             If MA.Locations.Count = 0 Then Continue For
 
 
-            For Each Rab In MA.Locations
-                If Not Rab.Disabled Then Exit For
+            For Each oLoc In MA.Locations
+                If Not oLoc.Disabled Then Exit For
             Next
 
-            If IsNothing(Rab) OrElse Rab.Disabled Then Continue For
+            If IsNothing(oLoc) OrElse oLoc.Disabled Then Continue For
 
 
-            LAL.Locs_Vis = ""
+            New_Acc.Locs_Vis = ""
             If MA.Loc_List.Count > 1 Then
                 For Each B In MA.Loc_List
-                    LAL.Locs_Vis &= B.ToString & "*"
+                    New_Acc.Locs_Vis &= B.ToString & "*"
                 Next
             End If
 
-            LAL.Loc_ID__Old = Rab.ID_Num
-            LAL.Loc_ID = Rab.Loc_ID
-            LAL.Location = Rab.Loc_Name
-            LAL.UID = Guid.NewGuid
-            LAL.Acc_ID = IDSS.Misc.Get_Special_ID()
-            LAL.Group_UID = G
+            New_Acc.Loc_ID__Old = oLoc.ID_Num
+            New_Acc.Loc_ID = oLoc.Loc_ID
+            New_Acc.Location = oLoc.Loc_Name
+            New_Acc.UID = Guid.NewGuid
+            New_Acc.Acc_ID = IDSS.Misc.Get_Special_ID()
+            New_Acc.Group_UID = G
 
 
-            SendData(5050, Sections.Location_Settings, LAL.Loc_ID, my_ID, {LAL.Compile_v5}, Nothing, Nothing)
+            SendData(5050, Sections.Location_Settings, New_Acc.Loc_ID, my_ID, {New_Acc.Compile_v5}, Nothing, Nothing)
         Next
 
         MsgBox("done")

@@ -190,12 +190,12 @@ Partial Public Class frm_CallScreen_New
                        9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20,
                        21, 22, 23, 24}, New Byte() {1, 2, 3, 4, 5, 6, 7, 8})
             'Send
-            Dim sZz, sData As String
+            Dim sEncrypted, sData As String
             sData = Screen_Detail.New_Call_Info.Compile_4()
-            sZz = Crypto.Encrypt_B64(sData)
+            sEncrypted = Crypto.Encrypt_B64(sData)
 
 
-            WCF_Engine.Send_Data__Phaseout(202, sZz, "", sInt(Selected_Location.TimeAdj), 0, Selected_Location.Loc_ID, 0, PRIRELOR.WCF_Engine.Sections.Active_Jobs, My_ID)
+            WCF_Engine.Send_Data__Phaseout(202, sEncrypted, "", sInt(Selected_Location.TimeAdj), 0, Selected_Location.Loc_ID, 0, PRIRELOR.WCF_Engine.Sections.Active_Jobs, My_ID)
 
             Me.Enabled = False
             Me.Let_This_Close = True

@@ -411,7 +411,7 @@ Partial Public Class frm_CallScreen_New
         pbChecks.Visible = Selected_Location.AcceptChecks
         pbCredit.Visible = Selected_Location.AcceptCredit
 
-        Dim ccx As String = cmbRef.Text
+        Dim Old_Text As String = cmbRef.Text
         cmbRef.Items.Clear()
         Dim i As Integer
         Dim check(15) As Boolean
@@ -439,7 +439,7 @@ Partial Public Class frm_CallScreen_New
         cmbRef.Items.Add("Could Not Ask")
 
         cmbRef.Text = "Could Not Ask"
-        ccx = cmbAccount.Text
+        Old_Text = cmbAccount.Text
         ' Locksmith users do not get the account list rebuilt.
         If My_Settings.MeMe.JobTitle <> Per.mod_Per.Job_Titles.Locksmith Then
             cmbAccount.Items.Clear()
@@ -468,7 +468,7 @@ Partial Public Class frm_CallScreen_New
                 End If
             Next
             ' The earlier account text is restored after the list is rebuilt.
-            cmbAccount.Text = ccx
+            cmbAccount.Text = Old_Text
             Call Check_Account_Selection()
         End If
 

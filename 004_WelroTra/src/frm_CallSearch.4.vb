@@ -427,15 +427,15 @@ Partial Public Class frm_CallSearch
             Next i
             str = Locs.Location.GetUpperBound(0) & "<" & str
         Else
-            Dim zz As IDSS.Location.Location__Detail = IDSS.Location.Locations.Get_Location__By_FullName(cmbLocation.Text)
+            Dim tLoc As IDSS.Location.Location__Detail = IDSS.Location.Locations.Get_Location__By_FullName(cmbLocation.Text)
             ' If the combo text matches no location, nothing is sent and the menu item is enabled
             ' again. The grid has already been cleared by this point.
-            If IsNothing(zz) Then
+            If IsNothing(tLoc) Then
                 tsPullRequest.Enabled = True
                 Exit Sub
             End If
 
-            str = 1 & "<" & zz.Loc_Name & "<"
+            str = 1 & "<" & tLoc.Loc_Name & "<"
         End If
 
         TCP_Con.Send_Data("04110" & str)

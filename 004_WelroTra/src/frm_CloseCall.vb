@@ -447,16 +447,16 @@ Next_GX:
             End While
 
             '   Add all Auth_Adj in the list that are defaulted checked
-            For Each dordaVio In Me.Auth_Adjustments
-                If dordaVio.Default_Checked_On_Live_Call_Complete Then
+            For Each oAdj In Me.Auth_Adjustments
+                If oAdj.Default_Checked_On_Live_Call_Complete Then
                     Dim r As Janus.Windows.GridEX.GridEXRow
                     r = Me.gxAA.AddItem
                     r.BeginEdit()
-                    r.Cells("Selected").Value = dordaVio.Default_Checked_On_Live_Call_Complete
-                    r.Cells("Auth Adj").Value = dordaVio.Title
-                    r.Cells("Amt").Value = dordaVio.Amount
-                    r.Cells("Affect Gross").Value = IIf(dordaVio.Affect_Gross = True, "yes", "")
-                    r.Cells("ID").Value = dordaVio.ID
+                    r.Cells("Selected").Value = oAdj.Default_Checked_On_Live_Call_Complete
+                    r.Cells("Auth Adj").Value = oAdj.Title
+                    r.Cells("Amt").Value = oAdj.Amount
+                    r.Cells("Affect Gross").Value = IIf(oAdj.Affect_Gross = True, "yes", "")
+                    r.Cells("ID").Value = oAdj.ID
                     r.EndEdit()
 
 
@@ -464,16 +464,16 @@ Next_GX:
             Next
 
             '   Add all Auth_Adj in the list that are defaulted UN CHECKED
-            For Each dordaVio In Me.Auth_Adjustments
-                If dordaVio.Default_Checked_On_Live_Call_Complete = False Then
+            For Each oAdj In Me.Auth_Adjustments
+                If oAdj.Default_Checked_On_Live_Call_Complete = False Then
                     Dim r As Janus.Windows.GridEX.GridEXRow
                     r = Me.gxAA.AddItem
                     r.BeginEdit()
-                    r.Cells("Selected").Value = dordaVio.Default_Checked_On_Live_Call_Complete
-                    r.Cells("Auth Adj").Value = dordaVio.Title
-                    r.Cells("Amt").Value = dordaVio.Amount
-                    r.Cells("Affect Gross").Value = IIf(dordaVio.Affect_Gross = True, "yes", "")
-                    r.Cells("ID").Value = dordaVio.ID
+                    r.Cells("Selected").Value = oAdj.Default_Checked_On_Live_Call_Complete
+                    r.Cells("Auth Adj").Value = oAdj.Title
+                    r.Cells("Amt").Value = oAdj.Amount
+                    r.Cells("Affect Gross").Value = IIf(oAdj.Affect_Gross = True, "yes", "")
+                    r.Cells("ID").Value = oAdj.ID
                     r.EndEdit()
 
                 End If
