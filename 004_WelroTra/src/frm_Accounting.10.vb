@@ -260,7 +260,7 @@ Partial Public Class frm_Accounting
                     Working_Detail(iIndex).Changed = True
                     Working_Detail(iIndex).Date_PayPeriod = dtNewDate
                     ' Month unpadded, day padded, e.g. March 7 shows as "3/07".
-                    lvCalls.SelectedItems(z - 1).SubItems(1).Text = dtNewDate.Month & CStr(Format(dtNewDate.Day, "/00"))
+                    lvCalls.SelectedItems(z - 1).SubItems(1).Text = dtNewDate.Month & Format(dtNewDate.Day, "/00")
                     Exit For
                 End If
             Next iIndex

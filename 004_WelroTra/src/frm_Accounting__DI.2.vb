@@ -54,20 +54,20 @@ Public Class frm_Accounting__DI
             r.Cells("Customer").Value = w.Cus_Name
             ' Zero amounts show as blank instead of a formatted zero. Total and Disp Quoted always
             ' show, even at zero. "c" formats with the current culture's currency.
-            r.Cells("Cash").Value = IIf(w.Amt_Cash = 0, "", CDec(w.Amt_Cash).ToString("c"))
-            r.Cells("Check").Value = IIf(w.Amt_Check = 0, "", CDec(w.Amt_Check).ToString("c"))
-            r.Cells("CC").Value = IIf(w.Amt_Credit = 0, "", CDec(w.Amt_Credit).ToString("c"))
+            r.Cells("Cash").Value = IIf(w.Amt_Cash = 0, "", w.Amt_Cash.ToString("c"))
+            r.Cells("Check").Value = IIf(w.Amt_Check = 0, "", w.Amt_Check.ToString("c"))
+            r.Cells("CC").Value = IIf(w.Amt_Credit = 0, "", w.Amt_Credit.ToString("c"))
             r.Cells("CC Approval").Value = w.Amt_Credit__Approval
             r.Cells("CC Last 4").Value = w.Amt_Credit__Last4
-            r.Cells("Billed").Value = IIf(w.Amt_Account__PHaseOUT = 0, "", CDec(w.Amt_Account__PHaseOUT).ToString("c"))
-            r.Cells("Total").Value = CDec(w.Amt_Quote__Collected).ToString("c")
-            r.Cells("3rd Party Billed").Value = IIf(w.Amt_Billed_To_Other = 0, "", CDec(w.Amt_Billed_To_Other).ToString("c"))
-            r.Cells("Disp Quoted").Value = CDec(w.Amt_Quote__Confirmed).ToString("c")
+            r.Cells("Billed").Value = IIf(w.Amt_Account__PHaseOUT = 0, "", w.Amt_Account__PHaseOUT.ToString("c"))
+            r.Cells("Total").Value = w.Amt_Quote__Collected.ToString("c")
+            r.Cells("3rd Party Billed").Value = IIf(w.Amt_Billed_To_Other = 0, "", w.Amt_Billed_To_Other.ToString("c"))
+            r.Cells("Disp Quoted").Value = w.Amt_Quote__Confirmed.ToString("c")
             ' Parts and Labor are blank whenever their line-item text is empty, even if the total
             ' is not zero.
-            r.Cells("Parts").Value = IIf(String.IsNullOrEmpty(w.LS__Parts), "", CDec(w.Parts_Total).ToString("c"))
-            r.Cells("Labor").Value = IIf(String.IsNullOrEmpty(w.LS__Labor), "", CDec(w.Labor_Total).ToString("c"))
-            r.Cells("Tax").Value = IIf(w.LS__Tax_Total = 0, "", CDec(w.LS__Tax_Total).ToString("c"))
+            r.Cells("Parts").Value = IIf(String.IsNullOrEmpty(w.LS__Parts), "", w.Parts_Total.ToString("c"))
+            r.Cells("Labor").Value = IIf(String.IsNullOrEmpty(w.LS__Labor), "", w.Labor_Total.ToString("c"))
+            r.Cells("Tax").Value = IIf(w.LS__Tax_Total = 0, "", w.LS__Tax_Total.ToString("c"))
             r.Cells("Job Notes").Value = w.Job_Notes
 
             ' Reset per row. Each part ends in two spaces, and Trim drops the last pair, e.g.

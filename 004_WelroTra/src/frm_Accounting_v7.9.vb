@@ -543,17 +543,17 @@ Partial Public Class frm_Accounting_v7
                 If Refresh_Pass_Check(w) = True Then
                     With w
                         ' no need for the list to calculte the tax off these items.  it is already formatted in the object.  
-                        sOutput &= CStr(.Date_Dispatched.ToString() & ",")
-                        sOutput &= CStr(Csv_Field(.Task) & ",")
-                        sOutput &= CStr(Csv_Field(CStr(.InvoiceNum)) & ",")
-                        sOutput &= CStr(Currency.Empty_Or_Money(.Payment) & ",")
-                        sOutput &= CStr(Currency.Empty_Or_Money(.Parts) & ",")
-                        sOutput &= CStr(Currency.Empty_Or_Money(.Labor) & ",")
-                        sOutput &= CStr(Currency.Empty_Or_Money(.Charged_Surcharge) & ",")
-                        sOutput &= CStr(Currency.Empty_Or_Money(.Tax) & ",")
+                        sOutput &= .Date_Dispatched.ToString() & ","
+                        sOutput &= Csv_Field(.Task) & ","
+                        sOutput &= Csv_Field(CStr(.InvoiceNum)) & ","
+                        sOutput &= Currency.Empty_Or_Money(.Payment) & ","
+                        sOutput &= Currency.Empty_Or_Money(.Parts) & ","
+                        sOutput &= Currency.Empty_Or_Money(.Labor) & ","
+                        sOutput &= Currency.Empty_Or_Money(.Charged_Surcharge) & ","
+                        sOutput &= Currency.Empty_Or_Money(.Tax) & ","
                         ' The last column has no trailing comma; the line break follows.
                         sOutput &= .Tax_Area__to_String
-                        sOutput &= CStr(vbCrLf)
+                        sOutput &= vbCrLf
                     End With
                 End If
             End If

@@ -30,7 +30,7 @@ Partial Public Class frm_Accounts
         End If
 
 
-        cmbAccountType.SelectedValue = CInt(2)
+        cmbAccountType.SelectedValue = 2
         If Per.mod_Per.Special_Account__Check() Then
             Setup_Special()
 

@@ -30,7 +30,7 @@ Partial Public Class frm_CallSearch
 
         If Cancel_Search = True Then lblSearch.Text = "Search Cancelled" : Decompile_Call_SearchX__Finished() : Exit Sub
         If r1.Results = "TO" Then lblSearch.Text = "Large Pull Delayed, Please Try Again." : Decompile_Call_SearchX__Finished() : Exit Sub
-        Dim tData As String = CStr(r1.Results)
+        Dim tData As String = r1.Results
         ' The count is read before the total, so these two reads must stay in this order.
         Dim tCount As Integer = sInt(Cut(tData, "Alz(3"))
         Dim tTotal As Long = sLong(Cut(tData, "Alz(3"))

@@ -325,8 +325,8 @@ Partial Public Class frm_CallSearch_Cloud
             Dim Guid = System.Guid.NewGuid()
 
             Dim result = Await Reports.Service.Mgr.Send_Data(10000, New String() {_CSV, SortMode.ToString(), CStr(
-                                    Calls_To_Pull_MA_ID), CStr(SDT(dtpStart.Value)),
-                                CStr(SDT(dtpEnd.Value)), CStr(Accounting_Mode), CStr(ReportModeToolStripMenuItem.Checked), CStr(Historical_Mode)}, Locations.ToArray(), {Guid})
+                                    Calls_To_Pull_MA_ID), SDT(dtpStart.Value),
+                                SDT(dtpEnd.Value), CStr(Accounting_Mode), CStr(ReportModeToolStripMenuItem.Checked), CStr(Historical_Mode)}, Locations.ToArray(), {Guid})
 
             ' The value cut from the reply by "*" controls paging. "1" starts polling for more
             ' pages.
