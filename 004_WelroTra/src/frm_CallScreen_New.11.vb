@@ -72,8 +72,7 @@ Partial Public Class frm_CallScreen_New
     ''' </summary>
     Private Function ConvertByteArrayToImage(myByteArray() As Byte) As Image
         Dim ms As New IO.MemoryStream(myByteArray, 0, myByteArray.Length)
-        Dim returnImage As Image = Image.FromStream(ms, True)
-        Return returnImage
+        Return Image.FromStream(ms, True)
     End Function
     Private Sub buttGetFaxes_MouseDown(sender As Object, e As MouseEventArgs) Handles buttGetFaxes.MouseDown
         '1- Show Faxes

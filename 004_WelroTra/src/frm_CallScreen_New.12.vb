@@ -384,8 +384,7 @@ Partial Public Class frm_CallScreen_New
         End If
     End Sub
     Private Function Check_Shopper() As Boolean
-        Dim B As Boolean = False
-        Return B
+        Return False
     End Function
     Private Sub buttQuotePr_Click(sender As System.Object, e As System.EventArgs) Handles buttQuotePr.Click
         Dim A As DialogResult
