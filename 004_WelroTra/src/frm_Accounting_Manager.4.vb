@@ -248,7 +248,7 @@ Partial Public Class frm_Accounting_Manager
         ' The skip rules must match Refresh_DetailList, or the totals will not agree with the rows
         ' shown.
         For i = 1 To Working_AccountDetail.GetUpperBound(0)
-            If cbHideCancelled.Checked = True And Working_AccountDetail(i).Status = 5 Then Continue For
+            If cbHideCancelled.Checked = True And Working_AccountDetail(i).Status = Pulsar_Call_Screen.Call_Status.Canceled Then Continue For
             If cbHide_Gas.Checked Then
                 If (Working_AccountDetail(i).Task.Contains("Gas")) Then Continue For
             End If

@@ -214,7 +214,7 @@ Partial Public Class frm_Accounting_Manager
                         ' Calls hidden by the gas or cancelled filters (Status 5) are passed over,
                         ' not checked.
                         If cbHide_Gas.Checked = True AndAlso Nitem.Task.Contains("Gas") Then
-                        ElseIf cbHideCancelled.Checked = True AndAlso Nitem.Status = 5 Then
+                        ElseIf cbHideCancelled.Checked = True AndAlso Nitem.Status = Pulsar_Call_Screen.Call_Status.Canceled Then
                         Else
                             Dim skip As Boolean = False
                             ' With Disable_Filter_Change set, calls that already have any

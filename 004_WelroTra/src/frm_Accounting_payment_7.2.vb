@@ -53,7 +53,7 @@ Partial Public Class frm_Accounting_payment_7
         ' A new call gets a new tracking ID and UID. CalluID takes this UID below.
         Selected_Call.Call_Tracking_ID = IDSS.Misc.Get_Special_ID
         Selected_Call.Call_UID = Guid.NewGuid
-        Selected_Call.Status = 4
+        Selected_Call.Status = Pulsar_Call_Screen.Call_Status.Completed
         Selected_Call.Date_Dispatched = Now
         Selected_Call.Date_PayPeriod = Start_Date
 

@@ -52,12 +52,12 @@ Partial Public Class frm_Accounting_v7
 				aPayMeth(3) = ""
 
 				sTask = .Task
-				If .Status = 6 Then sTask = "GOA"
+				If .Status = Pulsar_Call_Screen.Call_Status.GOA Then sTask = "GOA"
 
 				If Refresh_Pass_Check(Working_Job) Then
 					' Month is unpadded and day is two digits, e.g. 3/07.
 					xTemp = New ListViewItem(.Date_PayPeriod.Month & "/" & Format(.Date_PayPeriod.Day, "00"))
-					If .Status = 6 Then
+					If .Status = Pulsar_Call_Screen.Call_Status.GOA Then
 						' A GOA job with an account is tagged AC-GOA so it stands apart from a
 						' plain GOA.
 						If .Account <> "" Then xTemp.SubItems.Add("AC-GOA") Else xTemp.SubItems.Add("GOA")
@@ -67,7 +67,7 @@ Partial Public Class frm_Accounting_v7
 					xTemp.SubItems.Add(.InvoiceNum)
 					TPayMeth = ""
 
-					If .Status <> 5 Then
+					If .Status <> Pulsar_Call_Screen.Call_Status.Canceled Then
 						numPayMeth = 0
 						If .Payment_Account > 0 Then
 							' The account amount is shown net of Additional_Pay, e.g. 150.00 and
@@ -351,11 +351,11 @@ Partial Public Class frm_Accounting_v7
 				aPayMeth(3) = ""
 
 				sTask = .Task
-				If .Status = 6 Then sTask = "GOA"
+				If .Status = Pulsar_Call_Screen.Call_Status.GOA Then sTask = "GOA"
 
 				If Refresh_Pass_Check(Working_Job) Then
 					xlv = New ListViewItem(.Date_PayPeriod.Month & "/" & Format(.Date_PayPeriod.Day, "00"))
-					If .Status = 6 Then
+					If .Status = Pulsar_Call_Screen.Call_Status.GOA Then
 						If .Account <> "" Then xlv.SubItems.Add("AC-GOA") Else xlv.SubItems.Add("GOA")
 					Else
 						xlv.SubItems.Add(sTask)
@@ -364,7 +364,7 @@ Partial Public Class frm_Accounting_v7
 					xlv.SubItems.Add(.InvoiceNum)
 					TPayMeth = ""
 
-					If .Status <> 5 Then
+					If .Status <> Pulsar_Call_Screen.Call_Status.Canceled Then
 						numPayMeth = 0
 						If .Payment_Account > 0 Then
 							TPayMeth = Format(.Payment_Account - .Additional_Pay, "####0.00") & " ac"

@@ -157,7 +157,7 @@ Partial Public Class frm_Accounting_v7
                 .Call_UID = Guid.NewGuid
                 .Call_Tracking_ID = WelroTra.PRIRELOR.Misc.Get_Special_ID
                 .TechID = Target_Tech.ID
-                .Status = 4
+                .Status = Pulsar_Call_Screen.Call_Status.Completed
                 ' The call is filed under the start of the selected range as its pay period.
                 .Date_PayPeriod = dtpFrom.Value
                 .Date_Dispatched = Now

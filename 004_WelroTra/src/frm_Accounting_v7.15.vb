@@ -543,7 +543,7 @@ Partial Public Class frm_Accounting_v7
                 ' A call is kept only if it is status 4, a CDU task with no account, not OOA, with
                 ' HolHaz at or below zero, and its quoted price differs from the CDU full charge
                 ' for its time code.
-                If x.Status = 4 AndAlso x.Task.Contains("CDU") AndAlso String.IsNullOrEmpty(x.Account) AndAlso x.OOA = 0 AndAlso x.HolHaz <= 0 Then
+                If x.Status = Pulsar_Call_Screen.Call_Status.Completed AndAlso x.Task.Contains("CDU") AndAlso String.IsNullOrEmpty(x.Account) AndAlso x.OOA = 0 AndAlso x.HolHaz <= 0 Then
                     If x.Quoted <> cdu_Quote(x.TC) Then
                         nList.Add(x)
                     End If

@@ -32,12 +32,12 @@ Partial Public Class frm_Accounting_v7
             If w.Payment_Cash <> 0 Then nCash += 1 : dCash += w.Payment_Cash
             If w.Payment_Check <> 0 Then nCheck += 1 : dCheck += w.Payment_Check
             If w.Payment_CC <> 0 Then nCC += 1 : dCC += w.Payment_CC
-            If w.Status = 6 Then
+            If w.Status = Pulsar_Call_Screen.Call_Status.GOA Then
                 nGOA += 1 : dGOA += w.Payment_Account : dGOAPay += w.Pay
             ElseIf w.Payment_Account <> 0 Then
                 nAcc += 1 : dAcc += w.Payment_Account
             End If
-            If w.Status = 5 Or w.Status = 7 Then nDead += 1
+            If w.Status = Pulsar_Call_Screen.Call_Status.Canceled Or w.Status = Pulsar_Call_Screen.Call_Status.Void Then nDead += 1
             dTotal += w.Payment
             dBase += w.BasePay
             If (w.Task & "").Contains("Pick") Then

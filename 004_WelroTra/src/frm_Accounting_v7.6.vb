@@ -66,7 +66,7 @@ Partial Public Class frm_Accounting_v7
                     z_task = .Task
                     ' Status 6 jobs show and filter under the task "GOA" instead of their own
                     ' task.
-                    If .Status = 6 Then z_task = "GOA"
+                    If .Status = Pulsar_Call_Screen.Call_Status.GOA Then z_task = "GOA"
 
 
                     If Refresh_Pass_Check(shortCall) = False Then
@@ -117,13 +117,13 @@ Partial Public Class frm_Accounting_v7
                     ' the text of sub-item 17.
                     z_listItem = New ListViewItem(shortCall.CustomerName)
 
-                    If .Status = 5 Then
+                    If .Status = Pulsar_Call_Screen.Call_Status.Canceled Then
                         z_listItem.BackColor = Color.LightCoral
 
-                    ElseIf .Status = 6 Then
+                    ElseIf .Status = Pulsar_Call_Screen.Call_Status.GOA Then
                         z_listItem.BackColor = Color.LimeGreen
 
-                    ElseIf .Status = 7 Then
+                    ElseIf .Status = Pulsar_Call_Screen.Call_Status.Void Then
                         z_listItem.BackColor = Color.LightGray
 
                     ElseIf ((.Payment_Account + .Payment_Cash + .Payment_CC + .Payment_Check) <> .Quoted) And mod_General.Task_Is_Locksmith(z_task) = False Then
@@ -146,7 +146,7 @@ Partial Public Class frm_Accounting_v7
                     z_PayAdjustments = ""
 
                     ' Payment amounts are left blank for status 5, even when payments exist.
-                    If .Status <> 5 Then
+                    If .Status <> Pulsar_Call_Screen.Call_Status.Canceled Then
                         If .Payment_Account > 0 Then
                             z_PayAdjustments = Format(.Payment_Account, "####0.00") & " ac"
                         End If
@@ -456,7 +456,7 @@ Partial Public Class frm_Accounting_v7
         With w
 
             Dim z_task As String = .Task
-            If .Status = 6 Then z_task = "GOA"
+            If .Status = Pulsar_Call_Screen.Call_Status.GOA Then z_task = "GOA"
 
             If String.IsNullOrEmpty(Filter__Tax_Area) = False Then
                 ' "None" keeps only jobs whose Tax_Area is empty. Any other value is compared with
@@ -505,17 +505,17 @@ Partial Public Class frm_Accounting_v7
             If cmbStatusFilter.Text <> "" Then
                 ' The status codes follow these filter labels: 4 Complete, 5 Cancel, 6 GOA, 7
                 ' Void, 8 Quote.
-                If cmbStatusFilter.Text = "No Cancel" And .Status = 5 Then
+                If cmbStatusFilter.Text = "No Cancel" And .Status = Pulsar_Call_Screen.Call_Status.Canceled Then
                     Return False
-                ElseIf cmbStatusFilter.Text = "Complete" And .Status <> 4 Then
+                ElseIf cmbStatusFilter.Text = "Complete" And .Status <> Pulsar_Call_Screen.Call_Status.Completed Then
                     Return False
-                ElseIf cmbStatusFilter.Text = "GOA" And .Status <> 6 Then
+                ElseIf cmbStatusFilter.Text = "GOA" And .Status <> Pulsar_Call_Screen.Call_Status.GOA Then
                     Return False
-                ElseIf cmbStatusFilter.Text = "Cancel" And .Status <> 5 Then
+                ElseIf cmbStatusFilter.Text = "Cancel" And .Status <> Pulsar_Call_Screen.Call_Status.Canceled Then
                     Return False
-                ElseIf cmbStatusFilter.Text = "Void" And .Status <> 7 Then
+                ElseIf cmbStatusFilter.Text = "Void" And .Status <> Pulsar_Call_Screen.Call_Status.Void Then
                     Return False
-                ElseIf cmbStatusFilter.Text = "Quote" And .Status <> 8 Then
+                ElseIf cmbStatusFilter.Text = "Quote" And .Status <> Pulsar_Call_Screen.Call_Status.Quote Then
                     Return False
 
                 ElseIf cmbStatusFilter.Text = "GOA & Cancel" Then

@@ -20,7 +20,7 @@ Partial Public Class frm_Accounting_v7
             sTask = .Task
             ' The GOA override comes before the filter check, so task filters see "GOA" and not
             ' the job's own task.
-            If .Status = 6 Then sTask = "GOA"
+            If .Status = Pulsar_Call_Screen.Call_Status.GOA Then sTask = "GOA"
             If Not Refresh_Pass_Check(w) Then
                 Return False
             End If
@@ -29,11 +29,11 @@ Partial Public Class frm_Accounting_v7
 
                 lvTarget.SubItems.Item(0).Text = w.CustomerName
 
-                If .Status = 5 Then
+                If .Status = Pulsar_Call_Screen.Call_Status.Canceled Then
                     lvTarget.BackColor = Color.LightCoral
-                ElseIf .Status = 6 Then
+                ElseIf .Status = Pulsar_Call_Screen.Call_Status.GOA Then
                     lvTarget.BackColor = Color.LimeGreen
-                ElseIf .Status = 7 Then
+                ElseIf .Status = Pulsar_Call_Screen.Call_Status.Void Then
                     lvTarget.BackColor = Color.LightGray
                 ElseIf ((.Payment_Account + .Payment_Cash + .Payment_CC + .Payment_Check) <> .Quoted) And Not mod_General.Task_Is_Locksmith(sTask) Then
                     If .Account <> "" Then
@@ -54,7 +54,7 @@ Partial Public Class frm_Accounting_v7
                 sPay_tmp = ""
 
                 ' Cancelled jobs show no payment text.
-                If .Status <> 5 Then
+                If .Status <> Pulsar_Call_Screen.Call_Status.Canceled Then
                     If .Payment_Account > 0 Then
                         ' The account amount is shown without Additional_Pay. Trim removes the
                         ' leading spaces when there is no account amount.
@@ -183,17 +183,17 @@ Partial Public Class frm_Accounting_v7
                     y_Task = .Task
                     ' A GOA job is filtered as task "GOA", so a GOA tire job fails the "Tire"
                     ' filter.
-                    If .Status = 6 Then y_Task = "GOA"
+                    If .Status = Pulsar_Call_Screen.Call_Status.GOA Then y_Task = "GOA"
 
                     ' Status codes as the filters use them: 4 Complete, 5 Cancel, 6 GOA, 7 Void, 8
                     ' Quote.
                     If cmbStatusFilter.Text <> "" Then
-                        If cmbStatusFilter.Text = "No Cancel" And .Status = 5 Then GoTo Next_Song
-                        If cmbStatusFilter.Text = "Complete" And Not .Status = 4 Then GoTo Next_Song
-                        If cmbStatusFilter.Text = "GOA" And Not .Status = 6 Then GoTo Next_Song
-                        If cmbStatusFilter.Text = "Cancel" And Not .Status = 5 Then GoTo Next_Song
-                        If cmbStatusFilter.Text = "Void" And Not .Status = 7 Then GoTo Next_Song
-                        If cmbStatusFilter.Text = "Quote" And Not .Status = 8 Then GoTo Next_Song
+                        If cmbStatusFilter.Text = "No Cancel" And .Status = Pulsar_Call_Screen.Call_Status.Canceled Then GoTo Next_Song
+                        If cmbStatusFilter.Text = "Complete" And Not .Status = Pulsar_Call_Screen.Call_Status.Completed Then GoTo Next_Song
+                        If cmbStatusFilter.Text = "GOA" And Not .Status = Pulsar_Call_Screen.Call_Status.GOA Then GoTo Next_Song
+                        If cmbStatusFilter.Text = "Cancel" And Not .Status = Pulsar_Call_Screen.Call_Status.Canceled Then GoTo Next_Song
+                        If cmbStatusFilter.Text = "Void" And Not .Status = Pulsar_Call_Screen.Call_Status.Void Then GoTo Next_Song
+                        If cmbStatusFilter.Text = "Quote" And Not .Status = Pulsar_Call_Screen.Call_Status.Quote Then GoTo Next_Song
                         If cmbStatusFilter.Text = "GOA & Cancel" AndAlso Not (.Status >= 5 And .Status <= 6) Then GoTo Next_Song
                         ' Keeps only status 4 or 6.
                         If cmbStatusFilter.Text = "Complete & GOA" AndAlso Not (.Status >= 4 And .Status <> 5 And .Status <= 6) Then GoTo Next_Song

@@ -109,7 +109,7 @@ Partial Public Class frm_Accounting_v7
                             lAmount = 0
                         Else
                             ' Status 6 takes the GOA charge whatever the task.
-                            If w.Status = 6 Then
+                            If w.Status = Pulsar_Call_Screen.Call_Status.GOA Then
                                 lAmount = Acc.Accounts(lAcct).Charge_GOA
                             Else
                                 ' The first match wins, and only CDU is matched case-sensitively.
@@ -156,7 +156,7 @@ Partial Public Class frm_Accounting_v7
 
                         ' Confirming moves the job to flag 1, the pending tab, which Start_Ani(1)
                         ' below matches.
-                        If .Status = 40 Then .Status = 4 'Bueno
+                        If .Status = 40 Then .Status = Pulsar_Call_Screen.Call_Status.Completed 'Bueno
                         .Process_Flag = 1
                     End With
 
@@ -188,10 +188,10 @@ Partial Public Class frm_Accounting_v7
                 Taccount = Accounts.Get_Account(w.Loc_ID, w.Account)
                 If IsNothing(Taccount) = False Then
                     Dim lAmount As Decimal
-                    If w.Status = 6 Then
+                    If w.Status = Pulsar_Call_Screen.Call_Status.GOA Then
                         lAmount = Taccount.Charge_GOA
                     Else
-                        If w.Status = 4 Then
+                        If w.Status = Pulsar_Call_Screen.Call_Status.Completed Then
                             If w.Task.IndexOf("CDU") > -1 Then
                                 lAmount = Taccount.Charge_CDU
                             ElseIf w.Task.ToUpper.IndexOf("AIR") > -1 Then
@@ -259,7 +259,7 @@ Partial Public Class frm_Accounting_v7
                     .TaxUsed = bTaxUsed
                     .HolHaz = CDec(dHoliday)
                     .HolHaz_Paid = Payroll.Get_BasePay_Amount(Target_Tech.Payroll.HolHaz, .HolHaz)
-                    If .Status = 6 Then
+                    If .Status = Pulsar_Call_Screen.Call_Status.GOA Then
                         .BasePay = CDec(Val(Target_Tech.Payroll.GOA))
                     Else
                         ' Flat pay is based on the full payment total; otherwise OOA and holiday

@@ -102,7 +102,7 @@ Partial Public Class frm_CallScreen_New
         cDet.Call_UID = Screen_Detail.New_Call_Info.Call_UID
 
 
-        cInfo.Close_Status = 8 'CLOSED QUOTE (No Invoice)
+        cInfo.Close_Status = Pulsar_Call_Screen.Call_Status.Quote 'CLOSED QUOTE (No Invoice)
         cInfo.MA_ID = IDSS.Master_Account.MA_Mgr.getMA_ID__By_Loc_ID(cDet.Loc_ID)
 
         cDet.StatusGMTDate.CompleteJob = Now.ToUniversalTime

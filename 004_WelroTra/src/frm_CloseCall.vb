@@ -161,13 +161,13 @@ Public Class frm_CloseCall
 
         ' The radio buttons share one container, so at most one applies. A status of 0 means none
         ' was chosen.
-        If rbComplete.Checked Then CloseStatus = 4
-        If rbCancel.Checked Then CloseStatus = 5
-        If rbGOA.Checked Then CloseStatus = 6
+        If rbComplete.Checked Then CloseStatus = Pulsar_Call_Screen.Call_Status.Completed
+        If rbCancel.Checked Then CloseStatus = Pulsar_Call_Screen.Call_Status.Canceled
+        If rbGOA.Checked Then CloseStatus = Pulsar_Call_Screen.Call_Status.GOA
 
 
         'Assigning to a tech  --  Closing jobs --
-        If Me.Selected_Job.Tech_Direct <> "Lanmenix" AndAlso (CloseStatus = 4 Or CloseStatus = 6) _
+        If Me.Selected_Job.Tech_Direct <> "Lanmenix" AndAlso (CloseStatus = Pulsar_Call_Screen.Call_Status.Completed Or CloseStatus = Pulsar_Call_Screen.Call_Status.GOA) _
         AndAlso cmbTech.Text.Trim = "" Then
             MsgBox("You can not Complete or GOA a call unless you have assigned a tech.", MsgBoxStyle.Information, "Close Call")
             cmbTech.Focus()
