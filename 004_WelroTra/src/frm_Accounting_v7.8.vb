@@ -223,12 +223,12 @@ Partial Public Class frm_Accounting_v7
 
         If lvCalls.SelectedItems.Count = 0 Then Exit Sub
 
-        Dim plats As Double
+        Dim dParts As Double
 
         Dim IT_Com As String = InputBox("Enter Parts Amount", "Change Parts", lvCalls.SelectedItems(0).SubItems(11).Text, , ).Trim
 
-        plats = Val(IT_Com)
-        If plats = 0 Then
+        dParts = Val(IT_Com)
+        If dParts = 0 Then
             If MsgBox("Change Parts to 0.00 for this call?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                 Exit Sub
             End If
@@ -241,14 +241,14 @@ Partial Public Class frm_Accounting_v7
             If _Job.Call_UID = sGuid(lvCalls.SelectedItems(0).SubItems(30).Text) = True Then
                 Dim tech = IDSS.Personnel.Mgr.Get_Per(_Job.TechID)
                 If IsNothing(tech) Then Exit Sub
-                _Job.Parts = plats
+                _Job.Parts = dParts
                 ' Parts pay is based on the margin, not on the entered amount. For example,
                 ' Parts_Total 150 and Cost_of_Goods 60 pass 90 to the tech's Parts rate.
                 _Job.Parts_Paid = IDSS.Accounting.Payroll.Get_BasePay_Amount(tech.Payroll.Parts, _Job.Parts_Total - _Job.Cost_of_Goods)
                 _Job.Pay = IDSS.Accounting.Payroll.Get_Gross(_Job)
                 lvCalls.SelectedItems(0).SubItems(13).Text = _Job.Pay
                 ' The "/paid" suffix is shown only when some parts pay exists.
-                lvCalls.SelectedItems(0).SubItems(11).Text = IIf(_Job.Parts_Paid = 0, plats, plats & "/" & _Job.Parts_Paid)
+                lvCalls.SelectedItems(0).SubItems(11).Text = IIf(_Job.Parts_Paid = 0, dParts, dParts & "/" & _Job.Parts_Paid)
                 lvCalls.SelectedItems(0).SubItems(22).Text = Collect_PayPercent(_Job)
                 Change_Call(_Job, False)
                 Exit For

@@ -74,9 +74,9 @@ Public Class frm_BluePhone_RealTime
         If My.Settings.BluePhone_ID = 0 Then
             Auto_Load__Fail = True
 
-            Dim tStr As Integer = CInt(Val(InputBox("Enter your phone's extension number", "Extension").Trim))
+            Dim iExtension As Integer = CInt(Val(InputBox("Enter your phone's extension number", "Extension").Trim))
 
-            My.Settings.BluePhone_ID = tStr
+            My.Settings.BluePhone_ID = iExtension
             My.Settings.Save()
         End If
 

@@ -197,9 +197,9 @@ Partial Public Class frm_CallSearch
         ' held by no column is skipped. Each column contributes key, position, visible and width,
         ' each followed by the separator.
         For iPosition As Integer = 0 To gxData.RootTable.Columns.Count - 1
-            For Each ggg As Janus.Windows.GridEX.GridEXColumn In gxData.RootTable.Columns
-                If ggg.Position = iPosition Then
-                    sData &= ggg.Key & "oo45Pf" & ggg.Position & "oo45Pf" & ggg.Visible & "oo45Pf" & ggg.Width & "oo45Pf"
+            For Each oColumn As Janus.Windows.GridEX.GridEXColumn In gxData.RootTable.Columns
+                If oColumn.Position = iPosition Then
+                    sData &= oColumn.Key & "oo45Pf" & oColumn.Position & "oo45Pf" & oColumn.Visible & "oo45Pf" & oColumn.Width & "oo45Pf"
                     Exit For
                 End If
             Next
