@@ -43,57 +43,57 @@ Partial Public Class frm_CallList_v6
             End If
 
             With x.Call_List_Row
-                .Cells(0).Value = x.Call_ID
-                x.Set__JAGE(.Cells(1).Value, .Cells(1).Style.BackColor, the_That_Color)
+                .Cells(gCallList.ID).Value = x.Call_ID
+                x.Set__JAGE(.Cells(gCallList.JAge).Value, .Cells(gCallList.JAge).Style.BackColor, the_That_Color)
                 x.Display__SAGE(the_That_Color)
 
                 ' The space is added only when there is a status, so an empty status does not
                 ' leave a leading blank.
-                .Cells(3).Value = IIf(String.IsNullOrEmpty(x.Call_Status), "", x.Call_Status & " ") & x.get__Scheduled_Top_Line()
+                .Cells(gCallList.StatusNotes).Value = IIf(String.IsNullOrEmpty(x.Call_Status), "", x.Call_Status & " ") & x.get__Scheduled_Top_Line()
 
-                .Cells(4).Value = x.Get_ETA()
+                .Cells(gCallList.ETA).Value = x.Get_ETA()
 
-                x.Set__Expire(.Cells(5).Value, .Cells(5).Style.BackColor, the_That_Color)
+                x.Set__Expire(.Cells(gCallList.Expire).Value, .Cells(gCallList.Expire).Style.BackColor, the_That_Color)
 
                 x.Display__Tech(the_That_Color)
 
-                .Cells(12).Value = x.Address
+                .Cells(gCallList.Cus_Address).Value = x.Address
 
                 ' Here a locksmith task outranks a marked job, the reverse of the row colour
                 ' order.
                 If Task_Is_Locksmith(x.Task) Then
-                    .Cells(8).Style.BackColor = Color.LightSkyBlue
+                    .Cells(gCallList.Task).Style.BackColor = Color.LightSkyBlue
                 ElseIf x.isMarked = True Then
-                    .Cells(8).Style.BackColor = Colors.Marked_Job
+                    .Cells(gCallList.Task).Style.BackColor = Colors.Marked_Job
                 Else
-                    .Cells(8).Style.BackColor = Colors.General_BK
+                    .Cells(gCallList.Task).Style.BackColor = Colors.General_BK
                 End If
-                .Cells(8).Value = x.Get__Task_Img()
-                .Cells(11).Value = x.Cus_Name
-                .Cells(7).Value = x.Get__Acc_Init()
+                .Cells(gCallList.Task).Value = x.Get__Task_Img()
+                .Cells(gCallList.Cus_Name).Value = x.Cus_Name
+                .Cells(gCallList.Acc).Value = x.Get__Acc_Init()
 
                 'To show city name instead of location name
-                If Show_City_Names_Instead_Of_Location Then .Cells(9).Value = x.LocCity Else .Cells(9).Value = x.Loc_FullName
+                If Show_City_Names_Instead_Of_Location Then .Cells(gCallList.Loc).Value = x.LocCity Else .Cells(gCallList.Loc).Value = x.Loc_FullName
                 ' Column 19 always holds the full location name, even when column 9 shows the
                 ' city.
-                .Cells(19).Value = x.Loc_FullName
-                .Cells(9).Style.BackColor = x.Loc_BackColor
-                .Cells(9).Style.ForeColor = x.Loc_ForeColor
+                .Cells(gCallList.Loc_Full_Sort).Value = x.Loc_FullName
+                .Cells(gCallList.Loc).Style.BackColor = x.Loc_BackColor
+                .Cells(gCallList.Loc).Style.ForeColor = x.Loc_ForeColor
                 ' "Not Zone-Able" is shown as an empty zone.
-                .Cells(10).Value = IIf(x.Selected_Zone = "Not Zone-Able", "", x.Selected_Zone)
-                .Cells(21).Value = x.Dispatched_By_Length.ToString & " secs"
+                .Cells(gCallList.Zone).Value = IIf(x.Selected_Zone = "Not Zone-Able", "", x.Selected_Zone)
+                .Cells(gCallList.Dispatch_Len).Value = x.Dispatched_By_Length.ToString & " secs"
 
                 ' A schedule year before 2001 is treated as no schedule and shown blank.
                 If x.Scheduled_Date.Year < 2001 Then
-                    .Cells(22).Value = ""
+                    .Cells(gCallList.Scheduled_Date).Value = ""
                 Else
-                    .Cells(22).Value = x.Scheduled_Date.ToString
+                    .Cells(gCallList.Scheduled_Date).Value = x.Scheduled_Date.ToString
                 End If
 
-                .Cells(13).Value = x.Add_Cross
-                .Cells(14).Value = x.Business
-                .Cells(15).Value = x.Phone_CallBack
-                .Cells(16).Value = x.RCPO
+                .Cells(gCallList.Cus_Cross).Value = x.Add_Cross
+                .Cells(gCallList.Cus_Bus).Value = x.Business
+                .Cells(gCallList.Cus_Number).Value = x.Phone_CallBack
+                .Cells(gCallList.PO).Value = x.RCPO
 
                 ' The display name is looked up once and cached on the call. If the person is not
                 ' found, the raw Dispatched_By value is shown.
@@ -105,24 +105,24 @@ Partial Public Class frm_CallList_v6
                         x.Dispatched_By__Local = l.Display_Name
                     End If
                 End If
-                .Cells(17).Value = x.Dispatched_By__Local
-                .Cells(20).Value = x.Call_ID_New__PHASEOUT
-                .Cells(23).Value = x.Call_UID
+                .Cells(gCallList.Disp_By).Value = x.Dispatched_By__Local
+                .Cells(gCallList.CallID).Value = x.Call_ID_New__PHASEOUT
+                .Cells(gCallList.Call_UID).Value = x.Call_UID
                 x.Display__Background()
                 x.Display__Stage(x.get_Job_Stage(Main_Call_List.Column__Stage__Shorten), x.Job_Stage__Changed, x.Job_Stage)
                 ' Only the first message in the list is shown, and the tooltip is always cleared.
                 If x.Last_Messages_List.Count > 0 Then
-                    .Cells(25).Value = x.Last_Messages_List(0).getMsg
+                    .Cells(gCallList.Last_Messages).Value = x.Last_Messages_List(0).getMsg
                 Else
-                    .Cells(25).Value = ""
+                    .Cells(gCallList.Last_Messages).Value = ""
                 End If
-                .Cells(25).ToolTipText = ""
-                .Cells(26).Value = x.Assigned_Techs__Display
+                .Cells(gCallList.Last_Messages).ToolTipText = ""
+                .Cells(gCallList.Assigned_Techs).Value = x.Assigned_Techs__Display
                 ' Column 27 holds the call object itself, not a display value.
-                .Cells(27).Value = x
+                .Cells(gCallList.CallDetail).Value = x
                 ' Seconds since dispatch, compared in UTC. A value of 90 means dispatched a minute
                 ' and a half ago.
-                .Cells(18).Value = DateDiff(DateInterval.Second, x.StatusGMTDate.Dispatched, Now.ToUniversalTime)
+                .Cells(gCallList.TotalAge).Value = DateDiff(DateInterval.Second, x.StatusGMTDate.Dispatched, Now.ToUniversalTime)
             End With
 
         Catch ex As Exception
@@ -148,10 +148,10 @@ Partial Public Class frm_CallList_v6
                 the_That_Color = Colors.General_BK
             End If
 
-            x.Set__JAGE(x.Call_List_Row.Cells(1).Value, x.Call_List_Row.Cells(1).Style.BackColor, the_That_Color)
-            x.Set__SAGE(x.Call_List_Row.Cells(2).Value, x.Call_List_Row.Cells(2).Style.BackColor, the_That_Color)
-            x.Call_List_Row.Cells(4).Value = x.Get_ETA()
-            x.Set__Expire(x.Call_List_Row.Cells(5).Value, x.Call_List_Row.Cells(5).Style.BackColor, the_That_Color)
+            x.Set__JAGE(x.Call_List_Row.Cells(gCallList.JAge).Value, x.Call_List_Row.Cells(gCallList.JAge).Style.BackColor, the_That_Color)
+            x.Set__SAGE(x.Call_List_Row.Cells(gCallList.Status).Value, x.Call_List_Row.Cells(gCallList.Status).Style.BackColor, the_That_Color)
+            x.Call_List_Row.Cells(gCallList.ETA).Value = x.Get_ETA()
+            x.Set__Expire(x.Call_List_Row.Cells(gCallList.Expire).Value, x.Call_List_Row.Cells(gCallList.Expire).Style.BackColor, the_That_Color)
         Catch ex As Exception
             Logger.Record(ex, "Refresh_Calls__Values__Update", FILE_TAG, True)
         End Try
@@ -177,10 +177,10 @@ Partial Public Class frm_CallList_v6
                 the_That_Color = Colors.General_BK
             End If
 
-            x.Set__JAGE(x.Call_List_Row.Cells(1).Value, x.Call_List_Row.Cells(1).Style.BackColor, the_That_Color)
-            x.Set__SAGE(x.Call_List_Row.Cells(2).Value, x.Call_List_Row.Cells(2).Style.BackColor, the_That_Color)
-            x.Call_List_Row.Cells(4).Value = x.Get_ETA()
-            x.Set__Expire(x.Call_List_Row.Cells(5).Value, x.Call_List_Row.Cells(5).Style.BackColor, the_That_Color)
+            x.Set__JAGE(x.Call_List_Row.Cells(gCallList.JAge).Value, x.Call_List_Row.Cells(gCallList.JAge).Style.BackColor, the_That_Color)
+            x.Set__SAGE(x.Call_List_Row.Cells(gCallList.Status).Value, x.Call_List_Row.Cells(gCallList.Status).Style.BackColor, the_That_Color)
+            x.Call_List_Row.Cells(gCallList.ETA).Value = x.Get_ETA()
+            x.Set__Expire(x.Call_List_Row.Cells(gCallList.Expire).Value, x.Call_List_Row.Cells(gCallList.Expire).Style.BackColor, the_That_Color)
 
 
             If Include_Tech = True Then x.Display__Tech(the_That_Color)
@@ -203,7 +203,7 @@ Partial Public Class frm_CallList_v6
         If IsNothing(x) = True Then Exit Sub
         If IsNothing(x.Call_List_Row) = True Then Exit Sub
         Try
-            x.Call_List_Row.Cells(3).Value = IIf(String.IsNullOrEmpty(x.Call_Status), "", x.Call_Status & " ") & x.get__Scheduled_Top_Line()
+            x.Call_List_Row.Cells(gCallList.StatusNotes).Value = IIf(String.IsNullOrEmpty(x.Call_Status), "", x.Call_Status & " ") & x.get__Scheduled_Top_Line()
         Catch ex As Exception
             Logger.Record(ex, "Refresh_Calls__Values__Update", FILE_TAG, True)
         End Try
@@ -522,7 +522,7 @@ Remove_Job:         If IsNothing(c.Call_List_Row) = False Then
 
             If e.RowIndex = -1 Then Exit Sub
             ' Column 0 holds Call_ID, set in Refresh_Calls__Values__Set.
-            Dim x As Call__Detail = Get__Call(gCalls.Rows(e.RowIndex).Cells(0).Value)
+            Dim x As Call__Detail = Get__Call(gCalls.Rows(e.RowIndex).Cells(gCallList.ID).Value)
             If IsNothing(x) Then Exit Sub
 
             If e.Button = Windows.Forms.MouseButtons.Left Then

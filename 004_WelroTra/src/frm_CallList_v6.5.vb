@@ -20,10 +20,10 @@ Partial Public Class frm_CallList_v6
         If e.RowIndex <> -1 And e.ColumnIndex <> -1 Then
             Try
                 Dim backBrush As LinearGradientBrush
-                If e.ColumnIndex = 29 Then 'Progress
+                If e.ColumnIndex = gCallList.Stage Then 'Progress
                     Dim progColor As Color = Color.FromArgb(255, 100, 200, 255)
                     Dim backColor2 As Color = Color.FromArgb(255, 255, 255, 255)
-                    Dim percentage As Decimal = CType(gCalls.Rows(e.RowIndex).Cells(27).Value, IDSS.Calls.Call__Detail).Job_Stage__Percent
+                    Dim percentage As Decimal = CType(gCalls.Rows(e.RowIndex).Cells(gCallList.CallDetail).Value, IDSS.Calls.Call__Detail).Job_Stage__Percent
                     If percentage = 0 Then
                         percentage = 0.01
                     End If
@@ -41,7 +41,7 @@ Partial Public Class frm_CallList_v6
                     e.Paint(e.CellBounds, DataGridViewPaintParts.Border)
                     e.Paint(e.CellBounds, DataGridViewPaintParts.ContentForeground)
                     e.Handled = True
-                ElseIf e.ColumnIndex = 9 Then 'Original Time
+                ElseIf e.ColumnIndex = gCallList.Loc Then
                     Dim tBef, tR, tG, tB As Byte
                     tBef = Me.gCalls(e.ColumnIndex, e.RowIndex).Style.BackColor.A
                     tR = Me.gCalls(e.ColumnIndex, e.RowIndex).Style.BackColor.R
@@ -61,8 +61,8 @@ Partial Public Class frm_CallList_v6
                     e.Paint(e.CellBounds, DataGridViewPaintParts.Border)
                     e.Paint(e.CellBounds, DataGridViewPaintParts.ContentForeground)
                     e.Handled = True
-                ElseIf e.ColumnIndex = 24 Then 'Flags
-                    Dim C As Call__Detail = gCalls.Rows(e.RowIndex).Cells(27).Value
+                ElseIf e.ColumnIndex = gCallList.Flags Then 'Flags
+                    Dim C As Call__Detail = gCalls.Rows(e.RowIndex).Cells(gCallList.CallDetail).Value
                     If C.hasFlags Then
                         If (e.State And DataGridViewElementStates.Selected) = DataGridViewElementStates.Selected Then
                             Using selBrush As New SolidBrush(IDSS.Calls.Mgr.Colors.Highlighted)
@@ -126,13 +126,13 @@ Partial Public Class frm_CallList_v6
                 End If
             Next
         End If
-        If e.ColumnIndex = 1 Then
+        If e.ColumnIndex = gCallList.JAge Then
             If gCalls.SortedColumn Is Nothing Then
-                gCalls.Sort(gCalls.Columns.Item(18), ComponentModel.ListSortDirection.Ascending)
-            ElseIf gCalls.SortedColumn.Name = gCalls.Columns.Item(18).Name Then
-                gCalls.Sort(gCalls.Columns.Item(18), IIf(gCalls.SortOrder = System.Windows.Forms.SortOrder.Ascending, ComponentModel.ListSortDirection.Descending, ComponentModel.ListSortDirection.Ascending))
+                gCalls.Sort(gCalls.Columns.Item(gCallList.TotalAge), ComponentModel.ListSortDirection.Ascending)
+            ElseIf gCalls.SortedColumn.Name = gCalls.Columns.Item(gCallList.TotalAge).Name Then
+                gCalls.Sort(gCalls.Columns.Item(gCallList.TotalAge), IIf(gCalls.SortOrder = System.Windows.Forms.SortOrder.Ascending, ComponentModel.ListSortDirection.Descending, ComponentModel.ListSortDirection.Ascending))
             Else
-                gCalls.Sort(gCalls.Columns.Item(18), ComponentModel.ListSortDirection.Ascending)
+                gCalls.Sort(gCalls.Columns.Item(gCallList.TotalAge), ComponentModel.ListSortDirection.Ascending)
             End If
         Else
             If gCalls.SortedColumn Is Nothing Then
@@ -204,7 +204,7 @@ Partial Public Class frm_CallList_v6
             End If
             e.Handled = True
         ElseIf Call_List__Grouped Then
-            e.SortResult = String.Compare(CStr(gCalls.Rows(e.RowIndex1).Cells(19).Value), CStr(gCalls.Rows(e.RowIndex2).Cells(19).Value))
+            e.SortResult = String.Compare(CStr(gCalls.Rows(e.RowIndex1).Cells(gCallList.Loc_Full_Sort).Value), CStr(gCalls.Rows(e.RowIndex2).Cells(gCallList.Loc_Full_Sort).Value))
             If e.SortResult = 0 AndAlso Not IsNothing(gCalls.SortedColumn) Then
                 e.Handled = False
             Else

@@ -376,12 +376,12 @@ Partial Public Class frm_CallList_v6
 
             ' The first level whose value is zero receives the pushed-down column, and the levels
             ' below it stay unchanged.
-            If Column_Sort__1 = 0 Then
+            If Column_Sort__1 = gCallList.ID Then
 
                 Call_Column__Set(cmbSortP1, gCallList.Loc_Full_Sort)
                 Column_Sort__1 = gCallList.Loc_Full_Sort
 
-            ElseIf Column_Sort__2 = 0 Then
+            ElseIf Column_Sort__2 = gCallList.ID Then
 
                 Call_Column__Set(cmbSortP2, Column_Sort__1)
                 Column_Sort__2 = Column_Sort__1
@@ -389,7 +389,7 @@ Partial Public Class frm_CallList_v6
                 Call_Column__Set(cmbSortP1, gCallList.Loc_Full_Sort)
                 Column_Sort__1 = gCallList.Loc_Full_Sort
 
-            ElseIf Column_Sort__3 = 0 Then
+            ElseIf Column_Sort__3 = gCallList.ID Then
 
                 Call_Column__Set(cmbSortP3, Column_Sort__2)
                 Column_Sort__3 = Column_Sort__2
@@ -400,7 +400,7 @@ Partial Public Class frm_CallList_v6
                 Call_Column__Set(cmbSortP1, gCallList.Loc_Full_Sort)
                 Column_Sort__1 = gCallList.Loc_Full_Sort
 
-            ElseIf Column_Sort__4 = 0 Then
+            ElseIf Column_Sort__4 = gCallList.ID Then
 
                 Call_Column__Set(cmbSortP4, Column_Sort__3)
                 Column_Sort__4 = Column_Sort__3
@@ -414,7 +414,7 @@ Partial Public Class frm_CallList_v6
                 Call_Column__Set(cmbSortP1, gCallList.Loc_Full_Sort)
                 Column_Sort__1 = gCallList.Loc_Full_Sort
 
-            ElseIf Column_Sort__5 = 0 Then
+            ElseIf Column_Sort__5 = gCallList.ID Then
 
                 Call_Column__Set(cmbSortP5, Column_Sort__4)
                 Column_Sort__5 = Column_Sort__4
@@ -515,7 +515,7 @@ Partial Public Class frm_CallList_v6
         For Each row As DataGridViewRow In gCalls.Rows
             ' Column 23 holds the call's Guid. Focus_Call and the navigator depend on that
             ' position.
-            Dim Temp_UID As Guid = row.Cells(23).Value
+            Dim Temp_UID As Guid = row.Cells(gCallList.Call_UID).Value
             If Temp_UID = Call_UID Then
                 clickedJob = row.Index
                 Exit For
