@@ -446,7 +446,7 @@ Public Class frm_CallList__Scheduled
     Private Sub Grid__List_CellMouseEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid__List.CellMouseEnter
         If e.RowIndex = -1 Or e.ColumnIndex = -1 Then Exit Sub
         Grid__List.Rows(e.RowIndex).Selected = True
-        selected_Call = Grid__List.Rows(e.RowIndex).Cells(0).Value
+        selected_Call = Grid__List.Rows(e.RowIndex).Cells(Grid_Column.ID).Value
         Me.Text = selected_Call
     End Sub
 
@@ -579,7 +579,7 @@ Public Class frm_CallList__Scheduled
         If Success = False Then Exit Sub
         Dim I As Integer
         For I = 0 To Grid__List.Rows.Count - 1
-            If Grid__List.Rows(I).Cells(0).Value = selected_Call Then Exit For
+            If Grid__List.Rows(I).Cells(Grid_Column.ID).Value = selected_Call Then Exit For
         Next
         Grid__List.Rows(I).Cells(Grid_Column.Parts_Needed).Value = Temp
 
@@ -591,7 +591,7 @@ Public Class frm_CallList__Scheduled
     Private Sub menu_Scheduled_Date_1()
         Dim I As Integer
         For I = 0 To Grid__List.Rows.Count - 1
-            If Grid__List.Rows(I).Cells(0).Value = selected_Call Then Exit For
+            If Grid__List.Rows(I).Cells(Grid_Column.ID).Value = selected_Call Then Exit For
         Next
         Dim dt As Date = CType(Grid__List.Rows(I).Cells(Grid_Column.Date_Schedued).Value, Date)
         dtpSC_Date.Value = dt.Date
@@ -603,7 +603,7 @@ Public Class frm_CallList__Scheduled
         ' Every "<" is removed before sending. An empty reply, which is also what Cancel returns,
         ' resends the current name from column 10.
         Dim Temp As String = InputBox("Name ", "Change Name").Replace("<", "")
-        If Temp = "" Then Temp = CType(Grid__List.Rows(ee.RowIndex).Cells(10).Value, String)
+        If Temp = "" Then Temp = CType(Grid__List.Rows(ee.RowIndex).Cells(Grid_Column.Customer_Name).Value, String)
         Select Case IP_Active_Now
             Case 0
                 Success = My.WebServices.WelroTra_sc_p_WebService1.SC__Update_Scheduled_Calls("YOUR_SERVICE_PASSWORD", selected_Call, Sched.Customer_Name, Temp.Replace("<", ""))
@@ -615,7 +615,7 @@ Public Class frm_CallList__Scheduled
         If Success = True Then
             Dim I As Integer
             For I = 0 To Grid__List.Rows.Count - 1
-                If Grid__List.Rows(I).Cells(0).Value = selected_Call Then Exit For
+                If Grid__List.Rows(I).Cells(Grid_Column.ID).Value = selected_Call Then Exit For
             Next
             Grid__List.Rows(I).Cells(Grid_Column.Customer_Name).Value = Temp
         End If
@@ -625,7 +625,7 @@ Public Class frm_CallList__Scheduled
         Dim Temp As String = InputBox("Phone Number", "Change Call Back").Replace("<", "")
         ' Input that is empty or longer than 15 characters keeps the current number from column
         ' 11, and that number is still sent.
-        If Temp = "" Or Temp.Length > 15 Then Temp = CType(Grid__List.Rows(ee.RowIndex).Cells(11).Value, String)
+        If Temp = "" Or Temp.Length > 15 Then Temp = CType(Grid__List.Rows(ee.RowIndex).Cells(Grid_Column.CallBack).Value, String)
         Select Case IP_Active_Now
             Case 0
                 Success = My.WebServices.WelroTra_sc_p_WebService1.SC__Update_Scheduled_Calls("YOUR_SERVICE_PASSWORD", selected_Call, Sched.CallBack, Temp.Replace("<", ""))
@@ -637,7 +637,7 @@ Public Class frm_CallList__Scheduled
         If Success = True Then
             Dim I As Integer
             For I = 0 To Grid__List.Rows.Count - 1
-                If Grid__List.Rows(I).Cells(0).Value = selected_Call Then Exit For
+                If Grid__List.Rows(I).Cells(Grid_Column.ID).Value = selected_Call Then Exit For
             Next
             Grid__List.Rows(I).Cells(Grid_Column.CallBack).Value = Temp
         End If
@@ -648,7 +648,7 @@ Public Class frm_CallList__Scheduled
         ' empty, and an empty reply sends nothing.
         Dim sAdd As String = InputBox("Notes ", "Add Notes")
         If sAdd = "" Then Exit Sub
-        Dim Temp As String = CType(Grid__List.Rows(ee.RowIndex).Cells(12).Value & " " & sAdd, String)
+        Dim Temp As String = CType(Grid__List.Rows(ee.RowIndex).Cells(Grid_Column.Notes).Value & " " & sAdd, String)
         Select Case IP_Active_Now
             Case 0
                 Success = My.WebServices.WelroTra_sc_p_WebService1.SC__Update_Scheduled_Calls("YOUR_SERVICE_PASSWORD", selected_Call, Sched.Notes, Temp.Replace("<", ""))
@@ -660,7 +660,7 @@ Public Class frm_CallList__Scheduled
         If Success = True Then
             Dim I As Integer
             For I = 0 To Grid__List.Rows.Count - 1
-                If Grid__List.Rows(I).Cells(0).Value = selected_Call Then Exit For
+                If Grid__List.Rows(I).Cells(Grid_Column.ID).Value = selected_Call Then Exit For
             Next
             Grid__List.Rows(I).Cells(Grid_Column.Notes).Value = Temp
         End If
@@ -678,7 +678,7 @@ Public Class frm_CallList__Scheduled
         Dim FC As Color
         Dim Row As DataGridViewRow
         For I = 0 To Grid__List.Rows.Count - 1
-            If Grid__List.Rows(I).Cells(0).Value = selected_Call Then Exit For
+            If Grid__List.Rows(I).Cells(Grid_Column.ID).Value = selected_Call Then Exit For
         Next
         Row = Grid__List.Rows(I)
         Dim iCall As Integer
@@ -761,7 +761,7 @@ Public Class frm_CallList__Scheduled
         If Success = True Then
             Dim I As Integer
             For I = 0 To Grid__List.Rows.Count - 1
-                If Grid__List.Rows(I).Cells(0).Value = selected_Call Then Exit For
+                If Grid__List.Rows(I).Cells(Grid_Column.ID).Value = selected_Call Then Exit For
             Next
             Grid__List.Rows(I).Cells(Grid_Column.NextAction).Value = Temp
         End If
@@ -785,7 +785,7 @@ Public Class frm_CallList__Scheduled
         If Success = True Then
             Dim I As Integer
             For I = 0 To Grid__List.Rows.Count - 1
-                If Grid__List.Rows(I).Cells(0).Value = selected_Call Then Exit For
+                If Grid__List.Rows(I).Cells(Grid_Column.ID).Value = selected_Call Then Exit For
             Next
             Grid__List.Rows(I).Cells(Grid_Column.Parts_Needed).Value = Temp
         End If
@@ -807,7 +807,7 @@ Public Class frm_CallList__Scheduled
         If Success = True Then
             Dim I As Integer
             For I = 0 To Grid__List.Rows.Count - 1
-                If Grid__List.Rows(I).Cells(0).Value = selected_Call Then Exit For
+                If Grid__List.Rows(I).Cells(Grid_Column.ID).Value = selected_Call Then Exit For
             Next
             Grid__List.Rows(I).Cells(Grid_Column.Category).Value = Temp
         End If
@@ -818,12 +818,12 @@ Public Class frm_CallList__Scheduled
     ''' under a US culture, and "45abc" shows as $45.00.
     ''' </summary>
     Private Sub menu_Quoted_Amount_1()
-        Dim Temp As String = CType(Grid__List.Rows(ee.RowIndex).Cells(6).Value, String)
+        Dim Temp As String = CType(Grid__List.Rows(ee.RowIndex).Cells(Grid_Column.Quoted).Value, String)
         Temp = ""
         Dim Success As Boolean = False
         Temp = InputBox("Quoted Amount ", "Change Quoted Amount").Replace("<", "")
         ' Empty input keeps the current quote from column 6.
-        If Temp = "" Then Temp = CType(Grid__List.Rows(ee.RowIndex).Cells(6).Value, String)
+        If Temp = "" Then Temp = CType(Grid__List.Rows(ee.RowIndex).Cells(Grid_Column.Quoted).Value, String)
         If Temp.Contains("$") Then
             Dim I As Integer
             Select Case IP_Active_Now
@@ -837,7 +837,7 @@ Public Class frm_CallList__Scheduled
             If Success = True Then
                 I = 0
                 For I = 0 To Grid__List.Rows.Count - 1
-                    If Grid__List.Rows(I).Cells(0).Value = selected_Call Then Exit For
+                    If Grid__List.Rows(I).Cells(Grid_Column.ID).Value = selected_Call Then Exit For
                 Next
                 Grid__List.Rows(I).Cells(Grid_Column.Quoted).Value = Temp
             End If
@@ -853,7 +853,7 @@ Public Class frm_CallList__Scheduled
             If Success = True Then
                 Dim I As Integer
                 For I = 0 To Grid__List.Rows.Count - 1
-                    If Grid__List.Rows(I).Cells(0).Value = selected_Call Then Exit For
+                    If Grid__List.Rows(I).Cells(Grid_Column.ID).Value = selected_Call Then Exit For
                 Next
                 Grid__List.Rows(I).Cells(Grid_Column.Quoted).Value = String.Format("{0:c}", Val(Temp))
             End If
@@ -890,7 +890,7 @@ Public Class frm_CallList__Scheduled
                 Dim I3 As Integer
 
                 For I3 = 0 To Grid__List.Rows.Count
-                    If Grid__List.Rows(I3).Cells(0).Value = selected_Call Then
+                    If Grid__List.Rows(I3).Cells(Grid_Column.ID).Value = selected_Call Then
                         Sel_Row = CType(Grid__List.Rows(I3).Cells(Grid_Column.LS_Assigned), DataGridViewComboBoxCell)
                         Exit For
                     End If
@@ -951,7 +951,7 @@ Public Class frm_CallList__Scheduled
                 .Locksmiths_Assigned = ""
                 Dim I3 As Integer
                 For I3 = 0 To Grid__List.Rows.Count - 1
-                    If Grid__List.Rows(I3).Cells(0).Value = selected_Call Then
+                    If Grid__List.Rows(I3).Cells(Grid_Column.ID).Value = selected_Call Then
                         Sel_Row = CType(Grid__List.Rows(I3).Cells(Grid_Column.LS_Assigned), DataGridViewComboBoxCell)
                         Exit For
                     End If
@@ -1164,7 +1164,7 @@ Public Class frm_CallList__Scheduled
     ''' Visual Basic, so the test itself cannot overflow a Byte.
     ''' </summary>
     Private Sub gSCalls_CellPainting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles Grid__List.CellPainting
-        If e.ColumnIndex = 9 AndAlso e.RowIndex <> -1 AndAlso e.ColumnIndex <> -1 Then
+        If e.ColumnIndex = Grid_Column.Location AndAlso e.RowIndex <> -1 AndAlso e.ColumnIndex <> -1 Then
             Dim newAlpha As Byte = Grid__List.Item(e.ColumnIndex, e.RowIndex).Style.BackColor.A
             Dim newRed As Byte = Grid__List.Item(e.ColumnIndex, e.RowIndex).Style.BackColor.R
             Dim newGreen As Byte = Grid__List.Item(e.ColumnIndex, e.RowIndex).Style.BackColor.G
@@ -1250,10 +1250,10 @@ Public Class frm_CallList__Scheduled
             Dim I As Integer = 0
             Dim iRow As Integer
             For iRow = 0 To Grid__List.Rows.Count - 1
-                If Grid__List.Rows(iRow).Cells(0).Value = selected_Call Then Exit For
+                If Grid__List.Rows(iRow).Cells(Grid_Column.ID).Value = selected_Call Then Exit For
             Next
             For I = 1 To Scheduled_Call.GetUpperBound(0)
-                If Scheduled_Call(I).AutoID = Grid__List.Rows(iRow).Cells(0).Value Then Exit For
+                If Scheduled_Call(I).AutoID = Grid__List.Rows(iRow).Cells(Grid_Column.ID).Value Then Exit For
             Next
             Select Case IP_Active_Now
                 Case 0
