@@ -466,7 +466,7 @@ Passed:
         ' Without a master account for the call's location, no referral change is sent.
         If Ma_ID = 0 Then Exit Sub
 
-        Dim sAmount As String = CType(sender, MenuItem).Text
+        Dim sAmount As String = sender.Text
         ' sAmount carries the chosen menu text. "Nothing" is sent as an empty string, which clears
         ' the referral.
         If sAmount = "Nothing" Then sAmount = ""
