@@ -607,11 +607,11 @@ Area_Over:
     Private Sub txtCallID_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCallID.Leave
 
         Try
-            Dim Cip As String = Windows.Forms.Clipboard.GetText
+            Dim sClip As String = Windows.Forms.Clipboard.GetText
 
             ' If the clipboard still holds the call ID, it is overwritten so the ID cannot be
             ' pasted elsewhere. Clipboard errors are ignored.
-            If Cip = txtCallID.Text Then
+            If sClip = txtCallID.Text Then
                 Windows.Forms.Clipboard.SetText("Ask for the number!")
             End If
         Catch

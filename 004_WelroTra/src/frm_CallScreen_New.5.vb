@@ -223,19 +223,19 @@ Partial Public Class frm_CallScreen_New
     ''' shuts the location.
     ''' </summary>
     Private Sub Refresh__AddEnable()
-        Dim EnabledXX As Boolean = True
-        If SubArea_Disabled = True Then EnabledXX = False
-        If Service_Disbled = True Then EnabledXX = False
-        If Not IsNothing(Selected_Location) AndAlso Selected_Location.Setting_Read(PRIRELOR.Location.Loc_Settings.Shutdown_Location) Then EnabledXX = False
+        Dim Add_Enabled As Boolean = True
+        If SubArea_Disabled = True Then Add_Enabled = False
+        If Service_Disbled = True Then Add_Enabled = False
+        If Not IsNothing(Selected_Location) AndAlso Selected_Location.Setting_Read(PRIRELOR.Location.Loc_Settings.Shutdown_Location) Then Add_Enabled = False
         ' A zone of 0 or -1 means no zone, so Active_Zones is not read.
         If Selected_Zone_ID_OLD > 0 AndAlso Selected_Zone_ID_OLD <= Active_Zones.GetUpperBound(0) Then
-            If Active_Zones(Selected_Zone_ID_OLD).NoAccounts = True AndAlso cmbAccount.Text <> "" Then EnabledXX = False
+            If Active_Zones(Selected_Zone_ID_OLD).NoAccounts = True AndAlso cmbAccount.Text <> "" Then Add_Enabled = False
         End If
         ' Task_Disable reads inverted: True means the zone check passed.
-        If Task_Disable = False Then EnabledXX = False
+        If Task_Disable = False Then Add_Enabled = False
         If Now.ToUniversalTime < override__Expire Then
-            If override__Shutdown = True Then EnabledXX = False
+            If override__Shutdown = True Then Add_Enabled = False
         End If
-        buttAddCall.Enabled = EnabledXX
+        buttAddCall.Enabled = Add_Enabled
     End Sub
 End Class
