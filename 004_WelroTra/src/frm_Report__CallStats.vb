@@ -142,7 +142,7 @@ Partial Public Class frm_Report__CallStats
     Private tLY2Core() As Call_Type__Totals
     Private tLY2RC() As Call_Type__Totals
     ''' <summary>
-    ''' Call_Type__Totals is a class (frm_Report__CallStats.10), so this is Nothing until the
+    ''' Call_Type__Totals is a class (frm_Report__CallStats.Totals_And_Data_Grid.vb), so this is Nothing until the
     ''' report setup in .2 creates it.
     ''' </summary>
     Private tLY2Total As Call_Type__Totals

@@ -129,7 +129,7 @@ Public Module Reports_4
     End Function
 End Module
 
-''' <summary>The Reports_p proxy's report__Location__Totals and Locations_by_Dispatch_Center (hosted beside IReports at Reports_p/reports.asmx; its namespace and action as Reports_p/reports.8.vb names them).</summary>
+''' <summary>The Reports_p proxy's report__Location__Totals and Locations_by_Dispatch_Center (hosted beside IReports at Reports_p/reports.asmx; its namespace and action as the Reports_p proxy names them).</summary>
 <ServiceContract(Namespace:="http://wser.telsania.com/pulsar/actions/")>
 Public Interface IReports_Totals
     <OperationContract(Action:="http://wser.telsania.com/pulsar/actions/report__Location__Totals")>

@@ -151,7 +151,7 @@ Public Module Search
     End Function
 
     ''' <summary>
-    ''' One criterion of Search_Start's list (frm_CallSearch_Cloud.9): code and value. The task set
+    ''' One criterion of Search_Start's list (frm_CallSearch_Cloud.Search_Start.vb): code and value. The task set
     ''' (8), the call age over ETA (24) and the confirmed flag (27) rest on what this server does
     ''' not keep (the screen's task list, the accounting fields), so no call meets them.
     ''' </summary>

@@ -96,7 +96,7 @@ Partial Public Class ServerTests
             CType(Field(f, "txtaa_Title"), TextBox).Text = "Tire Promo"
             CType(Field(f, "cbTask_Tire"), CheckBox).Checked = True
             Click(f, "buttSave")
-            ' The call screen offers the adjustment by these (frm_CallScreen_New.21).
+            ' The call screen offers the adjustment by these (frm_CallScreen_New.Area_Selected_And_Setup.vb).
             Assert.True(f.Selected_Adj.Task__Tire)
             Assert.False(f.Selected_Adj.Task__LS_Auto, "a lockout call is offered the tire adjustment")
         End Using

@@ -119,7 +119,7 @@ Public Class Call_Mends_Tests
         End Try
     End Sub
 
-    ''' <summary>frm_CallScreen_New.4: a call with a tow (100, add-on 20) and a tire change (50, add-on 10) is quoted from the tow plus the tire's add-on.</summary>
+    ''' <summary>frm_CallScreen_New.Price_Service_And_Views.vb: a call with a tow (100, add-on 20) and a tire change (50, add-on 10) is quoted from the tow plus the tire's add-on.</summary>
     <Fact>
     Public Sub Two_Services_Are_Quoted_From_The_Dearer_One_Plus_The_Others_Add_On()
         Dim n As Integer = 0
@@ -147,7 +147,7 @@ Public Class Call_Mends_Tests
         End Using
     End Sub
 
-    ''' <summary>frm_CallScreen_New.20: a digital job's GPS goes onto the call the screen builds to add it.</summary>
+    ''' <summary>frm_CallScreen_New.Event_Log_And_Digital.vb: a digital job's GPS goes onto the call the screen builds to add it.</summary>
     <Fact>
     Public Sub A_Digital_Jobs_GPS_Goes_Onto_The_Call_It_Adds()
         Dim n As Integer = 0
@@ -163,7 +163,7 @@ Public Class Call_Mends_Tests
         End Using
     End Sub
 
-    ''' <summary>frm_CallScreen_New.19: a call whose account is shown but whose location is not found (no area chosen) is built, at the unknown location.</summary>
+    ''' <summary>frm_CallScreen_New.Screen_And_Event_Log.vb: a call whose account is shown but whose location is not found (no area chosen) is built, at the unknown location.</summary>
     <Fact>
     Public Sub A_Call_With_An_Account_And_No_Location_Found_Is_Built()
         ' The accounts the boot loaded (one is enough).
@@ -171,7 +171,7 @@ Public Class Call_Mends_Tests
         Accounts.Acc_List.Add(other)
         Try
             Using f As New frm_CallScreen_New(frm_CallScreen_New.CallTypes.New_Call, New Call_old__Detail, "", "", Nothing, "", "", "", "", "", False, "", False, 1)
-                ' As the screen shows a call's account that its list lacks (frm_CallScreen_New.4).
+                ' As the screen shows a call's account that its list lacks (frm_CallScreen_New.Price_Service_And_Views.vb).
                 Dim acc = Ctl(Of ComboBox)(f, "cmbAccount")
                 acc.Items.Add("Acme Motor Club")
                 acc.Text = "Acme Motor Club"

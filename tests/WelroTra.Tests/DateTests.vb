@@ -34,7 +34,7 @@ Public Class DateTests
         Assert.Equal("1:05 PM", Date_TS.Pretty_Time(New Date(2024, 1, 1, 13, 5, 0)))
     End Sub
 
-    ''' <summary>The holidays the call screen's holiday charge looks for (frm_CallScreen_New.6/.20).</summary>
+    ''' <summary>The holidays the call screen's holiday charge looks for (frm_CallScreen_New.Apply_Holiday.vb and .Event_Log_And_Digital.vb).</summary>
     <Fact>
     Public Sub Holidays_fall_on_their_days()
         Assert.Equal(New Date(2024, 3, 31), Date_TS.When_Easter(2024))
