@@ -151,7 +151,7 @@ Public Module Handlers
         Complaints.Register(AddressOf Add)
         Email_Store.Register(AddressOf Add)
         Calls_Extra.Register(AddressOf Add)
-        Board_Extra.Register(AddressOf Add)
+        Digital_Accounts.Register(AddressOf Add)
         Location_Extra.Register(AddressOf Add)
         Accountings.Register(AddressOf Add)
         Reports_2.Register(AddressOf Add)

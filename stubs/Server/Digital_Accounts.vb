@@ -6,7 +6,7 @@
 ' only sets the account's status.
 Imports WelroTra.PRIRELOR
 
-Public Module Board_Extra
+Public Module Digital_Accounts
     Public Sub Register(add As Action(Of String, Integer, Func(Of Req, String)))
         ' 6700 (s1 = the filter option, always "0"; l = the locations): their digital accounts.
         add("Location_Settings", 6700, Function(r) Paging.Concat(Store.T("digital_accounts").All().Where(Function(x) r.l.Contains(x.Group)).OrderBy(Function(x) x.Num)))
