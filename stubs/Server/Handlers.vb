@@ -159,7 +159,7 @@ Public Module Handlers
         Receivables.Register(AddressOf Add)
         Digital_Monitor.Register(AddressOf Add)
         Invoice_Settings.Register(AddressOf Add)
-        Reports_3.Register(AddressOf Add)
+        Financial_Reports.Register(AddressOf Add)
         Personnel_Extra.Register(AddressOf Add)
         Location_More.Register(AddressOf Add)
         Lanmenix_Outbound.Register(AddressOf Add)

@@ -128,7 +128,7 @@ Public Module Reports
                                           AndAlso (h1 < 0 OrElse (c.StatusDate.Dispatched.Hour >= h1 AndAlso c.StatusDate.Dispatched.Hour < h2)) _
                                           AndAlso Not (pub AndAlso Not String.IsNullOrEmpty(c.RCName))).ToList()
         Dim mins = Function(list As IEnumerable(Of Call__Detail), f As Func(Of Call__Detail, Date), t As Func(Of Call__Detail, Date)) As String
-                       Dim v = list.Select(Function(c) Reports_3.Span(f(c), t(c))).Where(Function(m) m.HasValue).Select(Function(m) m.Value).ToList()
+                       Dim v = list.Select(Function(c) Financial_Reports.Span(f(c), t(c))).Where(Function(m) m.HasValue).Select(Function(m) m.Value).ToList()
                        Return If(v.Count = 0, "", Math.Round(v.Average()).ToString)
                    End Function
         Dim techs = calls.GroupBy(Function(c) c.Tech_Direct).OrderBy(Function(g) g.Key).ToList()

@@ -10,7 +10,7 @@ Imports WelroTra.PRIRELOR
 Imports WelroTra.PRIRELOR.Calls
 Imports Pulsar_Call_Screen
 
-Public Module Reports_3
+Public Module Financial_Reports
     Private ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
 
     Public Sub Register(add As Action(Of String, Integer, Func(Of Req, String)))
