@@ -164,7 +164,7 @@ Public Module Handlers
         Location_More.Register(AddressOf Add)
         Lanmenix_Outbound.Register(AddressOf Add)
         Calls_More.Register(AddressOf Add)
-        Reports_4.Register(AddressOf Add)
+        Change_Logs.Register(AddressOf Add)
         Report_Designs.Register(AddressOf Add)
         Nastf_Forms.Register(AddressOf Add)
     End Sub

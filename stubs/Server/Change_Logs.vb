@@ -11,7 +11,7 @@ Imports WelroTra.PRIRELOR
 Imports WelroTra.PRIRELOR.Calls
 Imports Pulsar_Call_Screen
 
-Public Module Reports_4
+Public Module Change_Logs
 
     Public Sub Register(add As Action(Of String, Integer, Func(Of Req, String)))
         ' 10000: s = {from, to (GMT), accounts?, locations?}, l = the locations.
@@ -142,9 +142,9 @@ Partial Public Class Reports_Service
     Implements IReports_Totals
 
     Public Function report__Location__Totals(sCode As String, dStart As Date, dEnd As Date, sLoc As String) As String Implements IReports_Totals.report__Location__Totals
-        Return Reports_4.Location_Totals(dStart, dEnd, sLoc)
+        Return Change_Logs.Location_Totals(dStart, dEnd, sLoc)
     End Function
     Public Function Locations_by_Dispatch_Center(sCode As String, locs As String, centers As String, gmt_start As Date, gmt_end As Date) As Byte() Implements IReports_Totals.Locations_by_Dispatch_Center
-        Return Encoding.UTF8.GetBytes(Reports_4.Center_Totals(locs, centers, gmt_start, gmt_end))
+        Return Encoding.UTF8.GetBytes(Change_Logs.Center_Totals(locs, centers, gmt_start, gmt_end))
     End Function
 End Class
