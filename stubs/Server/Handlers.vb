@@ -154,7 +154,7 @@ Public Module Handlers
         Digital_Accounts.Register(AddressOf Add)
         Location_Extra.Register(AddressOf Add)
         Accountings.Register(AddressOf Add)
-        Reports_2.Register(AddressOf Add)
+        Hourly_And_Aging_Reports.Register(AddressOf Add)
         Extra_2.Register(AddressOf Add)
         Receivables.Register(AddressOf Add)
         Digital_Monitor.Register(AddressOf Add)

@@ -1,6 +1,6 @@
 ' Stand-in server (TPopServer): accounts receivable of frm_Accounting_Manager. The account-billed
 ' jobs are the closed calls whose close packet has an account amount (Collected_Account, as
-' Reports_2's aging reads them); the screen's changes to a job (payments, notes, PO, status) are
+' Hourly_And_Aging_Reports's aging reads them); the screen's changes to a job (payments, notes, PO, status) are
 ' kept whole, as the Pull_Detail record the screen sent, in the `receivables` table by Call_UID.
 Imports System.Globalization
 Imports System.Text

@@ -10,7 +10,7 @@ Imports WelroTra.PRIRELOR
 Imports WelroTra.PRIRELOR.Calls
 Imports Pulsar_Call_Screen
 
-Public Module Reports_2
+Public Module Hourly_And_Aging_Reports
     Private ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
 
     Public Sub Register(add As Action(Of String, Integer, Func(Of Req, String)))
