@@ -67,7 +67,7 @@ Public Module Financial_Reports
         Return cp.Collected_Cash + cp.Collected_CC + cp.Collected_Check + cp.Collected_Account
     End Function
 
-    ''' <summary>A call's line on the Marketing report, tested in the order Extra_2's royalty lines are.</summary>
+    ''' <summary>A call's line on the Marketing report, tested in the order Account_Changes_And_Event_Inserts's royalty lines are.</summary>
     Private Function Line(task As String) As String
         Dim t = If(task, "").ToUpperInvariant
         If t.Contains("EDU") Then Return "EDU"

@@ -155,7 +155,7 @@ Public Module Handlers
         Location_Extra.Register(AddressOf Add)
         Accountings.Register(AddressOf Add)
         Hourly_And_Aging_Reports.Register(AddressOf Add)
-        Extra_2.Register(AddressOf Add)
+        Account_Changes_And_Event_Inserts.Register(AddressOf Add)
         Receivables.Register(AddressOf Add)
         Digital_Monitor.Register(AddressOf Add)
         Invoice_Settings.Register(AddressOf Add)

@@ -11,7 +11,7 @@ Imports Pulsar_Call_Screen
 Imports MA = WelroTra.PRIRELOR.Master_Account.Master_Account__Detail
 Imports Adj = WelroTra.PRIRELOR.Accounting.Auth_Adjustment__Detail
 
-Public Module Extra_2
+Public Module Account_Changes_And_Event_Inserts
     ' Event_Log__Detail's delimiters (EventLog/Event_Log__Detail.vb key_Mid, key_Znd).
     Private Const ev_mid As String = "hg95ks"
     Private Const ev_znd As String = "juAfj4"
