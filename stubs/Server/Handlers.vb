@@ -163,7 +163,7 @@ Public Module Handlers
         Personnel_Extra.Register(AddressOf Add)
         Location_More.Register(AddressOf Add)
         Lanmenix_Outbound.Register(AddressOf Add)
-        Calls_More.Register(AddressOf Add)
+        Referrals_And_Contacts.Register(AddressOf Add)
         Change_Logs.Register(AddressOf Add)
         Report_Designs.Register(AddressOf Add)
         Nastf_Forms.Register(AddressOf Add)

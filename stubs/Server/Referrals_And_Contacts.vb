@@ -8,7 +8,7 @@ Imports WelroTra
 Imports WelroTra.PRIRELOR
 Imports WelroTra.PRIRELOR.Calls
 
-Public Module Calls_More
+Public Module Referrals_And_Contacts
     Public Sub Register(add As Action(Of String, Integer, Func(Of Req, String)))
         ' 10000 (the call view's Change Referral: s1 = the referral, "" for none; l = {Call_ID, 6, MA_ID}, g1 = Call_UID).
         add("Active_Jobs", 10000, AddressOf Change_Referral)
