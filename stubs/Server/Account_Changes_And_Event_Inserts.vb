@@ -2,7 +2,7 @@
 ' status menu), a master account's authorised pay adjustments and inventory part groups (kept in
 ' its Master_Account__Detail record, which 310 / 320 and the boot's 240 give back), the royalty
 ' report's pull (worked out from the closed calls and their close packets), and the call event
-' log's inserts (call_events, the table Calls_Extra's 6012 reads) with the name look-ups the call
+' log's inserts (call_events, the table Call_Menu_And_Event_Log's 6012 reads) with the name look-ups the call
 ' screen's Event Log tab makes for the people it holds only by ID.
 Imports System.Reflection
 Imports WelroTra.PRIRELOR

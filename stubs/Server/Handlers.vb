@@ -150,7 +150,7 @@ Public Module Handlers
         Saves.Register(AddressOf Add)
         Complaints.Register(AddressOf Add)
         Email_Store.Register(AddressOf Add)
-        Calls_Extra.Register(AddressOf Add)
+        Call_Menu_And_Event_Log.Register(AddressOf Add)
         Digital_Accounts.Register(AddressOf Add)
         Location_Extra.Register(AddressOf Add)
         Accountings.Register(AddressOf Add)

@@ -12,7 +12,7 @@ Imports WelroTra.PRIRELOR.Calls
 Imports WelroTra.PRIRELOR.Ecomm
 Imports Tech_Actions = WelroTra.PRIRELOR.Loggingx.Event_Log.Tech_Actions
 
-Public Module Calls_Extra
+Public Module Call_Menu_And_Event_Log
     ' Event_Log__Detail's delimiters (EventLog/Event_Log__Detail.vb key_Mid, key_Znd).
     Private Const ev_mid As String = "hg95ks"
     Private Const ev_znd As String = "juAfj4"
