@@ -161,7 +161,7 @@ Public Module Handlers
         Invoice_Settings.Register(AddressOf Add)
         Financial_Reports.Register(AddressOf Add)
         Personnel_Extra.Register(AddressOf Add)
-        Location_More.Register(AddressOf Add)
+        Master_Account_Saves.Register(AddressOf Add)
         Lanmenix_Outbound.Register(AddressOf Add)
         Referrals_And_Contacts.Register(AddressOf Add)
         Change_Logs.Register(AddressOf Add)

@@ -8,7 +8,7 @@ Imports System.ServiceModel
 Imports System.Text
 Imports WelroTra.PRIRELOR
 
-Public Module Location_More
+Public Module Master_Account_Saves
     Private ReadOnly Lock As New Object
 
     Public Sub Register(add As Action(Of String, Integer, Func(Of Req, String)))
