@@ -152,7 +152,7 @@ Public Module Handlers
         Email_Store.Register(AddressOf Add)
         Call_Menu_And_Event_Log.Register(AddressOf Add)
         Digital_Accounts.Register(AddressOf Add)
-        Location_Extra.Register(AddressOf Add)
+        Settings_Lists.Register(AddressOf Add)
         Accountings.Register(AddressOf Add)
         Hourly_And_Aging_Reports.Register(AddressOf Add)
         Account_Changes_And_Event_Inserts.Register(AddressOf Add)

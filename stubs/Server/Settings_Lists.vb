@@ -8,7 +8,7 @@ Imports System.Reflection
 Imports Newtonsoft.Json
 Imports WelroTra.PRIRELOR
 
-Public Module Location_Extra
+Public Module Settings_Lists
     Private ReadOnly Lock As New Object
 
     Public Sub Register(add As Action(Of String, Integer, Func(Of Req, String)))
