@@ -160,7 +160,7 @@ Public Module Handlers
         Digital_Monitor.Register(AddressOf Add)
         Invoice_Settings.Register(AddressOf Add)
         Financial_Reports.Register(AddressOf Add)
-        Personnel_Extra.Register(AddressOf Add)
+        Personnel_Storage_And_Profiles.Register(AddressOf Add)
         Master_Account_Saves.Register(AddressOf Add)
         Lanmenix_Outbound.Register(AddressOf Add)
         Referrals_And_Contacts.Register(AddressOf Add)

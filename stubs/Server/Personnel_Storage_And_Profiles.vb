@@ -7,7 +7,7 @@
 ' handlers read them.
 Imports WelroTra.PRIRELOR
 
-Public Module Personnel_Extra
+Public Module Personnel_Storage_And_Profiles
     Private ReadOnly Lock As New Object
 
     Public Sub Register(add As Action(Of String, Integer, Func(Of Req, String)))
