@@ -601,7 +601,7 @@ Public Class frm_CallList__Scheduled
     Private Sub menu_changeCust_Name()
         Dim Success As Boolean = False
         ' Every "<" is removed before sending. An empty reply, which is also what Cancel returns,
-        ' resends the current name from column 10.
+        ' resends the current name from the Customer_Name column.
         Dim Temp As String = InputBox("Name ", "Change Name").Replace("<", "")
         If Temp = "" Then Temp = CType(Grid__List.Rows(ee.RowIndex).Cells(Grid_Column.Customer_Name).Value, String)
         Select Case IP_Active_Now
@@ -822,7 +822,7 @@ Public Class frm_CallList__Scheduled
         Temp = ""
         Dim Success As Boolean = False
         Temp = InputBox("Quoted Amount ", "Change Quoted Amount").Replace("<", "")
-        ' Empty input keeps the current quote from column 6.
+        ' Empty input keeps the current quote from the Quoted column.
         If Temp = "" Then Temp = CType(Grid__List.Rows(ee.RowIndex).Cells(Grid_Column.Quoted).Value, String)
         If Temp.Contains("$") Then
             Dim I As Integer

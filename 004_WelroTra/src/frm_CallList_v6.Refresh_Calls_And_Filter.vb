@@ -74,8 +74,7 @@ Partial Public Class frm_CallList_v6
 
                 'To show city name instead of location name
                 If Show_City_Names_Instead_Of_Location Then .Cells(gCallList.Loc).Value = x.LocCity Else .Cells(gCallList.Loc).Value = x.Loc_FullName
-                ' Column 19 always holds the full location name, even when column 9 shows the
-                ' city.
+                ' Loc_Full_Sort always holds the full location name, even when Loc shows the city.
                 .Cells(gCallList.Loc_Full_Sort).Value = x.Loc_FullName
                 .Cells(gCallList.Loc).Style.BackColor = x.Loc_BackColor
                 .Cells(gCallList.Loc).Style.ForeColor = x.Loc_ForeColor
@@ -118,7 +117,7 @@ Partial Public Class frm_CallList_v6
                 End If
                 .Cells(gCallList.Last_Messages).ToolTipText = ""
                 .Cells(gCallList.Assigned_Techs).Value = x.Assigned_Techs__Display
-                ' Column 27 holds the call object itself, not a display value.
+                ' CallDetail holds the call object itself, not a display value.
                 .Cells(gCallList.CallDetail).Value = x
                 ' Seconds since dispatch, compared in UTC. A value of 90 means dispatched a minute
                 ' and a half ago.
@@ -521,7 +520,7 @@ Remove_Job:         If IsNothing(c.Call_List_Row) = False Then
         If Check_My_Access(Access_Levels.Main_Screen_View_Calls) Or My_Settings.MeMe.JobTitle = 100 Then
 
             If e.RowIndex = -1 Then Exit Sub
-            ' Column 0 holds Call_ID, set in Refresh_Calls__Values__Set.
+            ' The ID column holds Call_ID, set in Refresh_Calls__Values__Set.
             Dim x As Call__Detail = Get__Call(gCalls.Rows(e.RowIndex).Cells(gCallList.ID).Value)
             If IsNothing(x) Then Exit Sub
 

@@ -22,17 +22,17 @@ Partial Public Class frm_CallList_v6
 
     ''' <summary>
     ''' Each column toggle flips the menu tick, the stored setting and the grid column together,
-    ''' then saves at once. Column 21 is Dispatch Length.
+    ''' then saves at once.
     ''' </summary>
     Private Sub DispatchLengthToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DispatchLengthToolStripMenuItem.Click
         If DispatchLengthToolStripMenuItem.Checked = True Then
             DispatchLengthToolStripMenuItem.Checked = False
             Settingsx.Main_Call_List.Column__Dispatch_Length = False
-            gCalls.Columns(21).Visible = False
+            gCalls.Columns(gCallList.Dispatch_Len).Visible = False
         Else
             DispatchLengthToolStripMenuItem.Checked = True
             Settingsx.Main_Call_List.Column__Dispatch_Length = True
-            gCalls.Columns(21).Visible = True
+            gCalls.Columns(gCallList.Dispatch_Len).Visible = True
         End If
 
         Settingsx.Mgr.Save()
@@ -40,18 +40,17 @@ Partial Public Class frm_CallList_v6
     End Sub
 
     ''' <summary>
-    ''' Column 22 is Scheduled Date. The tick, the setting and the column visibility are kept in
-    ''' step, as in the other toggles.
+    ''' The tick, the setting and the column visibility are kept in step, as in the other toggles.
     ''' </summary>
     Private Sub ScheduledDateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ScheduledDateToolStripMenuItem.Click
         If ScheduledDateToolStripMenuItem.Checked = True Then
             ScheduledDateToolStripMenuItem.Checked = False
             Settingsx.Main_Call_List.Column__Scheduled_Date = False
-            gCalls.Columns(22).Visible = False
+            gCalls.Columns(gCallList.Scheduled_Date).Visible = False
         Else
             ScheduledDateToolStripMenuItem.Checked = True
             Settingsx.Main_Call_List.Column__Scheduled_Date = True
-            gCalls.Columns(22).Visible = True
+            gCalls.Columns(gCallList.Scheduled_Date).Visible = True
         End If
 
         Settingsx.Mgr.Save()
@@ -513,7 +512,7 @@ Partial Public Class frm_CallList_v6
 
         Dim clickedJob As Integer = -1
         For Each row As DataGridViewRow In gCalls.Rows
-            ' Column 23 holds the call's Guid. Focus_Call and the navigator depend on that
+            ' The Call_UID column holds the call's Guid. Focus_Call and the navigator depend on that
             ' position.
             Dim Temp_UID As Guid = row.Cells(gCallList.Call_UID).Value
             If Temp_UID = Call_UID Then
@@ -523,9 +522,9 @@ Partial Public Class frm_CallList_v6
         Next
 
         If clickedJob >= 0 Then
-            ' Column 1 is used because CurrentCell must be a visible cell. If no row matches, the
+            ' The JAge column is used because CurrentCell must be a visible cell. If no row matches, the
             ' current selection stays as it is.
-            gCalls.CurrentCell = gCalls.Item(1, clickedJob)
+            gCalls.CurrentCell = gCalls.Item(gCallList.JAge, clickedJob)
         End If
 
     End Sub
@@ -622,36 +621,30 @@ Partial Public Class frm_CallList_v6
     Private Sub gCalls_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs) Handles gCalls.ColumnWidthChanged
     End Sub
 
-    ''' <summary>
-    ''' Column 26 is Assigned Techs.
-    ''' </summary>
     Private Sub AssignedTechsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AssignedTechsToolStripMenuItem.Click
         If AssignedTechsToolStripMenuItem.Checked = True Then
             AssignedTechsToolStripMenuItem.Checked = False
             Settingsx.Main_Call_List.Column__Assigned_Techs = False
-            gCalls.Columns(26).Visible = False
+            gCalls.Columns(gCallList.Assigned_Techs).Visible = False
         Else
             AssignedTechsToolStripMenuItem.Checked = True
             Settingsx.Main_Call_List.Column__Assigned_Techs = True
-            gCalls.Columns(26).Visible = True
+            gCalls.Columns(gCallList.Assigned_Techs).Visible = True
         End If
 
         Settingsx.Mgr.Save()
 
     End Sub
 
-    ''' <summary>
-    ''' Column 24 is Flags.
-    ''' </summary>
     Private Sub FlgsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FlgsToolStripMenuItem.Click
         If FlgsToolStripMenuItem.Checked = True Then
             FlgsToolStripMenuItem.Checked = False
             Settingsx.Main_Call_List.Column__Flags = False
-            gCalls.Columns(24).Visible = False
+            gCalls.Columns(gCallList.Flags).Visible = False
         Else
             FlgsToolStripMenuItem.Checked = True
             Settingsx.Main_Call_List.Column__Flags = True
-            gCalls.Columns(24).Visible = True
+            gCalls.Columns(gCallList.Flags).Visible = True
         End If
 
         Settingsx.Mgr.Save()
@@ -665,18 +658,18 @@ Partial Public Class frm_CallList_v6
         If StageToolStripMenuItem.Checked = True Then
             StageToolStripMenuItem.Checked = False
             Settingsx.Main_Call_List.Column__Stage = False
-            gCalls.Columns(29).Visible = False
+            gCalls.Columns(gCallList.Stage).Visible = False
         Else
             StageShortenToolStripMenuItem.Checked = False
             StageToolStripMenuItem.Checked = True
             Settingsx.Main_Call_List.Column__Stage__Shorten = False
             Settingsx.Main_Call_List.Column__Stage = True
-            gCalls.Columns(29).Visible = True
+            gCalls.Columns(gCallList.Stage).Visible = True
         End If
 
         ' The width is reapplied even when the column is hidden: 104 when shortened, 280 when
         ' full.
-        gCalls.Columns(29).Width = IIf(Settingsx.Main_Call_List.Column__Stage__Shorten, 104, 280)
+        gCalls.Columns(gCallList.Stage).Width = IIf(Settingsx.Main_Call_List.Column__Stage__Shorten, 104, 280)
         Settingsx.Mgr.Save()
         ' The calls are reloaded after the save so the grid picks up the new stage mode.
         Refresh_Calls__RESET()
