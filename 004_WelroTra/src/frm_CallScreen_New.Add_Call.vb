@@ -186,9 +186,7 @@ Partial Public Class frm_CallScreen_New
                 End If
             End If
 
-            Dim Crypto As New cls_TripleDes(New Byte() {1, 2, 3, 4, 5, 6, 7, 8,
-                       9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20,
-                       21, 22, 23, 24}, New Byte() {1, 2, 3, 4, 5, 6, 7, 8})
+            Dim Crypto As New cls_TripleDes(My.Settings.TripleDES_Key)
             'Send
             Dim sEncrypted, sData As String
             sData = Screen_Detail.New_Call_Info.Compile_4()
