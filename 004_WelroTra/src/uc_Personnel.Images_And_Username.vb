@@ -485,7 +485,7 @@ Partial Public Class uc_Personnel
         If String.IsNullOrEmpty(username) Then Exit Sub
         If MessageBox.Show("Continue changing the username to " & username & "?", "Change Username", MessageBoxButtons.YesNoCancel) <> Windows.Forms.DialogResult.Yes Then Exit Sub
 
-        encryptor = New IDSS.Encryption.TripleDes({1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21, 22, 23, 24}, {1, 2, 3, 4, 5, 6, 7, 8})
+        encryptor = New IDSS.Encryption.TripleDes(My.Settings.TripleDES_Key)
         merge = IDSS.Encryption.Misc.Generate_Fluff(21) & "*" & username & "*" & IDSS.Encryption.Misc.Generate_Fluff(21)
         enc = encryptor.Encrypt_B64(merge)
 
@@ -505,7 +505,7 @@ Partial Public Class uc_Personnel
 
         enc = ""
 
-        encryptor = New IDSS.Encryption.TripleDes({1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21, 22, 23, 24}, {1, 2, 3, 4, 5, 6, 7, 8})
+        encryptor = New IDSS.Encryption.TripleDes(My.Settings.TripleDES_Key)
         merge = IDSS.Encryption.Misc.Generate_Fluff(21) & "*" & "" & "*" & IDSS.Encryption.Misc.Generate_Fluff(21)
         enc = encryptor.Encrypt_B64(merge)
 
@@ -523,7 +523,7 @@ Partial Public Class uc_Personnel
 
         enc = ""
 
-        encryptor = New IDSS.Encryption.TripleDes({1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21, 22, 23, 24}, {1, 2, 3, 4, 5, 6, 7, 8})
+        encryptor = New IDSS.Encryption.TripleDes(My.Settings.TripleDES_Key)
         merge = IDSS.Encryption.Misc.Generate_Fluff(21) & "*" & "" & "*" & IDSS.Encryption.Misc.Generate_Fluff(21)
         enc = encryptor.Encrypt_B64(merge)
 
@@ -560,7 +560,7 @@ Partial Public Class uc_Personnel
                 Else
                     buttResetPassword.Enabled = False
 
-                    encryptor = New IDSS.Encryption.TripleDes({1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21, 22, 23, 24}, {1, 2, 3, 4, 5, 6, 7, 8})
+                    encryptor = New IDSS.Encryption.TripleDes(My.Settings.TripleDES_Key)
                     merge = IDSS.Encryption.Misc.Generate_Fluff(21) & "*" & np & "*" & IDSS.Encryption.Misc.Generate_Fluff(21)
                     enc = encryptor.Encrypt_B64(merge)
 

@@ -52,9 +52,9 @@ Public Module Admin
         Return Nothing
     End Function
 
-    ''' <summary>The value between the fluff of uc_Personnel's "fluff*value*fluff", 3DES with its fixed key.</summary>
+    ''' <summary>The value between the fluff of uc_Personnel's "fluff*value*fluff", 3DES with the transport key.</summary>
     Private Function Unwrap(enc As String) As String
-        Dim d As New Encryption.TripleDes({1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21, 22, 23, 24}, {1, 2, 3, 4, 5, 6, 7, 8})
+        Dim d As New Encryption.TripleDes(Config.TripleDES_Key)
         Dim s = d.Decrypt_B64(enc)
         Dim a = s.IndexOf("*"c), b = s.LastIndexOf("*"c)
         If a < 0 OrElse b <= a Then Return Nothing
