@@ -291,7 +291,7 @@ Public Class frm_Chatter
 
     Private Sub Send_Message__Thread(ByVal sMsg As String)
         Try
-            sMsg = sMsg.Trim
+            sMsg = HttpUtility.HtmlEncode(sMsg.Trim)
             Scan_For_WWW(sMsg)
 
             If sMsg.Contains(vbNewLine) Then

@@ -185,8 +185,8 @@ Public Class frm_New_Chat
         Msg_GO.Call1_UID = Nothing
         ' Stored in UTC.
         Msg_GO.Created_On = Now.ToUniversalTime
-        ' Trimmed text is sent as is; nothing here rejects an empty message.
-        Msg_GO.Msg_Body = Me.txtMessage.Text.Trim
+        ' Trimmed text is sent HTML-encoded, as the chat window shows it as HTML; nothing here rejects an empty message.
+        Msg_GO.Msg_Body = System.Net.WebUtility.HtmlEncode(Me.txtMessage.Text.Trim)
         Msg_GO.Room_ID = Nothing
         Msg_GO.AutoNum = Nothing
         Msg_GO.Created_By__Name = My_Settings.MeMe.Display_Name

@@ -191,7 +191,7 @@ Namespace PRIRELOR
 
 
         Friend Shared Sub Scan_For_WWW(ByRef sMsg As String)
-            'Look for any WWW and convert it into a Hyperlink
+            'HTML-encode each word, and convert any WWW into a Hyperlink
             Dim sWord As String
             Dim sWords() As String = sMsg.Split(" ")
 
@@ -203,6 +203,8 @@ Namespace PRIRELOR
                         sWords(i) = sWord.Replace(sWord.Trim, "<a href=" & Chr(34) & sEncoded & Chr(34) & " target=" & Chr(34) & "_blank" & Chr(34) & "> " & sEncoded & "</a>")
                     ElseIf sWord.Length > 4 AndAlso sWord.ToUpper.Substring(0, 4) = "WWW." Then
                         sWords(i) = sWord.Replace(sWord.Trim, "<a href=" & Chr(34) & "http://" & sEncoded & Chr(34) & " target=" & Chr(34) & "_blank" & Chr(34) & "> " & sEncoded & "</a>")
+                    Else
+                        sWords(i) = sWord.Replace(sWord.Trim, sEncoded)
                     End If
                 End If
             Next
