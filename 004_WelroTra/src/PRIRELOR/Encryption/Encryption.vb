@@ -100,9 +100,9 @@ Namespace PRIRELOR.Encryption
             End If
         End Function
 
-        Public Shared Function Get_Key(ByVal password As String, ByVal size As Integer, Optional ByVal salt As String = "I Like Philly Cheesesteaks") As Byte()
+        Public Shared Function Get_Key(ByVal password As String, ByVal size As Integer, ByVal salt As String) As Byte()
             Try
-                Using derive As New Rfc2898DeriveBytes(password, Encoding.UTF8.GetBytes(salt))
+                Using derive As New Rfc2898DeriveBytes(password, Encoding.UTF8.GetBytes(salt), 100000)
                     Return derive.GetBytes(size)
                 End Using
             Catch ex As Exception
