@@ -204,7 +204,7 @@ Partial Public Class frm_Map_Editor_v2
                     ' Takes the preview vertex out so Ctrl or Shift work on the stored outline
                     ' only. This is the same Location object that
                     ' Build_New__Based_On_Line_Distance inserted.
-                    Selected_Poly.Locations.Remove(Pin_Floater_Point)
+                    If IsNothing(Selected_Poly) = False Then Selected_Poly.Locations.Remove(Pin_Floater_Point)
                     Dim CP As Pushpin = get_Closest__PushPin(loc)
                     If Not IsNothing(CP) Then
                         If Not IsNothing(Selected_Pin_To_Move) Then
