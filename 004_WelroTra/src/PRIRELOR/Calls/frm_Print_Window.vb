@@ -321,12 +321,14 @@ XXXXX5
 
         strHTML = strHTML.Replace("XXX21", "")
 
-        ' Now() converts to text in the current culture's date and time format.
-        strHTML = strHTML.Replace("T1", Now())
+        ' Now() converts to text in the current culture's date and time format. The marker is
+        ' matched with its tags, which the encoded field text can't hold, so a "T1" in the call's
+        ' own text (a T100, say) stays.
+        strHTML = strHTML.Replace("<p>Printed T1</p>", "<p>Printed " & Now() & "</p>")
 
-        ' This replaces every "Loc" in the document, not just a marked field. It therefore has to
-        ' stay after all the other field replacements.
-        strHTML = strHTML.Replace("Loc", HtmlText(Selected_Job.Loc))
+        ' Matched with its heading tags in the same way, so a "Loc" in the call's own text
+        ' (Locust Street, say) stays.
+        strHTML = strHTML.Replace("<h2>Loc</h2>", "<h2>" & HtmlText(Selected_Job.Loc) & "</h2>")
 
         strHTML = strHTML.Replace("YYY001", Selected_Job.Call_UID.ToString)
 
