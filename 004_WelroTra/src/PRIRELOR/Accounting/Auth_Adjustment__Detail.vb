@@ -34,13 +34,13 @@ Public Class Auth_Adjustment__Detail
         Get
             If Tasks = "4" Then Return True
             If Tasks = "5" Then Return True
-            If String.IsNullOrEmpty(Tasks) Then Return False
+            If Task__All Then Return True
             Return Tasks(0) = "1"
         End Get
     End Property
     ''' <summary>
-    ''' Every other Task__ property checks this first, so an empty or null Tasks never reaches a
-    ''' Length call.
+    ''' Every other Task__ property checks this before it reads a flag, so an empty or null Tasks
+    ''' never reaches a Length call or an index.
     ''' </summary>
     Public ReadOnly Property Task__All As Boolean
         Get
