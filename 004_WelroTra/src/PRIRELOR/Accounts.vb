@@ -635,11 +635,11 @@ Public Class Accounts
 SkipAdd:
         End SyncLock
 
-        ' The second list is matched by Acc_ID. A new entry there is built from n2's v5 text,
-        ' whichever format came in.
+        ' The second list is matched by Acc_ID. Its entry is read from v5 text: s1, or n2's v5
+        ' text when JSON came in (a new entry there is always built from n2's v5 text).
         For Each n In acc.Accounts
             If n.Acc_ID = dest.Acc_ID Then
-                n.DeCompile_v5(s1.ToString)
+                n.DeCompile_v5(If(isJSON, n2.Compile_v5, s1.ToString))
                 Return n2
             End If
         Next
