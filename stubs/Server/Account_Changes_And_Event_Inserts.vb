@@ -134,7 +134,9 @@ Public Module Account_Changes_And_Event_Inserts
     ''' 2 / 3 (road club, national) those of a listed one. Each completed call adds to its service's
     ''' count, amount collected (cash, card, check, account) and tax (CDU and trunk share one tax,
     ''' emergency unlocks and picks have no amount line); a GOA adds to the GOA line, a cancelled call
-    ''' to the dead calls. A Royalty_Breakdown__Detail, in its own Compile.
+    ''' to the dead calls. A Royalty_Breakdown__Detail, in its own Compile; for kind 2 two of them, as
+    ''' frm_Royalty_Breakdown and uc_Royalty read the reply: the calls that collected $25 or less (RC L25),
+    ''' then those over $25 (RC G25).
     ''' </summary>
     Private Function Royalty_Pull(r As Req) As String
         Dim ids = r.S_(0).Split("<"c).Where(Function(x) x.Trim <> "").Select(Function(x) CLng(Val(x))).ToList()
@@ -142,7 +144,8 @@ Public Module Account_Changes_And_Event_Inserts
         Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
         Dim names As New HashSet(Of String)(r.S_(3).Split({"*!"}, StringSplitOptions.RemoveEmptyEntries), StringComparer.OrdinalIgnoreCase)
         Dim core = r.S_(4) = "1"
-        Dim v As New Dictionary(Of String, Decimal)
+        Dim sums = {New Dictionary(Of String, Decimal), New Dictionary(Of String, Decimal)}
+        Dim v = sums(0)
         Dim plus = Sub(f As String, x As Decimal) v(f) = If(v.ContainsKey(f), v(f), 0D) + x
         For Each rec In Store.T("closed_calls").All()
             Dim c As New Call__Detail
@@ -151,6 +154,7 @@ Public Module Account_Changes_And_Event_Inserts
             If names.Contains(If(c.RCName, "").Trim) = core Then Continue For
             Dim cp = Packet_Of(c)
             Dim paid = cp.Collected_Cash + cp.Collected_CC + cp.Collected_Check + cp.Collected_Account
+            v = sums(If(r.S_(4) = "2" AndAlso paid > 25, 1, 0))
             If c.Cancelled OrElse c.Status = Call_Status.Canceled Then
                 plus("RS_Dead_Count", 1) : Continue For
             End If
@@ -165,12 +169,16 @@ Public Module Account_Changes_And_Event_Inserts
                 Case "Tire", "Jump", "Gas", "Roadside", "LS" : plus(k & "_Collected", paid) : plus(k & "_Tax", cp.Collected_Tax)
             End Select
         Next
-        Dim rb As New Master_Account.Royalties.Royalty_Breakdown__Detail
-        For Each kv In v
-            Dim f = rb.GetType().GetField(kv.Key, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-            f.SetValue(rb, Convert.ChangeType(kv.Value, f.FieldType))
+        Dim reply = ""
+        For Each d In sums.Take(If(r.S_(4) = "2", 2, 1))
+            Dim rb As New Master_Account.Royalties.Royalty_Breakdown__Detail
+            For Each kv In d
+                Dim f = rb.GetType().GetField(kv.Key, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+                f.SetValue(rb, Convert.ChangeType(kv.Value, f.FieldType))
+            Next
+            reply &= rb.Compile()
         Next
-        Return rb.Compile()
+        Return reply
     End Function
 #End Region
 
