@@ -639,20 +639,24 @@ Public Class NewCall_Interface
         ' with "*X5".
         Dim KeyYear As String = Cut(k, "***")
         Dim KeyMake As String = Cut(k, "***")
-        Dim rCode As Integer = sInt(Outbound.Actions.send_Packet(100, rWord & "*X5" & KeyYear & "*X5" & KeyMake & "*X5"))
+        Try
+            Dim rCode As Integer = sInt(Outbound.Actions.send_Packet(100, rWord & "*X5" & KeyYear & "*X5" & KeyMake & "*X5"))
 
-        ' 200 maps to success. 409 maps to code 8, which Process__Finished shows as taken by
-        ' another provider. Anything else counts as a club server failure.
-        If rCode = 200 Then
-            Got_Connection = True
-            _Owner.Invoke(New Process__Finished_Del(AddressOf Process__Finished), 2, o)
-        ElseIf rCode = 409 Then
-            Got_Connection = True
-            _Owner.Invoke(New Process__Finished_Del(AddressOf Process__Finished), 8, o)
-        Else
-            Got_Connection = False
-            _Owner.Invoke(New Process__Finished_Del(AddressOf Process__Finished), 1, o)
-        End If
+            ' 200 maps to success. 409 maps to code 8, which Process__Finished shows as taken by
+            ' another provider. Anything else counts as a club server failure.
+            If rCode = 200 Then
+                Got_Connection = True
+                _Owner.Invoke(New Process__Finished_Del(AddressOf Process__Finished), 2, o)
+            ElseIf rCode = 409 Then
+                Got_Connection = True
+                _Owner.Invoke(New Process__Finished_Del(AddressOf Process__Finished), 8, o)
+            Else
+                Got_Connection = False
+                _Owner.Invoke(New Process__Finished_Del(AddressOf Process__Finished), 1, o)
+            End If
+        Catch ex As Exception
+            Loggingx.Logger.Record(ex, "Process__LanneRo__Thread", FILE_TAG, True)
+        End Try
 
         WCF_Engine.Send_Data__Phaseout(WCF_Engine.xPacket.Digital__Status, 6520, WCF_Engine.Sections.Active_Jobs, 0,
                                 New String() {IIf(Got_Connection, o.itype.ToString, "-1"), rWord}, Nothing, {Digital__UID})
@@ -671,12 +675,16 @@ Public Class NewCall_Interface
 
         ' When Mgr.Activated, a failure invokes nothing, so no retry prompt appears and the panel
         ' stays disabled.
-        If Got_Connection Then
-            _Owner.Invoke(New Process__Finished_Del(AddressOf Process__Finished), 2, o)
-        ElseIf PADD.Mgr.Activated Then
-        Else
-            _Owner.Invoke(New Process__Finished_Del(AddressOf Process__TowMagic__Thread__Failed), 1, o)
-        End If
+        Try
+            If Got_Connection Then
+                _Owner.Invoke(New Process__Finished_Del(AddressOf Process__Finished), 2, o)
+            ElseIf PADD.Mgr.Activated Then
+            Else
+                _Owner.Invoke(New Process__Finished_Del(AddressOf Process__TowMagic__Thread__Failed), 1, o)
+            End If
+        Catch ex As Exception
+            Loggingx.Logger.Record(ex, "Process__TowMagic__Thread", FILE_TAG, True)
+        End Try
         WCF_Engine.Send_Data__Phaseout(WCF_Engine.xPacket.Digital__Status, 6520, WCF_Engine.Sections.Active_Jobs, 0,
                             New String() {IIf(Got_Connection, o.itype.ToString, "-1"), rState_Notes}, Nothing, {Digital__UID})
     End Sub
