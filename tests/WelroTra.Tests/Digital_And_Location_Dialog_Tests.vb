@@ -27,4 +27,42 @@ Public Class Digital_And_Location_Dialog_Tests
         Assert.Null(ex)
         Assert.Equal(CInt(WCF_Engine.xPacket.Digital__Status), Sent().Single().header)
     End Sub
+
+    ''' <summary>A Swoop GPS ping by account sends the account's two options, not the driver id.</summary>
+    <Fact>
+    Public Sub A_Swoop_GPS_Ping_By_Account_Sends_Both_Account_Options()
+        Dim port = New Sockets.TcpListener(IPAddress.Loopback, 0)
+        port.Start()
+        Dim url = "http://127.0.0.1:" & CType(port.LocalEndpoint, IPEndPoint).Port & "/"
+        port.Stop()
+        Dim http As New HttpListener
+        http.Prefixes.Add(url)
+        http.Start()
+        Dim body As String = ""
+        Dim got = http.GetContextAsync().ContinueWith(Sub(t)
+                                                          body = New IO.StreamReader(t.Result.Request.InputStream).ReadToEnd()
+                                                          t.Result.Response.StatusCode = 500
+                                                          t.Result.Response.Close()
+                                                      End Sub)
+        Dim at = Asm.GetType("WelroTra.PRIRELOR.Outbound.Actions", True)
+        Dim conn = at.GetField("Connection", BindingFlags.Static Or BindingFlags.NonPublic)
+        Dim setUp = at.GetField("Connection_Is_Setup", BindingFlags.Static Or BindingFlags.NonPublic)
+        Try
+            ' The test project has no reference to System.ServiceModel: the binding and address are made by name.
+            Dim sm = Assembly.Load("System.ServiceModel, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089")
+            Dim binding = Activator.CreateInstance(sm.GetType("System.ServiceModel.BasicHttpBinding", True))
+            Dim address = Activator.CreateInstance(sm.GetType("System.ServiceModel.EndpointAddress", True), url)
+            conn.SetValue(Nothing, Activator.CreateInstance(Asm.GetType("WelroTra.com.outbound2.Service1Client", True), binding, address))
+            setUp.SetValue(Nothing, True)
+            Dim ad As New Digital.Account__Detail With {.Account = "Sybevia-Swoop", .Option1 = "opt-one", .Option2 = "opt-two"}
+            Friend_Call("WelroTra.PRIRELOR.Digital.Swoop", "send_GPS_Ping", "veh1", ad, 30.15D, -81.6D, "driver-9")
+            Assert.True(got.Wait(10000))
+            Assert.Contains(">opt-two<", body)
+            Assert.DoesNotContain("driver-9", body)
+        Finally
+            http.Close()
+            conn.SetValue(Nothing, Nothing)
+            setUp.SetValue(Nothing, False)
+        End Try
+    End Sub
 End Class

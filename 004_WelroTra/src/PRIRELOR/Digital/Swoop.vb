@@ -1382,7 +1382,7 @@ Namespace PRIRELOR.Digital
 }"
 
                 Dim str = HTTP.REST.graphql_Build(query)
-                Dim rVal = Actions.send_Packet(14000, {str, ad.is_Swoop_Test, ad.Option1, driverid})
+                Dim rVal = Actions.send_Packet(14000, {str, ad.is_Swoop_Test, ad.Option1, ad.Option2})
 
                 Dim r As New REST.Rest_Result
                 r.DeCompile(rVal)
