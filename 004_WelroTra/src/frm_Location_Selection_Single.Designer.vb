@@ -40,6 +40,7 @@ Partial Class frm_Location_Selection_Single
         'buttAccept
         '
         Me.buttAccept.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.buttAccept.Enabled = False
         Me.buttAccept.Location = New System.Drawing.Point(12, 531)
         Me.buttAccept.Name = "buttAccept"
         Me.buttAccept.Size = New System.Drawing.Size(118, 46)

@@ -65,4 +65,15 @@ Public Class Digital_And_Location_Dialog_Tests
             setUp.SetValue(Nothing, False)
         End Try
     End Sub
+
+    ''' <summary>The single-location dialog's Accept does nothing until a location is picked (callers read Selected_Loc on OK).</summary>
+    <Fact>
+    Public Sub Single_Location_Accept_Before_A_Pick_Does_Not_Return_OK()
+        Using f As New frm_Location_Selection_Single(Pulsar_Call_Screen.Per.mod_Per.Access_Levels.Location)
+            f.Show()
+            Ctl(Of Button)(f, "buttAccept").PerformClick()
+            Assert.NotEqual(DialogResult.OK, f.DialogResult)
+            Assert.Null(f.Selected_Loc)
+        End Using
+    End Sub
 End Class
