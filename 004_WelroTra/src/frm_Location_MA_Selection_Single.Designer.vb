@@ -41,6 +41,7 @@ Partial Class frm_Location_MA_Selection_Single
         'buttAccept
         '
         Me.buttAccept.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.buttAccept.Enabled = False
         Me.buttAccept.Location = New System.Drawing.Point(111, 812)
         Me.buttAccept.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.buttAccept.Name = "buttAccept"
