@@ -51,9 +51,10 @@ Public Class frm_Accounting_Manager__Importer
         gx.RootTable.Columns.Add("Result")
     End Sub
     ''' <summary>
-    ''' This overload does not set Selected_MA or Loc_Filter, and Start Import reads both.
+    ''' This overload does not set Loc_Filter; Selected_MA is the signed-in user's master account.
     ''' </summary>
     Public Sub Import_Torsarix(ByRef xList As List(Of AR_Importer.Torsarix_Detail), Locations As String, account_name As String)
+        Selected_MA = Core.Default_MA
         ' Locations is "<"-delimited with a trailing "<". "A<B<" becomes "A,B," and the title
         ' shows "A,B". An empty string makes Substring throw.
         Location_Filter = Locations.Replace("<", ",")
