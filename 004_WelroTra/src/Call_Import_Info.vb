@@ -7,7 +7,7 @@ Public Class Call_Import_Info
     Private Const Key As String = "OY7s%"
 
     ''' <summary>
-    ''' True adds the imported notes to what is typed; False puts them in its place.
+    ''' True puts the imported notes in place of what is typed; False adds them to it.
     ''' </summary>
     Public Additional_Info__Will_Replace As Boolean
     Public Additional_Info As String = ""

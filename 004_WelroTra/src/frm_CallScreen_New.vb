@@ -322,8 +322,8 @@ Partial Public Class frm_CallScreen_New
             Import = New Call_Import_Info
             Import.DeCompile(CClip)
 
-            ' True appends the imported text to what is already typed; False overwrites it.
-            If Import.Additional_Info__Will_Replace Then
+            ' True overwrites what is already typed with the imported text; False appends it.
+            If Not Import.Additional_Info__Will_Replace Then
                 Me.txtExtra.Text = (Me.txtExtra.Text & " " & Import.Additional_Info).Trim
             Else
                 Me.txtExtra.Text = (Import.Additional_Info)

@@ -1,0 +1,30 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports WelroTra
+Imports Xunit
+
+' The call screen's extra info when a locksmith quote is taken from the clipboard.
+Public Class BluePhone_And_Extra_Info_Tests
+    Public Sub New()
+        Signed_In()
+    End Sub
+
+    ''' <summary>A quote taken from the clipboard with its replace flag set puts its notes in place of the typed ones; with the flag clear it adds them after.</summary>
+    <Fact>
+    Public Sub An_Imported_Quote_Replaces_The_Typed_Extra_Info_Only_When_Its_Flag_Says_So()
+        Using f As New frm_CallScreen_New(frm_CallScreen_New.CallTypes.New_Call, New Call_old__Detail, "", "", Nothing, "", "", "", "", "", False, "", False, 1)
+            Dim extra = Ctl(Of TextBox)(f, "txtExtra")
+            Dim import = f.GetType().GetMethod("Check__LS_Import", BindingFlags.Instance Or BindingFlags.NonPublic)
+            For Each x In {Tuple.Create("True", "Gate code 12"), Tuple.Create("False", "Typed Gate code 12")}
+                extra.Text = "Typed"
+                Clipboard.SetText(x.Item1 & "OY7s%Gate code 12OY7s%")
+                ' The rest of the import (area, car, task) needs what the boot loads; the notes come first.
+                Try
+                    import.Invoke(f, Nothing)
+                Catch ex As TargetInvocationException
+                End Try
+                Assert.Equal(x.Item2, extra.Text)
+            Next
+        End Using
+    End Sub
+End Class
