@@ -475,6 +475,15 @@ Public Class frm_BluePhone
             If cbBreakdown.Checked = True Then
                 For iX = 1 To Calls.GetUpperBound(0)
                     Try
+                        ' Search matches the caller ID number or name, and Dialed Digits and Station
+                        ' match part of theirs. Only the legs carry a station and an entry type, so
+                        ' Station, Incoming and Outgoing apply here; Roll-Over and Roll-Through
+                        ' apply to the merged calls.
+                        If sSearch <> "" And Not (Calls(iX).CallerID & " " & Calls(iX).CallerID_Name).ToUpper.Contains(sSearch) Then Continue For
+                        If sDialed_Digits <> "" And Not (Calls(iX).Dialed_Digits & "").Contains(sDialed_Digits) Then Continue For
+                        If sStation <> "" And Not Calls(iX).Station.ToString.Contains(sStation) Then Continue For
+                        If bFilterEntry And Not sEntry.StartsWith("ROLL") And Calls(iX).eEntry.ToString.ToUpper <> sEntry Then Continue For
+
                         X = New ListViewItem
                         With Calls(iX)
                             X.Text = .Date_Of
@@ -560,6 +569,13 @@ Public Class frm_BluePhone
                                 If Real_Calls(iX).Line.ToString.IndexOf(sLine) = -1 Then Continue For
                             End If
                         End If
+
+                        ' Roll-Over keeps the calls that rolled out to another line and
+                        ' Roll-Through those that rolled through.
+                        If sSearch <> "" And Not (Real_Calls(iX).Caller_ID & " " & Real_Calls(iX).Caller_Name).ToUpper.Contains(sSearch) Then Continue For
+                        If sDialed_Digits <> "" And Not (Real_Calls(iX).Dialed_Digits & "").Contains(sDialed_Digits) Then Continue For
+                        If sEntry = "ROLL-OVER" And Real_Calls(iX).End_Status <> End_Type.Rolled_Out Then Continue For
+                        If sEntry = "ROLL-THROUGH" And Real_Calls(iX).End_Status <> End_Type.Rolled_Threw Then Continue For
 
                         ' Keeps the first call per Caller_ID, in list order, after the filters
                         ' above. Calls with an empty Caller_ID count as one number, so only the

@@ -3,10 +3,26 @@ Imports System.Windows.Forms
 Imports WelroTra
 Imports Xunit
 
-' The call screen's extra info when a locksmith quote is taken from the clipboard.
+' The Blue Phone detail's list filters, and the call screen's extra info when a locksmith quote
+' is taken from the clipboard.
 Public Class BluePhone_And_Extra_Info_Tests
     Public Sub New()
         Signed_In()
+    End Sub
+
+    ''' <summary>Two merged calls, from Ann Smith and Bob Jones: typing "ann" in Search lists Ann's call alone.</summary>
+    <Fact>
+    Public Sub The_Blue_Phone_Search_Lists_Only_The_Matching_Caller()
+        Using f As New frm_BluePhone
+            Dim calls(2) As frm_BluePhone.strucRealCall
+            calls(1) = New frm_BluePhone.strucRealCall With {.DT_Stamp = Now, .Line = 242, .Caller_ID = "5045550101", .Caller_Name = "Ann Smith", .Dialed_Digits = ""}
+            calls(2) = New frm_BluePhone.strucRealCall With {.DT_Stamp = Now, .Line = 242, .Caller_ID = "5045550102", .Caller_Name = "Bob Jones", .Dialed_Digits = ""}
+            f.GetType().GetField("Real_Calls", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, calls)
+            Ctl(Of TextBox)(f, "txtSearch").Text = "ann"
+            Dim list = Ctl(Of ListView)(f, "lvCalls")
+            Assert.Equal(1, list.Items.Count)
+            Assert.Equal("Ann Smith", list.Items(0).SubItems(10).Text)
+        End Using
     End Sub
 
     ''' <summary>A quote taken from the clipboard with its replace flag set puts its notes in place of the typed ones; with the flag clear it adds them after.</summary>
