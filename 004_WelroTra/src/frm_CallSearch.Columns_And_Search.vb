@@ -566,7 +566,7 @@ Partial Public Class frm_CallSearch
         ' means no batch has returned any calls yet.
         If Total_Calls = 0 Then
             lblSearch.Text = "Nothing Found"
-            buttSearch.Enabled = True
+            Decompile_Call_SearchX__Finished()
             Exit Sub
         End If
 

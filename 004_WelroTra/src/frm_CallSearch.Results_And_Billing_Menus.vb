@@ -36,9 +36,8 @@ Partial Public Class frm_CallSearch
         Dim tTotal As Long = sLong(Cut(tData, "Alz(3"))
         Total_Calls += tCount
 
-        ' No calls on any page so far: only the search button comes back, and the finishing step
-        ' is not run.
-        If Total_Calls = 0 Then lblSearch.Text = "Nothing Found" : buttSearch.Enabled = True : Exit Sub
+        ' No calls on any page so far: the search ends as after the last page.
+        If Total_Calls = 0 Then lblSearch.Text = "Nothing Found" : Decompile_Call_SearchX__Finished() : Exit Sub
         ' A later page that comes back empty ends the search normally.
         If tCount = 0 Then Decompile_Call_SearchX__Finished() : Exit Sub
         lblSearch.Text = CStr(Total_Calls) & " Found"

@@ -86,14 +86,11 @@ Partial Public Class frm_CallSearch_Cloud
         Dim Time_To_Next As String = Cut(Data, "Alz(3")
 
         ' Total_Calls adds up across every page of one search. A total of 0 therefore means the
-        ' first page was empty, and that case shows "Nothing Found" without running the finish
-        ' routine.
+        ' first page was empty, and that case shows "Nothing Found" and runs the finish routine.
         Total_Calls += This_Batch
         If Total_Calls = 0 Then
             lblSearch.Text = "Nothing Found"
-            buttSearch.Enabled = True
-
-            If MASearchToolStripMenuItem.Checked Then MASearch__Next()
+            Decompile_Call_SearchX__Finished()
             Exit Sub
         End If
         If This_Batch = 0 Then

@@ -1,0 +1,44 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports WelroTra
+Imports WelroTra.PRIRELOR
+Imports Xunit
+
+' The call search's end of a search that finds nothing.
+Public Class Search_And_Inventory_Tests
+    Public Sub New()
+        Signed_In()
+    End Sub
+
+    Private Shared Sub Run(f As Object, name As String, ParamArray args() As Object)
+        Try
+            f.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, args)
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Sub
+
+    ''' <summary>A batch search whose first reply holds no calls ends as any other search: grid back on, Stop gone, no search in progress.</summary>
+    <Fact>
+    Public Sub A_Batch_Search_That_Finds_Nothing_Ends_The_Search()
+        ' What the boot's centre and account syncs leave with nothing loaded.
+        If Dispatch_Centers.Main_List Is Nothing Then Dispatch_Centers.Main_List = New List(Of Dispatch_Centers.Dispatch_Center__Detail)
+        If Accounts.Acc_Titles_Nat Is Nothing Then Accounts.Acc_Titles_Nat = {}
+        Using f As New frm_CallSearch_Cloud(False)
+            f.Show()
+            ' As Search_Start leaves the screen for a batch search by date (8050).
+            Dim grid = Ctl(Of Janus.Windows.GridEX.GridEX)(f, "gxData")
+            grid.Enabled = False
+            Run(f, "Stop_Button_Vis", True)
+            Dim busy = f.GetType().GetField("Search_In_Progress", BindingFlags.Instance Or BindingFlags.NonPublic)
+            busy.SetValue(f, True)
+
+            Run(f, "Decompile_Call_Search_Cloud", New WCF_Engine.Request_Details With {.header = 8050, .Results = "0Alz(30Alz(3"}, False)
+
+            Assert.Equal("Nothing Found", Ctl(Of Label)(f, "lblSearch").Text)
+            Assert.True(grid.Enabled)
+            Assert.False(Ctl(Of Button)(f, "buttStop").Visible)
+            Assert.False(CBool(busy.GetValue(f)))
+        End Using
+    End Sub
+End Class
