@@ -128,8 +128,8 @@ Public Class frm_Inv_Manage_Groups
                 RaiseEvent Items_Changed(Me.Selected_MA.AutoNum)
             Case 5520
                 If r.Result_to_Boolean Then
-                    ' On failure Inv_Tracking_Groups is left unchanged, but the grid is still
-                    ' redrawn from Group_Entries.
+                    ' On failure Inv_Tracking_Groups is left unchanged, and the groups, changed in
+                    ' place before sending, are read back from it.
                     Me.Selected_MA.Inv_Tracking_Groups = r.s(0)
 
                     Dim g As IDSS.Inventory.Part_Group__Detail = Me.get_Part_Group(CInt(r.l(2)))
@@ -138,6 +138,14 @@ Public Class frm_Inv_Manage_Groups
                     End If
                 Else
                     MessageBox.Show("Error Updating Group")
+
+                    Me.Group_Entries.Clear()
+                    Dim data As String = Me.Selected_MA.Inv_Tracking_Groups
+                    While Not String.IsNullOrEmpty(data)
+                        Dim e_Entry As New IDSS.Inventory.Part_Group__Detail
+                        e_Entry.DeCompile(data)
+                        Me.Group_Entries.Add(e_Entry)
+                    End While
                 End If
 
                 Me.Refresh_Screen()
