@@ -143,7 +143,7 @@ Public Module Account_Changes_And_Event_Inserts
         Dim locs As New HashSet(Of Long)(ids.Skip(If(ids.Count > 1 AndAlso ids(0) = ids.Count - 1, 1, 0)))
         Dim a = Stamps.Parse(r.S_(1)), b = Stamps.Parse(r.S_(2))
         Dim names As New HashSet(Of String)(r.S_(3).Split({"*!"}, StringSplitOptions.RemoveEmptyEntries), StringComparer.OrdinalIgnoreCase)
-        Dim core = r.S_(4) = "1"
+        Dim core = r.S_(4) = "1", club = r.S_(4) = "2"
         Dim sums = {New Dictionary(Of String, Decimal), New Dictionary(Of String, Decimal)}
         Dim v = sums(0)
         Dim plus = Sub(f As String, x As Decimal) v(f) = If(v.ContainsKey(f), v(f), 0D) + x
@@ -154,7 +154,7 @@ Public Module Account_Changes_And_Event_Inserts
             If names.Contains(If(c.RCName, "").Trim) = core Then Continue For
             Dim cp = Packet_Of(c)
             Dim paid = cp.Collected_Cash + cp.Collected_CC + cp.Collected_Check + cp.Collected_Account
-            v = sums(If(r.S_(4) = "2" AndAlso paid > 25, 1, 0))
+            v = sums(If(club AndAlso paid > 25, 1, 0))
             If c.Cancelled OrElse c.Status = Call_Status.Canceled Then
                 plus("RS_Dead_Count", 1) : Continue For
             End If
@@ -170,7 +170,7 @@ Public Module Account_Changes_And_Event_Inserts
             End Select
         Next
         Dim reply = ""
-        For Each d In sums.Take(If(r.S_(4) = "2", 2, 1))
+        For Each d In sums.Take(If(club, 2, 1))
             Dim rb As New Master_Account.Royalties.Royalty_Breakdown__Detail
             For Each kv In d
                 Dim f = rb.GetType().GetField(kv.Key, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
