@@ -138,8 +138,9 @@ Public Class frm_Report__PaySummary_Control
         End If
 
         ' Disabled before DoEvents so a second click cannot start a parallel run while messages
-        ' are pumped.
+        ' are pumped. The cycle-time pull shares Techs_To_Pull, so its button is disabled too.
         buttPullReport.Enabled = False
+        buttPullCycleTime.Enabled = False
         buttPullReport.Text = "Please Wait.. " & lvTechs.CheckedItems.Count & " Left"
         buttPullReport.Refresh()
         DoEvents()
@@ -254,6 +255,7 @@ Public Class frm_Report__PaySummary_Control
 
     Private Sub pp_Pull_Report__Completed()
         buttPullReport.Enabled = True
+        buttPullCycleTime.Enabled = True
         buttPullReport.Text = "Pull Report"
         Play_Sound(1)
     End Sub
@@ -344,6 +346,7 @@ Public Class frm_Report__PaySummary_Control
         End If
 
         buttPullCycleTime.Enabled = False
+        buttPullReport.Enabled = False
         buttPullCycleTime.Text = "Please Wait.. " & lvTechs.CheckedItems.Count & " Left"
         buttPullCycleTime.Refresh()
         DoEvents()
@@ -422,6 +425,7 @@ Public Class frm_Report__PaySummary_Control
 
     Private Sub ct_Pull_Report__Completed()
         buttPullCycleTime.Enabled = True
+        buttPullReport.Enabled = True
         buttPullCycleTime.Text = "Pull Cycle Time Report"
         Play_Sound(1)
     End Sub

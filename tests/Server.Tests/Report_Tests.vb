@@ -284,4 +284,28 @@ Partial Public Class ServerTests
         Assert.Equal("0.0%", Row(Member(f, "lvAcQB"), "Cancel Ratio", True)(1))
         Assert.Equal("0.0%", Row(Member(f, "lvQB"), "Cancel Ratio", True)(1))
     End Sub
+    <Fact>
+    Public Sub A_Pay_Summary_Pull_Keeps_The_Cycle_Time_Pull_Off_Until_It_Ends()
+        Signed_In()
+        ' The master accounts, as the boot loads them (240), for the screen's report fields.
+        GetType(Master_Account.MA_Mgr).GetMethod("Sync__Thread", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, Nothing)
+        Dim ctx = Threading.SynchronizationContext.Current
+        Using p As New frm_Report__PaySummary
+            p.Show()
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+            Dim c = p.MdiChildren.OfType(Of frm_Report__PaySummary_Control)().Single()
+            Dim li = CType(Member(c, "lvTechs"), Windows.Forms.ListView).Items.Add("TECHQ")
+            li.SubItems.Add("TECHQ") : li.SubItems.Add("Tech Q")
+            li.Checked = True
+            Dim cycle = CType(Member(c, "buttPullCycleTime"), Windows.Forms.Button)
+            ' Both pulls take their techs from one queue: while this one runs the other cannot be started.
+            Run(c, "pp_Pull_Report")
+            Assert.False(cycle.Enabled, "the cycle-time pull can start during the pay-summary pull")
+            ' The tech's reply handled, the next pull finds the queue empty and ends the run.
+            Run(c, "pp_Next")
+            Assert.True(cycle.Enabled)
+            p.Close()
+        End Using
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+    End Sub
 End Class
