@@ -574,11 +574,11 @@ Public Class frm_Report__GPS_Compliance
 
 
                             Case DBS.production
-                                sData = My.WebServices.WelroTra_Reports_p_reports.report__Techc_Request__Detailed_v3("REPORTS_SERVICE_KEY", sDataR & dtp_From.Value & "<" & dtp_To.Value & "<", H1, H2, cbPublic.Checked)
+                                sData = My.WebServices.WelroTra_Reports_p_reports.report__Techc_Request__Detailed_v3("REPORTS_SERVICE_KEY", sDataR & mod_General.fDate_toString(dtp_From.Value) & "<" & mod_General.fDate_toString(dtp_To.Value) & "<", H1, H2, cbPublic.Checked)
 
 
                             Case DBS.backup
-                                sData = My.WebServices.WelroTra_Reports_b_reports.report__Techc_Request__Detailed_v2("REPORTS_SERVICE_KEY", sDataR & dtp_From.Value & "<" & dtp_To.Value & "<", H1, H2)
+                                sData = My.WebServices.WelroTra_Reports_b_reports.report__Techc_Request__Detailed_v2("REPORTS_SERVICE_KEY", sDataR & mod_General.fDate_toString(dtp_From.Value) & "<" & mod_General.fDate_toString(dtp_To.Value) & "<", H1, H2)
 
 
                         End Select
@@ -607,11 +607,11 @@ Public Class frm_Report__GPS_Compliance
 
 
                             Case DBS.production
-                                sData = My.WebServices.WelroTra_Reports_p_reports.report__Techc_Request__Detailed_v3("REPORTS_SERVICE_KEY", sDataR & dtp_From.Value & "<" & dtp_To.Value & "<", H1, H2, cbPublic.Checked)
+                                sData = My.WebServices.WelroTra_Reports_p_reports.report__Techc_Request__Detailed_v3("REPORTS_SERVICE_KEY", sDataR & mod_General.fDate_toString(dtp_From.Value) & "<" & mod_General.fDate_toString(dtp_To.Value) & "<", H1, H2, cbPublic.Checked)
 
 
                             Case DBS.backup
-                                sData = My.WebServices.WelroTra_Reports_b_reports.report__Techc_Request__Detailed_v2("REPORTS_SERVICE_KEY", sDataR & dtp_From.Value & "<" & dtp_To.Value & "<", H1, H2)
+                                sData = My.WebServices.WelroTra_Reports_b_reports.report__Techc_Request__Detailed_v2("REPORTS_SERVICE_KEY", sDataR & mod_General.fDate_toString(dtp_From.Value) & "<" & mod_General.fDate_toString(dtp_To.Value) & "<", H1, H2)
 
 
                         End Select
