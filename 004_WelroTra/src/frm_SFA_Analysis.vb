@@ -510,12 +510,18 @@ Public Class frm_SFA_Analysis
 
     End Sub
     Private Sub Run_Report(ByVal o As IDSS.Report_Settings)
-
-        Run_Report__Page1(o)
-        ' The worker thread reaches the controls only through Invoke, so every progress and final
-        ' UI step runs on the UI thread.
-        Invoke(New Run_Report__Update_Delegate(AddressOf Run_Report__Update), 1, 0)
-        Run_Report__E2E(o)
+        ' A failed service call, on page 1 or in the per-tech pass, ends the run in
+        ' Run_Report__Failed: no report is shown and the button is given back.
+        Try
+            Run_Report__Page1(o)
+            ' The worker thread reaches the controls only through Invoke, so every progress and final
+            ' UI step runs on the UI thread.
+            Invoke(New Run_Report__Update_Delegate(AddressOf Run_Report__Update), 1, 0)
+            Run_Report__E2E(o)
+        Catch ex As Exception
+            Invoke(New MethodInvoker(AddressOf Run_Report__Failed))
+            Exit Sub
+        End Try
         Invoke(New Run_Report__Update_Delegate(AddressOf Run_Report__Update), 2, -1)
         Invoke(New MethodInvoker(AddressOf Run_Report__Finished))
     End Sub
@@ -627,6 +633,11 @@ Public Class frm_SFA_Analysis
         Play_Sound(1)
 
 
+    End Sub
+    Private Sub Run_Report__Failed()
+        buttPullReport.Enabled = True
+        buttPullReport.Text = "Pull Report"
+        MessageBox.Show("Your internet connection has dropped or your firewall is currently blocking Pulsar.  Please try again.", "Pulsar", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
     End Sub
     Private Sub Refresh_Report()
         gx.ClearItems()
@@ -963,7 +974,8 @@ Public Class frm_SFA_Analysis
             Report_Details.DeCompile(s2)
 
         Catch ex As Exception
-            MessageBox.Show("Your internet connection has dropped or your firewall is currently blocking Pulsar.  Please try again.", "Pulsar", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            ' Run_Report ends the run and shows the message.
+            Throw
         End Try
     End Sub
 

@@ -61,4 +61,42 @@ Partial Public Class ServerTests
         ' Location, total, then each centre and its count.
         Assert.Equal({after(0), CStr(CInt(before(1)) + 1), "North Center", CStr(CInt(before(3)) + 1), "South Center", before(5)}, after.Take(6).ToArray())
     End Sub
+
+    <Fact>
+    Public Sub SFA_Analysis_Whose_Page_One_Call_Fails_Gives_Its_Button_Back_And_Shows_No_Report()
+        Signed_In()
+        ' The stand-in server keeps no SFA_Analysis__Page1, so the page 1 call fails as on a dropped connection.
+        ' The form is made, not shown, with its handle, so that the run's Invokes come back to this thread.
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim f As New frm_SFA_Analysis
+        Dim h = f.Handle
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        ' The grid as Load sets it up, and what Pull Report leaves for its worker (buttPullReport_Click): the button off and an empty report.
+        Run(f, "Setup_GX")
+        Member(f, "buttPullReport").Enabled = False
+        Dim details = f.GetType().GetField("Report_Details", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        details.SetValue(f, Activator.CreateInstance(details.FieldType))
+        ' The message box is closed as it opens; Mono's keeps its text in msgbox_text.
+        Dim said As String = Nothing
+        Dim t As New Windows.Forms.Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim box = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).LastOrDefault(Function(x) x.Modal)
+                               If box Is Nothing Then Return
+                               said = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(box))
+                               box.Close()
+                           End Sub
+        t.Start()
+        Try
+            ' The worker's body (Run_Report), run on this thread.
+            Run(f, "Run_Report", New Report_Settings With {.Start_Date = Today, .End_Date = Today.AddDays(1).AddSeconds(-1), .Locations = Location_1(), .Per_Filter = 1})
+        Finally
+            t.Stop()
+        End Try
+        Assert.StartsWith("Your internet connection has dropped", said)
+        Assert.True(CBool(Member(f, "buttPullReport").Enabled))
+        Assert.Equal("Pull Report", CStr(Member(f, "buttPullReport").Text))
+        ' The criteria tab stays: no report is shown.
+        Assert.Equal(0, CInt(Member(f, "tc").SelectedIndex))
+        f.Dispose()
+    End Sub
 End Class
