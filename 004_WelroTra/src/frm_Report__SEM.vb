@@ -190,7 +190,7 @@ Public Class frm_Report__SEM
                         sDIDLong = "locksmithdotcom"
                     Case "1971"
                         sDIDLong = "MSN"
-                    Case "411"
+                    Case "1962"
                         sDIDLong = "Preferred Provider"
                     Case "1974"
                         sDIDLong = "Superpages.com"

@@ -189,4 +189,13 @@ Partial Public Class ServerTests
         Assert.Equal("", Parts().Load("YOUR_SERVICE_KEY", 1))
         Assert.Equal("", New Reports_p.reports().Invoiced__Parts("YOUR_SERVICE_KEY", "TOM", Today, Now))
     End Sub
+
+    <Fact>
+    Public Sub DID_Totals_Name_The_Preferred_Provider_Line()
+        ' frm_Report__SEM.Show_Report on a reply with the preferred provider's DID: 1962, its number's last
+        ' four digits as the DID Detail report (frm_Report__Lanrilix_Detail.Get_DID) names them, as 1971 to 1976 are.
+        Dim f = Form("WelroTra.frm_Report__SEM")
+        f.Show_Report("1962<2<0<0<0<0<0<2<150<1<0<Ǵ")
+        Assert.Equal({"Preferred Provider", "2"}, Row(Member(f, "lvOutput"), "Preferred Provider").Take(2).ToArray())
+    End Sub
 End Class
