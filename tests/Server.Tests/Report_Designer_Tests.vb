@@ -65,4 +65,22 @@ Partial Public Class ServerTests
             New DB_Columns With {.Tech_Assigned = "Ann", .Tech_Paid_Gross = "7"}}
         Assert.Equal(15, Functions.getDBaseSumObject("Tech_Assigned", "Sam", rows, "Tech_Paid_Gross"))
     End Sub
+
+    <Fact>
+    Public Sub A_Monthly_Designed_Report_Asks_From_A_Month_Back_Up_To_Today()
+        Signed_In()
+        Dim uc = Form("WelroTra.PRIRELOR.Reports.Designer.ucReport_Designer")
+        Run(uc, "Connection__Response__Local", New WCF_Engine.Request_Details With {.header = 20100, .Results = Settings(20100, l:={1})})
+        Dim fields = CType(Member(uc, "Fields"), Field__Mgr)
+        Dim tech = CType(fields.GetType().GetMethod("getField", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(fields, {"Call Storage", "Tech_Assigned"}), Field__Detail)
+        Dim report As New Report__Detail With {.Report_Type = Report_Types.Single_Group_By}
+        Run(report, "setGroup_By", tech)
+        report.groupBy.timeFrame = "Monthly"
+        report.Columns.Single().Columns.Operations.usedColumns = New List(Of String) From {"Tech_Assigned"}
+        ' Run Report's design reply (20700) read by OpenReport4: the rows asked for (20500), from and to.
+        Run(uc, "OpenReport4", 0, JsonConvert.SerializeObject({report}))
+        Dim r = Queued().Last(Function(x) x.header = 20500)
+        Assert.Equal(Today.AddMonths(-1), CDate(r.s(2)))
+        Assert.True(CDate(r.s(3)) > Today, r.s(3))
+    End Sub
 End Class

@@ -738,14 +738,14 @@ Public Class ucReport_Designer
         ElseIf datas.groupBy.timeFrame = "Monthly" Then
             startDate = (DateTime.Today.AddMonths(-1))
 
-            WCF_Engine.SendData(20500, WCF_Engine.Sections.Location_Settings, 0, myID, {"100000005", newDBJSON, DateTime.Today.ToString, (DateTime.Today.AddMonths(-1)).ToString}, Nothing, {Nothing})
+            WCF_Engine.SendData(20500, WCF_Engine.Sections.Location_Settings, 0, myID, {"100000005", newDBJSON, (DateTime.Today.AddMonths(-1)).ToString, (DateTime.Today.AddDays(+1)).ToString}, Nothing, {Nothing})
 
             timeframe = "monthly"
 
         ElseIf datas.groupBy.timeFrame = "Hourly" Then
             startDate = (DateTime.Now.AddHours(-1))
 
-            WCF_Engine.SendData(20500, WCF_Engine.Sections.Location_Settings, 0, myID, {"100000005", newDBJSON, DateTime.Today.AddHours(-1).ToString, (DateTime.Now).ToString}, Nothing, {Nothing})
+            WCF_Engine.SendData(20500, WCF_Engine.Sections.Location_Settings, 0, myID, {"100000005", newDBJSON, DateTime.Now.AddHours(-1).ToString, (DateTime.Now).ToString}, Nothing, {Nothing})
 
             timeframe = "hourly"
 
