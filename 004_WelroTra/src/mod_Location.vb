@@ -34,9 +34,9 @@ Public Module mod_Location
         End Try
     End Sub
     ''' <summary>
-    ''' This writes one record per area: 17 fields each followed by "hg95ks", then "juAfj4" and a
-    ''' line break. The 17th field is the name of the linked location, so Location_Pointer must be a
-    ''' valid index into Locs.Location.
+    ''' This writes one record per area: 19 fields each followed by "hg95ks", then "juAfj4" and a
+    ''' line break. The first 18 are those strucArea.DeCompile reads; the 19th is the name of the
+    ''' linked location, so Location_Pointer must be a valid index into Locs.Location.
     ''' </summary>
     Public Function SubArea__Save__Compile(ByRef SubArea As strucArea) As Byte()
 
@@ -57,6 +57,8 @@ Public Module mod_Location
         oData &= SubArea.Additional_ETA & "hg95ks"
         oData &= SubArea.No_EDU & "hg95ks"
         oData &= SubArea.Services_Provided & "hg95ks"
+        oData &= SubArea.Tax_Area & "hg95ks"
+        oData &= SubArea.Loc_ID.ToString & "hg95ks"
         oData &= Locs.Location(SubArea.Location_Pointer).Loc_Name & "hg95ks"
         oData &= "juAfj4"
 

@@ -121,4 +121,27 @@ Public Class TaxTests
             perList.Remove(tech)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' SubArea__Save__Compile writes a line of subareas.dat: strucArea.DeCompile must read back the
+    ''' area's tax area and location ID, not the linked location's name.
+    ''' </summary>
+    <Fact>
+    Public Sub A_saved_sub_area_reads_back_with_its_tax_area_and_location_ID()
+        Dim before = mod_Location.Locs
+        mod_Location.Locs = New mod_Location.strucLocHost
+        Try
+            ReDim Preserve mod_Location.Locs.Location(1)
+            mod_Location.Locs.Location(1).Loc_Name = "Main Street"
+            Dim area As New mod_Location.strucArea With {.UID = 12, .Area_Name = "North", .Tax_Rate = 8D, .Tax_Area = "Parish",
+                                                         .Loc_ID = 7, .Location_Pointer = 1}
+            Dim back As New mod_Location.strucArea
+            back.DeCompile(Text.Encoding.UTF8.GetString(mod_Location.SubArea__Save__Compile(area)))
+            Assert.Equal("North", back.Area_Name)
+            Assert.Equal("Parish", back.Tax_Area)
+            Assert.Equal(7L, back.Loc_ID)
+        Finally
+            mod_Location.Locs = before
+        End Try
+    End Sub
 End Class
