@@ -418,12 +418,8 @@ Partial Public Class frm_LocationN
 
         ' An enabled Save button is what marks unsaved changes here.
         If Me.buttSaveChanges.Enabled = True Then
-            ' Only Yes lets the window close; No and Cancel both keep it open.
-            If MessageBox.Show("Changes have been made and not saved!  Are you sure you want to exit?", "Exit Locations", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Yes Then
-                Me.Dispose()
-                Locations.Location_Form = Nothing
-                Exit Sub
-            Else
+            ' Only Yes lets the window close, through the cleanup below; No and Cancel both keep it open.
+            If MessageBox.Show("Changes have been made and not saved!  Are you sure you want to exit?", "Exit Locations", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Exclamation) <> Windows.Forms.DialogResult.Yes Then
                 e.Cancel = True
                 Exit Sub
             End If

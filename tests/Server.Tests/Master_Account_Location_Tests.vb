@@ -289,4 +289,35 @@ Partial Public Class ServerTests
         t.Join()
         Assert.Null(err)
     End Sub
+    <Fact>
+    Public Sub Location_Settings_Closed_With_Unsaved_Changes_And_Yes_Stops_Hearing_Replies()
+        Signed_In()
+        Dim loc = Location_Record()
+        Loc_List().Add(loc)
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim f As New frm_LocationN
+        f.Show()
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        CType(Field(f, "cmbLocations"), ComboBox).Text = loc.Loc_Name__Full
+        Loc_List().Remove(loc)
+        Dim listening = Function()
+                            Dim d = CType(GetType(WCF_Engine.Requester__Thread).GetField("ResponseEvent", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(WCF_Engine.Req), [Delegate])
+                            Return If(d Is Nothing, 0, d.GetInvocationList.Count(Function(h) TypeOf h.Target Is frm_LocationN))
+                        End Function
+        Assert.Equal(1, listening())
+        ' A change not saved (Save Changes on), then the window closed and "Are you sure you want to exit?" answered Yes.
+        CType(Field(f, "buttSaveChanges"), Button).Enabled = True
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim box = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
+                               If box Is Nothing Then Return
+                               t.Stop()
+                               box.AcceptButton.PerformClick()
+                           End Sub
+        t.Start()
+        f.Close()
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        Assert.True(f.IsDisposed)
+        Assert.Equal(0, listening())
+    End Sub
 End Class
