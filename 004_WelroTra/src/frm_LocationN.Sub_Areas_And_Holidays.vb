@@ -202,6 +202,10 @@ Partial Public Class frm_LocationN
     Private Sub Sub_Area__buttDeleteArea_Click(sender As Object, e As EventArgs) Handles Sub_Area__buttDeleteArea.Click
         If IsNothing(Selected_Area) = True Then Exit Sub
         Clipboard.SetText(Selected_Area.UID.ToString)
+        ' The reply (5170, l1 = the UID) takes the row off the grid, or restores the button.
+        Sub_Area__buttDeleteArea.Enabled = False
+        Sub_Area__buttDeleteArea.Text = "Please Wait..."
+        WCF_Engine.Send_Data__Phaseout(5170, "", "", Selected_Area.UID, 0, Selected_Area.Loc_ID, 0, WCF_Engine.Sections.Location_Settings, My_ID)
     End Sub
 
     Private Sub Sub_Area__Refresh_Areas()

@@ -103,6 +103,23 @@ Public Module Admin_Store
         End SyncLock
         Return "True"
     End Function
+
+    ''' <summary>
+    ''' 5170 (frm_LocationN's Delete Area): l1 = the area's UID. The record stays named "DELETED",
+    ''' which the sub-area boot (5180) reads as a removal.
+    ''' </summary>
+    Public Function Delete_Sub_Area(r As Req) As String
+        Dim t = Store.T("sub_areas")
+        SyncLock Lock
+            Dim rec = t.Get(r.L_(0).ToString)
+            If rec Is Nothing Then Return "False"
+            Dim a As New Sub_Areas.Area__Detail
+            a.DeCompile(rec.Data)
+            a.Area_Name = "DELETED"
+            t.Put(rec.Key, a.UID, a.Loc_ID, a.Compile())
+        End SyncLock
+        Return "True"
+    End Function
 #End Region
 
 #Region "Accounts"

@@ -95,6 +95,7 @@ Public Module Handlers
         Add("Location_Settings", 5020, Function(r) Admin_Store.One("locations", r.L_(0).ToString))
         Add("Location_Settings", 5150, AddressOf Admin_Store.Save_Sub_Area)
         Add("Location_Settings", 5160, AddressOf Admin_Store.Save_Sub_Area)
+        Add("Location_Settings", 5170, AddressOf Admin_Store.Delete_Sub_Area)
         Add("Location_Settings", 5050, AddressOf Admin_Store.Save_Account)
         Add("Location_Settings", 5061, AddressOf Admin_Store.Save_Account)
         Add("Location_Settings", 5071, AddressOf Admin_Store.Delete_Account)

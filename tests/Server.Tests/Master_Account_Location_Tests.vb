@@ -320,4 +320,34 @@ Partial Public Class ServerTests
         Assert.True(f.IsDisposed)
         Assert.Equal(0, listening())
     End Sub
+    <Fact>
+    Public Sub A_Sub_Area_Deleted_In_Location_Settings_Leaves_The_List_And_The_Server()
+        Signed_In()
+        Dim loc = Location_Record()
+        Dim area As New Sub_Areas.Area__Detail With {.UID = 517017, .Area_Name = "Old Quarry", .Loc_ID = loc.Loc_ID, .Tax_Area = ""}
+        Assert.Equal("True", Settings(5150, {area.Compile(), ""}))
+        Loc_List().Add(loc)
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim f As New frm_LocationN
+        f.Show()
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        CType(Field(f, "cmbLocations"), ComboBox).Text = loc.Loc_Name__Full
+        Loc_List().Remove(loc)
+        ' The area listed and picked on the Sub Areas tab, then Delete Area; its request sent as the requester thread sends it.
+        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+        GetType(frm_LocationN).GetMethod("Sub_Area__Refresh_Areas__Add", flags).Invoke(f, {area})
+        GetType(frm_LocationN).GetField("Selected_Area", flags).SetValue(f, area)
+        Click(f, "Sub_Area__buttDeleteArea")
+        Dim del As WCF_Engine.Request_Details
+        SyncLock Queued()
+            del = Queued().Last(Function(r) r.header = 5170)
+            Queued().Clear()
+        End SyncLock
+        Assert.True(Send_Queued(del))
+        Dim listed = CType(Field(f, "Sub_Area__gxAreas"), Janus.Windows.GridEX.GridEX).GetRows().Count(Function(r) CLng(Val(r.Cells("ID").Text)) = area.UID)
+        f.Close()
+        Assert.Equal(0, listed)
+        ' The sub-area boot (5180) now hands it out named DELETED, which the client's sync takes off its list.
+        Assert.Contains(area.UID & "hg95ksDELETEDhg95ks", Settings(5180, {Date_TS.SDT(New Date(1980, 1, 1)) & "*TRUE"}))
+    End Sub
 End Class
