@@ -465,12 +465,15 @@ Public Class frm_SVP
 
                 ' Only one insert is in flight at a time. This polls once a second until
                 ' SVP_Arrived or SVP_Errored sets defaultadd_continue. Setting defaultadd_stop
-                ' ends the run through the Catch, and the finish step still runs.
+                ' ends the run through the Catch, and the finish step still runs. An insert with
+                ' no answer in 30 seconds ends the run as an error.
+                Dim t As DateTime = Now.AddSeconds(30)
                 Do Until defaultadd_continue
                     System.Threading.Thread.Sleep(1000)
                     If defaultadd_stop Then
                         Throw New Exception("break")
                     End If
+                    If Now > t Then Throw New Exception("No answer from the server")
                 Loop
                 defaultadd_continue = False
             Loop

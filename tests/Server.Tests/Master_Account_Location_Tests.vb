@@ -350,4 +350,51 @@ Partial Public Class ServerTests
         ' The sub-area boot (5180) now hands it out named DELETED, which the client's sync takes off its list.
         Assert.Contains(area.UID & "hg95ksDELETEDhg95ks", Settings(5180, {Date_TS.SDT(New Date(1980, 1, 1)) & "*TRUE"}))
     End Sub
+
+    <Fact>
+    Public Sub The_Older_SVP_Screens_Default_Add_With_No_Answer_From_The_Server_Ends_And_Gives_The_Form_Back()
+        ' The boot's SVP load leaves SVP_OLD with its empty entry 0; the TCP link's server does not answer.
+        Dim svp = GetType(Core).Assembly.GetType("WelroTra.mod_SVP", True).GetField("SVP_OLD")
+        Dim was = svp.GetValue(Nothing)
+        svp.SetValue(Nothing, Array.CreateInstance(svp.FieldType.GetElementType(), 1))
+        ' Add Default SVP, answered Yes; what the box at the end says is kept.
+        Dim said As String = Nothing
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim box = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
+                               If box Is Nothing Then Return
+                               Dim yes = box.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                               If yes IsNot Nothing Then yes.PerformClick() : Return
+                               said = CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box))
+                               box.Close()
+                           End Sub
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim f As New frm_SVP(0)
+        ' Its window made, for the add thread's Invoke at the end.
+        Dim h = f.Handle
+        Try
+            t.Start()
+            Run(f, "buttAddDefault_Click", Nothing, EventArgs.Empty)
+            Assert.False(f.Enabled)
+            Dim until = Now.AddSeconds(45)
+            Do Until f.Enabled OrElse Now > until
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            Loop
+            Assert.True(f.Enabled)
+            Assert.Equal("Error Adding SVP: No answer from the server", said)
+        Finally
+            ' A run still waiting is stopped, as its stop flag stops it, and its end step let run.
+            f.GetType().GetField("defaultadd_stop", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, True)
+            Dim until = Now.AddSeconds(5)
+            Do Until f.Enabled OrElse Now > until
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            Loop
+            t.Stop()
+            f.Dispose()
+            svp.SetValue(Nothing, was)
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        End Try
+    End Sub
 End Class
