@@ -524,7 +524,8 @@ Public Class frm_SVP2
     End Sub
     Private Sub Dup_SVP(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim f1 As New WelroTra.frm_Location_Selection_Single(Pulsar_Call_Screen.Per.mod_Per.Access_Levels.SVP)
-        If f1.ShowDialog = Windows.Forms.DialogResult.None Then Exit Sub
+        ' Accept returns OK and a double-click Yes; Cancel or closing the dialog returns Cancel.
+        If f1.ShowDialog <> Windows.Forms.DialogResult.OK AndAlso f1.DialogResult <> Windows.Forms.DialogResult.Yes Then Exit Sub
         Dup_Loc = f1.Selected_Loc
 
         ' Any answer other than Yes cancels the copy.

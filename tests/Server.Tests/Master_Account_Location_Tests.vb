@@ -397,4 +397,32 @@ Partial Public Class ServerTests
             Threading.SynchronizationContext.SetSynchronizationContext(ctx)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub SVP_Dup_Entries_Cancelled_In_The_Location_Pick_Copies_Nothing()
+        Signed_In()
+        Dim f = Form("WelroTra.frm_SVP2")
+        ' Duplicate Entries to Another Location, then Cancel in the location pick.
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim pick = Application.OpenForms.OfType(Of frm_Location_Selection_Single)().LastOrDefault()
+                               If pick Is Nothing Then Return
+                               t.Stop()
+                               CType(Field(pick, "buttCancel"), Button).PerformClick()
+                           End Sub
+        Dim ctx = Threading.SynchronizationContext.Current
+        Try
+            t.Start()
+            Try
+                Run(f, "Dup_SVP", Nothing, EventArgs.Empty)
+            Catch ex As TargetInvocationException
+                Throw ex.InnerException
+            End Try
+        Finally
+            t.Stop()
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        End Try
+        Assert.False(CBool(Member(f, "Dup_SVP_Shift_In_Process")))
+        CType(f, Form).Dispose()
+    End Sub
 End Class
