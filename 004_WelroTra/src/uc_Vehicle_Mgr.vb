@@ -245,6 +245,7 @@ Public Class uc_Vehicle_Mgr
         Me.txtTitle.Text = ""
         Me.txtInitials.Text = ""
         Me.GPS_Device_ID = ""
+        Me.Selected_Vehicle_Image = ""
         Me.pbVeh.Image = Nothing
 
         For Each row As Janus.Windows.GridEX.GridEXRow In Me.gxLocs.GetRows

@@ -425,4 +425,52 @@ Partial Public Class ServerTests
         Assert.False(CBool(Member(f, "Dup_SVP_Shift_In_Process")))
         CType(f, Form).Dispose()
     End Sub
+
+    <Fact>
+    Public Sub A_Vehicle_Made_With_New_Entry_After_Viewing_One_With_An_Image_Has_No_Image()
+        Signed_In()
+        ' A master account's second vehicle, which has a photo, viewed in uc_Vehicle_Mgr, then New Entry, a title and Save.
+        Dim ma As New Master_Account.Master_Account__Detail With {.AutoNum = 818181, .Title = "Image Towing"}
+        Dim plain As New Vehicles.Vehicle_Details With {.AutoNum = 818182, .Title = "Plain Truck", .MA_ID = ma.AutoNum, .Locations = "", .Initials = "PT", .Vehicle_Image = ""}
+        Dim old As New Vehicles.Vehicle_Details With {.AutoNum = 818183, .Title = "Truck With Photo", .MA_ID = ma.AutoNum, .Locations = "", .Initials = "TP", .Vehicle_Image = "a1.png"}
+        Vehicles.Vehicle_List.Add(plain)
+        Vehicles.Vehicle_List.Add(old)
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim host As New Form
+        Dim uc As New uc_Vehicle_Mgr
+        host.Controls.Add(uc)
+        host.Show()
+        Try
+            uc.Setup_Screen()
+            uc.Refresh_Screen(ma)
+            Dim gx = CType(Field(uc, "gxVehicles"), Janus.Windows.GridEX.GridEX)
+            gx.MoveTo(gx.GetRow(1))
+            ' The photo's fetch (no network here) ends before the next step, as a user's next click would wait for it.
+            Dim until = Now.AddSeconds(30)
+            Do
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            Loop Until (Member(uc, "Selected_Vehicle") IsNot Nothing AndAlso Not CBool(Member(uc, "Refresh_Images__Running"))) OrElse Now > until
+            Assert.Equal("Truck With Photo", CType(Field(uc, "txtTitle"), TextBox).Text)
+            Click(uc, "buttNew_Entry")
+            CType(Field(uc, "txtTitle"), TextBox).Text = "Truck Without Photo"
+            SyncLock Queued()
+                Queued().Clear()
+            End SyncLock
+            Click(uc, "buttSave")
+            Dim made As New Vehicles.Vehicle_Details
+            SyncLock Queued()
+                made.DeCompile(CStr(Queued().Last(Function(r) r.header = 600).s(0)))
+                Queued().Clear()
+            End SyncLock
+            Assert.Equal("Truck Without Photo", made.Title)
+            Assert.True(String.IsNullOrEmpty(made.Vehicle_Image))
+        Finally
+            uc.Shutdown()
+            host.Dispose()
+            Vehicles.Vehicle_List.Remove(plain)
+            Vehicles.Vehicle_List.Remove(old)
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        End Try
+    End Sub
 End Class
