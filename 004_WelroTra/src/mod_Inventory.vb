@@ -64,28 +64,28 @@ Module mod_Inventory
         End Sub
 
         ''' <summary>
-        ''' A "&lt;" inside any text field, for example Notes or Password, shifts every field after
-        ''' it when the record is read back.
+        ''' A "&lt;" inside any text field, for example Notes or Password, is dropped (as the device
+        ''' screen's Clean_TempKey drops it), so it cannot shift the fields after it on read-back.
         ''' </summary>
         Public Function Compile() As String
             Dim s As String
 
             s = ""
             s = s & Device_Active & "<"
-            s = s & CellNumber & "<"
-            s = s & DC & "<"
-            s = s & Email & "<"
-            s = s & Model & "<"
-            s = s & IMEI & "<"
-            s = s & Monthly & "<"
-            s = s & Notes & "<"
-            s = s & Password & "<"
-            s = s & Pin & "<"
-            s = s & SimCard & "<"
-            s = s & Username & "<"
-            s = s & DFunction & "<"
-            s = s & Provider & "<"
-            s = s & Status & "<"
+            s = s & Replace(CellNumber, "<", "") & "<"
+            s = s & Replace(DC, "<", "") & "<"
+            s = s & Replace(Email, "<", "") & "<"
+            s = s & Replace(Model, "<", "") & "<"
+            s = s & Replace(IMEI, "<", "") & "<"
+            s = s & Replace(Monthly, "<", "") & "<"
+            s = s & Replace(Notes, "<", "") & "<"
+            s = s & Replace(Password, "<", "") & "<"
+            s = s & Replace(Pin, "<", "") & "<"
+            s = s & Replace(SimCard, "<", "") & "<"
+            s = s & Replace(Username, "<", "") & "<"
+            s = s & Replace(DFunction, "<", "") & "<"
+            s = s & Replace(Provider, "<", "") & "<"
+            s = s & Replace(Status, "<", "") & "<"
             ' The date is written in the current culture's format, so fDate must parse that same
             ' format back.
             s = s & Entered & "<"

@@ -133,4 +133,25 @@ Public Class RecordFormatTests
         Assert_Same_Record(second.Compile(), b.Compile(), "ncim")
         Assert.Equal("", buffer)
     End Sub
+
+    <Fact>
+    Public Sub Device_record_with_a_less_than_sign_in_its_notes_reads_back_its_password_ID_and_location()
+        ' mod_Inventory is Friend, so its device record is reached through the assembly.
+        Dim t = GetType(Call__Detail).Assembly.GetType("WelroTra.mod_Inventory+strucDevices", True)
+        Dim d As ValueType = CType(Activator.CreateInstance(t), ValueType)
+        t.GetField("Notes").SetValue(d, "Charger < 2 years old")
+        t.GetField("Password").SetValue(d, "pw1")
+        t.GetField("Status").SetValue(d, "Active")
+        t.GetField("Entered").SetValue(d, #3/5/2024#)
+        t.GetField("ID").SetValue(d, 4071L)
+        t.GetField("Loc_ID").SetValue(d, 12.0F)
+        Dim args() As Object = {t.GetMethod("Compile").Invoke(d, Nothing)}
+
+        Dim back As ValueType = CType(Activator.CreateInstance(t), ValueType)
+        t.GetMethod("DeCompile").Invoke(back, args)
+
+        Assert.Equal("pw1", t.GetField("Password").GetValue(back))
+        Assert.Equal(4071L, t.GetField("ID").GetValue(back))
+        Assert.Equal(12.0F, t.GetField("Loc_ID").GetValue(back))
+    End Sub
 End Class
