@@ -24,8 +24,8 @@ Public Class strucCallInfo_Sorter
                 xItem = CType(x, Call_old__Detail).StatusGMTDate.Dispatched
                 yItem = CType(y, Call_old__Detail).StatusGMTDate.Dispatched
             Case CallInfo_Type.Date_ETA
-                xItem = CType(x, Call_old__Detail).StatusGMTDate.Dispatched
-                yItem = CType(y, Call_old__Detail).StatusGMTDate.Dispatched
+                xItem = CType(x, Call_old__Detail).ETA_Given
+                yItem = CType(y, Call_old__Detail).ETA_Given
             Case CallInfo_Type.Date_Completed
                 xItem = CType(x, Call_old__Detail).StatusGMTDate.CompleteJob
                 yItem = CType(y, Call_old__Detail).StatusGMTDate.CompleteJob

@@ -4,7 +4,7 @@ Imports WelroTra
 Imports WelroTra.PRIRELOR
 Imports Xunit
 
-' The call search's end of a search that finds nothing.
+' The call search's end of a search that finds nothing, and the call sorter's ETA column.
 Public Class Search_And_Inventory_Tests
     Public Sub New()
         Signed_In()
@@ -40,5 +40,19 @@ Public Class Search_And_Inventory_Tests
             Assert.False(Ctl(Of Button)(f, "buttStop").Visible)
             Assert.False(CBool(busy.GetValue(f)))
         End Using
+    End Sub
+
+    ''' <summary>The call sorter's ETA column orders calls by the ETA given, not by when they were dispatched.</summary>
+    <Fact>
+    Public Sub Sorting_By_The_ETA_Column_Puts_The_Shorter_ETA_First_Whatever_The_Dispatch_Time()
+        Dim early As New Call_old__Detail With {.ETA_Given = "45 to 60 mins"}
+        early.StatusGMTDate.Dispatched = #3/5/2024 10:00:00 AM#
+        Dim late As New Call_old__Detail With {.ETA_Given = "15 to 30 mins"}
+        late.StatusGMTDate.Dispatched = #3/5/2024 10:30:00 AM#
+        Dim calls() As Object = {early, late}
+
+        Array.Sort(calls, New strucCallInfo_Sorter(Pulsar_Call_Screen.CallInfo_Type.Date_ETA))
+
+        Assert.Equal("15 to 30 mins", CType(calls(0), Call_old__Detail).ETA_Given)
     End Sub
 End Class
