@@ -473,4 +473,29 @@ Partial Public Class ServerTests
             Threading.SynchronizationContext.SetSynchronizationContext(ctx)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Pricing_Profile_Analysis_Lists_A_Model_In_An_And_Up_Group_And_A_Group_Within_Those_Years()
+        Signed_In()
+        If MM.Mgr.LSMakes Is Nothing Then MM.Mgr.LSMakes = New List(Of MM.Make__Detail)
+        If MM.Mgr.LSModels Is Nothing Then MM.Mgr.LSModels = New List(Of MM.Model__Detail)
+        ' Two vehicle groups (seven header fields, "l7;r", then make ID, model ID and year range) holding the same model.
+        Dim pp As New LORRILIA.Pricing_Profile__Detail With {.Title = "Overlap", .SVP =
+            "1QiiqNewerQiiqQiiqFalseQiiqQiiqQiiqFalseQiiql7;r7Qiiq70Qiiq2005 and upQiiq}C/Rx" &
+            "2QiiqMidQiiqQiiqFalseQiiqQiiqQiiqFalseQiiql7;r7Qiiq70Qiiq2008 - 2010Qiiq}C/Rx"}
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim f As New LORRILIA.frm_Pricing_Profile(pp, True)
+        Try
+            f.Show()
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+            ' What Refresh Duplicates' worker does for each model, here for that one model.
+            Dim m As New MM.Model__Detail With {.Name = "Civic", .MyID = 70, .VMake_ID = 7}
+            GetType(LORRILIA.frm_Pricing_Profile).GetMethod("Ana__Collect_Duplicates", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {m})
+            Dim dups = CType(Field(f, "gxAna_Dups"), Janus.Windows.GridEX.GridEX).GetRows
+            Assert.Single(dups)
+            Assert.Equal("Newer (2005 and up),Mid (2008 - 2010)", dups(0).Cells("Note").Value)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
 End Class

@@ -232,8 +232,8 @@ Partial Public Class frm_Pricing_Profile
 
 
     ''' <summary>
-    ''' One place where a model appears. A year of 0 means that side of the range is open. id lets
-    ''' an entry skip comparing itself with itself.
+    ''' One place where a model appears. A start of 0 or an end of 99999 means that side of the
+    ''' range is open. id lets an entry skip comparing itself with itself.
     ''' </summary>
     Private Class Ana_Entry
         Public id As Guid
@@ -292,12 +292,13 @@ Partial Public Class frm_Pricing_Profile
 
                         t = Range.Cells("Year Range").Value
 
-                        ' Year text becomes numbers with 0 on the open side. "2005-2010" gives
-                        ' 2005 and 2010, "2005 and up" gives 2005 and 0, and a single year "2005"
-                        ' gives 2005 and 2005.
+                        ' Year text becomes numbers with 0 for an open start and 99999 for an open
+                        ' end, so the overlap test can treat every entry as a closed range.
+                        ' "2005-2010" gives 2005 and 2010, "2005 and up" gives 2005 and 99999, and
+                        ' a single year "2005" gives 2005 and 2005.
                         If t.Contains("and up") Then
                             e.Year_Start = sInt(Cut(t, "and up"))
-                            e.Year_End = 0
+                            e.Year_End = 99999
                         ElseIf t.Contains("Up to") Then
 
                             Cut(t, "Up to")
@@ -305,7 +306,7 @@ Partial Public Class frm_Pricing_Profile
                             e.Year_End = sInt(t)
                         ElseIf t.Contains("All Years") Then
                             e.Year_Start = 0
-                            e.Year_End = 0
+                            e.Year_End = 99999
                         ElseIf t.Contains("-") Then
                             e.Year_Start = sInt(Cut(t, "-"))
                             e.Year_End = sInt(t)
@@ -326,15 +327,15 @@ Partial Public Class frm_Pricing_Profile
         If entries.Count > 1 Then
             Dim Detials As String = ""
             For Each e As Ana_Entry In entries
-                ' Each entry is stored as Group, "A#v", start, "A#v", end, "Zx44".
-                ' gxAna_Dups_MouseUp and the menu handlers split on these markers, so all three
-                ' must change together.
-                ss &= e.Group & "A#v" & e.Year_Start & "A#v" & e.Year_End & "Zx44"
+                ' Each entry is stored as Group, "A#v", start, "A#v", end, "Zx44", with an open
+                ' end stored as 0 again. gxAna_Dups_MouseUp and the menu handlers split on these
+                ' markers, so all three must change together.
+                ss &= e.Group & "A#v" & e.Year_Start & "A#v" & IIf(e.Year_End = 99999, 0, e.Year_End) & "Zx44"
                 For Each e2 As Ana_Entry In entries
                     If e2.id <> e.id Then
                         ' Two entries overlap if they share a start or an end, or if either end of
-                        ' one lies inside the other. Because 0 is compared as a number, two ranges
-                        ' that are open on the same side always count as overlapping.
+                        ' one lies inside the other. Two ranges that are open on the same side
+                        ' always count as overlapping.
                         If e.Year_Start = e2.Year_Start Or e.Year_End = e2.Year_End _
                                     OrElse (e.Year_Start >= e2.Year_Start AndAlso e.Year_Start <= e2.Year_End) _
                                     OrElse (e.Year_End <= e2.Year_End AndAlso e.Year_End >= e2.Year_Start) _
@@ -342,8 +343,8 @@ Partial Public Class frm_Pricing_Profile
                                     OrElse (e2.Year_End <= e.Year_End AndAlso e2.Year_End >= e.Year_Start) Then
 
 
-                            ss &= e2.Group & "A#v" & e2.Year_Start & "A#v" & e2.Year_End & "Zx44"
-                            Detials &= "," & e2.Group & " (" & Collect_Year_Range(e2.Year_Start, e2.Year_End) & ")"
+                            ss &= e2.Group & "A#v" & e2.Year_Start & "A#v" & IIf(e2.Year_End = 99999, 0, e2.Year_End) & "Zx44"
+                            Detials &= "," & e2.Group & " (" & Collect_Year_Range(e2.Year_Start, IIf(e2.Year_End = 99999, 0, e2.Year_End)) & ")"
                         End If
 
                     End If
@@ -353,7 +354,7 @@ Partial Public Class frm_Pricing_Profile
                 If String.IsNullOrEmpty(Detials) Then
                     ss = ""
                 Else
-                    Detials = e.Group & " (" & Collect_Year_Range(e.Year_Start, e.Year_End) & ")" & Detials
+                    Detials = e.Group & " (" & Collect_Year_Range(e.Year_Start, IIf(e.Year_End = 99999, 0, e.Year_End)) & ")" & Detials
                     ' Grid rows are added through Invoke because this code runs on a worker
                     ' thread.
                     Me.Invoke(New Refresh_Analysis_Dups__InsertD(AddressOf Refresh_Analysis__Dup_Insert), m.Make_Title, m.Name, Detials, ss)
