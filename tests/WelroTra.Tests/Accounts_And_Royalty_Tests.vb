@@ -16,6 +16,15 @@ Public Class Accounts_And_Royalty_Tests
         Assert.True(New Accounting.Auth_Adjustment__Detail With {.Tasks = ""}.Task__CDU)
     End Sub
 
+    ''' <summary>A flag string with only the Gas box checked (as the adjustment forms write it, CDU, Gas, Jump, ...) covers a Gas call and not a Jump call.</summary>
+    <Fact>
+    Public Sub A_Gas_Only_Flag_String_Covers_Gas_And_Not_Jump()
+        Dim a As New Accounting.Auth_Adjustment__Detail With {.Tasks = "0100000"}
+        Assert.True(a.Task__Gas)
+        Assert.True(a.Is_Task("Gas"))
+        Assert.False(a.Is_Task("Jump"))
+    End Sub
+
     ''' <summary>A JSON update of a known account (frm_Accounts' 5065 reply) renames its entry in the second list too.</summary>
     <Fact>
     Public Sub A_JSON_Update_Renames_The_Account_In_The_Second_List()

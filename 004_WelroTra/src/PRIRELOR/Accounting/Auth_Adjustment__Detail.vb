@@ -253,12 +253,12 @@ Public Class Auth_Adjustment__Detail
             Return True
         End If
 
-        ' Flag positions are CDU, Jump, Gas, Tire, Auto.LS, Bus.LS, Res.LS. The Task__ properties
-        ' read the same positions.
+        ' Flag positions are CDU, Gas, Jump, Tire, Auto.LS, Bus.LS, Res.LS, as the adjustment
+        ' forms write them. The Task__ properties read the same positions.
         If Tasks.Length > 5 Then
             If Tasks(0) = "1" And s.Contains("CDU") Then Return True
-            If Tasks(1) = "1" And s.Contains("Jump") Then Return True
-            If Tasks(2) = "1" And s.Contains("Gas") Then Return True
+            If Tasks(1) = "1" And s.Contains("Gas") Then Return True
+            If Tasks(2) = "1" And s.Contains("Jump") Then Return True
             If Tasks(3) = "1" And s.Contains("Tire") Then Return True
             If Tasks(4) = "1" And s.Contains("Auto.LS") Then Return True
             If Tasks(5) = "1" And s.Contains("Bus.LS") Then Return True
