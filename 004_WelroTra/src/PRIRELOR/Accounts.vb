@@ -397,16 +397,18 @@ Public Class Accounts
                 nData.DeCompile_v5(data)
                 ' Records are matched by Acc_ID. An incoming record always replaces the cached one
                 ' rather than adding a second copy.
-                For Each item In Acc_List
-                    If item.Acc_ID = nData.Acc_ID Then
-                        Acc_List.Remove(item)
-                        Exit For
-                    End If
-                Next
+                SyncLock Acc_List
+                    For Each item In Acc_List
+                        If item.Acc_ID = nData.Acc_ID Then
+                            Acc_List.Remove(item)
+                            Exit For
+                        End If
+                    Next
 
-                ' A record whose notes read "DELETED" removes the account. It is dropped by the
-                ' loop above and not re-added.
-                If nData.Account_Notes <> "DELETED" Then Acc_List.Add(nData)
+                    ' A record whose notes read "DELETED" removes the account. It is dropped by the
+                    ' loop above and not re-added.
+                    If nData.Account_Notes <> "DELETED" Then Acc_List.Add(nData)
+                End SyncLock
                 Tick += 1
             Loop
 
@@ -429,7 +431,9 @@ Public Class Accounts
         acc = New Account_Manager 'Reset Acc Manager
 
         ' The list is sorted by name, so the name lookups return the first match in that order.
-        Acc_List.Sort(Function(x, y) x.Account_Name.CompareTo(y.Account_Name))
+        SyncLock Acc_List
+            Acc_List.Sort(Function(x, y) x.Account_Name.CompareTo(y.Account_Name))
+        End SyncLock
         Accounts_Loaded = True
 
         If Not Changes_Made Then
@@ -495,7 +499,9 @@ Public Class Accounts
                     Dim Acc_ As New Account__Detail
                     Acc_.DeCompile_v5(d)
                     ' Records with an empty name are skipped.
-                    If Not String.IsNullOrEmpty(Acc_.Account_Name) Then Acc_List.Add(Acc_)
+                    SyncLock Acc_List
+                        If Not String.IsNullOrEmpty(Acc_.Account_Name) Then Acc_List.Add(Acc_)
+                    End SyncLock
                 Loop
             Loop
 
@@ -503,7 +509,9 @@ Public Class Accounts
             Do While d.Contains("juAfj4")
                 Dim Acc_ As New Account__Detail
                 Acc_.DeCompile_v5(d)
-                If Not String.IsNullOrEmpty(Acc_.Account_Name) Then Acc_List.Add(Acc_)
+                SyncLock Acc_List
+                    If Not String.IsNullOrEmpty(Acc_.Account_Name) Then Acc_List.Add(Acc_)
+                End SyncLock
             Loop
             sr.Close()
 
