@@ -5,8 +5,8 @@ Imports WelroTra
 Imports WelroTra.PRIRELOR
 Imports Xunit
 
-' A digital offer's answer when the call screen is gone, a Swoop GPS ping's account options, and
-' the single-location dialog's Accept before a pick.
+' A digital offer's answer when the call screen is gone, a Swoop GPS ping's account options, a Swoop
+' accept's long-ETA reason, and the single-location dialog's Accept before a pick.
 Public Class Digital_And_Location_Dialog_Tests
     Public Sub New()
         Signed_In()
@@ -59,6 +59,43 @@ Public Class Digital_And_Location_Dialog_Tests
             Assert.True(got.Wait(10000))
             Assert.Contains(">opt-two<", body)
             Assert.DoesNotContain("driver-9", body)
+        Finally
+            http.Close()
+            conn.SetValue(Nothing, Nothing)
+            setUp.SetValue(Nothing, False)
+        End Try
+    End Sub
+
+    ''' <summary>A Swoop accept with a long-ETA reason (bad traffic, 403) sends that reason with the acceptance.</summary>
+    <Fact>
+    Public Sub A_Swoop_Accept_With_A_Traffic_Reason_Sends_The_Reason()
+        Dim port = New Sockets.TcpListener(IPAddress.Loopback, 0)
+        port.Start()
+        Dim url = "http://127.0.0.1:" & CType(port.LocalEndpoint, IPEndPoint).Port & "/"
+        port.Stop()
+        Dim http As New HttpListener
+        http.Prefixes.Add(url)
+        http.Start()
+        Dim body As String = ""
+        Dim got = http.GetContextAsync().ContinueWith(Sub(t)
+                                                          body = New IO.StreamReader(t.Result.Request.InputStream).ReadToEnd()
+                                                          t.Result.Response.StatusCode = 500
+                                                          t.Result.Response.Close()
+                                                      End Sub)
+        Dim at = Asm.GetType("WelroTra.PRIRELOR.Outbound.Actions", True)
+        Dim conn = at.GetField("Connection", BindingFlags.Static Or BindingFlags.NonPublic)
+        Dim setUp = at.GetField("Connection_Is_Setup", BindingFlags.Static Or BindingFlags.NonPublic)
+        Try
+            Dim sm = Assembly.Load("System.ServiceModel, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089")
+            Dim binding = Activator.CreateInstance(sm.GetType("System.ServiceModel.BasicHttpBinding", True))
+            Dim address = Activator.CreateInstance(sm.GetType("System.ServiceModel.EndpointAddress", True), url)
+            conn.SetValue(Nothing, Activator.CreateInstance(Asm.GetType("WelroTra.com.outbound2.Service1Client", True), binding, address))
+            setUp.SetValue(Nothing, True)
+            Dim ad As New Digital.Account__Detail With {.Account = "Sybevia-Swoop", .Option1 = "opt-one", .Option2 = "opt-two"}
+            Friend_Call("WelroTra.PRIRELOR.Digital.Swoop", "send_Swoop_Accept", "job-1", ad, 45, 403, "")
+            Assert.True(got.Wait(10000))
+            Assert.Contains("AcceptJobWithReason", body)
+            Assert.Contains("Traffic", body)
         Finally
             http.Close()
             conn.SetValue(Nothing, Nothing)

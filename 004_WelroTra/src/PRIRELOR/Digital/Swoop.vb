@@ -1536,6 +1536,7 @@ Namespace PRIRELOR.Digital
                 Dim useReason As String
 
                 If iETAID > 0 Or Not String.IsNullOrEmpty(ETA_Reason) Then
+                    includeReason = True
                     If iETAID = 403 Then
                         useReason = "Traffic"
                     ElseIf iETAID = 401 Then
