@@ -117,6 +117,7 @@ Public Class frm_BluePhone
         oT.Start()
 
         buttPull.Enabled = False
+        buttPullAllDay.Enabled = False
 
     End Sub
 
@@ -211,8 +212,8 @@ Public Class frm_BluePhone
 
                     End While
                 Catch ex As Exception
-                    ' Exit Sub skips the merge and Refresh_List, and buttPull is re-enabled only
-                    ' in Refresh_List.
+                    ' Exit Sub skips the merge and Refresh_List, and the pull buttons are
+                    ' re-enabled only in Refresh_List.
                     MessageBox.Show(ex.Message, "Pull Calls")
                     Exit Sub
                 End Try
@@ -437,8 +438,8 @@ Public Class frm_BluePhone
     End Sub
 
     ''' <summary>
-    ''' Also called from the worker through Invoke when merging ends, and that is where buttPull is
-    ''' re-enabled.
+    ''' Also called from the worker through Invoke when merging ends, and that is where buttPull and
+    ''' buttPullAllDay are re-enabled.
     ''' </summary>
     Private Sub Refresh_List()
 
@@ -447,7 +448,8 @@ Public Class frm_BluePhone
         Try
             lvCalls.Items.Clear()
 
-            ' Totals mode returns before lblTotal is updated and before buttPull is re-enabled.
+            ' Totals mode returns before lblTotal is updated and before the pull buttons are
+            ' re-enabled.
             If View_Mode = 2 Then
                 Refresh_Totals()
                 Exit Sub
@@ -632,6 +634,7 @@ Public Class frm_BluePhone
             lblTotal.Text &= " (" & iErrors & ")"
 
             buttPull.Enabled = True
+            buttPullAllDay.Enabled = True
 
         Catch ex As Exception
             MessageBox.Show("Error", "")
@@ -1004,6 +1007,7 @@ Public Class frm_BluePhone
         oT.Start()
 
         buttPull.Enabled = False
+        buttPullAllDay.Enabled = False
 
     End Sub
 

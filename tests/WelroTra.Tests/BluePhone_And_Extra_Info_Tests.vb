@@ -3,8 +3,8 @@ Imports System.Windows.Forms
 Imports WelroTra
 Imports Xunit
 
-' The Blue Phone detail's list filters, and the call screen's extra info when a locksmith quote
-' is taken from the clipboard.
+' The Blue Phone detail's list filters and pull buttons, and the call screen's extra info when a
+' locksmith quote is taken from the clipboard.
 Public Class BluePhone_And_Extra_Info_Tests
     Public Sub New()
         Signed_In()
@@ -22,6 +22,28 @@ Public Class BluePhone_And_Extra_Info_Tests
             Dim list = Ctl(Of ListView)(f, "lvCalls")
             Assert.Equal(1, list.Items.Count)
             Assert.Equal("Ann Smith", list.Items(0).SubItems(10).Text)
+        End Using
+    End Sub
+
+    ''' <summary>Pull All Day turns itself off as well as Pull while its pull runs, and both come back when the list is filled.</summary>
+    <Fact>
+    Public Sub Pull_All_Day_Stays_Off_Until_Its_Pull_Ends()
+        Using f As New frm_BluePhone
+            f.Show()
+            Dim pull = Ctl(Of Button)(f, "buttPull")
+            Dim allDay = Ctl(Of Button)(f, "buttPullAllDay")
+            f.GetType().GetMethod("buttPullAllDay_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {allDay, EventArgs.Empty})
+            ' The worker hands the list to this thread (Invoke), so nothing has come back yet.
+            Dim offWhilePulling = Not allDay.Enabled
+            ' No phone service answers here: the pull ends at once with nothing read, and fills the list.
+            Dim until = Now.AddSeconds(60)
+            Do Until pull.Enabled OrElse Now > until
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Assert.True(pull.Enabled)
+            Assert.True(offWhilePulling)
+            Assert.True(allDay.Enabled)
         End Using
     End Sub
 
