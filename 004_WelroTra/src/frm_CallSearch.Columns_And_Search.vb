@@ -402,6 +402,8 @@ Partial Public Class frm_CallSearch
                 MessageBox.Show("Time Range Limit end time must be later then the start time.",
                                 FILE_TAG,
                                 MessageBoxButtons.OK)
+                lblSearch.Text = "Search Ready"
+                buttSearch.Enabled = True
                 Exit Sub
 
             Else
