@@ -236,6 +236,7 @@ Partial Public Class frm_CallSearch_Cloud
         Else
             lblSearch.Text = "No Calls Found"
             buttSearch.Enabled = True
+            Stop_Button_Vis(False)
 
             If MASearchToolStripMenuItem.Checked Then MASearch__Next()
         End If

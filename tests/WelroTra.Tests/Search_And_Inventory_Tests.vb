@@ -55,4 +55,22 @@ Public Class Search_And_Inventory_Tests
 
         Assert.Equal("15 to 30 mins", CType(calls(0), Call_old__Detail).ETA_Given)
     End Sub
+
+    ''' <summary>A filtered search whose list of matching calls comes back empty takes the Stop button away again.</summary>
+    <Fact>
+    Public Sub A_Filtered_Search_That_Finds_Nothing_Hides_Stop()
+        If Dispatch_Centers.Main_List Is Nothing Then Dispatch_Centers.Main_List = New List(Of Dispatch_Centers.Dispatch_Center__Detail)
+        If Accounts.Acc_Titles_Nat Is Nothing Then Accounts.Acc_Titles_Nat = {}
+        Using f As New frm_CallSearch_Cloud(False)
+            f.Show()
+            ' As Search_Start leaves the screen for a filtered search (8070).
+            Run(f, "Stop_Button_Vis", True)
+
+            Run(f, "AutoNum_Pull_Results", "*")
+
+            Assert.Equal("No Calls Found", Ctl(Of Label)(f, "lblSearch").Text)
+            Assert.True(Ctl(Of Button)(f, "buttSearch").Enabled)
+            Assert.False(Ctl(Of Button)(f, "buttStop").Visible)
+        End Using
+    End Sub
 End Class
