@@ -81,9 +81,12 @@ Public Class uc_EI_Books
                         End If
                     Case IDSS.WCF_Engine.Incoming_Headers.Location__EI_Book__Update
                         If r.Results = "1" Then
-                            ' The reply text is applied to the selected book in place, so the list
-                            ' entry is updated rather than replaced.
-                            Selected_EI_Book.DeCompile(r.s1())
+                            ' The reply text is applied in place to the book it was sent for (found by
+                            ' its AutoNum), so the list entry is updated rather than replaced, and a
+                            ' row picked while the reply was pending is left as it is.
+                            Dim _sent As New IDSS.EI.Invoice_Books.EI_Books__Detail
+                            _sent.DeCompile(r.s1())
+                            IDSS.EI.Invoice_Books.Invoice_Book_List.Find(Function(x) x.AutoNum = _sent.AutoNum).DeCompile(r.s1())
                             Refresh_Pricing()
                             Reset_Screen()
                         Else
@@ -92,9 +95,9 @@ Public Class uc_EI_Books
                         End If
                     Case IDSS.WCF_Engine.Incoming_Headers.Location__EI_Book__Delete
                         If r.Results = "1" Then
-                            ' The book is removed by reference, so it must be the same object that
-                            ' was selected.
-                            IDSS.EI.Invoice_Books.Invoice_Book_List.Remove(Selected_EI_Book)
+                            ' The book removed is the one the delete was sent for (its AutoNum in l1),
+                            ' not a row picked while the reply was pending.
+                            IDSS.EI.Invoice_Books.Invoice_Book_List.RemoveAll(Function(x) x.AutoNum = r.l1())
                             Refresh_Pricing()
                             Reset_Screen()
                         Else

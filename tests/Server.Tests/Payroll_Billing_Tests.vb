@@ -190,4 +190,44 @@ Partial Public Class ServerTests
         Assert.Equal("125<CK61<" & Now.Date.ToShortDateString & "<", p.Account_Payments)
         Assert.Equal(125D, p.Total_Collected)
     End Sub
+
+    ''' <summary>
+    ''' uc_EI_Books: a book's new title saved (6570), and the other book's row picked before the reply
+    ''' comes back; the reply changes the book it was sent for, and the book picked keeps its own.
+    ''' </summary>
+    <Fact>
+    Public Sub A_Book_Picked_While_Another_Books_Save_Is_Answered_Keeps_Its_Own_Title()
+        Signed_In()
+        Dim ma = CLng(WCF_Engine.Send_Data__Direct__PHASOUT(200, "1*", "Book Keeping Towing", 0, 0, 0, 0, WCF_Engine.Sections.Location_Settings))
+        Dim list = EI.Invoice_Books.Invoice_Book_List
+        Dim first As New EI.Invoice_Books.EI_Books__Detail With {.Title = "Book One", .MA_ID = ma}
+        Dim second As New EI.Invoice_Books.EI_Books__Detail With {.Title = "Book Two", .MA_ID = ma}
+        For Each b In {first, second}
+            b.AutoNum = CLng(Settings(6560, {b.Compile, ""}, {0, 0}))
+            list.Add(b)
+        Next
+        Dim ctx = Threading.SynchronizationContext.Current
+        Try
+            Using u As New uc_EI_Books
+                Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+                u.CreateControl()
+                u.Setup_Screen()
+                u.Refresh_Screen(New Master_Account.Master_Account__Detail With {.AutoNum = ma})
+                Dim gx = CType(Field(u, "gxMainList"), Janus.Windows.GridEX.GridEX)
+                gx.MoveToRowIndex(1)
+                CType(Member(u, "txtTitle"), Windows.Forms.TextBox).Text = "Book Two Renamed"
+                Click(u, "buttSave")
+                gx.MoveToRowIndex(0)
+                Assert.True(Send_Queued(Queued().Last(Function(x) x.Page_ID = CLng(Member(u, "my_page_id")))))
+                u.Shutdown()
+            End Using
+        Finally
+            list.Remove(first)
+            list.Remove(second)
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        End Try
+        Assert.Equal("Book Two Renamed", second.Title)
+        Assert.NotEqual(second.AutoNum, first.AutoNum)
+        Assert.Equal("Book One", first.Title)
+    End Sub
 End Class
