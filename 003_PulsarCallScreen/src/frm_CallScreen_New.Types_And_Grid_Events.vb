@@ -458,7 +458,9 @@ Go_Ahead:
         Flush__CallInfo = Nothing
         Call_ID = 0
 
-        If MessageBox.Show(Me, "Navigate has been recorded, Close Screen?", "Complete Nav", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
+        ' This copy holds no request that stores a nav record (004's sends it to the server as 02012),
+        ' so the operator is not told that it was recorded.
+        If MessageBox.Show(Me, "Navigate has not been recorded, Close Screen?", "Complete Nav", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
             Let_This_Close = True
             Me.Close()
         Else
