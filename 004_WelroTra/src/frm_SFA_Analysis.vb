@@ -967,16 +967,11 @@ Public Class frm_SFA_Analysis
     End Sub
 
     Private Sub Run_Report__Page1(ByRef o As IDSS.Report_Settings)
-        Try
-            ' The request is "2<" followed by the location count and names, then start and end,
-            ' each ended by "<". For example, two locations give "2<2<A<B<start<end<".
-            Dim s2 As String = System.Text.Encoding.UTF8.GetString(ws_pReports.SFA_Analysis__Page1("YOUR_SERVICE_KEY", "2<" & o.Locations & o.Start_Date & "<" & o.End_Date & "<"))
-            Report_Details.DeCompile(s2)
-
-        Catch ex As Exception
-            ' Run_Report ends the run and shows the message.
-            Throw
-        End Try
+        ' The request is "2<" followed by the location count and names, then start and end,
+        ' each ended by "<". For example, two locations give "2<2<A<B<start<end<". A failed call
+        ' goes to Run_Report, which ends the run and shows the message.
+        Dim s2 As String = System.Text.Encoding.UTF8.GetString(ws_pReports.SFA_Analysis__Page1("YOUR_SERVICE_KEY", "2<" & o.Locations & o.Start_Date & "<" & o.End_Date & "<"))
+        Report_Details.DeCompile(s2)
     End Sub
 
 #End Region
