@@ -58,4 +58,22 @@ Public Class Personnel_Tests
             mgr.GetMethod("Remove", flags, Nothing, {GetType(String)}, Nothing).Invoke(Nothing, {"G9T12"})
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Temp_ID_Fix_gives_a_person_with_no_old_location_the_old_ID_of_his_location()
+        ' Master_Location is the old ID (a location's ID_Num), Master_Location_New its Loc_ID.
+        Dim mgr = GetType(Personnel.Mgr)
+        Dim flags = BindingFlags.Static Or BindingFlags.NonPublic
+        Dim p As New Personnel.Personnel__Detail With {.ID = "G9T14", .Location = "14*", .Master_Location_New = 9014}
+        Dim added = CType(mgr.GetMethod("Add", flags).Invoke(Nothing, {p.Compile_v5}), Personnel.Personnel__Detail)
+        Dim was = Locs.Location
+        Locs.Location = New strucLocation() {New strucLocation, New strucLocation With {.Loc_ID = 9014, .ID_Num = 14}}
+        Try
+            mgr.GetMethod("Temp_ID_Fix", flags).Invoke(Nothing, Nothing)
+            Assert.Equal(14.0F, added.Master_Location)
+        Finally
+            Locs.Location = was
+            mgr.GetMethod("Remove", flags, Nothing, {GetType(String)}, Nothing).Invoke(Nothing, {"G9T14"})
+        End Try
+    End Sub
 End Class

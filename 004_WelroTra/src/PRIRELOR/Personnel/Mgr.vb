@@ -445,7 +445,7 @@ Public Class Mgr
                 If per.Master_Location = 0 Then
                     For Each loc As strucLocation In Locs.Location
                         If loc.Loc_ID = per.Master_Location_New Then
-                            per.Master_Location = per.Master_Location
+                            per.Master_Location = loc.ID_Num
                             Exit For
                         End If
                     Next
