@@ -380,8 +380,8 @@ Partial Public Class uc_Personnel
             Exit Sub
         End If
 
-        lvProfiles.SelectedItems(0).SubItems(2).Text = cmbProfiles.Text.Substring(0, cmbProfiles.Text.IndexOf("                                                                    ")).Trim
-        lvProfiles.SelectedItems(0).SubItems(3).Text = cmbProfiles.Text.Substring(cmbProfiles.Text.IndexOf("                                                                    ") + 4).Trim
+        lvProfiles.SelectedItems(0).SubItems(2).Text = cmbProfile_NoAss.Text.Substring(0, cmbProfile_NoAss.Text.IndexOf("                                                                    ")).Trim
+        lvProfiles.SelectedItems(0).SubItems(3).Text = cmbProfile_NoAss.Text.Substring(cmbProfile_NoAss.Text.IndexOf("                                                                    ") + 4).Trim
 
         Dim i As Integer
         For i = 1 To Access_Lvls.GetUpperBound(0)

@@ -76,4 +76,48 @@ Public Class Personnel_Tests
             mgr.GetMethod("Remove", flags, Nothing, {GetType(String)}, Nothing).Invoke(Nothing, {"G9T14"})
         End Try
     End Sub
+
+    <Fact>
+    Public Sub A_profile_picked_from_the_not_assignable_list_is_the_one_the_row_shows()
+        ' The user holds profile 2 at location 5; profile 3 has a level more, so it is listed as
+        ' not assignable (lvProfiles_SelectedIndexChanged), and picking it writes it to the row.
+        Dim st = Asm.GetType("WelroTra.mod_Local", True).GetField("My_Settings").GetValue(Nothing)
+        Dim lvls = Asm.GetType("WelroTra.mod_Access_Levels", True).GetField("Access_Lvls")
+        Dim was_Me = st.GetType().GetField("MeMe").GetValue(st), was_Lvls = lvls.GetValue(Nothing)
+        st.GetType().GetField("MeMe").SetValue(st, New Personnel.Personnel__Detail With {.ID = "D7", .Location_Access = "5:2*"})
+        lvls.SetValue(Nothing, New Access.oldAccess_Levels__Detail() {Nothing, New Access.oldAccess_Levels__Detail With {.ID = "2", .Title = "Dispatch", .Levels = "1"},
+                                                                      New Access.oldAccess_Levels__Detail With {.ID = "3", .Title = "Manager", .Levels = "11"}})
+        ' The box listing the levels the user lacks, closed.
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim box = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Controls.OfType(Of uc_Personnel).Count = 0)
+                               If box Is Nothing Then Return
+                               t.Stop()
+                               box.Close()
+                           End Sub
+        Try
+            Using f As New Form With {.Size = New Drawing.Size(1200, 900)}, u As New uc_Personnel With {.Dock = DockStyle.Fill}
+                f.Controls.Add(u)
+                f.Show()
+                Dim noAss = CType(u.Controls.Find("cmbProfile_NoAss", True)(0), ComboBox)
+                Dim c As Control = noAss
+                Do Until c Is u
+                    If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
+                    c.Visible = True
+                    c = c.Parent
+                Loop
+                Dim row = CType(u.Controls.Find("lvProfiles", True)(0), ListView).Items.Add("Dana")
+                row.SubItems.AddRange({"5", "Dispatch", "2"})
+                row.Selected = True
+                noAss.Focus()
+                t.Start()
+                noAss.SelectedIndex = 0
+                Assert.Equal({"Manager", "3"}, {row.SubItems(2).Text, row.SubItems(3).Text})
+            End Using
+        Finally
+            t.Stop()
+            st.GetType().GetField("MeMe").SetValue(st, was_Me)
+            lvls.SetValue(Nothing, was_Lvls)
+        End Try
+    End Sub
 End Class
