@@ -272,4 +272,24 @@ Public Class CallFollowUpTests
         Next
         Assert.Equal("", notes)
     End Sub
+
+    ''' <summary>
+    ''' The board's Message Location prefixes the typed message with the call's address; a box
+    ''' cancelled (or left empty) sends no message to the location (2310).
+    ''' </summary>
+    <Fact>
+    Public Sub Message_Location_cancelled_sends_no_message()
+        Right_Clicked(New Call__Detail With {.Call_UID = Guid.NewGuid, .Call_ID = 910005, .Loc_ID = 5, .Address = "12 Main St", .Loc_FullName = "North"})
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim box = Application.OpenForms.Cast(Of Form).LastOrDefault()
+                               If box Is Nothing Then Return
+                               t.Stop()
+                               box.Close()
+                           End Sub
+        t.Start()
+        Friend_Call(Menu_Type, "menu__Message_Location", Nothing, EventArgs.Empty)
+        t.Stop()
+        Assert.Empty(Sent().Where(Function(x) x.header = 2310))
+    End Sub
 End Class

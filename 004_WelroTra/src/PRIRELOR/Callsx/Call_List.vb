@@ -531,8 +531,9 @@ Public Class Call_List
     End Sub
 
     Private Shared Sub menu__Message_Location(ByVal sender As Object, ByVal e As EventArgs)
-        Dim MSG As String = menu__Selected_Call.Address & ": " & InputBox("Enter your message (" & (50 - menu__Selected_Call.Address.Length) & " character limit)", "Message " & menu__Selected_Call.Loc_FullName).Trim
+        Dim MSG As String = InputBox("Enter your message (" & (50 - menu__Selected_Call.Address.Length) & " character limit)", "Message " & menu__Selected_Call.Loc_FullName).Trim
         If String.IsNullOrEmpty(MSG) Then Exit Sub
+        MSG = menu__Selected_Call.Address & ": " & MSG
 
         If MSG.Length > 50 Then
             MSG = MSG.Substring(0, 50).Trim
