@@ -154,4 +154,19 @@ Public Class RecordFormatTests
         Assert.Equal(4071L, t.GetField("ID").GetValue(back))
         Assert.Equal(12.0F, t.GetField("Loc_ID").GetValue(back))
     End Sub
+
+    <Fact>
+    Public Sub Call_record_v1_with_a_less_than_sign_in_the_customer_name_reads_back_its_callback_address_and_account()
+        ' mod_CallInfo is Friend, so its v1 writer and reader are reached through the assembly.
+        Dim m = GetType(Call__Detail).Assembly.GetType("WelroTra.mod_CallInfo", True)
+        Dim c As New Call_old__Detail
+        c.Cus_Name = "Bob <Jr>" : c.Phone_CallBack = "5551234" : c.Address = "12 Main St" : c.RCName = "AAA"
+        Dim args() As Object = {m.GetMethod("CallInfo_Compile__v1").Invoke(Nothing, New Object() {c})}
+
+        Dim back = CType(m.GetMethod("CallInfo_DeCompile_New").Invoke(Nothing, args), Call_old__Detail)
+
+        Assert.Equal("5551234", back.Phone_CallBack)
+        Assert.Equal("12 Main St", back.Address)
+        Assert.Equal("AAA", back.RCName)
+    End Sub
 End Class
