@@ -332,6 +332,8 @@ Partial Public Class frm_CallSearch
             If IsNothing(nLoc) = False Then
                 dat = dat & nLoc.Loc_Name & "<"
             Else
+                lblSearch.Text = "Search Ready"
+                buttSearch.Enabled = True
                 Exit Sub
             End If
         End If
