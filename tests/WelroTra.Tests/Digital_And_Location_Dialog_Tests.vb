@@ -6,7 +6,8 @@ Imports WelroTra.PRIRELOR
 Imports Xunit
 
 ' A digital offer's answer when the call screen is gone, a Swoop GPS ping's account options, a Swoop
-' accept's long-ETA reason, and the single-location dialog's Accept before a pick.
+' accept's long-ETA reason, a Swoop job's driver assignment, and the single-location dialog's Accept
+' before a pick.
 Public Class Digital_And_Location_Dialog_Tests
     Public Sub New()
         Signed_In()
@@ -113,4 +114,55 @@ Public Class Digital_And_Location_Dialog_Tests
             Assert.Null(f.Selected_Loc)
         End Using
     End Sub
+
+    ''' <summary>A Swoop job whose first status sent is EnRoute still has its driver assigned before the status goes.</summary>
+    <Fact>
+    Public Sub A_Swoop_Job_First_Seen_En_Route_Assigns_The_Driver()
+        Dim c As New Calls.Call__Detail With {.Call_UID = Guid.NewGuid, .Tech_Direct = "Bob Smith"}
+        Dim sent = Swoop_Sends(Sub() Friend_Call("WelroTra.PRIRELOR.Digital.Swoop", "set_Status", "job-57*opt-one*opt-two*", "EnRoute", c, New Location.Location__Detail, False))
+        Assert.Contains(sent, Function(b) b.Contains("UpdateJobDriver"))
+        Assert.Contains(sent, Function(b) b.Contains("UpdateJobStatus"))
+    End Sub
+
+    ''' <summary>Runs run against a stand-in outbound service that answers every send with a failed (500) result; returns the bodies sent.</summary>
+    Private Function Swoop_Sends(run As Action) As List(Of String)
+        Dim port = New Sockets.TcpListener(IPAddress.Loopback, 0)
+        port.Start()
+        Dim url = "http://127.0.0.1:" & CType(port.LocalEndpoint, IPEndPoint).Port & "/"
+        port.Stop()
+        Dim http As New HttpListener
+        http.Prefixes.Add(url)
+        http.Start()
+        Dim bodies As New List(Of String)
+        Dim serve As New Threading.Thread(Sub()
+                                              Try
+                                                  Do
+                                                      Dim x = http.GetContext()
+                                                      bodies.Add(New IO.StreamReader(x.Request.InputStream).ReadToEnd())
+                                                      Dim b = Text.Encoding.UTF8.GetBytes("<s:Envelope xmlns:s=""http://schemas.xmlsoap.org/soap/envelope/""><s:Body><send_Packet_v2Response xmlns=""http://tempuri.org/""><send_Packet_v2Result>500Ou0FdownOu0F;pefJ</send_Packet_v2Result></send_Packet_v2Response></s:Body></s:Envelope>")
+                                                      x.Response.ContentType = "text/xml; charset=utf-8"
+                                                      x.Response.OutputStream.Write(b, 0, b.Length)
+                                                      x.Response.Close()
+                                                  Loop
+                                              Catch
+                                              End Try
+                                          End Sub) With {.IsBackground = True}
+        serve.Start()
+        Dim at = Asm.GetType("WelroTra.PRIRELOR.Outbound.Actions", True)
+        Dim conn = at.GetField("Connection", BindingFlags.Static Or BindingFlags.NonPublic)
+        Dim setUp = at.GetField("Connection_Is_Setup", BindingFlags.Static Or BindingFlags.NonPublic)
+        Try
+            Dim sm = Assembly.Load("System.ServiceModel, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089")
+            Dim binding = Activator.CreateInstance(sm.GetType("System.ServiceModel.BasicHttpBinding", True))
+            Dim address = Activator.CreateInstance(sm.GetType("System.ServiceModel.EndpointAddress", True), url)
+            conn.SetValue(Nothing, Activator.CreateInstance(Asm.GetType("WelroTra.com.outbound2.Service1Client", True), binding, address))
+            setUp.SetValue(Nothing, True)
+            run()
+            Return bodies
+        Finally
+            http.Close()
+            conn.SetValue(Nothing, Nothing)
+            setUp.SetValue(Nothing, False)
+        End Try
+    End Function
 End Class

@@ -107,7 +107,8 @@ Namespace PRIRELOR.Digital
                 If Not Status = Pulsar_Call_Screen.Call_Status.Completed Then
 
                     add_Status_Relay(Call_UID, Status)
-                    direct_Tech(Account_Tracking_ID, driver_Name, l, Call_UID, isTest)
+                    ' direct_Tech passes Accepted and directs the tech itself.
+                    If Not Status = Pulsar_Call_Screen.Call_Status.Accepted Then direct_Tech(Account_Tracking_ID, driver_Name, l, Call_UID, isTest)
 
                 End If
                 Return True
@@ -1037,7 +1038,12 @@ Namespace PRIRELOR.Digital
             If driver_Name.Contains(",") Then driver_Name = driver_Name.Replace(",", "")
 
 
-            If Not check_OK_TO_Pass(Call_UID, Pulsar_Call_Screen.Call_Status.Accepted, Account_Tracking_ID, driver_Name, l, isTest) Then Return True
+            ' The stored status may already be past Accepted (a status sent first): the tech is directed once, and not after the job ended.
+            If Not check_OK_TO_Pass(Call_UID, Pulsar_Call_Screen.Call_Status.Accepted, Account_Tracking_ID, driver_Name, l, isTest) Then
+                Dim reading = get_Status_Relay(Call_UID)
+                If reading.wasDirected OrElse reading.Status = Pulsar_Call_Screen.Call_Status.Completed Then Return True
+            End If
+            get_Status_Relay(Call_UID).wasDirected = True
 
             Dim Job_ID As String = mod_General.Cut(Account_Tracking_ID, "*")
             Dim opt1 = mod_General.Cut(Account_Tracking_ID, "*")
