@@ -124,6 +124,18 @@ Public Class Digital_And_Location_Dialog_Tests
         Assert.Contains(sent, Function(b) b.Contains("UpdateJobStatus"))
     End Sub
 
+    ''' <summary>A Swoop driver assignment that failed is sent again when the tech is directed again.</summary>
+    <Fact>
+    Public Sub A_Failed_Swoop_Driver_Assignment_Is_Tried_Again()
+        Dim uid = Guid.NewGuid
+        Dim sent = Swoop_Sends(Sub()
+                                   For i = 1 To 2
+                                       Friend_Call("WelroTra.PRIRELOR.Digital.Swoop", "direct_Tech", "job-71*opt-one*opt-two*", "Bob Smith", New Location.Location__Detail, uid, False)
+                                   Next
+                               End Sub)
+        Assert.Equal(2, sent.Where(Function(b) b.Contains("UpdateJobDriver")).Count())
+    End Sub
+
     ''' <summary>Runs run against a stand-in outbound service that answers every send with a failed (500) result; returns the bodies sent.</summary>
     Private Function Swoop_Sends(run As Action) As List(Of String)
         Dim port = New Sockets.TcpListener(IPAddress.Loopback, 0)

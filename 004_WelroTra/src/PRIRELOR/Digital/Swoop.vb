@@ -1038,12 +1038,11 @@ Namespace PRIRELOR.Digital
             If driver_Name.Contains(",") Then driver_Name = driver_Name.Replace(",", "")
 
 
-            ' The stored status may already be past Accepted (a status sent first): the tech is directed once, and not after the job ended.
+            ' The stored status may already be past Accepted (a status sent first): the tech is directed until a driver is assigned (wasDirected), and not after the job ended.
             If Not check_OK_TO_Pass(Call_UID, Pulsar_Call_Screen.Call_Status.Accepted, Account_Tracking_ID, driver_Name, l, isTest) Then
                 Dim reading = get_Status_Relay(Call_UID)
                 If reading.wasDirected OrElse reading.Status = Pulsar_Call_Screen.Call_Status.Completed Then Return True
             End If
-            get_Status_Relay(Call_UID).wasDirected = True
 
             Dim Job_ID As String = mod_General.Cut(Account_Tracking_ID, "*")
             Dim opt1 = mod_General.Cut(Account_Tracking_ID, "*")
@@ -1051,11 +1050,11 @@ Namespace PRIRELOR.Digital
 
             If IsNothing(l) Then Return False
 
-            If assign_Driver(opt1, opt2, Job_ID, driver_Name, isTest) Then Return True
+            If assign_Driver(opt1, opt2, Job_ID, driver_Name, isTest) Then get_Status_Relay(Call_UID).wasDirected = True : Return True
 
             Dim id = ""
             If create_User(opt1, opt2, "", l.Contact__Motorclub, driver_Name, "driver", id) = Response_Types.Accepted Then
-                If assign_Driver(opt1, opt2, Job_ID, driver_Name, isTest) Then Return True
+                If assign_Driver(opt1, opt2, Job_ID, driver_Name, isTest) Then get_Status_Relay(Call_UID).wasDirected = True : Return True
             End If
 
             Return False
