@@ -272,7 +272,9 @@ Public Class uc_Published_Reports
                 ' 20200 and 20210 both deliver the report list; 21500 delivers the subs. Whichever
                 ' arrives second triggers the merge.
                 Case 20210, 20200
-                    Report_List = JsonConvert.DeserializeObject(Of List(Of Report_Designer_Detail))(r.Results)
+                    ' A send that failed comes back with Results "", which gives Nothing: the lists
+                    ' held are then kept.
+                    Report_List = If(JsonConvert.DeserializeObject(Of List(Of Report_Designer_Detail))(r.Results), Report_List)
                     stepA = True
 
                     If stepA And stepB Then
@@ -304,7 +306,7 @@ Public Class uc_Published_Reports
                     End If
 
                 Case 21500
-                    Sub_List = JsonConvert.DeserializeObject(Of List(Of Sub__Detail))(r.Results)
+                    Sub_List = If(JsonConvert.DeserializeObject(Of List(Of Sub__Detail))(r.Results), Sub_List)
                     stepB = True
 
                     If stepA And stepB Then

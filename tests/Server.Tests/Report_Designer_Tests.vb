@@ -83,4 +83,16 @@ Partial Public Class ServerTests
         Assert.Equal(Today.AddMonths(-1), CDate(r.s(2)))
         Assert.True(CDate(r.s(3)) > Today, r.s(3))
     End Sub
+
+    ''' <summary>A list refresh (20200) whose send failed reaches the tab with an empty reply: the designs listed stay, and a later delete reply (21000) takes its design off them.</summary>
+    <Fact>
+    Public Sub A_Failed_List_Refresh_Keeps_The_Designs_For_A_Later_Delete()
+        Dim uc = Form("WelroTra.PRIRELOR.Reports.Designer.ucReport_Designer")
+        ' The design an earlier list reply (20200) left.
+        CType(Member(uc, "Report_List"), List(Of Report_Designer_Detail)).Add(New Report_Designer_Detail With {.AutoNum = 7, .Title = "Techs"})
+        ' The engine hands a request it failed to send four times to the handlers with Results "".
+        Run(uc, "Connection__Response__Local", New WCF_Engine.Request_Details With {.header = 20200, .Results = ""})
+        Run(uc, "Connection__Response__Local", New WCF_Engine.Request_Details With {.header = 21000, .Results = "True", .l = {7}})
+        Assert.Empty(CType(Member(uc, "Report_List"), List(Of Report_Designer_Detail)))
+    End Sub
 End Class

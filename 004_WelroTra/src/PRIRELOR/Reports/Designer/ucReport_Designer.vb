@@ -147,11 +147,12 @@ Public Class ucReport_Designer
 
             Case 20200
 
-                ' Deserialize gives Nothing for a "null" payload, and the grid is then not
-                ' rebuilt.
-                Report_List = JsonConvert.DeserializeObject(Of List(Of Report_Designer_Detail))(r.Results)
+                ' Deserialize gives Nothing for a "null" or empty payload (a send that failed
+                ' comes back with Results ""), and the list and grid are then kept as they were.
+                Dim Back_List = JsonConvert.DeserializeObject(Of List(Of Report_Designer_Detail))(r.Results)
 
-                If IsNothing(Report_List) Then Exit Sub
+                If IsNothing(Back_List) Then Exit Sub
+                Report_List = Back_List
 
                 Refresh_GX()
 
