@@ -252,4 +252,39 @@ Public Class Quoter_And_Settings_Tests
             profiles.Remove(p)
         End Try
     End Sub
+
+    ''' <summary>Pricing__Strategy_Selector.vb: a Ford priced for all models asks only the model, and its product lookup (61012) goes out under Ford.</summary>
+    <Fact>
+    Public Sub A_Vehicle_Of_One_Make_And_All_Models_Is_Looked_Up_Under_Its_Make()
+        Dim makes = MM.Mgr.LSMakes, models = MM.Mgr.LSModels
+        MM.Mgr.LSMakes = {New MM.Make__Detail With {.Name = "Ford", .MyID = 2, .NickNames = "", .Country_Code = "USA"}}.ToList
+        MM.Mgr.LSModels = {New MM.Model__Detail With {.Name = "Expedition", .MyID = 5, .VMake_ID = 2, .NickNames = ""}}.ToList
+        Dim sel As New Ecomm.Pricing__Strategy_Selector
+        Dim lookup As WCF_Engine.Request_Details = Nothing
+        ' The model's InputBox is answered "Expedition"; the lookup sent is answered with no products.
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim box = Application.OpenForms.Cast(Of Form).LastOrDefault()
+                               If box IsNot Nothing Then
+                                   box.Controls.OfType(Of TextBox).Single().Text = "Expedition"
+                                   box.AcceptButton.PerformClick()
+                               End If
+                               lookup = Sent().FirstOrDefault(Function(x) x.header = 61012)
+                               If lookup Is Nothing Then Return
+                               t.Stop()
+                               sel.GetType().GetMethod("Connection__Response__Action", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(sel, {New WCF_Engine.Request_Details With {.header = 61012, .Results = ""}})
+                           End Sub
+        Try
+            Sent()
+            t.Start()
+            Dim v As New Ecomm.Pricing__Match_YMM_v3.YMMType With {.Make_ID = 2, .Make_Name = "Ford", .Model_ID = 0, .Model_Name = "All Models", .Year_Range = "2015"}
+            sel.Select_Pricing_Strategy(New Ecomm.Pricing__Strategy_Selector.StrategyRequest With {.Selected_Vehicle = v, .Selected_Location = New Location.Location__Detail, .Selected_PP = New LORRILIA.Pricing_Profile__Detail})
+            Assert.Equal({"2015", "Ford", "Expedition"}, lookup.s)
+        Finally
+            t.Dispose()
+            sel.dispose()
+            MM.Mgr.LSMakes = makes : MM.Mgr.LSModels = models
+        End Try
+    End Sub
+
 End Class

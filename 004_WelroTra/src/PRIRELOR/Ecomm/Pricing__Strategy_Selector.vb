@@ -142,8 +142,10 @@ Public Class Pricing__Strategy_Selector
 
         Dim n As Integer
         Dim askUser As Boolean = False
-        Dim asked_Make As String = ""
-        Dim asked_Model As String = ""
+        ' The vehicle's own names go to the string overload for whichever of make or model is
+        ' not asked.
+        Dim asked_Make As String = SV.Make_Name
+        Dim asked_Model As String = SV.Model_Name
 
         ' Keeps asking until the entry parses as a whole number, so "All Years" is always replaced
         ' by one year.
