@@ -288,12 +288,13 @@ Public Class AutoV2Price
             If Not value = 0 Then
                 If isPart = dictP(sKey) Then ' no deal if both are dollars or both are percents
                     If sKey = "Part Markup" Then
-                        ' Cost 100 and COGS 10% give a running total of 110 and COGSADJ 10. A 50%
-                        ' markup is then (110 + 10) * 50 / 100 = 60, and Retail becomes 160.
-                        value = Decimal.Round((runningTotal + COGSADJ) * value / 100, 2)
+                        ' Cost 100 and COGS 10% give a running total of 110, which already holds
+                        ' COGSADJ 10. A 50% markup is then 110 * 50 / 100 = 55, and Retail becomes
+                        ' 165.
+                        value = Decimal.Round(runningTotal * value / 100, 2)
                         ' Retail is written before the "Part Retail" key is reached, so that entry
                         ' then reads this figure.
-                        Me.Retail = value + Me.Cost
+                        Me.Retail = value + COGSADJ + Me.Cost
                     ElseIf sKey = "COGS Adjustment" Then
                         value = Decimal.Round(CDec(Me.Cost) * value / 100, 2)
                         COGSADJ = value
@@ -309,11 +310,12 @@ Public Class AutoV2Price
                     End If
                 Else
                     If sKey = "Part Markup" Then
-                        ' The dollar markup comes from Me.Markup plus the COGS adjustment. Cost
-                        ' 100, COGS $10 and markup $20 give a COGS line of 10 and a markup line of
-                        ' 30, for a total of 140.
-                        value = Decimal.Round(CDec(Me.Markup) + COGSADJ, 2)
-                        Me.Retail = CDec(value + Me.Cost)
+                        ' The dollar markup is Me.Markup, as the COGS adjustment is already in
+                        ' the running total; Retail adds both to the cost. Cost 100, COGS $10 and
+                        ' markup $20 give a COGS line of 10 and a markup line of 20, for a total
+                        ' and Retail of 130.
+                        value = Decimal.Round(CDec(Me.Markup), 2)
+                        Me.Retail = CDec(value + COGSADJ + Me.Cost)
                     ElseIf sKey = "COGS Adjustment" Then
                         value = Decimal.Round(value, 2)
                         COGSADJ = value

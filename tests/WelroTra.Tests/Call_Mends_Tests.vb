@@ -287,4 +287,14 @@ Public Class Quoter_And_Settings_Tests
         End Try
     End Sub
 
+    ''' <summary>HelperClasses.vb: a part costing 100 with a 10% COGS adjustment and a 50% markup is marked up on 110, for a retail and total of 165; with $10 COGS and a $20 markup both are 130.</summary>
+    <Fact>
+    Public Sub A_Parts_Markup_Counts_Its_COGS_Adjustment_Once()
+        Dim pct As New AutoV2Price(New Dictionary(Of String, String) From {{"Part Cost", "100"}, {"COGS Adjustment", "10%"}, {"Part Markup", "50%"}}, "K1", "50%", "")
+        Assert.Equal(165D, pct.ReturnBreakdown().Total)
+        Assert.Equal(165D, pct.Retail)
+        Dim dollars As New AutoV2Price(New Dictionary(Of String, String) From {{"Part Cost", "100"}, {"COGS Adjustment", "10"}, {"Part Markup", "20"}}, "K1", "20", "")
+        Assert.Equal(130D, dollars.ReturnBreakdown().Total)
+        Assert.Equal(130D, dollars.Retail)
+    End Sub
 End Class
