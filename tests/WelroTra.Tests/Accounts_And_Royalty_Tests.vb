@@ -43,4 +43,10 @@ Public Class Accounts_And_Royalty_Tests
             fa.SetValue(Nothing, was)
         End Try
     End Sub
+
+    ''' <summary>A Jump-only flag string covers a jump start call, whose task the call screen writes as "JS".</summary>
+    <Fact>
+    Public Sub A_Jump_Only_Flag_String_Covers_A_JS_Call()
+        Assert.True(New Accounting.Auth_Adjustment__Detail With {.Tasks = "0010000"}.Is_Task("JS"))
+    End Sub
 End Class

@@ -230,6 +230,7 @@ Public Class Auth_Adjustment__Detail
 
     ''' <summary>
     ''' s is matched by substring, so any task name that contains "CDU", "Gas" or similar counts.
+    ''' A jump start is "Jump" or "JS", the name the call screen gives it.
     ''' </summary>
     Public Function Is_Task(s As String) As Boolean
         If String.IsNullOrEmpty(Tasks) Then Return True
@@ -243,7 +244,7 @@ Public Class Auth_Adjustment__Detail
             If s.Contains("CDU") = False Then Return False
             Return True
         ElseIf Tasks = "5" Then
-            If s.Contains("CDU") = False And s.Contains("Jump") = False And s.Contains("Tire") = False And s.Contains("Gas") = False Then Return False
+            If s.Contains("CDU") = False And s.Contains("Jump") = False And s.Contains("JS") = False And s.Contains("Tire") = False And s.Contains("Gas") = False Then Return False
             Return True
         ElseIf Tasks = "6" Then
             If s.Contains("Gas") = False Then Return False
@@ -258,7 +259,7 @@ Public Class Auth_Adjustment__Detail
         If Tasks.Length > 5 Then
             If Tasks(0) = "1" And s.Contains("CDU") Then Return True
             If Tasks(1) = "1" And s.Contains("Gas") Then Return True
-            If Tasks(2) = "1" And s.Contains("Jump") Then Return True
+            If Tasks(2) = "1" And (s.Contains("Jump") Or s.Contains("JS")) Then Return True
             If Tasks(3) = "1" And s.Contains("Tire") Then Return True
             If Tasks(4) = "1" And s.Contains("Auto.LS") Then Return True
             If Tasks(5) = "1" And s.Contains("Bus.LS") Then Return True
