@@ -215,7 +215,7 @@ Partial Public Class frm_Digital_Accounting
                 Dim x As New ACall__Detail
                 x.DeCompile_v2(i.Compile_v2)
 
-                x.Payment_Account = sLong(n)
+                x.Payment_Account = Currency.Cleand(n)
                 Change_This_Call(x, 5, i)
             Next
         End If
