@@ -228,7 +228,7 @@ Partial Public Class frm_Digital_Accounting
                 Dim x As New ACall__Detail
                 x.DeCompile_v2(i.Compile_v2)
 
-                x.Payment_CC = sLong(n)
+                x.Payment_CC = Currency.Cleand(n)
                 Change_This_Call(x, 4, i)
             Next
         End If
@@ -241,7 +241,7 @@ Partial Public Class frm_Digital_Accounting
                 Dim x As New ACall__Detail
                 x.DeCompile_v2(i.Compile_v2)
 
-                x.Payment_Check = sLong(n)
+                x.Payment_Check = Currency.Cleand(n)
                 Change_This_Call(x, 3, i)
             Next
         End If
@@ -254,7 +254,7 @@ Partial Public Class frm_Digital_Accounting
                 Dim x As New ACall__Detail
                 x.DeCompile_v2(i.Compile_v2)
 
-                x.Payment_Cash = sLong(n)
+                x.Payment_Cash = Currency.Cleand(n)
                 Change_This_Call(x, 2, i)
             Next
         End If

@@ -89,4 +89,38 @@ Partial Public Class ServerTests
         Run(f, "Pull_digital_Invoices__Step", New WCF_Engine.Request_Details With {.header = 101, .s = old_.s, .l = old_.l, .Page_ID = page, .Results = ""}, True)
         Assert.Equal({101, 110}, asked())
     End Sub
+
+    ''' <summary>
+    ''' Digital Accounting's Change Cash and Change Billed menus: the first job's amount offered in
+    ''' currency text ("$12.50") and accepted, or "40.25" typed, is sent with its cents.
+    ''' </summary>
+    <Fact>
+    Public Sub A_Cash_Or_Billed_Amount_Accepted_In_Currency_Text_Keeps_Its_Cents()
+        Signed_In()
+        Dim keep = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Dim f = Form("WelroTra.frm_Digital_Accounting")
+        Try
+            CType(Member(f, "menu__Selected_Jobs"), List(Of Accounting.ACall__Detail)).Add(New Accounting.ACall__Detail With {.Call_UID = Guid.NewGuid, .Loc_ID = 1, .Payment_Cash = 12.5D})
+            For Each t In {("menu__Collected_Cash", ""), ("menu__Collected_Billed", "40.25")}
+                Dim tm As New System.Windows.Forms.Timer With {.Interval = 300}
+                AddHandler tm.Tick, Sub()
+                                        Dim box = System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).LastOrDefault(Function(x) x IsNot f)
+                                        If box Is Nothing Then Return
+                                        tm.Stop()
+                                        If t.Item2 <> "" Then box.Controls.OfType(Of System.Windows.Forms.TextBox).Single().Text = t.Item2
+                                        box.AcceptButton.PerformClick()
+                                    End Sub
+                tm.Start()
+                Run(f, t.Item1, Nothing, EventArgs.Empty)
+            Next
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = keep
+            f.Dispose()
+        End Try
+        Dim sent = Queued().ToArray().Where(Function(x) x.header = 5104 AndAlso x.Page_ID = CLng(Member(f, "My_Page_ID"))).ToArray()
+        Dim cash As New Accounting.ACall__Detail, billed As New Accounting.ACall__Detail
+        cash.DeCompile_v2(sent(0).s(0)) : billed.DeCompile_v2(sent(1).s(0))
+        Assert.Equal({12.5D, 40.25D}, {cash.Payment_Cash, billed.Payment_Account})
+    End Sub
 End Class
