@@ -404,12 +404,12 @@ Partial Public Class frm_Accounting_v7
                 Else 'FOR INDIVIDUAL TECH MODE
 
                     Dim Phase_OutDate = Date_TS.set_SDT(r.s(1))
-                    ' The table comes from the end of the answered range, not from the next week's
-                    ' dates.
-                    Current_Target_Table = Storage.get_Target_Table(Phase_OutDate)
 
                     Dim FROM_DATE As Date = Date_TS.set_SDT(r.s(0))
                     FROM_DATE = FROM_DATE.AddDays(7)
+                    ' The table is taken from the next week's start, as the first week's is from
+                    ' its start, and it is sent with that week's request.
+                    Current_Target_Table = Storage.get_Target_Table(FROM_DATE)
 
 
                     Phase_OutDate = CDate(FROM_DATE.AddDays(6).Date & " 23:59:59")
