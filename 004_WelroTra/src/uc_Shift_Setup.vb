@@ -227,9 +227,14 @@ Public Class uc_Shift_Setup
                     End If
                 Case WCF_Engine.Headers.Shifts__Update
                     If r.Result_to_Boolean() Then
-                        Me.Selected_Shift.DeCompile(r.s(0).ToString)
+                        ' The sent shift is copied onto the list's shift of its id, not onto one
+                        ' picked while the reply was pending.
+                        Dim Temp_Shift As New Scheduling.Shifts.Shift__Detail
+                        Temp_Shift.DeCompile(r.s(0).ToString)
+                        Dim Shift As Scheduling.Shifts.Shift__Detail = Me.get_Shift(Temp_Shift.id)
+                        Shift.DeCompile(Temp_Shift.Compile)
                         Me.Sort_List()
-                        Me.Refresh_Shifts__Update(Me.Selected_Shift)
+                        Me.Refresh_Shifts__Update(Shift)
                         Me.Refresh_Week_View()
                         Me.lockItem.Save_Success()
                     Else

@@ -498,4 +498,47 @@ Partial Public Class ServerTests
             f.Dispose()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' uc_Shift_Setup: shift One renamed and saved (3030), and shift Two picked before the reply comes
+    ''' back; the reply changes shift One, and shift Two keeps its own id and title.
+    ''' </summary>
+    <Fact>
+    Public Sub A_Shift_Picked_While_Another_Shifts_Save_Is_Answered_Keeps_Its_Own_Title()
+        Signed_In()
+        Dim ma As New Master_Account.Master_Account__Detail With {.AutoNum = 880052}
+        Dim sch As New Scheduling.Schedule__Detail With {.Schedule_ID = Guid.NewGuid, .MA_ID = ma.AutoNum, .Title = "Week", .DT_Start = Today, .DT_End = Today}
+        Assert.Equal("True", Settings(3100, {sch.Compile}, {0}))
+        For Each t In {"One", "Two"}
+            Settings(3020, {New Scheduling.Shifts.Shift__Detail With {.id = Guid.NewGuid, .Title = t, .MA_ID = ma.AutoNum}.Compile}, g:={sch.Schedule_ID})
+        Next
+        Master_Account.MA_Mgr.Master_Accounts.Add(ma)
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim u As New uc_Shift_Setup
+        Try
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+            u.CreateControl()
+            Run(u, "Select_Schedule", sch)
+            u.Screen_Viewed()
+            Dim answer = Sub() Send_Queued(Queued().Last(Function(x) x.Page_ID = CLng(Member(u, "My_ID"))))
+            answer()
+            Dim gx = CType(Field(u, "gxShifts"), Janus.Windows.GridEX.GridEX)
+            Dim pick = Sub(t As String)
+                           gx.MoveToRowIndex(Array.FindIndex(gx.GetRows, Function(x) CStr(x.Cells("Title").Value) = t))
+                           Run(u, "gxShifts_MouseUp", gx, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                       End Sub
+            pick("One")
+            CType(Member(u, "txtTitle"), TextBox).Text = "One Renamed"
+            Run(u, "lockItem__Save")
+            pick("Two")
+            answer()
+            Dim list = CType(Member(u, "Shift_List"), List(Of Scheduling.Shifts.Shift__Detail))
+            Assert.Equal({"One Renamed", "Two"}, list.Select(Function(x) x.Title).OrderBy(Function(x) x).ToArray)
+            Assert.Equal(2, list.Select(Function(x) x.id).Distinct.Count)
+        Finally
+            u.Dispose()
+            Master_Account.MA_Mgr.Master_Accounts.Remove(ma)
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        End Try
+    End Sub
 End Class
