@@ -192,12 +192,17 @@ Public Class uc_Shift_Setup
                     End If
                 Case WCF_Engine.Headers.Shifts__Insert
                     If r.Result_to_Boolean() Then 'Shift was Successfully Inserted
-                        Me.Selected_Shift = New Scheduling.Shifts.Shift__Detail
-                        Me.Selected_Shift.DeCompile(r.s(0).ToString)
-                        Me.New_Entry = False
-                        Me.Shift_List.Add(Me.Selected_Shift)
+                        Dim Shift As New Scheduling.Shifts.Shift__Detail
+                        Shift.DeCompile(r.s(0).ToString)
+                        ' The new shift is selected only while the editor still shows the new
+                        ' entry; a shift picked (or cloned from) since stays the one saved.
+                        If Me.New_Entry Then
+                            Me.Selected_Shift = Shift
+                            Me.New_Entry = False
+                        End If
+                        Me.Shift_List.Add(Shift)
                         Me.Sort_List()
-                        Me.Refresh_Shifts__Insert(Me.Selected_Shift)
+                        Me.Refresh_Shifts__Insert(Shift)
                         Me.Refresh_Week_View()
                         Me.lockItem.Save_Success()
                     Else 'Error Inserting Shift, check log
@@ -881,7 +886,7 @@ Public Class uc_Shift_Setup
 
 
         ' Every clone is sent as its own Shifts__Insert. Each reply is then handled as a separate
-        ' insert and becomes Selected_Shift in turn.
+        ' insert and added to the list; the shift cloned from stays selected.
         sh.id = Guid.NewGuid
         WCF_Engine.Send_Data__Phaseout(WCF_Engine.Headers.Shifts__Insert, Me.Selected_MA.AutoNum, WCF_Engine.Sections.Location_Settings, Me.My_ID, New String() {sh.Compile}, Nothing, New Guid() {Me.Selected_Schedule.Schedule_ID})
 

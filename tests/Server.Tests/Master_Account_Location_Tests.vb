@@ -541,4 +541,46 @@ Partial Public Class ServerTests
             Threading.SynchronizationContext.SetSynchronizationContext(ctx)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' uc_Shift_Setup: a new shift saved (3020) and shift Old picked before the reply comes back;
+    ''' Old stays the shift the editor saves, so its next save (3030) goes to Old, not the new shift.
+    ''' </summary>
+    <Fact>
+    Public Sub A_Shift_Picked_While_A_New_Shifts_Save_Is_Answered_Is_The_One_Saved_Next()
+        Signed_In()
+        Dim ma As New Master_Account.Master_Account__Detail With {.AutoNum = 880068}
+        Dim sch As New Scheduling.Schedule__Detail With {.Schedule_ID = Guid.NewGuid, .MA_ID = ma.AutoNum, .Title = "Week", .DT_Start = Today, .DT_End = Today}
+        Assert.Equal("True", Settings(3100, {sch.Compile}, {0}))
+        Dim old As New Scheduling.Shifts.Shift__Detail With {.id = Guid.NewGuid, .Title = "Old", .MA_ID = ma.AutoNum}
+        Settings(3020, {old.Compile}, g:={sch.Schedule_ID})
+        Master_Account.MA_Mgr.Master_Accounts.Add(ma)
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim u As New uc_Shift_Setup
+        Try
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+            u.CreateControl()
+            Run(u, "Select_Schedule", sch)
+            u.Screen_Viewed()
+            Dim sent = Function() Queued().Last(Function(x) x.Page_ID = CLng(Member(u, "My_ID")))
+            Send_Queued(sent())
+            Run(u, "ToolStripButton1_Click", u, EventArgs.Empty)
+            CType(Member(u, "txtTitle"), TextBox).Text = "New"
+            Run(u, "lockItem__Save")
+            Dim insert = sent()
+            Dim gx = CType(Field(u, "gxShifts"), Janus.Windows.GridEX.GridEX)
+            gx.MoveToRowIndex(0)
+            Run(u, "gxShifts_MouseUp", gx, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+            Send_Queued(insert)
+            CType(Member(u, "txtTitle"), TextBox).Text = "Old Renamed"
+            Run(u, "lockItem__Save")
+            Dim saved As New Scheduling.Shifts.Shift__Detail
+            saved.DeCompile(sent().s(0).ToString)
+            Assert.Equal(old.id, saved.id)
+        Finally
+            u.Dispose()
+            Master_Account.MA_Mgr.Master_Accounts.Remove(ma)
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        End Try
+    End Sub
 End Class
