@@ -406,9 +406,11 @@ Public Class uc_Shift_Setup
         Me.Selected_Schedule = x
         Me.Selected_MA = Master_Account.MA_Mgr.Get_MA__By_MA_ID(x.MA_ID)
         ' Before Load, or while hidden, only the selection is stored. Screen_Viewed does the
-        ' loading later.
+        ' loading later, also for another schedule of the same master account.
         If Me.is_Loaded AndAlso Me.is_Viewed Then
             Me.Reload_Screen()
+        Else
+            Me.Last_Loaded_MA = 0
         End If
     End Sub
 #End Region
@@ -845,7 +847,8 @@ Public Class uc_Shift_Setup
     Public Sub Screen_Viewed()
         Me.is_Viewed = True
         ' A full reload only happens when the master account differs from the one last shown.
-        ' Last_Loaded_MA starts at 0, so the first view always loads.
+        ' Last_Loaded_MA starts at 0, and Select_Schedule sets it back to 0 while hidden, so the
+        ' first view, and the first after a schedule was selected while hidden, always loads.
         If Me.Last_Loaded_MA <> Me.Selected_MA.AutoNum Then
             Me.Last_Loaded_MA = Me.Selected_MA.AutoNum
             Me.Reload_Screen()

@@ -583,4 +583,48 @@ Partial Public Class ServerTests
             Threading.SynchronizationContext.SetSynchronizationContext(ctx)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' uc_Shift_Setup: schedule Week Two of the same master account picked while the screen is hidden;
+    ''' shown again, it loads Week Two's header and shifts.
+    ''' </summary>
+    <Fact>
+    Public Sub A_Schedule_Picked_While_The_Shift_Screen_Is_Hidden_Is_Shown_When_It_Is_Viewed()
+        Signed_In()
+        Dim ma As New Master_Account.Master_Account__Detail With {.AutoNum = 880053}
+        Dim weeks As New List(Of Scheduling.Schedule__Detail)
+        For Each t In {"Week One", "Week Two"}
+            Dim sch As New Scheduling.Schedule__Detail With {.Schedule_ID = Guid.NewGuid, .MA_ID = ma.AutoNum, .Title = t, .DT_Start = Today, .DT_End = Today}
+            Assert.Equal("True", Settings(3100, {sch.Compile}, {0}))
+            Settings(3020, {New Scheduling.Shifts.Shift__Detail With {.id = Guid.NewGuid, .Title = t & " Shift", .MA_ID = ma.AutoNum}.Compile}, g:={sch.Schedule_ID})
+            weeks.Add(sch)
+        Next
+        Master_Account.MA_Mgr.Master_Accounts.Add(ma)
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim u As New uc_Shift_Setup
+        Try
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+            u.CreateControl()
+            Dim answer = Sub()
+                             Dim r = Queued().LastOrDefault(Function(x) x.Page_ID = CLng(Member(u, "My_ID")))
+                             If r IsNot Nothing Then Send_Queued(r)
+                             SyncLock Queued()
+                                 Queued().Clear()
+                             End SyncLock
+                         End Sub
+            Run(u, "Select_Schedule", weeks(0))
+            u.Screen_Viewed()
+            answer()
+            u.Screen_Unviewed()
+            Run(u, "Select_Schedule", weeks(1))
+            u.Screen_Viewed()
+            answer()
+            Assert.Equal("Week Two", CType(Member(u, "txtSchedule_Title"), TextBox).Text)
+            Assert.Equal({"Week Two Shift"}, CType(Member(u, "Shift_List"), List(Of Scheduling.Shifts.Shift__Detail)).Select(Function(x) x.Title).ToArray)
+        Finally
+            u.Dispose()
+            Master_Account.MA_Mgr.Master_Accounts.Remove(ma)
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        End Try
+    End Sub
 End Class
