@@ -189,6 +189,8 @@ Public Class uc_Schedule_List
         ' reply arrives.
         Schedule_List.Clear()
         gx.ClearItems()
+        ' Kept also for a reload made by Refresh_MA, so Screen_Viewed compares with the account shown.
+        Last_Loaded_MA = Selected_MA.AutoNum
 
         Me.Enabled = False
         WCF_Engine.Send_Data__Phaseout(WCF_Engine.Headers.Phaseout__Provide_Location_Shift_Setup_List__3110, _

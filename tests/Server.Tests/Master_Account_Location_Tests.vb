@@ -627,4 +627,45 @@ Partial Public Class ServerTests
             Threading.SynchronizationContext.SetSynchronizationContext(ctx)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' uc_Schedule_List: account Two picked while the list is shown, the list hidden, account One picked
+    ''' and the list shown again; it lists One's schedules, not Two's.
+    ''' </summary>
+    <Fact>
+    Public Sub A_Schedule_List_Shown_Again_For_The_Account_It_First_Loaded_Lists_That_Accounts_Schedules()
+        Signed_In()
+        Dim mas As New List(Of Master_Account.Master_Account__Detail)
+        For Each t In {"One", "Two"}
+            Dim ma As New Master_Account.Master_Account__Detail With {.AutoNum = If(t = "One", 880054, 880055)}
+            Assert.Equal("True", Settings(3100, {New Scheduling.Schedule__Detail With {.Schedule_ID = Guid.NewGuid, .MA_ID = ma.AutoNum, .Title = t, .DT_Start = Today, .DT_End = Today}.Compile}, {0}))
+            mas.Add(ma)
+        Next
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim u As New uc_Schedule_List
+        Try
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+            u.CreateControl()
+            Dim answer = Sub()
+                             Dim r = Queued().LastOrDefault(Function(x) x.Page_ID = CLng(Member(u, "My_ID")))
+                             If r IsNot Nothing Then Send_Queued(r)
+                             SyncLock Queued()
+                                 Queued().Clear()
+                             End SyncLock
+                         End Sub
+            Run(u, "Refresh_MA", mas(0))
+            u.Screen_Viewed()
+            answer()
+            Run(u, "Refresh_MA", mas(1))
+            answer()
+            u.Screen_Unviewed()
+            Run(u, "Refresh_MA", mas(0))
+            u.Screen_Viewed()
+            answer()
+            Assert.Equal({"One"}, CType(Member(u, "Schedule_List"), List(Of Scheduling.Schedule__Detail)).Select(Function(x) x.Title).ToArray)
+        Finally
+            u.Dispose()
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        End Try
+    End Sub
 End Class
