@@ -194,8 +194,7 @@ Public Class frm_Inventory__Order
                 Else
                     MessageBox.Show("Failed to Return Part Qty")
                 End If
-                ' The grid is redrawn only for the request without NoRefresh, so a spread return
-                ' updates the screen once, on its final step.
+                ' The grid is redrawn only for the request without NoRefresh.
                 If r.l(2) = 0 Then
                     Refresh_Screen()
                     RaiseEvent Update_Orders()
@@ -545,14 +544,17 @@ next_item:
         Dim returnQty As Integer = m
         Dim bFullReturn As Boolean = False
         If unboxed.Qty = m Then bFullReturn = True
-        ' The returned quantity is spread over order items with this title in list order. Items
-        ' used up entirely go with NoRefresh; the item that covers the rest goes last with a
-        ' refresh. Units 5 over items of 2 and 4 return 2, then 3.
+        ' The returned quantity is spread over order items with this title in list order. The item
+        ' that covers the rest is split off at once; items used up entirely are queued and go back
+        ' one at a time, as in Return_Matching_Part, since each keep-list is built from Order_Items
+        ' as the previous answer left it. Units 5 over items of 2 and 4 return 3 of the second,
+        ' then all of the first.
+        Parts_To_Return.Clear()
         For Each uitem In Order_Items
-            If uitem.Part_Title = partTitle Then
-                If m > uitem.Qty Then
+            If uitem.Part_Title = partTitle AndAlso m > 0 Then
+                If m >= uitem.Qty Then
 
-                    Return_Qty(uitem.Qty, uitem, True)
+                    Parts_To_Return.Enqueue(uitem)
                     m -= uitem.Qty
                 Else
                     Return_Qty(m, uitem)
@@ -560,6 +562,7 @@ next_item:
                 End If
             End If
         Next
+        If Parts_To_Return.Count > 0 Then Return_To_Used(Parts_To_Return.Dequeue.AutoNum, False)
         If bFullReturn = False Then unboxed.Qty -= returnQty
         Dim itm As New Unbox__Detail
         ' Part_Location is not part of the record, so this copy has none.
@@ -591,10 +594,11 @@ next_item:
         Dim bFullReturn As Boolean = False
         If unboxed.Qty = i Then bFullReturn = True
         ' The same spreading rule as menu_unbox__None applies, using the entered quantity.
+        Parts_To_Return.Clear()
         For Each uitem In Order_Items
-            If uitem.Part_Title = partTitle Then
-                If i > uitem.Qty Then
-                    Return_Qty(uitem.Qty, uitem, True)
+            If uitem.Part_Title = partTitle AndAlso i > 0 Then
+                If i >= uitem.Qty Then
+                    Parts_To_Return.Enqueue(uitem)
                     i -= uitem.Qty
                 Else
                     Return_Qty(i, uitem)
@@ -602,6 +606,7 @@ next_item:
                 End If
             End If
         Next
+        If Parts_To_Return.Count > 0 Then Return_To_Used(Parts_To_Return.Dequeue.AutoNum, False)
         If bFullReturn = False Then unboxed.Qty -= returnQty
         Dim itm As New Unbox__Detail
         itm.DeCompile(unboxed.Compile)

@@ -73,4 +73,25 @@ Public Class Search_And_Inventory_Tests
             Assert.False(Ctl(Of Button)(f, "buttStop").Visible)
         End Using
     End Sub
+    ''' <summary>Did Not Arrive on a title spread over order items of 2 and 4 (all 6 back): one return is out at a time, and the next one's keep-list no longer holds the part already returned.</summary>
+    <Fact>
+    Public Sub A_Spread_Return_Sends_Each_Keep_List_Without_The_Parts_Already_Returned()
+        Dim order = New Inventory.Stock_Order With {.AutoNum = 90, .Order_PO = "PO90"}.Compile
+        For Each p In {(11, "Filter", 2), (12, "Filter", 4), (13, "Belt", 1)}
+            order &= New Inventory.Used_Stock_Item With {.AutoNum = p.Item1, .Part_Title = p.Item2, .Qty = p.Item3}.Compile
+        Next
+        Using f As New frm_Inventory__Order(order, New List(Of Vehicles.Vehicle_Details), New Inventory.Inventory_Details, New List(Of Inventory.Used_Stock_Item), New List(Of Long))
+            f.Show()
+            ' The unboxing list with no saved one (Filter 6, Belt 1); the Filter row picked.
+            Run(f, "Decompile_UnBoxing", "")
+            Ctl(Of Janus.Windows.GridEX.GridEX)(f, "gxUnbox").SelectedItems.Add(0)
+            Sent()
+            Run(f, "menu_unbox__None", Nothing, EventArgs.Empty)
+            Dim out = Sent().Single(Function(x) x.header = WCF_Engine.networkHeader.Remove_From_Order)
+            ' Its answer sends the next one.
+            Run(f, "Connection__Response__Action", New WCF_Engine.Request_Details With {.header = out.header, .Results = "True", .l = out.l})
+            Dim nxt = Sent().Single(Function(x) x.header = WCF_Engine.networkHeader.Remove_From_Order)
+            Assert.Equal("13*", nxt.s(0))
+        End Using
+    End Sub
 End Class
