@@ -182,6 +182,8 @@ Public Class frm_SVP2
         cmbMake.Text = ""
         cmbModel.Text = ""
         cbLSOnly.Checked = False
+        cbLS_on_Trunk.Checked = False
+        cbNoTireChanges.Checked = False
     End Sub
     Private Sub cmbLocation_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLocation.SelectedIndexChanged
         ' Only changes made by the user are handled here. Load and Location_Search__Selected set

@@ -668,4 +668,27 @@ Partial Public Class ServerTests
             Threading.SynchronizationContext.SetSynchronizationContext(ctx)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub An_SVP_Rule_Made_With_New_Entry_After_Viewing_One_With_Trunk_LS_And_No_Tire_Changes_Has_Neither()
+        Signed_In()
+        If MM.Mgr.LSMakes Is Nothing Then MM.Mgr.LSMakes = New List(Of MM.Make__Detail)
+        Dim f = Form("WelroTra.frm_SVP2")
+        CType(Field(f, "cmbMake"), ComboBox).Items.Add("Ford")
+        ' A rule with both flags viewed (as picking its row shows it), then New Entry, a make and Save.
+        f.GetType().GetField("Selected_SVP", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, New SVP.SVP__Detail With {.SVP_ID = 1, .Make = "Ford", .LS_on_Trunk = True, .No_Tire_Changes = True})
+        Run(f, "Show_SVP")
+        Click(f, "buttNew")
+        CType(Field(f, "cmbMake"), ComboBox).Text = "Ford"
+        Dim made As New SVP.SVP__Detail
+        SyncLock Queued()
+            Queued().Clear()
+            Click(f, "buttSave")
+            made.DeCompile(CStr(Queued().Last(Function(r) r.header = 7020).s(0)))
+            Queued().Clear()
+        End SyncLock
+        CType(f, Form).Dispose()
+        Assert.False(made.LS_on_Trunk)
+        Assert.False(made.No_Tire_Changes)
+    End Sub
 End Class
