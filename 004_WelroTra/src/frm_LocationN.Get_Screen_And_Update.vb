@@ -379,10 +379,14 @@ Partial Public Class frm_LocationN
         If lvTaxable.SelectedItems.Count Then
             If Not IsNothing(Selected_Location) Then
                 If (MsgBox("Are you sure you want to change this entry?" & Chr(13) & Chr(10) & lvTaxable.SelectedItems(0).Text, MsgBoxStyle.YesNo, "Taxable Area") = vbYes) Then
+                    ' InputBox returns "" on Cancel, which leaves the entry as it was.
                     Dim sHolder As String = InputBox("Enter New Taxable Area.", "Taxable Area", lvTaxable.SelectedItems(0).Text.Trim).Trim
+                    If sHolder = "" Then Exit Sub
                     ' The current value is shown as "8.25%", and Val stops at "%", so 8.25 is
                     ' offered as the default.
-                    Dim dHolder As Decimal = sDecimal(InputBox("Enter Tax Amount.", "Taxable Area", Val(lvTaxable.SelectedItems(0).SubItems(1).Text)))
+                    Dim sAmount As String = InputBox("Enter Tax Amount.", "Taxable Area", Val(lvTaxable.SelectedItems(0).SubItems(1).Text))
+                    If sAmount = "" Then Exit Sub
+                    Dim dHolder As Decimal = sDecimal(sAmount)
 
                     With Selected_Location
                         ' SubItems(2) holds the slot index into Tax_Name and Tax_Amount. The edit

@@ -567,8 +567,9 @@ Partial Public Class frm_LocationN
             ' match the stored value.
             If value = "<Empty>" Then value = ""
 
-            ' InputBox returns "" on Cancel, so Cancel saves an empty referral.
+            ' InputBox returns "" on Cancel, which exits below and leaves the referral as it was.
             Dim value_NEW As String = InputBox("Change This Referral to?", "Change Referral", value).Trim
+            If String.IsNullOrEmpty(value_NEW) Then Exit Sub
 
             Dim G As Byte
             ' Referral slots run from 1 to 15. The first slot equal to the old value is taken, so

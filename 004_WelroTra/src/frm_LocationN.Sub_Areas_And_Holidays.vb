@@ -311,9 +311,10 @@ Partial Public Class frm_LocationN
     End Sub
 
     Private Sub Holiday__Change_Extra(sender As Object, e As EventArgs)
-        ' Cancelling the prompt returns an empty string, which Val turns into 0, so cancelling
-        ' sets the extra charge to 0.
-        lvHolidayPricing.SelectedItems(0).SubItems(3).Text = Val(InputBox("Enter extra amount to charge for " & lvHolidayPricing.SelectedItems(0).SubItems(0).Text & ".", "Change Extra", lvHolidayPricing.SelectedItems(0).SubItems(3).Text))
+        ' Cancelling the prompt returns an empty string, which leaves the extra charge as it was.
+        Dim extra As String = InputBox("Enter extra amount to charge for " & lvHolidayPricing.SelectedItems(0).SubItems(0).Text & ".", "Change Extra", lvHolidayPricing.SelectedItems(0).SubItems(3).Text)
+        If extra = "" Then Exit Sub
+        lvHolidayPricing.SelectedItems(0).SubItems(3).Text = Val(extra)
         Change_Made()
     End Sub
 

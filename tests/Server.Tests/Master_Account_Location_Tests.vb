@@ -691,4 +691,39 @@ Partial Public Class ServerTests
         Assert.False(made.LS_on_Trunk)
         Assert.False(made.No_Tire_Changes)
     End Sub
+
+    <Fact>
+    Public Sub A_Referral_Double_Clicked_In_Location_Settings_And_Cancelled_Is_Kept_Unchanged()
+        Signed_In()
+        Dim loc = Location_Record()
+        loc.Referrals(1) = "Yellow Pages"
+        Loc_List().Add(loc)
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim f As New frm_LocationN
+        f.Show()
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        CType(Field(f, "cmbLocations"), ComboBox).Text = loc.Loc_Name__Full
+        Loc_List().Remove(loc)
+        ' The first referral double-clicked, then Cancel in "Change This Referral to?".
+        Dim lv = CType(Field(f, "lvReferrals"), ListView)
+        ' Its window made (its tab is not shown), so that the pick holds.
+        Dim h = lv.Handle
+        lv.Items(0).Selected = True
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim box = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
+                               If box Is Nothing Then Return
+                               t.Stop()
+                               box.CancelButton.PerformClick()
+                           End Sub
+        t.Start()
+        Run(f, "lvReferrals_DoubleClick", lv, EventArgs.Empty)
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        Dim changed = CType(Field(f, "buttSaveChanges"), Button).Enabled
+        CType(Field(f, "buttSaveChanges"), Button).Enabled = False
+        f.Close()
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        Assert.Equal("Yellow Pages", loc.Referrals(1))
+        Assert.False(changed)
+    End Sub
 End Class
