@@ -246,6 +246,7 @@ Public Class uc_Vehicle_Mgr
         Me.txtInitials.Text = ""
         Me.GPS_Device_ID = ""
         Me.Selected_Vehicle_Image = ""
+        Me.Selected_Vehicle_Image__Last = ""
         Me.pbVeh.Image = Nothing
 
         For Each row As Janus.Windows.GridEX.GridEXRow In Me.gxLocs.GetRows

@@ -726,4 +726,62 @@ Partial Public Class ServerTests
         Assert.Equal("Yellow Pages", loc.Referrals(1))
         Assert.False(changed)
     End Sub
+
+    ''' <summary>Notes each image address asked for, and sends the fetch where nothing answers.</summary>
+    Private Class Image_Asks
+        Implements Net.IWebRequestCreate
+        Public Shared ReadOnly Asked As New List(Of String)
+        Public Function Create(uri As Uri) As Net.WebRequest Implements Net.IWebRequestCreate.Create
+            SyncLock Asked
+                Asked.Add(uri.ToString)
+            End SyncLock
+            Return Net.WebRequest.CreateDefault(New Uri("http://127.0.0.1:9/"))
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub A_Vehicle_Picked_Again_After_Cancel_Fetches_Its_Own_Image()
+        Signed_In()
+        Net.WebRequest.RegisterPrefix("https://images.example/", New Image_Asks)
+        ' A vehicle with a photo viewed in uc_Vehicle_Mgr, Cancel, then its row picked again.
+        Dim ma As New Master_Account.Master_Account__Detail With {.AutoNum = 818191, .Title = "Photo Towing"}
+        Dim plain As New Vehicles.Vehicle_Details With {.AutoNum = 818192, .Title = "Plain Truck", .MA_ID = ma.AutoNum, .Locations = "", .Initials = "PT", .Vehicle_Image = ""}
+        Dim photo As New Vehicles.Vehicle_Details With {.AutoNum = 818193, .Title = "Photo Truck", .MA_ID = ma.AutoNum, .Locations = "", .Initials = "HT", .Vehicle_Image = "b2.png"}
+        Vehicles.Vehicle_List.Add(plain)
+        Vehicles.Vehicle_List.Add(photo)
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim host As New Form
+        Dim uc As New uc_Vehicle_Mgr
+        host.Controls.Add(uc)
+        host.Show()
+        ' Until the pick is shown and its image fetch has ended.
+        Dim settle = Sub()
+                         Dim until = Now.AddSeconds(30)
+                         Do
+                             Application.DoEvents()
+                             Threading.Thread.Sleep(50)
+                         Loop Until (Member(uc, "Selected_Vehicle") IsNot Nothing AndAlso Not CBool(Member(uc, "Refresh_Images__Running"))) OrElse Now > until
+                     End Sub
+        Try
+            uc.Setup_Screen()
+            uc.Refresh_Screen(ma)
+            Dim gx = CType(Field(uc, "gxVehicles"), Janus.Windows.GridEX.GridEX)
+            gx.MoveTo(gx.GetRow(1))
+            settle()
+            Click(uc, "buttCancel")
+            SyncLock Image_Asks.Asked
+                Image_Asks.Asked.Clear()
+            End SyncLock
+            gx.SelectedItems.Add(1)
+            settle()
+            Assert.Equal("Photo Truck", CType(Field(uc, "txtTitle"), TextBox).Text)
+            Assert.Equal({"https://images.example/img-open/b2.png"}, Image_Asks.Asked)
+        Finally
+            uc.Shutdown()
+            host.Dispose()
+            Vehicles.Vehicle_List.Remove(plain)
+            Vehicles.Vehicle_List.Remove(photo)
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        End Try
+    End Sub
 End Class
