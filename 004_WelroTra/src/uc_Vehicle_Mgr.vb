@@ -173,9 +173,11 @@ Public Class uc_Vehicle_Mgr
                         End If
                     Case 700 ' update
                         If r.Results = "1" Then
-                            ' The same order rule applies: the server copy goes into
-                            ' Selected_Vehicle before Reset_Screen drops the reference.
-                            Me.Selected_Vehicle.DeCompile(r.s1)
+                            ' The saved text is applied in place to the vehicle it was sent for (found
+                            ' by its AutoNum), not to a row picked while the reply was pending.
+                            Dim _sent As New IDSS.Vehicles.Vehicle_Details
+                            _sent.DeCompile(r.s1)
+                            IDSS.Vehicles.Vehicle_List.Find(Function(x) x.AutoNum = _sent.AutoNum).DeCompile(r.s1)
                             Me.Refresh_Vehicles()
 
                             Me.Reset_Screen()
@@ -191,9 +193,9 @@ Public Class uc_Vehicle_Mgr
                     Case 800 ' delete
                         If r.Results = "1" Then
 
-                            ' Remove must run before Reset_Screen, which sets Selected_Vehicle to
-                            ' Nothing.
-                            IDSS.Vehicles.Vehicle_List.Remove(Me.Selected_Vehicle)
+                            ' The vehicle removed is the one the delete was sent for (its AutoNum in
+                            ' l1), not a row picked while the reply was pending.
+                            IDSS.Vehicles.Vehicle_List.RemoveAll(Function(x) x.AutoNum = r.l1)
                             Me.Refresh_Vehicles()
                             Me.Reset_Screen()
                         Else

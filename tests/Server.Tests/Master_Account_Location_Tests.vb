@@ -784,4 +784,50 @@ Partial Public Class ServerTests
             Threading.SynchronizationContext.SetSynchronizationContext(ctx)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub A_Vehicle_Picked_While_Another_Vehicles_Delete_Is_Answered_Stays_Listed()
+        Signed_In()
+        ' Two vehicles of an account (600); the second deleted in uc_Vehicle_Mgr (its title typed in the confirm
+        ' box), and the first's row picked before the reply comes back.
+        Dim ma As New Master_Account.Master_Account__Detail With {.AutoNum = 818201, .Title = "Delete Towing"}
+        Dim kept As New Vehicles.Vehicle_Details With {.Title = "Kept Truck", .MA_ID = ma.AutoNum, .Locations = "", .Initials = "KT"}
+        Dim gone As New Vehicles.Vehicle_Details With {.Title = "Gone Truck", .MA_ID = ma.AutoNum, .Locations = "", .Initials = "GT"}
+        For Each v In {kept, gone}
+            v.AutoNum = CLng(WCF_Engine.Send_Data__Direct__PHASOUT(600, v.Compile, "", 0, 0, 0, 0, WCF_Engine.Sections.Location_Settings))
+            Vehicles.Vehicle_List.Add(v)
+        Next
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim host As New Form
+        Dim uc As New uc_Vehicle_Mgr
+        host.Controls.Add(uc)
+        host.Show()
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim box = Application.OpenForms.Cast(Of Form).LastOrDefault()
+                               If box Is Nothing OrElse box Is host Then Return
+                               t.Stop()
+                               box.Controls.OfType(Of TextBox).Single().Text = "Gone Truck"
+                               box.AcceptButton.PerformClick()
+                           End Sub
+        Try
+            uc.Setup_Screen()
+            uc.Refresh_Screen(ma)
+            Dim gx = CType(Field(uc, "gxVehicles"), Janus.Windows.GridEX.GridEX)
+            gx.MoveTo(gx.GetRow(1))
+            t.Start()
+            Click(uc, "buttDelete")
+            gx.MoveTo(gx.GetRow(0))
+            Assert.Equal("Kept Truck", CType(Field(uc, "txtTitle"), TextBox).Text)
+            Assert.True(Send_Queued(Queued().Last(Function(r) r.header = 800 AndAlso r.Page_ID = CLng(Member(uc, "my_page_id")))))
+            Assert.Contains(kept, Vehicles.Vehicle_List)
+            Assert.DoesNotContain(gone, Vehicles.Vehicle_List)
+        Finally
+            t.Dispose()
+            uc.Shutdown()
+            host.Dispose()
+            Vehicles.Vehicle_List.RemoveAll(Function(x) x.MA_ID = ma.AutoNum)
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        End Try
+    End Sub
 End Class
