@@ -824,6 +824,12 @@ Partial Public Class ServerTests
             Assert.DoesNotContain(gone, Vehicles.Vehicle_List)
         Finally
             t.Dispose()
+            ' The picks' image fetches end before the control goes, as its thread invokes on it.
+            Dim until = Now.AddSeconds(30)
+            Do While CBool(Member(uc, "Refresh_Images__Running")) AndAlso Now < until
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            Loop
             uc.Shutdown()
             host.Dispose()
             Vehicles.Vehicle_List.RemoveAll(Function(x) x.MA_ID = ma.AutoNum)
