@@ -32,76 +32,18 @@ Public Class Digital_And_Location_Dialog_Tests
     ''' <summary>A Swoop GPS ping by account sends the account's two options, not the driver id.</summary>
     <Fact>
     Public Sub A_Swoop_GPS_Ping_By_Account_Sends_Both_Account_Options()
-        Dim port = New Sockets.TcpListener(IPAddress.Loopback, 0)
-        port.Start()
-        Dim url = "http://127.0.0.1:" & CType(port.LocalEndpoint, IPEndPoint).Port & "/"
-        port.Stop()
-        Dim http As New HttpListener
-        http.Prefixes.Add(url)
-        http.Start()
-        Dim body As String = ""
-        Dim got = http.GetContextAsync().ContinueWith(Sub(t)
-                                                          body = New IO.StreamReader(t.Result.Request.InputStream).ReadToEnd()
-                                                          t.Result.Response.StatusCode = 500
-                                                          t.Result.Response.Close()
-                                                      End Sub)
-        Dim at = Asm.GetType("WelroTra.PRIRELOR.Outbound.Actions", True)
-        Dim conn = at.GetField("Connection", BindingFlags.Static Or BindingFlags.NonPublic)
-        Dim setUp = at.GetField("Connection_Is_Setup", BindingFlags.Static Or BindingFlags.NonPublic)
-        Try
-            ' The test project has no reference to System.ServiceModel: the binding and address are made by name.
-            Dim sm = Assembly.Load("System.ServiceModel, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089")
-            Dim binding = Activator.CreateInstance(sm.GetType("System.ServiceModel.BasicHttpBinding", True))
-            Dim address = Activator.CreateInstance(sm.GetType("System.ServiceModel.EndpointAddress", True), url)
-            conn.SetValue(Nothing, Activator.CreateInstance(Asm.GetType("WelroTra.com.outbound2.Service1Client", True), binding, address))
-            setUp.SetValue(Nothing, True)
-            Dim ad As New Digital.Account__Detail With {.Account = "Sybevia-Swoop", .Option1 = "opt-one", .Option2 = "opt-two"}
-            Friend_Call("WelroTra.PRIRELOR.Digital.Swoop", "send_GPS_Ping", "veh1", ad, 30.15D, -81.6D, "driver-9")
-            Assert.True(got.Wait(10000))
-            Assert.Contains(">opt-two<", body)
-            Assert.DoesNotContain("driver-9", body)
-        Finally
-            http.Close()
-            conn.SetValue(Nothing, Nothing)
-            setUp.SetValue(Nothing, False)
-        End Try
+        Dim ad As New Digital.Account__Detail With {.Account = "Sybevia-Swoop", .Option1 = "opt-one", .Option2 = "opt-two"}
+        Dim sent = Swoop_Sends(Sub() Friend_Call("WelroTra.PRIRELOR.Digital.Swoop", "send_GPS_Ping", "veh1", ad, 30.15D, -81.6D, "driver-9"))
+        Assert.Contains(sent, Function(b) b.Contains(">opt-two<"))
+        Assert.DoesNotContain(sent, Function(b) b.Contains("driver-9"))
     End Sub
 
     ''' <summary>A Swoop accept with a long-ETA reason (bad traffic, 403) sends that reason with the acceptance.</summary>
     <Fact>
     Public Sub A_Swoop_Accept_With_A_Traffic_Reason_Sends_The_Reason()
-        Dim port = New Sockets.TcpListener(IPAddress.Loopback, 0)
-        port.Start()
-        Dim url = "http://127.0.0.1:" & CType(port.LocalEndpoint, IPEndPoint).Port & "/"
-        port.Stop()
-        Dim http As New HttpListener
-        http.Prefixes.Add(url)
-        http.Start()
-        Dim body As String = ""
-        Dim got = http.GetContextAsync().ContinueWith(Sub(t)
-                                                          body = New IO.StreamReader(t.Result.Request.InputStream).ReadToEnd()
-                                                          t.Result.Response.StatusCode = 500
-                                                          t.Result.Response.Close()
-                                                      End Sub)
-        Dim at = Asm.GetType("WelroTra.PRIRELOR.Outbound.Actions", True)
-        Dim conn = at.GetField("Connection", BindingFlags.Static Or BindingFlags.NonPublic)
-        Dim setUp = at.GetField("Connection_Is_Setup", BindingFlags.Static Or BindingFlags.NonPublic)
-        Try
-            Dim sm = Assembly.Load("System.ServiceModel, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089")
-            Dim binding = Activator.CreateInstance(sm.GetType("System.ServiceModel.BasicHttpBinding", True))
-            Dim address = Activator.CreateInstance(sm.GetType("System.ServiceModel.EndpointAddress", True), url)
-            conn.SetValue(Nothing, Activator.CreateInstance(Asm.GetType("WelroTra.com.outbound2.Service1Client", True), binding, address))
-            setUp.SetValue(Nothing, True)
-            Dim ad As New Digital.Account__Detail With {.Account = "Sybevia-Swoop", .Option1 = "opt-one", .Option2 = "opt-two"}
-            Friend_Call("WelroTra.PRIRELOR.Digital.Swoop", "send_Swoop_Accept", "job-1", ad, 45, 403, "")
-            Assert.True(got.Wait(10000))
-            Assert.Contains("AcceptJobWithReason", body)
-            Assert.Contains("Traffic", body)
-        Finally
-            http.Close()
-            conn.SetValue(Nothing, Nothing)
-            setUp.SetValue(Nothing, False)
-        End Try
+        Dim ad As New Digital.Account__Detail With {.Account = "Sybevia-Swoop", .Option1 = "opt-one", .Option2 = "opt-two"}
+        Dim sent = Swoop_Sends(Sub() Friend_Call("WelroTra.PRIRELOR.Digital.Swoop", "send_Swoop_Accept", "job-1", ad, 45, 403, ""))
+        Assert.Contains(sent, Function(b) b.Contains("AcceptJobWithReason") AndAlso b.Contains("Traffic"))
     End Sub
 
     ''' <summary>The single-location dialog's Accept does nothing until a location is picked (callers read Selected_Loc on OK).</summary>
@@ -136,7 +78,7 @@ Public Class Digital_And_Location_Dialog_Tests
         Assert.Equal(2, sent.Where(Function(b) b.Contains("UpdateJobDriver")).Count())
     End Sub
 
-    ''' <summary>Runs run against a stand-in outbound service that answers every send with a failed (500) result; returns the bodies sent.</summary>
+    ''' <summary>Runs run (a Swoop send) against a stand-in outbound service that answers every send with a failed (500) result; returns the bodies sent.</summary>
     Private Function Swoop_Sends(run As Action) As List(Of String)
         Dim port = New Sockets.TcpListener(IPAddress.Loopback, 0)
         port.Start()
@@ -164,6 +106,7 @@ Public Class Digital_And_Location_Dialog_Tests
         Dim conn = at.GetField("Connection", BindingFlags.Static Or BindingFlags.NonPublic)
         Dim setUp = at.GetField("Connection_Is_Setup", BindingFlags.Static Or BindingFlags.NonPublic)
         Try
+            ' The test project has no reference to System.ServiceModel: the binding and address are made by name.
             Dim sm = Assembly.Load("System.ServiceModel, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089")
             Dim binding = Activator.CreateInstance(sm.GetType("System.ServiceModel.BasicHttpBinding", True))
             Dim address = Activator.CreateInstance(sm.GetType("System.ServiceModel.EndpointAddress", True), url)
