@@ -120,4 +120,16 @@ Public Class Digital_And_Location_Dialog_Tests
             setUp.SetValue(Nothing, False)
         End Try
     End Function
+
+    ''' <summary>A Swoop status whose send failed (500) is sent again when the same status is set again.</summary>
+    <Fact>
+    Public Sub A_Failed_Swoop_Status_Is_Sent_Again()
+        Dim c As New Calls.Call__Detail With {.Call_UID = Guid.NewGuid, .Tech_Direct = "Bob Smith"}
+        Dim sent = Swoop_Sends(Sub()
+                                   For i = 1 To 2
+                                       Friend_Call("WelroTra.PRIRELOR.Digital.Swoop", "set_Status", "job-77*opt-one*opt-two*", "EnRoute", c, New Location.Location__Detail, False)
+                                   Next
+                               End Sub)
+        Assert.Equal(2, sent.Where(Function(b) b.Contains("UpdateJobStatus")).Count())
+    End Sub
 End Class

@@ -1291,6 +1291,8 @@ Namespace PRIRELOR.Digital
                 Return True
             End If
 
+            ' The status check_OK_TO_Pass records is set back if the send fails, so the same status can be sent again.
+            Dim last_Status As Integer = If(get_Status_Relay(c_UID)?.Status, Pulsar_Call_Screen.Call_Status.Dispatched)
             If Not check_OK_TO_Pass(c_UID, cStatus, Account_Tracking_ID, tech_dispay_name, l, isTest) Then Return True
 
             Dim Job_ID As String = mod_General.Cut(Account_Tracking_ID, "*")
@@ -1322,6 +1324,7 @@ Namespace PRIRELOR.Digital
                 Return True
             End If
 
+            update_Status_Relay(c_UID, last_Status)
             Loggingx.Logger.Record("Failed on Connection: " & r.StatusCode & ": " & r.Response, "set_Status(s,s)", FILE_TAG, True, "")
 
         End Function
