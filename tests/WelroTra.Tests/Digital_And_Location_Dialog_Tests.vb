@@ -132,4 +132,13 @@ Public Class Digital_And_Location_Dialog_Tests
                                End Sub)
         Assert.Equal(2, sent.Where(Function(b) b.Contains("UpdateJobStatus")).Count())
     End Sub
+
+    ''' <summary>A Swoop job's contacts lookup whose fetch failed returns False (the caller then offers a retry) instead of throwing.</summary>
+    <Fact>
+    Public Sub A_Failed_Swoop_Job_Contacts_Lookup_Returns_False()
+        Dim result As Object = Nothing
+        Dim ex = Record.Exception(Sub() Swoop_Sends(Sub() result = Friend_Call("WelroTra.PRIRELOR.Digital.Swoop", "get_Job_Contacts", "opt-one", "opt-two", "job-84", New TextBox, New TextBox, False)))
+        Assert.Null(ex)
+        Assert.Equal(False, result)
+    End Sub
 End Class

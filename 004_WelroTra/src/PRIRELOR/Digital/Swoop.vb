@@ -1204,17 +1204,19 @@ Namespace PRIRELOR.Digital
         Friend Shared Function get_Job_Contacts(ByVal opt1 As String, ByVal opt2 As String, ByVal jobid As String, ByRef txtName As TextBox, ByRef txtContact As TextBox, isTest As Boolean) As Boolean
 
             Dim j = JSUN.Parcer.Parce_This(get_Job_v2(opt1, opt2, jobid, isTest))
+            If IsNothing(j) Then Return False
 
+            ' A job without a pickupContact (or customer) node, as a failed fetch gives, reads as an empty name and phone.
             Dim contact = j.Search("pickupContact")
-            Dim pName = contact.Search__Return_Value("name")
-            Dim pPhone = contact.Search__Return_Value("phone")
+            Dim pName = contact?.Search__Return_Value("name")
+            Dim pPhone = contact?.Search__Return_Value("phone")
 
             If pName = "null" Then pName = ""
             If pPhone = "null" Then pPhone = ""
 
             contact = j.Search("customer")
-            If String.IsNullOrEmpty(pName) Then pName = contact.Search__Return_Value("name")
-            If String.IsNullOrEmpty(pPhone) Then pPhone = contact.Search__Return_Value("phone")
+            If String.IsNullOrEmpty(pName) Then pName = contact?.Search__Return_Value("name")
+            If String.IsNullOrEmpty(pPhone) Then pPhone = If(contact?.Search__Return_Value("phone"), "")
 
             If pPhone.Length = 12 AndAlso pPhone.Substring(0, 2) = "+1" Then pPhone = pPhone.Substring(2).Trim
 
