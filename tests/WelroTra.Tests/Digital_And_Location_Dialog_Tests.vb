@@ -141,4 +141,15 @@ Public Class Digital_And_Location_Dialog_Tests
         Assert.Null(ex)
         Assert.Equal(False, result)
     End Sub
+
+    ''' <summary>A tech's Swoop driver and vehicle ids updated a second time are the ones looked up after.</summary>
+    <Fact>
+    Public Sub Updated_Swoop_Driver_And_Vehicle_Ids_Are_The_Ones_Looked_Up()
+        Dim per = Guid.NewGuid.ToString
+        Friend_Call("WelroTra.PRIRELOR.Digital.Swoop", "update_User_Vehicle_IDs", "driver-1", "vehicle-1", per)
+        Friend_Call("WelroTra.PRIRELOR.Digital.Swoop", "update_User_Vehicle_IDs", "driver-2", "vehicle-2", per)
+        Dim args As Object() = {"", "", per}
+        Friend_Call("WelroTra.PRIRELOR.Digital.Swoop", "set_User_Vehicle_IDs", args)
+        Assert.Equal(New Object() {"driver-2", "vehicle-2"}, New Object() {args(0), args(1)})
+    End Sub
 End Class

@@ -151,6 +151,8 @@ Namespace PRIRELOR.Digital
             nT.Vehicle_ID = vehicle_ID
             nT.User_ID = driver_ID
 
+            ' A tech already tracked has its entry replaced, as set_User_Vehicle_IDs reads the first one.
+            ID_Tracker_List.RemoveAll(Function(t) t.Per_ID = iD)
             ID_Tracker_List.Add(nT)
 
             WCF_Engine.SendData(15020, WCF_Engine.Sections.Active_Jobs, 0, 0, {iD, driver_ID, vehicle_ID}, Nothing, Nothing)
