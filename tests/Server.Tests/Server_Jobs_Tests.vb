@@ -272,4 +272,29 @@ Partial Public Class ServerTests
         End Using
         SynchronizationContext.SetSynchronizationContext(ctx)
     End Sub
+
+    <Fact>
+    Public Sub Vehicle_Rows_Pasted_Into_A_Pricing_Group_Are_Kept_In_The_Group()
+        Signed_In()
+        If MM.Mgr.LSMakes Is Nothing Then MM.Mgr.LSMakes = New List(Of MM.Make__Detail)
+        If MM.Mgr.LSModels Is Nothing Then MM.Mgr.LSModels = New List(Of MM.Model__Detail)
+        ' One empty vehicle group; a row as Copy writes it (make, ID, model, ID, start and end year) pasted into it in the v2 and v3 editors.
+        Dim pp As New LORRILIA.Pricing_Profile__Detail With {.Title = "Paste", .SVP = "1QiiqDoorsQiiqQiiqFalseQiiqQiiqQiiqFalseQiiql7;r}C/Rx"}
+        Dim ctx = SynchronizationContext.Current
+        For Each v In {GetType(LORRILIA.frm_Pricing_Profile_v2), GetType(LORRILIA.frm_Pricing_Profile_v3)}
+            Using f = CType(Activator.CreateInstance(v, pp, True), Windows.Forms.Form)
+                f.Show()
+                SynchronizationContext.SetSynchronizationContext(ctx)
+                Run(f, "Select_Group", "1")
+                Windows.Forms.Clipboard.SetText("Honda" & vbTab & "7" & vbTab & "Civic" & vbTab & "70" & vbTab & "2005" & vbTab & "2010" & vbCrLf)
+                Run(f, "buttPaste_Click", f, EventArgs.Empty)
+                Assert.Single(CType(Member(f, "gxVehicles"), Janus.Windows.GridEX.GridEX).GetRows)
+                ' The group's list is what a row's selection looks up and what the save writes.
+                Dim g = Assert.Single(CType(Member(f, "Selected_SVP"), LORRILIA.Vehicle_Pricing_Header__Detail).Groups)
+                Assert.Equal({"7", "70", "2005 - 2010"}, {CStr(g.Make_ID), CStr(g.Model_ID), g.Year_Range})
+                Assert.True(CType(Member(f, "buttSaveChanges"), Windows.Forms.Button).Enabled, v.Name)
+            End Using
+        Next
+        SynchronizationContext.SetSynchronizationContext(ctx)
+    End Sub
 End Class

@@ -401,6 +401,7 @@ Partial Public Class frm_Pricing_Profile_v2
     End Sub
 
     Private Sub buttPaste_Click(sender As Object, e As EventArgs) Handles buttPaste.Click
+        If IsNothing(Selected_SVP) Then Exit Sub
         ' Trimming removes the trailing line break left by buttCopy, so the loop does not add an
         ' empty final row.
         Dim Pasted_Data As String = (Clipboard.GetText & "").Trim
@@ -420,8 +421,18 @@ Partial Public Class frm_Pricing_Profile_v2
                     ' parses.
                     .Cells("Year Range").Value = Collect_Year_Range(ys, ye)
                     .EndEdit()
+                    ' The row's vehicle also goes into the group, as a new entry's does, so that
+                    ' selecting the row finds it and the save writes it.
+                    Dim vg As New Vehicle_Pricing___Detail
+                    vg.Make_Name = .Cells("Make").Value
+                    vg.Make_ID = sInt(.Cells("Make_ID").Value)
+                    vg.Model_Name = .Cells("Model").Value
+                    vg.Model_ID = sInt(.Cells("Model_ID").Value)
+                    vg.Year_Range = .Cells("Year Range").Value
+                    Selected_SVP.Groups.Add(vg)
                 End With
             Loop
+            Changes_Made()
         End If
     End Sub
 

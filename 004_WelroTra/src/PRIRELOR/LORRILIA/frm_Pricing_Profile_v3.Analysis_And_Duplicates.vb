@@ -363,6 +363,7 @@ Partial Public Class frm_Pricing_Profile_v3
     End Sub
 
     Private Sub buttPaste_Click(sender As Object, e As EventArgs) Handles buttPaste.Click
+        If IsNothing(Selected_SVP) Then Exit Sub
         ' Trimming removes the trailing line break left by buttCopy, so the loop does not add an
         ' empty final row.
         Dim Pasted_Data As String = (Clipboard.GetText & "").Trim
@@ -382,8 +383,22 @@ Partial Public Class frm_Pricing_Profile_v3
                     ' parses.
                     .Cells("Year Range").Value = Collect_Year_Range(ys, ye)
                     .EndEdit()
+                    ' The row's vehicle also goes into the group, as a new entry's does, so that
+                    ' selecting the row finds it and the save writes it.
+                    Dim vg As New Vehicle_Pricing___Detail
+                    vg.Make_Name = .Cells("Make").Value
+                    vg.Make_ID = sInt(.Cells("Make_ID").Value)
+                    vg.Model_Name = .Cells("Model").Value
+                    vg.Model_ID = sInt(.Cells("Model_ID").Value)
+                    vg.Year_Range = .Cells("Year Range").Value
+                    Selected_SVP.Groups.Add(vg)
+                    ' Its v3 entry goes in at the same index, as the model and year edits read it there.
+                    Dim y As New Ecomm.Pricing__Match_YMM_v3.YMMType
+                    y.Decompile(vg.Compile)
+                    Selected_Price_Group.Match_YMM_List.Add(y)
                 End With
             Loop
+            Changes_Made()
         End If
     End Sub
 
