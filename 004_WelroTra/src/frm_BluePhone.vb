@@ -313,7 +313,7 @@ Public Class frm_BluePhone
                 If .Line = 0 Then .Line = Calls(iX).Orginal_Line
                 ' Time after the first forward counts as remote. Example: a leg with Length 120
                 ' and Hold 30, then a forwarded leg with Length 200 and Hold 50, gives Talk 90,
-                ' Remote 150 and Hold 80. The list then shows Remote less Hold, 70.
+                ' Remote 150 and Hold 80. The list then shows Remote, 150.
                 If bTransferred Then
                     .Remote_Length = .Remote_Length + (Calls(iX).Length - Calls(iX).Hold_Length)
                     .Hold_Length = .Hold_Length + Calls(iX).Hold_Length
@@ -609,8 +609,8 @@ Public Class frm_BluePhone
                             X.SubItems.Add(.Ring_Time)
                             X.SubItems.Add(.Hold_Length)
                             X.SubItems.Add(.Talk_Length)
-                            ' Shows Remote_Length less the call's total Hold_Length, floored at 0.
-                            X.SubItems.Add(IIf(.Remote_Length - .Hold_Length < 0, 0, .Remote_Length - .Hold_Length))
+                            ' Remote_Length already leaves out hold; shown floored at 0.
+                            X.SubItems.Add(IIf(.Remote_Length < 0, 0, .Remote_Length))
                             X.SubItems.Add(.Dialed_Digits)
                             X.SubItems.Add(.Caller_ID & " - " & Collect_Loc(.Caller_ID))
                             X.SubItems.Add(.Caller_Name)

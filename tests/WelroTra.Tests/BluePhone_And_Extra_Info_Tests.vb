@@ -65,4 +65,63 @@ Public Class BluePhone_And_Extra_Info_Tests
             Next
         End Using
     End Sub
+
+    ''' <summary>A call forwarded to line 300: 120 s with 30 on hold before the forward, 200 s with 50 on hold after it. The remote time is the 150 s talked after the forward.</summary>
+    <Fact>
+    Public Sub A_Forwarded_Calls_Remote_Time_Leaves_Out_Hold_Only_Once()
+        Using f As New frm_BluePhone
+            f.Show()
+            Dim list = Pulled(f, Leg("in", 0, 241, 1, 1, 30, 120, 300), Leg("fwd", 0, 300, 2, 3, 50, 200, 0))
+            Assert.Equal(1, list.Items.Count)
+            Assert.Equal("150", list.Items(0).SubItems(7).Text)
+        End Using
+    End Sub
+
+    ''' <summary>One call leg as the phone service writes it, from Ann Smith (5045550101) on 877-555-0100.</summary>
+    Private Function Leg(detail As String, station As Integer, line As Integer, entry As Integer, exitType As Integer, hold As Integer, length As Integer, forwardedTo As Integer) As String
+        Return String.Join("hg95ks", {"2024-03-05 10:15:00", station, detail, "5045550101", "Ann Smith", "Metairie", "8775550100", 5, hold, length, line, entry, exitType, "False", line, "", forwardedTo})
+    End Function
+
+    ''' <summary>Pulls a half hour with the phone service answering with the given legs, and returns the list once the pull has filled it.</summary>
+    Private Function Pulled(f As frm_BluePhone, ParamArray legs() As String) As ListView
+        Dim port = New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        port.Start()
+        Dim url = "http://127.0.0.1:" & CType(port.LocalEndpoint, Net.IPEndPoint).Port & "/"
+        port.Stop()
+        Dim http As New Net.HttpListener
+        http.Prefixes.Add(url)
+        http.Start()
+        Dim reply = Text.Encoding.UTF8.GetBytes("<s:Envelope xmlns:s=""http://schemas.xmlsoap.org/soap/envelope/""><s:Body><blue_phone__GetDataResponse xmlns=""http://dormetix.faxservice.example/services/misc/""><blue_phone__GetDataResult>" & String.Join("juAfj4", legs) & "</blue_phone__GetDataResult></blue_phone__GetDataResponse></s:Body></s:Envelope>")
+        Dim serve As New Threading.Thread(Sub()
+                                              Try
+                                                  Do
+                                                      Dim x = http.GetContext()
+                                                      x.Response.ContentType = "text/xml; charset=utf-8"
+                                                      x.Response.OutputStream.Write(reply, 0, reply.Length)
+                                                      x.Response.Close()
+                                                  Loop
+                                              Catch
+                                              End Try
+                                          End Sub) With {.IsBackground = True}
+        serve.Start()
+        ' Each thread makes its own service (My.WebServices), with the address from this setting.
+        Dim was = Settings()("TPop_Dormetix_Service1")
+        Try
+            Settings()("TPop_Dormetix_Service1") = url
+            Ctl(Of DateTimePicker)(f, "dtpStart").Value = #3/5/2024 10:00:00 AM#
+            Ctl(Of DateTimePicker)(f, "dtpEnd").Value = #3/5/2024 10:30:00 AM#
+            Dim pull = Ctl(Of Button)(f, "buttPull")
+            f.GetType().GetMethod("buttPull_Click", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {pull, EventArgs.Empty})
+            Dim until = Now.AddSeconds(60)
+            Do Until pull.Enabled OrElse Now > until
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Assert.True(pull.Enabled)
+            Return Ctl(Of ListView)(f, "lvCalls")
+        Finally
+            Settings()("TPop_Dormetix_Service1") = was
+            http.Close()
+        End Try
+    End Function
 End Class
