@@ -173,6 +173,7 @@ Public Class frm_BluePhone
         ' Each window spans one hour and one second.
         Dim dEnd As System.DateTime = oStart_Date.AddHours(1).AddSeconds(1)
 
+        ReDim Calls(0)
         Try
             While True
                 sRecordSet = My.WebServices.WelroTra_Dormetix_Service1.blue_phone__GetData("555", dStart, dEnd)
@@ -269,6 +270,7 @@ Public Class frm_BluePhone
         Dim bGetMoreRecords As Boolean = False
         Dim iGetMoreRecords_Raw_Line As Integer = 0
 
+        ReDim Real_Calls(0)
         For iX = 1 To Calls.GetUpperBound(0)
             If iX = 792 Then iX = 792
 
@@ -291,8 +293,8 @@ Public Class frm_BluePhone
                 Else
                     bTransferred = False
 
-                    ' ReDim Preserve to iReal_Y keeps whatever an earlier pull left in that slot,
-                    ' so the slot is cleared before the first leg is added.
+                    ' Real_Calls was emptied before the loop, and the slot is cleared before the
+                    ' first leg is added.
                     iReal_Y += 1
                     ReDim Preserve Real_Calls(iReal_Y)
                     Real_Calls(iReal_Y) = Nothing

@@ -77,6 +77,19 @@ Public Class BluePhone_And_Extra_Info_Tests
         End Using
     End Sub
 
+    ''' <summary>A pull that finds one call, then a pull of a range with no calls: the second pull lists nothing, merged or broken down.</summary>
+    <Fact>
+    Public Sub A_Pull_That_Finds_No_Calls_Lists_None()
+        Using f As New frm_BluePhone
+            f.Show()
+            Assert.Equal(1, Pulled(f, Leg("Answered", 410, 241, 1, 3, 0, 60, 0)).Items.Count)
+            Dim list = Pulled(f)
+            Assert.Equal(0, list.Items.Count)
+            Ctl(Of CheckBox)(f, "cbBreakdown").Checked = True
+            Assert.Equal(0, list.Items.Count)
+        End Using
+    End Sub
+
     ''' <summary>One call leg as the phone service writes it, from Ann Smith (5045550101) on 877-555-0100.</summary>
     Private Function Leg(detail As String, station As Integer, line As Integer, entry As Integer, exitType As Integer, hold As Integer, length As Integer, forwardedTo As Integer) As String
         Return String.Join("hg95ks", {"2024-03-05 10:15:00", station, detail, "5045550101", "Ann Smith", "Metairie", "8775550100", 5, hold, length, line, entry, exitType, "False", line, "", forwardedTo})
