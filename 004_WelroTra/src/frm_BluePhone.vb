@@ -92,7 +92,7 @@ Public Class frm_BluePhone
     Private Sub frm_BluePhone_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Set up the Columns with appropriate headings
-        Setup_Columns_Detailed()
+        Setup_Columns_Reg()
 
         ' Together the two values cover today from midnight to 11:59 pm.
         dtpStart.Value = Now.Date
@@ -145,6 +145,7 @@ Public Class frm_BluePhone
         lvCalls.Columns.Add("Date Of", 120)
         lvCalls.Columns.Add("Type", 90)
         lvCalls.Columns.Add("Line", 100)
+        lvCalls.Columns.Add("Station/Line", 100)
         lvCalls.Columns.Add("DNIS", 100)
         lvCalls.Columns.Add("Ring Time", 70)
         lvCalls.Columns.Add("Hold Length", 80)
@@ -510,10 +511,6 @@ Public Class frm_BluePhone
                                 End Select
                             End If
 
-                            ' The blank sub-item and the Station/Line column place Detail at
-                            ' sub-item 13 in this mode, as lvCalls_SelectedIndexChanged expects.
-                            X.SubItems.Add("")
-
                             X.SubItems.Add(.Orginal_Line & " - " & Get_TargetLine(.Orginal_Line))
                             If .Forwarding_Line = 0 And .Station = 0 Then
                                 X.SubItems.Add("")
@@ -525,6 +522,10 @@ Public Class frm_BluePhone
                             X.SubItems.Add(.RingTime)
                             X.SubItems.Add(.Hold_Length)
                             X.SubItems.Add(.Length)
+                            ' A leg has no remote time. This blank sub-item and the Station/Line
+                            ' column place Detail at sub-item 13 in this mode, as
+                            ' lvCalls_SelectedIndexChanged expects.
+                            X.SubItems.Add("")
                             X.SubItems.Add(.Dialed_Digits)
                             X.SubItems.Add(.CallerID & " - " & Collect_Loc(.CallerID))
                             X.SubItems.Add(.CallerID_Name)

@@ -90,6 +90,24 @@ Public Class BluePhone_And_Extra_Info_Tests
         End Using
     End Sub
 
+    ''' <summary>One answered call, listed as the screen opens and then broken down: each row has a value for every column, and the DNIS, hold and detail sit under their own headers.</summary>
+    <Fact>
+    Public Sub Each_Listed_Value_Sits_Under_Its_Own_Header()
+        Using f As New frm_BluePhone
+            f.Show()
+            Dim list = Pulled(f, Leg("Answered", 410, 241, 1, 3, 30, 90, 0))
+            For Each breakdown In {False, True}
+                Ctl(Of CheckBox)(f, "cbBreakdown").Checked = breakdown
+                Dim row = list.Items(0)
+                Dim under = Function(header As String) row.SubItems(list.Columns.Cast(Of ColumnHeader).First(Function(c) c.Text = header).Index).Text
+                Assert.Equal(list.Columns.Count, row.SubItems.Count)
+                Assert.Equal("8775550100", under("DNIS"))
+                Assert.Equal("30", under("Hold Length"))
+                Assert.Equal("Answered", under("Detail"))
+            Next
+        End Using
+    End Sub
+
     ''' <summary>One call leg as the phone service writes it, from Ann Smith (5045550101) on 877-555-0100.</summary>
     Private Function Leg(detail As String, station As Integer, line As Integer, entry As Integer, exitType As Integer, hold As Integer, length As Integer, forwardedTo As Integer) As String
         Return String.Join("hg95ks", {"2024-03-05 10:15:00", station, detail, "5045550101", "Ann Smith", "Metairie", "8775550100", 5, hold, length, line, entry, exitType, "False", line, "", forwardedTo})
