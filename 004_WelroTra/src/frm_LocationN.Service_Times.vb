@@ -499,7 +499,16 @@ Partial Public Class frm_LocationN
             ' Both buttons share this handler and are told apart only by their Text, so their
             ' captions must differ. oDetail is Nothing when no service was selected, and
             ' ser_Display disables this button in that case.
-            If CType(sender, Button).Text = ser_buttAddNewService_WTC.Text Then Selected_Service.Detail_List.AddRange(oDetail)
+            ' Each band is copied into a new object with a new ID, as Insert gives a new band, so an
+            ' edit in one service does not change the other.
+            If CType(sender, Button).Text = ser_buttAddNewService_WTC.Text Then
+                For Each oOld In oDetail
+                    Dim oSD As New TC_Service__Detail
+                    oSD.Decompile(oOld.Compile)
+                    oSD.ID = Misc.Get_Special_ID
+                    Selected_Service.Detail_List.Add(oSD)
+                Next
+            End If
             ' Clearing the selection and then selecting the new row raises SelectedIndexChanged.
             ' That handler looks the service up by ID and rebuilds the detail list, so copied
             ' bands must be added before this point.

@@ -836,4 +836,43 @@ Partial Public Class ServerTests
             Threading.SynchronizationContext.SetSynchronizationContext(ctx)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub A_Band_Moved_In_A_Service_Added_With_Time_Codes_Leaves_The_Band_It_Was_Copied_From()
+        Signed_In()
+        Dim loc = Location_Record()
+        Loc_List().Add(loc)
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim f As New frm_LocationN
+        f.Show()
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        CType(Field(f, "cmbLocations"), ComboBox).Text = loc.Loc_Name__Full
+        Loc_List().Remove(loc)
+        ' Car Door Unlocking picked on the service times tab, then a service from Add Service's reply (4000)
+        ' picked and added With Time Codes. The lists' windows made (their tab is not shown), so that picks hold.
+        Dim services = CType(Field(f, "ser_lvServices"), ListView)
+        Dim bands = CType(Field(f, "ser_lvServiceDetail"), ListView)
+        Dim added = CType(Field(f, "ser_lvNewService"), ListView)
+        Dim h = services.Handle : h = bands.Handle : h = added.Handle
+        services.Items(0).Selected = True
+        Run(f, "ser_Display", Settings(4000))
+        added.Items(0).Selected = True
+        Run(f, "ser_buttSAddService_Click", Field(f, "ser_buttAddNewService_WTC"), EventArgs.Empty)
+        ' The new service's copied band picked and its start moved to 10:30 on the track bar, then read as Save Changes reads the screen.
+        bands.Items(0).Selected = True
+        Dim tb = CType(Field(f, "ser_tbTime_Start"), TrackBar)
+        tb.Value = 26
+        Run(f, "ser_tbTime_Start_Scroll", tb, EventArgs.Empty)
+        Dim block = CType(GetType(frm_LocationN).GetMethod("Get_Screen", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, Nothing), Location.Location__Detail).Services_Block
+        CType(Field(f, "buttSaveChanges"), Button).Enabled = False
+        f.Close()
+        Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        Dim saved As New List(Of Location.Service_Header__Detail)
+        Do While Not String.IsNullOrEmpty(block)
+            saved.Add(New Location.Service_Header__Detail)
+            saved.Last.Decompile(block)
+        Loop
+        Assert.Equal("10:30", saved.Last.Detail_List(0).Time_Start.ToString("HH:mm"))
+        Assert.Equal("00:00", saved.First.Detail_List(0).Time_Start.ToString("HH:mm"))
+    End Sub
 End Class
