@@ -579,6 +579,8 @@ Partial Public Class frm_LocationN
 NEXT_STRING:
         Loop
         ser_pAddService.Visible = True
+        ' The panel is added last to the tab, behind the service lists, so it is brought to the front to be seen.
+        ser_pAddService.BringToFront()
     End Sub
 
     Private Sub ser_lvServices_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ser_lvServices.SelectedIndexChanged

@@ -856,6 +856,9 @@ Partial Public Class ServerTests
         Dim h = services.Handle : h = bands.Handle : h = added.Handle
         services.Items(0).Selected = True
         Run(f, "ser_Display", Settings(4000))
+        ' The Add Service panel comes up in front of the service lists it sits over.
+        Dim panel = CType(Field(f, "ser_pAddService"), Panel)
+        Assert.Equal(0, panel.Parent.Controls.GetChildIndex(panel))
         added.Items(0).Selected = True
         Run(f, "ser_buttSAddService_Click", Field(f, "ser_buttAddNewService_WTC"), EventArgs.Empty)
         ' The new service's copied band picked and its start moved to 10:30 on the track bar, then read as Save Changes reads the screen.
