@@ -154,9 +154,11 @@ Public Class frm_SVP2
             Case 7030 ' delete
                 If r.Result_to_Boolean Then
                     buttDelete.Text = "Delete"
-                    ' The local rule is removed only after the server confirms the delete.
-                    IDSS.SVP.Delete_SVP(Selected_SVP.SVP_ID)
-                    Selected_SVP = Nothing
+                    ' The local rule is removed only after the server confirms the delete. It is the
+                    ' one the delete was sent for (its SVP_ID in l1), and the selection is dropped
+                    ' only if it is still that rule, not a row picked while the reply was pending.
+                    IDSS.SVP.Delete_SVP(r.l1)
+                    If Not IsNothing(Selected_SVP) AndAlso Selected_SVP.SVP_ID = r.l1 Then Selected_SVP = Nothing
 
                     Refresh_List()
                 Else

@@ -878,4 +878,52 @@ Partial Public Class ServerTests
         Assert.Equal("10:30", saved.Last.Detail_List(0).Time_Start.ToString("HH:mm"))
         Assert.Equal("00:00", saved.First.Detail_List(0).Time_Start.ToString("HH:mm"))
     End Sub
+
+    ''' <summary>frm_SVP2 shown on the seeded location with two rules of its own (Ford trucks, Dodge vans) listed; the test's body runs with it, the pick of a row by its title and the form's page ID.</summary>
+    Private Sub With_Two_SVP_Rules(body As Action(Of Form, SVP.SVP__Detail, SVP.SVP__Detail, Action(Of String), Long))
+        If MM.Mgr.LSMakes Is Nothing Then MM.Mgr.LSMakes = New List(Of MM.Make__Detail)
+        Dim ctx = Threading.SynchronizationContext.Current
+        Dim f = CType(Form("WelroTra.frm_SVP2"), Form)
+        Dim a As SVP.SVP__Detail = Nothing, b As SVP.SVP__Detail = Nothing
+        Dim l = Location_Record()
+        Loc_List().Add(l)
+        Try
+            f.Show()
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+            Loc_List().Remove(l)
+            CType(Field(f, "cmbMake"), ComboBox).Items.AddRange({"Ford", "Dodge"})
+            Dim loc = CLng(Member(f, "Selected_Loc_ID"))
+            a = New SVP.SVP__Detail With {.SVP_ID = Misc.Get_Special_ID(), .SVP_Name = "Ford trucks", .Make = "Ford", .Year_Start = 2015, .Year_End = 2020, .Loc_ID = loc}
+            b = New SVP.SVP__Detail With {.SVP_ID = a.SVP_ID + 1, .SVP_Name = "Dodge vans", .Make = "Dodge", .Year_Start = 2010, .Year_End = 2018, .Loc_ID = loc}
+            For Each s In {a, b}
+                Assert.Equal("True", WCF_Engine.Send_Data__Direct__PHASOUT(7020, s.Compile, "", 0, 0, loc, 0, WCF_Engine.Sections.Location_Settings))
+                SVP.SVP_List.Add(s)
+            Next
+            Run(f, "Refresh_List")
+            Dim gx = CType(Field(f, "gx"), Janus.Windows.GridEX.GridEX)
+            body(f, a, b, Sub(t) gx.MoveTo(gx.GetRows().First(Function(x) CStr(x.Cells("Title").Value) = t)), CLng(Member(f, "my_page_id")))
+        Finally
+            f.Dispose()
+            SVP.SVP_List.Remove(a)
+            SVP.SVP_List.Remove(b)
+            Loc_List().Remove(l)
+            Threading.SynchronizationContext.SetSynchronizationContext(ctx)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub An_SVP_Rules_Delete_Answered_After_Another_Row_Is_Picked_Removes_The_Deleted_Rule_Only()
+        Signed_In()
+        With_Two_SVP_Rules(Sub(f, a, b, pick, page)
+                               ' Ford trucks deleted (Delete, Confirm); Dodge vans picked before the answer comes back.
+                               pick("Ford trucks")
+                               Click(f, "buttDelete")
+                               Click(f, "buttDelete")
+                               pick("Dodge vans")
+                               Send_Queued(Queued().Last(Function(r) r.header = 7030 AndAlso r.Page_ID = page))
+                               Assert.DoesNotContain(a, SVP.SVP_List)
+                               Assert.Contains(b, SVP.SVP_List)
+                               Assert.Same(b, Member(f, "Selected_SVP"))
+                           End Sub)
+    End Sub
 End Class
