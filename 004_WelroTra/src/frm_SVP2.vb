@@ -116,9 +116,12 @@ Public Class frm_SVP2
 
                 If r.Result_to_Boolean Then
                     buttSave.Text = "Save"
-                    ' Selected_SVP is refreshed from the record returned by the server before the
-                    ' list is rebuilt.
-                    Selected_SVP.DeCompile(r.s1.ToString)
+                    ' The rule the save was sent for (found by the sent text's SVP_ID) is refreshed
+                    ' from that text before the list is rebuilt, not a row picked while the reply
+                    ' was pending.
+                    Dim _sent As New IDSS.SVP.SVP__Detail
+                    _sent.DeCompile(r.s1.ToString)
+                    IDSS.SVP.Get_SVP(_sent.SVP_ID).DeCompile(r.s1.ToString)
 
                     Refresh_List()
                 Else

@@ -912,6 +912,21 @@ Partial Public Class ServerTests
     End Sub
 
     <Fact>
+    Public Sub An_SVP_Rules_Save_Answered_After_Another_Row_Is_Picked_Changes_The_Saved_Rule_Only()
+        Signed_In()
+        With_Two_SVP_Rules(Sub(f, a, b, pick, page)
+                               ' Ford trucks renamed and saved; Dodge vans picked before the answer comes back.
+                               pick("Ford trucks")
+                               CType(Field(f, "txtTitle"), TextBox).Text = "Ford pickups"
+                               Click(f, "buttSave")
+                               pick("Dodge vans")
+                               Send_Queued(Queued().Last(Function(r) r.header = 7010 AndAlso r.Page_ID = page))
+                               Assert.Equal("Ford pickups", a.SVP_Name)
+                               Assert.Equal("Dodge vans", b.SVP_Name)
+                           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub An_SVP_Rules_Delete_Answered_After_Another_Row_Is_Picked_Removes_The_Deleted_Rule_Only()
         Signed_In()
         With_Two_SVP_Rules(Sub(f, a, b, pick, page)
