@@ -474,13 +474,7 @@ Partial Public Class frm_Pricing_Profile_EComm
                 .EndEdit()
 
                 If Not IsNothing(Selected_SVP) Then
-                    Dim vg As New Vehicle_Pricing___Detail
-                    vg.Make_Name = .Cells("Make").Value
-                    vg.Make_ID = sInt(.Cells("Make_ID").Value)
-                    vg.Model_Name = .Cells("Model").Value
-                    vg.Model_ID = sInt(.Cells("Model_ID").Value)
-                    vg.Year_Range = .Cells("Year Range").Value
-                    Selected_SVP.Groups.Add(vg)
+                    Selected_SVP.Groups.Add(Vehicle_Pricing___Detail.Of_Cells(.Cells))
                 End If
             End With
         Loop

@@ -6,6 +6,14 @@ Public Class Vehicle_Pricing___Detail
     Public Make_Name As String
     Public Model_Name As String
     Public Year_Range As String
+    ''' <summary>
+    ''' The vehicle a pricing profile's vehicle row shows, read from its Make, Make_ID, Model, Model_ID and Year Range
+    ''' cells.
+    ''' </summary>
+    Friend Shared Function Of_Cells(cells As Janus.Windows.GridEX.GridEXCellCollection) As Vehicle_Pricing___Detail
+        Return New Vehicle_Pricing___Detail With {.Make_Name = cells("Make").Value, .Make_ID = sInt(cells("Make_ID").Value),
+            .Model_Name = cells("Model").Value, .Model_ID = sInt(cells("Model_ID").Value), .Year_Range = cells("Year Range").Value}
+    End Function
     Function Display() As String
         Return Make_Name & " " & Model_Name & " " & Year_Range
     End Function

@@ -423,13 +423,7 @@ Partial Public Class frm_Pricing_Profile_v2
                     .EndEdit()
                     ' The row's vehicle also goes into the group, as a new entry's does, so that
                     ' selecting the row finds it and the save writes it.
-                    Dim vg As New Vehicle_Pricing___Detail
-                    vg.Make_Name = .Cells("Make").Value
-                    vg.Make_ID = sInt(.Cells("Make_ID").Value)
-                    vg.Model_Name = .Cells("Model").Value
-                    vg.Model_ID = sInt(.Cells("Model_ID").Value)
-                    vg.Year_Range = .Cells("Year Range").Value
-                    Selected_SVP.Groups.Add(vg)
+                    Selected_SVP.Groups.Add(Vehicle_Pricing___Detail.Of_Cells(.Cells))
                 End With
             Loop
             Changes_Made()

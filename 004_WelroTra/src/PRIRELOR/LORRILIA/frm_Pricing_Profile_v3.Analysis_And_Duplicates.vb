@@ -385,12 +385,7 @@ Partial Public Class frm_Pricing_Profile_v3
                     .EndEdit()
                     ' The row's vehicle also goes into the group, as a new entry's does, so that
                     ' selecting the row finds it and the save writes it.
-                    Dim vg As New Vehicle_Pricing___Detail
-                    vg.Make_Name = .Cells("Make").Value
-                    vg.Make_ID = sInt(.Cells("Make_ID").Value)
-                    vg.Model_Name = .Cells("Model").Value
-                    vg.Model_ID = sInt(.Cells("Model_ID").Value)
-                    vg.Year_Range = .Cells("Year Range").Value
+                    Dim vg = Vehicle_Pricing___Detail.Of_Cells(.Cells)
                     Selected_SVP.Groups.Add(vg)
                     ' Its v3 entry goes in at the same index, as the model and year edits read it there.
                     Dim y As New Ecomm.Pricing__Match_YMM_v3.YMMType
